@@ -1,0 +1,6 @@
+Partial Class dsFirme
+Partial Class FirmeDataTable
+
+End Class
+
+End Class

@@ -1,0 +1,288 @@
+Imports System.Xml
+Imports System.Data.SqlTypes
+Imports System.Data.SqlClient
+Imports System.IO
+
+''' <summary>
+''' Imports employees from an XML spreadsheet, one database insert per row of 15 cells.
+''' </summary>
+Public Class frmAngajatiImp
+    Private Sub frmAngajatiImp_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        Me.Dispose()
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        OpenFileDialog1.FileName = "document"
+        OpenFileDialog1.Title = "Alege fişier import"
+        OpenFileDialog1.InitialDirectory = Application.StartupPath
+        OpenFileDialog1.Filter = "XML - XML Spreadsheet|*.xml"
+        OpenFileDialog1.FilterIndex = 1
+        OpenFileDialog1.RestoreDirectory = True
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            TextBox1.Text = OpenFileDialog1.FileName
+        End If
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        If TextBox1.Text = "" Then
+            MsgBox("Selectaţi fişierul de importat!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Atenţie!")
+            General.FlashTextBox(TextBox1)
+        Else
+            Dim iContorImp As Integer = 0
+
+            Dim bRowOK As Boolean = False
+            Dim bValueOK As Boolean = False
+            Dim bSkip1Row As Boolean = False
+            Dim bWorksheetOptions As Boolean = False
+            Dim bTable As Boolean = False
+            ' Counts 1 to 15, so a Byte is enough.
+            Dim i As Byte = 0
+            Dim sNumePrenume, sFunctia, sNrMarca, sCIBI_Seria, sCIBI_Numarul, sCNP, sAdresa, sTelefonFix, sTelefonMobil, sEmail, sPC_Seria, sPC_Categoria As String
+            sNumePrenume = ""
+            sFunctia = ""
+            sNrMarca = ""
+            sCIBI_Seria = ""
+            sCIBI_Numarul = ""
+            sCNP = ""
+            sAdresa = ""
+            sTelefonFix = ""
+            sTelefonMobil = ""
+            sEmail = ""
+            Dim bPC_Check As Boolean = False
+            sPC_Seria = ""
+            sPC_Categoria = ""
+            Dim sPC_DataElib, sMentiuni As String
+            sPC_DataElib = ""
+            sMentiuni = ""
+
+            If CheckBox1.Checked = True Then
+                bSkip1Row = True
+            Else
+                bSkip1Row = False
+            End If
+            Try
+                Cursor = Cursors.WaitCursor
+                bRowOK = False
+                bValueOK = False
+                i = 0
+
+                Dim rReader As XmlTextReader = New XmlTextReader(TextBox1.Text)
+                ' With no resolver, external DTDs and entities named in the file are not fetched.
+                rReader.XmlResolver = Nothing
+                Do While rReader.Read
+                    Select Case rReader.NodeType
+                        Case XmlNodeType.Element
+                            If rReader.Name = "WorksheetOptions" Then bWorksheetOptions = True
+
+                            ' Text before the first Row element, such as document properties, is
+                            ' ignored. bTable is never reset.
+                            If rReader.Name = "Row" And bTable = False Then
+                                bTable = True
+                            End If
+                        Case XmlNodeType.Text
+                            ' The insert runs on the text node after a row's 15th value, before
+                            ' that node is read. The same node then becomes value 1 of the next
+                            ' row. So the last row is saved only if some text follows it, such as
+                            ' inside WorksheetOptions.
+                            If bValueOK = True Then
+                                ImportListaAngajati(sNumePrenume, sFunctia, sNrMarca, sCIBI_Seria, sCIBI_Numarul, sCNP, sAdresa, sTelefonFix, sTelefonMobil, sEmail, bPC_Check, sPC_Seria, sPC_Categoria, sPC_DataElib, sMentiuni)
+                                ' The count includes rows whose insert failed. ImportListaAngajati
+                                ' shows its own error and does not throw.
+                                iContorImp += 1
+                                bValueOK = False
+                                ' WorksheetOptions follows the Table in an Excel XML spreadsheet.
+                                ' Once it is seen, the import stops after the pending row is
+                                ' saved.
+                                If bWorksheetOptions = True Then Exit Do
+                            End If
+
+                            ' Fields are assigned by the order of text nodes, not by cell. An
+                            ' empty cell yields no text node, so every later value in the file
+                            ' shifts into the wrong column. Each of the 15 cells must hold text,
+                            ' the header row included.
+                            If bRowOK = True Then
+                                i += 1
+                                Select Case i
+                                    Case 1
+                                        sNumePrenume = rReader.Value.ToString
+                                    Case 2
+                                        sFunctia = rReader.Value.ToString
+                                    Case 3
+                                        sNrMarca = rReader.Value.ToString
+                                    Case 4
+                                        sCIBI_Seria = rReader.Value.ToString
+                                    Case 5
+                                        sCIBI_Numarul = rReader.Value.ToString
+                                    Case 6
+                                        sCNP = rReader.Value.ToString
+                                    Case 7
+                                        sAdresa = rReader.Value.ToString
+                                    Case 8
+                                        sTelefonFix = rReader.Value.ToString
+                                    Case 9
+                                        sTelefonMobil = rReader.Value.ToString
+                                    Case 10
+                                        sEmail = rReader.Value.ToString
+                                    Case 11
+                                        ' Accepts "True"/"False" or numeric text such as "1"/"0".
+                                        ' Other text throws to the outer Catch, which stops the
+                                        ' import. Rows inserted before that stay in the table.
+                                        bPC_Check = CType(rReader.Value.ToString, Boolean)
+                                    Case 12
+                                        sPC_Seria = rReader.Value.ToString
+                                    Case 13
+                                        sPC_Categoria = rReader.Value.ToString
+                                    Case 14
+                                        sPC_DataElib = rReader.Value.ToString
+                                    Case 15
+                                        sMentiuni = rReader.Value.ToString
+                                        bValueOK = True
+                                        i = 0
+                                End Select
+                            End If
+
+                            ' This block runs after the field block on purpose: the node that sets
+                            ' bRowOK is not stored as a field. With the header skipped, 15 text
+                            ' nodes are counted off before fields are taken.
+                            If bTable = True Then
+                                If bSkip1Row = True Then
+                                    i += 1
+                                    If i = 15 Then
+                                        i = 0
+                                        bSkip1Row = False
+                                        bRowOK = True
+                                    End If
+                                Else
+                                    bRowOK = True
+                                End If
+                            End If
+                    End Select
+                Loop
+                rReader.Close()
+
+                Try
+                    frmAngajati.AngajatiTableAdapter.Fill(frmAngajati.DsAngajati.Angajati)
+                Catch exc As Exception
+                    MsgBox("Eroare: " & exc.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
+                    Me.Close()
+                End Try
+
+                Application.DoEvents()
+                Cursor = Cursors.Arrow
+                MsgBox("Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate " & CStr(iContorImp) & " înregistrări!", MsgBoxStyle.Information, "pelvoDor PRO")
+                Me.Close()
+            Catch exc As Exception
+                ' The list is refreshed even on failure, because rows inserted before the error
+                ' are already saved.
+                Try
+                    frmAngajati.AngajatiTableAdapter.Fill(frmAngajati.DsAngajati.Angajati)
+                Catch exc2 As Exception
+                    MsgBox("Eroare: " & exc.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
+                    Me.Close()
+                End Try
+
+                Application.DoEvents()
+                Cursor = Cursors.Arrow
+                MsgBox("Error: " & vbCrLf & exc.Message, MsgBoxStyle.Exclamation, "pelvoDor PRO")
+                Me.Close()
+            End Try
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Inserts one employee row on its own connection, with no transaction. Errors are shown here
+    ''' and not passed to the caller.
+    ''' </summary>
+    Private Sub ImportListaAngajati(ByVal sNumePrenume As String, ByVal sFunctia As String, ByVal sNrMarca As String, ByVal sCIBI_Seria As String, ByVal sCIBI_Numarul As String, ByVal sCNP As String, ByVal sAdresa As String, ByVal sTelefonFix As String, ByVal sTelefonMobil As String, ByVal sEmail As String, ByVal bPC_Check As Boolean, ByVal sPC_Seria As String, ByVal sPC_Categoria As String, ByVal sPC_DataElib As String, ByVal sMentiuni As String)
+        Dim m_sConnString As String = My.Settings.pelvoDorConnectionString
+        Dim sqlCmd As New SqlCommand()
+        Dim dtNULL As SqlDateTime = SqlDateTime.Null
+
+        Cursor = Cursors.WaitCursor
+
+        Dim m_sqlConn As New SqlConnection(m_sConnString)
+
+        Try
+            m_sqlConn.Open()
+            sqlCmd.Connection = m_sqlConn
+
+            '//INSERT
+            sqlCmd.CommandText = "INSERT INTO Angajati (NumePrenume, Functia, NrMarca, CIBI_Seria, CIBI_Numarul, CNP, Adresa, TelefonFix, TelefonMobil, Email, PC_Check, PC_Seria, PC_Categoria, PC_DataElib, Poza, Mentiuni, ImagineCI, ImaginePC, ModificatDe, DataOraModificare) VALUES (@NumePrenume, @Functia, @NrMarca, @CIBI_Seria, @CIBI_Numarul, @CNP, @Adresa, @TelefonFix, @TelefonMobil, @Email, @PC_Check, @PC_Seria, @PC_Categoria, @PC_DataElib, @Poza, @Mentiuni, @ImagineCI, @ImaginePC, @ModificatDe, @DataOraModificare)"
+
+            sqlCmd.Parameters.Add("@NumePrenume", SqlDbType.NVarChar, 200, "NumePrenume")
+            sqlCmd.Parameters("@NumePrenume").Value = sNumePrenume
+            sqlCmd.Parameters.Add("@Functia", SqlDbType.NVarChar, 150, "Functia")
+            sqlCmd.Parameters("@Functia").Value = sFunctia
+            sqlCmd.Parameters.Add("@NrMarca", SqlDbType.VarChar, 50, "NrMarca")
+            sqlCmd.Parameters("@NrMarca").Value = sNrMarca
+            sqlCmd.Parameters.Add("@CIBI_Seria", SqlDbType.VarChar, 50, "CIBI_Seria")
+            sqlCmd.Parameters("@CIBI_Seria").Value = sCIBI_Seria
+            sqlCmd.Parameters.Add("@CIBI_Numarul", SqlDbType.VarChar, 50, "CIBI_Numarul")
+            sqlCmd.Parameters("@CIBI_Numarul").Value = sCIBI_Numarul
+            sqlCmd.Parameters.Add("@CNP", SqlDbType.VarChar, 50, "CNP")
+            sqlCmd.Parameters("@CNP").Value = sCNP
+            sqlCmd.Parameters.Add("@Adresa", SqlDbType.NVarChar, 250, "Adresa")
+            sqlCmd.Parameters("@Adresa").Value = sAdresa
+            sqlCmd.Parameters.Add("@TelefonFix", SqlDbType.VarChar, 50, "TelefonFix")
+            sqlCmd.Parameters("@TelefonFix").Value = sTelefonFix
+            sqlCmd.Parameters.Add("@TelefonMobil", SqlDbType.VarChar, 50, "TelefonMobil")
+            sqlCmd.Parameters("@TelefonMobil").Value = sTelefonMobil
+            sqlCmd.Parameters.Add("@Email", SqlDbType.NVarChar, 100, "Email")
+            sqlCmd.Parameters("@Email").Value = sEmail
+            sqlCmd.Parameters.Add("@PC_Check", SqlDbType.Bit, 1, "PC_Check")
+            sqlCmd.Parameters("@PC_Check").Value = bPC_Check
+            sqlCmd.Parameters.Add("@PC_Seria", SqlDbType.VarChar, 50, "PC_Seria")
+            sqlCmd.Parameters("@PC_Seria").Value = sPC_Seria
+            sqlCmd.Parameters.Add("@PC_Categoria", SqlDbType.VarChar, 50, "PC_Categoria")
+            sqlCmd.Parameters("@PC_Categoria").Value = sPC_Categoria
+            sqlCmd.Parameters.Add("@PC_DataElib", SqlDbType.SmallDateTime) 'sPC_DataElib
+            ' A value of exactly one character stores NULL. Any other length is parsed as a date
+            ' with the current culture. A parse failure is caught inside ImportListaAngajati, so
+            ' only that row is lost.
+            If sPC_DataElib.Length <> 1 Then
+                sqlCmd.Parameters("@PC_DataElib").Value = CType(sPC_DataElib, Date)
+            Else
+                sqlCmd.Parameters("@PC_DataElib").Value = dtNULL
+            End If
+
+            ' An empty stream gives a zero-length buffer. Poza, ImagineCI and ImaginePC are stored
+            ' as empty byte arrays, not NULL.
+            Dim ms As MemoryStream = New MemoryStream()
+            Dim mb As Byte() = ms.GetBuffer()
+
+            sqlCmd.Parameters.Add("@Poza", SqlDbType.Image, 0, "Poza")
+            sqlCmd.Parameters("@Poza").Value = mb
+            ms.Close()
+
+            ' Size -1 maps to nvarchar(max).
+            sqlCmd.Parameters.Add("@Mentiuni", SqlDbType.NVarChar, -1, "Mentiuni")
+            sqlCmd.Parameters("@Mentiuni").Value = sMentiuni
+            sqlCmd.Parameters.Add("@ImagineCI", SqlDbType.Image, 0, "ImagineCI")
+            sqlCmd.Parameters("@ImagineCI").Value = mb
+            sqlCmd.Parameters.Add("@ImaginePC", SqlDbType.Image, 0, "ImaginePC")
+            sqlCmd.Parameters("@ImaginePC").Value = mb
+            sqlCmd.Parameters.Add("@ModificatDe", SqlDbType.VarChar, 150, "ModificatDe")
+            sqlCmd.Parameters("@ModificatDe").Value = sUtilizatorCurent
+            sqlCmd.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
+            ' The time goes through text and back, so parsing depends on the current culture.
+            ' SmallDateTime keeps minutes only. For example, 14:30:29 becomes 14:30 and 14:30:30
+            ' becomes 14:31.
+            sqlCmd.Parameters("@DataOraModificare").Value = CType(Now.ToString("dd.MM.yyyy HH:mm:ss"), Date)
+
+            sqlCmd.ExecuteNonQuery()
+
+            Cursor = Cursors.Arrow
+        Catch exc As Exception
+            Cursor = Cursors.Arrow
+            MsgBox("Eroare (ImportListaAngajati): " & vbCrLf & "Sursă: " & exc.Source & vbCrLf & "Mesaj: " & exc.Message, MsgBoxStyle.Exclamation, "Eroare la conexiune!")
+        Finally
+            m_sqlConn.Close()
+            m_sqlConn.Dispose()
+            sqlCmd.Dispose()
+        End Try
+    End Sub
+End Class

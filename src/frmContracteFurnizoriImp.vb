@@ -1,0 +1,245 @@
+Imports System
+Imports System.Xml
+Imports System.Data
+Imports System.Drawing
+Imports System.Drawing.Printing
+Imports System.Data.OleDb
+Imports System.Data.SqlClient
+Imports System.Data.SqlTypes
+Imports Microsoft.VisualBasic
+Imports System.IO
+
+Public Class frmContracteFurnizoriImp
+
+    Private Sub frmContracteFurnizoriImp_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        MyBase.Dispose()
+    End Sub
+
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Me.Close()
+    End Sub
+
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        OpenFileDialog1.FileName = "document"
+        OpenFileDialog1.Title = "Alege fişier import"
+        OpenFileDialog1.InitialDirectory = Application.StartupPath
+        OpenFileDialog1.Filter = "XML - XML Spreadsheet|*.xml"
+        OpenFileDialog1.FilterIndex = 1
+        OpenFileDialog1.RestoreDirectory = True
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            ' TextBox1 is read-only, so this is the only way a path reaches Button2_Click.
+            TextBox1.Text = OpenFileDialog1.FileName
+        End If
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        ' Only emptiness is checked here. A missing or malformed file surfaces as an exception
+        ' inside the Try.
+        If TextBox1.Text = "" Then
+            MsgBox("Selectaţi fişierul de importat!", MsgBoxStyle.Exclamation, "Atenţie!")
+            General.FlashTextBox(TextBox1)
+            Exit Sub
+        End If
+
+        Dim nContor As Integer = 0
+        Dim bRowData As Boolean = False
+        Dim bNextRecord As Boolean = False
+        Dim bIgnoreFirstRow As Boolean = False
+        Dim bNextRow As Boolean = False
+        Dim bCheckWorkSheetOptions As Boolean = False
+        Dim nCountColoane As Byte = 0
+        Dim sNumar As String = ""
+        Dim sData As String = ""
+        Dim sFurnizor As String = ""
+        Dim nTermenDePlata As Integer = 0
+        Dim sDescriere As String = ""
+        Dim sDataExpirarii As String = ""
+        Dim nNotificareInAvans As Integer = 0
+        Dim sLocatie As String = ""
+        Dim bContractInDerulare As Boolean = False
+        Dim bContractDerulat As Boolean = False
+        Dim sObservatii As String = ""
+
+        If CheckBox1.Checked Then
+            bIgnoreFirstRow = True
+        Else
+            bIgnoreFirstRow = False
+        End If
+
+        Try
+            Me.Cursor = Cursors.WaitCursor
+            bRowData = False
+            bNextRecord = False
+            nCountColoane = 0
+            ' A DTD in the file makes Read throw, and with no resolver no external resources are
+            ' loaded.
+            Dim xmlReader As XmlReader = New XmlTextReader(TextBox1.Text) With {.DtdProcessing = DtdProcessing.Prohibit, .XmlResolver = Nothing}
+            While xmlReader.Read()
+                Select Case xmlReader.NodeType
+                    Case XmlNodeType.Element
+                        If xmlReader.Name = "WorksheetOptions" Then
+                            bCheckWorkSheetOptions = True
+                        End If
+
+                        ' bNextRow is set at the first Row and never cleared, so text before any
+                        ' Row is ignored.
+                        If xmlReader.Name = "Row" And bNextRow = False Then
+                            bNextRow = True
+                        End If
+                    ' Columns are counted by text nodes, not by Cell elements. An empty cell
+                    ' yields no text and shifts every later value one column to the left.
+                    ' Whitespace between elements arrives as a different node type and is ignored.
+                    Case XmlNodeType.Text
+                        ' The row finished by its 11th cell is saved only when the next text node
+                        ' arrives, not at the end of the row. Once WorksheetOptions has been seen,
+                        ' reading stops right after this save.
+                        If bNextRecord Then
+                            Call ImportContractFurnizor(sNumar, sData, sFurnizor, nTermenDePlata, sDescriere, sDataExpirarii, nNotificareInAvans, sLocatie, bContractInDerulare, bContractDerulat, sObservatii)
+                            nContor = nContor + 1
+                            bNextRecord = False
+                            If bCheckWorkSheetOptions Then
+                                Exit While
+                            End If
+                        End If
+
+                        ' These blocks must stay in this order. The header's last text sets
+                        ' bRowData further down, after this check has already passed, so that
+                        ' header title is never stored as data.
+                        If bRowData Then
+                            nCountColoane = nCountColoane + 1
+                            ' Column order is fixed: number, date, supplier, payment term,
+                            ' description, expiry date, notice, location, in progress, completed,
+                            ' notes. CInt and CBool throw on text they cannot convert, and that
+                            ' ends the whole import in the Catch below.
+                            Select Case nCountColoane
+                                Case 1 : sNumar = CStr(xmlReader.Value.ToString())
+                                Case 2 : sData = CStr(xmlReader.Value.ToString())
+                                Case 3 : sFurnizor = CStr(xmlReader.Value.ToString())
+                                Case 4 : nTermenDePlata = CInt(xmlReader.Value.ToString())
+                                Case 5 : sDescriere = CStr(xmlReader.Value.ToString())
+                                Case 6 : sDataExpirarii = CStr(xmlReader.Value.ToString())
+                                Case 7 : nNotificareInAvans = CInt(xmlReader.Value.ToString())
+                                Case 8 : sLocatie = CStr(xmlReader.Value.ToString())
+                                Case 9 : bContractInDerulare = CBool(xmlReader.Value.ToString())
+                                Case 10 : bContractDerulat = CBool(xmlReader.Value.ToString())
+                                ' The counter restarts here, so a row with more than 11 text cells
+                                ' carries the extra values into the next record.
+                                Case 11 : sObservatii = CStr(xmlReader.Value.ToString()) : bNextRecord = True : nCountColoane = 0
+                                Case Else
+                            End Select
+                        End If
+
+                        If bNextRow Then
+                            ' Skipping the header means counting 11 text nodes, so a header with
+                            ' fewer or more titles misaligns every data row.
+                            If bIgnoreFirstRow Then
+                                nCountColoane = nCountColoane + 1
+                                If nCountColoane = 11 Then
+                                    nCountColoane = 0
+                                    bIgnoreFirstRow = False
+                                    bRowData = True
+
+                                End If
+                            Else
+                                bRowData = True
+                            End If
+                        End If
+                    Case Else
+                End Select
+            End While
+
+            xmlReader.Close()
+            System.Windows.Forms.Application.DoEvents()
+            Me.Cursor = Cursors.Arrow
+
+            MsgBox("Importul datelor a fost efectuat!" + vbCrLf + "Au fost adăugate " & CStr(nContor) & " înregistrări!", vbInformation, "pelvoDor PRO")
+            Me.Close()
+        Catch ex As Exception
+            System.Windows.Forms.Application.DoEvents()
+            Me.Cursor = Cursors.Arrow
+
+            MsgBox("Error: " + vbCrLf + ex.Message, vbExclamation, "pelvoDor PRO")
+            Me.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Inserts one contract over its own connection, which is opened and closed on every call.
+    ''' Errors are shown here and not rethrown, so the caller's loop carries on with the next row.
+    ''' </summary>
+    Private Sub ImportContractFurnizor(ByVal sNumar As String, ByVal sData As String, ByVal sFurnizor As String, ByVal nTermenDePlata As Integer, ByVal sDescriere As String, ByVal sDataExpirarii As String, _
+            ByVal nNotificareInAvans As Integer, ByVal sLocatie As String, ByVal bContractInDerulare As Boolean, ByVal bContractDerulat As Boolean, ByVal sObservatii As String)
+
+        Dim strConnectionString As String = My.Settings.pelvoDorConnectionString
+        Dim cnn As SqlConnection
+        Dim cmdInsertCmd As New SqlCommand
+        Dim dtNULL As SqlDateTime = SqlDateTime.Null
+
+
+        Me.Cursor = Cursors.WaitCursor
+        cnn = New SqlConnection(strConnectionString)
+        Try
+            Dim mySQLCmd As String
+            'Open connection
+            cnn.Open()
+
+            'Insert Cmd
+            cmdInsertCmd.Connection = cnn
+            cmdInsertCmd.CommandText = "INSERT INTO ContracteFurnizori " & _
+                    "(Numar, Data, Furnizor, TermenDePlata, Descriere, DataExpirarii, NotificareInAvans, NumeScan, Scan, Locatie, ContractInDerulare, ContractDerulat, Observatii, ModificatDe, DataOraModificare) " & _
+                    "VALUES (@Numar, @Data, @Furnizor, @TermenDePlata, @Descriere, @DataExpirarii, @NotificareInAvans, @NumeScan, @Scan, @Locatie, @ContractInDerulare, @ContractDerulat, @Observatii, @ModificatDe, @DataOraModificare)"
+            cmdInsertCmd.Parameters.Add("@Numar", SqlDbType.VarChar, 50, "Numar")
+            cmdInsertCmd.Parameters("@Numar").Value = CType(sNumar, String)
+            cmdInsertCmd.Parameters.Add("@Data", SqlDbType.SmallDateTime)
+            ' Date text is converted using the current culture. Text it cannot read throws
+            ' InvalidCastException, which is handled below. Dates outside the SmallDateTime range
+            ' fail when the command runs.
+            cmdInsertCmd.Parameters("@Data").Value = CType(sData, Date)
+            cmdInsertCmd.Parameters.Add("@Furnizor", SqlDbType.NVarChar, 150, "Furnizor")
+            cmdInsertCmd.Parameters("@Furnizor").Value = CType(sFurnizor, String)
+            cmdInsertCmd.Parameters.Add("@TermenDePlata", SqlDbType.Int, 4, "TermenDePlata")
+            cmdInsertCmd.Parameters("@TermenDePlata").Value = CType(nTermenDePlata, Integer)
+            cmdInsertCmd.Parameters.Add("@Descriere", SqlDbType.NVarChar, -1, "Descriere")
+            cmdInsertCmd.Parameters("@Descriere").Value = CType(sDescriere, String)
+            cmdInsertCmd.Parameters.Add("@DataExpirarii", SqlDbType.SmallDateTime)
+            cmdInsertCmd.Parameters("@DataExpirarii").Value = CType(sDataExpirarii, Date)
+            cmdInsertCmd.Parameters.Add("@NotificareInAvans", SqlDbType.Int, 4, "NotificareInAvans")
+            cmdInsertCmd.Parameters("@NotificareInAvans").Value = CType(nNotificareInAvans, Integer)
+            cmdInsertCmd.Parameters.Add("@NumeScan", SqlDbType.NVarChar, 150, "NumeScan")
+            cmdInsertCmd.Parameters("@NumeScan").Value = CType("", String)
+            cmdInsertCmd.Parameters.Add("@Scan", SqlDbType.Image, 0, "Scan")
+            ' A new MemoryStream's buffer is a zero-length array, so Scan is stored as empty
+            ' binary, with NumeScan empty, rather than NULL.
+            Dim FS As New MemoryStream
+            Dim contents As Byte() = FS.GetBuffer
+            cmdInsertCmd.Parameters("@Scan").Value = CType(contents, Byte())
+            FS.Close()
+            cmdInsertCmd.Parameters.Add("@Locatie", SqlDbType.NVarChar, 100, "Locatie")
+            cmdInsertCmd.Parameters("@Locatie").Value = CType(sLocatie, String)
+            cmdInsertCmd.Parameters.Add("@ContractInDerulare", SqlDbType.Bit, 1, "ContractInDerulare")
+            cmdInsertCmd.Parameters("@ContractInDerulare").Value = CType(bContractInDerulare, Boolean)
+            cmdInsertCmd.Parameters.Add("@ContractDerulat", SqlDbType.Bit, 1, "ContractDerulat")
+            cmdInsertCmd.Parameters("@ContractDerulat").Value = CType(bContractDerulat, Boolean)
+            cmdInsertCmd.Parameters.Add("@Observatii", SqlDbType.NVarChar, -1, "Observatii")
+            cmdInsertCmd.Parameters("@Observatii").Value = CType(sObservatii, String)
+            cmdInsertCmd.Parameters.Add("@ModificatDe", SqlDbType.NVarChar, 150, "ModificatDe")
+            cmdInsertCmd.Parameters("@ModificatDe").Value = CType(General.sUtilizatorCurent, String)
+            cmdInsertCmd.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
+            ' SmallDateTime keeps the local time only to the minute.
+            cmdInsertCmd.Parameters("@DataOraModificare").Value = Now
+            cmdInsertCmd.ExecuteNonQuery()
+
+            Me.Cursor = Cursors.Arrow
+        Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
+            MsgBox("Eroare (ImportContractFurnizor): " & vbCrLf & "Sursă: " & ex.Source & vbCrLf & "Mesaj: " & ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.DefaultButton1, "Eroare la conexiune!")
+        Finally
+            cnn.Close()
+            cnn.Dispose()
+            cmdInsertCmd.Dispose()
+        End Try
+    End Sub
+
+End Class

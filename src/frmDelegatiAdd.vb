@@ -1,0 +1,118 @@
+Public Class frmDelegatiAdd
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Button2 has DialogResult OK, so the form starts closing after its Click handler. A failed
+    ''' check sets this flag so FormClosing cancels that close once.
+    ''' </summary>
+    Private bNotOK As Boolean  'Flag set if we should not allow the form to close
+    'Type of form. If add = 0, edit = 1
+    Public FormType As Integer
+    'Form properties
+    Private _IDValue As Integer
+
+    'Form Show method
+    Public Overloads Sub Show(ByVal idValue As String)
+        ' CInt throws if idValue is not numeric.
+        Me.DataID = CInt(idValue)
+        Me.LoadData()
+        MyBase.Show()
+        Me.BringToFront()
+    End Sub
+    Public Property DataID() As Integer
+        Get
+            Return _IDValue
+        End Get
+        Set(ByVal Value As Integer)
+            _IDValue = Value
+        End Set
+    End Property
+
+    'Form custom initialization method
+    Private Sub InitializareForma()
+        'Add
+        If FormType = 0 Then
+            Button2.Text = "&Adaugă"
+            Me.Text = "Adaugă delegat"
+            Label51.Text = sUtilizatorCurent
+            Label55.Visible = False
+            Label51.Visible = False
+            Label43.Visible = False
+            'Edit
+        ElseIf FormType = 1 Then
+            Button2.Text = "&Modifică"
+            Me.Text = "Modifică delegat"
+            'pentru fiecare utilizator in parte se verifica din tabela utilizatori coloanele corespunzatoare pt tabele
+            If sTipUtilizator = "Utilizator normal" Then
+                ' Only normal users are checked; other user types keep the button enabled.
+                Button2.Enabled = GetUserRightValue("DrepturiNomenclator", nUserID, "Delegati", "Modifica")
+            End If
+        End If
+
+    End Sub
+
+    'Form LoadData method
+    Public Sub LoadData()
+
+        ' In add mode DataID stays 0, so nothing is loaded.
+        If Me.DataID > 0 Then
+            'Selects data from database and fills dataset table "Delegati"
+            DelegatiTableAdapter.FillByDelegatID(DsDelegati.Delegati, Me.DataID)
+        End If
+    End Sub
+
+    'Form control events
+    Private Sub frmDelegatiAdd_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        If bNotOK Then
+            bNotOK = False
+            e.Cancel = True
+        Else
+            Me.Dispose()
+        End If
+    End Sub
+
+    Private Sub frmDelegatiAdd_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        'load form settings
+        InitializareForma()
+        ' Show(id) has already loaded once before Load fires. ClearBeforeFill stops the second
+        ' fill from duplicating rows.
+        LoadData()
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button1.Click
+        Me.Validate()
+        ' The row is never saved here, so edits are discarded.
+        Me.DelegatiBindingSource.EndEdit()
+        Me.Close()   'close form
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
+        If TextBox1.Text = "" Then
+            MsgBox("Introduceţi numele delegatului!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
+            TextBox1.Focus()
+            FlashTextBox(TextBox1)
+            bNotOK = True
+            Exit Sub
+        End If
+
+        ' The Insert call reads this label back through CDate, so the format must stay parseable.
+        Label55.Text = Now.ToString("dd.MM.yyyy HH:mm:ss")
+        Label51.Text = sUtilizatorCurent
+
+        'se executa insert sau update in baza de date ptr a reflecta modificarile facute in formular
+        Me.Validate()
+        ' Pushes the bound text into the row before Update runs.
+        Me.DelegatiBindingSource.EndEdit()
+        If FormType = 0 Then
+            Me.DelegatiTableAdapter.Insert(TextBox1.Text, TextBox2.Text, TextBox3.Text, TextBox4.Text, TextBox5.Text, TextBox6.Text, Label51.Text, CDate(Label55.Text))
+        ElseIf FormType = 1 Then
+            Me.DelegatiTableAdapter.Update(Me.DsDelegati.Delegati)
+        End If
+        Me.Close()   'close form
+    End Sub
+
+    Private Sub TextBox3_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles TextBox3.KeyPress
+        e.Handled = DoarCifre(e.KeyChar)
+    End Sub
+
+End Class

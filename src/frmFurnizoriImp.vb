@@ -1,0 +1,192 @@
+Imports System.Xml
+
+Public Class frmFurnizoriImp
+
+    Private Sub frmFurnizoriImp_FormClosing(ByVal sender As Object, _
+     ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        MyBase.Dispose()
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, _
+       ByVal e As System.EventArgs) Handles Button1.Click
+
+        Me.Close()
+
+    End Sub
+
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        OpenFileDialog1.FileName = "document"
+        OpenFileDialog1.Title = "Alege fişier import"
+        OpenFileDialog1.InitialDirectory = Application.StartupPath
+        OpenFileDialog1.Filter = "XML - XML Spreadsheet|*.xml"
+        OpenFileDialog1.FilterIndex = 1
+        OpenFileDialog1.RestoreDirectory = True
+
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            TextBox1.Text = OpenFileDialog1.FileName
+        End If
+
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        ' TextBox1 is read-only, so only the file dialog can fill it.
+        If TextBox1.Text = "" Then
+            MsgBox("Selectaţi fişierul de importat!", MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly, "Atenţie!")
+            General.FlashTextBox(TextBox1)
+        Else
+            'facem import
+            Dim Contor As Integer = 0
+            ' SecondFirstRow means data capture is on. SecondRow means a complete record is
+            ' waiting to be written.
+            Dim SecondFirstRow As Boolean = False
+            Dim SecondRow As Boolean = False
+            Dim IgnoreFirstRow As Boolean = False
+            Dim WorksheetOptions As Boolean = False
+            Dim RowTag As Boolean = False
+
+            Dim IndexCell As Byte = 0
+
+            Dim Den As String = ""
+            Dim Adres As String = ""
+            Dim Oras As String = ""
+            Dim Codjud As String = ""
+            Dim Tara As String = ""
+            Dim Telef As String = ""
+            Dim Fax As String = ""
+            Dim Email As String = ""
+            Dim Cui As String = ""
+            Dim Reg As String = ""
+            Dim Banca As String = ""
+
+            If CheckBox1.Checked Then
+                IgnoreFirstRow = True
+            Else
+                IgnoreFirstRow = False
+            End If
+
+            Try
+                Me.Cursor = Cursors.WaitCursor
+
+                SecondFirstRow = False
+                SecondRow = False
+
+                IndexCell = 0
+
+                Dim reader As New XmlTextReader(TextBox1.Text)
+                ' No external resources such as a DTD are fetched while reading.
+                reader.XmlResolver = Nothing
+                ' Citeste XML
+                Do While (reader.Read())
+                    Select Case reader.NodeType
+                        Case XmlNodeType.Element
+                            If reader.Name = "WorksheetOptions" Then
+                                WorksheetOptions = True
+                            End If
+                            If reader.Name = "Row" And RowTag = False Then
+                                RowTag = True
+                            End If
+                        Case XmlNodeType.Text
+                            ' A record is written only when the text node after its 11th cell
+                            ' arrives, so each row is saved one text node late. The last row
+                            ' relies on text inside WorksheetOptions to be written.
+                            If SecondRow Then
+                                Import.ImportFurnizori(Den, Adres, Oras, Codjud, Tara, Telef, Fax, Email, Cui, _
+                                                                      Reg, Banca)
+                                Contor += 1
+                                SecondRow = False
+                                ' WorksheetOptions comes after the table in the file. Once it has
+                                ' been seen, the record just written is treated as the last one
+                                ' and reading stops.
+                                If WorksheetOptions Then
+                                    Exit Do
+                                End If
+                            End If
+                            ' This block runs before the RowTag block so that the text ending the
+                            ' header skip is not also read as cell 1. After a record is written
+                            ' above, the same text node falls through here as cell 1 of the next
+                            ' row.
+                            If SecondFirstRow Then
+                                IndexCell = IndexCell + 1
+                                ' Cells are mapped by the count of text nodes, not by column, so a
+                                ' cell with no text shifts later values into earlier fields.
+                                ' Example: with Fax blank, the e-mail lands in Fax and the bank in
+                                ' Reg.
+                                Select Case IndexCell
+                                    Case 1
+                                        Den = reader.Value.ToString()
+                                    Case 2
+                                        Adres = reader.Value.ToString()
+                                    Case 3
+                                        Oras = reader.Value.ToString()
+                                    Case 4
+                                        Codjud = reader.Value.ToString()
+                                    Case 5
+                                        Tara = reader.Value.ToString()
+                                    Case 6
+                                        Telef = reader.Value.ToString()
+                                    Case 7
+                                        Fax = reader.Value.ToString()
+                                    Case 8
+                                        Email = reader.Value.ToString()
+                                    Case 9
+                                        Cui = reader.Value.ToString()
+                                    Case 10
+                                        Reg = reader.Value.ToString()
+                                    Case 11
+                                        Banca = reader.Value.ToString()
+                                        SecondRow = True
+                                        IndexCell = 0
+
+                                End Select
+                            End If
+                            ' Text before the first Row element, such as document properties, is
+                            ' ignored because RowTag is still False.
+                            If RowTag Then
+                                If IgnoreFirstRow Then
+                                    ' The first 11 text nodes after Row are discarded as the
+                                    ' header, then capture starts.
+                                    IndexCell = IndexCell + 1
+                                    If IndexCell = 11 Then
+                                        IndexCell = 0
+                                        IgnoreFirstRow = False
+                                        SecondFirstRow = True
+                                    End If
+                                Else
+                                    SecondFirstRow = True
+                                End If
+                            End If
+                    End Select
+                Loop
+                ' Ferim fisier
+                reader.Close()
+                Try
+                    frmFurnizori.FurnizoriTableAdapter.Fill(frmFurnizori.DsFurnizori.Furnizori)
+                Catch ex As Exception
+                    MsgBox("Eroare: " & ex.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
+                    Me.Close()
+                End Try
+                Application.DoEvents()
+                Me.Cursor = Cursors.Arrow
+                MsgBox("Importul datelor a fost efectuat!" & vbCrLf & _
+                    "Au fost adăugate " & Contor & " înregistrări!", _
+                    MsgBoxStyle.OkOnly Or MsgBoxStyle.Information, "pelvoDor PRO")
+                Me.Close()
+            Catch ex As Exception
+                ' Records written before the error stay written, so the supplier list is refreshed
+                ' on this path too.
+                Try
+                    frmFurnizori.FurnizoriTableAdapter.Fill(frmFurnizori.DsFurnizori.Furnizori)
+                Catch ex2 As Exception
+                    MsgBox("Eroare: " & ex.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
+                    Me.Close()
+                End Try
+                Application.DoEvents()
+                Me.Cursor = Cursors.Arrow
+                MsgBox("Error: " & vbCrLf & ex.Message, MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation, "pelvoDor PRO")
+                Me.Close()
+            End Try
+        End If
+    End Sub
+
+End Class
