@@ -5,16 +5,17 @@ Public Class StartTests
 
     <Fact>
     Public Sub StartupFormIsTheLoginWindow()
-        Dim t As New Threading.Thread(
-            Sub()
-                Dim f As frmLogin = MyProject.Forms.frmLogin
-                f.Show()
-                Application.DoEvents()
-                Assert.Equal("admin", f.TextBox1.Text)
-                Assert.False(String.IsNullOrEmpty(f.ComboBox3.Text))
-                f.Close()
-            End Sub)
-        t.SetApartmentState(Threading.ApartmentState.STA)
-        t.Start() : t.Join()
+        Ui.Reset()
+        Dim f As frmLogin = MyProject.Forms.frmLogin
+        f.Show()
+        Application.DoEvents()
+        Assert.Equal("admin", f.TextBox1.Text)
+        Assert.False(String.IsNullOrEmpty(f.ComboBox3.Text))
+        f.TextBox1.Text = ""
+        Ui.WhenShown(Of frmParola)(Sub(p) p.Button1.PerformClick())
+        Ui.WhenShown(Of frmParola)(Sub(p) p.Close())
+        f.Button3.PerformClick()
+        Assert.Contains("Introduceţi utilizatorul!", Ui.Messages)
+        f.Close()
     End Sub
 End Class

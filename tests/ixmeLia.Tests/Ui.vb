@@ -1,0 +1,58 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+'Ajutor de test: raspunde ferestrelor modale (mesaje MsgBox, dialoguri) care apar in timp ce ruleaza codul programului
+Public Module Ui
+
+    Public ReadOnly Messages As New List(Of String)
+    Public MessageAnswer As DialogResult = DialogResult.OK
+    Private ReadOnly handlers As New List(Of Func(Of Form, Boolean))
+    Private WithEvents timer As Timer
+
+    'Inregistreaza o actiune pentru urmatoarea fereastra de tipul T care apare; actiunea o inchide sau o lasa deschisa
+    Public Sub WhenShown(Of T As Form)(act As Action(Of T))
+        handlers.Add(Function(f As Form)
+                         'actiunea ruleaza dupa ce se termina Tick, ca sa poata deschide la randul ei ferestre modale
+                         If TypeOf f Is T AndAlso f.Visible Then f.BeginInvoke(act, DirectCast(f, T)) : Return True
+                         Return False
+                     End Function)
+    End Sub
+
+    'Raspunde dialogurilor de fisiere (Open/Save) cu numele dat
+    Public Sub WhenFileDialog(fileName As String)
+        handlers.Add(Function(f As Form)
+                         If f.GetType().FullName <> "System.Windows.Forms.CommonDialog+DialogForm" OrElse Not f.Visible Then Return False
+                         Dim owner = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
+                         Dim dlg = TryCast(owner?.GetValue(f), FileDialog)
+                         If dlg Is Nothing Then Return False
+                         dlg.FileName = fileName
+                         f.DialogResult = DialogResult.OK
+                         Return True
+                     End Function)
+    End Sub
+
+    'Porneste urmarirea ferestrelor; Reset sterge mesajele si actiunile ramase
+    Public Sub Reset()
+        Messages.Clear() : handlers.Clear() : MessageAnswer = DialogResult.OK
+        If timer Is Nothing Then
+            timer = New Timer() With {.Interval = 50}
+            timer.Start()
+        End If
+    End Sub
+
+    Private Sub timer_Tick(sender As Object, e As EventArgs) Handles timer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().FullName = "System.Windows.Forms.MessageBox+MessageBoxForm" Then
+                If f.Visible Then
+                    Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                    f.DialogResult = MessageAnswer
+                End If
+            Else
+                For Each h In handlers.ToList()
+                    If h(f) Then handlers.Remove(h) : Exit For
+                Next
+            End If
+        Next
+    End Sub
+End Module
