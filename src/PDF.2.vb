@@ -18,10 +18,10 @@ Partial Module PDF
         Dim renderer As PdfSharp.Drawing.Layout.XTextFormatter
         Dim PenSubtire As New PdfSharp.Drawing.XPen(PdfSharp.Drawing.XColors.Black, 1)
         Dim options As New PdfSharp.Drawing.XPdfFontOptions(PdfSharp.Pdf.PdfFontEncoding.Unicode, PdfSharp.Pdf.PdfFontEmbedding.Always) 'ptr diacritice ==> font Arial - încorporat în PDF (încarcă fontul din sistem)
-        Dim fontTitlu As New PdfSharp.Drawing.XFont("Arial", 24, PdfSharp.Drawing.XFontStyle.Bold, options)
-        Dim fontTitluMic As New PdfSharp.Drawing.XFont("Arial", 14, PdfSharp.Drawing.XFontStyle.Bold, options)
-        Dim fontTabel As New PdfSharp.Drawing.XFont("Arial", 12, PdfSharp.Drawing.XFontStyle.Regular, options)
-        Dim fontMediuScrisoare As New PdfSharp.Drawing.XFont("Arial", 11, PdfSharp.Drawing.XFontStyle.Regular, options)
+        Dim fontTitlu As New PdfSharp.Drawing.XFont("Arial", 24, PdfSharp.Drawing.XFontStyleEx.Bold, options)
+        Dim fontTitluMic As New PdfSharp.Drawing.XFont("Arial", 14, PdfSharp.Drawing.XFontStyleEx.Bold, options)
+        Dim fontTabel As New PdfSharp.Drawing.XFont("Arial", 12, PdfSharp.Drawing.XFontStyleEx.Regular, options)
+        Dim fontMediuScrisoare As New PdfSharp.Drawing.XFont("Arial", 11, PdfSharp.Drawing.XFontStyleEx.Regular, options)
 
         Dim nNumarLinii As Byte 'variabila controleaza numărul de linii imprimate de produsele vandute
         If mySettingsXML.GetSetting("nNumarLiniiText") = "" Then
@@ -141,16 +141,16 @@ Partial Module PDF
         ' Antet factura fiscala - dreapta
         ''''''''''''''''''''''''''''''''''''''''''''       
         ' Desenare sigla firmei
-        myдокумент.DrawImage(PdfSharp.Drawing.XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Sigla")), x + 270, y + 5, 210, 80)
+        myдокумент.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Sigla")), x + 270, y + 5, 210, 80)
 
         ' Desenare fundal firmei
         If CBool(dgv.SelectedCells(24).Value) Then 'chitanta înseamna că se tipareste fundalul deasupra factura
             ' With a receipt page (cell 24 non-zero) the background image sits at y + 359,
             ' otherwise at y + 470. It is drawn before the product table, so rows, lines and
             ' text paint over it.
-            myдокумент.DrawImage(PdfSharp.Drawing.XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Fundal")), x + 158, y + 359, 435, 130)
+            myдокумент.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Fundal")), x + 158, y + 359, 435, 130)
         Else 'factura neînsoțita de chitanta înseamna că se tipareste fundalul deasupra chitanta
-            myдокумент.DrawImage(PdfSharp.Drawing.XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Fundal")), x + 158, y + 470, 435, 130)
+            myдокумент.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Fundal")), x + 158, y + 470, 435, 130)
         End If
 
         '''''''''''''''''''''''''''''
@@ -163,7 +163,7 @@ Partial Module PDF
 
         If frmMain.DataGridView3.SelectedCells(34).Value = 1 Then
             'daca in @nFactAnulata se intoarce numărul 1 atunci factura a fost stornată
-            Dim fontStornat As New PdfSharp.Drawing.XFont("Arial", 72, PdfSharp.Drawing.XFontStyle.Bold, options)
+            Dim fontStornat As New PdfSharp.Drawing.XFont("Arial", 72, PdfSharp.Drawing.XFontStyleEx.Bold, options)
             ' Only the value 1 in cell 34 prints this mark. It is drawn before the product
             ' table, so the table paints on top of the pink text.
             myдокумент.DrawString("ANULAT", fontStornat, PdfSharp.Drawing.XBrushes.Pink, New PdfSharp.Drawing.XRect(x + 270, y + 300, 210, 60), PdfSharp.Drawing.XStringFormats.Center)
@@ -558,7 +558,7 @@ Partial Module PDF
                 End If
 
                 '#MARK Semnături factura
-                myдокумент.DrawImage(PdfSharp.Drawing.XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), x, y + nInaltimeCadru, 140, 136)
+                myдокумент.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), x, y + nInaltimeCadru, 140, 136)
                 ' The stamp image is drawn first, so the frame and caption appear on top of
                 ' it. The lower 53 points of the box (83 + 53 = 136) hold the preparer lines
                 ' from cells 29 to 33.
@@ -912,7 +912,7 @@ Partial Module PDF
                     renderer.DrawString(sDenClient, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                 End If
 
-                myдокумент.DrawImage(PdfSharp.Drawing.XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), x, y + nInaltimeCadru, 140, 136)
+                myдокумент.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), x, y + nInaltimeCadru, 140, 136)
                 myдокумент.DrawRectangle(PenSubtire, x, y + nInaltimeCadru, 140, 136)
                 rect = New PdfSharp.Drawing.XRect(x, y + nInaltimeCadru, 140, 136)
                 renderer.DrawString("Semnătura şi ştampila furnizorului", fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
@@ -1164,7 +1164,7 @@ Partial Module PDF
                 renderer.DrawString(sDenClient, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
             End If
 
-            myдокумент.DrawImage(PdfSharp.Drawing.XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), x, y + nInaltimeCadru, 140, 136)
+            myдокумент.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), x, y + nInaltimeCadru, 140, 136)
             myдокумент.DrawRectangle(PenSubtire, x, y + nInaltimeCadru, 140, 136)
             rect = New PdfSharp.Drawing.XRect(x, y + nInaltimeCadru, 140, 136)
             renderer.DrawString("Semnătura şi ştampila furnizorului", fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
@@ -1244,15 +1244,15 @@ Partial Module PDF
             ' offset, so changing it moves the form but not those two.
             Dim nDropFormularChitanta As Integer = 0 ' ajustare pozitie formular chitanta
             'cadru chitanta
-            myдокументChitanta.DrawImage(PdfSharp.Drawing.XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), x + 610, y + 120, 140, 136)
+            myдокументChitanta.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), x + 610, y + 120, 140, 136)
             ' The receipt frame is 750 × 256 points. The stamp fills its lower right corner: x
             ' + 610 to x + 750 and y + 120 to y + 256.
             myдокументChitanta.DrawRectangle(PenSubtire, x, y + nDropFormularChitanta, 750, 256)
             'logo
-            myдокументChitanta.DrawImage(PdfSharp.Drawing.XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Sigla")), x + 530, y + nDropFormularChitanta + 10, 210, 80)
+            myдокументChitanta.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Sigla")), x + 530, y + nDropFormularChitanta + 10, 210, 80)
 
             If frmMain.DataGridView3.SelectedCells(34).Value = 1 Then
-                Dim fontStornatChitanta As New PdfSharp.Drawing.XFont("Arial", 72, PdfSharp.Drawing.XFontStyle.Bold, options)
+                Dim fontStornatChitanta As New PdfSharp.Drawing.XFont("Arial", 72, PdfSharp.Drawing.XFontStyleEx.Bold, options)
                 ' On the receipt, the cancelled mark goes low on the page at y + 850, well
                 ' below the 256-point frame.
                 myдокументChitanta.DrawString("ANULAT", fontStornatChitanta, PdfSharp.Drawing.XBrushes.Pink, New PdfSharp.Drawing.XRect(x, y + 850, 750, 60), PdfSharp.Drawing.XStringFormats.Center)

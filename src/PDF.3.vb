@@ -35,10 +35,10 @@ Partial Module PDF
         ' Unicode encoding is needed for the Romanian letters such as ă and ţ in the labels and
         ' data.
         Dim pdfFontOptions As XPdfFontOptions = New XPdfFontOptions(PdfFontEncoding.Unicode, PdfFontEmbedding.Default)
-        Dim font As XFont = New XFont("Arial", 24, XFontStyle.Bold, pdfFontOptions)
-        Dim font1 As XFont = New XFont("Arial", 14, XFontStyle.Bold, pdfFontOptions)
-        Dim font2 As XFont = New XFont("Arial", 12, XFontStyle.Regular, pdfFontOptions)
-        Dim font3 As XFont = New XFont("Arial", 11, XFontStyle.Regular, pdfFontOptions)
+        Dim font As XFont = New XFont("Arial", 24, XFontStyleEx.Bold, pdfFontOptions)
+        Dim font1 As XFont = New XFont("Arial", 14, XFontStyleEx.Bold, pdfFontOptions)
+        Dim font2 As XFont = New XFont("Arial", 12, XFontStyleEx.Regular, pdfFontOptions)
+        Dim font3 As XFont = New XFont("Arial", 11, XFontStyleEx.Regular, pdfFontOptions)
 
         Dim nNumarLiniiText As Byte
         Dim bTiparesteDoarInLEI As Boolean
@@ -109,10 +109,10 @@ Partial Module PDF
         Dim tf As XTextFormatter = New XTextFormatter(xgr)
         tf.DrawString(text, font2, XBrushes.Black, rect, XStringFormats.TopLeft)
 
-        xgr.DrawImage(XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Sigla")), i_left + 270, i_top + 5, 210, 80)
+        xgr.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Sigla")), i_left + 270, i_top + 5, 210, 80)
         ' The background image is placed over the table body, from 505 to 635 on the page, and is
         ' drawn before the rows so the text stays on top.
-        xgr.DrawImage(XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Fundal")), i_left + 158, i_top + 470, 435, 130)
+        xgr.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Fundal")), i_left + 158, i_top + 470, 435, 130)
 
         If bDemoVersion = True Then
             xgr.DrawString("COMANDĂ DEMO CLIENT", font, XBrushes.Black, New XRect(i_left + 270, i_top + 90, 210, 55), XStringFormats.Center)

@@ -82,13 +82,13 @@ Partial Module PDF
 
         ' All fonts are created with Opts, which asks for Unicode encoding. The texts use Romanian
         ' letters such as ă, ş and ţ.
-        Dim Format_XFont_Titlu As XFont = New XFont("Arial", 24, XFontStyle.Bold, Opts)
+        Dim Format_XFont_Titlu As XFont = New XFont("Arial", 24, XFontStyleEx.Bold, Opts)
 
-        Dim Format_XFont_SubTitlu_Mare As XFont = New XFont("Arial", 14, XFontStyle.Bold, Opts)
+        Dim Format_XFont_SubTitlu_Mare As XFont = New XFont("Arial", 14, XFontStyleEx.Bold, Opts)
 
-        Dim Format_XFont_SubTitlu_Mic As XFont = New XFont("Arial", 12, XFontStyle.Regular, Opts)
+        Dim Format_XFont_SubTitlu_Mic As XFont = New XFont("Arial", 12, XFontStyleEx.Regular, Opts)
 
-        Dim Format_XFont_Obisnuit As XFont = New XFont("Arial", 11, XFontStyle.Regular, Opts)
+        Dim Format_XFont_Obisnuit As XFont = New XFont("Arial", 11, XFontStyleEx.Regular, Opts)
 
         ' Variabile valori setări program
 
@@ -177,11 +177,11 @@ Partial Module PDF
 
         ' Sigla firmei
 
-        gfx.DrawImage(XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Sigla")), MarginHor + 270, MarginVer + 5, 210, 80)
+        gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Sigla")), MarginHor + 270, MarginVer + 5, 210, 80)
 
         ' Fundalul factura
 
-        gfx.DrawImage(XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Fundal")), MarginHor + 158, MarginVer + 470, 435, 130)
+        gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Fundal")), MarginHor + 158, MarginVer + 470, 435, 130)
 
         ' Titlu aşezat pe fundal
 
@@ -757,7 +757,7 @@ Partial Module PDF
 
                 ' Semnatura si stampila (sf. tabelului)
 
-                gfx.DrawImage(XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), MarginHor, MarginVer + nYTabel, 140, 136)
+                gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), MarginHor, MarginVer + nYTabel, 140, 136)
                 ' The frame and caption are drawn after the stamp image, so they appear on top of
                 ' it.
                 gfx.DrawRectangle(Element_XPen, MarginHor, MarginVer + nYTabel, 140, 136)
@@ -1327,7 +1327,7 @@ Partial Module PDF
 
                 ' Semnatura si stampila (sf. tabelului)
 
-                gfx.DrawImage(XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), MarginHor, MarginVer + nYTabel, 140, 136)
+                gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), MarginHor, MarginVer + nYTabel, 140, 136)
                 ' The frame and caption are drawn after the stamp image, so they appear on top of
                 ' it.
                 gfx.DrawRectangle(Element_XPen, MarginHor, MarginVer + nYTabel, 140, 136)
@@ -1768,7 +1768,7 @@ Partial Module PDF
 
             ' Semnatura si stampila (sf. tabelului)
 
-            gfx.DrawImage(XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), MarginHor, MarginVer + nYTabel, 140, 136)
+            gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), MarginHor, MarginVer + nYTabel, 140, 136)
             ' The frame and caption are drawn after the stamp image, so they appear on top of it.
             gfx.DrawRectangle(Element_XPen, MarginHor, MarginVer + nYTabel, 140, 136)
             dRect = New XRect(MarginHor, MarginVer + nYTabel, 140, 136)

@@ -10,6 +10,16 @@ Partial Module PDF
 
     Private bTiparesteInfoExpeditieValue As Boolean
 
+    'citeste din setari daca se tiparesc datele expeditiei (lipsa setarii inseamna Da, ca la formularele de tiparire)
+    Private Sub GetTiparesteInfoExpeditie()
+        Dim AppSettings As New AppSettings(AppSettings.Config.PrivateFile)
+        If AppSettings.GetSetting("bTiparesteInfoExpeditie") = "" Then
+            bTiparesteInfoExpeditieValue = True
+        Else
+            bTiparesteInfoExpeditieValue = AppSettings.GetSetting("bTiparesteInfoExpeditie")
+        End If
+    End Sub
+
     ''' <summary>
     ''' Builds a one-page delivery note PDF for the row selected in frmMain.DataGridView10 and saves
     ''' it to sFileName. Cells are read by position in SelectedCells: 0 series, 1 number, 2 date,
@@ -51,10 +61,10 @@ Partial Module PDF
         Dim options As XPdfFontOptions = New XPdfFontOptions(PdfFontEncoding.Unicode, PdfFontEmbedding.Default)
         ' All fonts use the Unicode options above. Without them, letters such as ț and ă would not
         ' render.
-        Dim arialBold24 As XFont = New XFont("Arial", 24, XFontStyle.Bold, options)
-        Dim arialBold14 As XFont = New XFont("Arial", 14, XFontStyle.Bold, options)
-        Dim arial12 As XFont = New XFont("Arial", 12, XFontStyle.Regular, options)
-        Dim arial11 As XFont = New XFont("Arial", 11, XFontStyle.Regular, options)
+        Dim arialBold24 As XFont = New XFont("Arial", 24, XFontStyleEx.Bold, options)
+        Dim arialBold14 As XFont = New XFont("Arial", 14, XFontStyleEx.Bold, options)
+        Dim arial12 As XFont = New XFont("Arial", 12, XFontStyleEx.Regular, options)
+        Dim arial11 As XFont = New XFont("Arial", 11, XFontStyleEx.Regular, options)
 
         '---------------------------------------------------------------
         '--- verifica cati pixeli redau 1 linie de text pe suprafata
@@ -127,16 +137,16 @@ Partial Module PDF
         tf.DrawString(strFurnizor, arial12, XBrushes.Black, r, XStringFormats.TopLeft)
 
         '------------ incarc sigla
-        gfx.DrawImage(XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Sigla")), nLeftMargin + 270, nTopMargin + 5, 210, 80)
+        gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Sigla")), nLeftMargin + 270, nTopMargin + 5, 210, 80)
         '------------ adaug fundalul
         If CBool(dgvInvoice.SelectedCells(24).Value) Then
-            gfx.DrawImage(XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Fundal")), nLeftMargin + 158, nTopMargin + 359, 435, 130)
+            gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Fundal")), nLeftMargin + 158, nTopMargin + 359, 435, 130)
         Else
-            gfx.DrawImage(XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Fundal")), nLeftMargin + 158, nTopMargin + 470, 435, 130)
+            gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Fundal")), nLeftMargin + 158, nTopMargin + 470, 435, 130)
         End If
         '----------- adaug semnul anularii pentru facturile marcate ca STORNARE
         If frmMain.DataGridView10.SelectedCells(24).Value = 1 Then
-            Dim arialBold72 As XFont = New XFont("Arial", 72, XFontStyle.Bold, options)
+            Dim arialBold72 As XFont = New XFont("Arial", 72, XFontStyleEx.Bold, options)
             gfx.DrawString("ANULAT", arialBold72, XBrushes.Pink, New XRect(nLeftMargin + 270, nTopMargin + 300, 210, 60), XStringFormats.Center)
         End If
 
@@ -316,7 +326,7 @@ Partial Module PDF
 
         '---------------------------
         '--- ultimul chenar
-        gfx.DrawImage(XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), nLeftMargin, nTopMargin + ind, 140, 136)
+        gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), nLeftMargin, nTopMargin + ind, 140, 136)
         gfx.DrawRectangle(penContur, nLeftMargin, nTopMargin + ind, 140, 136)
         r = New XRect(nLeftMargin, nTopMargin + ind, 140, 136)
         tf.DrawString("Semnătura şi ştampila furnizorului", arial12, XBrushes.Black, r, XStringFormats.TopLeft)

@@ -43,10 +43,10 @@ Partial Module PDF
         ' Unicode encoding with an embedded font is what lets characters such as ţ and ă in the
         ' texts render in the PDF.
         Dim options As New XPdfFontOptions(PdfFontEncoding.Unicode, PdfFontEmbedding.Always)
-        Dim font As XFont = New XFont("Arial", 24, XFontStyle.Bold, options)
-        Dim font_header As XFont = New XFont("Arial", 14, XFontStyle.Bold, options)
-        Dim font_norm As XFont = New XFont("Arial", 12, XFontStyle.Regular, options)
-        Dim font_small As XFont = New XFont("Arial", 11, XFontStyle.Regular, options)
+        Dim font As XFont = New XFont("Arial", 24, XFontStyleEx.Bold, options)
+        Dim font_header As XFont = New XFont("Arial", 14, XFontStyleEx.Bold, options)
+        Dim font_norm As XFont = New XFont("Arial", 12, XFontStyleEx.Regular, options)
+        Dim font_small As XFont = New XFont("Arial", 11, XFontStyleEx.Regular, options)
 
         ' setari pt production
         If setdiag.GetSetting("nNumarLiniiText") = "" Then
@@ -78,11 +78,11 @@ Partial Module PDF
         Dim tf As New Layout.XTextFormatter(gfx)
         tf.DrawString(sInfoEmitent, font_norm, XBrushes.Black, xlayout, XStringFormats.TopLeft)
         ' Draw images
-        gfx.DrawImage(XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Sigla")), nLeft_Margin, nTop_Margin, 210, 80)
+        gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Sigla")), nLeft_Margin, nTop_Margin, 210, 80)
 
         ' The background image is drawn before the item rows so the rows print over it. It spans y
         ' 505 to 635, inside the item box.
-        gfx.DrawImage(XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Fundal")), nLeft_Margin + 158, nTop_Margin + 470, 435, 130)
+        gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Fundal")), nLeft_Margin + 158, nTop_Margin + 470, 435, 130)
 
 
         ' Draw the text
@@ -240,7 +240,7 @@ Partial Module PDF
 
 
         ' Semnatura
-        gfx.DrawImage(XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), nLeft_Margin, nTop_Margin + 864, 140, 150 - 14)
+        gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), nLeft_Margin, nTop_Margin + 864, 140, 150 - 14)
         gfx.DrawString("Provider signature & stamp", font_norm, XBrushes.Black, New XRect(nLeft_Margin, nTop_Margin + 950, 300, 50), XStringFormats.Center)
         gfx.DrawString("Printed with pelvoDor PRO", font_small, XBrushes.Black, New XRect(nLeft_Margin + 625, nTop_Margin + 950, 100, 20), XStringFormats.TopLeft)
         ' Save the document...
@@ -273,10 +273,10 @@ Partial Module PDF
         ' Get an XGraphics object for drawing
         Dim gfx As XGraphics = XGraphics.FromPdfPage(page)
         Dim options As New XPdfFontOptions(PdfFontEncoding.Unicode, PdfFontEmbedding.Always)
-        Dim font As XFont = New XFont("Arial", 24, XFontStyle.Bold, options)
-        Dim font_header As XFont = New XFont("Arial", 14, XFontStyle.Bold, options)
-        Dim font_norm As XFont = New XFont("Arial", 12, XFontStyle.Regular, options)
-        Dim font_small As XFont = New XFont("Arial", 11, XFontStyle.Regular, options)
+        Dim font As XFont = New XFont("Arial", 24, XFontStyleEx.Bold, options)
+        Dim font_header As XFont = New XFont("Arial", 14, XFontStyleEx.Bold, options)
+        Dim font_norm As XFont = New XFont("Arial", 12, XFontStyleEx.Regular, options)
+        Dim font_small As XFont = New XFont("Arial", 11, XFontStyleEx.Regular, options)
 
         Dim xpen As New XPen(XColors.Black, 1)
         ' The outer frame spans y 35 to 485. The footer text at 487 sits just below it.
@@ -353,14 +353,14 @@ Partial Module PDF
 
         ' The signature image covers x 643 to 783 and y 347 to 483. The caption is drawn after it
         ' so it stays on top.
-        gfx.DrawImage(XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), nLeft_Margin + 608, nTop_Margin + 312, 140, 150 - 14)
+        gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), nLeft_Margin + 608, nTop_Margin + 312, 140, 150 - 14)
         xlayout = New XRect(nLeft_Margin + 560, nTop_Margin + 350, 190, 20)
         Dim sTextValoare As String = "Semnătura,"
         tf.DrawString(sTextValoare, font_norm, XBrushes.Black, xlayout, XStringFormats.TopLeft)
 
         gfx.DrawString("Tipărit cu pelvoDor PRO", font_small, XBrushes.Black, New XRect(nLeft_Margin + 625, nTop_Margin + 452, 100, 20), XStringFormats.TopLeft)
         ' Draw logo
-        gfx.DrawImage(XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Sigla")), nLeft_Margin + 530, nTop_Margin + 10, 210, 80)
+        gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Sigla")), nLeft_Margin + 530, nTop_Margin + 10, 210, 80)
         ' Save the document...
         document.Save(sFileName)
     End Sub

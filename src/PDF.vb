@@ -3,6 +3,11 @@ Imports PdfSharp
 Imports PdfSharp.Pdf
 
 Partial Module PDF
+    'imaginile firmei (sigla, fundal, stampila) trec in PDF prin octetii lor
+    Private Function FromGdiPlusImage(ByVal img As Image) As XImage
+        Return XImage.FromStream(New System.IO.MemoryStream(CType(New ImageConverter().ConvertTo(img, GetType(Byte())), Byte())))
+    End Function
+
 #Region "Export PDF"
     Public Sub ExportaPDF_Chitanta(ByVal sFileName As String)
         Dim PdfDoc As PdfDocument
@@ -32,10 +37,10 @@ Partial Module PDF
         Dim fontOptions As XPdfFontOptions
         fontOptions = New XPdfFontOptions(PdfFontEncoding.Unicode, PdfFontEmbedding.Default)
 
-        Dim font As XFont = New XFont("Arial", 24, XFontStyle.Bold, fontOptions)
-        Dim fontHeader As XFont = New XFont("Arial", 14, XFontStyle.Bold, fontOptions)
-        Dim font18 As XFont = New XFont("Arial", 12, XFontStyle.Regular, fontOptions)
-        Dim font16 As XFont = New XFont("Arial", 11, XFontStyle.Regular, fontOptions)
+        Dim font As XFont = New XFont("Arial", 24, XFontStyleEx.Bold, fontOptions)
+        Dim fontHeader As XFont = New XFont("Arial", 14, XFontStyleEx.Bold, fontOptions)
+        Dim font18 As XFont = New XFont("Arial", 12, XFontStyleEx.Regular, fontOptions)
+        Dim font16 As XFont = New XFont("Arial", 11, XFontStyleEx.Regular, fontOptions)
         Dim bTiparesteDoarInLEI, bTiparesteEchivalentaLEI As Boolean
 
         'tiparesc in LEI prima coloana din facturi
@@ -56,7 +61,7 @@ Partial Module PDF
 
         ' The signature and stamp are drawn first, so the frame and text drawn later sit on top of
         ' them.
-        PdfGFX.DrawImage(XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), iLeftMargin + 610, iTopMargin + 120, 140, 136) 'semnatura si stampila firmei
+        PdfGFX.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), iLeftMargin + 610, iTopMargin + 120, 140, 136) 'semnatura si stampila firmei
 
         PdfGFX.DrawRectangle(GraphicPen, iLeftMargin, iTopMargin, 750, 256) 'chenar reclama
 
@@ -148,7 +153,7 @@ Partial Module PDF
 
         ' The cancelled mark is drawn before the payer text, so that text prints over it.
         If frmMain.DataGridView4.SelectedCells(12).Value = 1 Then
-            Dim fontAnulat As XFont = New XFont("Arial", 65, XFontStyle.Bold, fontOptions)
+            Dim fontAnulat As XFont = New XFont("Arial", 65, XFontStyleEx.Bold, fontOptions)
             PdfGFX.DrawString("ANULAT", fontAnulat, XBrushes.Pink, New XRect(iLeftMargin + 270, iTopMargin + 115, 210, 40), XStringFormats.Center)
         End If
 
@@ -164,7 +169,7 @@ Partial Module PDF
 
         ' The footer sits just below the 256-point frame.
         PdfGFX.DrawString("Tipărit cu pelvoDor PRO", font16, XBrushes.Black, New XRect(iLeftMargin + 312, iTopMargin + 257, 750, 10), XStringFormats.Center)
-        PdfGFX.DrawImage(XImage.FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Sigla")), iLeftMargin + 530, iTopMargin + 10, 210, 80)
+        PdfGFX.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Sigla")), iLeftMargin + 530, iTopMargin + 10, 210, 80)
         PdfDoc.Save(sFileName)
     End Sub
 #End Region
