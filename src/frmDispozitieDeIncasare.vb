@@ -222,11 +222,11 @@ Public Class frmDispozitieDeIncasare
         Dim options As XPdfFontOptions = New XPdfFontOptions(PdfFontEncoding.Unicode, _
                                                              PdfFontEmbedding.Default)
         ''fonts
-        Dim Font As New XFont("Arial", 24, XFontStyle.Bold, options)
-        Dim headingFont As New XFont("Arial", 14, XFontStyle.Bold, options)
+        Dim Font As New XFont("Arial", 24, XFontStyleEx.Bold, options)
+        Dim headingFont As New XFont("Arial", 14, XFontStyleEx.Bold, options)
         'now create a standard font 
-        Dim valueFont As New XFont("Arial", 12, XFontStyle.Regular, options)
-        Dim valueFontitalic As New XFont("Arial", 11, XFontStyle.Regular, options)
+        Dim valueFont As New XFont("Arial", 12, XFontStyleEx.Regular, options)
+        Dim valueFontitalic As New XFont("Arial", 11, XFontStyleEx.Regular, options)
 
         ''colors
         Dim drawPen As New XPen(XColors.Black, 1)

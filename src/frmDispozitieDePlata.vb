@@ -361,10 +361,10 @@ Public Class frmDispozitieDePlata
         ' Unicode encoding is needed for Romanian letters such as ș and ă to come out in the PDF.
         options = New XPdfFontOptions(PdfFontEncoding.Unicode, PdfFontEmbedding.Default)
 
-        font1 = New XFont("Arial", 24, XFontStyle.Bold, options)
-        font2 = New XFont("Arial", 15, XFontStyle.Bold, options)
-        font3 = New XFont("Arial", 12, XFontStyle.Regular, options)
-        font4 = New XFont("Arial", 11, XFontStyle.Regular, options)
+        font1 = New XFont("Arial", 24, XFontStyleEx.Bold, options)
+        font2 = New XFont("Arial", 15, XFontStyleEx.Bold, options)
+        font3 = New XFont("Arial", 12, XFontStyleEx.Regular, options)
+        font4 = New XFont("Arial", 11, XFontStyleEx.Regular, options)
 
         'Chenarul de sus
         Dim myPenBMS_Header As XPen = New XPen(XColors.Black, 1)
