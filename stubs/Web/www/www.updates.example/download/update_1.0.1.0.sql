@@ -1,0 +1,1 @@
+INSERT INTO JurnalActivitate (Operatiune, TipDocument, IdentificareDocument, Utilizator, DataOraOperatiune) VALUES ('Actualizare', 'Baza de date', 'Versiunea 1.0.1.0', 'pelvoDor PRO', '2026-12-14 00:00:00')
