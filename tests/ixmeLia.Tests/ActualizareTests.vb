@@ -25,6 +25,26 @@ Public Class ActualizareTests
     End Sub
 
     <Fact>
+    Public Sub DownloadShowsProgressAndSavesTheProgram()
+        Ui.Reset()
+        Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "ixmeLia-update-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(sDir)
+        Dim f As frmActualizare = MyProject.Forms.frmActualizare
+        f.Show()
+        Application.DoEvents()
+        Ui.WhenFileDialog(sDir)
+        f.Button3.PerformClick()
+        Dim n As Long = New IO.FileInfo(IO.Path.Combine(web.Folder, "www.updates.example", "download", "pelvoDor PRO.exe")).Length
+        Assert.Contains("Fişierul a fost descărcat cu succes!" & vbCrLf & "Închideţi pelvoDor PRO şi înlocuiţi executabilul aplicaţiei cu cel descărcat!", Ui.Messages)
+        Assert.Equal(n, New IO.FileInfo(IO.Path.Combine(sDir, "pelvoDor PRO.exe")).Length)
+        Assert.Equal(CInt(n), f.ProgBar.Value)
+        Assert.Equal(WebFileDownloader.FormatFileSize(n) & " / " & WebFileDownloader.FormatFileSize(n), f.lblProgress.Text)
+        Assert.False(IO.File.Exists(IO.Path.Combine(sDir, "update_1.0.1.0.sql")))
+        f.Close()
+        IO.Directory.Delete(sDir, True)
+    End Sub
+
+    <Fact>
     Public Sub CheckWithTheServerStoppedShowsTheError()
         Ui.Reset()
         Dim proxy As IWebProxy = WebRequest.DefaultWebProxy

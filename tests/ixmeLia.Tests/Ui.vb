@@ -19,14 +19,19 @@ Public Module Ui
                      End Function)
     End Sub
 
-    'Raspunde dialogurilor de fisiere (Open/Save) cu numele dat
+    'Raspunde dialogurilor de fisiere (Open/Save) cu numele dat, si celor de alegere a folderului cu folderul dat
     Public Sub WhenFileDialog(fileName As String)
         handlers.Add(Function(f As Form)
                          If f.GetType().FullName <> "System.Windows.Forms.CommonDialog+DialogForm" OrElse Not f.Visible Then Return False
                          Dim owner = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
-                         Dim dlg = TryCast(owner?.GetValue(f), FileDialog)
-                         If dlg Is Nothing Then Return False
-                         dlg.FileName = fileName
+                         Dim dlg = owner?.GetValue(f)
+                         If TypeOf dlg Is FileDialog Then
+                             DirectCast(dlg, FileDialog).FileName = fileName
+                         ElseIf TypeOf dlg Is FolderBrowserDialog Then
+                             DirectCast(dlg, FolderBrowserDialog).SelectedPath = fileName
+                         Else
+                             Return False
+                         End If
                          f.DialogResult = DialogResult.OK
                          Return True
                      End Function)
