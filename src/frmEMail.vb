@@ -15,8 +15,8 @@ Public Class frmEMail
         ComboBox1.SelectedIndex = 0
     End Sub
 
-    'Forma care a setat nRapNum; cand acelasi numar vine din mai multe forme, decide forma care a deschis fereastra:
-    'cea activa, altfel ultima deschisa dintre ele
+    'Forma care a setat nRapNum; cand acelasi numar vine din mai multe forme, decide forma care a deschis fereastra,
+    'cea a carei metoda a apelat ShowDialog
     Private Function GetFormaSursa() As Form
         Dim sForme As String()
         Select Case nRapNum
@@ -63,9 +63,14 @@ Public Class frmEMail
             Case Else : sForme = {}
         End Select
 
-        If Form.ActiveForm IsNot Nothing AndAlso Array.IndexOf(sForme, Form.ActiveForm.GetType.Name) >= 0 Then Return Form.ActiveForm
-        For i As Integer = Application.OpenForms.Count - 1 To 0 Step -1
-            If Array.IndexOf(sForme, Application.OpenForms(i).GetType.Name) >= 0 Then Return Application.OpenForms(i)
+        For Each sf As StackFrame In New StackTrace().GetFrames()
+            Dim t As Type = sf.GetMethod().DeclaringType
+            If t IsNot Nothing AndAlso Array.IndexOf(sForme, t.Name) >= 0 Then
+                For Each f As Form In Application.OpenForms
+                    If f.GetType() Is t Then GetFormaSursa = f
+                Next
+                Return GetFormaSursa
+            End If
         Next
         Return Nothing
     End Function
