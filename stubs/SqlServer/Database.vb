@@ -134,7 +134,8 @@ Public Class Database
     Public Function Execute(sql As String, parameters As Dictionary(Of String, Object), Optional results As List(Of Result) = Nothing) As List(Of Result)
         If results Is Nothing Then results = New List(Of Result)
         Dim textParams = parameters.Where(Function(p) TypeOf p.Value Is String).Select(Function(p) p.Key.ToUpperInvariant()).ToList()
-        Dim statements = Translate.Batch(sql, textParams, store.Names())
+        Dim dateColumns As New HashSet(Of String)(From t In tables.Values From c In t Where c.Value.Name.EndsWith("datetime") Select c.Key.ToUpperInvariant())
+        Dim statements = Translate.Batch(sql, textParams, dateColumns, store.Names())
         Try
             For Each st In statements
                 If Not st.Skip Then results.Add(ExecuteStatement(st, parameters))
@@ -275,14 +276,14 @@ Public Class Database
         Return CLng(part(ToDate(v)))
     End Function
 
-    ' A stored date (ISO text) or a date written as SQL Server reads text (month first, or dd.mm.yyyy as style 104)
+    ' A stored date (ISO text) or a date written as text the way SQL Server reads it (DATEFORMAT mdy; '' is 1900-01-01)
     Public Shared Function ToDate(v As Object) As DateTime
         Dim s = v.ToString().Trim()
         Dim d As DateTime
+        If s = "" Then Return New DateTime(1900, 1, 1)
         If DateTime.TryParseExact(s, {"yyyy-MM-dd HH:mm:ss.FFFFFFF", "yyyy-MM-dd", "yyyy-MM-ddTHH:mm:ss.FFFFFFF", "yyyyMMdd"}, CultureInfo.InvariantCulture, DateTimeStyles.None, d) Then Return d
         Dim iso = Translate.DateLiteral(s)
         If iso IsNot Nothing Then Return DateTime.ParseExact(iso, "yyyy-MM-dd HH:mm:ss.FFF", CultureInfo.InvariantCulture)
-        If DateTime.TryParseExact(s, {"dd.MM.yyyy", "dd.MM.yyyy HH:mm:ss", "dd.MM.yyyy HH:mm"}, CultureInfo.InvariantCulture, DateTimeStyles.None, d) Then Return d
         Throw New SqlError(241, "Conversion failed when converting date and/or time from character string.")
     End Function
 

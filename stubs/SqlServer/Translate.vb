@@ -1,7 +1,7 @@
 ' SQL Server stand-in for ixmeLia (stubs/SqlServer): T-SQL -> SQLite.
 ' Splits a batch into statements and rewrites what SQLite reads otherwise or lacks: dbo. prefixes, N'..' literals,
-' string + concatenation, ISNULL, CONVERT/CAST, YEAR/MONTH/DAY, GETDATE, SCOPE_IDENTITY, IDENT_CURRENT, date literals
-' as SQL Server reads them (month first), 'True'/'False' for bit, master..sysdatabases, and in CREATE TABLE the
+' string + concatenation, ISNULL, CONVERT/CAST, YEAR/MONTH/DAY, GETDATE, SCOPE_IDENTITY, IDENT_CURRENT, text compared
+' with a date column read as SQL Server reads it (month first), 'True'/'False' for bit, master..sysdatabases, and in CREATE TABLE the
 ' IDENTITY keys, (max) lengths and case-insensitive text. The functions named tsql_* are registered in Database.vb.
 Imports System.Globalization
 Imports System.Text
@@ -54,11 +54,12 @@ End Class
 
 Public Module Translate
 
-    ' The statements of a batch; stringParams names the parameters that carry text (for + between strings)
-    Public Function Batch(sql As String, stringParams As ICollection(Of String), databaseNames As IList(Of String)) As List(Of Statement)
+    ' The statements of a batch; stringParams names the parameters that carry text (for + between strings),
+    ' dateColumns the columns of a date type (a text compared with them is read as a date)
+    Public Function Batch(sql As String, stringParams As ICollection(Of String), dateColumns As ICollection(Of String), databaseNames As IList(Of String)) As List(Of Statement)
         Dim result As New List(Of Statement)
         For Each part In Split(Tokenize(sql))
-            result.Add(Rewrite(part, New Context With {.StringParams = stringParams, .DatabaseNames = databaseNames}))
+            result.Add(Rewrite(part, New Context With {.StringParams = stringParams, .DateColumns = dateColumns, .DatabaseNames = databaseNames}))
         Next
         Return result
     End Function
@@ -66,6 +67,7 @@ Public Module Translate
     Private Class Context
         Public StringParams As ICollection(Of String)
         Public DatabaseNames As IList(Of String)
+        Public DateColumns As ICollection(Of String)
         Public Creating As Boolean
     End Class
 
@@ -216,12 +218,16 @@ Public Module Translate
                         RewriteCall(tokens, i, nextIndex, name, ctx)
                     End If
                 Case TokenKind.Variable
-                    If t.Text.Equals("@@IDENTITY", StringComparison.OrdinalIgnoreCase) Then tokens(i) = New Token(TokenKind.Word, "last_insert_rowid()")
+                    If t.Text.Equals("@@IDENTITY", StringComparison.OrdinalIgnoreCase) Then
+                        tokens(i) = New Token(TokenKind.Word, "last_insert_rowid()")
+                    ElseIf IsComparedToDate(tokens, i, ctx) Then
+                        tokens(i) = New Token(TokenKind.Word, "tsql_convert(" & t.Text & ", 'datetime', NULL)")
+                    End If
                 Case TokenKind.Str
                     Dim value = t.StrValue
-                    Dim iso = DateLiteral(value)
-                    If iso IsNot Nothing Then
-                        tokens(i) = Token.Literal(iso)
+                    If IsComparedToDate(tokens, i, ctx) Then
+                        ' a date written as text, read the way SQL Server reads it (DATEFORMAT mdy: 05.31.2024 23:59:59)
+                        tokens(i) = New Token(TokenKind.Word, "tsql_convert(" & t.Text & ", 'datetime', NULL)")
                     ElseIf value.Equals("true", StringComparison.OrdinalIgnoreCase) OrElse value.Equals("false", StringComparison.OrdinalIgnoreCase) Then
                         If IsComparedOrSet(tokens, i) Then tokens(i) = New Token(TokenKind.Number, If(value.Length = 4, "1", "0"))
                     End If
@@ -328,6 +334,23 @@ Public Module Translate
         If t.Kind = TokenKind.Variable Then Return ctx.StringParams.Contains(t.Text.ToUpperInvariant())
         If t.Kind = TokenKind.Word AndAlso t.Text.StartsWith("tsql_convert(") Then Return Regex.IsMatch(t.Text, "'n?(var)?char", RegexOptions.IgnoreCase)
         Return False
+    End Function
+
+    ' a value compared with a date column: Data = x, Data < x, Data BETWEEN x AND y
+    Private Function IsComparedToDate(tokens As List(Of Token), i As Integer, ctx As Context) As Boolean
+        Dim p = PreviousWord(tokens, i)
+        If p < 0 OrElse ctx.DateColumns Is Nothing Then Return False
+        Dim column As Integer
+        If {"=", "<>", "!=", "<", ">", "<=", ">="}.Contains(tokens(p).Text) OrElse tokens(p).Name = "BETWEEN" Then
+            column = PreviousWord(tokens, p)
+        ElseIf tokens(p).Name = "AND" Then
+            Dim b = PreviousWord(tokens, PreviousWord(tokens, p))
+            If b < 0 OrElse tokens(b).Name <> "BETWEEN" Then Return False
+            column = PreviousWord(tokens, b)
+        Else
+            Return False
+        End If
+        Return column >= 0 AndAlso ctx.DateColumns.Contains(tokens(column).Name)
     End Function
 
     ' 'True' / 'False' stand for a bit where they are compared or assigned

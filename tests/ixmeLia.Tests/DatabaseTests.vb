@@ -79,12 +79,15 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
-    Public Sub InvoiceIsFoundByADatePastedAsText()
+    Public Sub InvoiceIsFoundAndDeletedByADateWrittenAsText()
         Ui.Reset()
         Import.InsertSituatieFacturi("AB", 77, "31.05.2024 14:30:00", "", "Client", "J1", "RO1", 100, 0, 100, 0)
         Dim id = CInt(Scalar("SELECT ISNULL(MAX(FacturaID), 0) FROM SituatieFacturi"))
         Assert.Equal(id, General.Get_FacturaIDFromSituatii(77, "AB", "31.05.2024 14:30:00"))
         Assert.Equal(0, General.Get_FacturaIDFromSituatii(77, "AB", "30.05.2024 14:30:00"))
+        'data ca parametru text "05.31.2024 14:30:00"
+        Import.StergeSituatieFacturi(77, "AB", "31.05.2024 14:30:00")
+        Assert.Equal(0, General.Get_FacturaIDFromSituatii(77, "AB", "31.05.2024 14:30:00"))
         Assert.Empty(Ui.Messages)
     End Sub
 
