@@ -47,7 +47,8 @@ Public Class DatabaseTests
         row.Telefon = "0722"
         Dim added = table.AddFurnizoriRow("Al doilea", "F2", "", "", "", "", "", "", "", "", "", "admin", stamp)
         Assert.Equal(2, adapter.Update(table))
-        Assert.Equal(SQL.GetNextNumber("Furnizori", "FurnizorID"), added.FurnizorID)
+        Assert.Equal(SQL.GetNextNumber("Furnizori", "FurnizorID"), added.FurnizorID)       'ISNULL(MAX(..), 0)
+        Assert.Equal(General.GetLastAddedID("Furnizori"), added.FurnizorID)                 'IDENT_CURRENT
         table.Clear()
         adapter.Fill(table)
         Assert.Equal("0722", table.Cast(Of dsFurnizori.FurnizoriRow)().Single(Function(r) r.Cod = "F1").Telefon)
