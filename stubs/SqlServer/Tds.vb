@@ -255,6 +255,8 @@ End Class
 
 ' Reads a request: little-endian numbers, UCS-2 text, parameter types and values
 Public Class TdsReader
+    ' varchar values come in the code page of the collation, 1252
+    Private Shared ReadOnly Ansi As Encoding = CodePagesEncodingProvider.Instance.GetEncoding(1252)
     Private ReadOnly b As Byte()
     Public Pos As Integer
 
@@ -333,12 +335,12 @@ Public Class TdsReader
                 End If
                 If data Is Nothing Then Return Nothing
                 If type = &HA5 OrElse type = &HAD Then Return data
-                Return If(type = &HE7 OrElse type = &HEF, Encoding.Unicode.GetString(data), Encoding.Latin1.GetString(data))
+                Return If(type = &HE7 OrElse type = &HEF, Encoding.Unicode.GetString(data), Ansi.GetString(data))
             Case &H23, &H63, &H22
                 length = BitConverter.ToInt32(Bytes(4), 0)
                 If length = -1 Then Return Nothing
                 Dim data = Bytes(length)
-                Return If(type = &H22, CObj(data), If(type = &H63, Encoding.Unicode.GetString(data), Encoding.Latin1.GetString(data)))
+                Return If(type = &H22, CObj(data), If(type = &H63, Encoding.Unicode.GetString(data), Ansi.GetString(data)))
             Case Else
                 length = [Byte]()
                 If length = 0 Then Return Nothing
