@@ -153,8 +153,10 @@ Public Class Database
         If Trace Then Console.WriteLine(Name & ": " & st.Sql)
         Using cmd = conn.CreateCommand()
             cmd.CommandText = st.Sql
-            For Each p In parameters
-                If st.Sql.IndexOf(p.Key, StringComparison.OrdinalIgnoreCase) >= 0 Then cmd.Parameters.AddWithValue(p.Key, If(p.Value, DBNull.Value))
+            ' each parameter as the statement spells it (SQL Server reads their names case-insensitively)
+            For Each m As Match In Regex.Matches(st.Sql, "@\w+")
+                Dim value As Object = Nothing
+                If Not cmd.Parameters.Contains(m.Value) AndAlso parameters.TryGetValue(m.Value, value) Then cmd.Parameters.AddWithValue(m.Value, If(value, DBNull.Value))
             Next
             Using reader = cmd.ExecuteReader()
                 If reader.FieldCount > 0 Then
