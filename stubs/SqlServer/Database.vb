@@ -85,6 +85,7 @@ Public Class Store
     Public Function Open(name As String) As Database
         If String.IsNullOrEmpty(name) OrElse name.Equals("master", StringComparison.OrdinalIgnoreCase) Then Return New Database(Me, "master", "Data Source=:memory:")
         If Not Regex.IsMatch(name, "^[\w\- ]+$") Then Throw New SqlError(4060, "Cannot open database """ & name & """ requested by the login. The login failed.")
+        name = If(Names().FirstOrDefault(Function(n) n.Equals(name, StringComparison.OrdinalIgnoreCase)), name)
         Dim file = Path.Combine(Folder, name & ".db")
         SyncLock creating
             If Not IO.File.Exists(file) Then
