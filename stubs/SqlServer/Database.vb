@@ -190,7 +190,7 @@ Public Class Database
         If t IsNot Nothing Then Return t
         Dim values = result.Rows.Select(Function(r) r(i)).Where(Function(v) v IsNot DBNull.Value).ToList()
         If values.Count = 0 OrElse values.All(Function(v) TypeOf v Is Long) Then
-            Return New SqlType(If(values.All(Function(v) v Is Nothing OrElse (CLng(v) >= Integer.MinValue AndAlso CLng(v) <= Integer.MaxValue)), "int", "bigint"))
+            Return New SqlType(If(values.All(Function(v) CLng(v) >= Integer.MinValue AndAlso CLng(v) <= Integer.MaxValue), "int", "bigint"))
         ElseIf values.All(Function(v) TypeOf v Is Long OrElse TypeOf v Is Double) Then
             Return New SqlType("float")
         ElseIf values.All(Function(v) TypeOf v Is String AndAlso Regex.IsMatch(CStr(v), "^\d{4}-\d\d-\d\d \d\d:\d\d:\d\d(\.\d+)?$")) Then

@@ -351,7 +351,7 @@ Public Class TdsReader
                 Dim wide(7) As Byte
                 Array.Copy(v, wide, length)
                 Dim n = BitConverter.ToInt64(wide, 0)
-                If length < 8 AndAlso type <> &H30 AndAlso (v(length - 1) And &H80) <> 0 Then n -= 1L << (length * 8)
+                If length > 1 AndAlso length < 8 AndAlso (v(length - 1) And &H80) <> 0 Then n -= 1L << (length * 8)   ' tinyint (1 byte) has no sign
                 Return If(type = &H68 OrElse type = &H32, If(n <> 0, 1L, 0L), n)
             Case &H3B, &H3E, &H6D
                 Return If(length = 4, CDbl(BitConverter.ToSingle(v, 0)), BitConverter.ToDouble(v, 0))
