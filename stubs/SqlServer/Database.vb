@@ -267,7 +267,7 @@ Public Class Database
         conn.CreateFunction(Of Object, Object)("len", Function(v) If(IsNull(v), Nothing, CObj(CLng(v.ToString().TrimEnd(" "c).Length))))
         conn.CreateFunction(Of Object, Object)("datalength", Function(v) If(IsNull(v), Nothing, CObj(CLng(If(TypeOf v Is Byte(), DirectCast(v, Byte()).Length, Encoding.Unicode.GetByteCount(v.ToString()))))))
         conn.CreateFunction(Of Object, String, Object, Object)("tsql_convert", Function(v, t, style) Convert(v, SqlType.Parse(t), t, style))
-        conn.CreateFunction(Of String, String, Boolean)("like", Function(pattern, value) LikeMatch(value, pattern))
+        conn.CreateFunction(Of String, String, Object)("like", Function(pattern, value) If(pattern Is Nothing OrElse value Is Nothing, Nothing, CObj(LikeMatch(value, pattern))))
     End Sub
 
     Private Shared Function IsNull(v As Object) As Boolean
@@ -346,7 +346,6 @@ Public Class Database
     ' T-SQL LIKE: % _ [abc] [^abc], case-insensitive as the default collation
     Private Shared ReadOnly patterns As New Dictionary(Of String, Regex)
     Private Shared Function LikeMatch(value As String, pattern As String) As Boolean
-        If value Is Nothing OrElse pattern Is Nothing Then Return False
         Dim re As Regex = Nothing
         SyncLock patterns
             If Not patterns.TryGetValue(pattern, re) Then
