@@ -228,8 +228,7 @@ Namespace dsJurnalActivitateTableAdapters
                 "'%' + @Operatiune + '%') AND (TipDocument LIKE '%' + @TipDocument + '%') AND (Id"& _ 
                 "entificareDocument LIKE '%' + @IdentificareDocument + '%') AND (Utilizator LIKE "& _ 
                 "'%' + @Utilizator + '%') AND "&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                      (CONVERT(VARCHAR, DataOraOp"& _ 
-                "eratiune, 104) + ' ' + CONVERT(VARCHAR, DataOraOperatiune, 108) LIKE '%' + @Data"& _ 
-                "OraOperatiune + '%')"
+                "eratiune, 104) LIKE '%' + @DataOraOperatiune + '%')"
             Me._commandCollection(1).CommandType = Global.System.Data.CommandType.Text
             Me._commandCollection(1).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Operatiune", Global.System.Data.SqlDbType.NVarChar, 150, Global.System.Data.ParameterDirection.Input, 0, 0, "Operatiune", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._commandCollection(1).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TipDocument", Global.System.Data.SqlDbType.NVarChar, 50, Global.System.Data.ParameterDirection.Input, 0, 0, "TipDocument", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
