@@ -207,7 +207,7 @@ Public Class frmLogin
 
     Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         Dim connection As SqlConnection = Nothing
-        Dim strConn As String = "Data Source=" + ComboBox4.Text + ";Initial Catalog=;Integrated Security=True"
+        Dim strConn As String = "Data Source=" + ComboBox4.Text + ";Initial Catalog=;User Id=DB_USER_PLACEHOLDER;Password=DB_PASSWORD_PLACEHOLDER"
 
         Try
             Me.Cursor = Cursors.WaitCursor
@@ -236,7 +236,7 @@ Public Class frmLogin
 
     Private Sub ComboBox4_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox4.SelectedIndexChanged
         Dim connection As SqlConnection = Nothing
-        Dim strConn As String = "Data Source=" + ComboBox4.Text + ";Initial Catalog=;Integrated Security=True"
+        Dim strConn As String = "Data Source=" + ComboBox4.Text + ";Initial Catalog=;User Id=DB_USER_PLACEHOLDER;Password=DB_PASSWORD_PLACEHOLDER"
 
         Try
             Me.Cursor = Cursors.WaitCursor
