@@ -65,6 +65,7 @@ Public Class frmConfigurare
 
         'GENERAL
         settings.SaveSetting("nNumarZecimale", CStr(NumericUpDown3.Value))
+        sZecimale = "#,##0." & New String("0"c, GetNumarZecimale())
         settings.SaveSetting("bAdaugaAutomatDateInNomenclatorClienti", CStr(CheckBox6.Checked))
         settings.SaveSetting("bAdaugaAutomatDateInNomenclatorDelegati", CStr(CheckBox7.Checked))
         settings.SaveSetting("bAdaugaAutomatDateInNomenclatorProduseServicii", CStr(CheckBox8.Checked))
