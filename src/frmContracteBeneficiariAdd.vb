@@ -275,14 +275,14 @@ Public Class frmContracteBeneficiariAdd
     End Sub
     '-------------------- Button Client (Beneficiar): Click --------------------
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' bSelectButt, arr and sFieldValue are shared with frmClienti. The flag is set only while
-        ' that form is shown modally. An empty sFieldValue leaves the combo text unchanged.
+        ' bSelectButt and arr are shared with frmClienti. The flag is set only while that form is
+        ' shown modally. An empty arr (no client chosen) leaves the combo text unchanged.
         bSelectButt = True
         arr.Clear()
 
         frmClienti.ShowDialog()
-        If sFieldValue <> "" Then
-            ComboBox4.Text = sFieldValue
+        If arr.Count > 0 Then
+            ComboBox4.Text = arr(0)
         End If
 
         bSelectButt = False

@@ -56,6 +56,18 @@ Public Class frmContracteBeneficiariTip
     End Sub
 #Region "Navigare Foaie"
     '#################################################################
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+        PrintDialog1.AllowPrintToFile = False
+        PrintDialog1.AllowSelection = False
+        PrintDialog1.AllowSomePages = False
+        PrintDialog1.Document = PrintDocument1
+
+        If PrintDialog1.ShowDialog() = DialogResult.OK Then
+            PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.Print()
+        End If
+    End Sub
+
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         ' StartPage is 0-based, while the status text is 1-based.
         PrintPreviewControl1.StartPage = 0

@@ -280,8 +280,8 @@ Public Class frmContracteFurnizoriAdd
         arr.Clear()
         frmFurnizori.ShowDialog()
         ' Empty means no supplier was chosen, so the combo keeps its current text.
-        If sFieldValue <> "" Then
-            ComboBox4.Text = sFieldValue
+        If arr.Count > 0 Then
+            ComboBox4.Text = arr(0)
         End If
         bSelectButt = False
     End Sub

@@ -33,6 +33,18 @@ Public Class frmDelegatiTip
         ToolStripStatusLabel3.Width = (Me.Width * 205) / 640
     End Sub
 
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+        PrintDialog1.AllowPrintToFile = False
+        PrintDialog1.AllowSelection = False
+        PrintDialog1.AllowSomePages = False
+        PrintDialog1.Document = PrintDocument1
+
+        If PrintDialog1.ShowDialog() = DialogResult.OK Then
+            PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.Print()
+        End If
+    End Sub
+
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         PrintPreviewControl1.StartPage = 0
         DisplayPage = 0
