@@ -140,11 +140,11 @@ Public Class frmConturiImp
             MyConnection.Open()
             MyCommand.Connection = MyConnection
             MyCommand.CommandText = "INSERT INTO Conturi (ContIBAN, Banca, Valuta, Observatii, ModificatDe, DataOraModificare) VALUES (@ContIBAN, @Banca, @Valuta, @Observatii, @ModificatDe, @DataOraModificare)"
-            MyCommand.Parameters.Add("@ContIBAN", SqlDbType.NVarChar, 50, "ContIBAN")
+            MyCommand.Parameters.Add("@ContIBAN", SqlDbType.VarChar, 50, "ContIBAN")
             MyCommand.Parameters.Item("@ContIBAN").Value = sContIBAN
             MyCommand.Parameters.Add("@Banca", SqlDbType.NVarChar, 150, "Banca")
             MyCommand.Parameters.Item("@Banca").Value = sBanca
-            MyCommand.Parameters.Add("@Valuta", SqlDbType.NVarChar, 50, "Valuta")
+            MyCommand.Parameters.Add("@Valuta", SqlDbType.VarChar, 10, "Valuta")
             MyCommand.Parameters.Item("@Valuta").Value = sValuta
             MyCommand.Parameters.Add("@Observatii", SqlDbType.NVarChar, -1, "Observatii")
             MyCommand.Parameters.Item("@Observatii").Value = sObservatii
