@@ -59,7 +59,9 @@ Public Class frmEMail
             Case 52 : sForme = {"frmSituatiePlatiFurnizor"}
             Case 53 : sForme = {"frmJurnalActivitate"}
             Case 54 : sForme = {"frmClienti"}
+            Case 55 : sForme = {"frmFurnizori"}
             Case 56 : sForme = {"frmAngajati"}
+            Case 57 : sForme = {"frmContacte"}
             Case Else : sForme = {}
         End Select
 
