@@ -1,5 +1,21 @@
 Public Class frmMain
 
+#Region "Sesiune"
+    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        'datele sesiunii curente
+        sUtilizatorCurent = frmLogin.TextBox1.Text
+        nUserID = GetUtilizatorIDByName(sUtilizatorCurent)
+        sTipUtilizator = GetTipUtilizator(sUtilizatorCurent)
+        bPlatitorTVA = Get_PlatitorTVA()
+        sDenumireFirma = Get_InfoFirma("Denumire")
+        sZecimale = "#,##0." & New String("0"c, GetNumarZecimale())
+        'nu exista un cod de activare verificat, programul ruleaza ca versiune DEMO
+        bDemoVersion = True
+
+        IncarcaListele()
+        AplicaDrepturile()
+    End Sub
+
     Private Sub frmMain_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         'fereastra de autentificare ramane ascunsa cat timp lucreaza aplicatia
         frmLogin.Hide()
@@ -8,4 +24,357 @@ Public Class frmMain
     Private Sub frmMain_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         frmLogin.Close()
     End Sub
+
+    Private Sub IesireToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IesireToolStripMenuItem.Click
+        Me.Close()
+    End Sub
+#End Region
+
+#Region "Liste"
+    Private Sub IncarcaListele()
+        Invoices.LoadData_Invoices()
+        IncarcaRegistruDeCasa()
+        IncarcaContracteBeneficiari()
+        IncarcaContracteFurnizori()
+    End Sub
+
+    'Umple lista dgvLista cu rezultatul comenzii sSelect; coloanele listei sunt cele din designer
+    Private Sub IncarcaLista(ByVal dgvLista As DataGridView, ByVal sSelect As String)
+        Dim sConn As String = My.Settings.pelvoDorConnectionString
+        Me.Cursor = Cursors.WaitCursor
+        Try
+            Dim daLista As New SqlClient.SqlDataAdapter(sSelect, sConn)
+            Dim dtLista As New DataTable
+            daLista.Fill(dtLista)
+            dgvLista.AutoGenerateColumns = False
+            dgvLista.DataSource = dtLista
+            Me.Cursor = Cursors.Arrow
+        Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
+            MsgBox("Eroare: " & ex.Message + vbNewLine + "A apărut o eroare în timpul conectării la server!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
+        End Try
+    End Sub
+
+    Private Sub IncarcaRegistruDeCasa()
+        IncarcaLista(DataGridView13, "SELECT TipAct, NrAct, Data, Explicatii, Incasari, Plati FROM Casa ORDER BY Data")
+    End Sub
+
+    Private Sub IncarcaContracteBeneficiari()
+        IncarcaLista(DataGridView8, "SELECT ContractID, Numar, Data, Beneficiar, TermenDePlata, Descriere, DataExpirarii, NotificareInAvans, Locatie, ContractInDerulare, ContractDerulat, Observatii, ModificatDe, DataOraModificare FROM ContracteBeneficiari ORDER BY ContractID")
+    End Sub
+
+    Private Sub IncarcaContracteFurnizori()
+        IncarcaLista(DataGridView16, "SELECT ContractID, Numar, Data, Furnizor, TermenDePlata, Descriere, DataExpirarii, NotificareInAvans, Locatie, ContractInDerulare, ContractDerulat, Observatii, ModificatDe, DataOraModificare FROM ContracteFurnizori ORDER BY ContractID")
+    End Sub
+
+    'True (cu mesaj) daca lista nu are nicio inregistrare selectata
+    Private Function ListaGoala(ByVal dgvLista As DataGridView) As Boolean
+        If dgvLista.Rows.Count = 0 OrElse dgvLista.CurrentRow Is Nothing OrElse dgvLista.CurrentRow.IsNewRow Then
+            MsgBox("Lista este goală!", MsgBoxStyle.Exclamation, "Atenţie!")
+            Return True
+        End If
+        Return False
+    End Function
+#End Region
+
+#Region "Drepturi"
+    'Pentru un "Utilizator normal" drepturile din Drepturi si AlteDrepturi hotarasc ce actiuni sunt active
+    Private Sub AplicaDrepturile()
+        If sTipUtilizator <> "Utilizator normal" Then Exit Sub
+
+        'Facturi
+        ToolStripButton1.Enabled = Drept("Facturi", "Adauga")
+        ToolStripButton2.Enabled = Drept("Facturi", "Modifica")
+        ToolStripButton3.Enabled = Drept("Facturi", "Anuleaza")
+        ToolStripDropDownButton1.Enabled = Drept("Facturi", "Tipareste")
+        ToolStripButton4.Enabled = Drept("Facturi", "Exporta")
+        ToolStripButton5.Enabled = Drept("Facturi", "Expediaza")
+        ToolStripButton6.Enabled = Drept("Chitante", "Adauga")
+        'Proforme
+        ToolStripButton7.Enabled = Drept("Proforme", "Adauga")
+        ToolStripButton8.Enabled = Drept("Proforme", "Modifica")
+        ToolStripButton9.Enabled = Drept("Proforme", "Sterge")
+        ToolStripDropDownButton2.Enabled = Drept("Proforme", "Tipareste")
+        ToolStripButton10.Enabled = Drept("Proforme", "Exporta")
+        ToolStripButton11.Enabled = Drept("Proforme", "Expediaza")
+        'Chitante
+        ToolStripButton12.Enabled = Drept("Chitante", "Adauga")
+        ToolStripButton13.Enabled = Drept("Chitante", "Modifica")
+        ToolStripButton14.Enabled = Drept("Chitante", "Anuleaza")
+        ToolStripButton15.Enabled = Drept("Chitante", "Tipareste")
+        ToolStripButton16.Enabled = Drept("Chitante", "Exporta")
+        ToolStripButton17.Enabled = Drept("Chitante", "Expediaza")
+        'Avize
+        ToolStripButton18.Enabled = Drept("Avize", "Adauga")
+        ToolStripButton19.Enabled = Drept("Avize", "Modifica")
+        ToolStripButton20.Enabled = Drept("Avize", "Anuleaza")
+        ToolStripDropDownButton3.Enabled = Drept("Avize", "Tipareste")
+        ToolStripButton21.Enabled = Drept("Avize", "Exporta")
+        ToolStripButton22.Enabled = Drept("Avize", "Expediaza")
+        'Comenzi client
+        ToolStripButton23.Enabled = Drept("Comenzi client", "Adauga")
+        ToolStripButton24.Enabled = Drept("Comenzi client", "Modifica")
+        ToolStripButton25.Enabled = ToolStripButton23.Enabled
+        ToolStripButton26.Enabled = Drept("Comenzi client", "Sterge")
+        ToolStripButton27.Enabled = Drept("Comenzi client", "Tipareste")
+        ToolStripButton28.Enabled = Drept("Comenzi client", "Exporta")
+        ToolStripButton29.Enabled = Drept("Comenzi client", "Expediaza")
+        'Invoices
+        ToolStripButton30.Enabled = Drept("Invoices", "Adauga")
+        ToolStripButton31.Enabled = Drept("Invoices", "Modifica")
+        ToolStripButton32.Enabled = Drept("Invoices", "Anuleaza")
+        ToolStripButton33.Enabled = Drept("Invoices", "Tipareste")
+        ToolStripButton34.Enabled = Drept("Invoices", "Exporta")
+        ToolStripButton35.Enabled = Drept("Invoices", "Expediaza")
+        'Monetare
+        ToolStripButton36.Enabled = Drept("Monetare", "Adauga")
+        ToolStripButton37.Enabled = Drept("Monetare", "Modifica")
+        ToolStripButton38.Enabled = Drept("Monetare", "Anuleaza")
+        ToolStripButton39.Enabled = Drept("Monetare", "Tipareste")
+        ToolStripButton40.Enabled = Drept("Monetare", "Exporta")
+        'Registru de casa
+        ToolStripButton41.Enabled = AltDrept("Dispozitie de incasare")
+        ToolStripButton42.Enabled = AltDrept("Dispozitie de plata")
+        ToolStripButton43.Enabled = Drept("Registru de casa", "Tipareste")
+        'Situatie facturi emise si evidenta incasarilor
+        ToolStripButton44.Enabled = Drept("Situatie facturi emise", "Tipareste")
+        ToolStripButton45.Enabled = Drept("Chitante", "Adauga")
+        ToolStripButton46.Enabled = Drept("Evidenta incasari", "Tipareste")
+        ToolStripButton47.Enabled = Drept("Evidenta incasari", "Sterge")
+        'Situatie facturi furnizori si evidenta platilor
+        ToolStripButton48.Enabled = Drept("Situatie facturi furnizori", "Adauga")
+        ToolStripButton49.Enabled = Drept("Situatie facturi furnizori", "Modifica")
+        ToolStripButton50.Enabled = Drept("Situatie facturi furnizori", "Sterge")
+        ToolStripButton51.Enabled = Drept("Situatie facturi furnizori", "Tipareste")
+        ToolStripButton52.Enabled = Drept("Evidenta plati", "Adauga")
+        ToolStripButton53.Enabled = Drept("Evidenta plati", "Modifica")
+        ToolStripButton54.Enabled = Drept("Evidenta plati", "Sterge")
+        'Contracte
+        ToolStrip12.Enabled = AltDrept("Contracte")
+        ToolStrip13.Enabled = ToolStrip12.Enabled
+        'Meniuri
+        ConfigurareToolStripMenuItem.Enabled = AltDrept("Configurare")
+        UtilizatoriToolStripMenuItem.Enabled = AltDrept("Administrate utilizatori")
+        FacturareMultiplaToolStripMenuItem.Enabled = AltDrept("Facturare multipla")
+        JurnalActivitateToolStripMenuItem.Enabled = AltDrept("Jurnal activitate")
+        CautareAvansataToolStripMenuItem.Enabled = AltDrept("Cautare avansata")
+        ActualizareAplicatieToolStripMenuItem.Enabled = AltDrept("Actualizare aplicatie")
+        RapoarteToolStripMenuItem.Enabled = AltDrept("Rapoarte")
+        SituatiiToolStripMenuItem.Enabled = RapoarteToolStripMenuItem.Enabled
+        GraficeToolStripMenuItem.Enabled = RapoarteToolStripMenuItem.Enabled
+    End Sub
+
+    Private Function Drept(ByVal sMeniu As String, ByVal sCamp As String) As Boolean
+        Return GetUserRightValue("Drepturi", nUserID, sMeniu, sCamp)
+    End Function
+
+    Private Function AltDrept(ByVal sMeniu As String) As Boolean
+        Return GetUserRightValue("AlteDrepturi", nUserID, sMeniu, "Drept")
+    End Function
+#End Region
+
+#Region "Facturi"
+    Private Sub FacturaSiChitantaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FacturaSiChitantaToolStripMenuItem.Click
+        If ListaGoala(DataGridView3) Then Exit Sub
+        frmFacturaTipFC.ShowDialog()
+    End Sub
+#End Region
+
+#Region "Proforme"
+    Private Sub ProformaA4ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProformaA4ToolStripMenuItem.Click
+        If ListaGoala(DataGridView2) Then Exit Sub
+        frmProformaTipA4.ShowDialog()
+    End Sub
+
+    Private Sub ProformaA5ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProformaA5ToolStripMenuItem.Click
+        If ListaGoala(DataGridView2) Then Exit Sub
+        frmProformaTipA5.ShowDialog()
+    End Sub
+
+    Private Sub ProformaA7ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProformaA7ToolStripMenuItem.Click
+        If ListaGoala(DataGridView2) Then Exit Sub
+        frmProformaTipA7.ShowDialog()
+    End Sub
+#End Region
+
+#Region "Chitante"
+    Private Sub ToolStripButton15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton15.Click
+        If ListaGoala(DataGridView4) Then Exit Sub
+        frmChitanteTip.ShowDialog()
+    End Sub
+#End Region
+
+#Region "Avize"
+    Private Sub AvizA4ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AvizA4ToolStripMenuItem.Click
+        If ListaGoala(DataGridView10) Then Exit Sub
+        frmAvizeTipA4.ShowDialog()
+    End Sub
+
+    Private Sub AvizA5ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AvizA5ToolStripMenuItem.Click
+        If ListaGoala(DataGridView10) Then Exit Sub
+        frmAvizeTipA5.ShowDialog()
+    End Sub
+
+    Private Sub AvizA7ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AvizA7ToolStripMenuItem.Click
+        If ListaGoala(DataGridView10) Then Exit Sub
+        frmAvizeTipA7.ShowDialog()
+    End Sub
+#End Region
+
+#Region "Comenzi client"
+    Private Sub ToolStripButton27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton27.Click
+        If ListaGoala(DataGridView17) Then Exit Sub
+        frmCCTip.ShowDialog()
+    End Sub
+#End Region
+
+#Region "Invoices"
+    Private Sub ToolStripButton32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton32.Click
+        If ListaGoala(DataGridView11) Then Exit Sub
+        If MsgBox("Doriţi să anulaţi invoice-ul numărul " & DataGridView11.SelectedCells(2).Value.ToString & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Anulează") = MsgBoxResult.Yes Then
+            SQL.ModificaStatusInregistrare("Invoices", "InvoiceID", CInt(DataGridView11.SelectedCells(0).Value), 1)
+            SQL.InsertOperatiune("Anulare invoice", "invoice", DataGridView11.SelectedCells(2).Value.ToString & "/" & Format(DataGridView11.SelectedCells(3).Value, "dd.MM.yyyy"))
+            Invoices.LoadData_Invoices()
+        End If
+    End Sub
+
+    Private Sub ToolStripButton33_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton33.Click
+        If ListaGoala(DataGridView11) Then Exit Sub
+        frmInvoiceTipA4.ShowDialog()
+    End Sub
+
+    'Cauta
+    Private Sub ToolStripButton65_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton65.Click
+        Invoices.Cauta_Invoices()
+    End Sub
+
+    'Toate
+    Private Sub ToolStripButton66_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton66.Click
+        ToolStripTextBox60.Text = "" : ToolStripTextBox61.Text = "" : ToolStripTextBox62.Text = ""
+        ToolStripTextBox63.Text = "" : ToolStripTextBox64.Text = "" : ToolStripTextBox65.Text = ""
+        Invoices.LoadData_Invoices()
+    End Sub
+
+    Private Sub ToolStripTextBox60_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ToolStripTextBox60.KeyDown, ToolStripTextBox61.KeyDown, ToolStripTextBox62.KeyDown, ToolStripTextBox63.KeyDown, ToolStripTextBox64.KeyDown, ToolStripTextBox65.KeyDown
+        If e.KeyCode = Keys.Enter Then Invoices.Cauta_Invoices()
+    End Sub
+#End Region
+
+#Region "Monetare"
+    Private Sub ToolStripButton39_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton39.Click
+        If ListaGoala(DataGridView1) Then Exit Sub
+        frmMonetarTip.ShowDialog()
+    End Sub
+#End Region
+
+#Region "Registru de casa"
+    Private Sub ToolStripButton43_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton43.Click
+        frmRegistruDeCasaTip.ShowDialog()
+    End Sub
+#End Region
+
+#Region "Situatie facturi emise"
+    Private Sub ToolStripButton44_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton44.Click
+        If ListaGoala(DataGridView5) Then Exit Sub
+        frmSituatieFacturiTip.ShowDialog()
+    End Sub
+
+    Private Sub ToolStripButton46_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton46.Click
+        If ListaGoala(DataGridView14) Then Exit Sub
+        frmIncasariTip.ShowDialog()
+    End Sub
+#End Region
+
+#Region "Situatie facturi furnizori"
+    Private Sub ToolStripButton51_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton51.Click
+        If ListaGoala(DataGridView7) Then Exit Sub
+        frmSituatieFacturiFurnizoriTip.ShowDialog()
+    End Sub
+#End Region
+
+#Region "Contracte"
+    Private Sub StergeContract(ByVal dgvLista As DataGridView, ByVal sTabel As String, ByVal sTip As String)
+        If ListaGoala(dgvLista) Then Exit Sub
+        If MsgBox("Doriţi să ştergeţi contractul numărul " & dgvLista.SelectedCells(1).Value.ToString & " din " & Format(dgvLista.SelectedCells(2).Value, "dd.MM.yyyy") & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Şterge") = MsgBoxResult.Yes Then
+            SQL.StergeDetaliiTabela(sTabel, "ContractID", CInt(dgvLista.SelectedCells(0).Value))
+            SQL.InsertOperatiune("Ştergere contract", sTip, dgvLista.SelectedCells(1).Value.ToString & "/" & Format(dgvLista.SelectedCells(2).Value, "dd.MM.yyyy"))
+        End If
+    End Sub
+
+    Private Sub ToolStripButton57_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton57.Click
+        StergeContract(DataGridView8, "ContracteBeneficiari", "contract beneficiar")
+        IncarcaContracteBeneficiari()
+    End Sub
+
+    Private Sub ToolStripButton58_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton58.Click
+        frmContracteBeneficiariImp.ShowDialog()
+        IncarcaContracteBeneficiari()
+    End Sub
+
+    Private Sub ToolStripButton59_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton59.Click
+        If ListaGoala(DataGridView8) Then Exit Sub
+        frmContracteBeneficiariTip.ShowDialog()
+    End Sub
+
+    Private Sub ToolStripButton62_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton62.Click
+        StergeContract(DataGridView16, "ContracteFurnizori", "contract furnizor")
+        IncarcaContracteFurnizori()
+    End Sub
+
+    Private Sub ToolStripButton63_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton63.Click
+        frmContracteFurnizoriImp.ShowDialog()
+        IncarcaContracteFurnizori()
+    End Sub
+
+    Private Sub ToolStripButton64_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton64.Click
+        If ListaGoala(DataGridView16) Then Exit Sub
+        frmContracteFurnizoriTip.ShowDialog()
+    End Sub
+#End Region
+
+#Region "Meniuri"
+    Private Sub CautareAvansataToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CautareAvansataToolStripMenuItem.Click
+        frmCautareAvansata.ShowDialog()
+    End Sub
+
+    Private Sub GraficFacturiEmiseAnualToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GraficFacturiEmiseAnualToolStripMenuItem.Click
+        frmGraficValoareFacturiEmiseAnual.ShowDialog()
+    End Sub
+
+    Private Sub GraficFacturiEmiseAnualValutaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GraficFacturiEmiseAnualValutaToolStripMenuItem.Click
+        frmGraficValoareFacturiEmiseAnualValuta.ShowDialog()
+    End Sub
+
+    Private Sub GraficFacturiEmiseSemestrialToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GraficFacturiEmiseSemestrialToolStripMenuItem.Click
+        frmGraficValoareFacturiEmiseSemestrial.ShowDialog()
+    End Sub
+
+    Private Sub GraficFacturiEmiseCuaternarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GraficFacturiEmiseCuaternarToolStripMenuItem.Click
+        frmGraficValoareFacturiEmiseCuaternar.ShowDialog()
+    End Sub
+
+    Private Sub GraficFacturiEmiseTrimestrialToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GraficFacturiEmiseTrimestrialToolStripMenuItem.Click
+        frmGraficValoareFacturiEmiseTrimestrial.ShowDialog()
+    End Sub
+
+    Private Sub GraficFacturiEmiseBimestrialToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GraficFacturiEmiseBimestrialToolStripMenuItem.Click
+        frmGraficValoareFacturiEmiseBimestrial.ShowDialog()
+    End Sub
+
+    Private Sub GraficFaraTVAFacturiEmiseAnualToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GraficFaraTVAFacturiEmiseAnualToolStripMenuItem.Click
+        frmGraficValoareFaraTVAFacturiEmiseAnual.ShowDialog()
+    End Sub
+
+    Private Sub GraficTVAFacturiEmiseAnualToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GraficTVAFacturiEmiseAnualToolStripMenuItem.Click
+        frmGraficValoareTVAFacturiEmiseAnual.ShowDialog()
+    End Sub
+
+    Private Sub GraficChitanteEmiseAnualToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GraficChitanteEmiseAnualToolStripMenuItem.Click
+        frmGraficValoareChitanteEmiseAnual.ShowDialog()
+    End Sub
+
+    Private Sub GraficChitanteEmiseAnualValutaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GraficChitanteEmiseAnualValutaToolStripMenuItem.Click
+        frmGraficValoareChitanteEmiseAnualValuta.ShowDialog()
+    End Sub
+#End Region
 End Class
