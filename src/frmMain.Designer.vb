@@ -572,6 +572,7 @@ Partial Class frmMain
         Me.MonetareBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.DsFacturiFurnizori = New ixmeLia.dsFacturiFurnizori()
         Me.FacturiFurnizoriBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
         Me.MenuStrip1.SuspendLayout()
         Me.TabControl1.SuspendLayout()
         Me.TabPage1.SuspendLayout()
@@ -4299,6 +4300,11 @@ Partial Class frmMain
         Me.FacturiFurnizoriBindingSource.DataMember = "FacturiFurnizori"
         Me.FacturiFurnizoriBindingSource.DataSource = Me.DsFacturiFurnizori
         '
+        'SaveFileDialog1
+        '
+        Me.SaveFileDialog1.Filter = "PDF - Fişier PDF|*.pdf"
+        Me.SaveFileDialog1.Title = "Exportă"
+        '
         'frmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -4878,4 +4884,5 @@ Partial Class frmMain
     Friend WithEvents MonetareBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents DsFacturiFurnizori As ixmeLia.dsFacturiFurnizori
     Friend WithEvents FacturiFurnizoriBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
 End Class

@@ -75,6 +75,25 @@ Public Class frmMain
         End If
         Return False
     End Function
+
+    'Exporta documentul selectat in lista dgvLista intr-un fisier PDF ales de utilizator
+    Private Sub ExportaPDF(ByVal dgvLista As DataGridView, ByVal ExportaDocument As Action(Of String))
+        If ListaGoala(dgvLista) Then Exit Sub
+        SaveFileDialog1.FileName = "document"
+        SaveFileDialog1.InitialDirectory = Application.StartupPath
+        SaveFileDialog1.FilterIndex = 1
+        SaveFileDialog1.RestoreDirectory = True
+        If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
+            Try
+                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".pdf" Then
+                    ExportaDocument(SaveFileDialog1.FileName)
+                    Process.Start(SaveFileDialog1.FileName)
+                End If
+            Catch exp As Exception
+                MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul." + vbCrLf + If(exp.InnerException IsNot Nothing, exp.InnerException.ToString(), "") + vbCrLf + exp.Message.ToString(), "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            End Try
+        End If
+    End Sub
 #End Region
 
 #Region "Drepturi"
@@ -178,6 +197,10 @@ Public Class frmMain
         If ListaGoala(DataGridView3) Then Exit Sub
         frmFacturaTipFC.ShowDialog()
     End Sub
+
+    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
+        ExportaPDF(DataGridView3, AddressOf PDF.ExportaPDF_FacturaChitanta)
+    End Sub
 #End Region
 
 #Region "Proforme"
@@ -195,12 +218,20 @@ Public Class frmMain
         If ListaGoala(DataGridView2) Then Exit Sub
         frmProformaTipA7.ShowDialog()
     End Sub
+
+    Private Sub ToolStripButton10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton10.Click
+        ExportaPDF(DataGridView2, AddressOf PDF.ExportaPDF_Proforma)
+    End Sub
 #End Region
 
 #Region "Chitante"
     Private Sub ToolStripButton15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton15.Click
         If ListaGoala(DataGridView4) Then Exit Sub
         frmChitanteTip.ShowDialog()
+    End Sub
+
+    Private Sub ToolStripButton16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton16.Click
+        ExportaPDF(DataGridView4, AddressOf PDF.ExportaPDF_Chitanta)
     End Sub
 #End Region
 
@@ -219,12 +250,20 @@ Public Class frmMain
         If ListaGoala(DataGridView10) Then Exit Sub
         frmAvizeTipA7.ShowDialog()
     End Sub
+
+    Private Sub ToolStripButton21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton21.Click
+        ExportaPDF(DataGridView10, AddressOf PDF.ExportaPDF_Aviz)
+    End Sub
 #End Region
 
 #Region "Comenzi client"
     Private Sub ToolStripButton27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton27.Click
         If ListaGoala(DataGridView17) Then Exit Sub
         frmCCTip.ShowDialog()
+    End Sub
+
+    Private Sub ToolStripButton28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton28.Click
+        ExportaPDF(DataGridView17, AddressOf PDF.ExportaPDF_ComandaClient)
     End Sub
 #End Region
 
@@ -241,6 +280,10 @@ Public Class frmMain
     Private Sub ToolStripButton33_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton33.Click
         If ListaGoala(DataGridView11) Then Exit Sub
         frmInvoiceTipA4.ShowDialog()
+    End Sub
+
+    Private Sub ToolStripButton34_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton34.Click
+        ExportaPDF(DataGridView11, AddressOf PDF.ExportaPDF_Invoice)
     End Sub
 
     'Cauta
@@ -264,6 +307,10 @@ Public Class frmMain
     Private Sub ToolStripButton39_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton39.Click
         If ListaGoala(DataGridView1) Then Exit Sub
         frmMonetarTip.ShowDialog()
+    End Sub
+
+    Private Sub ToolStripButton40_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton40.Click
+        ExportaPDF(DataGridView1, AddressOf PDF.ExportaPDF_Monetar)
     End Sub
 #End Region
 
@@ -335,6 +382,166 @@ Public Class frmMain
 #Region "Meniuri"
     Private Sub CautareAvansataToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CautareAvansataToolStripMenuItem.Click
         frmCautareAvansata.ShowDialog()
+    End Sub
+
+    Private Sub FacturiEmiseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FacturiEmiseToolStripMenuItem.Click
+        frmRaportFacturiEmise.ShowDialog()
+    End Sub
+
+    Private Sub FacturiEmisePerCumparatorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FacturiEmisePerCumparatorToolStripMenuItem.Click
+        frmRaportFacturiEmisePerCumparator.ShowDialog()
+    End Sub
+
+    Private Sub FacturiEmisePerJudetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FacturiEmisePerJudetToolStripMenuItem.Click
+        frmRaportFacturiEmisePerJudet.ShowDialog()
+    End Sub
+
+    Private Sub FacturiEmisePeValutaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FacturiEmisePeValutaToolStripMenuItem.Click
+        frmRaportFacturiEmiseValuta.ShowDialog()
+    End Sub
+
+    Private Sub FacturiEmisePerCumparatorSiValutaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FacturiEmisePerCumparatorSiValutaToolStripMenuItem.Click
+        frmRaportFacturiEmiseCumparatorValuta.ShowDialog()
+    End Sub
+
+    Private Sub FacturiAnulateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FacturiAnulateToolStripMenuItem.Click
+        frmRaportFacturiAnulate.ShowDialog()
+    End Sub
+
+    Private Sub FacturiAnulatePerCumparatorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FacturiAnulatePerCumparatorToolStripMenuItem.Click
+        frmRaportFacturiAnulatePerCumparator.ShowDialog()
+    End Sub
+
+    Private Sub FacturiSiProformeEmisePerCumparatorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FacturiSiProformeEmisePerCumparatorToolStripMenuItem.Click
+        frmRaportFacturiProformeEmisePerCumparator.ShowDialog()
+    End Sub
+
+    Private Sub ProformeEmiseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProformeEmiseToolStripMenuItem.Click
+        frmRaportProformeEmise.ShowDialog()
+    End Sub
+
+    Private Sub ChitanteEmiseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChitanteEmiseToolStripMenuItem.Click
+        frmRaportChitanteEmise.ShowDialog()
+    End Sub
+
+    Private Sub ChitanteEmisePerCumparatorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChitanteEmisePerCumparatorToolStripMenuItem.Click
+        frmRaportChitanteEmisePerCumparator.ShowDialog()
+    End Sub
+
+    Private Sub ChitanteEmisePeValutaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChitanteEmisePeValutaToolStripMenuItem.Click
+        frmRaportChitanteEmiseValuta.ShowDialog()
+    End Sub
+
+    Private Sub ChitanteEmisePerCumparatorSiValutaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChitanteEmisePerCumparatorSiValutaToolStripMenuItem.Click
+        frmRaportChitanteEmiseCumparatorValuta.ShowDialog()
+    End Sub
+
+    Private Sub ChitanteAnulateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChitanteAnulateToolStripMenuItem.Click
+        frmRaportChitanteAnulate.ShowDialog()
+    End Sub
+
+    Private Sub ChitanteAnulatePerCumparatorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChitanteAnulatePerCumparatorToolStripMenuItem.Click
+        frmRaportChitanteAnulatePerCumparator.ShowDialog()
+    End Sub
+
+    Private Sub AvizeEmiseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AvizeEmiseToolStripMenuItem.Click
+        frmRaportAvizeEmise.ShowDialog()
+    End Sub
+
+    Private Sub AvizeEmisePerCumparatorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AvizeEmisePerCumparatorToolStripMenuItem.Click
+        frmRaportAvizeEmisePerCumparator.ShowDialog()
+    End Sub
+
+    Private Sub AvizeAnulateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AvizeAnulateToolStripMenuItem.Click
+        frmRaportAvizeAnulate.ShowDialog()
+    End Sub
+
+    Private Sub AvizeAnulatePerCumparatorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AvizeAnulatePerCumparatorToolStripMenuItem.Click
+        frmRaportAvizeAnulatePerCumparator.ShowDialog()
+    End Sub
+
+    Private Sub ComenziClientEmiseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComenziClientEmiseToolStripMenuItem.Click
+        frmRaportComenziClient.ShowDialog()
+    End Sub
+
+    Private Sub ComenziClientPerCumparatorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComenziClientPerCumparatorToolStripMenuItem.Click
+        frmRaportComenziClientPerCumparator.ShowDialog()
+    End Sub
+
+    Private Sub ComenziClientPeStatusToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComenziClientPeStatusToolStripMenuItem.Click
+        frmRaportComenziClientStatus.ShowDialog()
+    End Sub
+
+    Private Sub ComenziClientPerCumparatorSiStatusToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComenziClientPerCumparatorSiStatusToolStripMenuItem.Click
+        frmRaportComenziClientCumparatorStatus.ShowDialog()
+    End Sub
+
+    Private Sub InvoicesPeValutaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InvoicesPeValutaToolStripMenuItem.Click
+        frmInvoicesReportCurrency.ShowDialog()
+    End Sub
+
+    Private Sub InvoicesPerClientSiValutaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InvoicesPerClientSiValutaToolStripMenuItem.Click
+        frmInvoicesReportBillingNameCurrency.ShowDialog()
+    End Sub
+
+    Private Sub ProduseSiServiciiFacturateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProduseSiServiciiFacturateToolStripMenuItem.Click
+        frmRaportProduseServicii.ShowDialog()
+    End Sub
+
+    Private Sub SituatieFacturiEmisePePerioadaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SituatieFacturiEmisePePerioadaToolStripMenuItem.Click
+        frmSituatieFacturiEmise.ShowDialog()
+    End Sub
+
+    Private Sub SituatieFacturiEmisePerCumparatorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SituatieFacturiEmisePerCumparatorToolStripMenuItem.Click
+        frmSituatieFacturiEmisePerCumparator.ShowDialog()
+    End Sub
+
+    Private Sub SituatieFacturiEmisePeStatusToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SituatieFacturiEmisePeStatusToolStripMenuItem.Click
+        frmSituatieFacturiEmisePerStatus.ShowDialog()
+    End Sub
+
+    Private Sub SituatieFacturiEmisePerCumparatorSiStatusToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SituatieFacturiEmisePerCumparatorSiStatusToolStripMenuItem.Click
+        frmSituatieFacturiEmiseCumparatorStatus.ShowDialog()
+    End Sub
+
+    Private Sub SituatieFacturiFurnizoriPePerioadaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SituatieFacturiFurnizoriPePerioadaToolStripMenuItem.Click
+        frmSituatieFacturiFurnizori.ShowDialog()
+    End Sub
+
+    Private Sub SituatieFacturiFurnizoriPerFurnizorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SituatieFacturiFurnizoriPerFurnizorToolStripMenuItem.Click
+        frmSituatieFacturiFurnizoriPerFurnizor.ShowDialog()
+    End Sub
+
+    Private Sub SituatieFacturiFurnizoriPeStatusToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SituatieFacturiFurnizoriPeStatusToolStripMenuItem.Click
+        frmSituatieFacturiFurnizoriStatus.ShowDialog()
+    End Sub
+
+    Private Sub SituatieFacturiFurnizoriPerFurnizorSiStatusToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SituatieFacturiFurnizoriPerFurnizorSiStatusToolStripMenuItem.Click
+        frmSituatieFacturiFurnizorFurnizoriStatus.ShowDialog()
+    End Sub
+
+    Private Sub SituatieIncasariPePerioadaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SituatieIncasariPePerioadaToolStripMenuItem.Click
+        frmSituatieIncasari.ShowDialog()
+    End Sub
+
+    Private Sub SituatieIncasariPerCumparatorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SituatieIncasariPerCumparatorToolStripMenuItem.Click
+        frmSituatieIncasariPerCumparator.ShowDialog()
+    End Sub
+
+    Private Sub SituatiePlatiPePerioadaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SituatiePlatiPePerioadaToolStripMenuItem.Click
+        frmSituatiePlati.ShowDialog()
+    End Sub
+
+    Private Sub SituatiePlatiPerFurnizorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SituatiePlatiPerFurnizorToolStripMenuItem.Click
+        frmSituatiePlatiFurnizor.ShowDialog()
+    End Sub
+
+    Private Sub JurnalActivitateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JurnalActivitateToolStripMenuItem.Click
+        frmJurnalActivitate.ShowDialog()
+    End Sub
+
+    Private Sub ActualizareAplicatieToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActualizareAplicatieToolStripMenuItem.Click
+        frmActualizare.ShowDialog()
     End Sub
 
     Private Sub GraficFacturiEmiseAnualToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GraficFacturiEmiseAnualToolStripMenuItem.Click
