@@ -35,24 +35,25 @@ Public Class DatabaseTests
     Public Sub TableAdapterFillsInsertsAndUpdates()
         Dim adapter As New dsFurnizoriTableAdapters.FurnizoriTableAdapter
         Dim stamp = New DateTime(2024, 5, 31, 10, 20, 40)
-        adapter.Insert("Furnizor Ţară SRL", "F1", "J40/1/2020", "RO123", "Str. Lungă 1", "021", Nothing, "f@x.ro", "Ion", "hârtie", Nothing, "admin", stamp)
         Dim table As New dsFurnizori.FurnizoriDataTable
+        Dim before = adapter.Fill(table)
+        adapter.Insert("Furnizor Ţară SRL", "DB-F1", "J40/1/2020", "RO123", "Str. Lungă 1", "021", Nothing, "f@x.ro", "Ion", "hârtie", Nothing, "admin", stamp)
         adapter.Fill(table)
-        Dim row = table.Cast(Of dsFurnizori.FurnizoriRow)().Single(Function(r) r.Cod = "F1")
+        Dim row = table.Cast(Of dsFurnizori.FurnizoriRow)().Single(Function(r) r.Cod = "DB-F1")
         Assert.Equal("Furnizor Ţară SRL", row.Denumire)
         Assert.True(row.IsFaxNull())
         Assert.Equal(New DateTime(2024, 5, 31, 10, 21, 0), row.DataOraModificare)  'smalldatetime: minute rotunjite
 
         'Update: WHERE-ul de concurenta optimista gaseste randul (NULL-uri, smalldatetime), apoi un rand nou primeste ID-ul
         row.Telefon = "0722"
-        Dim added = table.AddFurnizoriRow("Al doilea", "F2", "", "", "", "", "", "", "", "", "", "admin", stamp)
+        Dim added = table.AddFurnizoriRow("Al doilea", "DB-F2", "", "", "", "", "", "", "", "", "", "admin", stamp)
         Assert.Equal(2, adapter.Update(table))
         Assert.Equal(SQL.GetNextNumber("Furnizori", "FurnizorID"), added.FurnizorID)       'ISNULL(MAX(..), 0)
         Assert.Equal(General.GetLastAddedID("Furnizori"), added.FurnizorID)                 'IDENT_CURRENT
         table.Clear()
         adapter.Fill(table)
-        Assert.Equal("0722", table.Cast(Of dsFurnizori.FurnizoriRow)().Single(Function(r) r.Cod = "F1").Telefon)
-        Assert.Equal(2, table.Count)
+        Assert.Equal("0722", table.Cast(Of dsFurnizori.FurnizoriRow)().Single(Function(r) r.Cod = "DB-F1").Telefon)
+        Assert.Equal(before + 2, table.Count)
     End Sub
 
     <Fact>
