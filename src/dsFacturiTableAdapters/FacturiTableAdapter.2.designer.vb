@@ -24,7 +24,7 @@ Namespace dsFacturiTableAdapters
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
             Me._commandCollection(0).CommandText = "SELECT FacturaID, Serie, Numar, Data, Chk_DataScadenta, DataScadenta, Cumparator, " & _
-                "NrRegCom, CIF_CNP, Sediul, Judetul, Contul, Banca, NumeDelegat, SeriaBI_CI, Nume" & _
+                "NrRegCom, CIF_CNP, Sediul, Judetul, Contul, Banca, NumeDelegat, SeriaBI_CI, Numa" & _
                 "rBI_CI, EliberatDe, MijlocDeTranport, NrMijlocDeTransport, DataOraExpeditie, Val" & _
                 "oareFaraTVA, ValoareTVA, Total, Mentiuni, Chk_Chitanta, Numar_Chitanta, Serie_Ch" & _
                 "itanta, Data_Chitanta, Moneda, EchivalentaLEI, IntocmitDeNumele, IntocmitDeTipAc" & _
