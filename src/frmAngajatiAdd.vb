@@ -1,7 +1,6 @@
 Public Class frmAngajatiAdd
     Dim bPozaCIModificata = False
     Dim bPozaPCModificata = False
-    Dim bNotOK As Boolean
     ''' <summary>
     ''' 0 adds and 1 modifies; it must be set before the form loads. Any other value leaves the
     ''' captions as designed, and Button2 then saves nothing.
@@ -67,8 +66,8 @@ Public Class frmAngajatiAdd
     Public Sub LoadData()
 
         'pt modif et.
-        If DataID > 0 Then
-            ' A DataID of 0 or less loads nothing and leaves the dataset empty for a new record.
+        If FormType = 1 Then
+            ' In add mode nothing is loaded and the dataset stays empty for a new record.
             AngajatiTableAdapter.FillByAngajatID(Me.DsAngajati.Angajati, DataID)
         End If
 
@@ -100,14 +99,7 @@ Public Class frmAngajatiAdd
 
     Private Sub frmCumpAdd_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        ' Button2 carries DialogResult.OK, so the form starts closing even when its validation
-        ' fails. bNotOK cancels that one close and is then reset, so the next close goes through.
-        If bNotOK = True Then
-            bNotOK = False
-            e.Cancel = True
-        Else
-            Dispose()
-        End If
+        Dispose()
 
     End Sub
 
@@ -120,7 +112,6 @@ Public Class frmAngajatiAdd
             MsgBox("Introduceţi numele și prenumele angajatului!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             TextBox1.Focus()
             FlashTextBox(TextBox1)
-            bNotOK = True
             Exit Sub
 
         End If
@@ -132,7 +123,6 @@ Public Class frmAngajatiAdd
                 MsgBox("Introduceţi seria permisului de conducere!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
                 TextBox14.Focus()
                 FlashTextBox(TextBox14)
-                bNotOK = True
                 Exit Sub
 
             End If
@@ -141,7 +131,6 @@ Public Class frmAngajatiAdd
                 MsgBox("Introduceţi categoria permisului de conducere!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
                 TextBox13.Focus()
                 FlashTextBox(TextBox13)
-                bNotOK = True
                 Exit Sub
 
             End If
@@ -252,8 +241,13 @@ Public Class frmAngajatiAdd
 
         End If
 
-        Close()
+        Me.DialogResult = Windows.Forms.DialogResult.OK
 
+    End Sub
+
+    Private Sub frmAngajatiAdd_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        'ShowDialog (sub Mono) dezactiveaza si fereastra deja deschisa prin Show(id); cand apare, ramane activa
+        If Me.Visible Then Me.Enabled = True
     End Sub
 
     Private Sub frmAngajatiAdd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -47,6 +47,8 @@ Public Class frmAngajatiTip
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
             ' Printing reuses pageCount and pageTotal. It relies on the last render having reset
             ' both to 0.
+            'sub Mono previzualizarea ii lasa documentului controlerul ei de pagini; tiparirea merge la imprimanta prin cel standard
+            PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
             PrintDocument1.Print()
         End If
     End Sub

@@ -54,6 +54,8 @@ Public Class frmClientiTip
             'seteaza setarile din dialog sa fie transmise printerului
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
             ' Print() runs the same PrintPage sequence as the preview, starting from pageCount 0.
+            'sub Mono previzualizarea ii lasa documentului controlerul ei de pagini; tiparirea merge la imprimanta prin cel standard
+            PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
             PrintDocument1.Print()
         End If
     End Sub

@@ -337,7 +337,6 @@ Partial Class frmContacteAdd
         '
         'Button2
         '
-        Me.Button2.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Button2.Location = New System.Drawing.Point(464, 389)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(75, 23)

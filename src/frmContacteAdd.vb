@@ -2,7 +2,6 @@ Imports System.IO
 Imports System.Text.RegularExpressions
 
 Public Class frmContacteAdd
-    Dim bNotOK As Boolean
     ''' <summary>
     ''' 0 adds a contact and 1 edits one. Any other value leaves the form unset and makes Button2 do
     ''' nothing but close.
@@ -51,8 +50,8 @@ Public Class frmContacteAdd
     End Sub
 
     Public Sub LoadData()
-        ' A DataID of 0 or less loads no row.
-        If DataID > 0 Then
+        ' In add mode there is no row to load.
+        If FormType = 1 Then
             ContacteTableAdapter.FillByContactID(DsContacte.Contacte, DataID)
         End If
         ' New contacts start with the placeholder image, so Button2 always has an image to save to
@@ -63,15 +62,12 @@ Public Class frmContacteAdd
 
 #Region "Manipulare controale"
     Private Sub frmContacteAdd_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Button2 carries DialogResult.OK, so a modal dialog closes right after the click. bNotOK
-        ' cancels that one close after a failed check and is reset, so the next close goes
-        ' through.
-        If bNotOK Then
-            bNotOK = False
-            e.Cancel = True
-        Else
-            MyBase.Dispose()
-        End If
+        MyBase.Dispose()
+    End Sub
+
+    Private Sub frmContacteAdd_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        'ShowDialog (sub Mono) dezactiveaza si fereastra deja deschisa prin Show(id); cand apare, ramane activa
+        If Me.Visible Then Me.Enabled = True
     End Sub
 
     Private Sub frmContacteAdd_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -91,7 +87,6 @@ Public Class frmContacteAdd
             MsgBox("Introduceţi numele și prenumele contactului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             TextBox1.Focus()
             FlashTextBox(TextBox1)
-            bNotOK = True
         Else
             Label55.Text = Now.ToString("dd.MM.yyyy HH:mm:ss")
             Label51.Text = sUtilizatorCurent
@@ -107,7 +102,7 @@ Public Class frmContacteAdd
             ElseIf FormType = 1 Then
                 ContacteTableAdapter.Update(DsContacte.Contacte)
             End If
-            Me.Close()
+            Me.DialogResult = Windows.Forms.DialogResult.OK
         End If
     End Sub
 

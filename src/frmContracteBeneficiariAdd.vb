@@ -1,6 +1,5 @@
 Public Class frmContracteBeneficiariAdd
     Dim bAdaugaNewScan = False
-    Dim bNotOK As Boolean
     Public FormType As Integer
 
     '-------------------- Procedura: InitializareForma --------------------
@@ -98,17 +97,8 @@ Public Class frmContracteBeneficiariAdd
     '-------------------- MODELE PT. EVENT-URI --------------------
     '-------------------- Form: FormClosing --------------------
     Private Sub frmContracteBeneficiari_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Button2 has DialogResult OK, so a click closes the dialog even when Button2_Click exits
-        ' early. A failed check sets bNotOK. This cancels that single close and clears the flag,
-        ' so the next close goes through.
-        If bNotOK = True Then
-            bNotOK = False
-            e.Cancel = True
-        Else
-            ' The form is disposed on every close that is not cancelled, so this instance cannot
-            ' be shown again.
-            Me.Dispose()
-        End If
+        ' The form is disposed on every close, so this instance cannot be shown again.
+        Me.Dispose()
     End Sub
     '-------------------- Form: Load --------------------
     Private Sub frmContracteBeneficiari_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -135,9 +125,6 @@ Public Class frmContracteBeneficiariAdd
             MsgBox("Introduceţi numărul contractului!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             TextBox7.Focus()
             FlashTextBox(TextBox7)
-            ' This is needed because the button's DialogResult would otherwise close the form
-            ' after this handler returns. FormClosing reads the flag.
-            bNotOK = True
             Exit Sub
         End If
 
@@ -147,7 +134,6 @@ Public Class frmContracteBeneficiariAdd
             MsgBox("Introduceţi beneficiarul contractului!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             ComboBox4.Focus()
             FlashComboBox(ComboBox4)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -175,7 +161,7 @@ Public Class frmContracteBeneficiariAdd
             InsertOperatiune("Modificare contract beneficiar", "contract", TextBox7.Text & "/" & DateTimePicker2.Text)
         End If
 
-        Me.Close()
+        Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
     '-------------------- Button ... (Alege fişier ataşat): Click --------------------
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click

@@ -64,6 +64,8 @@ Public Class frmContracteBeneficiariTip
 
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            'sub Mono previzualizarea ii lasa documentului controlerul ei de pagini; tiparirea merge la imprimanta prin cel standard
+            PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
             PrintDocument1.Print()
         End If
     End Sub

@@ -13,11 +13,6 @@ Public Class frmContracteFurnizoriAdd
     ''' </summary>
     Dim bAdaugaNewScan = False
     ''' <summary>
-    ''' Set when validation fails. Button2 has DialogResult.OK, so the dialog would close anyway;
-    ''' FormClosing sees this flag, cancels that one close and clears it.
-    ''' </summary>
-    Dim bNotOK As Boolean
-    ''' <summary>
     ''' 0 = add, 1 = edit. Any other value leaves the designer texts and loads no record.
     ''' </summary>
     Public FormType As Integer
@@ -110,14 +105,7 @@ Public Class frmContracteFurnizoriAdd
     End Sub
 
     Private Sub frmContracteFurnizoriAdd_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' The close is cancelled once, so the user can correct the field the validation pointed
-        ' at.
-        If bNotOK Then
-            bNotOK = False
-            e.Cancel = True
-        Else
-            Me.Dispose()
-        End If
+        Me.Dispose()
     End Sub
 
     Private Sub frmContracteFurnizoriAdd_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -146,7 +134,6 @@ Public Class frmContracteFurnizoriAdd
             MsgBox("Introduceţi numărul contractului!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             TextBox7.Focus()
             FlashTextBox(TextBox7)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -154,7 +141,6 @@ Public Class frmContracteFurnizoriAdd
             MsgBox("Introduceţi furnizorul contractului!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             ComboBox4.Focus()
             FlashComboBox(ComboBox4)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -177,7 +163,7 @@ Public Class frmContracteFurnizoriAdd
             InsertOperatiune("Modificare contract furnizor", "contract", TextBox7.Text & "/" & DateTimePicker2.Text)
         End If
 
-        Me.Close()
+        Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click

@@ -123,7 +123,7 @@ Public Class frmConturi
     Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton8.Click
         If (Me.DataGridView1.Rows.Count = 0) Then MsgBox("Lista este goală!", MsgBoxStyle.Exclamation, "Atenţie!") : Exit Sub
         Dim resp As MsgBoxResult
-        resp = MsgBox("Doriţi să ştergeţi delegatul " & "'" & Trim(Me.DataGridView1.SelectedCells(1).Value.ToString) & "'?", MsgBoxStyle.YesNo, "Şterge")
+        resp = MsgBox("Doriţi să ştergeţi contul " & "'" & Trim(Me.DataGridView1.SelectedCells(1).Value.ToString) & "'?", MsgBoxStyle.YesNo, "Şterge")
         If resp = MsgBoxResult.Yes Then
             Dim view As DataRowView = Me.ConturiBindingSource.Current
             Dim row As dsConturi.ConturiRow = view.Row
@@ -232,7 +232,7 @@ Public Class frmConturi
             Case Keys.Delete
                 If (Me.DataGridView1.Rows.Count = 0) Then MsgBox("Lista este goală!", MsgBoxStyle.Exclamation, "Atenţie!") : Exit Sub
                 Dim resp As MsgBoxResult
-                resp = MsgBox("Doriţi să ştergeţi delegatul " & "'" & Trim(Me.DataGridView1.SelectedCells(1).Value.ToString) & "'?", MsgBoxStyle.YesNo, "Şterge")
+                resp = MsgBox("Doriţi să ştergeţi contul " & "'" & Trim(Me.DataGridView1.SelectedCells(1).Value.ToString) & "'?", MsgBoxStyle.YesNo, "Şterge")
                 If resp = MsgBoxResult.Yes Then
                     Dim view As DataRowView = Me.ConturiBindingSource.Current
                     Dim row As dsConturi.ConturiRow = view.Row
@@ -282,10 +282,10 @@ Public Class frmConturi
                 ' The extension match is case-sensitive. A name ending in ".HTML" or in any other
                 ' extension writes no file.
                 If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5) = ".html" Then
-                    ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, "Nomenclator delegaţi")
+                    ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, "Nomenclator conturi")
                 End If
                 If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".txt" Then
-                    ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, "Nomenclator delegaţi")
+                    ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, "Nomenclator conturi")
                 End If
                 If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".xml" Then
                     ' The XML export reads every account from the database, not from the grid, so

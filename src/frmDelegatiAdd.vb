@@ -1,11 +1,6 @@
 Public Class frmDelegatiAdd
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Button2 has DialogResult OK, so the form starts closing after its Click handler. A failed
-    ''' check sets this flag so FormClosing cancels that close once.
-    ''' </summary>
-    Private bNotOK As Boolean  'Flag set if we should not allow the form to close
     'Type of form. If add = 0, edit = 1
     Public FormType As Integer
     'Form properties
@@ -54,8 +49,8 @@ Public Class frmDelegatiAdd
     'Form LoadData method
     Public Sub LoadData()
 
-        ' In add mode DataID stays 0, so nothing is loaded.
-        If Me.DataID > 0 Then
+        ' In add mode there is no row to load.
+        If FormType = 1 Then
             'Selects data from database and fills dataset table "Delegati"
             DelegatiTableAdapter.FillByDelegatID(DsDelegati.Delegati, Me.DataID)
         End If
@@ -63,12 +58,12 @@ Public Class frmDelegatiAdd
 
     'Form control events
     Private Sub frmDelegatiAdd_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        If bNotOK Then
-            bNotOK = False
-            e.Cancel = True
-        Else
-            Me.Dispose()
-        End If
+        Me.Dispose()
+    End Sub
+
+    Private Sub frmDelegatiAdd_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        'ShowDialog (sub Mono) dezactiveaza si fereastra deja deschisa prin Show(id); cand apare, ramane activa
+        If Me.Visible Then Me.Enabled = True
     End Sub
 
     Private Sub frmDelegatiAdd_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
@@ -91,7 +86,6 @@ Public Class frmDelegatiAdd
             MsgBox("Introduceţi numele delegatului!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             TextBox1.Focus()
             FlashTextBox(TextBox1)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -108,7 +102,7 @@ Public Class frmDelegatiAdd
         ElseIf FormType = 1 Then
             Me.DelegatiTableAdapter.Update(Me.DsDelegati.Delegati)
         End If
-        Me.Close()   'close form
+        Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
     Private Sub TextBox3_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles TextBox3.KeyPress

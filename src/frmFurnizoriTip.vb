@@ -38,6 +38,8 @@ Public Class frmFurnizoriTip
         If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' Copies the chosen printer onto the document so Print() uses it.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            'sub Mono previzualizarea ii lasa documentului controlerul ei de pagini; tiparirea merge la imprimanta prin cel standard
+            PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
             PrintDocument1.Print()
         End If
     End Sub

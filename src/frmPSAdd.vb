@@ -1,11 +1,6 @@
 Public Class frmPSAdd
 
     ''' <summary>
-    ''' When set, the next close attempt is cancelled once and the flag is reset. It stays set until
-    ''' such an attempt happens.
-    ''' </summary>
-    Dim bNotOK As Boolean
-    ''' <summary>
     ''' Must be set before the form loads, because Load reads it. Any value other than 0 or 1 leaves
     ''' the form in add-style captions, and Button2 closes without saving.
     ''' </summary>
@@ -116,18 +111,8 @@ Public Class frmPSAdd
 
     Private Sub frmPSAdd_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        If bNotOK = True Then
-
-            bNotOK = False
-            e.Cancel = True
-
-        Else
-
-            ' Every close that is not cancelled disposes this instance, so a new form is needed
-            ' each time it is shown.
-            Me.Dispose()
-
-        End If
+        ' Every close disposes this instance, so a new form is needed each time it is shown.
+        Me.Dispose()
 
     End Sub
 
@@ -150,7 +135,6 @@ Public Class frmPSAdd
             MsgBox("Introduceţi denumirea produsului/serviciului!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             Me.TextBox1.Focus()
             FlashTextBox(Me.TextBox1)
-            bNotOK = True
             Exit Sub
 
         Else
@@ -165,8 +149,9 @@ Public Class frmPSAdd
 
             End If
 
-            ' Runs even after a failed insert or update, whose error has already been shown.
-            Me.Close()
+            ' Runs even after a failed insert or update, whose error has already been shown. The
+            ' OK result lets frmPS refill the list and select the new item.
+            Me.DialogResult = Windows.Forms.DialogResult.OK
 
         End If
 

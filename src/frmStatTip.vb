@@ -35,6 +35,8 @@ Public Class frmStatTip
 
         If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            'sub Mono previzualizarea ii lasa documentului controlerul ei de pagini; tiparirea merge la imprimanta prin cel standard
+            Me.PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
             Me.PrintDocument1.Print()
         End If
     End Sub

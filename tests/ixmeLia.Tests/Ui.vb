@@ -26,13 +26,27 @@ Public Module Ui
                          Dim owner = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
                          Dim dlg = owner?.GetValue(f)
                          If TypeOf dlg Is FileDialog Then
-                             DirectCast(dlg, FileDialog).FileName = fileName
+                             'ca utilizatorul: numele in caseta dialogului, apoi butonul Open/Save (doar el face ShowDialog = OK)
+                             Dim camp = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg)
+                             DirectCast(camp("fileNameComboBox"), ComboBox).Text = fileName
+                             DirectCast(camp("openSaveButton"), Button).PerformClick()
+                             Return True
                          ElseIf TypeOf dlg Is FolderBrowserDialog Then
                              DirectCast(dlg, FolderBrowserDialog).SelectedPath = fileName
                          Else
                              Return False
                          End If
                          f.DialogResult = DialogResult.OK
+                         Return True
+                     End Function)
+    End Sub
+
+    'Raspunde dialogului de tiparire cu imprimanta implicita (OK)
+    Public Sub WhenPrintDialog()
+        handlers.Add(Function(f As Form)
+                         If f.GetType().FullName <> "System.Windows.Forms.CommonDialog+DialogForm" OrElse Not f.Visible Then Return False
+                         If Not TypeOf f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(f) Is PrintDialog Then Return False
+                         f.AcceptButton.PerformClick()
                          Return True
                      End Function)
     End Sub

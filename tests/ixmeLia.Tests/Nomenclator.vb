@@ -1,0 +1,85 @@
+Imports System.Data.SqlClient
+Imports System.IO
+
+'Ajutoare pentru testele nomenclatoarelor: baza de date, randul din grila, fisierele de import si tiparirea in PDF
+Public Module Nomenclator
+
+    Public Function Scalar(db As DatabaseFixture, sql As String) As Object
+        Using conn As New SqlConnection(db.ConnectionString), cmd As New SqlCommand(sql, conn)
+            conn.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    'Deschide lista ca fereastra nemodala si asteapta incarcarea
+    Public Function Deschide(Of T As Form)(f As T) As T
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    'Selecteaza in grila randul care are valoarea data in coloana data (ca un clic al utilizatorului)
+    Public Sub Selecteaza(dgv As DataGridView, col As Integer, valoare As String)
+        Dim r = dgv.Rows.Cast(Of DataGridViewRow)().First(Function(x) CStr(x.Cells(col).Value) = valoare)
+        dgv.CurrentCell = r.Cells(1)
+        Application.DoEvents()
+    End Sub
+
+    Public Function Valori(dgv As DataGridView, col As Integer) As List(Of String)
+        Return dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CStr(x.Cells(col).Value)).ToList()
+    End Function
+
+    'Scrie valoarea ca la trecerea utilizatorului la alt camp (legatura o duce in randul din DataSet)
+    Public Sub Scrie(c As Control, valoare As String)
+        c.Text = valoare
+        For Each b As Binding In c.DataBindings
+            b.WriteValue()
+        Next
+    End Sub
+
+    'Foaie de calcul XML (SpreadsheetML) ca cea scrisa de exporturile programului: capul de tabel si randurile date
+    Public Function FisierImport(ParamArray randuri As String()()) As String
+        Dim sFisier = Path.Combine(Path.GetTempPath(), "ixmeLia-import-" & Guid.NewGuid().ToString("N") & ".xml")
+        Dim x As New Text.StringBuilder("<?xml version=""1.0""?><Workbook xmlns=""urn:schemas-microsoft-com:office:spreadsheet"" xmlns:ss=""urn:schemas-microsoft-com:office:spreadsheet""><Worksheet ss:Name=""Sheet1""><Table>")
+        For Each r In randuri
+            x.Append("<Row>")
+            For Each c In r
+                x.Append("<Cell><Data ss:Type=""String"">" & Security.SecurityElement.Escape(c) & "</Data></Cell>")
+            Next
+            x.Append("</Row>")
+        Next
+        x.Append("</Table><WorksheetOptions xmlns=""urn:schemas-microsoft-com:office:excel""><ProtectObjects>False</ProtectObjects></WorksheetOptions></Worksheet></Workbook>")
+        File.WriteAllText(sFisier, x.ToString())
+        Return sFisier
+    End Function
+
+    Public Function FisierTemporar(sExtensie As String) As String
+        Return Path.Combine(Path.GetTempPath(), "ixmeLia-export-" & Guid.NewGuid().ToString("N") & sExtensie)
+    End Function
+
+    'Tipareste din fereastra de previzualizare deschisa de clic (butonul 1 = Tipăreşte, dialogul de tiparire cu OK) si
+    'intoarce textul paginilor ajunse la imprimanta PDF (CUPS-PDF scrie in ~/PDF)
+    Public Function Tipareste(Of T As Form)(clic As Action, sContine As String) As String
+        Dim dir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim inainte = If(Directory.Exists(dir), Directory.GetFiles(dir, "*.pdf").ToList(), New List(Of String))
+        Ui.WhenShown(Of T)(Sub(p)
+                               Ui.WhenPrintDialog()
+                               CType(p.Controls.Find("ToolStrip1", True)(0), ToolStrip).Items("ToolStripButton1").PerformClick()
+                               p.Close()
+                           End Sub)
+        clic()
+        For i = 1 To 100
+            If Directory.Exists(dir) Then
+                For Each f In Directory.GetFiles(dir, "*.pdf").Except(inainte)
+                    Threading.Thread.Sleep(300)
+                    Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & f & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                    Dim sText = p.StandardOutput.ReadToEnd()
+                    p.WaitForExit()
+                    If sText.Contains(sContine) Then Return sText
+                Next
+            End If
+            Threading.Thread.Sleep(100)
+        Next
+        Return ""
+    End Function
+End Module
