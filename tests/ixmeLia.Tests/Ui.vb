@@ -10,6 +10,13 @@ Public Module Ui
     Private ReadOnly handlers As New List(Of Func(Of Form, Boolean))
     Private WithEvents timer As Timer
 
+    Sub New()
+        'fisierul de setari al utilizatorului (AppSettings) intr-un folder nou, ca testele sa nu schimbe setarile de pe masina
+        Dim sFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "ixmeLia.Tests." & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(sFolder)
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", sFolder)
+    End Sub
+
     'Inregistreaza o actiune pentru urmatoarea fereastra de tipul T care apare; actiunea o inchide sau o lasa deschisa
     Public Sub WhenShown(Of T As Form)(act As Action(Of T))
         handlers.Add(Function(f As Form)
