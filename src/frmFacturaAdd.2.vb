@@ -1,14 +1,13 @@
 Partial Public Class frmFacturaAdd
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
 
-        ' Every rejection sets bNotOK before leaving. This method never sets it back to False.
+        ' Every rejection leaves before the dialog is closed, so the form stays open with its message.
         If TextBox1.Text = "" Then
             MsgBox("Introduceţi seria facturii!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             TextBox1.Focus()
             General.FlashTextBox(TextBox1)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -18,7 +17,6 @@ Partial Public Class frmFacturaAdd
                 MsgBox("Numărul şi seria facturii au mai fost folosite în anul " & DateTimePicker1.Value.Year & "!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
                 TextBox1.Focus()
                 General.FlashNumericUpDown(NumericUpDown1)
-                bNotOK = True
                 Exit Sub
             End If
         Else
@@ -29,7 +27,6 @@ Partial Public Class frmFacturaAdd
                 MsgBox("Numărul şi seria facturii au mai fost folosite în anul " & DateTimePicker1.Value.Year & "!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
                 TextBox1.Focus()
                 General.FlashNumericUpDown(NumericUpDown1)
-                bNotOK = True
                 Exit Sub
             End If
         End If
@@ -38,7 +35,6 @@ Partial Public Class frmFacturaAdd
             MsgBox("Selectaţi moneda!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             ComboBox1.Focus()
             General.FlashComboBox(ComboBox1)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -46,7 +42,6 @@ Partial Public Class frmFacturaAdd
             MsgBox("Introduceţi denumirea/numele cumpărătorului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             ComboBox4.Focus()
             General.FlashComboBox(ComboBox4)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -54,7 +49,6 @@ Partial Public Class frmFacturaAdd
             MsgBox("Introduceţi CIF/CNP cumpărătorului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             TextBox7.Focus()
             General.FlashTextBox(TextBox7)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -62,7 +56,6 @@ Partial Public Class frmFacturaAdd
             MsgBox("Introduceţi sediul cumpărătorului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             TextBox8.Focus()
             General.FlashTextBox(TextBox8)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -70,14 +63,12 @@ Partial Public Class frmFacturaAdd
             MsgBox("Introduceţi judeţul cumpărătorului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             ComboBox3.Focus()
             General.FlashComboBox(ComboBox3)
-            bNotOK = True
             Exit Sub
         End If
 
         If DataGridView3.Rows.Count = 0 Then
             MsgBox("Factura nu conţine niciun produs/serviciu!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             General.FlashDGV(DataGridView3)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -86,7 +77,6 @@ Partial Public Class frmFacturaAdd
                 MsgBox("Introduceţi seria chitanţei!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
                 TextBox22.Focus()
                 General.FlashTextBox(TextBox22)
-                bNotOK = True
                 Exit Sub
             End If
         End If
@@ -101,7 +91,6 @@ Partial Public Class frmFacturaAdd
                     If Convert.ToString(DataGridView3.Rows(j).Cells(5).Value) <> "Taxare inversă" Then
                         MsgBox("Cota T.V.A. 'Taxarea inversă' este obligatorie pentru toate produsele/serviciile facturate!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
                         General.FlashDGV(DataGridView3)
-                        bNotOK = True
                         Exit Sub
                     End If
                 Next
@@ -115,7 +104,6 @@ Partial Public Class frmFacturaAdd
                     If Convert.ToString(DataGridView3.Rows(j).Cells(5).Value) <> "T.V.A. inclus" Then
                         MsgBox("Cota T.V.A. 'T.V.A. inclus' este obligatorie pentru toate produsele/serviciile facturate!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
                         General.FlashDGV(DataGridView3)
-                        bNotOK = True
                         Exit Sub
                     End If
                 Next
@@ -129,7 +117,6 @@ Partial Public Class frmFacturaAdd
                     If Convert.ToString(DataGridView3.Rows(j).Cells(5).Value) <> "Neplătitor T.V.A." Then
                         MsgBox("Cota T.V.A. 'Neplătitor T.V.A.' este obligatorie pentru toate produsele/serviciile facturate!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
                         General.FlashDGV(DataGridView3)
-                        bNotOK = True
                         Exit Sub
                     End If
                 Next
@@ -141,7 +128,6 @@ Partial Public Class frmFacturaAdd
             ' Label26 holds the invoice total. CDbl throws if its text is not a number in the
             ' current culture. A negative total is allowed only when no receipt is issued.
             MsgBox("Nu se poate tipări o chitanţă cu valoare negativă!" & vbNewLine & "Debifaţi opţiunea ""Chitanţă""!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
-            bNotOK = True
             Exit Sub
         End If
 
@@ -150,13 +136,11 @@ Partial Public Class frmFacturaAdd
                 MsgBox("Introduceţi seria chitanţei!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
                 TextBox22.Focus()
                 General.FlashTextBox(TextBox22)
-                bNotOK = True
                 Exit Sub
             ElseIf ComboBox1.Text = "" Then
                 MsgBox("Selectaţi moneda!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
                 ComboBox1.Focus()
                 General.FlashComboBox(ComboBox1)
-                bNotOK = True
                 Exit Sub
             End If
 
@@ -165,7 +149,6 @@ Partial Public Class frmFacturaAdd
                     MsgBox("Numărul şi seria chitanţei au mai fost folosite în anul " & DateTimePicker1.Value.Year.ToString & "!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
                     TextBox22.Focus()
                     General.FlashNumericUpDown(NumericUpDown3)
-                    bNotOK = True
                     Exit Sub
                 End If
             End If
@@ -322,7 +305,6 @@ Partial Public Class frmFacturaAdd
                             TextBox22.Focus()
                             General.FlashNumericUpDown(NumericUpDown3)
                             Me.Cursor = Cursors.Arrow
-                            bNotOK = True
                             Exit Sub
                         End If
 
@@ -356,7 +338,6 @@ Partial Public Class frmFacturaAdd
                             TextBox22.Focus()
                             General.FlashNumericUpDown(NumericUpDown3)
                             Me.Cursor = Cursors.Arrow
-                            bNotOK = True
                             Exit Sub
                         End If
 
@@ -426,8 +407,8 @@ Partial Public Class frmFacturaAdd
             End If
 
             Me.Cursor = Cursors.Arrow
-            ' The form closes only after every write above has run.
-            Me.Close()
+            ' The form closes with OK only after every write above has run.
+            Me.DialogResult = Windows.Forms.DialogResult.OK
         End With
 
     End Sub

@@ -170,11 +170,11 @@ Partial Public Class frmFacturaAdd
         End Try
     End Sub
 
-    Private Sub frmFacturaAdd_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmFacturaAdd_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         bLoaded = True
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         ' Only the local currency forces a rate of 1. Choosing another currency leaves the current
         ' rate for the user to set.
         If ComboBox1.Text = "LEI" Then

@@ -1,18 +1,11 @@
 Imports System.Data.SqlClient
 
 Public Class frmFacturaAddPS
-    ''' <summary>
-    ''' Set when validation fails. Button2 has DialogResult OK, so the form starts closing after its
-    ''' click handler returns. FormClosing reads this flag to cancel that close, then clears it so
-    ''' the next close goes through.
-    ''' </summary>
-    Dim bNotOK As Boolean
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         If ComboBox3.Text = "" Then
             MsgBox("Introduceţi denumirea produsului/serviciului!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             ComboBox3.Focus()
             General.FlashComboBox(ComboBox3)
-            Me.bNotOK = True
             GoTo a
         End If
 
@@ -20,7 +13,6 @@ Public Class frmFacturaAddPS
             MsgBox("Introduceţi unitatea de măsură!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             ComboBox1.Focus()
             General.FlashComboBox(ComboBox1)
-            Me.bNotOK = True
             GoTo a
         End If
 
@@ -30,7 +22,6 @@ Public Class frmFacturaAddPS
             MsgBox("Introduceţi o cantitate!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             NumericUpDown1.Focus()
             General.FlashNumericUpDown(NumericUpDown1)
-            Me.bNotOK = True
             GoTo a
         End If
 
@@ -38,7 +29,6 @@ Public Class frmFacturaAddPS
             MsgBox("Introduceţi un preţ unitar!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             NumericUpDown2.Focus()
             General.FlashNumericUpDown(NumericUpDown2)
-            Me.bNotOK = True
             GoTo a
         End If
 
@@ -46,7 +36,6 @@ Public Class frmFacturaAddPS
             MsgBox("Selectaţi o cotă T.V.A.!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             ComboBox2.Focus()
             General.FlashComboBox(ComboBox2)
-            Me.bNotOK = True
             GoTo a
         End If
 
@@ -90,17 +79,11 @@ a:
     End Sub
 
     Private Sub frmAddPSFac_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' A failed validation in Button2_Click sets the flag. The close is cancelled once and the
-        ' flag is reset, so Cancel and the window close button still work afterwards.
-        If Me.bNotOK = True Then
-            Me.bNotOK = False
-            e.Cancel = True
-        Else
-            ' This is reset on every completed close, so the next time the form opens it starts in
-            ' add mode unless the caller sets the flag again.
-            General.bModFact = False
-            Me.Dispose()
-        End If
+        ' Button2_Click closes the form only after the line is handed back; a failed check leaves it open.
+        ' This is reset on every close, so the next time the form opens it starts in
+        ' add mode unless the caller sets the flag again.
+        General.bModFact = False
+        Me.Dispose()
     End Sub
 
     Private Sub NumericUpDown1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown1.ValueChanged
