@@ -45,7 +45,6 @@ Partial Class frmFMAddCumparator
         '
         'Button2
         '
-        Me.Button2.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Button2.Location = New System.Drawing.Point(226, 120)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(75, 23)

@@ -1,21 +1,11 @@
 Imports System.Data.SqlClient
 
 Public Class frmFMAddCumparator
-    ''' <summary>
-    ''' Set when validation fails so the next FormClosing is cancelled once; Button2 has
-    ''' DialogResult OK, so the form would otherwise close right after its Click handler.
-    ''' </summary>
-    Dim bNotOK As Boolean
-
     Private Sub frmFMAddCumparator_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        If bNotOK = True Then
-            bNotOK = False
-            e.Cancel = True
-        Else
-            ' Resets edit mode so the next opening of this dialog starts in add mode.
-            bModFact = False
-            Me.Dispose()
-        End If
+        ' Button2_Click closes the form only after the buyer is handed back; a failed check leaves it open.
+        ' Resets edit mode so the next opening of this dialog starts in add mode.
+        bModFact = False
+        Me.Dispose()
     End Sub
 
     Private Sub frmFMAddCumparator_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -46,7 +36,6 @@ Public Class frmFMAddCumparator
             MsgBox("Introduceţi denumirea/numele cumpărătorului!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             ComboBox4.Focus()
             FlashComboBox(ComboBox4)
-            bNotOK = True
             Exit Sub
         End If
         ' Trade register number, account and bank are optional; only name, CIF/CNP, address and
@@ -55,21 +44,18 @@ Public Class frmFMAddCumparator
             MsgBox("Introduceţi CIF/CNP cumpărătorului!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             TextBox7.Focus()
             FlashTextBox(TextBox7)
-            bNotOK = True
             Exit Sub
         End If
         If TextBox8.Text = "" Then
             MsgBox("Introduceţi sediul cumpărătorului!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             TextBox8.Focus()
             FlashTextBox(TextBox8)
-            bNotOK = True
             Exit Sub
         End If
         If ComboBox3.Text = "" Then
             MsgBox("Introduceţi judeţul cumpărătorului!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             ComboBox3.Focus()
             FlashComboBox(ComboBox3)
-            bNotOK = True
             Exit Sub
         End If
         ' Same seven-field order that Load and the client picker use.

@@ -1,11 +1,5 @@
 Public Class frmFMAddPS
 
-    ''' <summary>
-    ''' Button2 has DialogResult OK, so the form starts closing after every click. A failed check
-    ''' sets this flag so that FormClosing cancels that one close.
-    ''' </summary>
-    Dim bNotOK As Boolean
-
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
         ' Checks run in field order and stop at the first failure. Only zero is rejected for
@@ -14,27 +8,22 @@ Public Class frmFMAddPS
             MsgBox("Introduceţi denumirea produsului/serviciului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             ComboBox3.Focus()
             FlashComboBox(ComboBox3)
-            bNotOK = True
         ElseIf ComboBox1.Text = "" Then
             MsgBox("Introduceţi unitatea de măsură!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             ComboBox1.Focus()
             FlashComboBox(ComboBox1)
-            bNotOK = True
         ElseIf NumericUpDown1.Value = 0 Then
             MsgBox("Introduceţi o cantitate!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             NumericUpDown1.Focus()
             FlashNumericUpDown(NumericUpDown1)
-            bNotOK = True
         ElseIf NumericUpDown2.Value = 0 Then
             MsgBox("Introduceţi un preţ unitar!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             NumericUpDown2.Focus()
             FlashNumericUpDown(NumericUpDown2)
-            bNotOK = True
         ElseIf ComboBox2.Text = "" Then
             MsgBox("Selectaţi o cotă T.V.A.!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             ComboBox2.Focus()
             FlashComboBox(ComboBox2)
-            bNotOK = True
         Else
             'dc userul nu doreste adaugarea automata in nomenclatoare, poate selecta optiunea din setari (proprietati)
             Dim objAppSettings As New AppSettings(AppSettings.Config.PrivateFile)
@@ -87,16 +76,11 @@ Public Class frmFMAddPS
 
     Private Sub frmAddPSFac_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        ' The flag is reset on use, so a later Cancel or window close is not blocked.
-        If bNotOK = True Then
-            bNotOK = False
-            e.Cancel = True
-        Else
-            ' Load reads bModFact to choose edit mode, so clearing it here means the next opening
-            ' starts as a new line.
-            bModFact = False
-            MyBase.Dispose()
-        End If
+        ' Button2_Click closes the form only after the line is handed back; a failed check leaves it open.
+        ' Load reads bModFact to choose edit mode, so clearing it here means the next opening
+        ' starts as a new line.
+        bModFact = False
+        MyBase.Dispose()
 
     End Sub
 
