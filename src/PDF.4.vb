@@ -33,7 +33,7 @@ Partial Module PDF
         ' Metadate document
 
         document.Info.Title = "Factura proforma"
-        document.Info.Subject = "Factura proforma nr. " & frmMain.DataGridView3.SelectedCells(0).Value.ToString & "/" & Format(frmMain.DataGridView3.SelectedCells(1).Value, "dd.MM.yyyy")
+        document.Info.Subject = "Factura proforma nr. " & DataGridView2.SelectedCells(0).Value.ToString & "/" & Format(DataGridView2.SelectedCells(1).Value, "dd.MM.yyyy")
         document.Info.Creator = "pelvoDor PRO"
         document.Info.Author = sUtilizatorCurent
         document.Info.CreationDate = Format(Now, "dd.MM.yyyy HH:mm:ss")
