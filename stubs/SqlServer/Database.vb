@@ -135,7 +135,9 @@ Public Class Database
     Public Function Execute(sql As String, parameters As Dictionary(Of String, Object), Optional results As List(Of Result) = Nothing) As List(Of Result)
         If results Is Nothing Then results = New List(Of Result)
         Dim textParams = parameters.Where(Function(p) TypeOf p.Value Is String).Select(Function(p) p.Key.ToUpperInvariant()).ToList()
-        Dim dateColumns As New HashSet(Of String)(From t In tables.Values From c In t Where c.Value.Name.EndsWith("datetime") Select c.Key.ToUpperInvariant())
+        ' date columns with their type: smalldatetime where every table has it so (a text compared with it is rounded to the minute)
+        Dim dateColumns = (From t In tables.Values From c In t Where c.Value.Name.EndsWith("datetime") Group c By k = c.Key.ToUpperInvariant() Into g = Group).
+            ToDictionary(Function(x) x.k, Function(x) If(x.g.All(Function(c) c.Value.Name = "smalldatetime"), "smalldatetime", "datetime"))
         Dim statements = Translate.Batch(sql, textParams, dateColumns, store.Names())
         Try
             For Each st In statements

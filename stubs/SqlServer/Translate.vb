@@ -56,7 +56,7 @@ Public Module Translate
 
     ' The statements of a batch; stringParams names the parameters that carry text (for + between strings),
     ' dateColumns the columns of a date type (a text compared with them is read as a date)
-    Public Function Batch(sql As String, stringParams As ICollection(Of String), dateColumns As ICollection(Of String), databaseNames As IList(Of String)) As List(Of Statement)
+    Public Function Batch(sql As String, stringParams As ICollection(Of String), dateColumns As IDictionary(Of String, String), databaseNames As IList(Of String)) As List(Of Statement)
         Dim result As New List(Of Statement)
         For Each part In Split(Tokenize(sql))
             result.Add(Rewrite(part, New Context With {.StringParams = stringParams, .DateColumns = dateColumns, .DatabaseNames = databaseNames}))
@@ -67,7 +67,7 @@ Public Module Translate
     Private Class Context
         Public StringParams As ICollection(Of String)
         Public DatabaseNames As IList(Of String)
-        Public DateColumns As ICollection(Of String)
+        Public DateColumns As IDictionary(Of String, String)
         Public Creating As Boolean
     End Class
 
@@ -220,14 +220,14 @@ Public Module Translate
                 Case TokenKind.Variable
                     If t.Text.Equals("@@IDENTITY", StringComparison.OrdinalIgnoreCase) Then
                         tokens(i) = New Token(TokenKind.Word, "last_insert_rowid()")
-                    ElseIf IsComparedToDate(tokens, i, ctx) Then
-                        tokens(i) = New Token(TokenKind.Word, "tsql_convert(" & t.Text & ", 'datetime', NULL)")
+                    ElseIf IsComparedToDate(tokens, i, ctx) IsNot Nothing Then
+                        tokens(i) = New Token(TokenKind.Word, "tsql_convert(" & t.Text & ", '" & IsComparedToDate(tokens, i, ctx) & "', NULL)")
                     End If
                 Case TokenKind.Str
                     Dim value = t.StrValue
-                    If IsComparedToDate(tokens, i, ctx) Then
-                        ' a date written as text, read the way SQL Server reads it (DATEFORMAT mdy: 05.31.2024 23:59:59)
-                        tokens(i) = New Token(TokenKind.Word, "tsql_convert(" & t.Text & ", 'datetime', NULL)")
+                    If IsComparedToDate(tokens, i, ctx) IsNot Nothing Then
+                        ' a date written as text, read the way SQL Server reads it (DATEFORMAT mdy: 05.31.2024 23:59:59), as the column's type
+                        tokens(i) = New Token(TokenKind.Word, "tsql_convert(" & t.Text & ", '" & IsComparedToDate(tokens, i, ctx) & "', NULL)")
                     ElseIf value.Equals("true", StringComparison.OrdinalIgnoreCase) OrElse value.Equals("false", StringComparison.OrdinalIgnoreCase) Then
                         If IsComparedOrSet(tokens, i) Then tokens(i) = New Token(TokenKind.Number, If(value.Length = 4, "1", "0"))
                     End If
@@ -336,21 +336,22 @@ Public Module Translate
         Return False
     End Function
 
-    ' a value compared with a date column: Data = x, Data < x, Data BETWEEN x AND y
-    Private Function IsComparedToDate(tokens As List(Of Token), i As Integer, ctx As Context) As Boolean
+    ' a value compared with a date column: Data = x, Data < x, Data BETWEEN x AND y; gives the column's type, else Nothing
+    Private Function IsComparedToDate(tokens As List(Of Token), i As Integer, ctx As Context) As String
         Dim p = PreviousWord(tokens, i)
-        If p < 0 OrElse ctx.DateColumns Is Nothing Then Return False
+        If p < 0 OrElse ctx.DateColumns Is Nothing Then Return Nothing
         Dim column As Integer
         If {"=", "<>", "!=", "<", ">", "<=", ">="}.Contains(tokens(p).Text) OrElse tokens(p).Name = "BETWEEN" Then
             column = PreviousWord(tokens, p)
         ElseIf tokens(p).Name = "AND" Then
             Dim b = PreviousWord(tokens, PreviousWord(tokens, p))
-            If b < 0 OrElse tokens(b).Name <> "BETWEEN" Then Return False
+            If b < 0 OrElse tokens(b).Name <> "BETWEEN" Then Return Nothing
             column = PreviousWord(tokens, b)
         Else
-            Return False
+            Return Nothing
         End If
-        Return column >= 0 AndAlso ctx.DateColumns.Contains(tokens(column).Name)
+        If column < 0 OrElse Not ctx.DateColumns.ContainsKey(tokens(column).Name) Then Return Nothing
+        Return ctx.DateColumns(tokens(column).Name)
     End Function
 
     ' 'True' / 'False' stand for a bit where they are compared or assigned

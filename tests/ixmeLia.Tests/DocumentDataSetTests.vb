@@ -35,7 +35,7 @@ Public Class DocumentDataSetTests
     Public Sub CollectionsOfAnInvoiceAreListedWithItsSituation()
         'ca frmFacturareMultipla cu chitanta: randul din SituatieFacturi, apoi incasarea legata de el prin numar, serie si data
         Ui.Reset()
-        Dim data = New DateTime(2024, 6, 4, 11, 30, 0)
+        Dim data = New DateTime(2024, 6, 4, 11, 30, 40)
         Import.InsertSituatieFacturi("INC", 501, data, "", "Beta SRL", "J1", "RO2", 200, 200, 0, 0)
         Import.InsertSituatieFacturi("INC", 502, data, "", "Gama SRL", "J2", "RO3", 300, 0, 300, 0)
         Dim id501 = General.Get_FacturaIDIncasata(501, "INC", data.ToString)
