@@ -33,7 +33,11 @@ Public Module Ui
                          Dim owner = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
                          Dim dlg = owner?.GetValue(f)
                          If TypeOf dlg Is FileDialog Then
-                             DirectCast(dlg, FileDialog).FileName = fileName
+                             'dialogul de fisiere din Mono ia numele din caseta lui si se inchide cu OK doar prin butonul Open/Save
+                             Dim camp = Function(nume As String) GetType(FileDialog).GetField(nume, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg)
+                             DirectCast(camp("fileNameComboBox"), ComboBox).Text = fileName
+                             f.BeginInvoke(New Action(AddressOf DirectCast(camp("openSaveButton"), Button).PerformClick))
+                             Return True
                          ElseIf TypeOf dlg Is FolderBrowserDialog Then
                              DirectCast(dlg, FolderBrowserDialog).SelectedPath = fileName
                          Else
