@@ -1,0 +1,123 @@
+Imports System.Data.SqlClient
+Imports ixmeLia.My
+
+'Fereastra principala: autentificarea duce la frmMain cu datele sesiunii, listele arata ce tine baza de date,
+'drepturile unui "Utilizator normal" dezactiveaza actiunile oprite
+<Collection("Database")>
+Public Class MainTests
+    Implements IDisposable
+
+    Private ReadOnly db As DatabaseFixture
+    'setarile pe care fereastra de autentificare le salveaza; se refac dupa fiecare test
+    Private ReadOnly chei() As String = {"SalveazaParola", "Server", "BazaDeDate", "Utilizator", "Parola", "StringConnectare"}
+    Private ReadOnly setari As New Dictionary(Of String, String)
+
+    Public Sub New(fixture As DatabaseFixture)
+        db = fixture
+        Dim config As New AppSettings(AppSettings.Config.PrivateFile)
+        For Each k In chei
+            setari(k) = config.GetSetting(k)
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Dim config As New AppSettings(AppSettings.Config.PrivateFile)
+        For Each k In chei
+            config.SaveSetting(k, setari(k))
+        Next
+    End Sub
+
+    Private Function Scalar(sql As String) As Object
+        Using conn As New SqlConnection(db.ConnectionString), cmd As New SqlCommand(sql, conn)
+            conn.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    'Adauga utilizatorul cu parola "parola1"; intoarce UtilizatorID
+    Private Function AdaugaUtilizator(sUtilizator As String, sTip As String) As Integer
+        Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES ('" & sUtilizator & "', '" &
+               RC4.Encrypt("parola1", "RC4_KEY_PLACEHOLDER") & "', N'" & sTip & "', 0)")
+        Return CInt(Scalar("SELECT UtilizatorID FROM Utilizatori WHERE Utilizator='" & sUtilizator & "'"))
+    End Function
+
+    'Autentificare prin fereastra de autentificare; intoarce fereastra principala
+    Private Function Autentificare(sUtilizator As String) As frmMain
+        Dim login As frmLogin = MyProject.Forms.frmLogin
+        login.Show()
+        Application.DoEvents()
+        login.ComboBox4.Text = db.Server
+        login.ComboBox3.Text = "pelvoDor"
+        login.TextBox1.Text = sUtilizator
+        login.TextBox2.Text = "parola1"
+        login.Button1.PerformClick()
+        For i = 1 To 20
+            Application.DoEvents()
+        Next
+        Return MyProject.Forms.frmMain
+    End Function
+
+    <Fact>
+    Public Sub LoginReachesTheMainWindowWithTheSessionSet()
+        Ui.Reset()
+        Scalar("INSERT INTO Firme (Activ, Denumire, PlatitorDeTVA, CodActivare) VALUES (1, N'Firma Test SRL', 1, '-')")
+        Dim id = AdaugaUtilizator("Popescu", "Administrator")
+        Dim f = Autentificare("Popescu")
+        Try
+            Assert.True(f.Visible)
+            Assert.False(MyProject.Forms.frmLogin.Visible)
+            Assert.Equal("Popescu", General.sUtilizatorCurent)
+            Assert.Equal(id, General.nUserID)
+            Assert.Equal("Administrator", General.sTipUtilizator)
+            Assert.Equal(CStr(Scalar("SELECT Denumire FROM Firme WHERE Activ=1")), General.sDenumireFirma)
+            Assert.True(General.bPlatitorTVA)
+            Assert.Equal("#,##0." & New String("0"c, General.GetNumarZecimale()), General.sZecimale)
+            Assert.True(General.bDemoVersion)
+            Assert.Empty(Ui.Messages)
+        Finally
+            f.Close()
+        End Try
+        Assert.True(MyProject.Forms.frmLogin.IsDisposed OrElse Not MyProject.Forms.frmLogin.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ContractsTabListsTheContractsSaved()
+        Ui.Reset()
+        Scalar("INSERT INTO ContracteBeneficiari (Numar, Data, Beneficiar, TermenDePlata, Descriere, ContractInDerulare, ContractDerulat) " &
+               "VALUES ('C-17', '2024-03-01 00:00:00', N'Beneficiar Unu', 30, N'Servicii', 1, 0)")
+        AdaugaUtilizator("Georgescu", "Administrator")
+        Dim f = Autentificare("Georgescu")
+        Try
+            Dim id = CInt(Scalar("SELECT ContractID FROM ContracteBeneficiari WHERE Numar='C-17'"))
+            Dim rand = f.DataGridView8.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(1).Value) = "C-17")
+            rand.Selected = True
+            Assert.Equal(id, CInt(f.DataGridView8.SelectedCells(0).Value))
+            Assert.Equal("Beneficiar Unu", f.DataGridView8.SelectedCells(3).Value)
+            Assert.Equal(30, CInt(f.DataGridView8.SelectedCells(4).Value))
+            Assert.Equal(#3/1/2024#, CDate(f.DataGridView8.SelectedCells(2).Value))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RightWithheldFromANormalUserDisablesItsAction()
+        Ui.Reset()
+        Dim id = AdaugaUtilizator("Ionel", "Utilizator normal")
+        Scalar("INSERT INTO Drepturi (UtilizatorID, Meniu, Adauga, Modifica, Sterge, Anuleaza, Tipareste, Exporta, Expediaza) VALUES (" & id & ", N'Facturi', 1, 1, 1, 0, 1, 1, 1)")
+        Scalar("INSERT INTO AlteDrepturi (UtilizatorID, Meniu, Drept) VALUES (" & id & ", N'Jurnal activitate', 0)")
+        Scalar("INSERT INTO AlteDrepturi (UtilizatorID, Meniu, Drept) VALUES (" & id & ", N'Rapoarte', 1)")
+        Dim f = Autentificare("Ionel")
+        Try
+            Assert.Equal("Utilizator normal", General.sTipUtilizator)
+            Assert.True(f.ToolStripButton1.Enabled)        'Facturi - Adauga
+            Assert.False(f.ToolStripButton3.Enabled)       'Facturi - Anuleaza
+            Assert.True(f.RapoarteToolStripMenuItem.Enabled)
+            Assert.False(f.JurnalActivitateToolStripMenuItem.Enabled)
+            Assert.False(f.ToolStripButton12.Enabled)      'Chitante - Adauga: niciun rand de drepturi
+            Assert.Empty(Ui.Messages)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+End Class
