@@ -1485,7 +1485,7 @@ Module General
             Connection.Open()
             'SQL Select
             Command = Connection.CreateCommand
-            Command.CommandText = "SELECT Judetul FROM Facturi WHERE Numar=@Numar AND " & _
+            Command.CommandText = "SELECT Sediul FROM Facturi WHERE Numar=@Numar AND " & _
             "Serie=@Serie AND Data='" & Format(CDate(sDataFactura), "MM/dd/yyyy HH:mm:ss") & "'"
             Command.Parameters.AddWithValue("@Numar", sNumarFactura)
             Command.Parameters.AddWithValue("@Serie", If(sSerieFactura, ""))

@@ -572,6 +572,18 @@ Partial Class frmMain
         Me.MonetareBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.DsFacturiFurnizori = New ixmeLia.dsFacturiFurnizori()
         Me.FacturiFurnizoriBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.DsSituatieFacturi = New ixmeLia.dsSituatieFacturi()
+        Me.SituatieFacturiBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.DsIncasari = New ixmeLia.dsIncasari()
+        Me.IncasariBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.DsPlati = New ixmeLia.dsPlati()
+        Me.PlatiBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.FacturiTableAdapter = New ixmeLia.dsFacturiTableAdapters.FacturiTableAdapter()
+        Me.ChitanteTableAdapter = New ixmeLia.dsChitanteTableAdapters.ChitanteTableAdapter()
+        Me.ComenziClientTableAdapter = New ixmeLia.dsComenziClientTableAdapters.ComenziClientTableAdapter()
+        Me.SituatieFacturiTableAdapter = New ixmeLia.dsSituatieFacturiTableAdapters.SituatieFacturiTableAdapter()
+        Me.IncasariTableAdapter = New ixmeLia.dsIncasariTableAdapters.IncasariTableAdapter()
+        Me.PlatiTableAdapter = New ixmeLia.dsPlatiTableAdapters.PlatiTableAdapter()
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
         Me.MenuStrip1.SuspendLayout()
         Me.TabControl1.SuspendLayout()
@@ -628,6 +640,12 @@ Partial Class frmMain
         CType(Me.MonetareBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DsFacturiFurnizori, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.FacturiFurnizoriBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DsSituatieFacturi, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.SituatieFacturiBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DsIncasari, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.IncasariBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DsPlati, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PlatiBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'MenuStrip1
@@ -3276,6 +3294,7 @@ Partial Class frmMain
         Me.DataGridView5.AllowUserToDeleteRows = False
         Me.DataGridView5.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView5.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.SerieDataGridViewTextBoxColumn4, Me.NumarDataGridViewTextBoxColumn6, Me.DataDataGridViewTextBoxColumn7, Me.DataScadentaDataGridViewTextBoxColumn2, Me.CumparatorDataGridViewTextBoxColumn5, Me.NrRegComDataGridViewTextBoxColumn5, Me.CIF_CNPDataGridViewTextBoxColumn5, Me.ValoareDataGridViewTextBoxColumn, Me.AchitatDataGridViewTextBoxColumn, Me.RestDataGridViewTextBoxColumn, Me.StatusDataGridViewTextBoxColumn5, Me.FacturaIDDataGridViewTextBoxColumn1})
+        Me.DataGridView5.DataSource = Me.SituatieFacturiBindingSource
         Me.DataGridView5.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridView5.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
         Me.DataGridView5.Location = New System.Drawing.Point(3, 28)
@@ -3391,6 +3410,7 @@ Partial Class frmMain
         Me.DataGridView14.AllowUserToDeleteRows = False
         Me.DataGridView14.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView14.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.TipIncasareDataGridViewTextBoxColumn, Me.NumarDataGridViewTextBoxColumn7, Me.SerieDataGridViewTextBoxColumn5, Me.DataDataGridViewTextBoxColumn8, Me.ValoareDataGridViewTextBoxColumn1, Me.MonedaDataGridViewTextBoxColumn3, Me.EchivalentaLeiDataGridViewTextBoxColumn3, Me.TotalDataGridViewTextBoxColumn5, Me.ObservatiiDataGridViewTextBoxColumn, Me.IncasareIDDataGridViewTextBoxColumn, Me.FacturaIDDataGridViewTextBoxColumn2})
+        Me.DataGridView14.DataSource = Me.IncasariBindingSource
         Me.DataGridView14.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.DataGridView14.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
         Me.DataGridView14.Location = New System.Drawing.Point(3, 450)
@@ -3768,6 +3788,7 @@ Partial Class frmMain
         Me.DataGridView6.AllowUserToDeleteRows = False
         Me.DataGridView6.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView6.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ModalitateDePlataDataGridViewTextBoxColumn, Me.DataDataGridViewTextBoxColumn10, Me.NumarDataGridViewTextBoxColumn9, Me.SerieDataGridViewTextBoxColumn7, Me.ReprezentandDataGridViewTextBoxColumn1, Me.ValoareDataGridViewTextBoxColumn3, Me.MonedaDataGridViewTextBoxColumn5, Me.EchivalentaLeiDataGridViewTextBoxColumn5, Me.TotalDataGridViewTextBoxColumn7, Me.ObservatiiDataGridViewTextBoxColumn2, Me.PlataIDDataGridViewTextBoxColumn, Me.FacturaIDDataGridViewTextBoxColumn4})
+        Me.DataGridView6.DataSource = Me.PlatiBindingSource
         Me.DataGridView6.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.DataGridView6.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
         Me.DataGridView6.Location = New System.Drawing.Point(3, 450)
@@ -4300,6 +4321,60 @@ Partial Class frmMain
         Me.FacturiFurnizoriBindingSource.DataMember = "FacturiFurnizori"
         Me.FacturiFurnizoriBindingSource.DataSource = Me.DsFacturiFurnizori
         '
+        'DsSituatieFacturi
+        '
+        Me.DsSituatieFacturi.DataSetName = "dsSituatieFacturi"
+        Me.DsSituatieFacturi.SchemaSerializationMode = System.Data.SchemaSerializationMode.IncludeSchema
+        '
+        'SituatieFacturiBindingSource
+        '
+        Me.SituatieFacturiBindingSource.DataMember = "SituatieFacturi"
+        Me.SituatieFacturiBindingSource.DataSource = Me.DsSituatieFacturi
+        '
+        'DsIncasari
+        '
+        Me.DsIncasari.DataSetName = "dsIncasari"
+        Me.DsIncasari.SchemaSerializationMode = System.Data.SchemaSerializationMode.IncludeSchema
+        '
+        'IncasariBindingSource
+        '
+        Me.IncasariBindingSource.DataMember = "Incasari"
+        Me.IncasariBindingSource.DataSource = Me.DsIncasari
+        '
+        'DsPlati
+        '
+        Me.DsPlati.DataSetName = "dsPlati"
+        Me.DsPlati.SchemaSerializationMode = System.Data.SchemaSerializationMode.IncludeSchema
+        '
+        'PlatiBindingSource
+        '
+        Me.PlatiBindingSource.DataMember = "Plati"
+        Me.PlatiBindingSource.DataSource = Me.DsPlati
+        '
+        'FacturiTableAdapter
+        '
+        Me.FacturiTableAdapter.ClearBeforeFill = True
+        '
+        'ChitanteTableAdapter
+        '
+        Me.ChitanteTableAdapter.ClearBeforeFill = True
+        '
+        'ComenziClientTableAdapter
+        '
+        Me.ComenziClientTableAdapter.ClearBeforeFill = True
+        '
+        'SituatieFacturiTableAdapter
+        '
+        Me.SituatieFacturiTableAdapter.ClearBeforeFill = True
+        '
+        'IncasariTableAdapter
+        '
+        Me.IncasariTableAdapter.ClearBeforeFill = True
+        '
+        'PlatiTableAdapter
+        '
+        Me.PlatiTableAdapter.ClearBeforeFill = True
+        '
         'SaveFileDialog1
         '
         Me.SaveFileDialog1.Filter = "PDF - Fişier PDF|*.pdf"
@@ -4398,6 +4473,12 @@ Partial Class frmMain
         CType(Me.MonetareBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DsFacturiFurnizori, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.FacturiFurnizoriBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DsSituatieFacturi, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.SituatieFacturiBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DsIncasari, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.IncasariBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DsPlati, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PlatiBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -4884,5 +4965,17 @@ Partial Class frmMain
     Friend WithEvents MonetareBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents DsFacturiFurnizori As ixmeLia.dsFacturiFurnizori
     Friend WithEvents FacturiFurnizoriBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents DsSituatieFacturi As ixmeLia.dsSituatieFacturi
+    Friend WithEvents SituatieFacturiBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents DsIncasari As ixmeLia.dsIncasari
+    Friend WithEvents IncasariBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents DsPlati As ixmeLia.dsPlati
+    Friend WithEvents PlatiBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents FacturiTableAdapter As ixmeLia.dsFacturiTableAdapters.FacturiTableAdapter
+    Friend WithEvents ChitanteTableAdapter As ixmeLia.dsChitanteTableAdapters.ChitanteTableAdapter
+    Friend WithEvents ComenziClientTableAdapter As ixmeLia.dsComenziClientTableAdapters.ComenziClientTableAdapter
+    Friend WithEvents SituatieFacturiTableAdapter As ixmeLia.dsSituatieFacturiTableAdapters.SituatieFacturiTableAdapter
+    Friend WithEvents IncasariTableAdapter As ixmeLia.dsIncasariTableAdapters.IncasariTableAdapter
+    Friend WithEvents PlatiTableAdapter As ixmeLia.dsPlatiTableAdapters.PlatiTableAdapter
     Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
 End Class

@@ -32,6 +32,14 @@ Public Class frmMain
 
 #Region "Liste"
     Private Sub IncarcaListele()
+        Try
+            Me.FacturiTableAdapter.Fill(Me.DsFacturi.Facturi)
+            Me.ChitanteTableAdapter.Fill(Me.DsChitante.Chitante)
+            Me.ComenziClientTableAdapter.Fill(Me.DsComenziClient.ComenziClient)
+            Me.SituatieFacturiTableAdapter.Fill(Me.DsSituatieFacturi.SituatieFacturi)
+        Catch ex As Exception
+            MsgBox("Eroare: " & ex.Message + vbNewLine + "A apărut o eroare în timpul conectării la server!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
+        End Try
         Invoices.LoadData_Invoices()
         IncarcaRegistruDeCasa()
         IncarcaContracteBeneficiari()
@@ -193,6 +201,50 @@ Public Class frmMain
 #End Region
 
 #Region "Facturi"
+    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
+        If ListaGoala(DataGridView3) Then Exit Sub
+        With DataGridView3
+            If CInt(.SelectedCells(34).Value) = 1 Then
+                MsgBox("Factura este deja anulată!", MsgBoxStyle.Exclamation, "Atenţie!")
+                Exit Sub
+            End If
+            Dim sFactura As String = .SelectedCells(1).Value.ToString & "/" & Format(.SelectedCells(2).Value, "dd.MM.yyyy") & " - " & .SelectedCells(0).Value.ToString
+            If MsgBox("Doriţi să anulaţi factura '" & sFactura & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Anulează") = MsgBoxResult.Yes Then
+                Dim nFacturaID As Integer = CInt(.SelectedCells(37).Value)
+                SQL.ModificaStatusInregistrare("Facturi", "FacturaID", nFacturaID, 1)
+                'chitanta emisa odata cu factura se anuleaza si ea
+                If CBool(.SelectedCells(23).Value) Then
+                    SQL.AnuleazaChitanta(General.Get_ChitantaID(CInt(.SelectedCells(24).Value), .SelectedCells(25).Value.ToString, .SelectedCells(26).Value.ToString))
+                End If
+                If General.FacturaEsteLegataDeIncasari(.SelectedCells(1).Value.ToString, .SelectedCells(0).Value.ToString, .SelectedCells(2).Value.ToString) Then
+                    Import.StergeSituatieFacturi(CInt(.SelectedCells(1).Value), .SelectedCells(0).Value.ToString, .SelectedCells(2).Value.ToString)
+                End If
+                SQL.InsertOperatiune("Anulare factură", "factură", sFactura)
+                IncarcaListele()
+                General.SelecteazaInregistrareaCurenta(nFacturaID, 37, DataGridView3)
+            End If
+        End With
+    End Sub
+
+    'Emite chitanta pentru factura selectata
+    Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
+        If ListaGoala(DataGridView3) Then Exit Sub
+        With DataGridView3
+            arr.Clear()
+            arr.Add(.SelectedCells(5).Value.ToString)   'cumparator
+            arr.Add(.SelectedCells(6).Value.ToString)   'nr. reg. com.
+            arr.Add(.SelectedCells(7).Value.ToString)   'CIF/CNP
+            arr.Add(.SelectedCells(8).Value.ToString)   'sediul
+            arr.Add(.SelectedCells(9).Value.ToString)   'judetul
+            arr.Add(.SelectedCells(21).Value.ToString)  'total
+            arr.Add(.SelectedCells(27).Value.ToString)  'moneda
+            arr.Add(.SelectedCells(28).Value.ToString)  'curs
+            arr.Add("contravaloarea facturii numărul " & .SelectedCells(1).Value.ToString & "/" & Format(.SelectedCells(2).Value, "dd.MM.yyyy") & " seria " & .SelectedCells(0).Value.ToString)
+        End With
+        nOperatie = 1
+        AdaugaChitanta()
+    End Sub
+
     Private Sub FacturaSiChitantaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FacturaSiChitantaToolStripMenuItem.Click
         If ListaGoala(DataGridView3) Then Exit Sub
         frmFacturaTipFC.ShowDialog()
@@ -225,6 +277,66 @@ Public Class frmMain
 #End Region
 
 #Region "Chitante"
+    Private Sub AdaugaChitanta()
+        Dim dlgChitanteAdd As New frmChitanteAdd
+        dlgChitanteAdd.FormType = 0
+        dlgChitanteAdd.Show("0")
+        dlgChitanteAdd.Visible = False
+        If dlgChitanteAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Me.ChitanteTableAdapter.Fill(Me.DsChitante.Chitante)
+            Me.ChitanteBindingSource.MoveLast()
+        End If
+        nOperatie = 0
+    End Sub
+
+    Private Sub ToolStripButton12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton12.Click
+        nOperatie = 0
+        AdaugaChitanta()
+    End Sub
+
+    Private Sub ToolStripButton13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton13.Click
+        If ListaGoala(DataGridView4) Then Exit Sub
+        Dim nChitantaID As Integer = CInt(DataGridView4.SelectedCells(15).Value)
+        Dim dlgChitanteAdd As New frmChitanteAdd
+        dlgChitanteAdd.FormType = 1
+        dlgChitanteAdd.Show(nChitantaID.ToString)
+        dlgChitanteAdd.Visible = False
+        If dlgChitanteAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            IncarcaListele()
+            General.SelecteazaInregistrareaCurenta(nChitantaID, 15, DataGridView4)
+        End If
+    End Sub
+
+    Private Sub ToolStripButton14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton14.Click
+        If ListaGoala(DataGridView4) Then Exit Sub
+        With DataGridView4
+            If CInt(.SelectedCells(12).Value) = 1 Then
+                MsgBox("Chitanţa este deja anulată!", MsgBoxStyle.Exclamation, "Atenţie!")
+                Exit Sub
+            End If
+            Dim sNumar As String = .SelectedCells(1).Value.ToString
+            Dim sSerie As String = .SelectedCells(0).Value.ToString
+            Dim sData As String = .SelectedCells(2).Value.ToString
+            Dim sChitanta As String = sNumar & "/" & Format(.SelectedCells(2).Value, "dd.MM.yyyy") & " - " & sSerie
+            If MsgBox("Doriţi să anulaţi chitanţa '" & sChitanta & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Anulează") = MsgBoxResult.Yes Then
+                Dim nChitantaID As Integer = CInt(.SelectedCells(15).Value)
+                SQL.AnuleazaChitanta(nChitantaID)
+                'factura pe care a fost emisa chitanta ramane fara chitanta
+                If General.ChitantaEsteLegataDeFactura(sNumar, sSerie, sData) Then
+                    SQL.StergeChitantaDinDateFactura(General.GetFacturaIDDinDateChitanta(sNumar, sSerie, sData))
+                End If
+                'incasarea facuta cu chitanta se scade din situatia facturii si se sterge
+                If General.ChitantaEsteLegataDeIncasari(sNumar, sSerie, Format(.SelectedCells(2).Value, "dd.MM.yyyy")) Then
+                    Import.RecalculeazaIncasariFactura(CInt(sNumar), sSerie, sData, CDbl(.SelectedCells(8).Value) * CDbl(.SelectedCells(10).Value))
+                    SQL.StergeIncasareLegataDeChitanta(sNumar, sSerie, sData)
+                End If
+                SQL.InsertOperatiune("Anulare chitanţă", "chitanţă", sChitanta)
+                IncarcaListele()
+                General.SelecteazaInregistrareaCurenta(nChitantaID, 15, DataGridView4)
+            End If
+        End With
+    End Sub
+
     Private Sub ToolStripButton15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton15.Click
         If ListaGoala(DataGridView4) Then Exit Sub
         frmChitanteTip.ShowDialog()
@@ -257,6 +369,60 @@ Public Class frmMain
 #End Region
 
 #Region "Comenzi client"
+    Private Sub AdaugaComandaClient()
+        Dim dlgCCAdd As New frmCCAdd
+        dlgCCAdd.FormType = 0
+        dlgCCAdd.Show("0")
+        dlgCCAdd.Visible = False
+        If dlgCCAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Me.ComenziClientTableAdapter.Fill(Me.DsComenziClient.ComenziClient)
+            Me.ComenziClientBindingSource.MoveLast()
+        End If
+        nOperatie = 0
+    End Sub
+
+    Private Sub ToolStripButton23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton23.Click
+        nOperatie = 0
+        AdaugaComandaClient()
+    End Sub
+
+    Private Sub ToolStripButton24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton24.Click
+        If ListaGoala(DataGridView17) Then Exit Sub
+        Dim nComandaID As Integer = CInt(DataGridView17.SelectedCells(16).Value)
+        Dim dlgCCAdd As New frmCCAdd
+        dlgCCAdd.FormType = 1
+        dlgCCAdd.Show(nComandaID.ToString)
+        dlgCCAdd.Visible = False
+        If dlgCCAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Me.ComenziClientTableAdapter.Fill(Me.DsComenziClient.ComenziClient)
+            General.SelecteazaInregistrareaCurenta(nComandaID, 16, DataGridView17)
+        End If
+    End Sub
+
+    'Emite din nou comanda selectata
+    Private Sub ToolStripButton25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton25.Click
+        If ListaGoala(DataGridView17) Then Exit Sub
+        arr.Clear()
+        For i As Integer = 0 To 13
+            arr.Add(DataGridView17.SelectedCells(i).Value.ToString)
+        Next
+        arr.Add(DataGridView17.SelectedCells(16).Value.ToString)
+        nOperatie = 1
+        AdaugaComandaClient()
+    End Sub
+
+    Private Sub ToolStripButton26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton26.Click
+        If ListaGoala(DataGridView17) Then Exit Sub
+        Dim sComanda As String = DataGridView17.SelectedCells(1).Value.ToString & "/" & Format(DataGridView17.SelectedCells(2).Value, "dd.MM.yyyy")
+        If MsgBox("Doriţi să ştergeţi comanda client '" & sComanda & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Şterge") = MsgBoxResult.Yes Then
+            Dim nComandaID As Integer = CInt(DataGridView17.SelectedCells(16).Value)
+            SQL.StergeDetaliiTabela("ProduseCC", "ComandaClientID", nComandaID)
+            SQL.StergeDetaliiTabela("ComenziClient", "ComandaClientID", nComandaID)
+            SQL.InsertOperatiune("Ştergere comandă client", "comandă client", sComanda)
+            Me.ComenziClientTableAdapter.Fill(Me.DsComenziClient.ComenziClient)
+        End If
+    End Sub
+
     Private Sub ToolStripButton27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton27.Click
         If ListaGoala(DataGridView17) Then Exit Sub
         frmCCTip.ShowDialog()
@@ -315,12 +481,75 @@ Public Class frmMain
 #End Region
 
 #Region "Registru de casa"
+    Private Sub ToolStripButton41_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton41.Click
+        If ListaGoala(DataGridView13) Then Exit Sub
+        frmDispozitieDeIncasare.ShowDialog()
+    End Sub
+
+    Private Sub ToolStripButton42_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton42.Click
+        If ListaGoala(DataGridView13) Then Exit Sub
+        frmDispozitieDePlata.ShowDialog()
+    End Sub
+
     Private Sub ToolStripButton43_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton43.Click
         frmRegistruDeCasaTip.ShowDialog()
     End Sub
 #End Region
 
 #Region "Situatie facturi emise"
+    'Lista incasarilor urmeaza factura selectata in situatie
+    Private Sub DataGridView5_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView5.SelectionChanged
+        If DataGridView5.SelectedCells.Count = 0 Then
+            Me.DsIncasari.Incasari.Clear()
+        Else
+            Me.IncasariTableAdapter.FillByFacturaID(Me.DsIncasari.Incasari, CInt(DataGridView5.SelectedCells(11).Value))
+        End If
+    End Sub
+
+    'Emite chitanta pentru restul de plata al facturii selectate
+    Private Sub ToolStripButton45_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton45.Click
+        If ListaGoala(DataGridView5) Then Exit Sub
+        With DataGridView5
+            Dim sNumar As String = .SelectedCells(1).Value.ToString
+            Dim sSerie As String = .SelectedCells(0).Value.ToString
+            Dim sData As String = .SelectedCells(2).Value.ToString
+            arr.Clear()
+            arr.Add(.SelectedCells(4).Value.ToString)   'cumparator
+            arr.Add(.SelectedCells(5).Value.ToString)   'nr. reg. com.
+            arr.Add(.SelectedCells(6).Value.ToString)   'CIF/CNP
+            arr.Add(General.Get_SediuFactura(sNumar, sSerie, sData))
+            arr.Add(General.Get_JudetFactura(sNumar, sSerie, sData))
+            arr.Add(.SelectedCells(9).Value.ToString)   'rest de plata
+            arr.Add("LEI")
+            arr.Add("1")
+            arr.Add("contravaloarea facturii numărul " & sNumar & "/" & Format(.SelectedCells(2).Value, "dd.MM.yyyy") & " seria " & sSerie)
+        End With
+        nOperatie = 2
+        AdaugaChitanta()
+    End Sub
+
+    Private Sub ToolStripButton47_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton47.Click
+        If ListaGoala(DataGridView14) Then Exit Sub
+        With DataGridView14
+            Dim sNumar As String = .SelectedCells(1).Value.ToString
+            Dim sSerie As String = .SelectedCells(2).Value.ToString
+            Dim sData As String = .SelectedCells(3).Value.ToString
+            Dim sIncasare As String = sNumar & "/" & Format(.SelectedCells(3).Value, "dd.MM.yyyy") & " - " & sSerie
+            If MsgBox("Doriţi să ştergeţi încasarea '" & sIncasare & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Şterge") = MsgBoxResult.Yes Then
+                Dim nFacturaID As Integer = CInt(DataGridView5.SelectedCells(11).Value)
+                Import.RecalculeazaIncasariFactura(CInt(sNumar), sSerie, sData, CDbl(.SelectedCells(7).Value))
+                'chitanta cu care s-a facut incasarea se anuleaza
+                If General.IncasareaEsteLegataDeChitanta(sNumar, sSerie, sData) Then
+                    SQL.AnuleazaChitanta(General.Get_ChitantaID(CInt(sNumar), sSerie, sData))
+                End If
+                Import.StergeIncasare(CInt(sNumar), sSerie, sData)
+                SQL.InsertOperatiune("Ştergere încasare", "încasare", sIncasare)
+                IncarcaListele()
+                General.SelecteazaInregistrareaCurenta(nFacturaID, 11, DataGridView5)
+            End If
+        End With
+    End Sub
+
     Private Sub ToolStripButton44_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton44.Click
         If ListaGoala(DataGridView5) Then Exit Sub
         frmSituatieFacturiTip.ShowDialog()
@@ -333,6 +562,49 @@ Public Class frmMain
 #End Region
 
 #Region "Situatie facturi furnizori"
+    'Lista platilor urmeaza factura furnizorului selectata
+    Private Sub DataGridView7_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView7.SelectionChanged
+        If DataGridView7.SelectedCells.Count = 0 Then
+            Me.DsPlati.Plati.Clear()
+        Else
+            Me.PlatiTableAdapter.FillByFacturaID(Me.DsPlati.Plati, CInt(DataGridView7.SelectedCells(21).Value))
+        End If
+    End Sub
+
+    Private Sub ToolStripButton52_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton52.Click
+        If ListaGoala(DataGridView7) Then Exit Sub
+        Dim dlgPlataAdd As New frmPlataAdd
+        dlgPlataAdd.FormType = 0
+        dlgPlataAdd.Show("0")
+        dlgPlataAdd.Visible = False
+        If dlgPlataAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Me.PlatiTableAdapter.FillByFacturaID(Me.DsPlati.Plati, CInt(DataGridView7.SelectedCells(21).Value))
+        End If
+    End Sub
+
+    Private Sub ToolStripButton53_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton53.Click
+        If ListaGoala(DataGridView6) Then Exit Sub
+        Dim nPlataID As Integer = CInt(DataGridView6.SelectedCells(10).Value)
+        Dim dlgPlataAdd As New frmPlataAdd
+        dlgPlataAdd.FormType = 1
+        dlgPlataAdd.Show(nPlataID.ToString)
+        dlgPlataAdd.Visible = False
+        If dlgPlataAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Me.PlatiTableAdapter.FillByFacturaID(Me.DsPlati.Plati, CInt(DataGridView7.SelectedCells(21).Value))
+            General.SelecteazaInregistrareaCurenta(nPlataID, 10, DataGridView6)
+        End If
+    End Sub
+
+    Private Sub ToolStripButton54_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton54.Click
+        If ListaGoala(DataGridView6) Then Exit Sub
+        Dim sPlata As String = DataGridView6.SelectedCells(2).Value.ToString & "/" & Format(DataGridView6.SelectedCells(1).Value, "dd.MM.yyyy")
+        If MsgBox("Doriţi să ştergeţi plata '" & sPlata & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Şterge") = MsgBoxResult.Yes Then
+            SQL.StergeDetaliiTabela("Plati", "PlataID", CInt(DataGridView6.SelectedCells(10).Value))
+            SQL.InsertOperatiune("Ştergere plată", "plată", sPlata)
+            Me.PlatiTableAdapter.FillByFacturaID(Me.DsPlati.Plati, CInt(DataGridView7.SelectedCells(21).Value))
+        End If
+    End Sub
+
     Private Sub ToolStripButton51_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton51.Click
         If ListaGoala(DataGridView7) Then Exit Sub
         frmSituatieFacturiFurnizoriTip.ShowDialog()
@@ -348,6 +620,23 @@ Public Class frmMain
         End If
     End Sub
 
+    Private Sub ToolStripButton55_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton55.Click
+        Dim dlgContract As New frmContracteBeneficiariAdd
+        dlgContract.FormType = 0
+        dlgContract.ShowDialog()
+        IncarcaContracteBeneficiari()
+    End Sub
+
+    Private Sub ToolStripButton56_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton56.Click
+        If ListaGoala(DataGridView8) Then Exit Sub
+        Dim nContractID As Integer = CInt(DataGridView8.SelectedCells(0).Value)
+        Dim dlgContract As New frmContracteBeneficiariAdd
+        dlgContract.FormType = 1
+        dlgContract.ShowDialog()
+        IncarcaContracteBeneficiari()
+        General.SelecteazaInregistrareaCurenta(nContractID, 0, DataGridView8)
+    End Sub
+
     Private Sub ToolStripButton57_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton57.Click
         StergeContract(DataGridView8, "ContracteBeneficiari", "contract beneficiar")
         IncarcaContracteBeneficiari()
@@ -361,6 +650,23 @@ Public Class frmMain
     Private Sub ToolStripButton59_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton59.Click
         If ListaGoala(DataGridView8) Then Exit Sub
         frmContracteBeneficiariTip.ShowDialog()
+    End Sub
+
+    Private Sub ToolStripButton60_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton60.Click
+        Dim dlgContract As New frmContracteFurnizoriAdd
+        dlgContract.FormType = 0
+        dlgContract.ShowDialog()
+        IncarcaContracteFurnizori()
+    End Sub
+
+    Private Sub ToolStripButton61_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton61.Click
+        If ListaGoala(DataGridView16) Then Exit Sub
+        Dim nContractID As Integer = CInt(DataGridView16.SelectedCells(0).Value)
+        Dim dlgContract As New frmContracteFurnizoriAdd
+        dlgContract.FormType = 1
+        dlgContract.ShowDialog()
+        IncarcaContracteFurnizori()
+        General.SelecteazaInregistrareaCurenta(nContractID, 0, DataGridView16)
     End Sub
 
     Private Sub ToolStripButton62_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton62.Click
@@ -380,6 +686,60 @@ Public Class frmMain
 #End Region
 
 #Region "Meniuri"
+    Private Sub ConfigurareToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfigurareToolStripMenuItem.Click
+        frmConfigurare.ShowDialog()
+        sDenumireFirma = Get_InfoFirma("Denumire")
+        bPlatitorTVA = Get_PlatitorTVA()
+    End Sub
+
+    Private Sub DateImpliciteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateImpliciteToolStripMenuItem.Click
+        frmDateImplicite.ShowDialog()
+    End Sub
+
+    Private Sub ClientiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClientiToolStripMenuItem.Click
+        bSelectButt = False
+        frmClienti.ShowDialog()
+    End Sub
+
+    Private Sub FurnizoriToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FurnizoriToolStripMenuItem.Click
+        bSelectButt = False
+        frmFurnizori.ShowDialog()
+    End Sub
+
+    Private Sub PersoaneDeContactToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PersoaneDeContactToolStripMenuItem.Click
+        bSelectButt = False
+        frmContacte.ShowDialog()
+    End Sub
+
+    Private Sub DelegatiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DelegatiToolStripMenuItem.Click
+        bSelectButt = False
+        frmDelegati.ShowDialog()
+    End Sub
+
+    Private Sub AngajatiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AngajatiToolStripMenuItem.Click
+        bSelectButt = False
+        frmAngajati.ShowDialog()
+    End Sub
+
+    Private Sub ProduseServiciiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProduseServiciiToolStripMenuItem.Click
+        bSelectButt = False
+        frmPS.ShowDialog()
+    End Sub
+
+    Private Sub ConturiBancareToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConturiBancareToolStripMenuItem.Click
+        bSelectButt = False
+        frmConturi.ShowDialog()
+    End Sub
+
+    Private Sub FacturareMultiplaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FacturareMultiplaToolStripMenuItem.Click
+        frmFacturareMultipla.ShowDialog()
+        IncarcaListele()
+    End Sub
+
+    Private Sub UtilizatoriToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UtilizatoriToolStripMenuItem.Click
+        frmUtilizatori.ShowDialog()
+    End Sub
+
     Private Sub CautareAvansataToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CautareAvansataToolStripMenuItem.Click
         frmCautareAvansata.ShowDialog()
     End Sub
