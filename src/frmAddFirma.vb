@@ -3,12 +3,6 @@ Imports System.Data.SqlClient
 
 Public Class frmAddFirma
 
-    ''' <summary>
-    ''' Button2 has DialogResult OK, so the form closes right after its Click handler. A failed
-    ''' check sets this flag so that FormClosing cancels that one close.
-    ''' </summary>
-    Private bNotOK As Boolean
-
     Public FormType As Integer
 
     ''' <summary>
@@ -80,14 +74,12 @@ Public Class frmAddFirma
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
-        ' Checks run in tab order and stop at the first empty field. Each failure sets bNotOK so
-        ' the OK button's close is cancelled.
+        ' Checks run in tab order and stop at the first empty field; the form stays open.
         If TextBox1.Text = "" Then
             TabControl1.SelectTab(0)
             MsgBox("Introduceţi denumirea firmei!", 48 + 0, "pelvoDor PRO")
             TextBox1.Focus()
             General.FlashTextBox(TextBox1)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -96,7 +88,6 @@ Public Class frmAddFirma
             MsgBox("Introduceţi numărul de ordine de la Registrul Comerţului!", 48 + 0, "pelvoDor PRO")
             TextBox2.Focus()
             General.FlashTextBox(TextBox2)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -105,7 +96,6 @@ Public Class frmAddFirma
             MsgBox("Introduceţi C.I.F.!", 48 + 0, "pelvoDor PRO")
             TextBox3.Focus()
             General.FlashTextBox(TextBox3)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -114,7 +104,6 @@ Public Class frmAddFirma
             MsgBox("Introduceţi sediul firmei!", 48 + 0, "pelvoDor PRO")
             TextBox4.Focus()
             General.FlashTextBox(TextBox4)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -123,7 +112,6 @@ Public Class frmAddFirma
             MsgBox("Introduceţi judeţul!", 48 + 0, "pelvoDor PRO")
             ComboBox1.Focus()
             General.FlashComboBox(ComboBox1)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -132,7 +120,6 @@ Public Class frmAddFirma
             MsgBox("Introduceţi contul IBAN!", 48 + 0, "pelvoDor PRO")
             ComboBox5.Focus()
             General.FlashComboBox(ComboBox5)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -141,7 +128,6 @@ Public Class frmAddFirma
             MsgBox("Introduceţi banca!", 48 + 0, "pelvoDor PRO")
             TextBox7.Focus()
             General.FlashTextBox(TextBox7)
-            bNotOK = True
             Exit Sub
         End If
         If TextBox8.Text = "" Then
@@ -149,7 +135,6 @@ Public Class frmAddFirma
             MsgBox("Introduceţi capitalul social al firmei!", 48 + 0, "pelvoDor PRO")
             TextBox8.Focus()
             General.FlashTextBox(TextBox8)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -160,7 +145,6 @@ Public Class frmAddFirma
             MsgBox("Introduceţi seria facturilor!", 48 + 0, "pelvoDor PRO")
             TextBox6.Focus()
             General.FlashTextBox(TextBox6)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -168,7 +152,6 @@ Public Class frmAddFirma
             MsgBox("Introduceţi seria chitanţelor!", 48 + 0, "pelvoDor PRO")
             TextBox11.Focus()
             General.FlashTextBox(TextBox11)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -176,7 +159,6 @@ Public Class frmAddFirma
             MsgBox("Introduceţi seria avizelor de însoţire a mărfii!", 48 + 0, "pelvoDor PRO")
             TextBox5.Focus()
             General.FlashTextBox(TextBox5)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -184,7 +166,6 @@ Public Class frmAddFirma
             MsgBox("Introduceţi seria monetarelor!", 48 + 0, "pelvoDor PRO")
             TextBox10.Focus()
             General.FlashTextBox(TextBox10)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -197,7 +178,6 @@ Public Class frmAddFirma
             'Check if the company already exists
             If (ExistaFirma(TextBox1.Text)) Then
                 MsgBox("Firma '" & TextBox1.Text & "' se află deja în listă!", 48 + 0, "pelvoDor PRO")
-                bNotOK = True
                 Exit Sub
             End If
 
@@ -237,7 +217,6 @@ Public Class frmAddFirma
             'Check if another company already has this name
             If (ExistaFirma_Mod(TextBox1.Text)) Then
                 MsgBox("Firma '" & TextBox1.Text & "' se află deja în listă!", 48 + 0, "pelvoDor PRO")
-                bNotOK = True
                 Exit Sub
             End If
 
@@ -252,22 +231,14 @@ Public Class frmAddFirma
 
         End If
 
-        ' This close reaches FormClosing with bNotOK False, so it is not cancelled.
-        Me.Close()
+        ' The dialog closes with OK only once the firm is saved.
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
 
     End Sub
 
     Private Sub frmAddFirma_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        ' The flag is cleared here so that a later close, including Cancel, goes through once the
-        ' input is fixed.
-        If bNotOK = True Then
-            bNotOK = False
-            e.Cancel = True
-            Exit Sub
-        Else
-            MyBase.Dispose()
-        End If
+        MyBase.Dispose()
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click

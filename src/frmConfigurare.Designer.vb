@@ -96,7 +96,7 @@ Partial Class frmConfigurare
         Me.TabControl1.Controls.Add(Me.TabPage2)
         Me.TabControl1.Controls.Add(Me.TabPage3)
         Me.TabControl1.Controls.Add(Me.TabPage4)
-        Me.TabControl1.ItemSize = New System.Drawing.Size(100, 18)
+        Me.TabControl1.ItemSize = New System.Drawing.Size(115, 18)
         Me.TabControl1.Location = New System.Drawing.Point(12, 12)
         Me.TabControl1.Name = "TabControl1"
         Me.TabControl1.SelectedIndex = 0
@@ -247,7 +247,6 @@ Partial Class frmConfigurare
         Me.NumericUpDown2.Name = "NumericUpDown2"
         Me.NumericUpDown2.Size = New System.Drawing.Size(60, 20)
         Me.NumericUpDown2.TabIndex = 8
-        Me.NumericUpDown2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.NumericUpDown2.Value = New Decimal(New Integer() {2, 0, 0, 0})
         '
         'Label2
@@ -267,7 +266,6 @@ Partial Class frmConfigurare
         Me.NumericUpDown1.Name = "NumericUpDown1"
         Me.NumericUpDown1.Size = New System.Drawing.Size(60, 20)
         Me.NumericUpDown1.TabIndex = 6
-        Me.NumericUpDown1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.NumericUpDown1.Value = New Decimal(New Integer() {2, 0, 0, 0})
         '
         'Label1
@@ -469,7 +467,6 @@ Partial Class frmConfigurare
         Me.NumericUpDown3.Name = "NumericUpDown3"
         Me.NumericUpDown3.Size = New System.Drawing.Size(60, 20)
         Me.NumericUpDown3.TabIndex = 1
-        Me.NumericUpDown3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.NumericUpDown3.Value = New Decimal(New Integer() {2, 0, 0, 0})
         '
         'Label5
@@ -533,7 +530,6 @@ Partial Class frmConfigurare
         Me.NumericUpDown4.Name = "NumericUpDown4"
         Me.NumericUpDown4.Size = New System.Drawing.Size(60, 20)
         Me.NumericUpDown4.TabIndex = 2
-        Me.NumericUpDown4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.NumericUpDown4.Value = New Decimal(New Integer() {0, 0, 0, 0})
         '
         'CheckBox10

@@ -103,8 +103,8 @@ Public Class frmConfigurare
         Dim nInd As Integer = Me.FirmeBindingSource.Position
         Dim dlgAddFirma As New frmAddFirma
         dlgAddFirma.FormType = 1
-        dlgAddFirma.Show(DataGridView1.SelectedCells(0).Value.ToString)
-        dlgAddFirma.Visible = False
+        'fara Show(id): ShowDialog din Mono dezactiveaza orice forma afisata deja, chiar ascunsa
+        dlgAddFirma.DataID = CInt(DataGridView1.SelectedCells(0).Value)
         If dlgAddFirma.ShowDialog = Windows.Forms.DialogResult.OK Then
             IncarcaFirme()
             Me.FirmeBindingSource.Position = nInd

@@ -135,7 +135,7 @@ Partial Class frmParola
         Me.MinimizeBox = False
         Me.Name = "frmParola"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Schimbă parola"
         Me.ResumeLayout(False)
         Me.PerformLayout()

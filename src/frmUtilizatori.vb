@@ -23,10 +23,9 @@ Public Class frmUtilizatori
                     Dim pozitie As dsUtilizatori.UtilizatoriRow = CType(Me.UtilizatoriBindingSource.Current, System.Data.DataRowView).Row
                     Dim dlgUtilizatoriAdd As New frmUtilizatoriAdd
                     dlgUtilizatoriAdd.FormType = 0
-                    dlgUtilizatoriAdd.Show(pozitie.UtilizatorID)
-                    ' ShowDialog throws on a form that is already visible, so the dialog must be
-                    ' hidden after Show and before ShowDialog.
-                    dlgUtilizatoriAdd.Visible = False
+                    ' The dialog is shown only by ShowDialog: Mono's ShowDialog disables every form
+                    ' already shown, a hidden one included, and the dialog would stay disabled.
+                    dlgUtilizatoriAdd.DataID = pozitie.UtilizatorID
                     ' This is the index of the added row. After the refill it only restores a
                     ' position, not a particular user.
                     Dim nInd As Integer = Me.UtilizatoriBindingSource.Position
@@ -103,8 +102,7 @@ Public Class frmUtilizatori
         Dim pozitie As dsUtilizatori.UtilizatoriRow = CType(Me.UtilizatoriBindingSource.Current, System.Data.DataRowView).Row
         Dim dlgUtilizatoriAdd As New frmUtilizatoriAdd
         dlgUtilizatoriAdd.FormType = 0
-        dlgUtilizatoriAdd.Show(pozitie.UtilizatorID)
-        dlgUtilizatoriAdd.Visible = False
+        dlgUtilizatoriAdd.DataID = pozitie.UtilizatorID
         Dim nInd As Integer = Me.UtilizatoriBindingSource.Position
         Dim nUtilizatorID As Integer
         Dim iTmp As Integer = 0
@@ -286,8 +284,7 @@ Public Class frmUtilizatori
         Dim pozitie As dsUtilizatori.UtilizatoriRow = CType(Me.UtilizatoriBindingSource.Current, System.Data.DataRowView).Row
         Dim dlgUtilizatoriAdd As New frmUtilizatoriAdd
         dlgUtilizatoriAdd.FormType = 1
-        dlgUtilizatoriAdd.Show(pozitie.UtilizatorID)
-        dlgUtilizatoriAdd.Visible = False
+        dlgUtilizatoriAdd.DataID = pozitie.UtilizatorID
         Dim nInd As Integer = Me.UtilizatoriBindingSource.Position
         If dlgUtilizatoriAdd.ShowDialog = Windows.Forms.DialogResult.OK Then
             Me.UtilizatoriTableAdapter.Fill(Me.DsUtilizatori.Utilizatori)
@@ -362,8 +359,7 @@ Public Class frmUtilizatori
         Dim pozitie As dsUtilizatori.UtilizatoriRow = CType(Me.UtilizatoriBindingSource.Current, System.Data.DataRowView).Row
         Dim dlgUtilizatoriAdd As New frmUtilizatoriAdd
         dlgUtilizatoriAdd.FormType = 1
-        dlgUtilizatoriAdd.Show(pozitie.UtilizatorID)
-        dlgUtilizatoriAdd.Visible = False
+        dlgUtilizatoriAdd.DataID = pozitie.UtilizatorID
         Dim nInd As Integer = Me.UtilizatoriBindingSource.Position
         If dlgUtilizatoriAdd.ShowDialog = Windows.Forms.DialogResult.OK Then
             Me.UtilizatoriTableAdapter.Fill(Me.DsUtilizatori.Utilizatori)

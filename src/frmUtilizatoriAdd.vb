@@ -3,7 +3,6 @@ Imports System.Data.SqlClient
 Public Class frmUtilizatoriAdd
 
     Dim sParolaInitiala As String = ""
-    Dim bNotOK As Boolean
     Public FormType As Integer
 
     Public Sub Show(ByVal strDataId As String)
@@ -50,11 +49,6 @@ Public Class frmUtilizatoriAdd
 
 
     Private Sub frmUtilizatoriAdd_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        If bNotOK = True Then
-            bNotOK = False
-            e.Cancel = True
-            Exit Sub
-        End If
 
 
         Me.Dispose()
@@ -81,7 +75,6 @@ Public Class frmUtilizatoriAdd
             MsgBox("Introduceţi utilizatorul!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             TextBox1.Focus()
             FlashTextBox(TextBox1)
-            bNotOK = True
             Exit Sub
         Else
             If FormType = 0 Then 'add form
@@ -90,7 +83,6 @@ Public Class frmUtilizatoriAdd
                     MsgBox("Utilizatorul '" & TextBox1.Text & "' există deja!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
                     TextBox1.Focus()
                     FlashTextBox(TextBox1)
-                    bNotOK = True
                     Exit Sub
                 End If
             ElseIf FormType = 1 Then 'edit form
@@ -99,7 +91,6 @@ Public Class frmUtilizatoriAdd
                     MsgBox("Utilizatorul '" & TextBox1.Text & "' există deja!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
                     TextBox1.Focus()
                     FlashTextBox(TextBox1)
-                    bNotOK = True
                     Exit Sub
                 End If
             End If
@@ -109,7 +100,6 @@ Public Class frmUtilizatoriAdd
                 MsgBox("Introduceţi parola!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
                 TextBox2.Focus()
                 FlashTextBox(TextBox2)
-                bNotOK = True
                 Exit Sub
             Else
                 If TextBox3.Text = "" Then
@@ -117,14 +107,12 @@ Public Class frmUtilizatoriAdd
                     MsgBox("Confirmaţi parola!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
                     TextBox3.Focus()
                     FlashTextBox(TextBox3)
-                    bNotOK = True
                     Exit Sub
                 ElseIf TextBox2.Text <> TextBox3.Text Then
                     TabControl1.SelectTab(0)
                     MsgBox("Parola introdusă pentru confirmare nu corespunde cu cea introdusă!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
                     TextBox3.Focus()
                     FlashTextBox(TextBox3)
-                    bNotOK = True
                     Exit Sub
                 Else
                     If ComboBox1.Text = "" Then
@@ -132,7 +120,6 @@ Public Class frmUtilizatoriAdd
                         MsgBox("Selectaţi tipul utilizatorului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
                         ComboBox1.Focus()
                         FlashComboBox(ComboBox1)
-                        bNotOK = True
                         Exit Sub
                     Else
                         If ComboBox3.Text = "" Then
@@ -140,7 +127,6 @@ Public Class frmUtilizatoriAdd
                             MsgBox("Introduceţi numele şi prenumele utilizatorului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
                             ComboBox3.Focus()
                             FlashComboBox(ComboBox3)
-                            bNotOK = True
                             Exit Sub
                         Else
                             If TextBox4.Text = "" Then
@@ -148,7 +134,6 @@ Public Class frmUtilizatoriAdd
                                 MsgBox("Introduceţi nr. de marcă al utilizatorului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
                                 TextBox4.Focus()
                                 FlashTextBox(TextBox4)
-                                bNotOK = True
                                 Exit Sub
                             Else
                                 Label55.Text = Now.ToString("dd.MM.yyyy HH:mm:ss")
@@ -234,7 +219,7 @@ Public Class frmUtilizatoriAdd
                                     Next
 
                                 End If
-                                Me.Close()
+                                Me.DialogResult = System.Windows.Forms.DialogResult.OK
                             End If
                         End If
                     End If
