@@ -34,6 +34,8 @@ Public Module Ui
                          Dim dlg = owner?.GetValue(f)
                          If TypeOf dlg Is FileDialog Then
                              DirectCast(dlg, FileDialog).FileName = fileName
+                             'FileDialog din Mono ia inchiderea fara butonul Open drept Cancel, afara de cazul cand campul acesta e pus
+                             GetType(FileDialog).GetField("disable_form_closed_event", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(dlg, True)
                          ElseIf TypeOf dlg Is FolderBrowserDialog Then
                              DirectCast(dlg, FolderBrowserDialog).SelectedPath = fileName
                          Else
