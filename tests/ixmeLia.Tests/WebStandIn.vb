@@ -21,6 +21,7 @@ Public Class WebStandIn
         Dim port As Integer = FreePort()
         Dim dll As String = Directory.GetFiles(Path.Combine(root, "stubs", "Web", "bin"), "Web.dll", SearchOption.AllDirectories).First()
         proc = Process.Start(New ProcessStartInfo("dotnet", """" & dll & """ """ & Folder & """ " & port) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        proc.BeginOutputReadLine()
         For i As Integer = 1 To 100
             Try
                 Using c As New TcpClient("127.0.0.1", port)
