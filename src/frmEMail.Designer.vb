@@ -143,7 +143,7 @@ Partial Class frmEMail
         Me.MinimizeBox = False
         Me.Name = "frmEMail"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Expediază prin E-mail"
         Me.ResumeLayout(False)
         Me.PerformLayout()
