@@ -1,15 +1,27 @@
+Imports System.Data.SqlClient
 Imports System.Net
 Imports ixmeLia.My
 
-'Actualizarea aplicatiei (frmActualizare) prin serverul de actualizari
+'Actualizarea aplicatiei (frmActualizare) prin serverul de actualizari: versiunea noua, scriptul .sql aplicat bazei de date
+'si programul descarcat
+<Collection("Database")>
 Public Class ActualizareTests
     Implements IClassFixture(Of WebStandIn)
 
     Private ReadOnly web As WebStandIn
+    Private ReadOnly db As DatabaseFixture
 
-    Public Sub New(web As WebStandIn)
+    Public Sub New(web As WebStandIn, db As DatabaseFixture)
         Me.web = web
+        Me.db = db
     End Sub
+
+    Private Function Updates() As Integer
+        Using conn As New SqlConnection(db.ConnectionString), cmd As New SqlCommand("SELECT COUNT(*) FROM JurnalActivitate WHERE IdentificareDocument = 'Versiunea 1.0.1.0'", conn)
+            conn.Open()
+            Return CInt(cmd.ExecuteScalar())
+        End Using
+    End Function
 
     <Fact>
     Public Sub CheckShowsTheNewestVersionAndItsChanges()
@@ -25,8 +37,9 @@ Public Class ActualizareTests
     End Sub
 
     <Fact>
-    Public Sub DownloadShowsProgressAndSavesTheProgram()
+    Public Sub DownloadAppliesTheScriptAndSavesTheProgramWithProgress()
         Ui.Reset()
+        Dim before As Integer = Updates()
         Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "ixmeLia-update-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(sDir)
         Dim f As frmActualizare = MyProject.Forms.frmActualizare
@@ -40,6 +53,7 @@ Public Class ActualizareTests
         Assert.Equal(CInt(n), f.ProgBar.Value)
         Assert.Equal(WebFileDownloader.FormatFileSize(n) & " / " & WebFileDownloader.FormatFileSize(n), f.lblProgress.Text)
         Assert.False(IO.File.Exists(IO.Path.Combine(sDir, "update_1.0.1.0.sql")))
+        Assert.Equal(before + 1, Updates())
         f.Close()
         IO.Directory.Delete(sDir, True)
     End Sub

@@ -16,7 +16,7 @@ Public Class WebStandIn
             root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
         End While
         My.Computer.FileSystem.CopyDirectory(Path.Combine(root, "stubs", "Web", "www"), Folder)
-        File.Copy(GetType(ixmeLia.frmEMail).Assembly.Location, Path.Combine(Folder, "www.updates.example", "download", "pelvoDor PRO.exe"))
+        File.Copy(GetType(ixmeLia.frmEMail).Assembly.Location, Path.Combine(Folder, "www.updates.example", "download", "pelvoDor PRO.exe"), True)
 
         Dim port As Integer = FreePort()
         Dim dll As String = Directory.GetFiles(Path.Combine(root, "stubs", "Web", "bin"), "Web.dll", SearchOption.AllDirectories).First()
