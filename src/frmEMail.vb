@@ -2,16 +2,26 @@ Imports Outlook = Microsoft.Office.Interop.Outlook
 
 Public Class frmEMail
 
-    'Lista sau raportul deschis care se trimite prin e-mail
-    Private frmSursa As Form
+    'Lista sau raportul deschis care se trimite prin e-mail, si numele lui
+    Private dgvSursa As DataGridView
+    Private sTitlu As String
 
     Private Sub frmEMail_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Me.Dispose()
     End Sub
 
     Private Sub frmEMail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        frmSursa = GetFormaSursa()
-        If frmSursa IsNot Nothing Then TextBox2.Text = frmSursa.Text
+        Dim frmSursa As Form = GetFormaSursa()
+        If TypeOf frmSursa Is frmMain Then
+            'din fereastra principala pleaca lista filei curente, cu numele filei
+            Dim tpFila As TabPage = CType(frmSursa, frmMain).TabControl1.SelectedTab
+            dgvSursa = tpFila.Controls.OfType(Of DataGridView)().First()
+            sTitlu = tpFila.Text
+        ElseIf frmSursa IsNot Nothing Then
+            dgvSursa = CType(frmSursa.Controls.Find("DataGridView1", True)(0), DataGridView)
+            sTitlu = frmSursa.Text
+        End If
+        TextBox2.Text = sTitlu
         ComboBox1.SelectedIndex = 0
     End Sub
 
@@ -62,7 +72,7 @@ Public Class frmEMail
             Case 55 : sForme = {"frmFurnizori"}
             Case 56 : sForme = {"frmAngajati"}
             Case 57 : sForme = {"frmContacte"}
-            Case Else : sForme = {}
+            Case Else : sForme = {"frmMain"}   'celelalte numere: listele filelor ferestrei principale
         End Select
 
         For Each sf As StackFrame In New StackTrace().GetFrames()
@@ -88,16 +98,15 @@ Public Class frmEMail
         Try
             Me.Cursor = Cursors.WaitCursor
             'Exportam lista in fisierul atasat, cu numele ei
-            Dim sFisier As String = frmSursa.Text
+            Dim sFisier As String = sTitlu
             For Each c As Char In IO.Path.GetInvalidFileNameChars()
                 sFisier = sFisier.Replace(c, "_"c)
             Next
             sFisier = IO.Path.Combine(IO.Path.GetTempPath(), sFisier & Choose(ComboBox1.SelectedIndex + 1, ".html", ".txt", ".xml"))
-            Dim dgv As DataGridView = CType(frmSursa.Controls.Find("DataGridView1", True)(0), DataGridView)
             Select Case ComboBox1.SelectedIndex
-                Case 0 : ExportaHTML(sFisier, dgv, frmSursa.Text)
-                Case 1 : ExportaTXT(sFisier, dgv, frmSursa.Text)
-                Case 2 : ExportXML(sFisier, dgv)
+                Case 0 : ExportaHTML(sFisier, dgvSursa, sTitlu)
+                Case 1 : ExportaTXT(sFisier, dgvSursa, sTitlu)
+                Case 2 : ExportXML(sFisier, dgvSursa)
             End Select
 
             'Trimitem mesajul prin Outlook
