@@ -33,11 +33,9 @@ Public Module Ui
                          Dim owner = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
                          Dim dlg = owner?.GetValue(f)
                          If TypeOf dlg Is FileDialog Then
-                             'dialogul de fisiere din Mono ia numele din caseta lui si se inchide cu OK doar prin butonul Open/Save
-                             Dim camp = Function(nume As String) GetType(FileDialog).GetField(nume, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg)
-                             DirectCast(camp("fileNameComboBox"), ComboBox).Text = fileName
-                             f.BeginInvoke(New Action(AddressOf DirectCast(camp("openSaveButton"), Button).PerformClick))
-                             Return True
+                             DirectCast(dlg, FileDialog).FileName = fileName
+                             'FileDialog din Mono ia inchiderea fara butonul Open drept Cancel, afara de cazul cand campul acesta e pus
+                             GetType(FileDialog).GetField("disable_form_closed_event", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(dlg, True)
                          ElseIf TypeOf dlg Is FolderBrowserDialog Then
                              DirectCast(dlg, FolderBrowserDialog).SelectedPath = fileName
                          Else
