@@ -562,10 +562,12 @@ Partial Class frmMain
         Me.FacturiBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.DsProforme = New ixmeLia.dsProforme()
         Me.ProformeBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.ProformeTableAdapter = New ixmeLia.dsProformeTableAdapters.ProformeTableAdapter()
         Me.DsChitante = New ixmeLia.dsChitante()
         Me.ChitanteBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.DsAvize = New ixmeLia.dsAvize()
         Me.AvizeBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.AvizeTableAdapter = New ixmeLia.dsAvizeTableAdapters.AvizeTableAdapter()
         Me.DsComenziClient = New ixmeLia.dsComenziClient()
         Me.ComenziClientBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.DsMonetare = New ixmeLia.dsMonetare()
@@ -4250,6 +4252,10 @@ Partial Class frmMain
         Me.ProformeBindingSource.DataMember = "Proforme"
         Me.ProformeBindingSource.DataSource = Me.DsProforme
         '
+        'ProformeTableAdapter
+        '
+        Me.ProformeTableAdapter.ClearBeforeFill = True
+        '
         'DsChitante
         '
         Me.DsChitante.DataSetName = "dsChitante"
@@ -4269,6 +4275,10 @@ Partial Class frmMain
         '
         Me.AvizeBindingSource.DataMember = "Avize"
         Me.AvizeBindingSource.DataSource = Me.DsAvize
+        '
+        'AvizeTableAdapter
+        '
+        Me.AvizeTableAdapter.ClearBeforeFill = True
         '
         'DsComenziClient
         '
@@ -4874,10 +4884,12 @@ Partial Class frmMain
     Friend WithEvents FacturiBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents DsProforme As ixmeLia.dsProforme
     Friend WithEvents ProformeBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents ProformeTableAdapter As ixmeLia.dsProformeTableAdapters.ProformeTableAdapter
     Friend WithEvents DsChitante As ixmeLia.dsChitante
     Friend WithEvents ChitanteBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents DsAvize As ixmeLia.dsAvize
     Friend WithEvents AvizeBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents AvizeTableAdapter As ixmeLia.dsAvizeTableAdapters.AvizeTableAdapter
     Friend WithEvents DsComenziClient As ixmeLia.dsComenziClient
     Friend WithEvents ComenziClientBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents DsMonetare As ixmeLia.dsMonetare

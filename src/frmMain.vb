@@ -36,6 +36,12 @@ Public Class frmMain
         IncarcaRegistruDeCasa()
         IncarcaContracteBeneficiari()
         IncarcaContracteFurnizori()
+        Try
+            Me.ProformeTableAdapter.Fill(Me.DsProforme.Proforme)
+            Me.AvizeTableAdapter.Fill(Me.DsAvize.Avize)
+        Catch ex As Exception
+            MsgBox("Eroare: " & ex.Message + vbNewLine + "A apărut o eroare în timpul conectării la server!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
+        End Try
     End Sub
 
     'Umple lista dgvLista cu rezultatul comenzii sSelect; coloanele listei sunt cele din designer
