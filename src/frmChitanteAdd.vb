@@ -160,6 +160,13 @@ Public Class frmChitanteAdd
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         GetCurs(Me, Me.NumericUpDown5, Me.ComboBox1)
     End Sub
+
+    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
+        If ComboBox4.Text <> "" Then
+            PopuleazaComboBoxCuClienti_Cauta(ComboBox4)
+            ComboBox4.DroppedDown = True
+        End If
+    End Sub
 #End Region
 #Region "butoanele principale"
     Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
