@@ -108,7 +108,7 @@ Public Class PdfTests
         Return Ruleaza("pdftotext", "-layout """ & sFisier & """ -")
     End Function
 
-    'Listele fara TableAdapter in program (proforme, avize, monetare) se umplu din tabelele lor
+    'Lista monetarelor nu are inca TableAdapter in program: se umple din tabelul ei
     Private Sub Umple(t As DataTable, sTabel As String)
         Using da As New SqlDataAdapter("SELECT * FROM " & sTabel, db.ConnectionString)
             da.Fill(t)
@@ -170,7 +170,7 @@ Public Class PdfTests
                "'J1/1/1', 'RO777', N'Str. A 1', N'Alba', 'RO22', N'Banca P', N'Dan', 'AB', '111', N'SPCLEP', N'tren', 'X1', '2024-05-11 10:00:00', 200, 38, 238, N'', 'LEI', 1, N'Maria Emitent')")
         Dim id = Scalar("SELECT MAX(ProformaID) FROM Proforme WHERE Numar=704")
         Scalar("INSERT INTO ProduseServiciiProforma (ProformaID, Denumire, UM, Cantitate, PretUnitarFaraTVA, Valoare, CotaTVA, ValoareTVA) VALUES (@p0, N'Scaun', 'buc', 4, 50, 200, '19%', 38)", id)
-        Dim s = Exporta(Function(f) f.DataGridView2, 0, "704", Function(f) f.ToolStripButton10, Sub(f) Umple(f.DsProforme.Proforme, "Proforme"))
+        Dim s = Exporta(Function(f) f.DataGridView2, 0, "704", Function(f) f.ToolStripButton10)
         Assert.Contains("FACTURĂ PROFORMĂ DEMO", s)
         Assert.Contains("Cumpărător: Client Proforma SRL DEMO", s)
         Assert.Matches("Scaun\s+1\s+buc\s+4,000\s+50,00\s+200,00\s+38,00", s)
@@ -187,10 +187,7 @@ Public Class PdfTests
         Scalar("INSERT INTO ProduseServiciiAviz (AvizID, Denumire, UM, Cantitate, PretUnitarFaraTVA, Valoare) VALUES (@p0, N'Masă', 'buc', 3, 100, 300)", id)
         Dim s As String
         Try
-            s = Exporta(Function(f) f.DataGridView10, 1, "705", Function(f) f.ToolStripButton21, Sub(f)
-                                                                                                     Umple(f.DsAvize.Avize, "Avize")
-                                                                                                     TiparesteInfoExpeditie(False)
-                                                                                                 End Sub)
+            s = Exporta(Function(f) f.DataGridView10, 1, "705", Function(f) f.ToolStripButton21, Sub(f) TiparesteInfoExpeditie(False))
         Finally
             TiparesteInfoExpeditie(True)
         End Try
