@@ -2,11 +2,6 @@ Imports System.Data.SqlClient
 
 Public Class frmCCAdd
 
-    ''' <summary>
-    ''' Set only by the checks in Button1_Click. It tells FormClosing to cancel the close that
-    ''' Button1's DialogResult triggers.
-    ''' </summary>
-    Public bNotOK As Boolean = False
     Public FormType As Integer
 
     Public Overloads Sub Show(ByVal dataId As String)
@@ -102,15 +97,8 @@ Public Class frmCCAdd
 
     Private Sub frmCCAdd_FormClosing( _
         ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Button1 has DialogResult OK, so the form starts closing right after Button1_Click
-        ' returns. A failed check sets bNotOK, which cancels that one close and is reset so the
-        ' next close goes through. Any other close disposes the form.
-        If bNotOK Then
-            bNotOK = False
-            e.Cancel = True
-        Else
-            Me.Dispose()
-        End If
+        ' Button1_Click closes the form with OK only after a save; a failed check leaves it open.
+        Me.Dispose()
     End Sub
 
     Private Sub frmCCAdd_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -210,42 +198,36 @@ Public Class frmCCAdd
             ComboBox1.Focus()
             FlashComboBox(ComboBox1)
             ComboBox1.DroppedDown = True
-            bNotOK = True
             Exit Sub
         End If
         If ComboBox2.Text = "" Then
             MsgBox("Introduceţi denumirea/numele cumpărătorului!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             ComboBox2.Focus()
             FlashComboBox(ComboBox2)
-            bNotOK = True
             Exit Sub
         End If
         If TextBox7.Text = "" Then
             MsgBox("Introduceţi CIF/CNP cumpărătorului!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             TextBox7.Focus()
             FlashTextBox(TextBox7)
-            bNotOK = True
             Exit Sub
         End If
         If TextBox8.Text = "" Then
             MsgBox("Introduceţi sediul cumpărătorului!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             TextBox8.Focus()
             FlashTextBox(TextBox8)
-            bNotOK = True
             Exit Sub
         End If
         If ComboBox3.Text = "" Then
             MsgBox("Introduceţi judeţul cumpărătorului!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             ComboBox3.Focus()
             FlashComboBox(ComboBox3)
-            bNotOK = True
             Exit Sub
         End If
         'daca nu s-a selectat cod si denumire produs
         If DataGridView1.Rows.Count = 0 Then
             MsgBox("Comanda de la client nu conţine niciun produs!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             FlashDGV(DataGridView1)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -319,7 +301,7 @@ Public Class frmCCAdd
             SQL.InsertOperatiune("Modificare comandă client", "comandă client", NumericUpDown1.Value.ToString & "/" & DateTimePicker1.Text)
         End If
         Me.Cursor = Cursors.Arrow
-        Me.Close()
+        Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
     Private Sub btnModifica_Click(sender As Object, e As EventArgs) Handles btnModifica.Click
