@@ -2200,6 +2200,8 @@ Module General
             ' none matches. CInt makes a Nothing cell count as 0, while a DBNull or non-numeric
             ' cell throws.
             If CInt(dgvLista.Rows(k).Cells(nIDColumn).Value) = nID Then
+                'randul selectat inainte (primul, dupa umplerea listei) nu ramane selectat alaturi de el
+                dgvLista.ClearSelection()
                 dgvLista.Rows(k).Selected = True
                 Exit For
             End If
