@@ -345,7 +345,6 @@ Partial Class frmCCAdd
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.ComenziClientBindingSource, "TermenDeLivrare", True))
         Me.DateTimePicker2.Enabled = False
         Me.DateTimePicker2.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker2.Location = New System.Drawing.Point(127, 16)

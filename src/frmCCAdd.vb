@@ -38,9 +38,9 @@ Public Class frmCCAdd
             Label55.Visible = False
             Label51.Visible = False
             Label43.Visible = False
-            ' With exactly one row in the main order grid the number starts at 1. Otherwise it is
+            ' With no order in the main order grid the number starts at 1. Otherwise it is
             ' the table's maxNr + 1.
-            If frmMain.DataGridView17.Rows.Count = 1 Then
+            If frmMain.DataGridView17.Rows.Count = 0 Then
                 NumericUpDown1.Value = 1
             Else
                 NumericUpDown1.Value = (ComenziClientTableAdapter.maxNr + 1)
@@ -86,6 +86,9 @@ Public Class frmCCAdd
         If DataID > 0 Then
             ComenziClientTableAdapter.FillByComandaClientID( _
             DsComenziClient.ComenziClient, DataID)
+            ' The delivery date is not bound: a binding of a date picker to a NULL date stops the other
+            ' bindings under Mono, so it is shown here only when the order has one.
+            If DsComenziClient.ComenziClient.Count > 0 AndAlso Not DsComenziClient.ComenziClient(0).IsTermenDeLivrareNull Then DateTimePicker2.Value = DsComenziClient.ComenziClient(0).TermenDeLivrare
 
             ' Column index 16 of the selected main-grid row holds the order ID. Button1_Click uses
             ' the same index for the update.

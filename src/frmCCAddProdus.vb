@@ -1,8 +1,6 @@
 Imports System.Data.SqlClient
 
 Public Class frmCCAddProdus
-    Private bNotOK As Boolean
-
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         Dim sSplit() As String
 
@@ -29,16 +27,10 @@ Public Class frmCCAddProdus
     System.Windows.Forms.FormClosingEventArgs) _
     Handles MyBase.FormClosing
 
-        ' Button2 has DialogResult OK, so the form closes after a failed check in Button2_Click.
-        ' bNotOK cancels that one close and is reset so the next close goes through.
-        If bNotOK = True Then
-            bNotOK = False
-            e.Cancel = True
-        Else
-            ' Resetting the flag means the next time this dialog opens it starts in add mode.
-            bModFact = False
-            Me.Dispose()
-        End If
+        ' Button2_Click closes the form only after the line is handed back; a failed check leaves it open.
+        ' Resetting the flag means the next time this dialog opens it starts in add mode.
+        bModFact = False
+        Me.Dispose()
     End Sub
 
     Private Sub frmCCAddProdus_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -76,13 +68,11 @@ Public Class frmCCAddProdus
             MsgBox("Introduceţi denumirea produsului!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             ComboBox2.Focus()
             FlashComboBox(ComboBox2)
-            bNotOK = True
         Else
             If ComboBox1.Text = "" Then
                 MsgBox("Introduceţi unitatea de măsură!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
                 ComboBox1.Focus()
                 FlashComboBox(ComboBox1)
-                bNotOK = True
             Else
                 Dim objIniFile As New AppSettings(AppSettings.Config.PrivateFile)
 
