@@ -173,7 +173,6 @@ Partial Class frmFacturiFurnizoriAdd
         '
         'DateTimePicker4
         '
-        Me.DateTimePicker4.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.FacturiFurnizoriBindingSource, "DataScadenta", True))
         Me.DateTimePicker4.CustomFormat = "dd.MM.yyyy"
         Me.DateTimePicker4.Enabled = False
         Me.DateTimePicker4.Format = System.Windows.Forms.DateTimePickerFormat.Custom
