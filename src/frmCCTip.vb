@@ -36,6 +36,8 @@ Public Class frmCCTip
         If PrintDialog1.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
         'asigneaza PrintDocument optiunile (printer,copii,pagini,etc.) configurate in PrintDialog
         PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+        'previzualizarea lasa documentului controlerul ei (sub Mono), care nu trimite nimic la imprimanta
+        PrintDocument1.PrintController = New Printing.StandardPrintController()
         'tipareste documentul
         PrintDocument1.Print()
     End Sub

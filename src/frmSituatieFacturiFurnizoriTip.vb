@@ -77,6 +77,8 @@ Public Class frmSituatieFacturiFurnizoriTip
             ' user placed within their preferences.
             Me.PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
             ' Now we print all enabled pages contained within the set page ranges.
+            'previzualizarea lasa documentului controlerul ei (sub Mono), care nu trimite nimic la imprimanta
+            Me.PrintDocument1.PrintController = New Printing.StandardPrintController()
             Me.PrintDocument1.Print()
         End If
     End Sub
