@@ -572,8 +572,10 @@ Partial Class frmMain
         Me.ComenziClientBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.DsMonetare = New ixmeLia.dsMonetare()
         Me.MonetareBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.MonetareTableAdapter = New ixmeLia.dsMonetareTableAdapters.MonetareTableAdapter()
         Me.DsFacturiFurnizori = New ixmeLia.dsFacturiFurnizori()
         Me.FacturiFurnizoriBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.FacturiFurnizoriTableAdapter = New ixmeLia.dsFacturiFurnizoriTableAdapters.FacturiFurnizoriTableAdapter()
         Me.DsSituatieFacturi = New ixmeLia.dsSituatieFacturi()
         Me.SituatieFacturiBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.DsIncasari = New ixmeLia.dsIncasari()
@@ -2519,7 +2521,7 @@ Partial Class frmMain
         '
         'DataGridView17
         '
-        Me.DataGridView17.AllowUserToAddRows = True
+        Me.DataGridView17.AllowUserToAddRows = False
         Me.DataGridView17.AllowUserToDeleteRows = False
         Me.DataGridView17.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView17.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.StatusDataGridViewTextBoxColumn3, Me.NumarDataGridViewTextBoxColumn4, Me.DataDataGridViewTextBoxColumn4, Me.TermenDeLivrare_ChkDataGridViewCheckBoxColumn, Me.TermenDeLivrareDataGridViewTextBoxColumn, Me.CumparatorDataGridViewTextBoxColumn4, Me.NrRegComDataGridViewTextBoxColumn4, Me.CIF_CNPDataGridViewTextBoxColumn4, Me.SediulDataGridViewTextBoxColumn4, Me.JudetulDataGridViewTextBoxColumn4, Me.ContulDataGridViewTextBoxColumn3, Me.BancaDataGridViewTextBoxColumn3, Me.TotalDataGridViewTextBoxColumn3, Me.MentiuniDataGridViewTextBoxColumn3, Me.ModificatDeDataGridViewTextBoxColumn4, Me.DataOraModificareDataGridViewTextBoxColumn4, Me.ComandaClientIDDataGridViewTextBoxColumn})
@@ -4321,6 +4323,10 @@ Partial Class frmMain
         Me.MonetareBindingSource.DataMember = "Monetare"
         Me.MonetareBindingSource.DataSource = Me.DsMonetare
         '
+        'MonetareTableAdapter
+        '
+        Me.MonetareTableAdapter.ClearBeforeFill = True
+        '
         'DsFacturiFurnizori
         '
         Me.DsFacturiFurnizori.DataSetName = "dsFacturiFurnizori"
@@ -4330,6 +4336,10 @@ Partial Class frmMain
         '
         Me.FacturiFurnizoriBindingSource.DataMember = "FacturiFurnizori"
         Me.FacturiFurnizoriBindingSource.DataSource = Me.DsFacturiFurnizori
+        '
+        'FacturiFurnizoriTableAdapter
+        '
+        Me.FacturiFurnizoriTableAdapter.ClearBeforeFill = True
         '
         'DsSituatieFacturi
         '
@@ -4975,8 +4985,10 @@ Partial Class frmMain
     Friend WithEvents ComenziClientBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents DsMonetare As ixmeLia.dsMonetare
     Friend WithEvents MonetareBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents MonetareTableAdapter As ixmeLia.dsMonetareTableAdapters.MonetareTableAdapter
     Friend WithEvents DsFacturiFurnizori As ixmeLia.dsFacturiFurnizori
     Friend WithEvents FacturiFurnizoriBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents FacturiFurnizoriTableAdapter As ixmeLia.dsFacturiFurnizoriTableAdapters.FacturiFurnizoriTableAdapter
     Friend WithEvents DsSituatieFacturi As ixmeLia.dsSituatieFacturi
     Friend WithEvents SituatieFacturiBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents DsIncasari As ixmeLia.dsIncasari

@@ -47,6 +47,8 @@ Public Class frmMain
         Try
             Me.ProformeTableAdapter.Fill(Me.DsProforme.Proforme)
             Me.AvizeTableAdapter.Fill(Me.DsAvize.Avize)
+            Me.MonetareTableAdapter.Fill(Me.DsMonetare.Monetare)
+            Me.FacturiFurnizoriTableAdapter.Fill(Me.DsFacturiFurnizori.FacturiFurnizori)
         Catch ex As Exception
             MsgBox("Eroare: " & ex.Message + vbNewLine + "A apărut o eroare în timpul conectării la server!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
         End Try
@@ -378,13 +380,21 @@ Public Class frmMain
     Private Sub AdaugaComandaClient()
         Dim dlgCCAdd As New frmCCAdd
         dlgCCAdd.FormType = 0
-        dlgCCAdd.Show("0")
-        dlgCCAdd.Visible = False
         If dlgCCAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Dim nComandaID As Integer = GetLastAddedID("ComenziClient")
+            SalveazaProduseComandaClient(nComandaID)
             Me.ComenziClientTableAdapter.Fill(Me.DsComenziClient.ComenziClient)
-            Me.ComenziClientBindingSource.MoveLast()
+            General.SelecteazaInregistrareaCurenta(nComandaID, 16, DataGridView17)
         End If
         nOperatie = 0
+    End Sub
+
+    'frmCCAdd da inapoi produsele comenzii salvate in arr, cate 6 valori pe linie: cod, denumire, U.M., cantitate, pret unitar, valoare
+    Private Sub SalveazaProduseComandaClient(ByVal nComandaID As Integer)
+        Dim s() As String = CType(arr.ToArray(GetType(String)), String())
+        For i As Integer = 0 To s.Length - 6 Step 6
+            Import.InsertProduseCC(nComandaID, s(i), s(i + 1), s(i + 2), CDbl(s(i + 3)), CDbl(s(i + 4)), CDbl(s(i + 5)))
+        Next
     End Sub
 
     Private Sub ToolStripButton23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton23.Click
@@ -397,9 +407,11 @@ Public Class frmMain
         Dim nComandaID As Integer = CInt(DataGridView17.SelectedCells(16).Value)
         Dim dlgCCAdd As New frmCCAdd
         dlgCCAdd.FormType = 1
-        dlgCCAdd.Show(nComandaID.ToString)
-        dlgCCAdd.Visible = False
+        dlgCCAdd.DataID = nComandaID
         If dlgCCAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            'produsele vechi ale comenzii se inlocuiesc cu cele din formular
+            SQL.StergeDetaliiTabela("ProduseCC", "ComandaClientID", nComandaID)
+            SalveazaProduseComandaClient(nComandaID)
             Me.ComenziClientTableAdapter.Fill(Me.DsComenziClient.ComenziClient)
             General.SelecteazaInregistrareaCurenta(nComandaID, 16, DataGridView17)
         End If
@@ -476,6 +488,45 @@ Public Class frmMain
 #End Region
 
 #Region "Monetare"
+    Private Sub ToolStripButton36_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton36.Click
+        Dim dlgMonetarAdd As New frmMonetarAdd
+        dlgMonetarAdd.FormType = 0
+        If dlgMonetarAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Me.MonetareTableAdapter.Fill(Me.DsMonetare.Monetare)
+            General.SelecteazaInregistrareaCurenta(GetLastAddedID("Monetare"), 28, DataGridView1)
+        End If
+    End Sub
+
+    Private Sub ToolStripButton37_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton37.Click
+        If ListaGoala(DataGridView1) Then Exit Sub
+        Dim nMonetarID As Integer = CInt(DataGridView1.SelectedCells(28).Value)
+        Dim dlgMonetarAdd As New frmMonetarAdd
+        dlgMonetarAdd.FormType = 1
+        dlgMonetarAdd.DataID = nMonetarID
+        If dlgMonetarAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Me.MonetareTableAdapter.Fill(Me.DsMonetare.Monetare)
+            General.SelecteazaInregistrareaCurenta(nMonetarID, 28, DataGridView1)
+        End If
+    End Sub
+
+    Private Sub ToolStripButton38_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton38.Click
+        If ListaGoala(DataGridView1) Then Exit Sub
+        With DataGridView1
+            If CInt(.SelectedCells(29).Value) = 1 Then
+                MsgBox("Monetarul este deja anulat!", MsgBoxStyle.Exclamation, "Atenţie!")
+                Exit Sub
+            End If
+            Dim sMonetar As String = .SelectedCells(1).Value.ToString & "/" & Format(.SelectedCells(2).Value, "dd.MM.yyyy") & " - " & .SelectedCells(0).Value.ToString
+            If MsgBox("Doriţi să anulaţi monetarul '" & sMonetar & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Anulează") = MsgBoxResult.Yes Then
+                Dim nMonetarID As Integer = CInt(.SelectedCells(28).Value)
+                SQL.ModificaStatusInregistrare("Monetare", "MonetarID", nMonetarID, 1)
+                SQL.InsertOperatiune("Anulare monetar", "monetar", sMonetar)
+                Me.MonetareTableAdapter.Fill(Me.DsMonetare.Monetare)
+                General.SelecteazaInregistrareaCurenta(nMonetarID, 28, DataGridView1)
+            End If
+        End With
+    End Sub
+
     Private Sub ToolStripButton39_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton39.Click
         If ListaGoala(DataGridView1) Then Exit Sub
         frmMonetarTip.ShowDialog()
@@ -577,14 +628,53 @@ Public Class frmMain
         End If
     End Sub
 
+    Private Sub ToolStripButton48_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton48.Click
+        Dim dlgFacturaFurnizorAdd As New frmFacturiFurnizoriAdd
+        dlgFacturaFurnizorAdd.FormType = 0
+        If dlgFacturaFurnizorAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Me.FacturiFurnizoriTableAdapter.Fill(Me.DsFacturiFurnizori.FacturiFurnizori)
+            General.SelecteazaInregistrareaCurenta(GetLastAddedID("FacturiFurnizori"), 21, DataGridView7)
+        End If
+    End Sub
+
+    Private Sub ToolStripButton49_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton49.Click
+        If ListaGoala(DataGridView7) Then Exit Sub
+        Dim nFacturaID As Integer = CInt(DataGridView7.SelectedCells(21).Value)
+        Dim dlgFacturaFurnizorAdd As New frmFacturiFurnizoriAdd
+        dlgFacturaFurnizorAdd.FormType = 1
+        dlgFacturaFurnizorAdd.DataID = nFacturaID
+        If dlgFacturaFurnizorAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Me.FacturiFurnizoriTableAdapter.Fill(Me.DsFacturiFurnizori.FacturiFurnizori)
+            General.SelecteazaInregistrareaCurenta(nFacturaID, 21, DataGridView7)
+        End If
+    End Sub
+
+    Private Sub ToolStripButton50_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton50.Click
+        If ListaGoala(DataGridView7) Then Exit Sub
+        Dim sFactura As String = DataGridView7.SelectedCells(1).Value.ToString & "/" & Format(DataGridView7.SelectedCells(2).Value, "dd.MM.yyyy") & " - " & DataGridView7.SelectedCells(0).Value.ToString
+        If MsgBox("Doriţi să ştergeţi factura furnizorului '" & sFactura & "' şi plăţile ei?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Şterge") = MsgBoxResult.Yes Then
+            Dim nFacturaID As Integer = CInt(DataGridView7.SelectedCells(21).Value)
+            SQL.StergeDetaliiTabela("Plati", "FacturaID", nFacturaID)
+            SQL.StergeDetaliiTabela("FacturiFurnizori", "FacturaID", nFacturaID)
+            SQL.InsertOperatiune("Ştergere factură furnizor", "factură furnizor", sFactura)
+            Me.FacturiFurnizoriTableAdapter.Fill(Me.DsFacturiFurnizori.FacturiFurnizori)
+        End If
+    End Sub
+
+    'Achitat, restul de plata si statusul facturii selectate urmeaza platile ei
+    Private Sub RecalculeazaPlatiFactura()
+        Dim nFacturaID As Integer = CInt(DataGridView7.SelectedCells(21).Value)
+        Me.FacturiFurnizoriTableAdapter.RecalculeazaPlati(nFacturaID)
+        Me.FacturiFurnizoriTableAdapter.Fill(Me.DsFacturiFurnizori.FacturiFurnizori)
+        General.SelecteazaInregistrareaCurenta(nFacturaID, 21, DataGridView7)
+    End Sub
+
     Private Sub ToolStripButton52_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton52.Click
         If ListaGoala(DataGridView7) Then Exit Sub
         Dim dlgPlataAdd As New frmPlataAdd
         dlgPlataAdd.FormType = 0
-        dlgPlataAdd.Show("0")
-        dlgPlataAdd.Visible = False
         If dlgPlataAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Me.PlatiTableAdapter.FillByFacturaID(Me.DsPlati.Plati, CInt(DataGridView7.SelectedCells(21).Value))
+            RecalculeazaPlatiFactura()
         End If
     End Sub
 
@@ -593,10 +683,9 @@ Public Class frmMain
         Dim nPlataID As Integer = CInt(DataGridView6.SelectedCells(10).Value)
         Dim dlgPlataAdd As New frmPlataAdd
         dlgPlataAdd.FormType = 1
-        dlgPlataAdd.Show(nPlataID.ToString)
-        dlgPlataAdd.Visible = False
+        dlgPlataAdd.DataID = nPlataID
         If dlgPlataAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Me.PlatiTableAdapter.FillByFacturaID(Me.DsPlati.Plati, CInt(DataGridView7.SelectedCells(21).Value))
+            RecalculeazaPlatiFactura()
             General.SelecteazaInregistrareaCurenta(nPlataID, 10, DataGridView6)
         End If
     End Sub
@@ -607,7 +696,7 @@ Public Class frmMain
         If MsgBox("Doriţi să ştergeţi plata '" & sPlata & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Şterge") = MsgBoxResult.Yes Then
             SQL.StergeDetaliiTabela("Plati", "PlataID", CInt(DataGridView6.SelectedCells(10).Value))
             SQL.InsertOperatiune("Ştergere plată", "plată", sPlata)
-            Me.PlatiTableAdapter.FillByFacturaID(Me.DsPlati.Plati, CInt(DataGridView7.SelectedCells(21).Value))
+            RecalculeazaPlatiFactura()
         End If
     End Sub
 

@@ -108,13 +108,6 @@ Public Class PdfTests
         Return Ruleaza("pdftotext", "-layout """ & sFisier & """ -")
     End Function
 
-    'Lista monetarelor nu are inca TableAdapter in program: se umple din tabelul ei
-    Private Sub Umple(t As DataTable, sTabel As String)
-        Using da As New SqlDataAdapter("SELECT * FROM " & sTabel, db.ConnectionString)
-            da.Fill(t)
-        End Using
-    End Sub
-
     'Optiunea "Tipăreşte datele privind expediţia" din fereastra de configurare
     Private Sub TiparesteInfoExpeditie(b As Boolean)
         Ui.WhenShown(Of frmConfigurare)(Sub(c)
@@ -234,7 +227,7 @@ Public Class PdfTests
         Scalar("INSERT INTO Monetare (Status, Serie, Numar, Data, Magazin, Casa, Buc500LEI, Total500LEI, Buc200LEI, Total200LEI, Buc100LEI, Total100LEI, Buc50LEI, Total50LEI, Buc10LEI, Total10LEI, " &
                "Buc5LEI, Total5LEI, Buc1LEU, Total1LEU, Buc50Bani, Total50Bani, Buc10Bani, Total10Bani, Buc5Bani, Total5Bani, Buc1Ban, Total1Ban, Total) " &
                "VALUES (0, 'PDFM', 708, '2024-05-16 00:00:00', N'Magazin 1', N'Casa 1', 1, 500, 0, 0, 2, 200, 0, 0, 3, 30, 0, 0, 4, 4, 1, 0.5, 0, 0, 0, 0, 0, 0, 734.5)")
-        Dim s = Exporta(Function(f) f.DataGridView1, 1, "708", Function(f) f.ToolStripButton40, Sub(f) Umple(f.DsMonetare.Monetare, "Monetare"))
+        Dim s = Exporta(Function(f) f.DataGridView1, 1, "708", Function(f) f.ToolStripButton40)
         Assert.Contains("MONETAR DEMO", s)
         Assert.Matches("2\s+buc. X 100 LEI\s+200", s)
         Assert.Matches("1\s+buc. X 50 bani\s+0,50", s)
