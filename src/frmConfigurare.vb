@@ -42,9 +42,7 @@ Public Class frmConfigurare
     Private Sub IncarcaFirme()
         Me.FirmeTableAdapter.Fill(Me.DsFirme.Firme)
         Dim settings As New AppSettings(AppSettings.Config.PrivateFile)
-        sDenumireFirma = Get_InfoFirma("Denumire")
-        bPlatitorTVA = Get_PlatitorTVA()
-        settings.SaveSetting("Denumire", sDenumireFirma)
+        settings.SaveSetting("Denumire", Get_InfoFirma("Denumire"))
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

@@ -91,22 +91,24 @@ Public Class LoginTests
     <Fact>
     Public Sub NewUserLogsInAndMustChangeThePasswordFirst()
         Sql("DELETE FROM Utilizatori")
-        Dim u As frmUtilizatori = MyProject.Forms.frmUtilizatori
-        u.Show()
-        Application.DoEvents()
-        Ui.WhenShown(Of frmUtilizatoriAdd)(Sub(a)
-                                                a.TextBox1.Text = "ionescu"
-                                                a.TextBox2.Text = "inceput"
-                                                a.TextBox3.Text = "inceput"
-                                                a.ComboBox1.Text = "Utilizator normal"
-                                                a.ComboBox3.Text = "Ion Ionescu"
-                                                a.TextBox4.Text = "12"
-                                                a.Button2.PerformClick()
-                                            End Sub)
-        u.ToolStripButton6.PerformClick()
-        Assert.Equal("ionescu", u.DataGridView1.Rows(0).Cells(1).Value)
+        Dim sAdaugat As String = ""
+        Ui.WhenShown(Of frmUtilizatori)(Sub(u)
+                                             Ui.WhenShown(Of frmUtilizatoriAdd)(Sub(a)
+                                                                                     a.TextBox1.Text = "ionescu"
+                                                                                     a.TextBox2.Text = "inceput"
+                                                                                     a.TextBox3.Text = "inceput"
+                                                                                     a.ComboBox1.Text = "Utilizator normal"
+                                                                                     a.ComboBox3.Text = "Ion Ionescu"
+                                                                                     a.TextBox4.Text = "12"
+                                                                                     a.Button2.PerformClick()
+                                                                                 End Sub)
+                                             u.ToolStripButton6.PerformClick()
+                                             sAdaugat = CStr(u.DataGridView1.Rows(0).Cells(1).Value)
+                                             u.Close()
+                                         End Sub)
+        MyProject.Forms.frmMain.UtilizatoriToolStripMenuItem.PerformClick()
+        Assert.Equal("ionescu", sAdaugat)
         Assert.Equal(1, Sql("SELECT COUNT(*) FROM AlteDrepturi WHERE Meniu='Configurare' AND Drept=0"))
-        u.Close()
 
         Ui.WhenShown(Of frmParola)(Sub(p)
                                         p.TextBox2.Text = "inceput"
@@ -156,35 +158,38 @@ Public Class LoginTests
             g.Clear(Color.Red)
             b.Save(sSigla, Imaging.ImageFormat.Png)
         End Using
-        Dim c As frmConfigurare = MyProject.Forms.frmConfigurare
-        c.Show()
-        Application.DoEvents()
-        Ui.WhenShown(Of frmAddFirma)(Sub(a)
-                                          a.TextBox1.Text = "Ţesătoria Nouă SRL"
-                                          a.TextBox2.Text = "J12/345/2020"
-                                          a.TextBox3.Text = "RO1234567"
-                                          a.TextBox4.Text = "Str. Lungă 1, Cluj-Napoca"
-                                          a.ComboBox1.Text = "Cluj"
-                                          a.TextBox7.Text = "Banca Unu"
-                                          a.ComboBox5.Text = "RO49AAAA1B31007593840000"
-                                          a.TextBox16.Text = "Banca Doi"
-                                          a.ComboBox6.Text = "RO22BBBB1B31007593840001"
-                                          a.TextBox8.Text = "200 LEI"
-                                          a.TextBox6.Text = "FTN"
-                                          a.NumericUpDown10.Value = 100
-                                          a.TextBox11.Text = "CTN"
-                                          a.NumericUpDown11.Value = 50
-                                          a.TextBox5.Text = "ATN"
-                                          a.TextBox10.Text = "MTN"
-                                          a.TabControl1.SelectTab(1)
-                                          Application.DoEvents()
-                                          Ui.WhenFileDialog(sSigla)
-                                          a.Button1.PerformClick()
-                                          a.Button2.PerformClick()
-                                      End Sub)
-        c.Button3.PerformClick()
+        Dim sInLista As String = ""
+        Ui.WhenShown(Of frmConfigurare)(Sub(c)
+                                             Ui.WhenShown(Of frmAddFirma)(Sub(a)
+                                                                               a.TextBox1.Text = "Ţesătoria Nouă SRL"
+                                                                               a.TextBox2.Text = "J12/345/2020"
+                                                                               a.TextBox3.Text = "RO1234567"
+                                                                               a.TextBox4.Text = "Str. Lungă 1, Cluj-Napoca"
+                                                                               a.ComboBox1.Text = "Cluj"
+                                                                               a.TextBox7.Text = "Banca Unu"
+                                                                               a.ComboBox5.Text = "RO49AAAA1B31007593840000"
+                                                                               a.TextBox16.Text = "Banca Doi"
+                                                                               a.ComboBox6.Text = "RO22BBBB1B31007593840001"
+                                                                               a.TextBox8.Text = "200 LEI"
+                                                                               a.TextBox6.Text = "FTN"
+                                                                               a.NumericUpDown10.Value = 100
+                                                                               a.TextBox11.Text = "CTN"
+                                                                               a.NumericUpDown11.Value = 50
+                                                                               a.TextBox5.Text = "ATN"
+                                                                               a.TextBox10.Text = "MTN"
+                                                                               a.TabControl1.SelectTab(1)
+                                                                               Application.DoEvents()
+                                                                               Ui.WhenFileDialog(sSigla)
+                                                                               a.Button1.PerformClick()
+                                                                               a.Button2.PerformClick()
+                                                                           End Sub)
+                                             c.Button3.PerformClick()
+                                             sInLista = CStr(c.DataGridView1.Rows(0).Cells(2).Value)
+                                             c.Button2.PerformClick()
+                                         End Sub)
+        MyProject.Forms.frmMain.ConfigurareToolStripMenuItem.PerformClick()
         Assert.Empty(Ui.Messages)
-        Assert.Equal("Ţesătoria Nouă SRL", c.DataGridView1.Rows(0).Cells(2).Value)
+        Assert.Equal("Ţesătoria Nouă SRL", sInLista)
         Assert.Equal("Ţesătoria Nouă SRL", New AppSettings(AppSettings.Config.PrivateFile).GetSetting("Denumire"))
         Assert.Equal("RO22BBBB1B31007593840001", Get_InfoFirma("ContIBAN2"))
         Assert.Equal("FTN", Get_InfoFirma("SerieFacturi"))
@@ -194,17 +199,21 @@ Public Class LoginTests
         End Using
 
         'modificarea firmei, din lista ferestrei de configurare
-        Ui.WhenShown(Of frmAddFirma)(Sub(a)
-                                          'ca la trecerea utilizatorului de la un camp la altul, fiecare valoare ajunge in randul legat
-                                          a.TextBox18.Text = "Banca Trei" : a.TextBox18.DataBindings(0).WriteValue()
-                                          a.ComboBox7.Text = "RO33CCCC1B31007593840002" : a.ComboBox7.DataBindings(0).WriteValue()
-                                          a.TabControl1.SelectTab(2)
-                                          Application.DoEvents()
-                                          a.TextBox6.Text = "FTX" : a.TextBox6.DataBindings(0).WriteValue()
-                                          a.NumericUpDown10.Value = 200 : a.NumericUpDown10.DataBindings(0).WriteValue()
-                                          a.Button2.PerformClick()
-                                      End Sub)
-        c.Button4.PerformClick()
+        Ui.WhenShown(Of frmConfigurare)(Sub(c)
+                                             Ui.WhenShown(Of frmAddFirma)(Sub(a)
+                                                                               'ca la trecerea utilizatorului de la un camp la altul, fiecare valoare ajunge in randul legat
+                                                                               a.TextBox18.Text = "Banca Trei" : a.TextBox18.DataBindings(0).WriteValue()
+                                                                               a.ComboBox7.Text = "RO33CCCC1B31007593840002" : a.ComboBox7.DataBindings(0).WriteValue()
+                                                                               a.TabControl1.SelectTab(2)
+                                                                               Application.DoEvents()
+                                                                               a.TextBox6.Text = "FTX" : a.TextBox6.DataBindings(0).WriteValue()
+                                                                               a.NumericUpDown10.Value = 200 : a.NumericUpDown10.DataBindings(0).WriteValue()
+                                                                               a.Button2.PerformClick()
+                                                                           End Sub)
+                                             c.Button4.PerformClick()
+                                             c.Button2.PerformClick()
+                                         End Sub)
+        MyProject.Forms.frmMain.ConfigurareToolStripMenuItem.PerformClick()
         Assert.Empty(Ui.Messages)
         Assert.Equal("RO33CCCC1B31007593840002", Get_InfoFirma("ContIBAN3"))
         Assert.Equal("FTX", Get_InfoFirma("SerieFacturi"))
@@ -214,18 +223,19 @@ Public Class LoginTests
 
     <Fact>
     Public Sub SettingsAreSavedAsThePrintoutsReadThem()
-        Dim c As frmConfigurare = MyProject.Forms.frmConfigurare
-        c.Show()
-        Application.DoEvents()
-        c.CheckBox1.Checked = True
-        c.CheckBox5.Checked = False
-        c.NumericUpDown1.Value = 3
-        c.Panel1.BackColor = Color.Navy
-        c.NumericUpDown3.Value = 3
-        c.CheckBox6.Checked = False
-        c.CheckBox10.Checked = False
-        c.NumericUpDown4.Value = 30
-        c.Button1.PerformClick()
+        Dim m As frmMain = MyProject.Forms.frmMain
+        Ui.WhenShown(Of frmConfigurare)(Sub(c)
+                                             c.CheckBox1.Checked = True
+                                             c.CheckBox5.Checked = False
+                                             c.NumericUpDown1.Value = 3
+                                             c.Panel1.BackColor = Color.Navy
+                                             c.NumericUpDown3.Value = 3
+                                             c.CheckBox6.Checked = False
+                                             c.CheckBox10.Checked = False
+                                             c.NumericUpDown4.Value = 30
+                                             c.Button1.PerformClick()
+                                         End Sub)
+        m.ConfigurareToolStripMenuItem.PerformClick()
 
         Dim s As New AppSettings(AppSettings.Config.PrivateFile)
         Assert.True(CBool(s.GetSetting("bLinieDespartitoare")))
@@ -237,40 +247,37 @@ Public Class LoginTests
         Assert.False(CBool(s.GetSetting("bAdaugaAutomatDateInNomenclatorClienti")))
         Assert.Equal("", s.GetSetting("bValDSCheck"))
 
-        c = MyProject.Forms.frmConfigurare
-        c.Show()
-        Application.DoEvents()
-        Assert.True(c.CheckBox1.Checked)
-        Assert.False(c.CheckBox5.Checked)
-        Assert.Equal(3D, c.NumericUpDown1.Value)
-        Assert.Equal(Color.Navy.ToArgb(), c.Panel1.BackColor.ToArgb())
-        Assert.False(c.CheckBox10.Checked)
-        Assert.Equal(30D, c.NumericUpDown4.Value)
+        Dim citite As New List(Of Object)
+        Ui.WhenShown(Of frmConfigurare)(Sub(c)
+                                             citite.AddRange({c.CheckBox1.Checked, c.CheckBox5.Checked, c.NumericUpDown1.Value, c.Panel1.BackColor.ToArgb(), c.CheckBox10.Checked, c.NumericUpDown4.Value})
+                                             c.Close()
+                                         End Sub)
+        m.ConfigurareToolStripMenuItem.PerformClick()
+        Assert.Equal(New Object() {True, False, 3D, Color.Navy.ToArgb(), False, 30D}, citite.ToArray())
     End Sub
 
     <Fact>
     Public Sub DefaultDocumentDataComeBack()
-        Dim d As frmDateImplicite = MyProject.Forms.frmDateImplicite
-        d.Show()
-        Application.DoEvents()
-        d.ComboBox1.Text = "Ana Pop"
-        d.ComboBox5.Text = "C.I."
-        d.TextBox25.Text = "CJ"
-        d.TextBox24.Text = "123456"
-        d.TextBox26.Text = "2850101123456"
-        d.TextBox22.Text = "Plata în 30 de zile"
-        d.TextBox27.Text = "Ofertă valabilă 10 zile"
-        d.Button2.PerformClick()
+        Dim m As frmMain = MyProject.Forms.frmMain
+        Ui.WhenShown(Of frmDateImplicite)(Sub(d)
+                                               d.ComboBox1.Text = "Ana Pop"
+                                               d.ComboBox5.Text = "C.I."
+                                               d.TextBox25.Text = "CJ"
+                                               d.TextBox24.Text = "123456"
+                                               d.TextBox26.Text = "2850101123456"
+                                               d.TextBox22.Text = "Plata în 30 de zile"
+                                               d.TextBox27.Text = "Ofertă valabilă 10 zile"
+                                               d.Button2.PerformClick()
+                                           End Sub)
+        m.DateImpliciteToolStripMenuItem.PerformClick()
 
-        d = MyProject.Forms.frmDateImplicite
-        d.Show()
-        Application.DoEvents()
-        Assert.Equal("Ana Pop", d.ComboBox1.Text)
-        Assert.Equal("123456", d.TextBox24.Text)
-        Assert.Equal("2850101123456", d.TextBox26.Text)
-        Assert.Equal("Plata în 30 de zile", d.TextBox22.Text)
-        Assert.Equal("Ofertă valabilă 10 zile", d.TextBox27.Text)
-        Assert.Equal("Conform contract nr.", d.TextBox1.Text)
+        Dim citite As New List(Of String)
+        Ui.WhenShown(Of frmDateImplicite)(Sub(d)
+                                               citite.AddRange({d.ComboBox1.Text, d.TextBox24.Text, d.TextBox26.Text, d.TextBox22.Text, d.TextBox27.Text, d.TextBox1.Text})
+                                               d.Close()
+                                           End Sub)
+        m.DateImpliciteToolStripMenuItem.PerformClick()
+        Assert.Equal({"Ana Pop", "123456", "2850101123456", "Plata în 30 de zile", "Ofertă valabilă 10 zile", "Conform contract nr."}, citite)
     End Sub
 
     <Fact>
