@@ -43,9 +43,9 @@ Public Class frmCCAdd
             Label55.Visible = False
             Label51.Visible = False
             Label43.Visible = False
-            ' With exactly one row in the main order grid the number starts at 1. Otherwise it is
+            ' With no row in the main order grid the number starts at 1. Otherwise it is
             ' the table's maxNr + 1.
-            If frmMain.DataGridView17.Rows.Count = 1 Then
+            If frmMain.DataGridView17.Rows.Count = 0 Then
                 NumericUpDown1.Value = 1
             Else
                 NumericUpDown1.Value = (ComenziClientTableAdapter.maxNr + 1)

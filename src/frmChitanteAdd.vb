@@ -34,7 +34,7 @@ Public Class frmChitanteAdd
             Dim myApp As New AppSettings(AppSettings.Config.PrivateFile)
 
             'incarca Numarul nr. chitantei
-            If frmMain.DataGridView4.Rows.Count = 1 Then 'nu exista date in Grid
+            If frmMain.DataGridView4.Rows.Count = 0 Then 'nu exista date in Grid
                 If InfoFirma.Get_InfoFirma("NumarPornireChitante") = "" Then
                     Me.NumericUpDown1.Value = 1
                 Else

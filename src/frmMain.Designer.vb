@@ -2002,7 +2002,7 @@ Partial Class frmMain
         '
         'DataGridView4
         '
-        Me.DataGridView4.AllowUserToAddRows = True
+        Me.DataGridView4.AllowUserToAddRows = False
         Me.DataGridView4.AllowUserToDeleteRows = False
         Me.DataGridView4.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView4.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.SerieDataGridViewTextBoxColumn1, Me.NumarDataGridViewTextBoxColumn2, Me.DataDataGridViewTextBoxColumn2, Me.CumparatorDataGridViewTextBoxColumn2, Me.NrRegComDataGridViewTextBoxColumn2, Me.CIF_CNPDataGridViewTextBoxColumn2, Me.SediulDataGridViewTextBoxColumn2, Me.JudetulDataGridViewTextBoxColumn2, Me.SumaDataGridViewTextBoxColumn, Me.MonedaDataGridViewTextBoxColumn2, Me.EchivalentaLEIDataGridViewTextBoxColumn2, Me.ReprezentandDataGridViewTextBoxColumn, Me.StatusDataGridViewTextBoxColumn1, Me.ModificatDeDataGridViewTextBoxColumn2, Me.DataOraModificareDataGridViewTextBoxColumn2, Me.ChitantaIDDataGridViewTextBoxColumn})
@@ -2517,7 +2517,7 @@ Partial Class frmMain
         '
         'DataGridView17
         '
-        Me.DataGridView17.AllowUserToAddRows = True
+        Me.DataGridView17.AllowUserToAddRows = False
         Me.DataGridView17.AllowUserToDeleteRows = False
         Me.DataGridView17.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView17.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.StatusDataGridViewTextBoxColumn3, Me.NumarDataGridViewTextBoxColumn4, Me.DataDataGridViewTextBoxColumn4, Me.TermenDeLivrare_ChkDataGridViewCheckBoxColumn, Me.TermenDeLivrareDataGridViewTextBoxColumn, Me.CumparatorDataGridViewTextBoxColumn4, Me.NrRegComDataGridViewTextBoxColumn4, Me.CIF_CNPDataGridViewTextBoxColumn4, Me.SediulDataGridViewTextBoxColumn4, Me.JudetulDataGridViewTextBoxColumn4, Me.ContulDataGridViewTextBoxColumn3, Me.BancaDataGridViewTextBoxColumn3, Me.TotalDataGridViewTextBoxColumn3, Me.MentiuniDataGridViewTextBoxColumn3, Me.ModificatDeDataGridViewTextBoxColumn4, Me.DataOraModificareDataGridViewTextBoxColumn4, Me.ComandaClientIDDataGridViewTextBoxColumn})

@@ -77,7 +77,7 @@ Public Class frmMain
 
     'True (cu mesaj) daca lista nu are nicio inregistrare selectata
     Private Function ListaGoala(ByVal dgvLista As DataGridView) As Boolean
-        If dgvLista.Rows.Count = 0 OrElse dgvLista.CurrentRow Is Nothing OrElse dgvLista.CurrentRow.IsNewRow Then
+        If dgvLista.Rows.Count = 0 OrElse dgvLista.SelectedCells.Count = 0 Then
             MsgBox("Lista este goală!", MsgBoxStyle.Exclamation, "Atenţie!")
             Return True
         End If
@@ -280,8 +280,7 @@ Public Class frmMain
     Private Sub AdaugaChitanta()
         Dim dlgChitanteAdd As New frmChitanteAdd
         dlgChitanteAdd.FormType = 0
-        dlgChitanteAdd.Show("0")
-        dlgChitanteAdd.Visible = False
+        dlgChitanteAdd.DataID = 0
         If dlgChitanteAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.ChitanteTableAdapter.Fill(Me.DsChitante.Chitante)
             Me.ChitanteBindingSource.MoveLast()
@@ -299,8 +298,7 @@ Public Class frmMain
         Dim nChitantaID As Integer = CInt(DataGridView4.SelectedCells(15).Value)
         Dim dlgChitanteAdd As New frmChitanteAdd
         dlgChitanteAdd.FormType = 1
-        dlgChitanteAdd.Show(nChitantaID.ToString)
-        dlgChitanteAdd.Visible = False
+        dlgChitanteAdd.DataID = nChitantaID
         If dlgChitanteAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             IncarcaListele()
             General.SelecteazaInregistrareaCurenta(nChitantaID, 15, DataGridView4)
@@ -372,8 +370,7 @@ Public Class frmMain
     Private Sub AdaugaComandaClient()
         Dim dlgCCAdd As New frmCCAdd
         dlgCCAdd.FormType = 0
-        dlgCCAdd.Show("0")
-        dlgCCAdd.Visible = False
+        dlgCCAdd.DataID = 0
         If dlgCCAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.ComenziClientTableAdapter.Fill(Me.DsComenziClient.ComenziClient)
             Me.ComenziClientBindingSource.MoveLast()
@@ -391,8 +388,7 @@ Public Class frmMain
         Dim nComandaID As Integer = CInt(DataGridView17.SelectedCells(16).Value)
         Dim dlgCCAdd As New frmCCAdd
         dlgCCAdd.FormType = 1
-        dlgCCAdd.Show(nComandaID.ToString)
-        dlgCCAdd.Visible = False
+        dlgCCAdd.DataID = nComandaID
         If dlgCCAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.ComenziClientTableAdapter.Fill(Me.DsComenziClient.ComenziClient)
             General.SelecteazaInregistrareaCurenta(nComandaID, 16, DataGridView17)
@@ -575,8 +571,7 @@ Public Class frmMain
         If ListaGoala(DataGridView7) Then Exit Sub
         Dim dlgPlataAdd As New frmPlataAdd
         dlgPlataAdd.FormType = 0
-        dlgPlataAdd.Show("0")
-        dlgPlataAdd.Visible = False
+        dlgPlataAdd.DataID = 0
         If dlgPlataAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.PlatiTableAdapter.FillByFacturaID(Me.DsPlati.Plati, CInt(DataGridView7.SelectedCells(21).Value))
         End If
@@ -587,8 +582,7 @@ Public Class frmMain
         Dim nPlataID As Integer = CInt(DataGridView6.SelectedCells(10).Value)
         Dim dlgPlataAdd As New frmPlataAdd
         dlgPlataAdd.FormType = 1
-        dlgPlataAdd.Show(nPlataID.ToString)
-        dlgPlataAdd.Visible = False
+        dlgPlataAdd.DataID = nPlataID
         If dlgPlataAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.PlatiTableAdapter.FillByFacturaID(Me.DsPlati.Plati, CInt(DataGridView7.SelectedCells(21).Value))
             General.SelecteazaInregistrareaCurenta(nPlataID, 10, DataGridView6)
