@@ -262,6 +262,18 @@ Public Class frmMain
 #End Region
 
 #Region "Proforme"
+    Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click
+        If ListaGoala(DataGridView2) Then Exit Sub
+        Dim sProforma As String = DataGridView2.SelectedCells(0).Value.ToString & "/" & Format(DataGridView2.SelectedCells(1).Value, "dd.MM.yyyy")
+        If MsgBox("Doriţi să ştergeţi proforma '" & sProforma & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Şterge") = MsgBoxResult.Yes Then
+            Dim nProformaID As Integer = CInt(DataGridView2.SelectedCells(31).Value)
+            SQL.StergeDetaliiTabela("ProduseServiciiProforma", "ProformaID", nProformaID)
+            SQL.StergeDetaliiTabela("Proforme", "ProformaID", nProformaID)
+            SQL.InsertOperatiune("Ştergere proformă", "proformă", sProforma)
+            Me.ProformeTableAdapter.Fill(Me.DsProforme.Proforme)
+        End If
+    End Sub
+
     Private Sub ProformaA4ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProformaA4ToolStripMenuItem.Click
         If ListaGoala(DataGridView2) Then Exit Sub
         frmProformaTipA4.ShowDialog()
@@ -352,6 +364,22 @@ Public Class frmMain
 #End Region
 
 #Region "Avize"
+    Private Sub ToolStripButton20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton20.Click
+        If ListaGoala(DataGridView10) Then Exit Sub
+        If CInt(DataGridView10.SelectedCells(24).Value) = 1 Then
+            MsgBox("Avizul este deja anulat!", MsgBoxStyle.Exclamation, "Atenţie!")
+            Exit Sub
+        End If
+        Dim sAviz As String = DataGridView10.SelectedCells(1).Value.ToString & "/" & Format(DataGridView10.SelectedCells(2).Value, "dd.MM.yyyy") & " - " & DataGridView10.SelectedCells(0).Value.ToString
+        If MsgBox("Doriţi să anulaţi avizul '" & sAviz & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Anulează") = MsgBoxResult.Yes Then
+            Dim nAvizID As Integer = CInt(DataGridView10.SelectedCells(27).Value)
+            SQL.ModificaStatusInregistrare("Avize", "AvizID", nAvizID, 1)
+            SQL.InsertOperatiune("Anulare aviz", "aviz", sAviz)
+            Me.AvizeTableAdapter.Fill(Me.DsAvize.Avize)
+            General.SelecteazaInregistrareaCurenta(nAvizID, 27, DataGridView10)
+        End If
+    End Sub
+
     Private Sub AvizA4ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AvizA4ToolStripMenuItem.Click
         If ListaGoala(DataGridView10) Then Exit Sub
         frmAvizeTipA4.ShowDialog()
