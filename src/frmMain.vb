@@ -83,7 +83,7 @@ Public Class frmMain
 
     'True (cu mesaj) daca lista nu are nicio inregistrare selectata
     Private Function ListaGoala(ByVal dgvLista As DataGridView) As Boolean
-        If dgvLista.Rows.Count = 0 OrElse dgvLista.CurrentRow Is Nothing OrElse dgvLista.CurrentRow.IsNewRow Then
+        If dgvLista.Rows.Count = 0 OrElse dgvLista.SelectedCells.Count = 0 Then
             MsgBox("Lista este goală!", MsgBoxStyle.Exclamation, "Atenţie!")
             Return True
         End If
@@ -262,6 +262,18 @@ Public Class frmMain
 #End Region
 
 #Region "Proforme"
+    Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click
+        If ListaGoala(DataGridView2) Then Exit Sub
+        Dim sProforma As String = DataGridView2.SelectedCells(0).Value.ToString & "/" & Format(DataGridView2.SelectedCells(1).Value, "dd.MM.yyyy")
+        If MsgBox("Doriţi să ştergeţi proforma '" & sProforma & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Şterge") = MsgBoxResult.Yes Then
+            Dim nProformaID As Integer = CInt(DataGridView2.SelectedCells(31).Value)
+            SQL.StergeDetaliiTabela("ProduseServiciiProforma", "ProformaID", nProformaID)
+            SQL.StergeDetaliiTabela("Proforme", "ProformaID", nProformaID)
+            SQL.InsertOperatiune("Ştergere proformă", "proformă", sProforma)
+            Me.ProformeTableAdapter.Fill(Me.DsProforme.Proforme)
+        End If
+    End Sub
+
     Private Sub ProformaA4ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProformaA4ToolStripMenuItem.Click
         If ListaGoala(DataGridView2) Then Exit Sub
         frmProformaTipA4.ShowDialog()
@@ -286,8 +298,7 @@ Public Class frmMain
     Private Sub AdaugaChitanta()
         Dim dlgChitanteAdd As New frmChitanteAdd
         dlgChitanteAdd.FormType = 0
-        dlgChitanteAdd.Show("0")
-        dlgChitanteAdd.Visible = False
+        dlgChitanteAdd.DataID = 0
         If dlgChitanteAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.ChitanteTableAdapter.Fill(Me.DsChitante.Chitante)
             Me.ChitanteBindingSource.MoveLast()
@@ -305,8 +316,7 @@ Public Class frmMain
         Dim nChitantaID As Integer = CInt(DataGridView4.SelectedCells(15).Value)
         Dim dlgChitanteAdd As New frmChitanteAdd
         dlgChitanteAdd.FormType = 1
-        dlgChitanteAdd.Show(nChitantaID.ToString)
-        dlgChitanteAdd.Visible = False
+        dlgChitanteAdd.DataID = nChitantaID
         If dlgChitanteAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             IncarcaListele()
             General.SelecteazaInregistrareaCurenta(nChitantaID, 15, DataGridView4)
@@ -354,6 +364,22 @@ Public Class frmMain
 #End Region
 
 #Region "Avize"
+    Private Sub ToolStripButton20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton20.Click
+        If ListaGoala(DataGridView10) Then Exit Sub
+        If CInt(DataGridView10.SelectedCells(24).Value) = 1 Then
+            MsgBox("Avizul este deja anulat!", MsgBoxStyle.Exclamation, "Atenţie!")
+            Exit Sub
+        End If
+        Dim sAviz As String = DataGridView10.SelectedCells(1).Value.ToString & "/" & Format(DataGridView10.SelectedCells(2).Value, "dd.MM.yyyy") & " - " & DataGridView10.SelectedCells(0).Value.ToString
+        If MsgBox("Doriţi să anulaţi avizul '" & sAviz & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Anulează") = MsgBoxResult.Yes Then
+            Dim nAvizID As Integer = CInt(DataGridView10.SelectedCells(27).Value)
+            SQL.ModificaStatusInregistrare("Avize", "AvizID", nAvizID, 1)
+            SQL.InsertOperatiune("Anulare aviz", "aviz", sAviz)
+            Me.AvizeTableAdapter.Fill(Me.DsAvize.Avize)
+            General.SelecteazaInregistrareaCurenta(nAvizID, 27, DataGridView10)
+        End If
+    End Sub
+
     Private Sub AvizA4ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AvizA4ToolStripMenuItem.Click
         If ListaGoala(DataGridView10) Then Exit Sub
         frmAvizeTipA4.ShowDialog()
@@ -378,8 +404,7 @@ Public Class frmMain
     Private Sub AdaugaComandaClient()
         Dim dlgCCAdd As New frmCCAdd
         dlgCCAdd.FormType = 0
-        dlgCCAdd.Show("0")
-        dlgCCAdd.Visible = False
+        dlgCCAdd.DataID = 0
         If dlgCCAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.ComenziClientTableAdapter.Fill(Me.DsComenziClient.ComenziClient)
             Me.ComenziClientBindingSource.MoveLast()
@@ -397,8 +422,7 @@ Public Class frmMain
         Dim nComandaID As Integer = CInt(DataGridView17.SelectedCells(16).Value)
         Dim dlgCCAdd As New frmCCAdd
         dlgCCAdd.FormType = 1
-        dlgCCAdd.Show(nComandaID.ToString)
-        dlgCCAdd.Visible = False
+        dlgCCAdd.DataID = nComandaID
         If dlgCCAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.ComenziClientTableAdapter.Fill(Me.DsComenziClient.ComenziClient)
             General.SelecteazaInregistrareaCurenta(nComandaID, 16, DataGridView17)
@@ -581,8 +605,7 @@ Public Class frmMain
         If ListaGoala(DataGridView7) Then Exit Sub
         Dim dlgPlataAdd As New frmPlataAdd
         dlgPlataAdd.FormType = 0
-        dlgPlataAdd.Show("0")
-        dlgPlataAdd.Visible = False
+        dlgPlataAdd.DataID = 0
         If dlgPlataAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.PlatiTableAdapter.FillByFacturaID(Me.DsPlati.Plati, CInt(DataGridView7.SelectedCells(21).Value))
         End If
@@ -593,8 +616,7 @@ Public Class frmMain
         Dim nPlataID As Integer = CInt(DataGridView6.SelectedCells(10).Value)
         Dim dlgPlataAdd As New frmPlataAdd
         dlgPlataAdd.FormType = 1
-        dlgPlataAdd.Show(nPlataID.ToString)
-        dlgPlataAdd.Visible = False
+        dlgPlataAdd.DataID = nPlataID
         If dlgPlataAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.PlatiTableAdapter.FillByFacturaID(Me.DsPlati.Plati, CInt(DataGridView7.SelectedCells(21).Value))
             General.SelecteazaInregistrareaCurenta(nPlataID, 10, DataGridView6)
