@@ -58,7 +58,11 @@ Public Class frmCautareAvansataCCTip
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
             ' This runs PrintPage again from page 1. It relies on the counters having been reset
             ' when the preview finished rendering.
+            ' Mono's preview control leaves its own controller on the document, so printing goes
+            ' through a standard one and the document is handed back to the preview afterwards.
+            PrintDocument1.PrintController = New Printing.StandardPrintController
             PrintDocument1.Print()
+            PrintPreviewControl1.Document = PrintDocument1
         End If
     End Sub
 

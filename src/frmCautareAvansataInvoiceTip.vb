@@ -45,7 +45,11 @@ Public Class frmCautareAvansataInvoiceTip
             ' PrintDocument1 gets the printer chosen in the dialog. Print() then runs PrintPage
             ' again from page 0, because the preview run left the counters reset.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' Mono's preview control leaves its own controller on the document, so printing goes
+            ' through a standard one and the document is handed back to the preview afterwards.
+            PrintDocument1.PrintController = New Printing.StandardPrintController
             PrintDocument1.Print()
+            PrintPreviewControl1.Document = PrintDocument1
         End If
     End Sub
     Private Sub ToolStripButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click

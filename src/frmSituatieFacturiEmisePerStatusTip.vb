@@ -64,7 +64,11 @@ Public Class frmSituatieFacturiEmisePerStatusTip
             ' The settings chosen in the dialog are copied back before Print. Print runs PrintPage
             ' again from page 0.
             Me.PrintDocument1.PrinterSettings = Me.PrintDialog1.PrinterSettings
+            ' Mono's preview control leaves its own controller on the document, so printing goes
+            ' through a standard one and the document is handed back to the preview afterwards.
+            Me.PrintDocument1.PrintController = New Printing.StandardPrintController
             Me.PrintDocument1.Print()
+            Me.PrintPreviewControl1.Document = Me.PrintDocument1
         End If
     End Sub
 

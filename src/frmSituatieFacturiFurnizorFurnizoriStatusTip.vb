@@ -72,7 +72,11 @@ Public Class frmSituatieFacturiFurnizorFurnizoriStatusTip
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
             ' Print starts a new run from pageCount 0, which relies on the previous run having
             ' ended and reset the counters.
+            ' Mono's preview control leaves its own controller on the document, so printing goes
+            ' through a standard one and the document is handed back to the preview afterwards.
+            PrintDocument1.PrintController = New Printing.StandardPrintController
             PrintDocument1.Print()
+            PrintPreviewControl1.Document = PrintDocument1
         End If
     End Sub
 

@@ -66,7 +66,11 @@ Public Class frmSituatieFacturiFurnizoriStatusTip
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
             ' Print reuses the PrintPage handler and its page fields, which the preview leaves at
             ' 0 when it finishes.
+            ' Mono's preview control leaves its own controller on the document, so printing goes
+            ' through a standard one and the document is handed back to the preview afterwards.
+            PrintDocument1.PrintController = New Printing.StandardPrintController
             PrintDocument1.Print()
+            PrintPreviewControl1.Document = PrintDocument1
         End If
     End Sub
 

@@ -65,7 +65,11 @@ Public Class frmSituatieIncasariTip
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
             ' Print runs PrintPage again from pageCount 0, relying on the reset at the end of the
             ' preview pass. With AllowSomePages off, the whole report is printed.
+            ' Mono's preview control leaves its own controller on the document, so printing goes
+            ' through a standard one and the document is handed back to the preview afterwards.
+            PrintDocument1.PrintController = New Printing.StandardPrintController
             PrintDocument1.Print()
+            PrintPreviewControl1.Document = PrintDocument1
         End If
     End Sub
 

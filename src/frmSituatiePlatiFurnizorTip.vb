@@ -62,7 +62,11 @@ Public Class frmSituatiePlatiFurnizorTip
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
             ' Printing replays PrintPage from pageCount 0, because the preview run reset the
             ' counters when it reached its last page.
+            ' Mono's preview control leaves its own controller on the document, so printing goes
+            ' through a standard one and the document is handed back to the preview afterwards.
+            PrintDocument1.PrintController = New Printing.StandardPrintController
             PrintDocument1.Print()
+            PrintPreviewControl1.Document = PrintDocument1
         End If
 
     End Sub
