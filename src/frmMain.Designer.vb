@@ -2006,7 +2006,7 @@ Partial Class frmMain
         '
         'DataGridView4
         '
-        Me.DataGridView4.AllowUserToAddRows = True
+        Me.DataGridView4.AllowUserToAddRows = False
         Me.DataGridView4.AllowUserToDeleteRows = False
         Me.DataGridView4.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView4.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.SerieDataGridViewTextBoxColumn1, Me.NumarDataGridViewTextBoxColumn2, Me.DataDataGridViewTextBoxColumn2, Me.CumparatorDataGridViewTextBoxColumn2, Me.NrRegComDataGridViewTextBoxColumn2, Me.CIF_CNPDataGridViewTextBoxColumn2, Me.SediulDataGridViewTextBoxColumn2, Me.JudetulDataGridViewTextBoxColumn2, Me.SumaDataGridViewTextBoxColumn, Me.MonedaDataGridViewTextBoxColumn2, Me.EchivalentaLEIDataGridViewTextBoxColumn2, Me.ReprezentandDataGridViewTextBoxColumn, Me.StatusDataGridViewTextBoxColumn1, Me.ModificatDeDataGridViewTextBoxColumn2, Me.DataOraModificareDataGridViewTextBoxColumn2, Me.ChitantaIDDataGridViewTextBoxColumn})
