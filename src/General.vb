@@ -1485,7 +1485,7 @@ Module General
             Connection.Open()
             'SQL Select
             Command = Connection.CreateCommand
-            Command.CommandText = "SELECT Judetul FROM Facturi WHERE Numar=@Numar AND " & _
+            Command.CommandText = "SELECT Sediul FROM Facturi WHERE Numar=@Numar AND " & _
             "Serie=@Serie AND Data='" & Format(CDate(sDataFactura), "MM/dd/yyyy HH:mm:ss") & "'"
             Command.Parameters.AddWithValue("@Numar", sNumarFactura)
             Command.Parameters.AddWithValue("@Serie", If(sSerieFactura, ""))
@@ -2200,6 +2200,8 @@ Module General
             ' none matches. CInt makes a Nothing cell count as 0, while a DBNull or non-numeric
             ' cell throws.
             If CInt(dgvLista.Rows(k).Cells(nIDColumn).Value) = nID Then
+                'randul selectat inainte (primul, dupa umplerea listei) nu ramane selectat alaturi de el
+                dgvLista.ClearSelection()
                 dgvLista.Rows(k).Selected = True
                 Exit For
             End If

@@ -34,7 +34,7 @@ Public Class frmChitanteAdd
             Dim myApp As New AppSettings(AppSettings.Config.PrivateFile)
 
             'incarca Numarul nr. chitantei
-            If frmMain.DataGridView4.Rows.Count = 1 Then 'nu exista date in Grid
+            If frmMain.DataGridView4.Rows.Count = 0 Then 'nu exista date in Grid
                 If InfoFirma.Get_InfoFirma("NumarPornireChitante") = "" Then
                     Me.NumericUpDown1.Value = 1
                 Else
@@ -159,6 +159,13 @@ Public Class frmChitanteAdd
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         GetCurs(Me, Me.NumericUpDown5, Me.ComboBox1)
+    End Sub
+
+    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
+        If ComboBox4.Text <> "" Then
+            PopuleazaComboBoxCuClienti_Cauta(ComboBox4)
+            ComboBox4.DroppedDown = True
+        End If
     End Sub
 #End Region
 #Region "butoanele principale"

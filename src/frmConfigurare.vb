@@ -42,9 +42,7 @@ Public Class frmConfigurare
     Private Sub IncarcaFirme()
         Me.FirmeTableAdapter.Fill(Me.DsFirme.Firme)
         Dim settings As New AppSettings(AppSettings.Config.PrivateFile)
-        sDenumireFirma = Get_InfoFirma("Denumire")
-        bPlatitorTVA = Get_PlatitorTVA()
-        settings.SaveSetting("Denumire", sDenumireFirma)
+        settings.SaveSetting("Denumire", Get_InfoFirma("Denumire"))
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -103,8 +101,8 @@ Public Class frmConfigurare
         Dim nInd As Integer = Me.FirmeBindingSource.Position
         Dim dlgAddFirma As New frmAddFirma
         dlgAddFirma.FormType = 1
-        dlgAddFirma.Show(DataGridView1.SelectedCells(0).Value.ToString)
-        dlgAddFirma.Visible = False
+        'fara Show(id): ShowDialog din Mono dezactiveaza orice forma afisata deja, chiar ascunsa
+        dlgAddFirma.DataID = CInt(DataGridView1.SelectedCells(0).Value)
         If dlgAddFirma.ShowDialog = Windows.Forms.DialogResult.OK Then
             IncarcaFirme()
             Me.FirmeBindingSource.Position = nInd

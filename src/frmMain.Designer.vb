@@ -562,16 +562,32 @@ Partial Class frmMain
         Me.FacturiBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.DsProforme = New ixmeLia.dsProforme()
         Me.ProformeBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.ProformeTableAdapter = New ixmeLia.dsProformeTableAdapters.ProformeTableAdapter()
         Me.DsChitante = New ixmeLia.dsChitante()
         Me.ChitanteBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.DsAvize = New ixmeLia.dsAvize()
         Me.AvizeBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.AvizeTableAdapter = New ixmeLia.dsAvizeTableAdapters.AvizeTableAdapter()
         Me.DsComenziClient = New ixmeLia.dsComenziClient()
         Me.ComenziClientBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.DsMonetare = New ixmeLia.dsMonetare()
         Me.MonetareBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.MonetareTableAdapter = New ixmeLia.dsMonetareTableAdapters.MonetareTableAdapter()
         Me.DsFacturiFurnizori = New ixmeLia.dsFacturiFurnizori()
         Me.FacturiFurnizoriBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.FacturiFurnizoriTableAdapter = New ixmeLia.dsFacturiFurnizoriTableAdapters.FacturiFurnizoriTableAdapter()
+        Me.DsSituatieFacturi = New ixmeLia.dsSituatieFacturi()
+        Me.SituatieFacturiBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.DsIncasari = New ixmeLia.dsIncasari()
+        Me.IncasariBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.DsPlati = New ixmeLia.dsPlati()
+        Me.PlatiBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.FacturiTableAdapter = New ixmeLia.dsFacturiTableAdapters.FacturiTableAdapter()
+        Me.ChitanteTableAdapter = New ixmeLia.dsChitanteTableAdapters.ChitanteTableAdapter()
+        Me.ComenziClientTableAdapter = New ixmeLia.dsComenziClientTableAdapters.ComenziClientTableAdapter()
+        Me.SituatieFacturiTableAdapter = New ixmeLia.dsSituatieFacturiTableAdapters.SituatieFacturiTableAdapter()
+        Me.IncasariTableAdapter = New ixmeLia.dsIncasariTableAdapters.IncasariTableAdapter()
+        Me.PlatiTableAdapter = New ixmeLia.dsPlatiTableAdapters.PlatiTableAdapter()
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
         Me.MenuStrip1.SuspendLayout()
         Me.TabControl1.SuspendLayout()
@@ -628,6 +644,12 @@ Partial Class frmMain
         CType(Me.MonetareBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DsFacturiFurnizori, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.FacturiFurnizoriBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DsSituatieFacturi, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.SituatieFacturiBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DsIncasari, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.IncasariBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DsPlati, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PlatiBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'MenuStrip1
@@ -1984,7 +2006,7 @@ Partial Class frmMain
         '
         'DataGridView4
         '
-        Me.DataGridView4.AllowUserToAddRows = True
+        Me.DataGridView4.AllowUserToAddRows = False
         Me.DataGridView4.AllowUserToDeleteRows = False
         Me.DataGridView4.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView4.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.SerieDataGridViewTextBoxColumn1, Me.NumarDataGridViewTextBoxColumn2, Me.DataDataGridViewTextBoxColumn2, Me.CumparatorDataGridViewTextBoxColumn2, Me.NrRegComDataGridViewTextBoxColumn2, Me.CIF_CNPDataGridViewTextBoxColumn2, Me.SediulDataGridViewTextBoxColumn2, Me.JudetulDataGridViewTextBoxColumn2, Me.SumaDataGridViewTextBoxColumn, Me.MonedaDataGridViewTextBoxColumn2, Me.EchivalentaLEIDataGridViewTextBoxColumn2, Me.ReprezentandDataGridViewTextBoxColumn, Me.StatusDataGridViewTextBoxColumn1, Me.ModificatDeDataGridViewTextBoxColumn2, Me.DataOraModificareDataGridViewTextBoxColumn2, Me.ChitantaIDDataGridViewTextBoxColumn})
@@ -2499,7 +2521,7 @@ Partial Class frmMain
         '
         'DataGridView17
         '
-        Me.DataGridView17.AllowUserToAddRows = True
+        Me.DataGridView17.AllowUserToAddRows = False
         Me.DataGridView17.AllowUserToDeleteRows = False
         Me.DataGridView17.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView17.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.StatusDataGridViewTextBoxColumn3, Me.NumarDataGridViewTextBoxColumn4, Me.DataDataGridViewTextBoxColumn4, Me.TermenDeLivrare_ChkDataGridViewCheckBoxColumn, Me.TermenDeLivrareDataGridViewTextBoxColumn, Me.CumparatorDataGridViewTextBoxColumn4, Me.NrRegComDataGridViewTextBoxColumn4, Me.CIF_CNPDataGridViewTextBoxColumn4, Me.SediulDataGridViewTextBoxColumn4, Me.JudetulDataGridViewTextBoxColumn4, Me.ContulDataGridViewTextBoxColumn3, Me.BancaDataGridViewTextBoxColumn3, Me.TotalDataGridViewTextBoxColumn3, Me.MentiuniDataGridViewTextBoxColumn3, Me.ModificatDeDataGridViewTextBoxColumn4, Me.DataOraModificareDataGridViewTextBoxColumn4, Me.ComandaClientIDDataGridViewTextBoxColumn})
@@ -3276,6 +3298,7 @@ Partial Class frmMain
         Me.DataGridView5.AllowUserToDeleteRows = False
         Me.DataGridView5.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView5.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.SerieDataGridViewTextBoxColumn4, Me.NumarDataGridViewTextBoxColumn6, Me.DataDataGridViewTextBoxColumn7, Me.DataScadentaDataGridViewTextBoxColumn2, Me.CumparatorDataGridViewTextBoxColumn5, Me.NrRegComDataGridViewTextBoxColumn5, Me.CIF_CNPDataGridViewTextBoxColumn5, Me.ValoareDataGridViewTextBoxColumn, Me.AchitatDataGridViewTextBoxColumn, Me.RestDataGridViewTextBoxColumn, Me.StatusDataGridViewTextBoxColumn5, Me.FacturaIDDataGridViewTextBoxColumn1})
+        Me.DataGridView5.DataSource = Me.SituatieFacturiBindingSource
         Me.DataGridView5.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridView5.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
         Me.DataGridView5.Location = New System.Drawing.Point(3, 28)
@@ -3391,6 +3414,7 @@ Partial Class frmMain
         Me.DataGridView14.AllowUserToDeleteRows = False
         Me.DataGridView14.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView14.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.TipIncasareDataGridViewTextBoxColumn, Me.NumarDataGridViewTextBoxColumn7, Me.SerieDataGridViewTextBoxColumn5, Me.DataDataGridViewTextBoxColumn8, Me.ValoareDataGridViewTextBoxColumn1, Me.MonedaDataGridViewTextBoxColumn3, Me.EchivalentaLeiDataGridViewTextBoxColumn3, Me.TotalDataGridViewTextBoxColumn5, Me.ObservatiiDataGridViewTextBoxColumn, Me.IncasareIDDataGridViewTextBoxColumn, Me.FacturaIDDataGridViewTextBoxColumn2})
+        Me.DataGridView14.DataSource = Me.IncasariBindingSource
         Me.DataGridView14.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.DataGridView14.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
         Me.DataGridView14.Location = New System.Drawing.Point(3, 450)
@@ -3768,6 +3792,7 @@ Partial Class frmMain
         Me.DataGridView6.AllowUserToDeleteRows = False
         Me.DataGridView6.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView6.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ModalitateDePlataDataGridViewTextBoxColumn, Me.DataDataGridViewTextBoxColumn10, Me.NumarDataGridViewTextBoxColumn9, Me.SerieDataGridViewTextBoxColumn7, Me.ReprezentandDataGridViewTextBoxColumn1, Me.ValoareDataGridViewTextBoxColumn3, Me.MonedaDataGridViewTextBoxColumn5, Me.EchivalentaLeiDataGridViewTextBoxColumn5, Me.TotalDataGridViewTextBoxColumn7, Me.ObservatiiDataGridViewTextBoxColumn2, Me.PlataIDDataGridViewTextBoxColumn, Me.FacturaIDDataGridViewTextBoxColumn4})
+        Me.DataGridView6.DataSource = Me.PlatiBindingSource
         Me.DataGridView6.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.DataGridView6.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
         Me.DataGridView6.Location = New System.Drawing.Point(3, 450)
@@ -4250,6 +4275,10 @@ Partial Class frmMain
         Me.ProformeBindingSource.DataMember = "Proforme"
         Me.ProformeBindingSource.DataSource = Me.DsProforme
         '
+        'ProformeTableAdapter
+        '
+        Me.ProformeTableAdapter.ClearBeforeFill = True
+        '
         'DsChitante
         '
         Me.DsChitante.DataSetName = "dsChitante"
@@ -4269,6 +4298,10 @@ Partial Class frmMain
         '
         Me.AvizeBindingSource.DataMember = "Avize"
         Me.AvizeBindingSource.DataSource = Me.DsAvize
+        '
+        'AvizeTableAdapter
+        '
+        Me.AvizeTableAdapter.ClearBeforeFill = True
         '
         'DsComenziClient
         '
@@ -4290,6 +4323,10 @@ Partial Class frmMain
         Me.MonetareBindingSource.DataMember = "Monetare"
         Me.MonetareBindingSource.DataSource = Me.DsMonetare
         '
+        'MonetareTableAdapter
+        '
+        Me.MonetareTableAdapter.ClearBeforeFill = True
+        '
         'DsFacturiFurnizori
         '
         Me.DsFacturiFurnizori.DataSetName = "dsFacturiFurnizori"
@@ -4299,6 +4336,64 @@ Partial Class frmMain
         '
         Me.FacturiFurnizoriBindingSource.DataMember = "FacturiFurnizori"
         Me.FacturiFurnizoriBindingSource.DataSource = Me.DsFacturiFurnizori
+        '
+        'FacturiFurnizoriTableAdapter
+        '
+        Me.FacturiFurnizoriTableAdapter.ClearBeforeFill = True
+        '
+        'DsSituatieFacturi
+        '
+        Me.DsSituatieFacturi.DataSetName = "dsSituatieFacturi"
+        Me.DsSituatieFacturi.SchemaSerializationMode = System.Data.SchemaSerializationMode.IncludeSchema
+        '
+        'SituatieFacturiBindingSource
+        '
+        Me.SituatieFacturiBindingSource.DataMember = "SituatieFacturi"
+        Me.SituatieFacturiBindingSource.DataSource = Me.DsSituatieFacturi
+        '
+        'DsIncasari
+        '
+        Me.DsIncasari.DataSetName = "dsIncasari"
+        Me.DsIncasari.SchemaSerializationMode = System.Data.SchemaSerializationMode.IncludeSchema
+        '
+        'IncasariBindingSource
+        '
+        Me.IncasariBindingSource.DataMember = "Incasari"
+        Me.IncasariBindingSource.DataSource = Me.DsIncasari
+        '
+        'DsPlati
+        '
+        Me.DsPlati.DataSetName = "dsPlati"
+        Me.DsPlati.SchemaSerializationMode = System.Data.SchemaSerializationMode.IncludeSchema
+        '
+        'PlatiBindingSource
+        '
+        Me.PlatiBindingSource.DataMember = "Plati"
+        Me.PlatiBindingSource.DataSource = Me.DsPlati
+        '
+        'FacturiTableAdapter
+        '
+        Me.FacturiTableAdapter.ClearBeforeFill = True
+        '
+        'ChitanteTableAdapter
+        '
+        Me.ChitanteTableAdapter.ClearBeforeFill = True
+        '
+        'ComenziClientTableAdapter
+        '
+        Me.ComenziClientTableAdapter.ClearBeforeFill = True
+        '
+        'SituatieFacturiTableAdapter
+        '
+        Me.SituatieFacturiTableAdapter.ClearBeforeFill = True
+        '
+        'IncasariTableAdapter
+        '
+        Me.IncasariTableAdapter.ClearBeforeFill = True
+        '
+        'PlatiTableAdapter
+        '
+        Me.PlatiTableAdapter.ClearBeforeFill = True
         '
         'SaveFileDialog1
         '
@@ -4398,6 +4493,12 @@ Partial Class frmMain
         CType(Me.MonetareBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DsFacturiFurnizori, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.FacturiFurnizoriBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DsSituatieFacturi, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.SituatieFacturiBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DsIncasari, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.IncasariBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DsPlati, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PlatiBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -4874,15 +4975,31 @@ Partial Class frmMain
     Friend WithEvents FacturiBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents DsProforme As ixmeLia.dsProforme
     Friend WithEvents ProformeBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents ProformeTableAdapter As ixmeLia.dsProformeTableAdapters.ProformeTableAdapter
     Friend WithEvents DsChitante As ixmeLia.dsChitante
     Friend WithEvents ChitanteBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents DsAvize As ixmeLia.dsAvize
     Friend WithEvents AvizeBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents AvizeTableAdapter As ixmeLia.dsAvizeTableAdapters.AvizeTableAdapter
     Friend WithEvents DsComenziClient As ixmeLia.dsComenziClient
     Friend WithEvents ComenziClientBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents DsMonetare As ixmeLia.dsMonetare
     Friend WithEvents MonetareBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents MonetareTableAdapter As ixmeLia.dsMonetareTableAdapters.MonetareTableAdapter
     Friend WithEvents DsFacturiFurnizori As ixmeLia.dsFacturiFurnizori
     Friend WithEvents FacturiFurnizoriBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents FacturiFurnizoriTableAdapter As ixmeLia.dsFacturiFurnizoriTableAdapters.FacturiFurnizoriTableAdapter
+    Friend WithEvents DsSituatieFacturi As ixmeLia.dsSituatieFacturi
+    Friend WithEvents SituatieFacturiBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents DsIncasari As ixmeLia.dsIncasari
+    Friend WithEvents IncasariBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents DsPlati As ixmeLia.dsPlati
+    Friend WithEvents PlatiBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents FacturiTableAdapter As ixmeLia.dsFacturiTableAdapters.FacturiTableAdapter
+    Friend WithEvents ChitanteTableAdapter As ixmeLia.dsChitanteTableAdapters.ChitanteTableAdapter
+    Friend WithEvents ComenziClientTableAdapter As ixmeLia.dsComenziClientTableAdapters.ComenziClientTableAdapter
+    Friend WithEvents SituatieFacturiTableAdapter As ixmeLia.dsSituatieFacturiTableAdapters.SituatieFacturiTableAdapter
+    Friend WithEvents IncasariTableAdapter As ixmeLia.dsIncasariTableAdapters.IncasariTableAdapter
+    Friend WithEvents PlatiTableAdapter As ixmeLia.dsPlatiTableAdapters.PlatiTableAdapter
     Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
 End Class
