@@ -1,17 +1,11 @@
 Public Class frmAvizePSAdd
-    Dim bNotOK As Boolean
 
     Private Sub frmAvizePSAdd_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Button2 closes the dialog through its DialogResult even when validation fails. This flag
-        ' cancels that one close and is then reset, so the next close goes through.
-        If bNotOK = True Then
-            bNotOK = False
-            e.Cancel = True
-        Else
-            ' Leaving edit mode here means the next opening starts as an add.
-            bModFact = False
-            MyBase.Dispose()
-        End If
+        ' Button2 closes the dialog from its handler only after the checks pass (it has no
+        ' DialogResult: Mono closes such a button's form before its Click runs).
+        ' Leaving edit mode here means the next opening starts as an add.
+        bModFact = False
+        MyBase.Dispose()
     End Sub
 
     Private Sub frmAvizePSAdd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -46,7 +40,6 @@ Public Class frmAvizePSAdd
             ComboBox3.Focus()
             FlashComboBox(ComboBox3)
 
-            bNotOK = True
             Exit Sub
         End If
         If ComboBox1.Text = "" Then
@@ -55,7 +48,6 @@ Public Class frmAvizePSAdd
             ComboBox1.Focus()
             FlashComboBox(ComboBox1)
 
-            bNotOK = True
             Exit Sub
         End If
         Dim s As New AppSettings(AppSettings.Config.PrivateFile)

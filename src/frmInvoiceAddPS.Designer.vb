@@ -114,7 +114,6 @@ Partial Class frmInvoiceAddPS
 		'
 		'Button2
 		'
-		Me.Button2.DialogResult = System.Windows.Forms.DialogResult.OK
 		Me.Button2.Location = New System.Drawing.Point(124, 119)
 		Me.Button2.Name = "Button2"
 		Me.Button2.Size = New System.Drawing.Size(75, 23)

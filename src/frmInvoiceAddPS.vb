@@ -1,7 +1,6 @@
 Imports System.Data.SqlClient
 
 Public Class frmInvoiceAddPS
-	Dim bNotOK As Boolean
 
 	Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 		'reset arr
@@ -12,24 +11,14 @@ Public Class frmInvoiceAddPS
 	End Sub
 
 	''' <summary>
-	''' Button2 has DialogResult.OK, so the dialog tries to close after every click on it. A failed
-	''' check sets bNotOK, which cancels just that one close and is then cleared so the next close
-	''' goes through.
+	''' Button2 closes the dialog from its handler only after the checks pass (it has no DialogResult:
+	''' Mono closes such a button's form before its Click runs).
 	''' </summary>
 	Private Sub frmInvoiceAddPS_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 		'dacă scap de frmInvoice (e.g. Close), trebuie resetat bModFact
-		If bNotOK Then
-			'trebuie reset bNotOK pentru FormClosing event
-			bNotOK = False
-			'e.cancel to avoid multiple validation msgbox popups on Button2
-			e.Cancel = True
-		Else
-			'dispose of form only when data OK, otherwise bNotOK error, no form close
-			bModFact = False
-			' This runs on every close that is not cancelled, Close included, so the form is
-			' disposed each time it shuts.
-			Me.Dispose()
-		End If
+		bModFact = False
+		' This runs on every close, Close included, so the form is disposed each time it shuts.
+		Me.Dispose()
 	End Sub
 
 	Private Sub frmInvoiceAddPS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -64,7 +53,6 @@ Public Class frmInvoiceAddPS
 			MsgBox("Enter the name of the product/service!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
 			ComboBox3.Focus()
 			FlashComboBox(ComboBox3)
-			bNotOK = True
 			Exit Sub
 		End If
 
@@ -73,7 +61,6 @@ Public Class frmInvoiceAddPS
 			MsgBox("Enter the product/service quantity!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
 			NumericUpDown1.Focus()
 			FlashNumericUpDown(NumericUpDown1)
-			bNotOK = True
 			Exit Sub
 		End If
 
@@ -82,7 +69,6 @@ Public Class frmInvoiceAddPS
 			MsgBox("Enter the product/service unit price!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
 			NumericUpDown2.Focus()
 			FlashNumericUpDown(NumericUpDown2)
-			bNotOK = True
 			Exit Sub
 		End If
 
