@@ -739,7 +739,6 @@ Partial Class frmAvizeAdd
         '
         'Button22
         '
-        Me.Button22.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Button22.Location = New System.Drawing.Point(592, 569)
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(75, 23)

@@ -1,7 +1,6 @@
 Imports System.Data.SqlClient
 
 Public Class frmAvizeAdd
-    Public bNotOK As Boolean = False    'variabila bNotOK opreste inchiderea formularului cand o verificare nu trece
     Public FormType As Integer          '0 = AddForm; 1 = ModifyForm
     Dim bLoaded As Boolean
 
@@ -110,6 +109,7 @@ Public Class frmAvizeAdd
     End Sub
 
     Private Sub frmAvizeAdd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        LoadData()
         SetZeroTime(DateTimePicker1)
         InitializareForma()
     End Sub
@@ -119,13 +119,7 @@ Public Class frmAvizeAdd
     End Sub
 
     Private Sub frmAvizeAdd_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Button22 has DialogResult.OK: a failed check sets bNotOK, which cancels that one close.
-        If bNotOK = True Then
-            bNotOK = False
-            e.Cancel = True
-        Else
-            Me.Dispose()
-        End If
+        Me.Dispose()
     End Sub
 #End Region
 
@@ -180,7 +174,6 @@ Public Class frmAvizeAdd
             MsgBox("Introduceţi seria avizului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             TextBox1.Focus()
             FlashTextBox(TextBox1)
-            bNotOK = True
             Exit Sub
         End If
         If FormType = 0 Then
@@ -188,7 +181,6 @@ Public Class frmAvizeAdd
                 MsgBox("Numărul şi seria avizului au mai fost folosite în anul " & DateTimePicker1.Value.Year & "!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
                 TextBox1.Focus()
                 FlashNumericUpDown(NumericUpDown1)
-                bNotOK = True
                 Exit Sub
             End If
         Else
@@ -196,7 +188,6 @@ Public Class frmAvizeAdd
                 MsgBox("Numărul şi seria avizului au mai fost folosite în anul " & DateTimePicker1.Value.Year & "!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
                 TextBox1.Focus()
                 FlashNumericUpDown(NumericUpDown1)
-                bNotOK = True
                 Exit Sub
             End If
         End If
@@ -204,34 +195,29 @@ Public Class frmAvizeAdd
             MsgBox("Introduceţi denumirea/numele cumpărătorului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             ComboBox4.Focus()
             FlashComboBox(ComboBox4)
-            bNotOK = True
             Exit Sub
         End If
         If TextBox7.Text = "" Then
             MsgBox("Introduceţi CIF/CNP cumpărătorului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             TextBox7.Focus()
             FlashTextBox(TextBox7)
-            bNotOK = True
             Exit Sub
         End If
         If TextBox8.Text = "" Then
             MsgBox("Introduceţi sediul cumpărătorului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             TextBox8.Focus()
             FlashTextBox(TextBox8)
-            bNotOK = True
             Exit Sub
         End If
         If ComboBox3.Text = "" Then
             MsgBox("Introduceţi judeţul cumpărătorului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             ComboBox3.Focus()
             FlashComboBox(ComboBox3)
-            bNotOK = True
             Exit Sub
         End If
         If DataGridView3.Rows.Count = 0 Then
             MsgBox("Avizul nu conţine niciun produs/serviciu!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             FlashDGV(DataGridView3)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -279,7 +265,8 @@ Public Class frmAvizeAdd
         Next
 
         Me.Cursor = Cursors.Arrow
-        Me.Close()
+        'formularul se inchide cu OK numai dupa salvare (Button22 nu are DialogResult: Mono inchide formularul inaintea Click)
+        Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 #End Region
 

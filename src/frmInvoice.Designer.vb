@@ -805,7 +805,6 @@ Partial Class frmInvoice
         '
         'Button22
         '
-        Me.Button22.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Button22.Location = New System.Drawing.Point(592, 569)
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(75, 23)

@@ -1,7 +1,6 @@
 Imports System.Data.SqlClient
 
 Public Class frmProformaAdd
-    Public bNotOK As Boolean = False    'variabila bNotOK opreste inchiderea formularului cand o verificare nu trece
     Public FormType As Integer          '0 = AddForm; 1 = ModifyForm
     Dim bLoaded As Boolean
 
@@ -113,6 +112,7 @@ Public Class frmProformaAdd
     End Sub
 
     Private Sub frmProformaAdd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        LoadData()
         SetZeroTime(DateTimePicker1)
         SetZeroTime(DateTimePicker4)
         InitializareForma()
@@ -123,13 +123,7 @@ Public Class frmProformaAdd
     End Sub
 
     Private Sub frmProformaAdd_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Button22 has DialogResult.OK: a failed check sets bNotOK, which cancels that one close.
-        If bNotOK = True Then
-            bNotOK = False
-            e.Cancel = True
-        Else
-            Me.Dispose()
-        End If
+        Me.Dispose()
     End Sub
 #End Region
 
@@ -184,14 +178,12 @@ Public Class frmProformaAdd
             If ExistaNrDataProformaDuplicata(NumericUpDown1.Value.ToString, DateTimePicker1.Value.Year.ToString) = True Then
                 MsgBox("Numărul proformei a mai fost folosit în anul " & DateTimePicker1.Value.Year & "!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
                 FlashNumericUpDown(NumericUpDown1)
-                bNotOK = True
                 Exit Sub
             End If
         Else
             If ExistaNrDataIDProformaDuplicata(NumericUpDown1.Value.ToString, DateTimePicker1.Value.Year.ToString, DataID.ToString) = True Then
                 MsgBox("Numărul proformei a mai fost folosit în anul " & DateTimePicker1.Value.Year & "!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
                 FlashNumericUpDown(NumericUpDown1)
-                bNotOK = True
                 Exit Sub
             End If
         End If
@@ -199,41 +191,35 @@ Public Class frmProformaAdd
             MsgBox("Selectaţi moneda!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             ComboBox1.Focus()
             FlashComboBox(ComboBox1)
-            bNotOK = True
             Exit Sub
         End If
         If ComboBox4.Text = "" Then
             MsgBox("Introduceţi denumirea/numele cumpărătorului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             ComboBox4.Focus()
             FlashComboBox(ComboBox4)
-            bNotOK = True
             Exit Sub
         End If
         If TextBox7.Text = "" Then
             MsgBox("Introduceţi CIF/CNP cumpărătorului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             TextBox7.Focus()
             FlashTextBox(TextBox7)
-            bNotOK = True
             Exit Sub
         End If
         If TextBox8.Text = "" Then
             MsgBox("Introduceţi sediul cumpărătorului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             TextBox8.Focus()
             FlashTextBox(TextBox8)
-            bNotOK = True
             Exit Sub
         End If
         If ComboBox3.Text = "" Then
             MsgBox("Introduceţi judeţul cumpărătorului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             ComboBox3.Focus()
             FlashComboBox(ComboBox3)
-            bNotOK = True
             Exit Sub
         End If
         If DataGridView3.Rows.Count = 0 Then
             MsgBox("Proforma nu conţine niciun produs/serviciu!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             FlashDGV(DataGridView3)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -283,7 +269,8 @@ Public Class frmProformaAdd
         Next
 
         Me.Cursor = Cursors.Arrow
-        Me.Close()
+        'formularul se inchide cu OK numai dupa salvare (Button22 nu are DialogResult: Mono inchide formularul inaintea Click)
+        Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 #End Region
 
