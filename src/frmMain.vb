@@ -262,6 +262,28 @@ Public Class frmMain
 #End Region
 
 #Region "Proforme"
+    Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
+        Dim dlgProformaAdd As New frmProformaAdd
+        dlgProformaAdd.FormType = 0
+        dlgProformaAdd.DataID = 0
+        If dlgProformaAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Me.ProformeTableAdapter.Fill(Me.DsProforme.Proforme)
+            General.SelecteazaInregistrareaCurenta(GetLastAddedID("Proforme"), 31, DataGridView2)
+        End If
+    End Sub
+
+    Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton8.Click
+        If ListaGoala(DataGridView2) Then Exit Sub
+        Dim nProformaID As Integer = CInt(DataGridView2.SelectedCells(31).Value)
+        Dim dlgProformaAdd As New frmProformaAdd
+        dlgProformaAdd.FormType = 1
+        dlgProformaAdd.DataID = nProformaID
+        If dlgProformaAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Me.ProformeTableAdapter.Fill(Me.DsProforme.Proforme)
+            General.SelecteazaInregistrareaCurenta(nProformaID, 31, DataGridView2)
+        End If
+    End Sub
+
     Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click
         If ListaGoala(DataGridView2) Then Exit Sub
         Dim sProforma As String = DataGridView2.SelectedCells(0).Value.ToString & "/" & Format(DataGridView2.SelectedCells(1).Value, "dd.MM.yyyy")
