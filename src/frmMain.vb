@@ -386,6 +386,28 @@ Public Class frmMain
 #End Region
 
 #Region "Avize"
+    Private Sub ToolStripButton18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton18.Click
+        Dim dlgAvizeAdd As New frmAvizeAdd
+        dlgAvizeAdd.FormType = 0
+        dlgAvizeAdd.DataID = 0
+        If dlgAvizeAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Me.AvizeTableAdapter.Fill(Me.DsAvize.Avize)
+            General.SelecteazaInregistrareaCurenta(GetLastAddedID("Avize"), 27, DataGridView10)
+        End If
+    End Sub
+
+    Private Sub ToolStripButton19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton19.Click
+        If ListaGoala(DataGridView10) Then Exit Sub
+        Dim nAvizID As Integer = CInt(DataGridView10.SelectedCells(27).Value)
+        Dim dlgAvizeAdd As New frmAvizeAdd
+        dlgAvizeAdd.FormType = 1
+        dlgAvizeAdd.DataID = nAvizID
+        If dlgAvizeAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Me.AvizeTableAdapter.Fill(Me.DsAvize.Avize)
+            General.SelecteazaInregistrareaCurenta(nAvizID, 27, DataGridView10)
+        End If
+    End Sub
+
     Private Sub ToolStripButton20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton20.Click
         If ListaGoala(DataGridView10) Then Exit Sub
         If CInt(DataGridView10.SelectedCells(24).Value) = 1 Then
