@@ -508,6 +508,28 @@ Public Class frmMain
 #End Region
 
 #Region "Invoices"
+    Private Sub ToolStripButton30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton30.Click
+        Dim dlgInvoice As New frmInvoice
+        dlgInvoice.FormType = 0
+        dlgInvoice.DataID = 0
+        If dlgInvoice.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Invoices.LoadData_Invoices()
+            General.SelecteazaInregistrareaCurenta(GetLastAddedID("Invoices"), 0, DataGridView11)
+        End If
+    End Sub
+
+    Private Sub ToolStripButton31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton31.Click
+        If ListaGoala(DataGridView11) Then Exit Sub
+        Dim nInvoiceID As Integer = CInt(DataGridView11.SelectedCells(0).Value)
+        Dim dlgInvoice As New frmInvoice
+        dlgInvoice.FormType = 1
+        dlgInvoice.DataID = nInvoiceID
+        If dlgInvoice.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Invoices.LoadData_Invoices()
+            General.SelecteazaInregistrareaCurenta(nInvoiceID, 0, DataGridView11)
+        End If
+    End Sub
+
     Private Sub ToolStripButton32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton32.Click
         If ListaGoala(DataGridView11) Then Exit Sub
         If MsgBox("Doriţi să anulaţi invoice-ul numărul " & DataGridView11.SelectedCells(2).Value.ToString & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Anulează") = MsgBoxResult.Yes Then
