@@ -40,7 +40,11 @@ Public Class frmAvizeTipA4
             ' The chosen printer settings are copied back so that Print uses the printer picked in
             ' the dialog.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' Mono's preview control leaves its own controller on the document, so printing goes
+            ' through a standard one and the document is handed back to the preview afterwards.
+            PrintDocument1.PrintController = New Printing.StandardPrintController
             PrintDocument1.Print()
+            PrintPreviewControl1.Document = PrintDocument1
         End If
     End Sub
 

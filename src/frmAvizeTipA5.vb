@@ -38,7 +38,11 @@ Public Class frmAvizeTipA5
             ' Settings are copied back only when the user confirms, and a cancelled dialog prints
             ' nothing.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings 'imprimantele disponibile
+            ' Mono's preview control leaves its own controller on the document, so printing goes
+            ' through a standard one and the document is handed back to the preview afterwards.
+            PrintDocument1.PrintController = New Printing.StandardPrintController
             PrintDocument1.Print()
+            PrintPreviewControl1.Document = PrintDocument1
         End If
     End Sub
     Private Sub LătimeaPaginiiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LătimeaPaginiiToolStripMenuItem.Click

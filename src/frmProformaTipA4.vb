@@ -40,7 +40,11 @@ Public Class frmProformaTipA4
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
             ' Print raises PrintPage again, so the printed page is rebuilt from the grid selection
             ' at that moment, not copied from the preview.
+            ' Mono's preview control leaves its own controller on the document, so printing goes
+            ' through a standard one and the document is handed back to the preview afterwards.
+            PrintDocument1.PrintController = New Printing.StandardPrintController
             PrintDocument1.Print()
+            PrintPreviewControl1.Document = PrintDocument1
         End If
     End Sub
 

@@ -50,7 +50,11 @@ Public Class frmProformaTipA7
             ' The settings chosen in the dialog are copied back before printing. Print raises
             ' PrintPage again, so the printout reflects the grid selection at that moment.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' Mono's preview control leaves its own controller on the document, so printing goes
+            ' through a standard one and the document is handed back to the preview afterwards.
+            PrintDocument1.PrintController = New Printing.StandardPrintController
             PrintDocument1.Print()
+            PrintPreviewControl1.Document = PrintDocument1
         End If
 
     End Sub
