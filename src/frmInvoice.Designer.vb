@@ -676,7 +676,7 @@ Partial Class frmInvoice
         Me.GroupBox7.Controls.Add(Me.TextBox20)
         Me.GroupBox7.Location = New System.Drawing.Point(12, 484)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(480, 79)
+        Me.GroupBox7.Size = New System.Drawing.Size(440, 79)
         Me.GroupBox7.TabIndex = 6
         Me.GroupBox7.TabStop = False
         Me.GroupBox7.Text = "Comments:"
@@ -687,7 +687,7 @@ Partial Class frmInvoice
         Me.TextBox20.Multiline = True
         Me.TextBox20.Name = "TextBox20"
         Me.TextBox20.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.TextBox20.Size = New System.Drawing.Size(468, 50)
+        Me.TextBox20.Size = New System.Drawing.Size(428, 50)
         Me.TextBox20.TabIndex = 0
         '
         'GroupBox8
@@ -702,9 +702,9 @@ Partial Class frmInvoice
         Me.GroupBox8.Controls.Add(Me.NumericUpDown3)
         Me.GroupBox8.Controls.Add(Me.Label30)
         Me.GroupBox8.Controls.Add(Me.Label31)
-        Me.GroupBox8.Location = New System.Drawing.Point(498, 484)
+        Me.GroupBox8.Location = New System.Drawing.Point(458, 484)
         Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(250, 79)
+        Me.GroupBox8.Size = New System.Drawing.Size(290, 79)
         Me.GroupBox8.TabIndex = 7
         Me.GroupBox8.TabStop = False
         Me.GroupBox8.Text = "Totals:"
@@ -723,15 +723,15 @@ Partial Class frmInvoice
         Me.Label25.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.Label25.Location = New System.Drawing.Point(66, 13)
         Me.Label25.Name = "Label25"
-        Me.Label25.Size = New System.Drawing.Size(60, 19)
+        Me.Label25.Size = New System.Drawing.Size(70, 19)
         Me.Label25.TabIndex = 1
-        Me.Label25.Text = "0.00"
+        Me.Label25.Text = "0,00"
         Me.Label25.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'Label26
         '
         Me.Label26.AutoSize = True
-        Me.Label26.Location = New System.Drawing.Point(132, 16)
+        Me.Label26.Location = New System.Drawing.Point(142, 16)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(76, 13)
         Me.Label26.TabIndex = 2
@@ -740,10 +740,10 @@ Partial Class frmInvoice
         'NumericUpDown2
         '
         Me.NumericUpDown2.DecimalPlaces = 2
-        Me.NumericUpDown2.Location = New System.Drawing.Point(202, 13)
+        Me.NumericUpDown2.Location = New System.Drawing.Point(222, 13)
         Me.NumericUpDown2.Maximum = New Decimal(New Integer() {100, 0, 0, 0})
         Me.NumericUpDown2.Name = "NumericUpDown2"
-        Me.NumericUpDown2.Size = New System.Drawing.Size(42, 20)
+        Me.NumericUpDown2.Size = New System.Drawing.Size(62, 20)
         Me.NumericUpDown2.TabIndex = 3
         '
         'Label27
@@ -760,27 +760,27 @@ Partial Class frmInvoice
         Me.Label28.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.Label28.Location = New System.Drawing.Point(66, 34)
         Me.Label28.Name = "Label28"
-        Me.Label28.Size = New System.Drawing.Size(60, 19)
+        Me.Label28.Size = New System.Drawing.Size(70, 19)
         Me.Label28.TabIndex = 5
-        Me.Label28.Text = "0.00"
+        Me.Label28.Text = "0,00"
         Me.Label28.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'Label29
         '
         Me.Label29.AutoSize = True
-        Me.Label29.Location = New System.Drawing.Point(132, 37)
+        Me.Label29.Location = New System.Drawing.Point(142, 37)
         Me.Label29.Name = "Label29"
-        Me.Label29.Size = New System.Drawing.Size(37, 13)
+        Me.Label29.Size = New System.Drawing.Size(43, 13)
         Me.Label29.TabIndex = 6
-        Me.Label29.Text = "S & H:"
+        Me.Label29.Text = "S && H:"
         '
         'NumericUpDown3
         '
         Me.NumericUpDown3.DecimalPlaces = 2
-        Me.NumericUpDown3.Location = New System.Drawing.Point(172, 34)
+        Me.NumericUpDown3.Location = New System.Drawing.Point(192, 34)
         Me.NumericUpDown3.Maximum = New Decimal(New Integer() {1000000, 0, 0, 0})
         Me.NumericUpDown3.Name = "NumericUpDown3"
-        Me.NumericUpDown3.Size = New System.Drawing.Size(72, 20)
+        Me.NumericUpDown3.Size = New System.Drawing.Size(92, 20)
         Me.NumericUpDown3.TabIndex = 7
         '
         'Label30
@@ -798,9 +798,9 @@ Partial Class frmInvoice
         Me.Label31.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label31.Location = New System.Drawing.Point(66, 55)
         Me.Label31.Name = "Label31"
-        Me.Label31.Size = New System.Drawing.Size(178, 19)
+        Me.Label31.Size = New System.Drawing.Size(218, 19)
         Me.Label31.TabIndex = 9
-        Me.Label31.Text = "0.00"
+        Me.Label31.Text = "0,00"
         Me.Label31.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'Button22
