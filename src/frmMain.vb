@@ -264,6 +264,28 @@ Public Class frmMain
 #End Region
 
 #Region "Proforme"
+    Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
+        Dim dlgProformaAdd As New frmProformaAdd
+        dlgProformaAdd.FormType = 0
+        dlgProformaAdd.DataID = 0
+        If dlgProformaAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Me.ProformeTableAdapter.Fill(Me.DsProforme.Proforme)
+            General.SelecteazaInregistrareaCurenta(GetLastAddedID("Proforme"), 31, DataGridView2)
+        End If
+    End Sub
+
+    Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton8.Click
+        If ListaGoala(DataGridView2) Then Exit Sub
+        Dim nProformaID As Integer = CInt(DataGridView2.SelectedCells(31).Value)
+        Dim dlgProformaAdd As New frmProformaAdd
+        dlgProformaAdd.FormType = 1
+        dlgProformaAdd.DataID = nProformaID
+        If dlgProformaAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Me.ProformeTableAdapter.Fill(Me.DsProforme.Proforme)
+            General.SelecteazaInregistrareaCurenta(nProformaID, 31, DataGridView2)
+        End If
+    End Sub
+
     Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click
         If ListaGoala(DataGridView2) Then Exit Sub
         Dim sProforma As String = DataGridView2.SelectedCells(0).Value.ToString & "/" & Format(DataGridView2.SelectedCells(1).Value, "dd.MM.yyyy")
@@ -366,6 +388,28 @@ Public Class frmMain
 #End Region
 
 #Region "Avize"
+    Private Sub ToolStripButton18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton18.Click
+        Dim dlgAvizeAdd As New frmAvizeAdd
+        dlgAvizeAdd.FormType = 0
+        dlgAvizeAdd.DataID = 0
+        If dlgAvizeAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Me.AvizeTableAdapter.Fill(Me.DsAvize.Avize)
+            General.SelecteazaInregistrareaCurenta(GetLastAddedID("Avize"), 27, DataGridView10)
+        End If
+    End Sub
+
+    Private Sub ToolStripButton19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton19.Click
+        If ListaGoala(DataGridView10) Then Exit Sub
+        Dim nAvizID As Integer = CInt(DataGridView10.SelectedCells(27).Value)
+        Dim dlgAvizeAdd As New frmAvizeAdd
+        dlgAvizeAdd.FormType = 1
+        dlgAvizeAdd.DataID = nAvizID
+        If dlgAvizeAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Me.AvizeTableAdapter.Fill(Me.DsAvize.Avize)
+            General.SelecteazaInregistrareaCurenta(nAvizID, 27, DataGridView10)
+        End If
+    End Sub
+
     Private Sub ToolStripButton20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton20.Click
         If ListaGoala(DataGridView10) Then Exit Sub
         If CInt(DataGridView10.SelectedCells(24).Value) = 1 Then
@@ -479,6 +523,28 @@ Public Class frmMain
 #End Region
 
 #Region "Invoices"
+    Private Sub ToolStripButton30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton30.Click
+        Dim dlgInvoice As New frmInvoice
+        dlgInvoice.FormType = 0
+        dlgInvoice.DataID = 0
+        If dlgInvoice.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Invoices.LoadData_Invoices()
+            General.SelecteazaInregistrareaCurenta(GetLastAddedID("Invoices"), 0, DataGridView11)
+        End If
+    End Sub
+
+    Private Sub ToolStripButton31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton31.Click
+        If ListaGoala(DataGridView11) Then Exit Sub
+        Dim nInvoiceID As Integer = CInt(DataGridView11.SelectedCells(0).Value)
+        Dim dlgInvoice As New frmInvoice
+        dlgInvoice.FormType = 1
+        dlgInvoice.DataID = nInvoiceID
+        If dlgInvoice.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Invoices.LoadData_Invoices()
+            General.SelecteazaInregistrareaCurenta(nInvoiceID, 0, DataGridView11)
+        End If
+    End Sub
+
     Private Sub ToolStripButton32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton32.Click
         If ListaGoala(DataGridView11) Then Exit Sub
         If MsgBox("Doriţi să anulaţi invoice-ul numărul " & DataGridView11.SelectedCells(2).Value.ToString & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Anulează") = MsgBoxResult.Yes Then
