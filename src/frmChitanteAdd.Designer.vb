@@ -390,7 +390,6 @@ Partial Class frmChitanteAdd
         '
         'Button22
         '
-        Me.Button22.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Button22.Location = New System.Drawing.Point(415, 336)
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(75, 23)

@@ -1,5 +1,4 @@
 Public Class frmChitanteAdd
-    Public bNotOK As Boolean = False    'variabila bNotOK o folosesc ca sa nu mai fie inchis formul de catre functiile de validare
     Public FormType As Integer          '0 = AddForm; 1 = ModifyForm; 2 = FindForm
 #Region "Public property"
     Public Overloads Sub Show(ByVal sDataId As String)
@@ -113,18 +112,11 @@ Public Class frmChitanteAdd
     ''' Dispose runs while the form is closing, so this form instance must not be shown again.
     ''' </summary>
     Private Sub frmChitanteAdd_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Button22 has DialogResult.OK, so the dialog starts closing as soon as its Click handler
-        ' returns. A failed check sets bNotOK, which cancels that one close and is then reset so
-        ' the next close goes through.
-        If bNotOK = True Then
-            bNotOK = False
-            e.Cancel = True
-        Else
-            Me.Dispose()
-            ' Resetting nOperatie stops the next new receipt from being pre-filled with the same
-            ' data.
-            nOperatie = 0
-        End If
+        ' Button22_Click closes the dialog with OK only after a save; a failed check leaves it open.
+        Me.Dispose()
+        ' Resetting nOperatie stops the next new receipt from being pre-filled with the same
+        ' data.
+        nOperatie = 0
     End Sub
 
     Private Sub frmChitanteAdd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -182,51 +174,41 @@ Public Class frmChitanteAdd
             MsgBox("Introduceţi seria chitanţei!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             Me.TextBox1.Focus()
             FlashTextBox(Me.TextBox1)
-            ' This flag is what keeps the dialog open after the message box. Every early Exit Sub
-            ' in the checks below must set it too.
-            bNotOK = True
             Exit Sub
         ElseIf Me.ComboBox1.Text = "" Then
             MsgBox("Selectaţi moneda!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             Me.ComboBox1.Focus()
             FlashComboBox(Me.ComboBox1)
-            bNotOK = True
             Exit Sub
         ElseIf Me.ComboBox4.Text = "" Then
             MsgBox("Introduceţi denumirea/numele cumpărătorului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             Me.ComboBox4.Focus()
             FlashComboBox(Me.ComboBox4)
-            bNotOK = True
             Exit Sub
         ElseIf Me.TextBox8.Text = "" Then
             MsgBox("Introduceţi CIF/CUI/CNP al cumpărătorului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             Me.TextBox8.Focus()
             FlashTextBox(Me.TextBox8)
-            bNotOK = True
             Exit Sub
         ElseIf Me.TextBox2.Text = "" Then
             MsgBox("Introduceţi numărul de ordine la Registrul Comerțului al cumpărătorului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             Me.TextBox2.Focus()
             FlashTextBox(Me.TextBox2)
-            bNotOK = True
             Exit Sub
         ElseIf Me.TextBox10.Text = "" Then
             MsgBox("Introduceţi sediul cumpărătorului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             Me.TextBox10.Focus()
             FlashTextBox(Me.TextBox10)
-            bNotOK = True
             Exit Sub
         ElseIf Me.ComboBox3.Text = "" Then
             MsgBox("Introduceţi judeţul cumpărătorului!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             Me.ComboBox3.Focus()
             FlashComboBox(Me.ComboBox3)
-            bNotOK = True
             Exit Sub
         ElseIf Me.TextBox3.Text = "" Then
             MsgBox("Introduceţi ce reprezintă valoarea încasată!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
             Me.TextBox3.Focus()
             FlashTextBox(Me.TextBox3)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -267,7 +249,6 @@ Public Class frmChitanteAdd
                 MsgBox("Numărul şi seria chitanţei au mai fost folosite în anul " & Me.DateTimePicker1.Value.Year.ToString & "!", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "pelvoDor PRO")
                 Me.TextBox1.Focus()
                 FlashNumericUpDown(Me.NumericUpDown1)
-                bNotOK = True
                 Exit Sub
             End If
 
@@ -306,7 +287,6 @@ Public Class frmChitanteAdd
                 MsgBox("Numărul şi seria chitanţei au mai fost folosite în anul " & Me.DateTimePicker1.Value.Year.ToString & "!", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "pelvoDor PRO")
                 Me.TextBox1.Focus()
                 FlashNumericUpDown(Me.NumericUpDown1)
-                bNotOK = True
                 Exit Sub
             End If
 
@@ -331,7 +311,7 @@ Public Class frmChitanteAdd
             ' nothing is updated.
             Me.ChitanteTableAdapter.Update(DsChitante.Chitante)
         End If
-        Me.Close()
+        Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 #End Region
 #Region "Sql queries"

@@ -200,7 +200,6 @@ Partial Class frmPlataAdd
         '
         'Button22
         '
-        Me.Button22.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Button22.Location = New System.Drawing.Point(284, 148)
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(75, 23)

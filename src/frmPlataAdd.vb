@@ -1,5 +1,4 @@
 Public Class frmPlataAdd
-    Public bNotOK As Boolean = False
     Public FormType As Integer
 
     Public Overloads Sub Show(ByVal sDataId As String)
@@ -48,19 +47,11 @@ Public Class frmPlataAdd
     End Sub
 
     ''' <summary>
-    ''' Button22 has DialogResult OK, so the form tries to close after every click on it. A failed
-    ''' check sets bNotOK, and this handler cancels that one close. The flag is then reset, so the
-    ''' next close (for example Cancel) goes through.
+    ''' Button22_Click closes the form with OK only after a save; a failed check leaves it open.
     ''' </summary>
     Private Sub frmPlataAdd_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' This is reset even when the close is cancelled below.
         nOperatie = 0 'stabileste ca operatie formular curent s-a terminat
-        If bNotOK = True Then 'ramanem pe formular!!!
-            bNotOK = False
-            e.Cancel = True
-        Else 'continuam, datele fiind OK sau validarea renuntata!
-            Dispose()
-        End If
+        Dispose()
     End Sub
 
     Private Sub frmPlataAdd_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -93,7 +84,6 @@ Public Class frmPlataAdd
             MsgBox("Selectați modalitatea de plată!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             ComboBox1.Focus()
             FlashComboBox(ComboBox1)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -101,13 +91,11 @@ Public Class frmPlataAdd
             MsgBox("Introduceţi numărul documentului!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             TextBox1.Focus()
             FlashTextBox(TextBox1)
-            bNotOK = True
             Exit Sub
         End If
 
         If CDbl(NumericUpDown2.Value) = 0 Then
             MsgBox("Valoarea plăţii nu poate fi zero!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
-            bNotOK = True
             Exit Sub
         End If
 
@@ -115,7 +103,6 @@ Public Class frmPlataAdd
             MsgBox("Introduceţi ce reprezintă valoarea plăţii!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             TextBox4.Focus()
             FlashTextBox(TextBox4)
-            bNotOK = True
             Exit Sub
         End If
 
@@ -124,7 +111,6 @@ Public Class frmPlataAdd
             ' not against the currency amount.
             If CDbl(Label26.Text) > CDbl(frmMain.DataGridView7.SelectedCells(16).Value) Then
                 MsgBox("Valoarea plăţii este mai mare decât restul de plată din valoarea facturii (maxim " & frmMain.DataGridView7.SelectedCells(16).Value.ToString & " LEI)!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
-                bNotOK = True
                 Exit Sub
             End If
         Else
@@ -133,7 +119,6 @@ Public Class frmPlataAdd
             ' itself. For example, 1000 - 600 = 400 LEI allowed.
             If CDbl(Label26.Text) > CDbl(frmMain.DataGridView7.SelectedCells(14).Value) - GetTotalPlatit() Then
                 MsgBox("Valoarea plăţii este mai mare decât restul de plată din valoarea facturii (maxim " & (CDbl(frmMain.DataGridView7.SelectedCells(14).Value) - GetTotalPlatit()).ToString & " LEI)!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
-                bNotOK = True
                 Exit Sub
             End If
         End If
@@ -170,6 +155,7 @@ Public Class frmPlataAdd
                 SQL.InsertOperatiune("Modificare plată", "plată", TextBox1.Text & "/" & DateTimePicker1.Text)
             End If
         End If
+        Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
     ''' <summary>
