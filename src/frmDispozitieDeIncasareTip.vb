@@ -49,7 +49,11 @@ Public Class frmDispozitieDeIncasareTip
             ' The settings confirmed in the dialog are assigned to the document before Print, so
             ' the chosen printer and copy count are used.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' Mono's preview control leaves its own controller on the document, so printing goes
+            ' through a standard one and the document is handed back to the preview afterwards.
+            PrintDocument1.PrintController = New Printing.StandardPrintController
             PrintDocument1.Print()
+            PrintPreviewControl1.Document = PrintDocument1
         End If
     End Sub
 

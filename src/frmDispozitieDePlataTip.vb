@@ -50,8 +50,12 @@ Public Class frmDispozitieDePlataTip
                 ' The copies and printer chosen in the dialog must be copied onto the document
                 ' before Print, or the document keeps its own settings.
                 .PrinterSettings = Me.PrintDialog1.PrinterSettings
+                ' Mono's preview control leaves its own controller on the document, so printing goes
+                ' through a standard one and the document is handed back to the preview afterwards.
+                .PrintController = New Printing.StandardPrintController
                 .Print()
             End With
+            Me.PrintPreviewControl1.Document = Me.PrintDocument1
         End If
 
     End Sub

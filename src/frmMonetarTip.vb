@@ -49,7 +49,11 @@ Public Class frmMonetarTip
             ' Print uses the document's own settings, so the printer and copy count chosen here
             ' must end up on PrintDocument1.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' Mono's preview control leaves its own controller on the document, so printing goes
+            ' through a standard one and the document is handed back to the preview afterwards.
+            PrintDocument1.PrintController = New Printing.StandardPrintController
             PrintDocument1.Print()
+            PrintPreviewControl1.Document = PrintDocument1
         End If
 
     End Sub
