@@ -49,6 +49,7 @@ Public Class frmGraficValoareChitanteEmiseAnualValuta
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         ZedGraphControl1.DoPrintPreview()
+        LeagaTiparireGrafic(ZedGraphControl1)
     End Sub
 
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click

@@ -53,6 +53,7 @@ Public Class frmGraficValoareFacturiEmiseTrimestrial
     Private Sub ToolStripButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
 
         ZedGraphControl1.DoPrintPreview()
+        LeagaTiparireGrafic(ZedGraphControl1)
 
     End Sub
 

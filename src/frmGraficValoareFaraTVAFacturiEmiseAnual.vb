@@ -40,6 +40,7 @@ Public Class frmGraficValoareFaraTVAFacturiEmiseAnual
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         Me.ZedGraphControl1.DoPrintPreview()
+        LeagaTiparireGrafic(Me.ZedGraphControl1)
     End Sub
 
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click

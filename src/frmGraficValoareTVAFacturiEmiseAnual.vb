@@ -42,6 +42,7 @@ Public Class frmGraficValoareTVAFacturiEmiseAnual
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         'Print preview
         ZedGraphControl1.DoPrintPreview()
+        LeagaTiparireGrafic(ZedGraphControl1)
     End Sub
 
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
