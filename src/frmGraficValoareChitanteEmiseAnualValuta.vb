@@ -67,7 +67,7 @@ Public Class frmGraficValoareChitanteEmiseAnualValuta
         myPane.CurveList.Clear()
         myPane.GraphObjList.Clear()
 
-        myPane.Title.Text = "Grafic valoare facturi emise anual (" + ToolStripComboBox1.Text + ") - " + ToolStripComboBox2.Text
+        myPane.Title.Text = "Grafic valoare chitanțe emise anual (" + ToolStripComboBox1.Text + ") - " + ToolStripComboBox2.Text
         myPane.XAxis.Title.Text = "Lună"
         myPane.YAxis.Title.Text = "Valoare"
 
