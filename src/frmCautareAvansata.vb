@@ -319,6 +319,11 @@ Public Class frmCautareAvansata
         ' Setting the index from -1 to 0 raises SelectedIndexChanged, so the form opens with the
         ' first type chosen and the filters and grid already reset.
         ToolStripTextBox1.SelectedIndex = 0
+        ' Mono sizes a toolbar text box by its text, so the empty filter boxes keep their designer
+        ' width only as a minimum size.
+        ToolStripTextBox2.TextBox.MinimumSize = New Size(80, 0)
+        ToolStripTextBox3.TextBox.MinimumSize = New Size(85, 0)
+        ToolStripTextBox4.TextBox.MinimumSize = New Size(85, 0)
     End Sub
 #End Region
 
