@@ -24,6 +24,9 @@ Public Class frmSituatieFacturiEmiseCumparatorStatus
         dtpPanaLa.Format = DateTimePickerFormat.Custom
         dtpPanaLa.CustomFormat = "dd.MM.yyyy"
         dtpPanaLa.Width = 90
+        ' Mono draws a picker that overflows the toolbar over its first buttons, so the toolbar
+        ' wraps its items instead.
+        ToolStrip1.LayoutStyle = ToolStripLayoutStyle.Flow
 
         'Populez combobox-ul cu nume de cumparatori
         PopuleazaComboBoxCuTotiCumparatorii(ToolStripComboBox1)

@@ -21,6 +21,9 @@ Public Class frmSituatieFacturiEmisePerCumparator
         dtpPanaLa.Format = DateTimePickerFormat.Custom
         dtpPanaLa.CustomFormat = "dd.MM.yyyy"
         dtpPanaLa.Width = 120
+        ' Mono draws a picker that overflows the toolbar over its first buttons, so the toolbar
+        ' wraps its items instead.
+        ToolStrip1.LayoutStyle = ToolStripLayoutStyle.Flow
 
         PopuleazaComboBoxCuTotiCumparatorii(ToolStripComboBox1)
         ' Setting SelectedIndex fires SelectedIndexChanged, so the first report runs here with the

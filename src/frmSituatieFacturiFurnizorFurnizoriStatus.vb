@@ -23,6 +23,9 @@ Public Class frmSituatieFacturiFurnizorFurnizoriStatus
         dtpPanaLa.Format = DateTimePickerFormat.Custom
         dtpPanaLa.CustomFormat = "dd.MM.yyyy"
         dtpPanaLa.Width = 90
+        ' Mono draws a picker that overflows the toolbar over its first buttons, so the toolbar
+        ' wraps its items instead.
+        ToolStrip1.LayoutStyle = ToolStripLayoutStyle.Flow
         'Umple lista derulanta ToolStripComboBox1 cu toti furnizorii
         PopuleazaComboBoxCuTotiFurnizorii(ToolStripComboBox1)
         ' With no suppliers, nothing is selected and the supplier filter is empty text, so the

@@ -38,6 +38,9 @@ Public Class frmSituatieFacturiFurnizoriPerFurnizor
         dtpPanaLa.Format = DateTimePickerFormat.Custom
         dtpPanaLa.CustomFormat = "dd.MM.yyyy"
         dtpPanaLa.Width = 120 ' seteaza marimea
+        ' Mono draws a picker that overflows the toolbar over its first buttons, so the toolbar
+        ' wraps its items instead.
+        ToolStrip1.LayoutStyle = ToolStripLayoutStyle.Flow
 
         PopuleazaComboBoxCuTotiFurnizorii(ToolStripComboBox1)
 

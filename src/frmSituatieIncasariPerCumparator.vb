@@ -31,6 +31,9 @@ Public Class frmSituatieIncasariPerCumparator
         dtpPanaLa.Format = DateTimePickerFormat.Custom
         dtpPanaLa.CustomFormat = "dd.MM.yyyy"
         dtpPanaLa.Width = 120
+        ' Mono draws a picker that overflows the toolbar over its first buttons, so the toolbar
+        ' wraps its items instead.
+        ToolStrip1.LayoutStyle = ToolStripLayoutStyle.Flow
 
         ' The combo is filled before the first item is selected. Selecting it fires
         ' SelectedIndexChanged, which runs the report with the pickers' default dates before Shown

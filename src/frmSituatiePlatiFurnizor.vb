@@ -37,6 +37,9 @@ Public Class frmSituatiePlatiFurnizor
                 .Width = 120
             End With
         End With
+        ' Mono draws a picker that overflows the toolbar over its first buttons, so the toolbar
+        ' wraps its items instead.
+        ToolStrip1.LayoutStyle = ToolStripLayoutStyle.Flow
 
         Call PopuleazaComboBoxCuTotiFurnizorii(Me.ToolStripComboBox1)
 
