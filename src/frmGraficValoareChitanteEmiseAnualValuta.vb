@@ -49,6 +49,7 @@ Public Class frmGraficValoareChitanteEmiseAnualValuta
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         ZedGraphControl1.DoPrintPreview()
+        LeagaTiparireGrafic(ZedGraphControl1)
     End Sub
 
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
@@ -66,7 +67,7 @@ Public Class frmGraficValoareChitanteEmiseAnualValuta
         myPane.CurveList.Clear()
         myPane.GraphObjList.Clear()
 
-        myPane.Title.Text = "Grafic valoare facturi emise anual (" + ToolStripComboBox1.Text + ") - " + ToolStripComboBox2.Text
+        myPane.Title.Text = "Grafic valoare chitanțe emise anual (" + ToolStripComboBox1.Text + ") - " + ToolStripComboBox2.Text
         myPane.XAxis.Title.Text = "Lună"
         myPane.YAxis.Title.Text = "Valoare"
 
