@@ -36,8 +36,12 @@ Public Class frmCCTip
         If PrintDialog1.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
         'asigneaza PrintDocument optiunile (printer,copii,pagini,etc.) configurate in PrintDialog
         PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+        ' Mono's preview control leaves its own controller on the document, so printing goes
+        ' through a standard one and the document is handed back to the preview afterwards.
+        PrintDocument1.PrintController = New Printing.StandardPrintController
         'tipareste documentul
         PrintDocument1.Print()
+        PrintPreviewControl1.Document = PrintDocument1
     End Sub
     Private Sub LătimeaPaginiiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LătimeaPaginiiToolStripMenuItem.Click
         PrintPreviewControl1.AutoZoom = True

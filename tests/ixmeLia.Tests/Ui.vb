@@ -10,6 +10,13 @@ Public Module Ui
     Private ReadOnly handlers As New List(Of Func(Of Form, Boolean))
     Private WithEvents timer As Timer
 
+    Sub New()
+        'fisierul de setari al utilizatorului (AppSettings) intr-un folder nou, ca testele sa nu schimbe setarile de pe masina
+        Dim sFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "ixmeLia.Tests." & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(sFolder)
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", sFolder)
+    End Sub
+
     'Inregistreaza o actiune pentru urmatoarea fereastra de tipul T care apare; actiunea o inchide sau o lasa deschisa
     Public Sub WhenShown(Of T As Form)(act As Action(Of T))
         handlers.Add(Function(f As Form)
@@ -26,10 +33,10 @@ Public Module Ui
                          Dim owner = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
                          Dim dlg = owner?.GetValue(f)
                          If TypeOf dlg Is FileDialog Then
-                             'ca utilizatorul: numele in caseta dialogului, apoi butonul Open/Save (doar el face ShowDialog = OK)
-                             Dim camp = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg)
+                             'dialogul de fisiere din Mono ia numele din caseta lui si se inchide cu OK doar prin butonul Open/Save
+                             Dim camp = Function(nume As String) GetType(FileDialog).GetField(nume, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg)
                              DirectCast(camp("fileNameComboBox"), ComboBox).Text = fileName
-                             DirectCast(camp("openSaveButton"), Button).PerformClick()
+                             f.BeginInvoke(New Action(AddressOf DirectCast(camp("openSaveButton"), Button).PerformClick))
                              Return True
                          ElseIf TypeOf dlg Is FolderBrowserDialog Then
                              DirectCast(dlg, FolderBrowserDialog).SelectedPath = fileName
