@@ -64,9 +64,11 @@ Public Class frmContracteBeneficiariTip
 
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
-            'sub Mono previzualizarea ii lasa documentului controlerul ei de pagini; tiparirea merge la imprimanta prin cel standard
-            PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
+            ' Mono's preview control leaves its own controller on the document, so printing goes
+            ' through a standard one and the document is handed back to the preview afterwards.
+            PrintDocument1.PrintController = New Printing.StandardPrintController
             PrintDocument1.Print()
+            PrintPreviewControl1.Document = PrintDocument1
         End If
     End Sub
 

@@ -35,9 +35,11 @@ Public Class frmStatTip
 
         If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
-            'sub Mono previzualizarea ii lasa documentului controlerul ei de pagini; tiparirea merge la imprimanta prin cel standard
-            Me.PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
+            ' Mono's preview control leaves its own controller on the document, so printing goes
+            ' through a standard one and the document is handed back to the preview afterwards.
+            Me.PrintDocument1.PrintController = New Printing.StandardPrintController
             Me.PrintDocument1.Print()
+            Me.PrintPreviewControl1.Document = Me.PrintDocument1
         End If
     End Sub
 
