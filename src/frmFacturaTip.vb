@@ -60,6 +60,8 @@ Partial Public Class frmFacturaTip
         If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' The dialog's choices are handed to the document before printing.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            'previzualizarea lasa documentului controlerul ei (sub Mono), care nu trimite nimic la imprimanta
+            PrintDocument1.PrintController = New Printing.StandardPrintController()
             PrintDocument1.Print()
         End If
     End Sub

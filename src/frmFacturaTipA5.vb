@@ -58,6 +58,8 @@ Partial Public Class frmFacturaTipA5
             ' The printer and copy count picked in the dialog are copied back before printing so
             ' that Print uses them.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            'previzualizarea lasa documentului controlerul ei (sub Mono), care nu trimite nimic la imprimanta
+            PrintDocument1.PrintController = New Printing.StandardPrintController()
             PrintDocument1.Print()
         End If
     End Sub

@@ -62,6 +62,8 @@ Partial Public Class frmFacturaTipA7
         ' Nothing is printed unless the user confirms with OK.
         If (PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            'previzualizarea lasa documentului controlerul ei (sub Mono), care nu trimite nimic la imprimanta
+            PrintDocument1.PrintController = New Printing.StandardPrintController()
             PrintDocument1.Print()
         End If
     End Sub

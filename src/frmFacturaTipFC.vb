@@ -99,6 +99,8 @@ Public Class frmFacturaTipFC
             ' FromPage and PrintPage reads ToPage from them.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
             'START PRINTING
+            'previzualizarea lasa documentului controlerul ei (sub Mono), care nu trimite nimic la imprimanta
+            PrintDocument1.PrintController = New Printing.StandardPrintController()
             PrintDocument1.Print()
 
         End If
