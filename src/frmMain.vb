@@ -261,6 +261,56 @@ Public Class frmMain
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
         ExportaPDF(DataGridView3, AddressOf PDF.ExportaPDF_FacturaChitanta)
     End Sub
+
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+        Dim dlgFacturaAdd As New frmFacturaAdd
+        dlgFacturaAdd.FormType = 0
+        dlgFacturaAdd.DataID = 0
+        If dlgFacturaAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Dim nFacturaID As Integer = GetLastAddedID("Facturi")
+            SalveazaProduseFactura(nFacturaID)
+            IncarcaListele()
+            General.SelecteazaInregistrareaCurenta(nFacturaID, 37, DataGridView3)
+        End If
+    End Sub
+
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
+        If ListaGoala(DataGridView3) Then Exit Sub
+        Dim nFacturaID As Integer = CInt(DataGridView3.SelectedCells(37).Value)
+        Dim dlgFacturaAdd As New frmFacturaAdd
+        dlgFacturaAdd.FormType = 1
+        dlgFacturaAdd.DataID = nFacturaID
+        If dlgFacturaAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            'produsele vechi ale facturii se inlocuiesc cu cele din formular
+            SQL.StergeDetaliiTabela("ProduseServiciiFactura", "FacturaID", nFacturaID)
+            SalveazaProduseFactura(nFacturaID)
+            IncarcaListele()
+            General.SelecteazaInregistrareaCurenta(nFacturaID, 37, DataGridView3)
+        End If
+    End Sub
+
+    'frmFacturaAdd da inapoi produsele facturii salvate in arr, cate 7 valori pe linie: denumire, U.M., cantitate, pret unitar, valoare, cota T.V.A., valoare T.V.A.
+    Private Sub SalveazaProduseFactura(ByVal nFacturaID As Integer)
+        Dim s2() As String = CType(arr.ToArray(GetType(String)), String())
+        For i As Integer = 0 To s2.Length - 1 Step 7
+            Import.InsertProduseServiciiFactura(nFacturaID, s2(i), s2(i + 1), CDbl(s2(i + 2)), CDbl(s2(i + 3)), CDbl(s2(i + 4)), s2(i + 5), CDbl(s2(i + 6)))
+        Next
+    End Sub
+
+    Private Sub FacturaA4ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FacturaA4ToolStripMenuItem.Click
+        If ListaGoala(DataGridView3) Then Exit Sub
+        frmFacturaTip.ShowDialog()
+    End Sub
+
+    Private Sub FacturaA5ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FacturaA5ToolStripMenuItem.Click
+        If ListaGoala(DataGridView3) Then Exit Sub
+        frmFacturaTipA5.ShowDialog()
+    End Sub
+
+    Private Sub FacturaA7ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FacturaA7ToolStripMenuItem.Click
+        If ListaGoala(DataGridView3) Then Exit Sub
+        frmFacturaTipA7.ShowDialog()
+    End Sub
 #End Region
 
 #Region "Proforme"
