@@ -171,6 +171,25 @@ Partial Public Class frmFacturaAdd
     End Sub
 
     Private Sub frmFacturaAdd_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        'factura emisa din avizul selectat (nOperatie = 2): arr are cumparatorul, delegatul si AvizID din lista avizelor
+        If nOperatie = 2 Then
+            Dim sAviz() As String = CType(arr.ToArray(GetType(String)), String())
+            ComboBox4.Text = sAviz(0)
+            TextBox6.Text = sAviz(1)
+            TextBox7.Text = sAviz(2)
+            TextBox8.Text = sAviz(3)
+            ComboBox3.Text = sAviz(4)
+            TextBox10.Text = sAviz(5)
+            TextBox11.Text = sAviz(6)
+            ComboBox6.Text = sAviz(7)
+            TextBox13.Text = sAviz(8)
+            TextBox14.Text = sAviz(9)
+            TextBox15.Text = sAviz(10)
+            TextBox16.Text = sAviz(11)
+            TextBox17.Text = sAviz(12)
+            'produsele avizului, cu cota T.V.A. pe care o propune si dialogul de produse
+            PopuleazaListaDetaliiAviz(sAviz(13), If(bPlatitorTVA, "19%", "T.V.A. inclus"))
+        End If
         bLoaded = True
     End Sub
 

@@ -214,6 +214,7 @@ Partial Class frmMain
         Me.AvizA7ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripButton21 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButton22 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton67 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStrip6 = New System.Windows.Forms.ToolStrip()
         Me.ToolStripButton23 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButton24 = New System.Windows.Forms.ToolStripButton()
@@ -2158,7 +2159,7 @@ Partial Class frmMain
         '
         'ToolStrip5
         '
-        Me.ToolStrip5.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton18, Me.ToolStripButton19, Me.ToolStripButton20, Me.ToolStripDropDownButton3, Me.ToolStripButton21, Me.ToolStripButton22})
+        Me.ToolStrip5.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton18, Me.ToolStripButton19, Me.ToolStripButton20, Me.ToolStripDropDownButton3, Me.ToolStripButton21, Me.ToolStripButton22, Me.ToolStripButton67})
         Me.ToolStrip5.Location = New System.Drawing.Point(3, 3)
         Me.ToolStrip5.Name = "ToolStrip5"
         Me.ToolStrip5.Size = New System.Drawing.Size(986, 25)
@@ -2225,6 +2226,13 @@ Partial Class frmMain
         Me.ToolStripButton22.Name = "ToolStripButton22"
         Me.ToolStripButton22.Size = New System.Drawing.Size(105, 22)
         Me.ToolStripButton22.Text = "Trimite e-&mail"
+        '
+        'ToolStripButton67
+        '
+        Me.ToolStripButton67.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButton67.Name = "ToolStripButton67"
+        Me.ToolStripButton67.Size = New System.Drawing.Size(93, 22)
+        Me.ToolStripButton67.Text = "Emite &factură"
         '
         'DataGridView10
         '
@@ -4627,6 +4635,7 @@ Partial Class frmMain
     Friend WithEvents AvizA7ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripButton21 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButton22 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton67 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStrip6 As System.Windows.Forms.ToolStrip
     Friend WithEvents ToolStripButton23 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButton24 As System.Windows.Forms.ToolStripButton

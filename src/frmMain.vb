@@ -444,6 +444,19 @@ Public Class frmMain
     Private Sub ToolStripButton21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton21.Click
         ExportaPDF(DataGridView10, AddressOf PDF.ExportaPDF_Aviz)
     End Sub
+
+    'Emite factura din avizul selectat: frmFacturaAdd (prin butonul Adauga al facturilor) preia cumparatorul, delegatul si produsele avizului
+    Private Sub ToolStripButton67_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton67.Click
+        If ListaGoala(DataGridView10) Then Exit Sub
+        arr.Clear()
+        For i As Integer = 3 To 15  'cumparatorul (3-9) si delegatul cu mijlocul de transport (10-15)
+            arr.Add(DataGridView10.SelectedCells(i).Value.ToString)
+        Next
+        arr.Add(DataGridView10.SelectedCells(27).Value.ToString)  'AvizID
+        nOperatie = 2
+        ToolStripButton1.PerformClick()
+        nOperatie = 0
+    End Sub
 #End Region
 
 #Region "Comenzi client"
