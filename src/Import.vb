@@ -786,6 +786,37 @@ Module Import
     End Sub
 #End Region
 
+#Region "IncaseazaFactura"
+    ''' <summary>
+    ''' Adds a collection of dTotalIncasare LEI to the invoice's Achitat and takes it off its Rest in
+    ''' SituatieFacturi; the status becomes 1 (partially collected) or 2 (collected) when nothing
+    ''' remains.
+    ''' </summary>
+    Public Sub IncaseazaFactura(ByVal nFacturaID As Integer, ByVal dTotalIncasare As Double)
+        Dim sConnString As String = My.Settings.pelvoDorConnectionString
+        Dim MyConnection As SqlClient.SqlConnection
+        Dim MyCommand As New SqlClient.SqlCommand
+        frmMain.Cursor = Cursors.WaitCursor
+        MyConnection = New SqlClient.SqlConnection(sConnString)
+        Try
+            MyConnection.Open()
+            MyCommand.Connection = MyConnection
+            MyCommand.CommandText = "UPDATE SituatieFacturi SET Achitat=Achitat+@Total, Rest=Rest-@Total, Status=CASE WHEN Rest-@Total<=0 THEN 2 ELSE 1 END WHERE FacturaID=@FacturaID"
+            MyCommand.Parameters.Add("@Total", SqlDbType.Decimal).Value = dTotalIncasare
+            MyCommand.Parameters.Add("@FacturaID", SqlDbType.Int).Value = nFacturaID
+            MyCommand.ExecuteNonQuery()
+            frmMain.Cursor = Cursors.Arrow
+        Catch MyException As System.Exception
+            frmMain.Cursor = Cursors.Arrow
+            MsgBox("Eroare (IncaseazaFactura): " & MyException.Source & ": " & MyException.Message, MsgBoxStyle.Exclamation, "Eroare SQL")
+        Finally
+            MyConnection.Close()
+            MyConnection.Dispose()
+            MyCommand.Dispose()
+        End Try
+    End Sub
+#End Region
+
 #Region "InsertProduseCDA"
     ''' <summary>
     ''' Saves one line of the order identified by ComandaID, on its own connection.

@@ -277,6 +277,15 @@ Public Class frmChitanteAdd
                                (CDbl(Me.NumericUpDown2.Value) * CDbl(Me.NumericUpDown5.Value)), 0)
 
             SQL.InsertOperatiune("Adăugare chitanţă", "chitanţă", Me.NumericUpDown1.Value.ToString & "/" & Me.DateTimePicker1.Text & " - " & Me.TextBox1.Text)
+
+            'chitanta emisa din situatia facturilor: incasarea se adauga la factura selectata acolo
+            If nOperatie = 2 Then
+                InsertIncasare(CInt(frmMain.DataGridView5.SelectedCells.Item(11).Value), "Numerar cu chitanţă", Me.NumericUpDown1.Value.ToString, Me.TextBox1.Text, Me.DateTimePicker1.Value.ToString, _
+                               Me.NumericUpDown2.Value, Me.ComboBox1.Text, Me.NumericUpDown5.Value, _
+                               (CDbl(Me.NumericUpDown2.Value) * CDbl(Me.NumericUpDown5.Value)), Me.TextBox3.Text)
+                IncaseazaFactura(CInt(frmMain.DataGridView5.SelectedCells.Item(11).Value), CDbl(Me.NumericUpDown2.Value) * CDbl(Me.NumericUpDown5.Value))
+                SQL.InsertOperatiune("Adăugare încasare", "încasare", Me.NumericUpDown1.Value.ToString & "/" & Me.DateTimePicker1.Text & " - " & Me.TextBox1.Text)
+            End If
         ElseIf FormType = 1 Then    'modificare inregistrare
             'verificare inregistrari duplicat aici
             If ExistaNrSerieDataIDChitantaDuplicata(Me.NumericUpDown1.Value.ToString, Me.TextBox1.Text, Me.DateTimePicker1.Value.Year.ToString, frmMain.DataGridView4.SelectedCells.Item(15).Value.ToString) = True Then

@@ -300,7 +300,8 @@ Public Class frmMain
         dlgChitanteAdd.FormType = 0
         dlgChitanteAdd.DataID = 0
         If dlgChitanteAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Me.ChitanteTableAdapter.Fill(Me.DsChitante.Chitante)
+            'chitanta intra si in registrul de casa, iar cea emisa din situatie si in incasarile facturii
+            IncarcaListele()
             Me.ChitanteBindingSource.MoveLast()
         End If
         nOperatie = 0
@@ -555,7 +556,9 @@ Public Class frmMain
             arr.Add("contravaloarea facturii numărul " & sNumar & "/" & Format(.SelectedCells(2).Value, "dd.MM.yyyy") & " seria " & sSerie)
         End With
         nOperatie = 2
+        Dim nFacturaID As Integer = CInt(DataGridView5.SelectedCells(11).Value)
         AdaugaChitanta()
+        General.SelecteazaInregistrareaCurenta(nFacturaID, 11, DataGridView5)
     End Sub
 
     Private Sub ToolStripButton47_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton47.Click
