@@ -572,8 +572,10 @@ Partial Class frmMain
         Me.ComenziClientBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.DsMonetare = New ixmeLia.dsMonetare()
         Me.MonetareBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.MonetareTableAdapter = New ixmeLia.dsMonetareTableAdapters.MonetareTableAdapter()
         Me.DsFacturiFurnizori = New ixmeLia.dsFacturiFurnizori()
         Me.FacturiFurnizoriBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.FacturiFurnizoriTableAdapter = New ixmeLia.dsFacturiFurnizoriTableAdapters.FacturiFurnizoriTableAdapter()
         Me.DsSituatieFacturi = New ixmeLia.dsSituatieFacturi()
         Me.SituatieFacturiBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.DsIncasari = New ixmeLia.dsIncasari()
@@ -4321,6 +4323,10 @@ Partial Class frmMain
         Me.MonetareBindingSource.DataMember = "Monetare"
         Me.MonetareBindingSource.DataSource = Me.DsMonetare
         '
+        'MonetareTableAdapter
+        '
+        Me.MonetareTableAdapter.ClearBeforeFill = True
+        '
         'DsFacturiFurnizori
         '
         Me.DsFacturiFurnizori.DataSetName = "dsFacturiFurnizori"
@@ -4330,6 +4336,10 @@ Partial Class frmMain
         '
         Me.FacturiFurnizoriBindingSource.DataMember = "FacturiFurnizori"
         Me.FacturiFurnizoriBindingSource.DataSource = Me.DsFacturiFurnizori
+        '
+        'FacturiFurnizoriTableAdapter
+        '
+        Me.FacturiFurnizoriTableAdapter.ClearBeforeFill = True
         '
         'DsSituatieFacturi
         '
@@ -4975,8 +4985,10 @@ Partial Class frmMain
     Friend WithEvents ComenziClientBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents DsMonetare As ixmeLia.dsMonetare
     Friend WithEvents MonetareBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents MonetareTableAdapter As ixmeLia.dsMonetareTableAdapters.MonetareTableAdapter
     Friend WithEvents DsFacturiFurnizori As ixmeLia.dsFacturiFurnizori
     Friend WithEvents FacturiFurnizoriBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents FacturiFurnizoriTableAdapter As ixmeLia.dsFacturiFurnizoriTableAdapters.FacturiFurnizoriTableAdapter
     Friend WithEvents DsSituatieFacturi As ixmeLia.dsSituatieFacturi
     Friend WithEvents SituatieFacturiBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents DsIncasari As ixmeLia.dsIncasari
