@@ -772,6 +772,8 @@ Public Class frmMain
         dlgPlataAdd.DataID = 0
         If dlgPlataAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             RecalculeazaPlatiFactura()
+            'plata in numerar intra in registrul de casa
+            IncarcaRegistruDeCasa()
         End If
     End Sub
 
