@@ -48,6 +48,8 @@ Public Class frmInvoicesReportBillingNameCurrencyTip
             ' then restarts from page 1, because the counters were reset at the end of the preview
             ' run.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
+            PrintDocument1.PrintController = New Printing.StandardPrintController()
             PrintDocument1.Print()
         End If
     End Sub

@@ -48,6 +48,8 @@ Public Class frmInvoicesReportCurrencyTip
             ' Passing the chosen printer settings back makes Print() use the printer picked in the
             ' dialog.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
+            PrintDocument1.PrintController = New Printing.StandardPrintController()
             PrintDocument1.Print()
         End If
     End Sub

@@ -382,6 +382,8 @@ Public Class frmRaportAvizeAnulatePerCumparatorTip
             ' The chosen printer settings are copied back before Print. Print raises the same
             ' PrintPage handler, which starts from the reset counters.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
+            PrintDocument1.PrintController = New Printing.StandardPrintController()
             PrintDocument1.Print()
         End If
     End Sub

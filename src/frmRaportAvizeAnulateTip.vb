@@ -378,6 +378,8 @@ Public Class frmRaportAvizeAnulateTip
             ' The printer, copies and other choices from the dialog are copied into the document
             ' before printing.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
+            PrintDocument1.PrintController = New Printing.StandardPrintController()
             PrintDocument1.Print()
         End If
     End Sub

@@ -375,6 +375,8 @@ Public Class frmRaportAvizeEmisePerCumparatorTip
             ' The settings chosen in the dialog are copied back before Print(), so the chosen
             ' printer and copies apply.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
+            PrintDocument1.PrintController = New Printing.StandardPrintController()
             PrintDocument1.Print()
         End If
         '

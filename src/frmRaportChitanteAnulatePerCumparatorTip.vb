@@ -337,6 +337,8 @@ Public Class frmRaportChitanteAnulatePerCumparatorTip
             ' Set the PrinterSettings object of the PrintDocument to the
             ' PrinterSettings object of the PrintDialog.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
+            PrintDocument1.PrintController = New Printing.StandardPrintController()
             PrintDocument1.Print()
         End If
 

@@ -443,6 +443,8 @@ Public Class frmRaportChitanteAnulateTip
             ' The chosen printer settings are copied onto the document before Print, so they apply
             ' to the run.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
+            PrintDocument1.PrintController = New Printing.StandardPrintController()
             PrintDocument1.Print()
         End If
 

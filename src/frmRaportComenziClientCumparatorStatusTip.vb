@@ -437,6 +437,8 @@ Public Class frmRaportComenziClientCumparatorStatusTip
         If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' Uses the printer and options the user picked in the dialog for this print run.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
+            PrintDocument1.PrintController = New Printing.StandardPrintController()
             PrintDocument1.Print()
         End If
     End Sub

@@ -366,6 +366,8 @@ Public Class frmRaportComenziClientTip
             ' The chosen printer settings are copied back before Print starts a fresh run from
             ' page 0.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
+            PrintDocument1.PrintController = New Printing.StandardPrintController()
             PrintDocument1.Print()
         End If
     End Sub

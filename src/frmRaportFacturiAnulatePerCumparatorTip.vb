@@ -53,6 +53,8 @@ Public Class frmRaportFacturiAnulatePerCumparatorTip
 
         If (Me.PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
+            PrintDocument1.PrintController = New Printing.StandardPrintController()
             PrintDocument1.Print()
 
         End If

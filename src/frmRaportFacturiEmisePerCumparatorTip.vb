@@ -57,6 +57,8 @@ Public Class frmRaportFacturiEmisePerCumparatorTip
             ' The printer chosen in the dialog is copied back before printing, so Print uses that
             ' printer and its settings.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
+            PrintDocument1.PrintController = New Printing.StandardPrintController()
             PrintDocument1.Print()
         End If
     End Sub

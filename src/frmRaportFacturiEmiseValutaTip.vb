@@ -66,6 +66,8 @@ Public Class frmRaportFacturiEmiseValutaTip
             Me.PrintDocument1.PrinterSettings = Me.PrintDialog1.PrinterSettings
             ' Print reruns PrintPage from pageCount 0. That holds because every finished pass
             ' resets the counters.
+            ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
+            Me.PrintDocument1.PrintController = New Printing.StandardPrintController()
             Me.PrintDocument1.Print()
 
         End If

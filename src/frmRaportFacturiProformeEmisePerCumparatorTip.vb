@@ -53,6 +53,8 @@ Public Class frmRaportFacturiProformeEmisePerCumparatorTip
         If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' Copy the chosen printer into the document, so Print uses the dialog's choice.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
+            PrintDocument1.PrintController = New Printing.StandardPrintController()
             PrintDocument1.Print()
         End If
     End Sub

@@ -71,6 +71,8 @@ Public Class frmRaportProformeEmiseTip
             ' The printer chosen in the dialog is copied onto the document before Print, so the
             ' job goes to that printer.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
+            PrintDocument1.PrintController = New Printing.StandardPrintController()
             PrintDocument1.Print()
         End If
 
