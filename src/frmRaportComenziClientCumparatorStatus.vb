@@ -112,7 +112,8 @@ Public Class frmRaportComenziClientCumparatorStatus
             DataGridView1.DataSource = dt
             ' The title is also passed to the HTML and TXT exports, and it changes only when the
             ' query succeeds.
-            Text = "Raport comenzi client / cumpărător / status (" + dtpDeLa.Text + " - " + dtpPanaLa.Text + ")"
+            ' in Mono, Text e gol la un DateTimePicker fara handle (cel ajuns in overflow-ul barei), deci data se formateaza din Value
+            Text = "Raport comenzi client / cumpărător / status (" + dtpDeLa.Value.ToString(dtpDeLa.CustomFormat) + " - " + dtpPanaLa.Value.ToString(dtpPanaLa.CustomFormat) + ")"
             Dim i As Integer
             Dim suma As Double
             ' AllowUserToAddRows is False, so Rows.Count holds only data rows and no empty new

@@ -143,7 +143,8 @@ Public Class frmRaportFacturiEmiseCumparatorValuta
 
             DataGridView1.DataSource = dt
 
-            Me.Text = "Raport facturi emise / cumpărător / valută" & " (" & dtpDeLa.Text & " - " & dtpPanaLa.Text & ")"
+            ' in Mono, Text e gol la un DateTimePicker fara handle (cel ajuns in overflow-ul barei), deci data se formateaza din Value
+            Me.Text = "Raport facturi emise / cumpărător / valută" & " (" & dtpDeLa.Value.ToString(dtpDeLa.CustomFormat) & " - " & dtpPanaLa.Value.ToString(dtpPanaLa.CustomFormat) & ")"
 
             ' With no rows the loop is skipped and the labels show 0.
             For i = 0 To (DataGridView1.Rows.Count - 1)
@@ -157,9 +158,10 @@ Public Class frmRaportFacturiEmiseCumparatorValuta
                 ScadentaLa = ScadentaLa + Math.Round(CDbl(DataGridView1.Rows(i).Cells(9).Value), 2)
             Next
 
-            ToolStripStatusLabel6.Text = DeLa.ToString(sZecimale) & " " & ToolStripComboBox2.Text
-            ToolStripStatusLabel5.Text = PanaLa.ToString(sZecimale) & " " & ToolStripComboBox2.Text
-            ToolStripStatusLabel2.Text = ScadentaLa.ToString(sZecimale) & " " & ToolStripComboBox2.Text
+            ' sumele vin din SELECT inmultite cu EchivalentaLEI, deci sunt in lei, nu in moneda aleasa
+            ToolStripStatusLabel6.Text = DeLa.ToString(sZecimale) & " LEI"
+            ToolStripStatusLabel5.Text = PanaLa.ToString(sZecimale) & " LEI"
+            ToolStripStatusLabel2.Text = ScadentaLa.ToString(sZecimale) & " LEI"
 
             Me.Cursor = Cursors.Arrow
 
