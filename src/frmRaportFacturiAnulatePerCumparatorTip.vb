@@ -213,9 +213,9 @@ Public Class frmRaportFacturiAnulatePerCumparatorTip
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rectf))
         rectf = New RectangleF(x + 275, y + 5, 525, 80)
 
-        ' Mid is 1-based, so the report screen's caption is used from the 34th character on. A
+        ' Mid is 1-based, so the report screen's caption is used from the 37th character on. A
         ' shorter caption yields an empty line.
-        e.Graphics.DrawString("Raport facturi anulate / cumpărător" + vbNewLine + Mid(frmRaportFacturiAnulatePerCumparator.Text, 34, frmRaportFacturiAnulatePerCumparator.Text.Length) + vbNewLine + frmRaportFacturiAnulatePerCumparator.ToolStripComboBox1.Text, font16bold, Brushes.Black, rectf, format)
+        e.Graphics.DrawString("Raport facturi anulate / cumpărător" + vbNewLine + Mid(frmRaportFacturiAnulatePerCumparator.Text, 37, frmRaportFacturiAnulatePerCumparator.Text.Length) + vbNewLine + frmRaportFacturiAnulatePerCumparator.ToolStripComboBox1.Text, font16bold, Brushes.Black, rectf, format)
 
         rectf = New RectangleF(x + 800, y, 200, 85)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rectf))

@@ -175,9 +175,9 @@ Public Class frmRaportFacturiProformeEmisePerCumparatorTip
         e.Graphics.FillRectangle(Brushes.LightGray, Rectangle.Truncate(rect1))
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect1))
         rect1 = New RectangleF(a + 275, y + 5, 525, 80)
-        ' The second title line is the caller's window title from its 34th character onward. The
+        ' The second title line is the caller's window title from its 44th character onward. The
         ' third line is the text of its combo box.
-        e.Graphics.DrawString("Raport proforme emise / cumpărător" & Chr(13) & Chr(10) & Mid(frmRaportFacturiProformeEmisePerCumparator.Text, 34, frmRaportFacturiProformeEmisePerCumparator.Text.Length()) & Chr(13) & Chr(10) & frmRaportFacturiProformeEmisePerCumparator.ToolStripComboBox1.Text, font1, Brushes.Black, rect1, sf1)
+        e.Graphics.DrawString("Raport proforme emise / cumpărător" & Chr(13) & Chr(10) & Mid(frmRaportFacturiProformeEmisePerCumparator.Text, 44, frmRaportFacturiProformeEmisePerCumparator.Text.Length()) & Chr(13) & Chr(10) & frmRaportFacturiProformeEmisePerCumparator.ToolStripComboBox1.Text, font1, Brushes.Black, rect1, sf1)
 
         rect1 = New RectangleF(a + 800, y, 200, 85)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect1))
