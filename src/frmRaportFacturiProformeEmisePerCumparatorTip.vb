@@ -53,6 +53,8 @@ Public Class frmRaportFacturiProformeEmisePerCumparatorTip
         If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' Copy the chosen printer into the document, so Print uses the dialog's choice.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
+            PrintDocument1.PrintController = New Printing.StandardPrintController()
             PrintDocument1.Print()
         End If
     End Sub
@@ -173,9 +175,9 @@ Public Class frmRaportFacturiProformeEmisePerCumparatorTip
         e.Graphics.FillRectangle(Brushes.LightGray, Rectangle.Truncate(rect1))
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect1))
         rect1 = New RectangleF(a + 275, y + 5, 525, 80)
-        ' The second title line is the caller's window title from its 34th character onward. The
+        ' The second title line is the caller's window title from its 44th character onward. The
         ' third line is the text of its combo box.
-        e.Graphics.DrawString("Raport proforme emise / cumpărător" & Chr(13) & Chr(10) & Mid(frmRaportFacturiProformeEmisePerCumparator.Text, 34, frmRaportFacturiProformeEmisePerCumparator.Text.Length()) & Chr(13) & Chr(10) & frmRaportFacturiProformeEmisePerCumparator.ToolStripComboBox1.Text, font1, Brushes.Black, rect1, sf1)
+        e.Graphics.DrawString("Raport proforme emise / cumpărător" & Chr(13) & Chr(10) & Mid(frmRaportFacturiProformeEmisePerCumparator.Text, 44, frmRaportFacturiProformeEmisePerCumparator.Text.Length()) & Chr(13) & Chr(10) & frmRaportFacturiProformeEmisePerCumparator.ToolStripComboBox1.Text, font1, Brushes.Black, rect1, sf1)
 
         rect1 = New RectangleF(a + 800, y, 200, 85)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect1))
