@@ -24,8 +24,8 @@ Public Class frmSituatieFacturiEmiseCumparatorStatus
         dtpPanaLa.Format = DateTimePickerFormat.Custom
         dtpPanaLa.CustomFormat = "dd.MM.yyyy"
         dtpPanaLa.Width = 90
-        ' Mono draws a picker that overflows the toolbar over its first buttons, so the toolbar
-        ' wraps its items instead.
+        ' Mono draws a picker that overflows the toolbar over its first buttons; laid out as a
+        ' flow, the toolbar keeps it in its overflow menu instead.
         ToolStrip1.LayoutStyle = ToolStripLayoutStyle.Flow
 
         'Populez combobox-ul cu nume de cumparatori
@@ -141,7 +141,9 @@ Public Class frmSituatieFacturiEmiseCumparatorStatus
             DataGridView1.DataSource = dt
 
             'Modific titlul formularului
-            Me.Text = "Situație facturi emise / cumpărător / status (" & dtpDeLa.Text & " - " & dtpPanaLa.Text & ")"
+            ' Under Mono a picker left in the toolbar's overflow has no handle and so no Text; its
+            ' date is formatted from its Value.
+            Me.Text = "Situație facturi emise / cumpărător / status (" & dtpDeLa.Text & " - " & dtpPanaLa.Value.ToString(dtpPanaLa.CustomFormat) & ")"
 
             'Calculez totalurile pentru fiecare coloana
             For i = 0 To Me.DataGridView1.Rows.Count - 1

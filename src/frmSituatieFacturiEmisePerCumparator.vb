@@ -21,8 +21,8 @@ Public Class frmSituatieFacturiEmisePerCumparator
         dtpPanaLa.Format = DateTimePickerFormat.Custom
         dtpPanaLa.CustomFormat = "dd.MM.yyyy"
         dtpPanaLa.Width = 120
-        ' Mono draws a picker that overflows the toolbar over its first buttons, so the toolbar
-        ' wraps its items instead.
+        ' Mono draws a picker that overflows the toolbar over its first buttons; laid out as a
+        ' flow, the toolbar keeps it in its overflow menu instead.
         ToolStrip1.LayoutStyle = ToolStripLayoutStyle.Flow
 
         PopuleazaComboBoxCuTotiCumparatorii(ToolStripComboBox1)
@@ -127,7 +127,9 @@ Public Class frmSituatieFacturiEmisePerCumparator
             DataGridView1.DataSource = myTable
             ' The title carries the date range because the HTML and TXT exports use Me.Text as
             ' their heading.
-            Me.Text = "Situație facturi emise / cumpărător (" & dtpDeLa.Text & " - " & dtpPanaLa.Text & ")"
+            ' Under Mono a picker left in the toolbar's overflow has no handle and so no Text; its
+            ' date is formatted from its Value.
+            Me.Text = "Situație facturi emise / cumpărător (" & dtpDeLa.Text & " - " & dtpPanaLa.Value.ToString(dtpPanaLa.CustomFormat) & ")"
 
             ' Cells 7, 8 and 9 are taken by position and must match the SELECT order of Valoare,
             ' Achitat and Rest. Because user row adding is off, Rows.Count holds only data rows. A

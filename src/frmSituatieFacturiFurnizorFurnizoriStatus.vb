@@ -23,8 +23,8 @@ Public Class frmSituatieFacturiFurnizorFurnizoriStatus
         dtpPanaLa.Format = DateTimePickerFormat.Custom
         dtpPanaLa.CustomFormat = "dd.MM.yyyy"
         dtpPanaLa.Width = 90
-        ' Mono draws a picker that overflows the toolbar over its first buttons, so the toolbar
-        ' wraps its items instead.
+        ' Mono draws a picker that overflows the toolbar over its first buttons; laid out as a
+        ' flow, the toolbar keeps it in its overflow menu instead.
         ToolStrip1.LayoutStyle = ToolStripLayoutStyle.Flow
         'Umple lista derulanta ToolStripComboBox1 cu toti furnizorii
         PopuleazaComboBoxCuTotiFurnizorii(ToolStripComboBox1)
@@ -146,7 +146,9 @@ Public Class frmSituatieFacturiFurnizorFurnizoriStatus
             Dim i As Integer
             ' The title carries the period and is passed as the heading to the HTML and TXT
             ' exports.
-            Me.Text = "Situație facturi furnizori / furnizor / status (" & dtpDeLa.Text & " - " & dtpPanaLa.Text & ")"
+            ' Under Mono a picker left in the toolbar's overflow has no handle and so no Text; its
+            ' date is formatted from its Value.
+            Me.Text = "Situație facturi furnizori / furnizor / status (" & dtpDeLa.Text & " - " & dtpPanaLa.Value.ToString(dtpPanaLa.CustomFormat) & ")"
             ' Cells 12, 13 and 14 are "Valoare (LEI)", "Achitat (LEI)" and "Rest de plată (LEI)",
             ' by their position in the SELECT list. Adding or reordering columns there shifts
             ' these totals.

@@ -38,8 +38,8 @@ Public Class frmSituatieFacturiFurnizoriPerFurnizor
         dtpPanaLa.Format = DateTimePickerFormat.Custom
         dtpPanaLa.CustomFormat = "dd.MM.yyyy"
         dtpPanaLa.Width = 120 ' seteaza marimea
-        ' Mono draws a picker that overflows the toolbar over its first buttons, so the toolbar
-        ' wraps its items instead.
+        ' Mono draws a picker that overflows the toolbar over its first buttons; laid out as a
+        ' flow, the toolbar keeps it in its overflow menu instead.
         ToolStrip1.LayoutStyle = ToolStripLayoutStyle.Flow
 
         PopuleazaComboBoxCuTotiFurnizorii(ToolStripComboBox1)
@@ -156,7 +156,9 @@ Public Class frmSituatieFacturiFurnizoriPerFurnizor
             myCommand.Fill(nwDataS)
             DataGridView1.DataSource = nwDataS
             'Setarea numelui titlului raportului, pentru a fi afisat in fereastra raportului
-            Text = "Situație facturi furnizori / furnizor (" & dtpDeLa.Text & " - " & dtpPanaLa.Text & ")"
+            ' Under Mono a picker left in the toolbar's overflow has no handle and so no Text; its
+            ' date is formatted from its Value.
+            Text = "Situație facturi furnizori / furnizor (" & dtpDeLa.Text & " - " & dtpPanaLa.Value.ToString(dtpPanaLa.CustomFormat) & ")"
             'Urmeaza executia raportului
             Dim nTotalValoare As Double = 0
             Dim nTotalAchitat As Double = 0

@@ -31,8 +31,8 @@ Public Class frmSituatieIncasariPerCumparator
         dtpPanaLa.Format = DateTimePickerFormat.Custom
         dtpPanaLa.CustomFormat = "dd.MM.yyyy"
         dtpPanaLa.Width = 120
-        ' Mono draws a picker that overflows the toolbar over its first buttons, so the toolbar
-        ' wraps its items instead.
+        ' Mono draws a picker that overflows the toolbar over its first buttons; laid out as a
+        ' flow, the toolbar keeps it in its overflow menu instead.
         ToolStrip1.LayoutStyle = ToolStripLayoutStyle.Flow
 
         ' The combo is filled before the first item is selected. Selecting it fires
@@ -138,7 +138,9 @@ Public Class frmSituatieIncasariPerCumparator
             Me.DataGridView1.DataSource = dt
 
             'seteaza titlu formular
-            Me.Text = "Situație încasări / cumpărător (" & dtpDeLa.Text & " - " & dtpPanaLa.Text & ")"
+            ' Under Mono a picker left in the toolbar's overflow has no handle and so no Text; its
+            ' date is formatted from its Value.
+            Me.Text = "Situație încasări / cumpărător (" & dtpDeLa.Text & " - " & dtpPanaLa.Value.ToString(dtpPanaLa.CustomFormat) & ")"
 
             ' calculeaza totalul
             Dim ValoareFacturi As Double = Nothing

@@ -37,8 +37,8 @@ Public Class frmSituatiePlatiFurnizor
                 .Width = 120
             End With
         End With
-        ' Mono draws a picker that overflows the toolbar over its first buttons, so the toolbar
-        ' wraps its items instead.
+        ' Mono draws a picker that overflows the toolbar over its first buttons; laid out as a
+        ' flow, the toolbar keeps it in its overflow menu instead.
         ToolStrip1.LayoutStyle = ToolStripLayoutStyle.Flow
 
         Call PopuleazaComboBoxCuTotiFurnizorii(Me.ToolStripComboBox1)
@@ -157,7 +157,9 @@ Public Class frmSituatiePlatiFurnizor
 
             ' The title carries the date range and is also passed to the HTML and text exports as
             ' the heading.
-            Me.Text = "Situație plăți / furnizor (" & dtpDeLa.Text & " - " & dtpPanaLa.Text & ")"
+            ' Under Mono a picker left in the toolbar's overflow has no handle and so no Text; its
+            ' date is formatted from its Value.
+            Me.Text = "Situație plăți / furnizor (" & dtpDeLa.Text & " - " & dtpPanaLa.Value.ToString(dtpPanaLa.CustomFormat) & ")"
 
             Dim nContorR As Integer
             Dim nTotalValoare As Double
