@@ -1,0 +1,225 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+Imports ixmeLia.My
+
+'Situatiile, graficele si cautarea avansata deschise din meniurile ferestrei principale, pe documentele din 2019 (SituatiiDate):
+'filtrele si perioada se aleg ca de utilizator, apoi se citesc grila si totalurile, valorile graficului, rezultatele cautarii
+<Collection("Database")>
+Public Class SituatiiTests
+    Implements IDisposable
+
+    Private ReadOnly db As DatabaseFixture
+    'setarile pe care fereastra de autentificare le salveaza; se refac dupa fiecare test
+    Private ReadOnly chei() As String = {"SalveazaParola", "Server", "BazaDeDate", "Utilizator", "Parola", "StringConnectare"}
+    Private ReadOnly setari As New Dictionary(Of String, String)
+
+    Public Sub New(fixture As DatabaseFixture)
+        db = fixture
+        Dim config As New AppSettings(AppSettings.Config.PrivateFile)
+        For Each k In chei
+            setari(k) = config.GetSetting(k)
+        Next
+        Ui.Reset()
+        SituatiiDate.Umple()
+        Using conn As New SqlClient.SqlConnection(db.ConnectionString), cmd As New SqlClient.SqlCommand("SELECT COUNT(*) FROM Utilizatori WHERE Utilizator='Situatii'", conn)
+            conn.Open()
+            If CInt(cmd.ExecuteScalar()) = 0 Then
+                cmd.CommandText = "INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES ('Situatii', @p, N'Administrator', 0)"
+                cmd.Parameters.AddWithValue("@p", RC4.Encrypt("parola1", "RC4_KEY_PLACEHOLDER"))
+                cmd.ExecuteNonQuery()
+            End If
+        End Using
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Dim config As New AppSettings(AppSettings.Config.PrivateFile)
+        For Each k In chei
+            config.SaveSetting(k, setari(k))
+        Next
+    End Sub
+
+    'Autentificare, apoi forma cu numele dat se deschide din elementul de meniu al ferestrei principale; actiunea ruleaza cand
+    'forma apare, apoi forma se inchide
+    Private Sub Deschide(sMeniu As String, sForma As String, act As Action(Of Form))
+        Ui.Reset()
+        Dim login As frmLogin = MyProject.Forms.frmLogin
+        login.Show()
+        Application.DoEvents()
+        login.ComboBox4.Text = db.Server
+        login.ComboBox3.Text = "pelvoDor"
+        login.TextBox1.Text = "Situatii"
+        login.TextBox2.Text = "parola1"
+        login.Button1.PerformClick()
+        For i = 1 To 20
+            Application.DoEvents()
+        Next
+        Dim main = MyProject.Forms.frmMain
+        Dim eroare As ExceptionDispatchInfo = Nothing
+        Dim inchide As Action(Of Form) = Sub(f)
+                                             Try
+                                                 act(f)
+                                             Catch ex As Exception
+                                                 eroare = ExceptionDispatchInfo.Capture(ex)
+                                             End Try
+                                             f.Close()
+                                         End Sub
+        Try
+            Dim tip = GetType(frmMain).Assembly.GetType("ixmeLia." & sForma, True)
+            GetType(SituatiiTests).GetMethod("CandApare", BindingFlags.NonPublic Or BindingFlags.Static).MakeGenericMethod(tip).Invoke(Nothing, {inchide})
+            Dim meniu = GetType(frmMain).GetProperty(sMeniu, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
+            CType(meniu.GetValue(main), ToolStripMenuItem).PerformClick()
+        Finally
+            main.Close()
+        End Try
+        If eroare IsNot Nothing Then eroare.Throw()
+    End Sub
+
+    Private Shared Sub CandApare(Of T As Form)(act As Action(Of Form))
+        Ui.WhenShown(Of T)(Sub(f) act(f))
+    End Sub
+
+    Private Shared Function Control(Of T As Control)(f As Form, sNume As String) As T
+        Return CType(f.Controls.Find(sNume, True)(0), T)
+    End Function
+
+    Private Shared Function Element(Of T As ToolStripItem)(f As Form, sNume As String) As T
+        Return Control(Of ToolStrip)(f, "ToolStrip1").Items.OfType(Of T)().Single(Function(i) i.Name = sNume)
+    End Function
+
+    'Perioada din cele doua campuri de data puse de forma in bara ei de unelte
+    Private Shared Sub Perioada(f As Form, deLa As Date, panaLa As Date)
+        Dim pickers = Control(Of ToolStrip)(f, "ToolStrip1").Items.OfType(Of ToolStripControlHost)().Select(Function(h) h.Control).OfType(Of DateTimePicker)().ToList()
+        pickers(0).Value = deLa
+        pickers(1).Value = panaLa
+    End Sub
+
+    <Theory>
+    <InlineData("SituatieFacturiEmisePePerioadaToolStripMenuItem", "frmSituatieFacturiEmise", "", "", "1 2 3 5", "2.998,80 LEI / 1.178,30 LEI")>
+    <InlineData("SituatieFacturiEmisePeStatusToolStripMenuItem", "frmSituatieFacturiEmisePerStatus", "Parțial încasate", "", "2", "1.130,50 LEI / 500,00 LEI")>
+    <InlineData("SituatieFacturiEmisePerCumparatorToolStripMenuItem", "frmSituatieFacturiEmisePerCumparator", "Beta SRL", "", "2 5", "1.689,80 LEI / 1.059,30 LEI")>
+    <InlineData("SituatieFacturiEmisePerCumparatorSiStatusToolStripMenuItem", "frmSituatieFacturiEmiseCumparatorStatus", "Alfa SRL", "Neîncasate", "3", "1.190,00 LEI / 0,00 LEI")>
+    <InlineData("SituatieIncasariPePerioadaToolStripMenuItem", "frmSituatieIncasari", "", "", "1 2 5", "1.808,80 LEI / 1.178,30 LEI")>
+    <InlineData("SituatieIncasariPerCumparatorToolStripMenuItem", "frmSituatieIncasariPerCumparator", "Beta SRL", "", "2 5", "1.689,80 LEI / 1.059,30 LEI")>
+    <InlineData("SituatiePlatiPePerioadaToolStripMenuItem", "frmSituatiePlati", "", "", "11 12", "975,00 LEI / 700,00 LEI")>
+    <InlineData("SituatiePlatiPerFurnizorToolStripMenuItem", "frmSituatiePlatiFurnizor", "Sigma SRL", "", "12", "475,00 LEI / 200,00 LEI")>
+    <InlineData("SituatieFacturiFurnizoriPePerioadaToolStripMenuItem", "frmSituatieFacturiFurnizori", "", "", "11 12 13", "1.275,00 LEI / 700,00 LEI")>
+    <InlineData("SituatieFacturiFurnizoriPerFurnizorToolStripMenuItem", "frmSituatieFacturiFurnizoriPerFurnizor", "Omega SA", "", "11 13", "800,00 LEI / 500,00 LEI")>
+    <InlineData("SituatieFacturiFurnizoriPeStatusToolStripMenuItem", "frmSituatieFacturiFurnizoriStatus", "Neachitate", "", "13", "300,00 LEI / 0,00 LEI")>
+    <InlineData("SituatieFacturiFurnizoriPerFurnizorSiStatusToolStripMenuItem", "frmSituatieFacturiFurnizorFurnizoriStatus", "Sigma SRL", "Parțial achitate", "12", "475,00 LEI / 200,00 LEI")>
+    Public Sub StatementListsThePeriodsDocumentsWithTheirTotals(sMeniu As String, sForma As String, sFiltru1 As String, sFiltru2 As String,
+                                                                 sNumere As String, sTotaluri As String)
+        Dim numere As String = Nothing, totaluri As String = Nothing, sTitlu As String = Nothing
+        Deschide(sMeniu, sForma, Sub(f)
+                                     If sFiltru1 <> "" Then Element(Of ToolStripComboBox)(f, "ToolStripComboBox1").SelectedItem = sFiltru1
+                                     If sFiltru2 <> "" Then Element(Of ToolStripComboBox)(f, "ToolStripComboBox2").SelectedItem = sFiltru2
+                                     Perioada(f, #1/1/2019#, #12/31/2019#)
+                                     numere = String.Join(" ", Control(Of DataGridView)(f, "DataGridView1").Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).OrderBy(Function(n) CInt(n)))
+                                     Dim etichete = Control(Of StatusStrip)(f, "StatusStrip1").Items
+                                     totaluri = etichete("ToolStripStatusLabel6").Text & " / " & etichete("ToolStripStatusLabel5").Text
+                                     sTitlu = f.Text
+                                 End Sub)
+        Assert.EndsWith("(01.01.2019 - 31.12.2019)", sTitlu)
+        Assert.Equal(sNumere, numere)
+        Assert.Equal(sTotaluri, totaluri)
+        Assert.Empty(Ui.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub StatementOfAnEmptyPeriodIsEmptyAndItsExportHasNoRows()
+        Dim sFisier = Path.Combine(Path.GetTempPath(), "ixmeLia-" & Guid.NewGuid().ToString("N") & ".txt")
+        Dim randuri As Integer = -1, sTotal As String = Nothing
+        Try
+            Deschide("SituatieFacturiEmisePePerioadaToolStripMenuItem", "frmSituatieFacturiEmise",
+                     Sub(f)
+                         Perioada(f, #8/1/2019#, #8/31/2019#)
+                         randuri = Control(Of DataGridView)(f, "DataGridView1").Rows.Count
+                         sTotal = Control(Of StatusStrip)(f, "StatusStrip1").Items("ToolStripStatusLabel6").Text
+                         Ui.WhenFileDialog(sFisier)
+                         Element(Of ToolStripButton)(f, "ToolStripButton1").PerformClick()
+                     End Sub)
+            Assert.Equal(0, randuri)
+            Assert.Equal("0,00 LEI", sTotal)
+            Dim s = File.ReadAllText(sFisier)
+            Assert.StartsWith("Situație facturi emise (01.08.2019 - 31.08.2019)", s)
+            Assert.DoesNotContain("Număr factură:", s)
+        Finally
+            File.Delete(sFisier)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub StatementExportsItsGridToTheChosenFormat()
+        Dim sFisier = Path.Combine(Path.GetTempPath(), "ixmeLia-" & Guid.NewGuid().ToString("N"))
+        Try
+            Deschide("SituatieFacturiEmisePerCumparatorToolStripMenuItem", "frmSituatieFacturiEmisePerCumparator",
+                     Sub(f)
+                         Element(Of ToolStripComboBox)(f, "ToolStripComboBox1").SelectedItem = "Beta SRL"
+                         Perioada(f, #1/1/2019#, #12/31/2019#)
+                         For Each sExt In {".txt", ".html", ".xml"}
+                             Ui.WhenFileDialog(sFisier & sExt)
+                             Element(Of ToolStripButton)(f, "ToolStripButton1").PerformClick()
+                         Next
+                     End Sub)
+            Dim txt = File.ReadAllText(sFisier & ".txt")
+            Assert.Contains("Număr factură:5" & Environment.NewLine & "Dată factură:05.07.2019", txt)
+            Assert.Contains("Rest de încasat:630,50", txt)
+            Assert.Contains("<td>Beta SRL</td>", File.ReadAllText(sFisier & ".html"))
+            Assert.Contains("<Data ss:Type=""String"">1130,50</Data>", File.ReadAllText(sFisier & ".xml"))
+            Assert.Empty(Ui.Messages)
+        Finally
+            For Each sExt In {".txt", ".html", ".xml"}
+                File.Delete(sFisier & sExt)
+            Next
+        End Try
+    End Sub
+
+    <Theory>
+    <InlineData("GraficFacturiEmiseAnualToolStripMenuItem", "frmGraficValoareFacturiEmiseAnual", "", "119;1130,5;0;1190;0;0;559,3;0;0;0;0;0")>
+    <InlineData("GraficFacturiEmiseAnualValutaToolStripMenuItem", "frmGraficValoareFacturiEmiseAnualValuta", "EUR", "0;238;0;0;0;0;119;0;0;0;0;0")>
+    <InlineData("GraficFacturiEmiseSemestrialToolStripMenuItem", "frmGraficValoareFacturiEmiseSemestrial", "", "2439,5;559,3;0")>
+    <InlineData("GraficFacturiEmiseCuaternarToolStripMenuItem", "frmGraficValoareFacturiEmiseCuaternar", "", "2439,5;559,3;0")>
+    <InlineData("GraficFacturiEmiseTrimestrialToolStripMenuItem", "frmGraficValoareFacturiEmiseTrimestrial", "", "1249,5;1190;559,3;0")>
+    <InlineData("GraficFacturiEmiseBimestrialToolStripMenuItem", "frmGraficValoareFacturiEmiseBimestrial", "", "1249,5;1190;0;559,3;0;0")>
+    <InlineData("GraficFaraTVAFacturiEmiseAnualToolStripMenuItem", "frmGraficValoareFaraTVAFacturiEmiseAnual", "", "100;950;0;1000;0;0;470;0;0;0;0;0")>
+    <InlineData("GraficTVAFacturiEmiseAnualToolStripMenuItem", "frmGraficValoareTVAFacturiEmiseAnual", "", "19;180,5;0;190;0;0;89,3;0;0;0;0;0;0")>
+    <InlineData("GraficChitanteEmiseAnualToolStripMenuItem", "frmGraficValoareChitanteEmiseAnual", "", "119;0;476;0;0;0;0;0;0;0;0;0;0")>
+    <InlineData("GraficChitanteEmiseAnualValutaToolStripMenuItem", "frmGraficValoareChitanteEmiseAnualValuta", "EUR", "0;0;100;0;0;0;0;0;0;0;0;0;0")>
+    Public Sub ChartDrawsTheYearsValuesWithoutTheCancelledDocuments(sMeniu As String, sForma As String, sValuta As String, sValori As String)
+        Dim valori As String = Nothing, sTitlu As String = Nothing
+        Deschide(sMeniu, sForma, Sub(f)
+                                     If sValuta <> "" Then Element(Of ToolStripComboBox)(f, "ToolStripComboBox1").SelectedItem = sValuta
+                                     Element(Of ToolStripComboBox)(f, "ToolStripComboBox2").SelectedItem = CStr(SituatiiDate.An)
+                                     Dim pane = Control(Of ZedGraph.ZedGraphControl)(f, "ZedGraphControl1").GraphPane
+                                     Dim puncte = pane.CurveList(0).Points
+                                     valori = String.Join(";", Enumerable.Range(0, puncte.Count).Select(Function(i) CStr(puncte(i).Y)))
+                                     sTitlu = pane.Title.Text
+                                 End Sub)
+        Assert.Equal(sValori, valori)
+        Assert.EndsWith(If(sValuta = "", "", "(" & sValuta & ") ") & "- 2019", sTitlu)
+        Assert.Equal(sForma.Contains("Chitante"), sTitlu.Contains("chitanțe"))
+        Assert.Empty(Ui.Messages)
+    End Sub
+
+    <Theory>
+    <InlineData("Factură", 1, "1 3 4")>
+    <InlineData("Proformă", 0, "901")>
+    <InlineData("Comandă client", 0, "902")>
+    <InlineData("Aviz", 1, "903")>
+    <InlineData("Invoice", 0, "904")>
+    Public Sub AdvancedSearchFindsTheLinesOfAProduct(sTip As String, nColNumar As Integer, sNumere As String)
+        Dim numere As String = Nothing, sStare As String = Nothing
+        Deschide("CautareAvansataToolStripMenuItem", "frmCautareAvansata",
+                 Sub(f)
+                     Dim c = CType(f, frmCautareAvansata)
+                     c.ToolStripTextBox1.SelectedItem = sTip
+                     c.ToolStripTextBox4.Text = "Hârtie A4"
+                     c.ToolStripButton195.PerformClick()
+                     numere = String.Join(" ", c.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(nColNumar).Value)).OrderBy(Function(n) CInt(n)))
+                     sStare = c.ToolStripStatusLabel1.Text
+                 End Sub)
+        Assert.Equal(sNumere, numere)
+        Assert.Equal(sNumere.Split(" "c).Length & " rezultat(e)", sStare)
+        Assert.Empty(Ui.Messages)
+    End Sub
+End Class
