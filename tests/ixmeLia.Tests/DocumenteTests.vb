@@ -300,4 +300,31 @@ Public Class DocumenteTests
             f.Close()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub DeliveryNoteBecomesAnInvoice()
+        Ui.Reset()
+        Dim nAviz = CInt(Scalar("INSERT INTO Avize (Serie, Numar, Data, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, NumeDelegat, SeriaBI_CI, NumarBI_CI, DataOraExpeditie, Total, Status) " &
+                                "VALUES ('TF', 9201, '" & sAzi & "', N'Client Factura SRL', 'J1/9', 'RO9201', N'Str. Doi 2', N'Iaşi', N'Ion Delegat', 'IS', '112233', '" & sAzi & "', 90, 0); SELECT SCOPE_IDENTITY()"))
+        Import.InsertProduseServiciiAviz(nAviz, "Produs A", "buc", 5, 12, 60)
+        Import.InsertProduseServiciiAviz(nAviz, "Serviciu B", "ora", 1, 30, 30)
+        Dim f = Autentificare()
+        Try
+            General.SelecteazaInregistrareaCurenta(nAviz, 27, f.DataGridView10)
+            Ui.WhenShown(Of frmFacturaAdd)(Sub(d)
+                                               d.TextBox1.Text = "TF"
+                                               d.NumericUpDown1.Value = 9201
+                                               d.Button22.PerformClick()
+                                           End Sub)
+            f.ToolStripButton67.PerformClick()
+            Assert.Empty(Ui.Messages)
+            Dim nFactura = CInt(Scalar("SELECT FacturaID FROM Facturi WHERE Serie='TF' AND Numar=9201"))
+            Assert.Equal("Client Factura SRL|RO9201|Ion Delegat|112233", Scalar("SELECT Cumparator + '|' + CIF_CNP + '|' + NumeDelegat + '|' + NumarBI_CI FROM Facturi WHERE FacturaID=" & nFactura))
+            Assert.Equal(2, CInt(Scalar("SELECT COUNT(*) FROM ProduseServiciiFactura WHERE FacturaID=" & nFactura)))
+            Assert.Equal(90D, CDec(Scalar("SELECT SUM(Valoare) FROM ProduseServiciiFactura WHERE FacturaID=" & nFactura)))
+            Assert.Equal(0, nOperatie)
+        Finally
+            f.Close()
+        End Try
+    End Sub
 End Class
