@@ -27,6 +27,9 @@ Public Class frmInvoicesReportBillingNameCurrency
         dtpPanaLa.Format = DateTimePickerFormat.Custom
         dtpPanaLa.CustomFormat = "dd.MM.yyyy"
         dtpPanaLa.Width = 90
+        ' Mono a asezat bara cand pickerul avea inca latimea implicita (200) si nu o reaseaza singur; altfel pickerul
+        ' trece in overflow si e desenat peste primele butoane
+        ToolStrip1.PerformLayout()
         Me.PopuleazaComboBoxCuTotiCumparatorii(ToolStripComboBox1)
         ' Setting SelectedIndex raises SelectedIndexChanged and runs the report. Here the currency
         ' list is not filled yet, so that run filters on an empty currency.

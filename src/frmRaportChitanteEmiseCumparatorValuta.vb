@@ -31,6 +31,9 @@ Public Class frmRaportChitanteEmiseCumparatorValuta
         dtpPanaLa.Format = DateTimePickerFormat.Custom
         dtpPanaLa.CustomFormat = "dd.MM.yyyy"
         dtpPanaLa.Width = 90
+        ' Mono a asezat bara cand pickerul avea inca latimea implicita (200) si nu o reaseaza singur; altfel pickerul
+        ' trece in overflow si e desenat peste primele butoane
+        ToolStrip1.PerformLayout()
 
         ' Selecting the first buyer below already runs GenereazaRaport, before any currency is
         ' loaded. Selecting the currency runs it again, and Shown runs it twice more.

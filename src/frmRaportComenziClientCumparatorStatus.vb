@@ -25,6 +25,9 @@ Public Class frmRaportComenziClientCumparatorStatus
         dtpPanaLa.Format = DateTimePickerFormat.Custom
         dtpPanaLa.CustomFormat = "dd.MM.yyyy"
         dtpPanaLa.Width = 80
+        ' Mono a asezat bara cand pickerul avea inca latimea implicita (200) si nu o reaseaza singur; altfel pickerul
+        ' trece in overflow si e desenat peste primele butoane
+        ToolStrip1.PerformLayout()
 
         Call PopuleazaComboBoxCuTotiCumparatorii(ToolStripComboBox1)
         ' Setting the index raises SelectedIndexChanged and runs the report while the status box

@@ -26,6 +26,9 @@ Public Class frmRaportFacturiEmiseCumparatorValuta
         dtpPanaLa.Format = DateTimePickerFormat.Custom
         dtpPanaLa.CustomFormat = "dd.MM.yyyy"
         dtpPanaLa.Width = 90
+        ' Mono a asezat bara cand pickerul avea inca latimea implicita (200) si nu o reaseaza singur; altfel pickerul
+        ' trece in overflow si e desenat peste primele butoane
+        ToolStrip1.PerformLayout()
 
         PopuleazaComboBoxCuTotiCumparatorii(ToolStripComboBox1)
         ' Setting SelectedIndex fires SelectedIndexChanged, which already runs the report here. At

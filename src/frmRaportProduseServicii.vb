@@ -23,6 +23,9 @@ Public Class frmRaportProduseServicii
             dtpPanaLa.Format = DateTimePickerFormat.Custom
             dtpPanaLa.CustomFormat = "dd.MM.yyyy"
             dtpPanaLa.Width = 120
+            ' Mono a asezat bara cand pickerul avea inca latimea implicita (200) si nu o reaseaza singur; altfel pickerul
+            ' trece in overflow si e desenat peste primele butoane
+            ToolStrip1.PerformLayout()
 
             PopuleazaComboBoxCuToateProduseleServiciile(ToolStripComboBox1)
 
