@@ -58,9 +58,11 @@ Partial Public Class frmFacturaTipA5
             ' The printer and copy count picked in the dialog are copied back before printing so
             ' that Print uses them.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
-            'previzualizarea lasa documentului controlerul ei (sub Mono), care nu trimite nimic la imprimanta
-            PrintDocument1.PrintController = New Printing.StandardPrintController()
+            ' Mono's preview control leaves its own controller on the document, so printing goes
+            ' through a standard one and the document is handed back to the preview afterwards.
+            PrintDocument1.PrintController = New Printing.StandardPrintController
             PrintDocument1.Print()
+            PrintPreviewControl1.Document = PrintDocument1
         End If
     End Sub
 

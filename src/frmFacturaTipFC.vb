@@ -99,9 +99,11 @@ Public Class frmFacturaTipFC
             ' FromPage and PrintPage reads ToPage from them.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
             'START PRINTING
-            'previzualizarea lasa documentului controlerul ei (sub Mono), care nu trimite nimic la imprimanta
-            PrintDocument1.PrintController = New Printing.StandardPrintController()
+            ' Mono's preview control leaves its own controller on the document, so printing goes
+            ' through a standard one and the document is handed back to the preview afterwards.
+            PrintDocument1.PrintController = New Printing.StandardPrintController
             PrintDocument1.Print()
+            PrintPreviewControl1.Document = PrintDocument1
 
         End If
 
