@@ -326,7 +326,7 @@ Public Class frmMain
         If dlgChitanteAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
             'chitanta intra si in registrul de casa, iar cea emisa din situatie si in incasarile facturii
             IncarcaListele()
-            Me.ChitanteBindingSource.MoveLast()
+            General.SelecteazaInregistrareaCurenta(GetLastAddedID("Chitante"), 15, DataGridView4)
         End If
         nOperatie = 0
     End Sub
