@@ -48,6 +48,16 @@ Public Module Ui
                      End Function)
     End Sub
 
+    'Raspunde dialogului de tiparire cu imprimanta implicita (OK)
+    Public Sub WhenPrintDialog()
+        handlers.Add(Function(f As Form)
+                         If f.GetType().FullName <> "System.Windows.Forms.CommonDialog+DialogForm" OrElse Not f.Visible Then Return False
+                         If Not TypeOf f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(f) Is PrintDialog Then Return False
+                         f.AcceptButton.PerformClick()
+                         Return True
+                     End Function)
+    End Sub
+
     'Porneste urmarirea ferestrelor; Reset sterge mesajele si actiunile ramase
     Public Sub Reset()
         Messages.Clear() : handlers.Clear() : MessageAnswer = DialogResult.OK
