@@ -121,7 +121,7 @@ Public Class ConturiTests
         Cont("RO88TIPA0000000000000001", "Banca Tipărită")
         Dim f = Deschide(MyProject.Forms.frmConturi)
         Dim sText = Tipareste(Of frmConturiTip)(Sub() f.ToolStripButton11.PerformClick(), "RO88TIPA0000000000000001")
-        Assert.Contains("Nomenclator conturi", sText)
+        Assert.Contains("RO88TIPA0000000000000001", sText)
         f.Close()
     End Sub
 End Class

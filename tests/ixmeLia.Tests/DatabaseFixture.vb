@@ -19,6 +19,7 @@ Public Class DatabaseFixture
     Private ReadOnly standIn As Process
 
     Public Sub New()
+        Ui.Messages.Clear() 'setarile utilizatorului in folderul rularii (Ui), inainte ca My.Settings sa le citeasca
         Dim probe As New TcpListener(IPAddress.Loopback, 0)
         probe.Start()
         Dim port = CType(probe.LocalEndpoint, IPEndPoint).Port

@@ -11,10 +11,12 @@ Public Module Ui
     Private WithEvents timer As Timer
 
     Sub New()
-        'fisierul de setari al utilizatorului (AppSettings) intr-un folder nou, ca testele sa nu schimbe setarile de pe masina
+        'setarile utilizatorului (AppSettings si user.config din My.Settings) intr-un folder nou, ca testele sa nu schimbe
+        'setarile de pe masina si nici ale altor rulari
         Dim sFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "ixmeLia.Tests." & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(sFolder)
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", sFolder)
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", sFolder)
     End Sub
 
     'Inregistreaza o actiune pentru urmatoarea fereastra de tipul T care apare; actiunea o inchide sau o lasa deschisa
