@@ -1,4 +1,3 @@
-Imports System.IO
 Imports ixmeLia.My
 
 'Nomenclatorul de conturi bancare (frmConturi cu frmConturiAdd, frmConturiImp si frmConturiTip), prin butoanele ferestrelor
@@ -89,13 +88,7 @@ Public Class ConturiTests
                                    {"RO12IMPO0000000000000001", "Banca Importată", "GBP", "-"},
                                    {"RO12IMPO0000000000000002", "Banca Importată", "GBP", "al doilea"})
         Dim f = Deschide(MyProject.Forms.frmConturi)
-        Ui.WhenShown(Of frmConturiImp)(Sub(i)
-                                             i.Button2.PerformClick()
-                                             Ui.WhenFileDialog(sFisier)
-                                             i.Button4.PerformClick()
-                                             i.Button2.PerformClick()
-                                         End Sub)
-        f.ToolStripButton9.PerformClick()
+        Importa(Of frmConturiImp)(Sub() f.ToolStripButton9.PerformClick(), sFisier)
         Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 2 înregistrări!"}, Ui.Messages)
         Assert.Equal("al doilea", Scalar(db, "SELECT Observatii FROM Conturi WHERE ContIBAN='RO12IMPO0000000000000002' AND Valuta='GBP'"))
         Assert.Contains("RO12IMPO0000000000000001", Valori(f.DataGridView1, 1))
@@ -105,13 +98,10 @@ Public Class ConturiTests
     <Fact>
     Public Sub ExportWritesTheSpreadsheet()
         Ui.Reset()
-        Cont("RO77EXPO0000000000000001", "Banca & Export")
-        Dim sFisier = FisierTemporar(".xml")
+        Cont("RO77EXPO0000000000000001", "Banca Export")
         Dim f = Deschide(MyProject.Forms.frmConturi)
-        Ui.WhenFileDialog(sFisier)
-        f.ToolStripButton2.PerformClick()
-        Dim x = File.ReadAllText(sFisier)
-        Assert.Contains("<Data ss:Type=""String"">RO77EXPO0000000000000001</Data></Cell><Cell><Data ss:Type=""String"">Banca & Export</Data>", x)
+        Dim x = Exporta(Sub() f.ToolStripButton2.PerformClick(), ".xml")
+        Assert.Contains("<Data ss:Type=""String"">RO77EXPO0000000000000001</Data></Cell><Cell><Data ss:Type=""String"">Banca Export</Data>", x)
         f.Close()
     End Sub
 

@@ -53,8 +53,25 @@ Public Module Nomenclator
         Return sFisier
     End Function
 
-    Public Function FisierTemporar(sExtensie As String) As String
-        Return Path.Combine(Path.GetTempPath(), "ixmeLia-export-" & Guid.NewGuid().ToString("N") & sExtensie)
+    'Importa prin fereastra de import deschisa de clic: intai fara fisier (verificarea ferestrei), apoi cu fisierul ales
+    'in dialog (Button4 = "...", Button2 = Importă)
+    Public Sub Importa(Of T As Form)(clic As Action, sFisier As String)
+        Ui.WhenShown(Of T)(Sub(i)
+                               Dim b = Function(n As String) CType(i.Controls.Find(n, True)(0), Button)
+                               b("Button2").PerformClick()
+                               Ui.WhenFileDialog(sFisier)
+                               b("Button4").PerformClick()
+                               b("Button2").PerformClick()
+                           End Sub)
+        clic()
+    End Sub
+
+    'Exporta prin dialogul de salvare si intoarce ce s-a scris in fisier
+    Public Function Exporta(clic As Action, sExtensie As String) As String
+        Dim sFisier = Path.Combine(Path.GetTempPath(), "ixmeLia-export-" & Guid.NewGuid().ToString("N") & sExtensie)
+        Ui.WhenFileDialog(sFisier)
+        clic()
+        Return File.ReadAllText(sFisier)
     End Function
 
     'Tipareste din fereastra de previzualizare deschisa de clic (butonul 1 = Tipăreşte, dialogul de tiparire cu OK) si

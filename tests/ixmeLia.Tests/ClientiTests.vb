@@ -1,0 +1,116 @@
+Imports ixmeLia.My
+
+'Nomenclatorul de clienti (frmClienti cu frmClientiAdd, frmClientiImp si frmClientiTip), prin butoanele ferestrelor
+<Collection("Database")>
+Public Class ClientiTests
+
+    Private ReadOnly db As DatabaseFixture
+
+    Public Sub New(fixture As DatabaseFixture)
+        db = fixture
+        General.sUtilizatorCurent = "admin"
+    End Sub
+
+    'Un client asa cum il lasa fereastra de adaugare (campurile goale sunt texte goale)
+    Private Sub Client(sDenumire As String, sCIF As String)
+        Scalar(db, "INSERT INTO Clienti (Denumire, NrRegCom, CIF_CNP, Sediul, Judetul, Contul, Banca, PersoanaDeContact, Telefon, Fax, Email, Observatii, ModificatDe, DataOraModificare) " &
+                   "VALUES (N'" & sDenumire & "', 'J40/1/2020', '" & sCIF & "', N'Str. Lungă 1', N'Cluj', '', '', '', '0264', '', '', '', 'admin', '2024-05-31 10:20:00')")
+    End Sub
+
+    <Fact>
+    Public Sub AddAsksForTheNameThenSavesTheClient()
+        Ui.Reset()
+        Dim f = Deschide(MyProject.Forms.frmClienti)
+        Ui.WhenShown(Of frmClientiAdd)(Sub(a)
+                                             a.Button2.PerformClick()
+                                             a.TextBox1.Text = "Ţesătoria Nouă SRL"
+                                             a.TextBox3.Text = "RO1234567"
+                                             a.ComboBox1.Text = "Cluj"
+                                             a.TextBox10.Text = "Str. Fabricii 3"
+                                             a.TextBox9.Text = "office@tesatoria.ro"
+                                             a.Button2.PerformClick()
+                                         End Sub)
+        f.ToolStripButton6.PerformClick()
+        Assert.Equal({"Introduceţi denumirea clientului!"}, Ui.Messages)
+        Assert.Contains("Ţesătoria Nouă SRL", Valori(f.DataGridView1, 1))
+        Assert.Equal("Cluj|Str. Fabricii 3|office@tesatoria.ro|admin", Scalar(db, "SELECT Judetul + '|' + Sediul + '|' + Email + '|' + ModificatDe FROM Clienti WHERE CIF_CNP='RO1234567'"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub EditSavesTheChangedPhone()
+        Ui.Reset()
+        Client("Client de Modificat", "RO2000001")
+        Dim f = Deschide(MyProject.Forms.frmClienti)
+        Selecteaza(f.DataGridView1, 3, "RO2000001")
+        Ui.WhenShown(Of frmClientiAdd)(Sub(a)
+                                             Assert.Equal("Client de Modificat", a.TextBox1.Text)
+                                             Scrie(a.TextBox7, "0722 111 222")
+                                             a.Button2.PerformClick()
+                                         End Sub)
+        f.ToolStripButton7.PerformClick()
+        Assert.Empty(Ui.Messages)
+        Assert.Equal("0722 111 222", Scalar(db, "SELECT Telefon FROM Clienti WHERE CIF_CNP='RO2000001'"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SearchShowsOnlyTheMatchingClients()
+        Ui.Reset()
+        Client("Client Căutat", "RO2000002")
+        Client("Alt Client", "RO2000003")
+        Dim f = Deschide(MyProject.Forms.frmClienti)
+        f.ToolStripButton12.PerformClick()
+        f.ToolStripTextBox1.Text = "căutat"
+        f.ToolStripButton70.PerformClick()
+        Assert.Equal({"RO2000002"}, Valori(f.DataGridView1, 3))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DeleteAsksThenRemovesTheClient()
+        Ui.Reset()
+        Client("Client de Şters", "RO2000004")
+        Dim f = Deschide(MyProject.Forms.frmClienti)
+        Selecteaza(f.DataGridView1, 3, "RO2000004")
+        Ui.MessageAnswer = DialogResult.Yes
+        f.ToolStripButton8.PerformClick()
+        Assert.Equal({"Doriţi să ştergeţi clientul 'Client de Şters'?"}, Ui.Messages)
+        Assert.Equal(0, Scalar(db, "SELECT COUNT(*) FROM Clienti WHERE CIF_CNP='RO2000004'"))
+        Assert.DoesNotContain("RO2000004", Valori(f.DataGridView1, 3))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ImportAddsTheRowsOfTheSpreadsheet()
+        Ui.Reset()
+        Dim sFisier = FisierImport({"Denumire", "Nr. ordine Registrul Comertului", "CIF/CNP", "Sediul", "Judetul", "Contul", "Banca", "Persoana de contact", "Telefon", "Fax", "E-mail", "Observatii"},
+                                   {"Client Importat", "J12/7/2019", "RO2000005", "Str. Mică 2", "Alba", "RO49AAAA1B31007593840000", "Banca X", "Ion", "0258", "-", "ci@x.ro", "-"})
+        Dim f = Deschide(MyProject.Forms.frmClienti)
+        Importa(Of frmClientiImp)(Sub() f.ToolStripButton9.PerformClick(), sFisier)
+        Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 1 înregistrări!"}, Ui.Messages)
+        Assert.Equal("Alba|ci@x.ro", Scalar(db, "SELECT Judetul + '|' + Email FROM Clienti WHERE CIF_CNP='RO2000005'"))
+        Assert.Contains("Client Importat", Valori(f.DataGridView1, 1))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ExportWritesTheSpreadsheet()
+        Ui.Reset()
+        Client("Client Exportat", "RO2000006")
+        Dim f = Deschide(MyProject.Forms.frmClienti)
+        Dim x = Exporta(Sub() f.ToolStripButton2.PerformClick(), ".xml")
+        Assert.Contains("<Data ss:Type=""String"">Client Exportat</Data></Cell><Cell><Data ss:Type=""String"">J40/1/2020</Data></Cell><Cell><Data ss:Type=""String"">RO2000006</Data>", x)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PrintSendsTheListToThePrinter()
+        Ui.Reset()
+        Client("Client Tiparit", "RO2000007")
+        Dim f = Deschide(MyProject.Forms.frmClienti)
+        Dim sText = Tipareste(Of frmClientiTip)(Sub() f.ToolStripButton11.PerformClick(), "RO2000007")
+        Assert.Contains("Client Tiparit", sText)
+        f.Close()
+    End Sub
+End Class
