@@ -62,6 +62,13 @@ Public Class frmAngajatiAdd
 
     End Sub
 
+    'Imaginea in formatul BMP in care fereastra salveaza pozele
+    Private Function ImagineBMP(ByVal img As Image) As Byte()
+        Dim ms As New IO.MemoryStream
+        img.Save(ms, System.Drawing.Imaging.ImageFormat.Bmp)
+        Return ms.ToArray()
+    End Function
+
     'incarca datele
     Public Sub LoadData()
 
@@ -69,6 +76,13 @@ Public Class frmAngajatiAdd
         If FormType = 1 Then
             ' In add mode nothing is loaded and the dataset stays empty for a new record.
             AngajatiTableAdapter.FillByAngajatID(Me.DsAngajati.Angajati, DataID)
+            ' Under Mono the picture boxes bound to a missing or empty image (imported employees)
+            ' hang the form, so such an image becomes the box's placeholder, as for a new employee.
+            For Each r As dsAngajati.AngajatiRow In Me.DsAngajati.Angajati
+                If r.IsPozaNull OrElse r.Poza.Length = 0 Then r.Poza = ImagineBMP(Me.PictureBox1.InitialImage)
+                If r.IsImagineCINull OrElse r.ImagineCI.Length = 0 Then r.ImagineCI = ImagineBMP(Me.PictureBox3.InitialImage)
+                If r.IsImaginePCNull OrElse r.ImaginePC.Length = 0 Then r.ImaginePC = ImagineBMP(Me.PictureBox2.InitialImage)
+            Next
         End If
 
         If FormType = 0 Then

@@ -53,11 +53,23 @@ Public Class frmContacteAdd
         ' In add mode there is no row to load.
         If FormType = 1 Then
             ContacteTableAdapter.FillByContactID(DsContacte.Contacte, DataID)
+            ' Under Mono the picture box bound to a missing or empty photo (imported contacts) hangs
+            ' the form, so such a photo becomes the placeholder image, as for a new contact.
+            For Each r As dsContacte.ContacteRow In DsContacte.Contacte
+                If r.IsPozaNull OrElse r.Poza.Length = 0 Then r.Poza = ImagineBMP(PictureBox1.InitialImage)
+            Next
         End If
         ' New contacts start with the placeholder image, so Button2 always has an image to save to
         ' the stream.
         If FormType = 0 Then PictureBox1.Image = PictureBox1.InitialImage
     End Sub
+    'Imaginea in formatul BMP in care fereastra salveaza pozele
+    Private Function ImagineBMP(ByVal img As Image) As Byte()
+        Dim ms As New IO.MemoryStream
+        img.Save(ms, System.Drawing.Imaging.ImageFormat.Bmp)
+        Return ms.ToArray()
+    End Function
+
 #End Region
 
 #Region "Manipulare controale"
