@@ -48,8 +48,8 @@ Public Class frmAngajatiTip
             ' Printing reuses pageCount and pageTotal. It relies on the last render having reset
             ' both to 0.
             ' Mono's preview control leaves its own controller on the document, so printing goes
-            ' through a standard one and the document is handed back to the preview afterwards.
-            PrintDocument1.PrintController = New Printing.StandardPrintController
+            ' through the program's standard one and the document is handed back to the preview.
+            PrintDocument1.PrintController = New ControlerTiparire
             PrintDocument1.Print()
             PrintPreviewControl1.Document = PrintDocument1
         End If

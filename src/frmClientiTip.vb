@@ -55,8 +55,8 @@ Public Class frmClientiTip
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
             ' Print() runs the same PrintPage sequence as the preview, starting from pageCount 0.
             ' Mono's preview control leaves its own controller on the document, so printing goes
-            ' through a standard one and the document is handed back to the preview afterwards.
-            PrintDocument1.PrintController = New Printing.StandardPrintController
+            ' through the program's standard one and the document is handed back to the preview.
+            PrintDocument1.PrintController = New ControlerTiparire
             PrintDocument1.Print()
             PrintPreviewControl1.Document = PrintDocument1
         End If
