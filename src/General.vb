@@ -2143,17 +2143,22 @@ Module General
         Return System.Drawing.Imaging.ImageFormat.Gif
     End Function
     'Sub-ul LeagaTiparireGrafic leaga butonul Print al previzualizarii deschise de DoPrintPreview de tiparirea graficului:
-    'sub Mono butonul nu face nimic, iar previzualizarea lasa pe document controlerul ei, deci se tipareste prin unul standard
+    'sub Mono butonul nu face nimic, iar previzualizarea pune pe document controlerul ei (si cand se redeseneaza), deci dupa
+    'dialogul de tiparire documentul graficului se tipareste printr-un controler standard
     Public Sub LeagaTiparireGrafic(ByVal zgc As ZedGraph.ZedGraphControl)
         Dim ppd As PrintPreviewDialog = Application.OpenForms.OfType(Of PrintPreviewDialog)().LastOrDefault()
         Dim tb As ToolBar = If(ppd Is Nothing, Nothing, ppd.Controls.OfType(Of ToolBar)().FirstOrDefault())
         If tb Is Nothing Then Exit Sub
         AddHandler tb.ButtonClick, Sub(sender As Object, e As ToolBarButtonClickEventArgs)
                                        If tb.Buttons.IndexOf(e.Button) <> 0 Then Exit Sub
-                                       Dim pcPrevizualizare As Printing.PrintController = zgc.PrintDocument.PrintController
-                                       zgc.PrintDocument.PrintController = New Printing.StandardPrintController
-                                       zgc.DoPrint()
-                                       zgc.PrintDocument.PrintController = pcPrevizualizare
+                                       Dim pd As New PrintDialog
+                                       pd.Document = zgc.PrintDocument
+                                       If pd.ShowDialog() = DialogResult.OK Then
+                                           Dim pcPrevizualizare As Printing.PrintController = zgc.PrintDocument.PrintController
+                                           zgc.PrintDocument.PrintController = New Printing.StandardPrintController
+                                           zgc.PrintDocument.Print()
+                                           zgc.PrintDocument.PrintController = pcPrevizualizare
+                                       End If
                                    End Sub
     End Sub
     'Functia NumbersOnlyTSTB incearca sa valideze tastele apasate pt a putea fi NUMAI NUMERE
