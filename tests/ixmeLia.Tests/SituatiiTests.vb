@@ -201,6 +201,79 @@ Public Class SituatiiTests
         Assert.Empty(Ui.Messages)
     End Sub
 
+    'Dialogul de tiparire (al Mono) se inchide cu butonul lui OK, cand apare
+    Private Shared Sub RaspundeDialoguluiDeTiparire()
+        Dim ok As New Timer() With {.Interval = 50}
+        AddHandler ok.Tick, Sub()
+                                Dim d = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType().FullName = "System.Windows.Forms.CommonDialog+DialogForm")
+                                If d Is Nothing Then Return
+                                ok.Stop()
+                                Butoane(d).First(Function(b) b.Text = "OK").PerformClick()
+                            End Sub
+        ok.Start()
+    End Sub
+
+    Private Shared Function Butoane(c As Control) As IEnumerable(Of Button)
+        Return c.Controls.OfType(Of Button).Concat(c.Controls.Cast(Of Control).SelectMany(Function(x) Butoane(x)))
+    End Function
+
+    'Textul PDF-ului nou scris de imprimanta PDF a CUPS (~/PDF) care contine toate textele date
+    Private Shared Function Tiparit(inainte As String(), ParamArray texte() As String) As String
+        Dim dosar = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        For i = 1 To 60
+            For Each pdf In If(Directory.Exists(dosar), Directory.GetFiles(dosar, "*.pdf"), {}).Except(inainte)
+                Using p = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                    Dim s = p.StandardOutput.ReadToEnd()
+                    p.WaitForExit()
+                    If texte.All(Function(t) s.Contains(t)) Then Return s
+                End Using
+            Next
+            Threading.Thread.Sleep(500)
+        Next
+        Return Nothing
+    End Function
+
+    Private Shared Function PdfuriTiparite() As String()
+        Dim dosar = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Return If(Directory.Exists(dosar), Directory.GetFiles(dosar, "*.pdf"), {})
+    End Function
+
+    <Fact>
+    Public Sub StatementIsPrintedFromItsPreview()
+        Dim inainte = PdfuriTiparite()
+        Deschide("SituatiePlatiPerFurnizorToolStripMenuItem", "frmSituatiePlatiFurnizor",
+                 Sub(f)
+                     Element(Of ToolStripComboBox)(f, "ToolStripComboBox1").SelectedItem = "Sigma SRL"
+                     Perioada(f, #1/1/2019#, #12/31/2019#)
+                     Ui.WhenShown(Of frmSituatiePlatiFurnizorTip)(Sub(t)
+                                                                      RaspundeDialoguluiDeTiparire()
+                                                                      t.ToolStripButton1.PerformClick()
+                                                                      t.Close()
+                                                                  End Sub)
+                     Element(Of ToolStripButton)(f, "ToolStripButton3").PerformClick()
+                 End Sub)
+        Assert.Empty(Ui.Messages)
+        Assert.NotNull(Tiparit(inainte, "Sigma SRL", "475,00 LEI", "(01.01.2019 - 31.12.2019)"))
+    End Sub
+
+    <Fact>
+    Public Sub ChartIsPrintedFromItsPreview()
+        Dim inainte = PdfuriTiparite()
+        Deschide("GraficFacturiEmiseTrimestrialToolStripMenuItem", "frmGraficValoareFacturiEmiseTrimestrial",
+                 Sub(f)
+                     Element(Of ToolStripComboBox)(f, "ToolStripComboBox2").SelectedItem = CStr(SituatiiDate.An)
+                     Element(Of ToolStripButton)(f, "ToolStripButton2").PerformClick()
+                     'butonul Print din bara de unelte a previzualizarii deschise de ZedGraph
+                     Dim ppd = Application.OpenForms.OfType(Of PrintPreviewDialog)().Last()
+                     Dim bara = ppd.Controls.OfType(Of ToolBar)().First()
+                     RaspundeDialoguluiDeTiparire()
+                     GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bara, {New ToolBarButtonClickEventArgs(bara.Buttons(0))})
+                     ppd.Close()
+                 End Sub)
+        Assert.Empty(Ui.Messages)
+        Assert.NotNull(Tiparit(inainte, "trimestrial", "1250", "1190", "559"))
+    End Sub
+
     <Theory>
     <InlineData("Factură", 1, "1 3 4")>
     <InlineData("Proformă", 0, "901")>
