@@ -214,6 +214,7 @@ Partial Class frmMain
         Me.AvizA7ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripButton21 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButton22 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton67 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStrip6 = New System.Windows.Forms.ToolStrip()
         Me.ToolStripButton23 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButton24 = New System.Windows.Forms.ToolStripButton()
@@ -572,8 +573,10 @@ Partial Class frmMain
         Me.ComenziClientBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.DsMonetare = New ixmeLia.dsMonetare()
         Me.MonetareBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.MonetareTableAdapter = New ixmeLia.dsMonetareTableAdapters.MonetareTableAdapter()
         Me.DsFacturiFurnizori = New ixmeLia.dsFacturiFurnizori()
         Me.FacturiFurnizoriBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.FacturiFurnizoriTableAdapter = New ixmeLia.dsFacturiFurnizoriTableAdapters.FacturiFurnizoriTableAdapter()
         Me.DsSituatieFacturi = New ixmeLia.dsSituatieFacturi()
         Me.SituatieFacturiBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.DsIncasari = New ixmeLia.dsIncasari()
@@ -2156,7 +2159,7 @@ Partial Class frmMain
         '
         'ToolStrip5
         '
-        Me.ToolStrip5.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton18, Me.ToolStripButton19, Me.ToolStripButton20, Me.ToolStripDropDownButton3, Me.ToolStripButton21, Me.ToolStripButton22})
+        Me.ToolStrip5.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton18, Me.ToolStripButton19, Me.ToolStripButton20, Me.ToolStripDropDownButton3, Me.ToolStripButton21, Me.ToolStripButton22, Me.ToolStripButton67})
         Me.ToolStrip5.Location = New System.Drawing.Point(3, 3)
         Me.ToolStrip5.Name = "ToolStrip5"
         Me.ToolStrip5.Size = New System.Drawing.Size(986, 25)
@@ -2223,6 +2226,13 @@ Partial Class frmMain
         Me.ToolStripButton22.Name = "ToolStripButton22"
         Me.ToolStripButton22.Size = New System.Drawing.Size(105, 22)
         Me.ToolStripButton22.Text = "Trimite e-&mail"
+        '
+        'ToolStripButton67
+        '
+        Me.ToolStripButton67.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButton67.Name = "ToolStripButton67"
+        Me.ToolStripButton67.Size = New System.Drawing.Size(93, 22)
+        Me.ToolStripButton67.Text = "Emite &factură"
         '
         'DataGridView10
         '
@@ -4321,6 +4331,10 @@ Partial Class frmMain
         Me.MonetareBindingSource.DataMember = "Monetare"
         Me.MonetareBindingSource.DataSource = Me.DsMonetare
         '
+        'MonetareTableAdapter
+        '
+        Me.MonetareTableAdapter.ClearBeforeFill = True
+        '
         'DsFacturiFurnizori
         '
         Me.DsFacturiFurnizori.DataSetName = "dsFacturiFurnizori"
@@ -4330,6 +4344,10 @@ Partial Class frmMain
         '
         Me.FacturiFurnizoriBindingSource.DataMember = "FacturiFurnizori"
         Me.FacturiFurnizoriBindingSource.DataSource = Me.DsFacturiFurnizori
+        '
+        'FacturiFurnizoriTableAdapter
+        '
+        Me.FacturiFurnizoriTableAdapter.ClearBeforeFill = True
         '
         'DsSituatieFacturi
         '
@@ -4617,6 +4635,7 @@ Partial Class frmMain
     Friend WithEvents AvizA7ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripButton21 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButton22 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton67 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStrip6 As System.Windows.Forms.ToolStrip
     Friend WithEvents ToolStripButton23 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButton24 As System.Windows.Forms.ToolStripButton
@@ -4975,8 +4994,10 @@ Partial Class frmMain
     Friend WithEvents ComenziClientBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents DsMonetare As ixmeLia.dsMonetare
     Friend WithEvents MonetareBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents MonetareTableAdapter As ixmeLia.dsMonetareTableAdapters.MonetareTableAdapter
     Friend WithEvents DsFacturiFurnizori As ixmeLia.dsFacturiFurnizori
     Friend WithEvents FacturiFurnizoriBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents FacturiFurnizoriTableAdapter As ixmeLia.dsFacturiFurnizoriTableAdapters.FacturiFurnizoriTableAdapter
     Friend WithEvents DsSituatieFacturi As ixmeLia.dsSituatieFacturi
     Friend WithEvents SituatieFacturiBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents DsIncasari As ixmeLia.dsIncasari
