@@ -201,22 +201,6 @@ Public Class SituatiiTests
         Assert.Empty(Ui.Messages)
     End Sub
 
-    'Dialogul de tiparire (al Mono) se inchide cu butonul lui OK, cand apare
-    Private Shared Sub RaspundeDialoguluiDeTiparire()
-        Dim ok As New Timer() With {.Interval = 50}
-        AddHandler ok.Tick, Sub()
-                                Dim d = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType().FullName = "System.Windows.Forms.CommonDialog+DialogForm")
-                                If d Is Nothing Then Return
-                                ok.Stop()
-                                Butoane(d).First(Function(b) b.Text = "OK").PerformClick()
-                            End Sub
-        ok.Start()
-    End Sub
-
-    Private Shared Function Butoane(c As Control) As IEnumerable(Of Button)
-        Return c.Controls.OfType(Of Button).Concat(c.Controls.Cast(Of Control).SelectMany(Function(x) Butoane(x)))
-    End Function
-
     'Textul PDF-ului nou scris de imprimanta PDF a CUPS (~/PDF) care contine toate textele date
     Private Shared Function Tiparit(inainte As String(), ParamArray texte() As String) As String
         Dim dosar = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
@@ -246,7 +230,7 @@ Public Class SituatiiTests
                      Element(Of ToolStripComboBox)(f, "ToolStripComboBox1").SelectedItem = "Sigma SRL"
                      Perioada(f, #1/1/2019#, #12/31/2019#)
                      Ui.WhenShown(Of frmSituatiePlatiFurnizorTip)(Sub(t)
-                                                                      RaspundeDialoguluiDeTiparire()
+                                                                      Ui.WhenPrintDialog()
                                                                       t.ToolStripButton1.PerformClick()
                                                                       t.Close()
                                                                   End Sub)
@@ -266,7 +250,7 @@ Public Class SituatiiTests
                      'butonul Print din bara de unelte a previzualizarii deschise de ZedGraph
                      Dim ppd = Application.OpenForms.OfType(Of PrintPreviewDialog)().Last()
                      Dim bara = ppd.Controls.OfType(Of ToolBar)().First()
-                     RaspundeDialoguluiDeTiparire()
+                     Ui.WhenPrintDialog()
                      GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bara, {New ToolBarButtonClickEventArgs(bara.Buttons(0))})
                      ppd.Close()
                  End Sub)
