@@ -45,19 +45,20 @@ Public Module SituatiiDate
                                                                      sMoneda, dCurs, "avans", nStatus, "admin", Now)
     End Sub
 
-    'Factura de la furnizor (FacturiFurnizori nu are inca adaptor in program) si plata ei prin PlatiTableAdapter
+    'Factura de la furnizor ca in frmFacturiFurnizoriAdd (neachitata), plata ei ca in frmPlataAdd, apoi achitat/rest/status
+    'recalculate din plati, ca in frmMain
     Private Sub FacturaFurnizor(nr As Integer, data As Date, sFurnizor As String, dTotal As Double, sMoneda As String, dCurs As Double, dAchitat As Double,
                                 dataPlata As Date)
-        Dim dLei = Math.Round(dTotal * dCurs, 2)
-        Dim id = CInt(Scalar("INSERT INTO FacturiFurnizori (Serie, Numar, Data, Chk_DataScadenta, DataScadenta, Furnizor, NrORC, CIF_CUI, Adresa, " &
-            "ValoareFaraTVA, ValoareTVA, Total, Moneda, EchivalentaLEI, Valoare, Achitat, Rest, Observatii, Status, ModificatDe, DataOraModificare) " &
-            "VALUES ('FZ', @p0, @p1, 1, @p2, @p3, 'J40/9/2000', 'RO9' + @p3, N'Bucureşti', @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, '', @p12, 'admin', @p1); " &
-            "SELECT SCOPE_IDENTITY()", nr, data, data.AddDays(15), sFurnizor, Math.Round(dTotal / 1.19, 2), dTotal - Math.Round(dTotal / 1.19, 2), dTotal,
-            sMoneda, dCurs, dLei, dAchitat, dLei - dAchitat, If(dAchitat = 0, 0, If(dAchitat < dLei, 1, 2))))
+        Dim adapter As New dsFacturiFurnizoriTableAdapters.FacturiFurnizoriTableAdapter
+        Dim dLei = CDec(Math.Round(dTotal * dCurs, 2)), dFaraTVA = CDec(Math.Round(dTotal / 1.19, 2))
+        adapter.Insert("FZ", nr, data, True, data.AddDays(15), sFurnizor, "J40/9/2000", "RO9" & sFurnizor, "Bucureşti", dFaraTVA, CDec(dTotal) - dFaraTVA,
+                       CDec(dTotal), sMoneda, CDec(dCurs), dLei, 0, dLei, "", 0, "admin", data)
+        Dim id = General.GetLastAddedID("FacturiFurnizori")
         If dAchitat > 0 Then
             Call New dsPlatiTableAdapters.PlatiTableAdapter().Insert(id, "Ordin de plată", dataPlata, CStr(nr * 10), "OP", "factura " & nr, CDec(dAchitat),
                                                                    "LEI", 1D, CDec(dAchitat), "plata " & nr)
         End If
+        adapter.RecalculeazaPlati(id)
     End Sub
 
     Public Sub Umple()
