@@ -60,7 +60,7 @@ Public Class frmCautareAvansataCCTip
             ' when the preview finished rendering.
             ' Mono's preview control leaves its own controller on the document, so printing goes
             ' through a standard one and the document is handed back to the preview afterwards.
-            PrintDocument1.PrintController = New Printing.StandardPrintController
+            PrintDocument1.PrintController = New ControlerTiparire()
             PrintDocument1.Print()
             PrintPreviewControl1.Document = PrintDocument1
         End If

@@ -52,7 +52,7 @@ Public Class frmDispozitieDePlataTip
                 .PrinterSettings = Me.PrintDialog1.PrinterSettings
                 ' Mono's preview control leaves its own controller on the document, so printing goes
                 ' through a standard one and the document is handed back to the preview afterwards.
-                .PrintController = New Printing.StandardPrintController
+                .PrintController = New ControlerTiparire()
                 .Print()
             End With
             Me.PrintPreviewControl1.Document = Me.PrintDocument1

@@ -52,7 +52,7 @@ Public Class frmProformaTipA7
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
             ' Mono's preview control leaves its own controller on the document, so printing goes
             ' through a standard one and the document is handed back to the preview afterwards.
-            PrintDocument1.PrintController = New Printing.StandardPrintController
+            PrintDocument1.PrintController = New ControlerTiparire()
             PrintDocument1.Print()
             PrintPreviewControl1.Document = PrintDocument1
         End If

@@ -413,7 +413,7 @@ Public Class frmRaportAvizeEmiseTip
             ' Starts a new PrintPage run. It works because the preview run left pageCount and
             ' pageTotal at 0.
             ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
-            PrintDocument1.PrintController = New Printing.StandardPrintController()
+            PrintDocument1.PrintController = New ControlerTiparire()
             PrintDocument1.Print()
 
         End If

@@ -51,7 +51,7 @@ Public Class frmRaportChitanteEmiseCumparatorValutaTip
         If Me.PrintDialog1.ShowDialog = DialogResult.OK Then
             PrintDocument1.PrinterSettings = Me.PrintDialog1.PrinterSettings
             ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
-            PrintDocument1.PrintController = New Printing.StandardPrintController()
+            PrintDocument1.PrintController = New ControlerTiparire()
             PrintDocument1.Print()
             Exit Sub
         End If

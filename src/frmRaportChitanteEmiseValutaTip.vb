@@ -57,7 +57,7 @@ Public Class frmRaportChitanteEmiseValutaTip
             ' This relies on the preview having run to its last page, which resets pageCount and
             ' pageTotal to 0.
             ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
-            PrintDocument1.PrintController = New Printing.StandardPrintController()
+            PrintDocument1.PrintController = New ControlerTiparire()
             PrintDocument1.Print()
         End If
     End Sub

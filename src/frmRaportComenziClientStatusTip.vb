@@ -570,7 +570,7 @@ Public Class frmRaportComenziClientStatusTip
             ' Printing reruns PrintPage from the reset counters, so it prints the same pages as
             ' the preview.
             ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
-            Me.PrintDocument1.PrintController = New Printing.StandardPrintController()
+            Me.PrintDocument1.PrintController = New ControlerTiparire()
             Me.PrintDocument1.Print()
         End If
     End Sub

@@ -61,7 +61,7 @@ Public Class frmRaportFacturiEmisePerJudetTip
             ' Print() runs PrintPage again from the start. This relies on the preview run having
             ' reset pageCount and pageTotal to 0.
             ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
-            PrintDocument1.PrintController = New Printing.StandardPrintController()
+            PrintDocument1.PrintController = New ControlerTiparire()
             PrintDocument1.Print()
         End If
     End Sub

@@ -46,7 +46,7 @@ Public Class frmRaportFacturiEmiseTip
             ' Print runs PrintPage again from pageCount, which every finished run leaves at 0, so
             ' the printout starts at page 1.
             ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
-            PrintDocument1.PrintController = New Printing.StandardPrintController()
+            PrintDocument1.PrintController = New ControlerTiparire()
             PrintDocument1.Print()
         End If
     End Sub

@@ -67,7 +67,7 @@ Public Class frmRaportFacturiEmiseValutaTip
             ' Print reruns PrintPage from pageCount 0. That holds because every finished pass
             ' resets the counters.
             ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
-            Me.PrintDocument1.PrintController = New Printing.StandardPrintController()
+            Me.PrintDocument1.PrintController = New ControlerTiparire()
             Me.PrintDocument1.Print()
 
         End If

@@ -59,7 +59,7 @@ Public Class frmRaportProduseServiciiTip
         If (PrintDialog1.ShowDialog() = DialogResult.OK) Then
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
             ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
-            PrintDocument1.PrintController = New Printing.StandardPrintController()
+            PrintDocument1.PrintController = New ControlerTiparire()
             PrintDocument1.Print()
         End If
     End Sub

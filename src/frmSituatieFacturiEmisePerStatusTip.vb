@@ -66,7 +66,7 @@ Public Class frmSituatieFacturiEmisePerStatusTip
             Me.PrintDocument1.PrinterSettings = Me.PrintDialog1.PrinterSettings
             ' Mono's preview control leaves its own controller on the document, so printing goes
             ' through a standard one and the document is handed back to the preview afterwards.
-            Me.PrintDocument1.PrintController = New Printing.StandardPrintController
+            Me.PrintDocument1.PrintController = New ControlerTiparire()
             Me.PrintDocument1.Print()
             Me.PrintPreviewControl1.Document = Me.PrintDocument1
         End If

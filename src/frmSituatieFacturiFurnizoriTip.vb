@@ -79,7 +79,7 @@ Public Class frmSituatieFacturiFurnizoriTip
             ' Now we print all enabled pages contained within the set page ranges.
             ' Mono's preview control leaves its own controller on the document, so printing goes
             ' through a standard one and the document is handed back to the preview afterwards.
-            Me.PrintDocument1.PrintController = New Printing.StandardPrintController
+            Me.PrintDocument1.PrintController = New ControlerTiparire()
             Me.PrintDocument1.Print()
             Me.PrintPreviewControl1.Document = Me.PrintDocument1
         End If

@@ -117,7 +117,7 @@ Public Class CashTests
         deschide()
         For i = 1 To 120
             For Each pdf In If(Directory.Exists(dosar), Directory.GetFiles(dosar, "*.pdf").Except(inainte), {})
-                Dim s = Text("pdftotext", """" & pdf & """ -")
+                Dim s = Text("pdftotext", "-layout """ & pdf & """ -")
                 If s.Contains(sContine) Then Return s
             Next
             Threading.Thread.Sleep(500)
