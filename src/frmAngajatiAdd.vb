@@ -76,9 +76,11 @@ Public Class frmAngajatiAdd
         If FormType = 1 Then
             ' In add mode nothing is loaded and the dataset stays empty for a new record.
             AngajatiTableAdapter.FillByAngajatID(Me.DsAngajati.Angajati, DataID)
-            ' Under Mono the picture boxes bound to a missing or empty image (imported employees)
-            ' hang the form, so such an image becomes the box's placeholder, as for a new employee.
+            ' Under Mono the controls bound to a missing or empty image or to a missing licence date
+            ' (imported employees) hang the form, so such an image becomes the box's placeholder and
+            ' the date today's, as for a new employee (the date is saved only with a licence).
             For Each r As dsAngajati.AngajatiRow In Me.DsAngajati.Angajati
+                If r.IsPC_DataElibNull Then r.PC_DataElib = Today
                 If r.IsPozaNull OrElse r.Poza.Length = 0 Then r.Poza = ImagineBMP(Me.PictureBox1.InitialImage)
                 If r.IsImagineCINull OrElse r.ImagineCI.Length = 0 Then r.ImagineCI = ImagineBMP(Me.PictureBox3.InitialImage)
                 If r.IsImaginePCNull OrElse r.ImaginePC.Length = 0 Then r.ImaginePC = ImagineBMP(Me.PictureBox2.InitialImage)

@@ -413,8 +413,9 @@ Public Class frmAngajatiTip
         e.Graphics.DrawString(strTEXT, font4, Brushes.Black, r1, strFormat)
 
         r1 = New RectangleF(xPos1 + 826, yPos, 84, 60)
-        ' The issue date is formatted as day.month.year rather than by calling ToString.
-        strTEXT = Format(dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(14).Value, "dd.MM.yyyy")
+        ' The issue date is formatted as day.month.year rather than by calling ToString; a missing date
+        ' (no licence) prints empty, as Format of DBNull does not under Mono.
+        strTEXT = If(IsDBNull(dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(14).Value), "", Format(dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(14).Value, "dd.MM.yyyy"))
         e.Graphics.DrawString(strTEXT, font4, Brushes.Black, r1, strFormat)
 
         r1 = New RectangleF(xPos1 + 910, yPos, 90, 60)
@@ -481,7 +482,7 @@ Public Class frmAngajatiTip
             e.Graphics.DrawString(strTEXT, font4, Brushes.Black, r1, strFormat)
 
             r1 = New RectangleF(xPos1 + 826, yPos, 84, 60)
-            strTEXT = Format(dbGridView.Rows((pageCount * (linesPerPage + 1)) + cCount).Cells(14).Value, "dd.MM.yyyy")
+            strTEXT = If(IsDBNull(dbGridView.Rows((pageCount * (linesPerPage + 1)) + cCount).Cells(14).Value), "", Format(dbGridView.Rows((pageCount * (linesPerPage + 1)) + cCount).Cells(14).Value, "dd.MM.yyyy"))
             e.Graphics.DrawString(strTEXT, font4, Brushes.Black, r1, strFormat)
 
             r1 = New RectangleF(xPos1 + 910, yPos, 90, 60)

@@ -109,7 +109,7 @@ Public Class ClientiTests
         Ui.Reset()
         Client("Client Tiparit", "RO2000007")
         Dim f = Deschide(MyProject.Forms.frmClienti)
-        Dim sText = Tipareste(Of frmClientiTip)(Sub() f.ToolStripButton11.PerformClick(), "RO2000007")
+        Dim sText = Tipareste(Of frmClientiTip)(Sub() f.ToolStripButton11.PerformClick(), Sub(p) p.ToolStripButton1.PerformClick(), "RO2000007")
         Assert.Contains("Client Tiparit", sText)
         f.Close()
     End Sub

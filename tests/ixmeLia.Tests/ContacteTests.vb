@@ -106,7 +106,7 @@ Public Class ContacteTests
         Ui.Reset()
         Contact("Contact Tiparit", "Firma Tiparita")
         Dim f = Deschide(MyProject.Forms.frmContacte)
-        Dim sText = Tipareste(Of frmContacteTip)(Sub() f.ToolStripButton11.PerformClick(), "Contact Tiparit")
+        Dim sText = Tipareste(Of frmContacteTip)(Sub() f.ToolStripButton11.PerformClick(), Sub(p) p.ToolStripButton1.PerformClick(), "Contact Tiparit")
         Assert.Contains("Firma Tiparita", sText)
         f.Close()
     End Sub

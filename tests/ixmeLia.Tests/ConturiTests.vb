@@ -110,7 +110,7 @@ Public Class ConturiTests
         Ui.Reset()
         Cont("RO88TIPA0000000000000001", "Banca Tipărită")
         Dim f = Deschide(MyProject.Forms.frmConturi)
-        Dim sText = Tipareste(Of frmConturiTip)(Sub() f.ToolStripButton11.PerformClick(), "RO88TIPA0000000000000001")
+        Dim sText = Tipareste(Of frmConturiTip)(Sub() f.ToolStripButton11.PerformClick(), Sub(p) p.ToolStripButton1.PerformClick(), "RO88TIPA0000000000000001")
         Assert.Contains("Nomenclator conturi", sText)
         f.Close()
     End Sub

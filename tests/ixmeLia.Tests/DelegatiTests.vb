@@ -106,7 +106,7 @@ Public Class DelegatiTests
         Ui.Reset()
         Delegat("Delegat Tiparit", "300009")
         Dim f = Deschide(MyProject.Forms.frmDelegati)
-        Dim sText = Tipareste(Of frmDelegatiTip)(Sub() f.ToolStripButton11.PerformClick(), "Delegat Tiparit")
+        Dim sText = Tipareste(Of frmDelegatiTip)(Sub() f.ToolStripButton11.PerformClick(), Sub(p) p.ToolStripButton1.PerformClick(), "Delegat Tiparit")
         Assert.Contains("IS-01-ABC", sText)
         f.Close()
     End Sub

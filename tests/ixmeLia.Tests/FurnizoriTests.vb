@@ -108,7 +108,7 @@ Public Class FurnizoriTests
         Ui.Reset()
         Furnizor("Furnizor Tiparit", "F-TIP")
         Dim f = Deschide(MyProject.Forms.frmFurnizori)
-        Dim sText = Tipareste(Of frmFurnizoriTip)(Sub() f.ToolStripButton11.PerformClick(), "Furnizor Tiparit")
+        Dim sText = Tipareste(Of frmFurnizoriTip)(Sub() f.ToolStripButton11.PerformClick(), Sub(p) p.ToolStripButton1.PerformClick(), "Furnizor Tiparit")
         Assert.Contains("RO555", sText)
         f.Close()
     End Sub

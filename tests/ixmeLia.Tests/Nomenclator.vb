@@ -74,28 +74,33 @@ Public Module Nomenclator
         Return File.ReadAllText(sFisier)
     End Function
 
-    'Tipareste din fereastra de previzualizare deschisa de clic (butonul 1 = Tipăreşte, dialogul de tiparire cu OK) si
-    'intoarce textul paginilor ajunse la imprimanta PDF (CUPS-PDF scrie in ~/PDF)
-    Public Function Tipareste(Of T As Form)(clic As Action, sContine As String) As String
+    'Tipareste din fereastra de previzualizare deschisa de clic (apasa butonul ei Tipăreşte, dialogul de tiparire cu OK)
+    'si intoarce textul paginilor ajunse la imprimanta PDF (CUPS-PDF scrie in ~/PDF)
+    Public Function Tipareste(Of T As Form)(clic As Action, apasa As Action(Of T), sContine As String) As String
         Dim dir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim inainte = If(Directory.Exists(dir), Directory.GetFiles(dir, "*.pdf").ToList(), New List(Of String))
         Ui.WhenShown(Of T)(Sub(p)
+                               'ca utilizatorul, tipareste dupa ce previzualizarea si-a desenat paginile
+                               Dim gata = Now.AddSeconds(1)
+                               Do While Now < gata
+                                   Application.DoEvents()
+                               Loop
                                Ui.WhenPrintDialog()
-                               CType(p.Controls.Find("ToolStrip1", True)(0), ToolStrip).Items("ToolStripButton1").PerformClick()
+                               apasa(p)
                                p.Close()
                            End Sub)
         clic()
+        'CUPS-PDF scrie fisierul dupa ce primeste lucrarea; alte teste pot tipari in acelasi timp
         For i = 1 To 100
-            If Directory.Exists(dir) Then
-                For Each f In Directory.GetFiles(dir, "*.pdf").Except(inainte)
-                    Threading.Thread.Sleep(300)
-                    Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & f & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                    Dim sText = p.StandardOutput.ReadToEnd()
-                    p.WaitForExit()
-                    If sText.Contains(sContine) Then Return sText
-                Next
-            End If
-            Threading.Thread.Sleep(100)
+            Threading.Thread.Sleep(200)
+            If Not Directory.Exists(dir) Then Continue For
+            For Each f In Directory.GetFiles(dir, "*.pdf").Except(inainte).ToList()
+                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & f & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+                Dim sText = p.StandardOutput.ReadToEnd()
+                p.WaitForExit()
+                If sText.Contains(sContine) Then Return sText
+                If p.ExitCode = 0 AndAlso sText.Trim() <> "" Then inainte.Add(f)
+            Next
         Next
         Return ""
     End Function
