@@ -45,6 +45,8 @@ Public Class frmAngajati
         End If
     End Sub
     Private Sub frmAngajati_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono sizes a toolbar text box by its text: the empty filter boxes keep their designer width as a minimum size.
+        For Each t As ToolStripTextBox In ToolStrip2.Items.OfType(Of ToolStripTextBox)() : t.TextBox.MinimumSize = New Size(100, 0) : Next
         Try
             ' A failed Fill usually means the server settings are wrong, so the message sends the
             ' user to the application options and the form closes.

@@ -37,6 +37,8 @@ Public Class frmConturi
     End Sub
 
     Private Sub frmConturi_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono sizes a toolbar text box by its text: the empty filter boxes keep their designer width as a minimum size.
+        For Each t As ToolStripTextBox In ToolStrip2.Items.OfType(Of ToolStripTextBox)() : t.TextBox.MinimumSize = New Size(145, 0) : Next
         Try
             Me.ConturiTableAdapter.Fill(Me.DsConturi.Conturi)
         Catch ex As System.Exception

@@ -46,6 +46,8 @@ Public Class frmDelegati
     End Sub
 
     Private Sub frmDelegati_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono sizes a toolbar text box by its text: the empty filter boxes keep their designer width as a minimum size.
+        For Each t As ToolStripTextBox In ToolStrip2.Items.OfType(Of ToolStripTextBox)() : t.TextBox.MinimumSize = New Size(100, 0) : Next
         Try
             ' A load failure closes the window, but the rest of Load still runs.
             Me.DelegatiTableAdapter.Fill(Me.DsDelegati.Delegati)

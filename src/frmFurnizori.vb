@@ -58,6 +58,8 @@ Public Class frmFurnizori
     End Sub
 
     Private Sub frmFurnizori_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono sizes a toolbar text box by its text: the empty filter boxes keep their designer width as a minimum size.
+        For Each t As ToolStripTextBox In ToolStrip2.Items.OfType(Of ToolStripTextBox)() : t.TextBox.MinimumSize = New Size(69, 0) : Next
 
         Try
 

@@ -9,6 +9,8 @@ Public Class frmJurnalActivitate
     End Sub
 
     Private Sub frmJurnalActivitate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono sizes a toolbar text box by its text: the empty filter boxes keep their designer width as a minimum size.
+        For Each t As ToolStripTextBox In ToolStrip2.Items.OfType(Of ToolStripTextBox)() : t.TextBox.MinimumSize = New Size(62, 0) : Next
         Try
             Me.JurnalActivitateTableAdapter.Fill(Me.DsJurnalActivitate.JurnalActivitate)
         Catch ex As Exception

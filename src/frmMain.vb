@@ -12,6 +12,8 @@ Public Class frmMain
         'nu exista un cod de activare verificat, programul ruleaza ca versiune DEMO
         bDemoVersion = True
 
+        ' Mono sizes a toolbar text box by its text: the empty filter boxes of the invoices tab keep their designer width as a minimum size.
+        For Each t As ToolStripTextBox In ToolStrip1.Items.OfType(Of ToolStripTextBox)() : t.TextBox.MinimumSize = New Size(80, 0) : Next
         IncarcaListele()
         AplicaDrepturile()
     End Sub

@@ -32,6 +32,9 @@ Public Class frmPS
     End Sub
 
     Private Sub frmPS_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono sizes a toolbar text box by its text: the empty filter boxes keep their designer width as a minimum size.
+        ToolStripTextBox1.TextBox.MinimumSize = New Size(110, 0) : ToolStripTextBox2.TextBox.MinimumSize = New Size(80, 0)
+        For Each t As ToolStripTextBox In {ToolStripTextBox3, ToolStripTextBox4, ToolStripTextBox5} : t.TextBox.MinimumSize = New Size(75, 0) : Next
 
         '=====================================================================
         'Apelam SP-ul care ne va popula DataGridView-ul 

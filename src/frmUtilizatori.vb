@@ -81,6 +81,8 @@ Public Class frmUtilizatori
     End Sub
 
     Private Sub frmUtilizatori_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        ' Mono sizes a toolbar text box by its text: the empty filter boxes keep their designer width as a minimum size.
+        For Each t As ToolStripTextBox In ToolStrip2.Items.OfType(Of ToolStripTextBox)() : t.TextBox.MinimumSize = New Size(62, 0) : Next
         Try
             ' If the first load fails, the window closes, because nothing else on it can work
             ' without the list.

@@ -20,13 +20,13 @@ Public Module Nomenclator
 
     'Selecteaza in grila randul care are valoarea data in coloana data (ca un clic al utilizatorului)
     Public Sub Selecteaza(dgv As DataGridView, col As Integer, valoare As String)
-        Dim r = dgv.Rows.Cast(Of DataGridViewRow)().First(Function(x) CStr(x.Cells(col).Value) = valoare)
+        Dim r = dgv.Rows.Cast(Of DataGridViewRow)().First(Function(x) Convert.ToString(x.Cells(col).Value) = valoare)
         dgv.CurrentCell = r.Cells(1)
         Application.DoEvents()
     End Sub
 
     Public Function Valori(dgv As DataGridView, col As Integer) As List(Of String)
-        Return dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CStr(x.Cells(col).Value)).ToList()
+        Return dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(x) Convert.ToString(x.Cells(col).Value)).ToList()
     End Function
 
     'Scrie valoarea ca la trecerea utilizatorului la alt camp (legatura o duce in randul din DataSet)
