@@ -14,6 +14,9 @@ Public Class frmMain
 
         ' Mono sizes a toolbar text box by its text: the empty filter boxes of the invoices tab keep their designer width as a minimum size.
         For Each t As ToolStripTextBox In ToolStrip1.Items.OfType(Of ToolStripTextBox)() : t.TextBox.MinimumSize = New Size(80, 0) : Next
+        ' Mono binds a grid again when its handle is made (when its tab is first shown), which drops the hidden columns and
+        ' row colours of LoadData_Invoices: the Invoices tab is shown once, so its grid has a handle before it is filled.
+        TabControl1.SelectedTab = TabPage6 : TabControl1.SelectedIndex = 0
         IncarcaListele()
         AplicaDrepturile()
     End Sub
@@ -111,6 +114,12 @@ Public Class frmMain
                 MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul." + vbCrLf + If(exp.InnerException IsNot Nothing, exp.InnerException.ToString(), "") + vbCrLf + exp.Message.ToString(), "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
         End If
+    End Sub
+
+    'Trimite e-mail: frmEMail trimite lista filei curente (un numar de raport pe care tabela lui nu il numeste)
+    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click, ToolStripButton11.Click, ToolStripButton17.Click, ToolStripButton22.Click, ToolStripButton29.Click, ToolStripButton35.Click
+        General.nRapNum = 0
+        frmEMail.ShowDialog()
     End Sub
 #End Region
 

@@ -241,6 +241,41 @@ Public Class DocumenteTests
             f.Close()
         End Try
     End Sub
+
+    'Lista invoice-urilor, aratata de utilizator: InvoiceID si Status ascunse, cel anulat colorat; bara ei de cautare filtreaza;
+    'Trimite e-mail trimite lista tabului
+    <Fact>
+    Public Sub InvoicesTabShowsItsListAndSendsItByEMail()
+        Ui.Reset()
+        Scalar("INSERT INTO Invoices (Number, Date, BillingName, BillingAddress, ShippingName, ShippingAddress, Status) VALUES (9301, '" & sAzi & "', 'Listed Ltd', '-', '-', '-', 1)")
+        Scalar("INSERT INTO Invoices (Number, Date, BillingName, BillingAddress, ShippingName, ShippingAddress, Status) VALUES (9302, '" & sAzi & "', 'Other Ltd', '-', '-', '-', 0)")
+        Dim outbox = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, If(System.Configuration.ConfigurationManager.AppSettings("OutlookOutbox"), "Outbox"))
+        If Directory.Exists(outbox) Then Directory.Delete(outbox, True)
+        Dim f = Autentificare()
+        Try
+            f.TabControl1.SelectedTab = f.TabPage6
+            Application.DoEvents()
+            Assert.False(f.DataGridView11.Columns(0).Visible Or f.DataGridView11.Columns(1).Visible)
+            Dim anulat = f.DataGridView11.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(2).Value) = 9301)
+            Assert.Equal(Color.LightPink, anulat.DefaultCellStyle.BackColor)
+            Assert.True(f.ToolStripTextBox62.Width >= 40)
+            f.ToolStripTextBox62.Text = "Listed"
+            f.ToolStripButton65.PerformClick()
+            Assert.Equal({9301}, f.DataGridView11.Rows.Cast(Of DataGridViewRow).Select(Function(r) CInt(r.Cells(2).Value)))
+            Ui.WhenShown(Of frmEMail)(Sub(m)
+                                          m.TextBox1.Text = "invoices@firma.example"
+                                          m.Button1.PerformClick()
+                                      End Sub)
+            f.ToolStripButton35.PerformClick()
+            Assert.Equal({"Mesajul a fost expediat!"}, Ui.Messages)
+            Dim folder = Directory.GetDirectories(outbox).Single()
+            Assert.Contains("Subject: Invoices", File.ReadAllText(Path.Combine(folder, "mesaj.txt")))
+            Assert.Contains("<td>Listed Ltd</td>", File.ReadAllText(Path.Combine(folder, "Invoices.html")))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
     Private Shared Function Imagine(w As Integer, h As Integer) As Byte()
         Using b As New Bitmap(w, h), g = Graphics.FromImage(b), ms As New MemoryStream
             g.Clear(Color.SkyBlue)
