@@ -171,8 +171,9 @@ Partial Public Class frmFacturaAdd
     End Sub
 
     Private Sub frmFacturaAdd_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        'factura emisa din avizul selectat (nOperatie = 2): arr are cumparatorul, delegatul si AvizID din lista avizelor
-        If nOperatie = 2 Then
+        'factura emisa din avizul selectat (nOperatie = 2): arr are cumparatorul, delegatul si AvizID din lista avizelor;
+        'din comanda client selectata (nOperatie = 3): cumparatorul, un delegat gol si ComandaClientID din lista comenzilor
+        If nOperatie = 2 Or nOperatie = 3 Then
             Dim sAviz() As String = CType(arr.ToArray(GetType(String)), String())
             ComboBox4.Text = sAviz(0)
             TextBox6.Text = sAviz(1)
@@ -187,8 +188,9 @@ Partial Public Class frmFacturaAdd
             TextBox15.Text = sAviz(10)
             TextBox16.Text = sAviz(11)
             TextBox17.Text = sAviz(12)
-            'produsele avizului, cu cota T.V.A. pe care o propune si dialogul de produse
-            PopuleazaListaDetaliiAviz(sAviz(13), If(bPlatitorTVA, "19%", "T.V.A. inclus"))
+            'produsele avizului sau ale comenzii, cu cota T.V.A. pe care o propune si dialogul de produse
+            If nOperatie = 2 Then PopuleazaListaDetaliiAviz(sAviz(13), If(bPlatitorTVA, "19%", "T.V.A. inclus"))
+            If nOperatie = 3 Then PopuleazaListaDetaliiComandaClient(sAviz(13), If(bPlatitorTVA, "19%", "T.V.A. inclus"))
         End If
         bLoaded = True
     End Sub

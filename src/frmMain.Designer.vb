@@ -223,6 +223,7 @@ Partial Class frmMain
         Me.ToolStripButton27 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButton28 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButton29 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButton68 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStrip7 = New System.Windows.Forms.ToolStrip()
         Me.ToolStripButton30 = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButton31 = New System.Windows.Forms.ToolStripButton()
@@ -2471,7 +2472,7 @@ Partial Class frmMain
         '
         'ToolStrip6
         '
-        Me.ToolStrip6.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton23, Me.ToolStripButton24, Me.ToolStripButton25, Me.ToolStripButton26, Me.ToolStripButton27, Me.ToolStripButton28, Me.ToolStripButton29})
+        Me.ToolStrip6.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton23, Me.ToolStripButton24, Me.ToolStripButton25, Me.ToolStripButton26, Me.ToolStripButton27, Me.ToolStripButton28, Me.ToolStripButton29, Me.ToolStripButton68})
         Me.ToolStrip6.Location = New System.Drawing.Point(3, 3)
         Me.ToolStrip6.Name = "ToolStrip6"
         Me.ToolStrip6.Size = New System.Drawing.Size(986, 25)
@@ -2526,6 +2527,13 @@ Partial Class frmMain
         Me.ToolStripButton29.Name = "ToolStripButton29"
         Me.ToolStripButton29.Size = New System.Drawing.Size(105, 22)
         Me.ToolStripButton29.Text = "Trimite e-&mail"
+        '
+        'ToolStripButton68
+        '
+        Me.ToolStripButton68.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButton68.Name = "ToolStripButton68"
+        Me.ToolStripButton68.Size = New System.Drawing.Size(93, 22)
+        Me.ToolStripButton68.Text = "Emite &factură"
         '
         'DataGridView17
         '
@@ -4644,6 +4652,7 @@ Partial Class frmMain
     Friend WithEvents ToolStripButton27 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButton28 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButton29 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton68 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStrip7 As System.Windows.Forms.ToolStrip
     Friend WithEvents ToolStripButton30 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButton31 As System.Windows.Forms.ToolStripButton

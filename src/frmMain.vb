@@ -595,6 +595,22 @@ Public Class frmMain
     Private Sub ToolStripButton28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton28.Click
         ExportaPDF(DataGridView17, AddressOf PDF.ExportaPDF_ComandaClient)
     End Sub
+
+    'Emite factura din comanda selectata: frmFacturaAdd (prin butonul Adauga al facturilor) preia cumparatorul si produsele comenzii
+    Private Sub ToolStripButton68_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton68.Click
+        If ListaGoala(DataGridView17) Then Exit Sub
+        arr.Clear()
+        For i As Integer = 5 To 11  'cumparatorul
+            arr.Add(DataGridView17.SelectedCells(i).Value.ToString)
+        Next
+        For i As Integer = 1 To 6  'comanda nu are delegat
+            arr.Add("")
+        Next
+        arr.Add(DataGridView17.SelectedCells(16).Value.ToString)  'ComandaClientID
+        nOperatie = 3
+        ToolStripButton1.PerformClick()
+        nOperatie = 0
+    End Sub
 #End Region
 
 #Region "Invoices"

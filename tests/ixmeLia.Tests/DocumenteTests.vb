@@ -276,6 +276,32 @@ Public Class DocumenteTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub CustomerOrderBecomesAnInvoice()
+        Ui.Reset()
+        Dim nComanda = CInt(Scalar("INSERT INTO ComenziClient (Status, Numar, Data, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, Total) " &
+                                   "VALUES (N'În lucru', 9401, '" & sAzi & "', N'Client Comanda SRL', 'J2/94', 'RO9401', N'Str. Trei 3', N'Cluj', 75); SELECT SCOPE_IDENTITY()"))
+        Import.InsertProduseCC(nComanda, "P1", "Produs A", "buc", 5, 9, 45)
+        Import.InsertProduseCC(nComanda, "S1", "Serviciu B", "ora", 1, 30, 30)
+        Dim f = Autentificare()
+        Try
+            General.SelecteazaInregistrareaCurenta(nComanda, 16, f.DataGridView17)
+            Ui.WhenShown(Of frmFacturaAdd)(Sub(d)
+                                               d.TextBox1.Text = "TC"
+                                               d.NumericUpDown1.Value = 9401
+                                               d.Button22.PerformClick()
+                                           End Sub)
+            f.ToolStripButton68.PerformClick()
+            Assert.Empty(Ui.Messages)
+            Dim nFactura = CInt(Scalar("SELECT FacturaID FROM Facturi WHERE Serie='TC' AND Numar=9401"))
+            Assert.Equal("Client Comanda SRL|RO9401|Cluj", Scalar("SELECT Cumparator + '|' + CIF_CNP + '|' + Judetul FROM Facturi WHERE FacturaID=" & nFactura))
+            Assert.Equal(75D, CDec(Scalar("SELECT SUM(Valoare) FROM ProduseServiciiFactura WHERE FacturaID=" & nFactura)))
+            Assert.Equal(0, nOperatie)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
     Private Shared Function Imagine(w As Integer, h As Integer) As Byte()
         Using b As New Bitmap(w, h), g = Graphics.FromImage(b), ms As New MemoryStream
             g.Clear(Color.SkyBlue)
