@@ -178,7 +178,7 @@ Public Class frmAngajati
             arr.Add(Me.DataGridView1.SelectedCells.Item(2).Value.ToString)
             arr.Add(Me.DataGridView1.SelectedCells.Item(3).Value.ToString)
             arr.Add(Me.DataGridView1.SelectedCells.Item(10).Value.ToString)
-            Me.Close()
+            Me.DialogResult = DialogResult.OK
         End If
     End Sub
 

@@ -151,7 +151,6 @@ Partial Class frmClienti
         '
         'Button22
         '
-        Me.Button22.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Button22.Location = New System.Drawing.Point(626, 540)
         Me.Button22.Name = "Button22"
         Me.Button22.Size = New System.Drawing.Size(75, 23)

@@ -237,7 +237,7 @@ Public Class frmClienti
         arr.Add(DataGridView1.SelectedCells(7).Value.ToString)
         arr.Add(DataGridView1.SelectedCells(9).Value.ToString)
 
-        Me.Close()
+        Me.DialogResult = DialogResult.OK
 
     End Sub
 

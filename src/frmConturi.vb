@@ -159,7 +159,7 @@ Public Class frmConturi
         arr.Add(Me.DataGridView1.SelectedCells(2).Value.ToString)
         arr.Add(Me.DataGridView1.SelectedCells(3).Value.ToString)
         arr.Add(Me.DataGridView1.SelectedCells(4).Value.ToString)
-        Me.Close()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub ToolStripButton12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton12.Click

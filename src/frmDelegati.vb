@@ -168,7 +168,7 @@ Public Class frmDelegati
         arr.Add(DataGridView1.SelectedCells(4).Value.ToString)
         arr.Add(DataGridView1.SelectedCells(5).Value.ToString)
         arr.Add(DataGridView1.SelectedCells(6).Value.ToString)
-        Me.Close()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub ToolStripButton12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton12.Click

@@ -207,7 +207,7 @@ Public Class frmFurnizori
         arr.Add(DataGridView1.SelectedCells(8).Value.ToString)
         arr.Add(DataGridView1.SelectedCells(9).Value.ToString)
 
-        Me.Close()
+        Me.DialogResult = DialogResult.OK
 
     End Sub
 

@@ -176,7 +176,7 @@ Public Class frmPS
         arr.Add(Me.DataGridView1.SelectedCells(4).Value.ToString)
         arr.Add(Me.DataGridView1.SelectedCells(2).Value.ToString)
 
-        Me.Close()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
 
