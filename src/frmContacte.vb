@@ -59,6 +59,9 @@ Public Class frmContacte
     Private Sub frmContacte_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Mono sizes a toolbar text box by its text: the empty filter boxes keep their designer width as a minimum size.
         For Each t As ToolStripTextBox In ToolStrip2.Items.OfType(Of ToolStripTextBox)() : t.TextBox.MinimumSize = New Size(40, 0) : Next
+        ' Mono draws toolbars in DejaVu Sans 11, wider than the form's font: in that font the E-mail and Adresa filters of this
+        ' bar end up in its overflow menu, which under Mono shows no text boxes.
+        ToolStrip2.Font = Me.Font
 
         Try
 
