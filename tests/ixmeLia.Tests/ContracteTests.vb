@@ -1,0 +1,180 @@
+Imports ixmeLia.My
+
+'Contractele cu beneficiarii si cu furnizorii, din tabele ferestrei principale: adaugare cu partenerul ales din
+'nomenclator (frmClienti / frmFurnizori ca liste de selectie), modificare, stergere, import si tiparire
+<Collection("Database")>
+Public Class ContracteTests
+
+    Private ReadOnly db As DatabaseFixture
+
+    Public Sub New(fixture As DatabaseFixture)
+        db = fixture
+        If CInt(Scalar(db, "SELECT COUNT(*) FROM Utilizatori WHERE Utilizator='Contracte'")) = 0 Then
+            Scalar(db, "INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES ('Contracte', '" & RC4.Encrypt("parola1", "RC4_KEY_PLACEHOLDER") & "', 'Administrator', 0)")
+        End If
+    End Sub
+
+    Private Function Autentificare() As frmMain
+        Dim login As frmLogin = MyProject.Forms.frmLogin
+        login.Show()
+        Application.DoEvents()
+        login.ComboBox4.Text = db.Server
+        login.ComboBox3.Text = "pelvoDor"
+        login.TextBox1.Text = "Contracte"
+        login.TextBox2.Text = "parola1"
+        login.Button1.PerformClick()
+        For i = 1 To 20
+            Application.DoEvents()
+        Next
+        Return MyProject.Forms.frmMain
+    End Function
+
+    Private Sub Contract(sTabel As String, sPartener As String, sNumar As String, sNume As String)
+        Scalar(db, "INSERT INTO " & sTabel & " (Numar, Data, " & sPartener & ", TermenDePlata, Descriere, DataExpirarii, NotificareInAvans, Locatie, ContractInDerulare, ContractDerulat, Observatii, ModificatDe, DataOraModificare) " &
+                   "VALUES ('" & sNumar & "', '2024-03-01 00:00:00', N'" & sNume & "', 30, N'servicii', '2024-09-01 00:00:00', 10, N'dosar 1', 1, 0, '', 'Contracte', '2024-03-01 10:00:00')")
+    End Sub
+
+    <Fact>
+    Public Sub CustomerContractChecksItsFieldsAndTakesTheClientPickedFromTheList()
+        Ui.Reset()
+        Scalar(db, "INSERT INTO Clienti (Denumire, NrRegCom, CIF_CNP, Sediul, Judetul, Contul, Banca, PersoanaDeContact, Telefon, Fax, Email, Observatii, ModificatDe, DataOraModificare) " &
+                   "VALUES (N'Beneficiarul Ales SRL', 'J1', 'RO3000001', 'Str. 1', 'Cluj', '', '', '', '', '', '', '', 'admin', '2024-05-31 10:20:00')")
+        Dim f = Autentificare()
+        Try
+            f.TabControl1.SelectedTab = f.TabPage11
+            Ui.WhenShown(Of frmContracteBeneficiariAdd)(Sub(c)
+                                                           c.Button2.PerformClick()
+                                                           c.TextBox7.Text = "CB-100"
+                                                           c.Button2.PerformClick()
+                                                           Ui.WhenShown(Of frmClienti)(Sub(l)
+                                                                                           Selecteaza(l.DataGridView1, 3, "RO3000001")
+                                                                                           l.Button22.PerformClick()
+                                                                                       End Sub)
+                                                           c.Button1.PerformClick()
+                                                           Assert.Equal("Beneficiarul Ales SRL", c.ComboBox4.Text)
+                                                           c.Button2.PerformClick()
+                                                       End Sub)
+            f.ToolStripButton55.PerformClick()
+            Assert.Equal({"Introduceţi numărul contractului!", "Introduceţi beneficiarul contractului!"}, Ui.Messages)
+            Assert.Equal("Beneficiarul Ales SRL", Scalar(db, "SELECT Beneficiar FROM ContracteBeneficiari WHERE Numar='CB-100'"))
+            Assert.Contains("CB-100", Valori(f.DataGridView8, 1))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SupplierContractTakesTheSupplierPickedFromTheList()
+        Ui.Reset()
+        Scalar(db, "INSERT INTO Furnizori (Denumire, Cod, NrORC, CIF_CUI, Adresa, Telefon, Fax, Email, PersContact, ProduseServicii, Observatii, ModificatDe, DataOraModificare) " &
+                   "VALUES (N'Furnizorul Ales SA', 'F-CONTR', '', '', '', '', '', '', '', '', '', 'admin', '2024-05-31 10:20:00')")
+        Dim f = Autentificare()
+        Try
+            f.TabControl1.SelectedTab = f.TabPage12
+            Ui.WhenShown(Of frmContracteFurnizoriAdd)(Sub(c)
+                                                         c.TextBox7.Text = "CF-100"
+                                                         Ui.WhenShown(Of frmFurnizori)(Sub(l)
+                                                                                           Selecteaza(l.DataGridView1, 2, "F-CONTR")
+                                                                                           l.Button22.PerformClick()
+                                                                                       End Sub)
+                                                         c.Button5.PerformClick()
+                                                         c.Button2.PerformClick()
+                                                     End Sub)
+            f.ToolStripButton60.PerformClick()
+            Assert.Empty(Ui.Messages)
+            Assert.Equal("Furnizorul Ales SA", Scalar(db, "SELECT Furnizor FROM ContracteFurnizori WHERE Numar='CF-100'"))
+            Assert.Contains("CF-100", Valori(f.DataGridView16, 1))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EditSavesTheChangedDescription()
+        Ui.Reset()
+        Contract("ContracteBeneficiari", "Beneficiar", "CB-EDIT", "Client Contract")
+        Contract("ContracteFurnizori", "Furnizor", "CF-EDIT", "Furnizor Contract")
+        Dim f = Autentificare()
+        Try
+            For Each t In {New With {.Pagina = f.TabPage11, .Lista = f.DataGridView8, .Numar = "CB-EDIT", .Buton = f.ToolStripButton56, .Tabel = "ContracteBeneficiari"},
+                           New With {.Pagina = f.TabPage12, .Lista = f.DataGridView16, .Numar = "CF-EDIT", .Buton = f.ToolStripButton61, .Tabel = "ContracteFurnizori"}}
+                f.TabControl1.SelectedTab = t.Pagina
+                Selecteaza(t.Lista, 1, t.Numar)
+                Dim modifica = Sub(c As Form, descriere As TextBox, salveaza As Button)
+                                   descriere.Text = "servicii de curăţenie"
+                                   salveaza.PerformClick()
+                               End Sub
+                If t.Tabel = "ContracteBeneficiari" Then
+                    Ui.WhenShown(Of frmContracteBeneficiariAdd)(Sub(c) modifica(c, c.TextBox4, c.Button2))
+                Else
+                    Ui.WhenShown(Of frmContracteFurnizoriAdd)(Sub(c) modifica(c, c.TextBox4, c.Button2))
+                End If
+                t.Buton.PerformClick()
+                Assert.Equal("servicii de curăţenie", Scalar(db, "SELECT Descriere FROM " & t.Tabel & " WHERE Numar='" & t.Numar & "'"))
+            Next
+            Assert.Empty(Ui.Messages)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DeleteAsksThenRemovesTheContract()
+        Ui.Reset()
+        Contract("ContracteBeneficiari", "Beneficiar", "CB-STERS", "Client Contract")
+        Contract("ContracteFurnizori", "Furnizor", "CF-STERS", "Furnizor Contract")
+        Dim f = Autentificare()
+        Try
+            Ui.MessageAnswer = DialogResult.Yes
+            f.TabControl1.SelectedTab = f.TabPage11
+            Selecteaza(f.DataGridView8, 1, "CB-STERS")
+            f.ToolStripButton57.PerformClick()
+            f.TabControl1.SelectedTab = f.TabPage12
+            Selecteaza(f.DataGridView16, 1, "CF-STERS")
+            f.ToolStripButton62.PerformClick()
+            Assert.Equal({"Doriţi să ştergeţi contractul numărul CB-STERS din 01.03.2024?", "Doriţi să ştergeţi contractul numărul CF-STERS din 01.03.2024?"}, Ui.Messages)
+            Assert.Equal(0, Scalar(db, "SELECT COUNT(*) FROM ContracteBeneficiari WHERE Numar='CB-STERS'"))
+            Assert.Equal(0, Scalar(db, "SELECT COUNT(*) FROM ContracteFurnizori WHERE Numar='CF-STERS'"))
+            Assert.DoesNotContain("CF-STERS", Valori(f.DataGridView16, 1))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ImportAddsTheContractsOfTheSpreadsheet()
+        Ui.Reset()
+        Dim cap = {"Numar", "Data", "Partener", "Termen de plata", "Descriere", "Data expirarii", "Notificare", "Locatie", "In derulare", "Derulat", "Observatii"}
+        Dim f = Autentificare()
+        Try
+            f.TabControl1.SelectedTab = f.TabPage11
+            Importa(Of frmContracteBeneficiariImp)(Sub() f.ToolStripButton58.PerformClick(),
+                FisierImport(cap, {"CB-IMP", "01.04.2024", "Client Importat", "15", "mentenanţă", "01.04.2025", "30", "dosar 2", "True", "False", "-"}))
+            f.TabControl1.SelectedTab = f.TabPage12
+            Importa(Of frmContracteFurnizoriImp)(Sub() f.ToolStripButton63.PerformClick(),
+                FisierImport(cap, {"CF-IMP", "02.04.2024", "Furnizor Importat", "45", "materiale", "02.04.2025", "15", "dosar 3", "False", "True", "-"}))
+            Assert.Equal("Client Importat|15", Scalar(db, "SELECT Beneficiar + '|' + CAST(TermenDePlata AS varchar) FROM ContracteBeneficiari WHERE Numar='CB-IMP'"))
+            Assert.Equal("Furnizor Importat|45", Scalar(db, "SELECT Furnizor + '|' + CAST(TermenDePlata AS varchar) FROM ContracteFurnizori WHERE Numar='CF-IMP'"))
+            Assert.Contains("CB-IMP", Valori(f.DataGridView8, 1))
+            Assert.Contains("CF-IMP", Valori(f.DataGridView16, 1))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PrintSendsTheContractListsToThePrinter()
+        Ui.Reset()
+        Contract("ContracteBeneficiari", "Beneficiar", "CB-TIP", "Client Contract Tiparit")
+        Contract("ContracteFurnizori", "Furnizor", "CF-TIP", "Furnizor Contract Tiparit")
+        Dim f = Autentificare()
+        Try
+            f.TabControl1.SelectedTab = f.TabPage11
+            Assert.Contains("Client", Tipareste(Of frmContracteBeneficiariTip)(Sub() f.ToolStripButton59.PerformClick(), Sub(p) p.ToolStripButton1.PerformClick(), "CB-TIP"))
+            f.TabControl1.SelectedTab = f.TabPage12
+            Assert.Contains("Furnizor", Tipareste(Of frmContracteFurnizoriTip)(Sub() f.ToolStripButton64.PerformClick(), Sub(p) p.ToolStripButton1.PerformClick(), "CF-TIP"))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+End Class
