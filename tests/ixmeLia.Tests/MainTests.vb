@@ -83,8 +83,8 @@ Public Class MainTests
     <Fact>
     Public Sub ContractsTabListsTheContractsSaved()
         Ui.Reset()
-        Scalar("INSERT INTO ContracteBeneficiari (Numar, Data, Beneficiar, TermenDePlata, Descriere, ContractInDerulare, ContractDerulat) " &
-               "VALUES ('C-17', '2024-03-01 00:00:00', N'Beneficiar Unu', 30, N'Servicii', 1, 0)")
+        Scalar("INSERT INTO ContracteBeneficiari (Numar, Data, Beneficiar, TermenDePlata, Descriere, DataExpirarii, NotificareInAvans, Locatie, ContractInDerulare, ContractDerulat, Observatii) " &
+               "VALUES ('C-17', '2024-03-01 00:00:00', N'Beneficiar Unu', 30, N'Servicii', '2024-09-01 00:00:00', 30, N'', 1, 0, N'')")
         AdaugaUtilizator("Georgescu", "Administrator")
         Dim f = Autentificare("Georgescu")
         Try
