@@ -6,6 +6,8 @@ Public Class StartTests
     <Fact>
     Public Sub StartupFormIsTheLoginWindow()
         Ui.Reset()
+        'la prima pornire nu exista utilizator salvat (alte teste se autentifica si il salveaza)
+        Call New AppSettings(AppSettings.Config.PrivateFile).SaveSetting("Utilizator", "")
         Dim f As frmLogin = MyProject.Forms.frmLogin
         f.Show()
         Application.DoEvents()
