@@ -471,93 +471,13 @@ Public Class frmFurnizori
             Do While sqlRD.Read()
 
                 objWrit.Write("<Row>")
-                If sqlRD.Item(1).ToString = "" Then
-
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
-
-                Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(1).ToString & "</Data></Cell>")
-                End If
-
-                If sqlRD.Item(2).ToString = "" Then
-
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
-
-                Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(2).ToString & "</Data></Cell>")
-                End If
-
-                If sqlRD.Item(3).ToString = "" Then
-
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
-
-                Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(3).ToString & "</Data></Cell>")
-                End If
-
-                If sqlRD.Item(4).ToString = "" Then
-
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
-
-                Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(4).ToString & "</Data></Cell>")
-                End If
-
-                If sqlRD.Item(5).ToString = "" Then
-
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
-
-                Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(5).ToString & "</Data></Cell>")
-                End If
-
-                If sqlRD.Item(6).ToString = "" Then
-
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
-
-                Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(6).ToString & "</Data></Cell>")
-                End If
-
-                If sqlRD.Item(7).ToString = "" Then
-
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
-
-                Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(7).ToString & "</Data></Cell>")
-                End If
-
-                If sqlRD.Item(8).ToString = "" Then
-
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
-
-                Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(8).ToString & "</Data></Cell>")
-                End If
-
-                If sqlRD.Item(9).ToString = "" Then
-
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
-
-                Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(9).ToString & "</Data></Cell>")
-                End If
-
-                If sqlRD.Item(10).ToString = "" Then
-
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
-
-                Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(10).ToString & "</Data></Cell>")
-                End If
-
-                If sqlRD.Item(11).ToString = "" Then
-
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
-
-                Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(11).ToString & "</Data></Cell>")
-                End If
+                For nColoana As Integer = 1 To 11
+                    If sqlRD.Item(nColoana).ToString = "" Then
+                        objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
+                    Else
+                        objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(nColoana).ToString & "</Data></Cell>")
+                    End If
+                Next
 
                 objWrit.Write("</Row>")
 
