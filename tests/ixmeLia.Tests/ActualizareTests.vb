@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports System.Net
 Imports ixmeLia.My
 
@@ -17,10 +16,7 @@ Public Class ActualizareTests
     End Sub
 
     Private Function Updates() As Integer
-        Using conn As New SqlConnection(db.ConnectionString), cmd As New SqlCommand("SELECT COUNT(*) FROM JurnalActivitate WHERE IdentificareDocument = 'Versiunea 1.0.1.0'", conn)
-            conn.Open()
-            Return CInt(cmd.ExecuteScalar())
-        End Using
+        Return CInt(db.Scalar("SELECT COUNT(*) FROM JurnalActivitate WHERE IdentificareDocument = 'Versiunea 1.0.1.0'"))
     End Function
 
     <Fact>

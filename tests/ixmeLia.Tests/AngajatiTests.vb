@@ -14,7 +14,7 @@ Public Class AngajatiTests
 
     'Un angajat ca dupa import: pozele sunt siruri goale
     Private Sub Angajat(sNume As String, sMarca As String)
-        Scalar(db, "INSERT INTO Angajati (NumePrenume, Functia, NrMarca, CIBI_Seria, CIBI_Numarul, CNP, Adresa, TelefonFix, TelefonMobil, Email, PC_Check, PC_Seria, PC_Categoria, Mentiuni, Poza, ImagineCI, ImaginePC, ModificatDe, DataOraModificare) " &
+        db.Scalar("INSERT INTO Angajati (NumePrenume, Functia, NrMarca, CIBI_Seria, CIBI_Numarul, CNP, Adresa, TelefonFix, TelefonMobil, Email, PC_Check, PC_Seria, PC_Categoria, Mentiuni, Poza, ImagineCI, ImaginePC, ModificatDe, DataOraModificare) " &
                    "VALUES (N'" & sNume & "', N'şofer', '" & sMarca & "', 'IS', '123456', '1800101223344', N'Iaşi', '', '0744', '', 0, '', '', '', CAST('' AS varbinary(max)), CAST('' AS varbinary(max)), CAST('' AS varbinary(max)), 'admin', '2024-05-31 10:20:00')")
     End Sub
 
@@ -35,7 +35,7 @@ Public Class AngajatiTests
         f.ToolStripButton6.PerformClick()
         Assert.Equal({"Introduceţi numele și prenumele angajatului!", "Introduceţi seria permisului de conducere!"}, Ui.Messages)
         Assert.Contains("Angajat Adăugat", Valori(f.DataGridView1, 1))
-        Assert.Equal("B, C|admin", Scalar(db, "SELECT PC_Categoria + '|' + ModificatDe FROM Angajati WHERE NrMarca='M-ADD'"))
+        Assert.Equal("B, C|admin", db.Scalar("SELECT PC_Categoria + '|' + ModificatDe FROM Angajati WHERE NrMarca='M-ADD'"))
         f.Close()
     End Sub
 
@@ -52,7 +52,7 @@ Public Class AngajatiTests
                                           End Sub)
         f.ToolStripButton7.PerformClick()
         Assert.Empty(Ui.Messages)
-        Assert.Equal("dispecer", Scalar(db, "SELECT Functia FROM Angajati WHERE NrMarca='M-EDIT'"))
+        Assert.Equal("dispecer", db.Scalar("SELECT Functia FROM Angajati WHERE NrMarca='M-EDIT'"))
         f.Close()
     End Sub
 
@@ -78,7 +78,7 @@ Public Class AngajatiTests
         Ui.MessageAnswer = DialogResult.Yes
         f.ToolStripButton8.PerformClick()
         Assert.Equal({"Doriţi să ştergeţi angajatul 'Angajat de Şters'?"}, Ui.Messages)
-        Assert.Equal(0, Scalar(db, "SELECT COUNT(*) FROM Angajati WHERE NrMarca='M-STERS'"))
+        Assert.Equal(0, db.Scalar("SELECT COUNT(*) FROM Angajati WHERE NrMarca='M-STERS'"))
         f.Close()
     End Sub
 
@@ -90,7 +90,7 @@ Public Class AngajatiTests
         Dim f = Deschide(MyProject.Forms.frmAngajati)
         Importa(Of frmAngajatiImp)(Sub() f.ToolStripButton9.PerformClick(), sFisier)
         Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 1 înregistrări!"}, Ui.Messages)
-        Assert.Equal("mecanic|B1", Scalar(db, "SELECT Functia + '|' + PC_Seria FROM Angajati WHERE NrMarca='M-IMP'"))
+        Assert.Equal("mecanic|B1", db.Scalar("SELECT Functia + '|' + PC_Seria FROM Angajati WHERE NrMarca='M-IMP'"))
         Assert.Contains("Angajat Importat", Valori(f.DataGridView1, 1))
         f.Close()
     End Sub

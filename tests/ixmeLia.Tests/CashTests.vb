@@ -26,12 +26,12 @@ Public Class CashTests
         GetType(ApplicationServices.WindowsFormsApplicationBase).GetMethod("OnStartup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(MyProject.Application,
             {New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)({}))})
         'firma activa, cu sigla si semnatura/stampila pe care le deseneaza chitanta
-        If CInt(Scalar("SELECT COUNT(*) FROM Firme WHERE Activ=1")) = 0 Then
-            Scalar("INSERT INTO Firme (Activ, Denumire, NrRegCom, CIF_CNP, Sediul, Judetul, PlatitorDeTVA, CodActivare) VALUES (1, N'Firma Casa SRL', 'J40/1/2020', 'RO1234', N'Str. Unirii 1', N'Bucureşti', 1, '-')")
+        If CInt(db.Scalar("SELECT COUNT(*) FROM Firme WHERE Activ=1")) = 0 Then
+            db.Scalar("INSERT INTO Firme (Activ, Denumire, NrRegCom, CIF_CNP, Sediul, Judetul, PlatitorDeTVA, CodActivare) VALUES (1, N'Firma Casa SRL', 'J40/1/2020', 'RO1234', N'Str. Unirii 1', N'Bucureşti', 1, '-')")
         End If
-        Scalar("UPDATE Firme SET Sigla=@p0, SemnaturaStampila=@p0 WHERE Activ=1 AND (Sigla IS NULL OR SemnaturaStampila IS NULL)", Imagine())
-        If CInt(Scalar("SELECT COUNT(*) FROM Utilizatori WHERE Utilizator='Casa'")) = 0 Then
-            Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES ('Casa', @p0, N'Administrator', 0)", RC4.Encrypt("parola1", "RC4_KEY_PLACEHOLDER"))
+        db.Scalar("UPDATE Firme SET Sigla=@p0, SemnaturaStampila=@p0 WHERE Activ=1 AND (Sigla IS NULL OR SemnaturaStampila IS NULL)", Imagine())
+        If CInt(db.Scalar("SELECT COUNT(*) FROM Utilizatori WHERE Utilizator='Casa'")) = 0 Then
+            db.Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES ('Casa', @p0, N'Administrator', 0)", RC4.Encrypt("parola1", "RC4_KEY_PLACEHOLDER"))
         End If
     End Sub
 
@@ -41,16 +41,6 @@ Public Class CashTests
             config.SaveSetting(k, setari(k))
         Next
     End Sub
-
-    Private Function Scalar(sql As String, ParamArray valori() As Object) As Object
-        Using conn As New SqlConnection(db.ConnectionString), cmd As New SqlCommand(sql, conn)
-            For i = 0 To valori.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valori(i))
-            Next
-            conn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
 
     'Primul rand al interogarii, ca numere
     Private Function Rand(sql As String) As Decimal()
@@ -136,8 +126,8 @@ Public Class CashTests
     <Fact>
     Public Sub ReceiptIsAddedForABuyerAndEdited()
         Ui.Reset()
-        Scalar("INSERT INTO Clienti (Denumire, NrRegCom, CIF_CNP, Sediul, Judetul) VALUES (N'Cumparator Chitanta SRL', 'J12/3/2015', 'RO4455', N'Str. Lungă 3', N'Cluj')")
-        Scalar("INSERT INTO Clienti (Denumire, NrRegCom, CIF_CNP, Sediul, Judetul) VALUES (N'Alt Client SRL', 'J1/1/2001', 'RO1', N'Str. Scurtă 1', N'Alba')")
+        db.Scalar("INSERT INTO Clienti (Denumire, NrRegCom, CIF_CNP, Sediul, Judetul) VALUES (N'Cumparator Chitanta SRL', 'J12/3/2015', 'RO4455', N'Str. Lungă 3', N'Cluj')")
+        db.Scalar("INSERT INTO Clienti (Denumire, NrRegCom, CIF_CNP, Sediul, Judetul) VALUES (N'Alt Client SRL', 'J1/1/2001', 'RO1', N'Str. Scurtă 1', N'Alba')")
         Dim f = Autentificare()
         Try
             'ce reprezinta suma lipseste; cumparatorul se cauta dupa o parte din nume (Button19) si se alege din lista
@@ -156,7 +146,7 @@ Public Class CashTests
             f.ToolStripButton12.PerformClick()
             Assert.Equal({"Cumparator Chitanta SRL"}, gasiti)
             Assert.Equal({"Introduceţi ce reprezintă valoarea încasată!"}, Ui.Messages)
-            Dim nID = CInt(Scalar("SELECT ChitantaID FROM Chitante WHERE Serie='TCH' AND Numar=4101 AND CIF_CNP='RO4455' AND Suma=250 AND Status=0"))
+            Dim nID = CInt(db.Scalar("SELECT ChitantaID FROM Chitante WHERE Serie='TCH' AND Numar=4101 AND CIF_CNP='RO4455' AND Suma=250 AND Status=0"))
             Assert.Equal(nID, CInt(f.DataGridView4.SelectedCells(15).Value))
             'incasarea intra in registrul de casa
             Assert.Equal({250D, 0D}, Rand("SELECT Incasari, Plati FROM Casa WHERE TipAct=N'Numerar cu chitanţă' AND NrAct='TCH 4101'"))
@@ -169,8 +159,8 @@ Public Class CashTests
                                                 d.Button22.Focus() : d.Button22.PerformClick()
                                             End Sub)
             f.ToolStripButton13.PerformClick()
-            Assert.Equal(300D, CDec(Scalar("SELECT Suma FROM Chitante WHERE ChitantaID=" & nID)))
-            Assert.Equal("avans servicii modificat", Scalar("SELECT Reprezentand FROM Chitante WHERE ChitantaID=" & nID))
+            Assert.Equal(300D, CDec(db.Scalar("SELECT Suma FROM Chitante WHERE ChitantaID=" & nID)))
+            Assert.Equal("avans servicii modificat", db.Scalar("SELECT Reprezentand FROM Chitante WHERE ChitantaID=" & nID))
             Assert.Equal(nID, CInt(f.DataGridView4.SelectedCells(15).Value))
             Assert.Single(Ui.Messages)
         Finally
@@ -181,11 +171,11 @@ Public Class CashTests
     <Fact>
     Public Sub InvoiceIsPaidInPartByAReceiptFromTheStatement()
         Ui.Reset()
-        Scalar("INSERT INTO Facturi (Serie, Numar, Data, Chk_DataScadenta, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, ValoareFaraTVA, ValoareTVA, Total, Chk_Chitanta, Moneda, EchivalentaLEI, Status) " &
+        db.Scalar("INSERT INTO Facturi (Serie, Numar, Data, Chk_DataScadenta, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, ValoareFaraTVA, ValoareTVA, Total, Chk_Chitanta, Moneda, EchivalentaLEI, Status) " &
                "VALUES ('TFS', 4201, '2024-06-03 00:00:00', 0, N'Beta Incasari SA', 'J22/9/2001', 'RO777', N'Bd. Carol 9', N'Iaşi', 1000, 190, 1190, 0, 'LEI', 1, 0)")
-        Scalar("INSERT INTO SituatieFacturi (Serie, Numar, Data, DataScadenta, Cumparator, NrRegCom, CIF_CNP, Valoare, Achitat, Rest, Status) " &
+        db.Scalar("INSERT INTO SituatieFacturi (Serie, Numar, Data, DataScadenta, Cumparator, NrRegCom, CIF_CNP, Valoare, Achitat, Rest, Status) " &
                "VALUES ('TFS', 4201, '2024-06-03 00:00:00', '2024-07-03 00:00:00', N'Beta Incasari SA', 'J22/9/2001', 'RO777', 1190, 0, 1190, 0)")
-        Dim nFacturaID = CInt(Scalar("SELECT FacturaID FROM SituatieFacturi WHERE Serie='TFS' AND Numar=4201"))
+        Dim nFacturaID = CInt(db.Scalar("SELECT FacturaID FROM SituatieFacturi WHERE Serie='TFS' AND Numar=4201"))
         Dim f = Autentificare()
         Try
             Selecteaza(f.DataGridView5, 11, nFacturaID)
@@ -217,9 +207,9 @@ Public Class CashTests
     <Fact>
     Public Sub SupplierInvoiceIsPaidInCashAndByBank()
         Ui.Reset()
-        Scalar("INSERT INTO FacturiFurnizori (Serie, Numar, Data, Chk_DataScadenta, Furnizor, CIF_CUI, ValoareFaraTVA, ValoareTVA, Total, Moneda, EchivalentaLEI, Valoare, Achitat, Rest, Status) " &
+        db.Scalar("INSERT INTO FacturiFurnizori (Serie, Numar, Data, Chk_DataScadenta, Furnizor, CIF_CUI, ValoareFaraTVA, ValoareTVA, Total, Moneda, EchivalentaLEI, Valoare, Achitat, Rest, Status) " &
                "VALUES ('TFF', 4301, '2024-06-04 00:00:00', 0, N'Furnizor Casa SRL', 'RO9999', 500, 95, 595, 'LEI', 1, 595, 0, 595, 0)")
-        Dim nFacturaID = CInt(Scalar("SELECT FacturaID FROM FacturiFurnizori WHERE Serie='TFF' AND Numar=4301"))
+        Dim nFacturaID = CInt(db.Scalar("SELECT FacturaID FROM FacturiFurnizori WHERE Serie='TFF' AND Numar=4301"))
         Dim f = Autentificare()
         Try
             Selecteaza(f.DataGridView7, 21, nFacturaID)
@@ -244,8 +234,8 @@ Public Class CashTests
                                         End Sub)
             f.ToolStripButton52.PerformClick()
             Assert.Single(Ui.Messages)
-            Assert.Equal(395D, CDec(Scalar("SELECT Total FROM Plati WHERE FacturaID=" & nFacturaID & " AND ModalitateDePlata=N'Ordin de plată' AND Numar='4302'")))
-            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Casa WHERE NrAct LIKE '%4302'")))
+            Assert.Equal(395D, CDec(db.Scalar("SELECT Total FROM Plati WHERE FacturaID=" & nFacturaID & " AND ModalitateDePlata=N'Ordin de plată' AND Numar='4302'")))
+            Assert.Equal(0, CInt(db.Scalar("SELECT COUNT(*) FROM Casa WHERE NrAct LIKE '%4302'")))
             Assert.Equal({595D, 0D}, Rand("SELECT Achitat, Rest FROM FacturiFurnizori WHERE FacturaID=" & nFacturaID))
         Finally
             f.Close()
@@ -255,7 +245,7 @@ Public Class CashTests
     <Fact>
     Public Sub ReceiptIsPrinted()
         Ui.Reset()
-        Scalar("INSERT INTO Chitante (Serie, Numar, Data, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, Suma, Moneda, EchivalentaLEI, Reprezentand, Status) " &
+        db.Scalar("INSERT INTO Chitante (Serie, Numar, Data, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, Suma, Moneda, EchivalentaLEI, Reprezentand, Status) " &
                "VALUES ('TCH', 4401, '2024-06-05 00:00:00', N'Tipar Chitanta SRL', 'J5/5/2005', 'RO5544', N'Str. Mare 5', N'Alba', 321, 'LEI', 1, N'marfa livrata', 0)")
         Dim f = Autentificare()
         Try
@@ -273,10 +263,10 @@ Public Class CashTests
     <Fact>
     Public Sub InvoiceCollectionsArePrinted()
         Ui.Reset()
-        Scalar("INSERT INTO SituatieFacturi (Serie, Numar, Data, DataScadenta, Cumparator, NrRegCom, CIF_CNP, Valoare, Achitat, Rest, Status) " &
+        db.Scalar("INSERT INTO SituatieFacturi (Serie, Numar, Data, DataScadenta, Cumparator, NrRegCom, CIF_CNP, Valoare, Achitat, Rest, Status) " &
                "VALUES ('TFI', 4501, '2024-06-06 00:00:00', '2024-07-06 00:00:00', N'Gama Incasari SRL', 'J1/2/2003', 'RO888', 500, 350, 150, 1)")
-        Dim nFacturaID = CInt(Scalar("SELECT FacturaID FROM SituatieFacturi WHERE Serie='TFI' AND Numar=4501"))
-        Scalar("INSERT INTO Incasari (FacturaID, TipIncasare, Numar, Serie, Data, Valoare, Moneda, EchivalentaLei, Total, Observatii) VALUES " &
+        Dim nFacturaID = CInt(db.Scalar("SELECT FacturaID FROM SituatieFacturi WHERE Serie='TFI' AND Numar=4501"))
+        db.Scalar("INSERT INTO Incasari (FacturaID, TipIncasare, Numar, Serie, Data, Valoare, Moneda, EchivalentaLei, Total, Observatii) VALUES " &
                "(@p0, N'Ordin de plată', '4502', 'OPX', '2024-06-07 00:00:00', 200, 'LEI', 1, 200, N'prima transa'), " &
                "(@p0, N'Numerar cu chitanţă', '4503', 'TCH', '2024-06-08 00:00:00', 150, 'LEI', 1, 150, N'a doua transa')", nFacturaID)
         Dim f = Autentificare()
@@ -294,7 +284,7 @@ Public Class CashTests
     <Fact>
     Public Sub CashRegisterOfADayIsPrinted()
         Ui.Reset()
-        Scalar("INSERT INTO Casa (TipAct, NrAct, Data, Explicatii, Incasari, Plati) VALUES (N'Numerar cu chitanţă', 'TRC 1', '2001-03-09 00:00:00', N'sold adus', 1000, 0), " &
+        db.Scalar("INSERT INTO Casa (TipAct, NrAct, Data, Explicatii, Incasari, Plati) VALUES (N'Numerar cu chitanţă', 'TRC 1', '2001-03-09 00:00:00', N'sold adus', 1000, 0), " &
                "(N'Numerar cu chitanţă', 'TRC 2', '2001-03-10 00:00:00', N'incasare registru', 250, 0), (N'Numerar', 'TRC 3', '2001-03-10 00:00:00', N'plata registru', 0, 100)")
         Dim f = Autentificare()
         Try
@@ -319,7 +309,7 @@ Public Class CashTests
     <Fact>
     Public Sub CashInOrderIsPrintedAndExportedToPdf()
         Ui.Reset()
-        Scalar("INSERT INTO Casa (TipAct, NrAct, Data, Explicatii, Incasari, Plati) VALUES (N'Numerar cu chitanţă', 'TDI 1', '2001-04-02 00:00:00', N'incasare dispozitie', 123.45, 0)")
+        db.Scalar("INSERT INTO Casa (TipAct, NrAct, Data, Explicatii, Incasari, Plati) VALUES (N'Numerar cu chitanţă', 'TDI 1', '2001-04-02 00:00:00', N'incasare dispozitie', 123.45, 0)")
         Dim sFisier = Path.Combine(Path.GetTempPath(), "ixmeLia-di-" & Guid.NewGuid().ToString("N") & ".pdf")
         Dim sTiparit As String = ""
         Dim f = Autentificare()
@@ -354,7 +344,7 @@ Public Class CashTests
     <Fact>
     Public Sub CashOutOrderIsPrintedAndExportedToPdf()
         Ui.Reset()
-        Scalar("INSERT INTO Casa (TipAct, NrAct, Data, Explicatii, Incasari, Plati) VALUES (N'Numerar', 'TDP 5', '2001-04-03 00:00:00', N'plata dispozitie', 0, 80.5)")
+        db.Scalar("INSERT INTO Casa (TipAct, NrAct, Data, Explicatii, Incasari, Plati) VALUES (N'Numerar', 'TDP 5', '2001-04-03 00:00:00', N'plata dispozitie', 0, 80.5)")
         Dim sFisier = Path.Combine(Path.GetTempPath(), "ixmeLia-dp-" & Guid.NewGuid().ToString("N") & ".pdf")
         Dim sTiparit As String = ""
         Dim f = Autentificare()

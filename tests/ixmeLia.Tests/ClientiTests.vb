@@ -13,7 +13,7 @@ Public Class ClientiTests
 
     'Un client asa cum il lasa fereastra de adaugare (campurile goale sunt texte goale)
     Private Sub Client(sDenumire As String, sCIF As String)
-        Scalar(db, "INSERT INTO Clienti (Denumire, NrRegCom, CIF_CNP, Sediul, Judetul, Contul, Banca, PersoanaDeContact, Telefon, Fax, Email, Observatii, ModificatDe, DataOraModificare) " &
+        db.Scalar("INSERT INTO Clienti (Denumire, NrRegCom, CIF_CNP, Sediul, Judetul, Contul, Banca, PersoanaDeContact, Telefon, Fax, Email, Observatii, ModificatDe, DataOraModificare) " &
                    "VALUES (N'" & sDenumire & "', 'J40/1/2020', '" & sCIF & "', N'Str. Lungă 1', N'Cluj', '', '', '', '0264', '', '', '', 'admin', '2024-05-31 10:20:00')")
     End Sub
 
@@ -33,7 +33,7 @@ Public Class ClientiTests
         f.ToolStripButton6.PerformClick()
         Assert.Equal({"Introduceţi denumirea clientului!"}, Ui.Messages)
         Assert.Contains("Ţesătoria Nouă SRL", Valori(f.DataGridView1, 1))
-        Assert.Equal("Cluj|Str. Fabricii 3|office@tesatoria.ro|admin", Scalar(db, "SELECT Judetul + '|' + Sediul + '|' + Email + '|' + ModificatDe FROM Clienti WHERE CIF_CNP='RO1234567'"))
+        Assert.Equal("Cluj|Str. Fabricii 3|office@tesatoria.ro|admin", db.Scalar("SELECT Judetul + '|' + Sediul + '|' + Email + '|' + ModificatDe FROM Clienti WHERE CIF_CNP='RO1234567'"))
         f.Close()
     End Sub
 
@@ -50,7 +50,7 @@ Public Class ClientiTests
                                          End Sub)
         f.ToolStripButton7.PerformClick()
         Assert.Empty(Ui.Messages)
-        Assert.Equal("0722 111 222", Scalar(db, "SELECT Telefon FROM Clienti WHERE CIF_CNP='RO2000001'"))
+        Assert.Equal("0722 111 222", db.Scalar("SELECT Telefon FROM Clienti WHERE CIF_CNP='RO2000001'"))
         f.Close()
     End Sub
 
@@ -76,7 +76,7 @@ Public Class ClientiTests
         Ui.MessageAnswer = DialogResult.Yes
         f.ToolStripButton8.PerformClick()
         Assert.Equal({"Doriţi să ştergeţi clientul 'Client de Şters'?"}, Ui.Messages)
-        Assert.Equal(0, Scalar(db, "SELECT COUNT(*) FROM Clienti WHERE CIF_CNP='RO2000004'"))
+        Assert.Equal(0, db.Scalar("SELECT COUNT(*) FROM Clienti WHERE CIF_CNP='RO2000004'"))
         Assert.DoesNotContain("RO2000004", Valori(f.DataGridView1, 3))
         f.Close()
     End Sub
@@ -89,7 +89,7 @@ Public Class ClientiTests
         Dim f = Deschide(MyProject.Forms.frmClienti)
         Importa(Of frmClientiImp)(Sub() f.ToolStripButton9.PerformClick(), sFisier)
         Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 1 înregistrări!"}, Ui.Messages)
-        Assert.Equal("Alba|ci@x.ro", Scalar(db, "SELECT Judetul + '|' + Email FROM Clienti WHERE CIF_CNP='RO2000005'"))
+        Assert.Equal("Alba|ci@x.ro", db.Scalar("SELECT Judetul + '|' + Email FROM Clienti WHERE CIF_CNP='RO2000005'"))
         Assert.Contains("Client Importat", Valori(f.DataGridView1, 1))
         f.Close()
     End Sub

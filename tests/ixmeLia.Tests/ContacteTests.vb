@@ -12,7 +12,7 @@ Public Class ContacteTests
     End Sub
 
     Private Sub Contact(sNume As String, sFirma As String)
-        Scalar(db, "INSERT INTO Contacte (NumePrenume, Functia, Firma, Telefon_Firma, Telefon_Acasa, Telefon_Mobil, Fax, Email, Adresa, Observatii, ModificatDe, DataOraModificare) " &
+        db.Scalar("INSERT INTO Contacte (NumePrenume, Functia, Firma, Telefon_Firma, Telefon_Acasa, Telefon_Mobil, Fax, Email, Adresa, Observatii, ModificatDe, DataOraModificare) " &
                    "VALUES (N'" & sNume & "', N'director', N'" & sFirma & "', '021', '', '0744', '', 'c@x.ro', N'Iaşi', '', 'admin', '2024-05-31 10:20:00')")
     End Sub
 
@@ -30,8 +30,8 @@ Public Class ContacteTests
         f.ToolStripButton6.PerformClick()
         Assert.Equal({"Introduceţi numele și prenumele contactului!"}, Ui.Messages)
         Assert.Contains("Ionescu Maria", Valori(f.DataGridView1, 1))
-        Assert.Equal("maria@firma.ro|admin", Scalar(db, "SELECT Email + '|' + ModificatDe FROM Contacte WHERE Firma=N'Firma Adăugată'"))
-        Assert.True(CInt(Scalar(db, "SELECT DATALENGTH(Poza) FROM Contacte WHERE Firma=N'Firma Adăugată'")) > 0)
+        Assert.Equal("maria@firma.ro|admin", db.Scalar("SELECT Email + '|' + ModificatDe FROM Contacte WHERE Firma=N'Firma Adăugată'"))
+        Assert.True(CInt(db.Scalar("SELECT DATALENGTH(Poza) FROM Contacte WHERE Firma=N'Firma Adăugată'")) > 0)
         f.Close()
     End Sub
 
@@ -48,7 +48,7 @@ Public Class ContacteTests
                                           End Sub)
         f.ToolStripButton7.PerformClick()
         Assert.Empty(Ui.Messages)
-        Assert.Equal("contabil", Scalar(db, "SELECT Functia FROM Contacte WHERE Firma='Firma de Modificat'"))
+        Assert.Equal("contabil", db.Scalar("SELECT Functia FROM Contacte WHERE Firma='Firma de Modificat'"))
         f.Close()
     End Sub
 
@@ -74,7 +74,7 @@ Public Class ContacteTests
         Ui.MessageAnswer = DialogResult.Yes
         f.ToolStripButton8.PerformClick()
         Assert.Equal({"Doriţi să ştergeţi contactul 'Contact de Şters'?"}, Ui.Messages)
-        Assert.Equal(0, Scalar(db, "SELECT COUNT(*) FROM Contacte WHERE Firma=N'Firma de Şters'"))
+        Assert.Equal(0, db.Scalar("SELECT COUNT(*) FROM Contacte WHERE Firma=N'Firma de Şters'"))
         f.Close()
     End Sub
 
@@ -86,7 +86,7 @@ Public Class ContacteTests
         Dim f = Deschide(MyProject.Forms.frmContacte)
         Importa(Of frmContacteImp)(Sub() f.ToolStripButton9.PerformClick(), sFisier)
         Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 1 înregistrări!"}, Ui.Messages)
-        Assert.Equal("inginer|Suceava", Scalar(db, "SELECT Functia + '|' + Adresa FROM Contacte WHERE Firma=N'Firma Importată'"))
+        Assert.Equal("inginer|Suceava", db.Scalar("SELECT Functia + '|' + Adresa FROM Contacte WHERE Firma=N'Firma Importată'"))
         Assert.Contains("Contact Importat", Valori(f.DataGridView1, 1))
         f.Close()
     End Sub

@@ -9,8 +9,8 @@ Public Class ContracteTests
 
     Public Sub New(fixture As DatabaseFixture)
         db = fixture
-        If CInt(Scalar(db, "SELECT COUNT(*) FROM Utilizatori WHERE Utilizator='Contracte'")) = 0 Then
-            Scalar(db, "INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES ('Contracte', '" & RC4.Encrypt("parola1", "RC4_KEY_PLACEHOLDER") & "', 'Administrator', 0)")
+        If CInt(db.Scalar("SELECT COUNT(*) FROM Utilizatori WHERE Utilizator='Contracte'")) = 0 Then
+            db.Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES ('Contracte', '" & RC4.Encrypt("parola1", "RC4_KEY_PLACEHOLDER") & "', 'Administrator', 0)")
         End If
     End Sub
 
@@ -30,14 +30,14 @@ Public Class ContracteTests
     End Function
 
     Private Sub Contract(sTabel As String, sPartener As String, sNumar As String, sNume As String)
-        Scalar(db, "INSERT INTO " & sTabel & " (Numar, Data, " & sPartener & ", TermenDePlata, Descriere, DataExpirarii, NotificareInAvans, Locatie, ContractInDerulare, ContractDerulat, Observatii, ModificatDe, DataOraModificare) " &
+        db.Scalar("INSERT INTO " & sTabel & " (Numar, Data, " & sPartener & ", TermenDePlata, Descriere, DataExpirarii, NotificareInAvans, Locatie, ContractInDerulare, ContractDerulat, Observatii, ModificatDe, DataOraModificare) " &
                    "VALUES ('" & sNumar & "', '2024-03-01 00:00:00', N'" & sNume & "', 30, N'servicii', '2024-09-01 00:00:00', 10, N'dosar 1', 1, 0, '', 'Contracte', '2024-03-01 10:00:00')")
     End Sub
 
     <Fact>
     Public Sub CustomerContractChecksItsFieldsAndTakesTheClientPickedFromTheList()
         Ui.Reset()
-        Scalar(db, "INSERT INTO Clienti (Denumire, NrRegCom, CIF_CNP, Sediul, Judetul, Contul, Banca, PersoanaDeContact, Telefon, Fax, Email, Observatii, ModificatDe, DataOraModificare) " &
+        db.Scalar("INSERT INTO Clienti (Denumire, NrRegCom, CIF_CNP, Sediul, Judetul, Contul, Banca, PersoanaDeContact, Telefon, Fax, Email, Observatii, ModificatDe, DataOraModificare) " &
                    "VALUES (N'Beneficiarul Ales SRL', 'J1', 'RO3000001', 'Str. 1', 'Cluj', '', '', '', '', '', '', '', 'admin', '2024-05-31 10:20:00')")
         Dim f = Autentificare()
         Try
@@ -56,7 +56,7 @@ Public Class ContracteTests
                                                        End Sub)
             f.ToolStripButton55.PerformClick()
             Assert.Equal({"Introduceţi numărul contractului!", "Introduceţi beneficiarul contractului!"}, Ui.Messages)
-            Assert.Equal("Beneficiarul Ales SRL", Scalar(db, "SELECT Beneficiar FROM ContracteBeneficiari WHERE Numar='CB-100'"))
+            Assert.Equal("Beneficiarul Ales SRL", db.Scalar("SELECT Beneficiar FROM ContracteBeneficiari WHERE Numar='CB-100'"))
             Assert.Contains("CB-100", Valori(f.DataGridView8, 1))
         Finally
             f.Close()
@@ -66,7 +66,7 @@ Public Class ContracteTests
     <Fact>
     Public Sub SupplierContractTakesTheSupplierPickedFromTheList()
         Ui.Reset()
-        Scalar(db, "INSERT INTO Furnizori (Denumire, Cod, NrORC, CIF_CUI, Adresa, Telefon, Fax, Email, PersContact, ProduseServicii, Observatii, ModificatDe, DataOraModificare) " &
+        db.Scalar("INSERT INTO Furnizori (Denumire, Cod, NrORC, CIF_CUI, Adresa, Telefon, Fax, Email, PersContact, ProduseServicii, Observatii, ModificatDe, DataOraModificare) " &
                    "VALUES (N'Furnizorul Ales SA', 'F-CONTR', '', '', '', '', '', '', '', '', '', 'admin', '2024-05-31 10:20:00')")
         Dim f = Autentificare()
         Try
@@ -82,7 +82,7 @@ Public Class ContracteTests
                                                      End Sub)
             f.ToolStripButton60.PerformClick()
             Assert.Empty(Ui.Messages)
-            Assert.Equal("Furnizorul Ales SA", Scalar(db, "SELECT Furnizor FROM ContracteFurnizori WHERE Numar='CF-100'"))
+            Assert.Equal("Furnizorul Ales SA", db.Scalar("SELECT Furnizor FROM ContracteFurnizori WHERE Numar='CF-100'"))
             Assert.Contains("CF-100", Valori(f.DataGridView16, 1))
         Finally
             f.Close()
@@ -110,7 +110,7 @@ Public Class ContracteTests
                     Ui.WhenShown(Of frmContracteFurnizoriAdd)(Sub(c) modifica(c, c.TextBox4, c.Button2))
                 End If
                 t.Buton.PerformClick()
-                Assert.Equal("servicii de curăţenie", Scalar(db, "SELECT Descriere FROM " & t.Tabel & " WHERE Numar='" & t.Numar & "'"))
+                Assert.Equal("servicii de curăţenie", db.Scalar("SELECT Descriere FROM " & t.Tabel & " WHERE Numar='" & t.Numar & "'"))
             Next
             Assert.Empty(Ui.Messages)
         Finally
@@ -133,8 +133,8 @@ Public Class ContracteTests
             Selecteaza(f.DataGridView16, 1, "CF-STERS")
             f.ToolStripButton62.PerformClick()
             Assert.Equal({"Doriţi să ştergeţi contractul numărul CB-STERS din 01.03.2024?", "Doriţi să ştergeţi contractul numărul CF-STERS din 01.03.2024?"}, Ui.Messages)
-            Assert.Equal(0, Scalar(db, "SELECT COUNT(*) FROM ContracteBeneficiari WHERE Numar='CB-STERS'"))
-            Assert.Equal(0, Scalar(db, "SELECT COUNT(*) FROM ContracteFurnizori WHERE Numar='CF-STERS'"))
+            Assert.Equal(0, db.Scalar("SELECT COUNT(*) FROM ContracteBeneficiari WHERE Numar='CB-STERS'"))
+            Assert.Equal(0, db.Scalar("SELECT COUNT(*) FROM ContracteFurnizori WHERE Numar='CF-STERS'"))
             Assert.DoesNotContain("CF-STERS", Valori(f.DataGridView16, 1))
         Finally
             f.Close()
@@ -153,8 +153,8 @@ Public Class ContracteTests
             f.TabControl1.SelectedTab = f.TabPage12
             Importa(Of frmContracteFurnizoriImp)(Sub() f.ToolStripButton63.PerformClick(),
                 FisierImport(cap, {"CF-IMP", "02.04.2024", "Furnizor Importat", "45", "materiale", "02.04.2025", "15", "dosar 3", "False", "True", "-"}))
-            Assert.Equal("Client Importat|15", Scalar(db, "SELECT Beneficiar + '|' + CAST(TermenDePlata AS varchar) FROM ContracteBeneficiari WHERE Numar='CB-IMP'"))
-            Assert.Equal("Furnizor Importat|45", Scalar(db, "SELECT Furnizor + '|' + CAST(TermenDePlata AS varchar) FROM ContracteFurnizori WHERE Numar='CF-IMP'"))
+            Assert.Equal("Client Importat|15", db.Scalar("SELECT Beneficiar + '|' + CAST(TermenDePlata AS varchar) FROM ContracteBeneficiari WHERE Numar='CB-IMP'"))
+            Assert.Equal("Furnizor Importat|45", db.Scalar("SELECT Furnizor + '|' + CAST(TermenDePlata AS varchar) FROM ContracteFurnizori WHERE Numar='CF-IMP'"))
             Assert.Contains("CB-IMP", Valori(f.DataGridView8, 1))
             Assert.Contains("CF-IMP", Valori(f.DataGridView16, 1))
         Finally

@@ -12,7 +12,7 @@ Public Class ConturiTests
     End Sub
 
     Private Sub Cont(sIBAN As String, sBanca As String)
-        Scalar(db, "INSERT INTO Conturi (ContIBAN, Banca, Valuta, Observatii, ModificatDe, DataOraModificare) VALUES ('" & sIBAN & "', N'" & sBanca & "', 'EUR', '', 'admin', '2024-05-31 10:20:00')")
+        db.Scalar("INSERT INTO Conturi (ContIBAN, Banca, Valuta, Observatii, ModificatDe, DataOraModificare) VALUES ('" & sIBAN & "', N'" & sBanca & "', 'EUR', '', 'admin', '2024-05-31 10:20:00')")
     End Sub
 
     <Fact>
@@ -23,7 +23,7 @@ Public Class ConturiTests
                                              a.Button2.PerformClick()
                                              a.TextBox1.Text = "RO49AAAA1B31007593840001"
                                              a.Button2.PerformClick()
-                                             Assert.Equal(0, Scalar(db, "SELECT COUNT(*) FROM Conturi WHERE Valuta='USD'"))
+                                             Assert.Equal(0, db.Scalar("SELECT COUNT(*) FROM Conturi WHERE Valuta='USD'"))
                                              a.TextBox1.Text = "RO49 AAAA 1B31 0075 9384 0000"
                                              a.TextBox2.Text = "Banca Ţării"
                                              a.ComboBox1.Text = "USD"
@@ -32,7 +32,7 @@ Public Class ConturiTests
         f.ToolStripButton6.PerformClick()
         Assert.Equal({"Introduceţi contul IBAN!", "Contul IBAN introdus este invalid!"}, Ui.Messages)
         Assert.Contains("RO49 AAAA 1B31 0075 9384 0000", Valori(f.DataGridView1, 1))
-        Assert.Equal("Banca Ţării", Scalar(db, "SELECT Banca FROM Conturi WHERE Valuta='USD'"))
+        Assert.Equal("Banca Ţării", db.Scalar("SELECT Banca FROM Conturi WHERE Valuta='USD'"))
         f.Close()
     End Sub
 
@@ -49,7 +49,7 @@ Public Class ConturiTests
                                          End Sub)
         f.ToolStripButton7.PerformClick()
         Assert.Empty(Ui.Messages)
-        Assert.Equal("Banca Nouă", Scalar(db, "SELECT Banca FROM Conturi WHERE ContIBAN='RO09BCYP0000001234567890'"))
+        Assert.Equal("Banca Nouă", db.Scalar("SELECT Banca FROM Conturi WHERE ContIBAN='RO09BCYP0000001234567890'"))
         f.Close()
     End Sub
 
@@ -63,7 +63,7 @@ Public Class ConturiTests
         f.ToolStripButton70.PerformClick()
         Assert.Equal({"RO66BACX0000001234567890"}, Valori(f.DataGridView1, 1))
         f.ToolStripButton72.PerformClick()
-        Assert.Equal(Scalar(db, "SELECT COUNT(*) FROM Conturi"), f.DataGridView1.Rows.Count)
+        Assert.Equal(db.Scalar("SELECT COUNT(*) FROM Conturi"), f.DataGridView1.Rows.Count)
         f.Close()
     End Sub
 
@@ -77,7 +77,7 @@ Public Class ConturiTests
         f.ToolStripButton8.PerformClick()
         Assert.Equal({"Doriţi să ştergeţi contul 'RO02RZBR0000060007134800'?"}, Ui.Messages)
         Assert.DoesNotContain("RO02RZBR0000060007134800", Valori(f.DataGridView1, 1))
-        Assert.Equal(0, Scalar(db, "SELECT COUNT(*) FROM Conturi WHERE ContIBAN='RO02RZBR0000060007134800'"))
+        Assert.Equal(0, db.Scalar("SELECT COUNT(*) FROM Conturi WHERE ContIBAN='RO02RZBR0000060007134800'"))
         f.Close()
     End Sub
 
@@ -90,7 +90,7 @@ Public Class ConturiTests
         Dim f = Deschide(MyProject.Forms.frmConturi)
         Importa(Of frmConturiImp)(Sub() f.ToolStripButton9.PerformClick(), sFisier)
         Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 2 înregistrări!"}, Ui.Messages)
-        Assert.Equal("al doilea", Scalar(db, "SELECT Observatii FROM Conturi WHERE ContIBAN='RO12IMPO0000000000000002' AND Valuta='GBP'"))
+        Assert.Equal("al doilea", db.Scalar("SELECT Observatii FROM Conturi WHERE ContIBAN='RO12IMPO0000000000000002' AND Valuta='GBP'"))
         Assert.Contains("RO12IMPO0000000000000001", Valori(f.DataGridView1, 1))
         f.Close()
     End Sub

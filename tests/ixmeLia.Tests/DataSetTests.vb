@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 
 'TableAdapter-ele nomenclatoarelor pe baza de date: cautarea, inserarea citita inapoi si concurenta optimista
 <Collection("Database")>
@@ -23,13 +22,9 @@ Public Class DataSetTests
         Assert.DoesNotContain("RO66BACX0000001234567890", ibanuri)
 
         'jurnalul cauta data si ora dupa cum o scrie grila (zz.ll.aaaa)
-        Using conn As New SqlConnection(db.ConnectionString), cmd As New SqlCommand("INSERT INTO JurnalActivitate (Operatiune, TipDocument, IdentificareDocument, Utilizator, DataOraOperatiune) VALUES (N'Adăugare', 'Factura', 'DS 12', 'admin', @d)", conn)
-            cmd.Parameters.AddWithValue("@d", New DateTime(2024, 6, 3, 9, 15, 0))
-            conn.Open()
-            cmd.ExecuteNonQuery()
-            cmd.Parameters("@d").Value = New DateTime(2024, 6, 4, 9, 15, 0)
-            cmd.ExecuteNonQuery()
-        End Using
+        For Each d In {New DateTime(2024, 6, 3, 9, 15, 0), New DateTime(2024, 6, 4, 9, 15, 0)}
+            db.Scalar("INSERT INTO JurnalActivitate (Operatiune, TipDocument, IdentificareDocument, Utilizator, DataOraOperatiune) VALUES (N'Adăugare', 'Factura', 'DS 12', 'admin', @p0)", d)
+        Next
         Dim jurnal As New dsJurnalActivitateTableAdapters.JurnalActivitateTableAdapter
         Dim jt As New dsJurnalActivitate.JurnalActivitateDataTable
         Assert.Equal(1, jurnal.Cauta(jt, "adăug", "", "DS 12", "", "03.06.2024"))

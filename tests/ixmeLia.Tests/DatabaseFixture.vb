@@ -39,6 +39,17 @@ Public Class DatabaseFixture
         ixmeLia.My.MySettings.Default.UserMyconnectionstring = ConnectionString
     End Sub
 
+    'Prima valoare a interogarii; valorile date sunt parametrii @p0, @p1...
+    Public Function Scalar(sql As String, ParamArray valori() As Object) As Object
+        Using conn As New SqlClient.SqlConnection(ConnectionString), cmd As New SqlClient.SqlCommand(sql, conn)
+            For i = 0 To valori.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, valori(i))
+            Next
+            conn.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not standIn.HasExited Then standIn.Kill()
         standIn.WaitForExit()

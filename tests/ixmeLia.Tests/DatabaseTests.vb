@@ -12,18 +12,11 @@ Public Class DatabaseTests
         db = fixture
     End Sub
 
-    Private Function Scalar(sql As String) As Object
-        Using conn As New SqlConnection(db.ConnectionString), cmd As New SqlCommand(sql, conn)
-            conn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
-
     <Fact>
     Public Sub UsersAreCountedAndAuthenticated()
         Ui.Reset()
         Dim before = SQL.NumaraUtilizatori()
-        Scalar("INSERT INTO Utilizatori (Utilizator, Parola, SchimbaParola) VALUES ('Ionescu', 'cheie', 0)")
+        db.Scalar("INSERT INTO Utilizatori (Utilizator, Parola, SchimbaParola) VALUES ('Ionescu', 'cheie', 0)")
         Assert.Equal(before + 1, SQL.NumaraUtilizatori())
         Assert.True(SQL.VerificaAutentificarea("Ionescu", "cheie"))
         Assert.True(SQL.VerificaAutentificarea("IONESCU", "cheie"))
@@ -59,7 +52,7 @@ Public Class DatabaseTests
     <Fact>
     Public Sub SearchMatchesPartOfANameInAnyCase()
         Ui.Reset()
-        Scalar("INSERT INTO Clienti (Denumire) VALUES (N'Şantierul Naval Ţărmul Mării')")
+        db.Scalar("INSERT INTO Clienti (Denumire) VALUES (N'Şantierul Naval Ţărmul Mării')")
         Dim cb As New ComboBox With {.Text = "ţărm"}
         SQL.PopuleazaComboBoxCuClienti_Cauta(cb)
         Assert.Equal({"Şantierul Naval Ţărmul Mării"}, cb.Items.Cast(Of String)().ToArray())
@@ -68,14 +61,14 @@ Public Class DatabaseTests
 
     <Fact>
     Public Sub MonthlyTotalIsConvertedToTwoDecimals()
-        Scalar("INSERT INTO Facturi (Numar, Data, Total, EchivalentaLEI, Status) VALUES (1, '2003-03-05 00:00:00', 100.5, 4.9751, 0)")
-        Scalar("INSERT INTO Facturi (Numar, Data, Total, EchivalentaLEI, Status) VALUES (2, '2003-03-20 00:00:00', 10, 1, 0)")
-        Scalar("INSERT INTO Facturi (Numar, Data, Total, EchivalentaLEI, Status) VALUES (3, '2003-03-21 00:00:00', 999, 1, 1)")
+        db.Scalar("INSERT INTO Facturi (Numar, Data, Total, EchivalentaLEI, Status) VALUES (1, '2003-03-05 00:00:00', 100.5, 4.9751, 0)")
+        db.Scalar("INSERT INTO Facturi (Numar, Data, Total, EchivalentaLEI, Status) VALUES (2, '2003-03-20 00:00:00', 10, 1, 0)")
+        db.Scalar("INSERT INTO Facturi (Numar, Data, Total, EchivalentaLEI, Status) VALUES (3, '2003-03-21 00:00:00', 999, 1, 1)")
         Dim chart As New frmGraficValoareFacturiEmiseAnual
         Dim getTotal = GetType(frmGraficValoareFacturiEmiseAnual).GetMethod("GetTotalLunar", BindingFlags.NonPublic Or BindingFlags.Instance)
         Assert.Equal(510.0, CDbl(getTotal.Invoke(chart, {"03", "2003"})))    '100,5 x 4,9751 + 10 = 509,99755; factura anulata nu intra
         Assert.Equal(0.0, CDbl(getTotal.Invoke(chart, {"04", "2003"})))
-        Dim total = Scalar("SELECT CONVERT(DECIMAL(10,2),SUM(Total*EchivalentaLEI)) FROM Facturi WHERE Status<>1 AND YEAR(Data)=2003")
+        Dim total = db.Scalar("SELECT CONVERT(DECIMAL(10,2),SUM(Total*EchivalentaLEI)) FROM Facturi WHERE Status<>1 AND YEAR(Data)=2003")
         Assert.Equal("510.00", CDec(total).ToString(Globalization.CultureInfo.InvariantCulture))
         chart.Dispose()
     End Sub
@@ -84,7 +77,7 @@ Public Class DatabaseTests
     Public Sub InvoiceIsFoundAndDeletedByADateWrittenAsText()
         Ui.Reset()
         Import.InsertSituatieFacturi("AB", 77, "31.05.2024 14:30:00", "", "Client", "J1", "RO1", 100, 0, 100, 0)
-        Dim id = CInt(Scalar("SELECT ISNULL(MAX(FacturaID), 0) FROM SituatieFacturi"))
+        Dim id = CInt(db.Scalar("SELECT ISNULL(MAX(FacturaID), 0) FROM SituatieFacturi"))
         Assert.Equal(id, General.Get_FacturaIDFromSituatii(77, "AB", "31.05.2024 14:30:00"))
         Assert.Equal(0, General.Get_FacturaIDFromSituatii(77, "AB", "30.05.2024 14:30:00"))
         'data ca parametru text "05.31.2024 14:30:00"
@@ -98,7 +91,7 @@ Public Class DatabaseTests
         Ui.Reset()
         Assert.Equal(0, SQL.GetNextNumber("TabelaLipsa", "Numar"))
         Assert.Contains(Ui.Messages, Function(m) m.Contains(".Net SqlClient Data Provider") AndAlso m.Contains("Invalid object name 'TabelaLipsa'"))
-        Dim ex = Assert.Throws(Of SqlException)(Function() Scalar("SELECT COUNT(*) FROM TabelaLipsa"))
+        Dim ex = Assert.Throws(Of SqlException)(Function() db.Scalar("SELECT COUNT(*) FROM TabelaLipsa"))
         Assert.Equal(208, ex.Number)
     End Sub
 End Class

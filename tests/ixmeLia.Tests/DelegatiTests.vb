@@ -12,7 +12,7 @@ Public Class DelegatiTests
     End Sub
 
     Private Sub Delegat(sNume As String, sNumar As String)
-        Scalar(db, "INSERT INTO Delegati (Numele, SeriaBI_CI, NumarBI_CI, Eliberat, MijlocDeTransport, NumarMijlocDeTransport, ModificatDe, DataOraModificare) " &
+        db.Scalar("INSERT INTO Delegati (Numele, SeriaBI_CI, NumarBI_CI, Eliberat, MijlocDeTransport, NumarMijlocDeTransport, ModificatDe, DataOraModificare) " &
                    "VALUES (N'" & sNume & "', 'AB', '" & sNumar & "', N'SPCLEP Iaşi', 'auto', 'IS-01-ABC', 'admin', '2024-05-31 10:20:00')")
     End Sub
 
@@ -30,7 +30,7 @@ Public Class DelegatiTests
         f.ToolStripButton6.PerformClick()
         Assert.Equal({"Introduceţi numele delegatului!"}, Ui.Messages)
         Assert.Contains("Delegat Adăugat", Valori(f.DataGridView1, 1))
-        Assert.Equal("camion|admin", Scalar(db, "SELECT MijlocDeTransport + '|' + ModificatDe FROM Delegati WHERE NumarBI_CI='300001'"))
+        Assert.Equal("camion|admin", db.Scalar("SELECT MijlocDeTransport + '|' + ModificatDe FROM Delegati WHERE NumarBI_CI='300001'"))
         f.Close()
     End Sub
 
@@ -47,7 +47,7 @@ Public Class DelegatiTests
                                           End Sub)
         f.ToolStripButton7.PerformClick()
         Assert.Empty(Ui.Messages)
-        Assert.Equal("B-99-XYZ", Scalar(db, "SELECT NumarMijlocDeTransport FROM Delegati WHERE NumarBI_CI='300002'"))
+        Assert.Equal("B-99-XYZ", db.Scalar("SELECT NumarMijlocDeTransport FROM Delegati WHERE NumarBI_CI='300002'"))
         f.Close()
     End Sub
 
@@ -73,7 +73,7 @@ Public Class DelegatiTests
         Ui.MessageAnswer = DialogResult.Yes
         f.ToolStripButton8.PerformClick()
         Assert.Equal({"Doriţi să ştergeţi delegatul 'Delegat de Şters'?"}, Ui.Messages)
-        Assert.Equal(0, Scalar(db, "SELECT COUNT(*) FROM Delegati WHERE NumarBI_CI='300005'"))
+        Assert.Equal(0, db.Scalar("SELECT COUNT(*) FROM Delegati WHERE NumarBI_CI='300005'"))
         f.Close()
     End Sub
 
@@ -86,7 +86,7 @@ Public Class DelegatiTests
         Dim f = Deschide(MyProject.Forms.frmDelegati)
         Importa(Of frmDelegatiImp)(Sub() f.ToolStripButton9.PerformClick(), sFisier)
         Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 2 înregistrări!"}, Ui.Messages)
-        Assert.Equal("CJ-11-IMP", Scalar(db, "SELECT NumarMijlocDeTransport FROM Delegati WHERE NumarBI_CI='300007'"))
+        Assert.Equal("CJ-11-IMP", db.Scalar("SELECT NumarMijlocDeTransport FROM Delegati WHERE NumarBI_CI='300007'"))
         Assert.Contains("Delegat Importat", Valori(f.DataGridView1, 1))
         f.Close()
     End Sub

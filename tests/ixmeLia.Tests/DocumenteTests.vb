@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports System.Drawing
 Imports System.IO
 Imports System.Reflection
@@ -31,20 +30,10 @@ Public Class DocumenteTests
         Next
     End Sub
 
-    Private Function Scalar(sql As String, ParamArray valori() As Object) As Object
-        Using conn As New SqlConnection(db.ConnectionString), cmd As New SqlCommand(sql, conn)
-            For i = 0 To valori.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valori(i))
-            Next
-            conn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
-
     'Autentificare ca administrator nou, prin fereastra de autentificare; intoarce fereastra principala
     Private Function Autentificare() As frmMain
         Dim sUtilizator As String = "doc" & Guid.NewGuid().ToString("N").Substring(0, 8)
-        Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES (@p0, @p1, N'Administrator', 0)",
+        db.Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES (@p0, @p1, N'Administrator', 0)",
                sUtilizator, RC4.Encrypt("parola1", "RC4_KEY_PLACEHOLDER"))
         Dim login As frmLogin = MyProject.Forms.frmLogin
         login.Show()
@@ -84,7 +73,7 @@ Public Class DocumenteTests
     <Fact>
     Public Sub ProformaIsAddedEditedAndDeletedFromItsTab()
         Ui.Reset()
-        Scalar("INSERT INTO Proforme (Numar, Data) VALUES (9002, '" & sAzi & "')")
+        db.Scalar("INSERT INTO Proforme (Numar, Data) VALUES (9002, '" & sAzi & "')")
         Dim f = Autentificare()
         Try
             'cumparatorul gol e refuzat; apoi doua linii
@@ -100,9 +89,9 @@ Public Class DocumenteTests
                                             End Sub)
             f.ToolStripButton7.PerformClick()
             Assert.Equal({"Introduceţi denumirea/numele cumpărătorului!"}, Ui.Messages)
-            Dim id = CInt(Scalar("SELECT ProformaID FROM Proforme WHERE Numar=9001"))
-            Assert.Equal(96.5D, CDec(Scalar("SELECT SUM(Valoare) FROM ProduseServiciiProforma WHERE ProformaID=" & id)))
-            Assert.Equal(CDec(Scalar("SELECT SUM(Valoare + ValoareTVA) FROM ProduseServiciiProforma WHERE ProformaID=" & id)), CDec(Scalar("SELECT Total FROM Proforme WHERE ProformaID=" & id)))
+            Dim id = CInt(db.Scalar("SELECT ProformaID FROM Proforme WHERE Numar=9001"))
+            Assert.Equal(96.5D, CDec(db.Scalar("SELECT SUM(Valoare) FROM ProduseServiciiProforma WHERE ProformaID=" & id)))
+            Assert.Equal(CDec(db.Scalar("SELECT SUM(Valoare + ValoareTVA) FROM ProduseServiciiProforma WHERE ProformaID=" & id)), CDec(db.Scalar("SELECT Total FROM Proforme WHERE ProformaID=" & id)))
             Assert.Equal(id, CInt(f.DataGridView2.SelectedCells(31).Value))
 
             'numarul altei proforme din acelasi an e refuzat; apoi prima linie cu 4 bucati si alt cumparator
@@ -118,13 +107,13 @@ Public Class DocumenteTests
                                             End Sub)
             f.ToolStripButton8.PerformClick()
             Assert.Equal({"Numărul proformei a mai fost folosit în anul " & Now.Year & "!"}, Ui.Messages)
-            Assert.Equal("Client Proforma Doi SRL", Scalar("SELECT Cumparator FROM Proforme WHERE ProformaID=" & id))
-            Assert.Equal(116.5D, CDec(Scalar("SELECT SUM(Valoare) FROM ProduseServiciiProforma WHERE ProformaID=" & id)))
+            Assert.Equal("Client Proforma Doi SRL", db.Scalar("SELECT Cumparator FROM Proforme WHERE ProformaID=" & id))
+            Assert.Equal(116.5D, CDec(db.Scalar("SELECT SUM(Valoare) FROM ProduseServiciiProforma WHERE ProformaID=" & id)))
 
             Ui.Reset() : Ui.MessageAnswer = DialogResult.Yes
             f.ToolStripButton9.PerformClick()
-            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Proforme WHERE ProformaID=" & id)))
-            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM ProduseServiciiProforma WHERE ProformaID=" & id)))
+            Assert.Equal(0, CInt(db.Scalar("SELECT COUNT(*) FROM Proforme WHERE ProformaID=" & id)))
+            Assert.Equal(0, CInt(db.Scalar("SELECT COUNT(*) FROM ProduseServiciiProforma WHERE ProformaID=" & id)))
         Finally
             f.Close()
         End Try
@@ -133,7 +122,7 @@ Public Class DocumenteTests
     <Fact>
     Public Sub DeliveryNoteIsAddedEditedAndCancelledFromItsTab()
         Ui.Reset()
-        Scalar("INSERT INTO Avize (Serie, Numar, Data, Status) VALUES ('TA', 802, '" & sAzi & "', 0)")
+        db.Scalar("INSERT INTO Avize (Serie, Numar, Data, Status) VALUES ('TA', 802, '" & sAzi & "', 0)")
         Dim f = Autentificare()
         Try
             'seria goala e refuzata; apoi doua linii
@@ -151,9 +140,9 @@ Public Class DocumenteTests
                                          End Sub)
             f.ToolStripButton18.PerformClick()
             Assert.Equal({"Introduceţi seria avizului!"}, Ui.Messages)
-            Dim id = CInt(Scalar("SELECT AvizID FROM Avize WHERE Serie='TA' AND Numar=801"))
-            Assert.Equal(120D, CDec(Scalar("SELECT Total FROM Avize WHERE AvizID=" & id)))
-            Assert.Equal(2, CInt(Scalar("SELECT COUNT(*) FROM ProduseServiciiAviz WHERE AvizID=" & id)))
+            Dim id = CInt(db.Scalar("SELECT AvizID FROM Avize WHERE Serie='TA' AND Numar=801"))
+            Assert.Equal(120D, CDec(db.Scalar("SELECT Total FROM Avize WHERE AvizID=" & id)))
+            Assert.Equal(2, CInt(db.Scalar("SELECT COUNT(*) FROM ProduseServiciiAviz WHERE AvizID=" & id)))
             Assert.Equal(id, CInt(f.DataGridView10.SelectedCells(27).Value))
 
             'numarul si seria altui aviz din acelasi an sunt refuzate; apoi a doua linie cu 3 bucati
@@ -169,13 +158,13 @@ Public Class DocumenteTests
                                          End Sub)
             f.ToolStripButton19.PerformClick()
             Assert.Equal({"Numărul şi seria avizului au mai fost folosite în anul " & Now.Year & "!"}, Ui.Messages)
-            Assert.Equal(150D, CDec(Scalar("SELECT Total FROM Avize WHERE AvizID=" & id)))
-            Assert.Equal(90D, CDec(Scalar("SELECT Valoare FROM ProduseServiciiAviz WHERE AvizID=" & id & " AND Denumire='Serviciu B'")))
+            Assert.Equal(150D, CDec(db.Scalar("SELECT Total FROM Avize WHERE AvizID=" & id)))
+            Assert.Equal(90D, CDec(db.Scalar("SELECT Valoare FROM ProduseServiciiAviz WHERE AvizID=" & id & " AND Denumire='Serviciu B'")))
 
             'anularea, apoi a doua anulare a aceluiasi aviz
             Ui.Reset() : Ui.MessageAnswer = DialogResult.Yes
             f.ToolStripButton20.PerformClick()
-            Assert.Equal(1, CInt(Scalar("SELECT Status FROM Avize WHERE AvizID=" & id)))
+            Assert.Equal(1, CInt(db.Scalar("SELECT Status FROM Avize WHERE AvizID=" & id)))
             f.ToolStripButton20.PerformClick()
             Assert.Equal("Avizul este deja anulat!", Ui.Messages.Last())
         Finally
@@ -186,7 +175,7 @@ Public Class DocumenteTests
     <Fact>
     Public Sub EnglishInvoiceIsAddedEditedAndCancelledFromItsTab()
         Ui.Reset()
-        Scalar("INSERT INTO Invoices (Number, Date, Status) VALUES (702, '" & sAzi & "', 0)")
+        db.Scalar("INSERT INTO Invoices (Number, Date, Status) VALUES (702, '" & sAzi & "', 0)")
         Dim f = Autentificare()
         Dim Linie = Sub(sDescriere As String, dCantitate As Decimal, dPret As Decimal)
                         Ui.WhenShown(Of frmInvoiceAddPS)(Sub(p)
@@ -212,9 +201,9 @@ Public Class DocumenteTests
                                         End Sub)
             f.ToolStripButton30.PerformClick()
             Assert.Equal({"Enter the billing name!"}, Ui.Messages)
-            Dim id = CInt(Scalar("SELECT InvoiceID FROM Invoices WHERE Number=701"))
-            Assert.Equal({320D, 32D, 367D}, {"Subtotal", "SalesTax", "Total"}.Select(Function(c) CDec(Scalar("SELECT " & c & " FROM Invoices WHERE InvoiceID=" & id))))
-            Assert.Equal(2, CInt(Scalar("SELECT COUNT(*) FROM ProduseServiciiInvoice WHERE InvoiceID=" & id)))
+            Dim id = CInt(db.Scalar("SELECT InvoiceID FROM Invoices WHERE Number=701"))
+            Assert.Equal({320D, 32D, 367D}, {"Subtotal", "SalesTax", "Total"}.Select(Function(c) CDec(db.Scalar("SELECT " & c & " FROM Invoices WHERE InvoiceID=" & id))))
+            Assert.Equal(2, CInt(db.Scalar("SELECT COUNT(*) FROM ProduseServiciiInvoice WHERE InvoiceID=" & id)))
             Assert.Equal(id, CInt(f.DataGridView11.SelectedCells(0).Value))
 
             'numarul altui invoice din acelasi an e refuzat; apoi prima linie cu 5 ore si alt nume
@@ -230,13 +219,13 @@ Public Class DocumenteTests
                                         End Sub)
             f.ToolStripButton31.PerformClick()
             Assert.Equal({"The invoice number has already been used in " & Now.Year & "!"}, Ui.Messages)
-            Assert.Equal("Acme Limited", Scalar("SELECT BillingName FROM Invoices WHERE InvoiceID=" & id))
-            Assert.Equal(422D, CDec(Scalar("SELECT Total FROM Invoices WHERE InvoiceID=" & id)))
-            Assert.Equal(370D, CDec(Scalar("SELECT SUM(Total) FROM ProduseServiciiInvoice WHERE InvoiceID=" & id)))
+            Assert.Equal("Acme Limited", db.Scalar("SELECT BillingName FROM Invoices WHERE InvoiceID=" & id))
+            Assert.Equal(422D, CDec(db.Scalar("SELECT Total FROM Invoices WHERE InvoiceID=" & id)))
+            Assert.Equal(370D, CDec(db.Scalar("SELECT SUM(Total) FROM ProduseServiciiInvoice WHERE InvoiceID=" & id)))
 
             Ui.Reset() : Ui.MessageAnswer = DialogResult.Yes
             f.ToolStripButton32.PerformClick()
-            Assert.Equal(1, CInt(Scalar("SELECT Status FROM Invoices WHERE InvoiceID=" & id)))
+            Assert.Equal(1, CInt(db.Scalar("SELECT Status FROM Invoices WHERE InvoiceID=" & id)))
         Finally
             f.Close()
         End Try
@@ -247,8 +236,8 @@ Public Class DocumenteTests
     <Fact>
     Public Sub InvoicesTabShowsItsListAndSendsItByEMail()
         Ui.Reset()
-        Scalar("INSERT INTO Invoices (Number, Date, BillingName, BillingAddress, ShippingName, ShippingAddress, Status) VALUES (9301, '" & sAzi & "', 'Listed Ltd', '-', '-', '-', 1)")
-        Scalar("INSERT INTO Invoices (Number, Date, BillingName, BillingAddress, ShippingName, ShippingAddress, Status) VALUES (9302, '" & sAzi & "', 'Other Ltd', '-', '-', '-', 0)")
+        db.Scalar("INSERT INTO Invoices (Number, Date, BillingName, BillingAddress, ShippingName, ShippingAddress, Status) VALUES (9301, '" & sAzi & "', 'Listed Ltd', '-', '-', '-', 1)")
+        db.Scalar("INSERT INTO Invoices (Number, Date, BillingName, BillingAddress, ShippingName, ShippingAddress, Status) VALUES (9302, '" & sAzi & "', 'Other Ltd', '-', '-', '-', 0)")
         Dim outbox = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, If(System.Configuration.ConfigurationManager.AppSettings("OutlookOutbox"), "Outbox"))
         If Directory.Exists(outbox) Then Directory.Delete(outbox, True)
         Dim f = Autentificare()
@@ -279,7 +268,7 @@ Public Class DocumenteTests
     <Fact>
     Public Sub CustomerOrderBecomesAnInvoice()
         Ui.Reset()
-        Dim nComanda = CInt(Scalar("INSERT INTO ComenziClient (Status, Numar, Data, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, Total) " &
+        Dim nComanda = CInt(db.Scalar("INSERT INTO ComenziClient (Status, Numar, Data, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, Total) " &
                                    "VALUES (N'În lucru', 9401, '" & sAzi & "', N'Client Comanda SRL', 'J2/94', 'RO9401', N'Str. Trei 3', N'Cluj', 75); SELECT SCOPE_IDENTITY()"))
         Import.InsertProduseCC(nComanda, "P1", "Produs A", "buc", 5, 9, 45)
         Import.InsertProduseCC(nComanda, "S1", "Serviciu B", "ora", 1, 30, 30)
@@ -293,9 +282,9 @@ Public Class DocumenteTests
                                            End Sub)
             f.ToolStripButton68.PerformClick()
             Assert.Empty(Ui.Messages)
-            Dim nFactura = CInt(Scalar("SELECT FacturaID FROM Facturi WHERE Serie='TC' AND Numar=9401"))
-            Assert.Equal("Client Comanda SRL|RO9401|Cluj", Scalar("SELECT Cumparator + '|' + CIF_CNP + '|' + Judetul FROM Facturi WHERE FacturaID=" & nFactura))
-            Assert.Equal(75D, CDec(Scalar("SELECT SUM(Valoare) FROM ProduseServiciiFactura WHERE FacturaID=" & nFactura)))
+            Dim nFactura = CInt(db.Scalar("SELECT FacturaID FROM Facturi WHERE Serie='TC' AND Numar=9401"))
+            Assert.Equal("Client Comanda SRL|RO9401|Cluj", db.Scalar("SELECT Cumparator + '|' + CIF_CNP + '|' + Judetul FROM Facturi WHERE FacturaID=" & nFactura))
+            Assert.Equal(75D, CDec(db.Scalar("SELECT SUM(Valoare) FROM ProduseServiciiFactura WHERE FacturaID=" & nFactura)))
             Assert.Equal(0, nOperatie)
         Finally
             f.Close()
@@ -332,18 +321,18 @@ Public Class DocumenteTests
     Public Sub PrintFormsPrintTheSelectedDocument()
         Ui.Reset()
         'firma activa cu sigla, fundal si semnatura/stampila; cate un document cu o linie in fiecare lista
-        If CInt(Scalar("SELECT COUNT(*) FROM Firme WHERE Activ=1")) = 0 Then
-            Scalar("INSERT INTO Firme (Activ, Denumire, PlatitorDeTVA, CodActivare) VALUES (1, N'Firma Tipar SRL', 1, '-')")
+        If CInt(db.Scalar("SELECT COUNT(*) FROM Firme WHERE Activ=1")) = 0 Then
+            db.Scalar("INSERT INTO Firme (Activ, Denumire, PlatitorDeTVA, CodActivare) VALUES (1, N'Firma Tipar SRL', 1, '-')")
         End If
-        Scalar("UPDATE Firme SET Sigla=@p0, Fundal=@p1, SemnaturaStampila=@p2 WHERE Activ=1", Imagine(210, 80), Imagine(435, 130), Imagine(140, 136))
-        Dim nProforma = CInt(Scalar("INSERT INTO Proforme (Numar, Data, Chk_DataScadenta, Cumparator, DataOraExpeditie, ValoareFaraTVA, ValoareTVA, Total, Moneda, EchivalentaLei) " &
+        db.Scalar("UPDATE Firme SET Sigla=@p0, Fundal=@p1, SemnaturaStampila=@p2 WHERE Activ=1", Imagine(210, 80), Imagine(435, 130), Imagine(140, 136))
+        Dim nProforma = CInt(db.Scalar("INSERT INTO Proforme (Numar, Data, Chk_DataScadenta, Cumparator, DataOraExpeditie, ValoareFaraTVA, ValoareTVA, Total, Moneda, EchivalentaLei) " &
                                     "VALUES (9101, '" & sAzi & "', 0, N'Client Tipar', '" & sAzi & "', 10, 1.9, 11.9, 'LEI', 1); SELECT SCOPE_IDENTITY()"))
         Import.InsertProduseServiciiProforma(nProforma, "Produs P", "buc", 1, 10, 10, "19%", 1.9)
-        Dim nAviz = CInt(Scalar("INSERT INTO Avize (Serie, Numar, Data, Cumparator, DataOraExpeditie, Total, Status) " &
+        Dim nAviz = CInt(db.Scalar("INSERT INTO Avize (Serie, Numar, Data, Cumparator, DataOraExpeditie, Total, Status) " &
                                 "VALUES ('TP', 9102, '" & sAzi & "', N'Client Tipar', '" & sAzi & "', 10, 0); SELECT SCOPE_IDENTITY()"))
         Import.InsertProduseServiciiAviz(nAviz, "Produs A", "buc", 1, 10, 10)
         Invoices.InsertInvoice(9103, Now.Date, "EUR", "Print Ltd", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", Now.Date, "", "", "", 10, 0, 0, 0, 10, "", 0)
-        Invoices.InsertProduseServiciiInvoice(CInt(Scalar("SELECT InvoiceID FROM Invoices WHERE Number=9103")), 1, "Item", 10, 10)
+        Invoices.InsertProduseServiciiInvoice(CInt(db.Scalar("SELECT InvoiceID FROM Invoices WHERE Number=9103")), 1, "Item", 10, 10)
         Dim f = Autentificare()
         Try
             General.SelecteazaInregistrareaCurenta(nProforma, 31, f.DataGridView2)
@@ -354,7 +343,7 @@ Public Class DocumenteTests
             Assert.Equal(1, Pagini(Of frmAvizeTipA4)(Sub() f.AvizA4ToolStripMenuItem.PerformClick()))
             Assert.Equal(1, Pagini(Of frmAvizeTipA5)(Sub() f.AvizA5ToolStripMenuItem.PerformClick()))
             Assert.Equal(1, Pagini(Of frmAvizeTipA7)(Sub() f.AvizA7ToolStripMenuItem.PerformClick()))
-            General.SelecteazaInregistrareaCurenta(CInt(Scalar("SELECT InvoiceID FROM Invoices WHERE Number=9103")), 0, f.DataGridView11)
+            General.SelecteazaInregistrareaCurenta(CInt(db.Scalar("SELECT InvoiceID FROM Invoices WHERE Number=9103")), 0, f.DataGridView11)
             Assert.Equal(1, Pagini(Of frmInvoiceTipA4)(Sub() f.ToolStripButton33.PerformClick()))
             Assert.Empty(Ui.Messages)
         Finally
@@ -365,7 +354,7 @@ Public Class DocumenteTests
     <Fact>
     Public Sub DeliveryNoteBecomesAnInvoice()
         Ui.Reset()
-        Dim nAviz = CInt(Scalar("INSERT INTO Avize (Serie, Numar, Data, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, NumeDelegat, SeriaBI_CI, NumarBI_CI, DataOraExpeditie, Total, Status) " &
+        Dim nAviz = CInt(db.Scalar("INSERT INTO Avize (Serie, Numar, Data, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, NumeDelegat, SeriaBI_CI, NumarBI_CI, DataOraExpeditie, Total, Status) " &
                                 "VALUES ('TF', 9201, '" & sAzi & "', N'Client Factura SRL', 'J1/9', 'RO9201', N'Str. Doi 2', N'Iaşi', N'Ion Delegat', 'IS', '112233', '" & sAzi & "', 90, 0); SELECT SCOPE_IDENTITY()"))
         Import.InsertProduseServiciiAviz(nAviz, "Produs A", "buc", 5, 12, 60)
         Import.InsertProduseServiciiAviz(nAviz, "Serviciu B", "ora", 1, 30, 30)
@@ -379,10 +368,10 @@ Public Class DocumenteTests
                                            End Sub)
             f.ToolStripButton67.PerformClick()
             Assert.Empty(Ui.Messages)
-            Dim nFactura = CInt(Scalar("SELECT FacturaID FROM Facturi WHERE Serie='TF' AND Numar=9201"))
-            Assert.Equal("Client Factura SRL|RO9201|Ion Delegat|112233", Scalar("SELECT Cumparator + '|' + CIF_CNP + '|' + NumeDelegat + '|' + NumarBI_CI FROM Facturi WHERE FacturaID=" & nFactura))
-            Assert.Equal(2, CInt(Scalar("SELECT COUNT(*) FROM ProduseServiciiFactura WHERE FacturaID=" & nFactura)))
-            Assert.Equal(90D, CDec(Scalar("SELECT SUM(Valoare) FROM ProduseServiciiFactura WHERE FacturaID=" & nFactura)))
+            Dim nFactura = CInt(db.Scalar("SELECT FacturaID FROM Facturi WHERE Serie='TF' AND Numar=9201"))
+            Assert.Equal("Client Factura SRL|RO9201|Ion Delegat|112233", db.Scalar("SELECT Cumparator + '|' + CIF_CNP + '|' + NumeDelegat + '|' + NumarBI_CI FROM Facturi WHERE FacturaID=" & nFactura))
+            Assert.Equal(2, CInt(db.Scalar("SELECT COUNT(*) FROM ProduseServiciiFactura WHERE FacturaID=" & nFactura)))
+            Assert.Equal(90D, CDec(db.Scalar("SELECT SUM(Valoare) FROM ProduseServiciiFactura WHERE FacturaID=" & nFactura)))
             Assert.Equal(0, nOperatie)
         Finally
             f.Close()

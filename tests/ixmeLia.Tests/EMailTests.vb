@@ -1,5 +1,4 @@
 Imports System.Configuration
-Imports System.Data.SqlClient
 Imports System.IO
 Imports ixmeLia.My
 
@@ -13,13 +12,6 @@ Public Class EMailTests
     Public Sub New(fixture As DatabaseFixture)
         db = fixture
         If Directory.Exists(outbox) Then Directory.Delete(outbox, True)
-    End Sub
-
-    Private Sub Execute(sql As String)
-        Using conn As New SqlConnection(db.ConnectionString), cmd As New SqlCommand(sql, conn)
-            conn.Open()
-            cmd.ExecuteNonQuery()
-        End Using
     End Sub
 
     'Mesajul trimis (mesaj.txt) si continutul atasamentului cu extensia data
@@ -55,7 +47,7 @@ Public Class EMailTests
     <Fact>
     Public Sub ReportIsSentFromTheFormThatOpenedTheWindow()
         Ui.Reset()
-        Execute("INSERT INTO Facturi (Serie, Numar, Data, Cumparator, ValoareFaraTVA, ValoareTVA, Total, EchivalentaLEI, Status) " &
+        db.Scalar("INSERT INTO Facturi (Serie, Numar, Data, Cumparator, ValoareFaraTVA, ValoareTVA, Total, EchivalentaLEI, Status) " &
                 "VALUES ('ML', 7, '" & Today.ToString("yyyy-MM-dd") & "', 'Cumpărător Raport SA', 100, 19, 119, 1, 0)")
         Dim facturi As frmRaportFacturiEmise = MyProject.Forms.frmRaportFacturiEmise
         facturi.Show()

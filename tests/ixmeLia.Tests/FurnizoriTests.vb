@@ -13,7 +13,7 @@ Public Class FurnizoriTests
 
     'Un furnizor asa cum il lasa fereastra de adaugare (campurile goale sunt texte goale)
     Private Sub Furnizor(sDenumire As String, sCod As String)
-        Scalar(db, "INSERT INTO Furnizori (Denumire, Cod, NrORC, CIF_CUI, Adresa, Telefon, Fax, Email, PersContact, ProduseServicii, Observatii, ModificatDe, DataOraModificare) " &
+        db.Scalar("INSERT INTO Furnizori (Denumire, Cod, NrORC, CIF_CUI, Adresa, Telefon, Fax, Email, PersContact, ProduseServicii, Observatii, ModificatDe, DataOraModificare) " &
                    "VALUES (N'" & sDenumire & "', '" & sCod & "', 'J40/2/2021', 'RO555', N'Str. Morii 4', '021', '', '', 'Ana', N'hârtie', '', 'admin', '2024-05-31 10:20:00')")
     End Sub
 
@@ -33,7 +33,7 @@ Public Class FurnizoriTests
         f.ToolStripButton6.PerformClick()
         Assert.Equal({"Introduceţi denumirea furnizorului!"}, Ui.Messages)
         Assert.Contains("Hârtia Bună SA", Valori(f.DataGridView1, 1))
-        Assert.Equal("Maria|Bd. Unirii 9|hârtie, toner|admin", Scalar(db, "SELECT PersContact + '|' + Adresa + '|' + ProduseServicii + '|' + ModificatDe FROM Furnizori WHERE Cod='F-ADD'"))
+        Assert.Equal("Maria|Bd. Unirii 9|hârtie, toner|admin", db.Scalar("SELECT PersContact + '|' + Adresa + '|' + ProduseServicii + '|' + ModificatDe FROM Furnizori WHERE Cod='F-ADD'"))
         f.Close()
     End Sub
 
@@ -50,7 +50,7 @@ Public Class FurnizoriTests
                                            End Sub)
         f.ToolStripButton7.PerformClick()
         Assert.Empty(Ui.Messages)
-        Assert.Equal("vanzari@furnizor.ro", Scalar(db, "SELECT Email FROM Furnizori WHERE Cod='F-EDIT'"))
+        Assert.Equal("vanzari@furnizor.ro", db.Scalar("SELECT Email FROM Furnizori WHERE Cod='F-EDIT'"))
         f.Close()
     End Sub
 
@@ -76,7 +76,7 @@ Public Class FurnizoriTests
         Ui.MessageAnswer = DialogResult.Yes
         f.ToolStripButton8.PerformClick()
         Assert.Equal({"Doriţi să ştergeţi furnizorul 'Furnizor de Şters'?"}, Ui.Messages)
-        Assert.Equal(0, Scalar(db, "SELECT COUNT(*) FROM Furnizori WHERE Cod='F-STERS'"))
+        Assert.Equal(0, db.Scalar("SELECT COUNT(*) FROM Furnizori WHERE Cod='F-STERS'"))
         f.Close()
     End Sub
 
@@ -88,7 +88,7 @@ Public Class FurnizoriTests
         Dim f = Deschide(MyProject.Forms.frmFurnizori)
         Importa(Of frmFurnizoriImp)(Sub() f.ToolStripButton9.PerformClick(), sFisier)
         Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 1 înregistrări!"}, Ui.Messages)
-        Assert.Equal("RO777|Dan|cherestea", Scalar(db, "SELECT CIF_CUI + '|' + PersContact + '|' + ProduseServicii FROM Furnizori WHERE Cod='F-IMP'"))
+        Assert.Equal("RO777|Dan|cherestea", db.Scalar("SELECT CIF_CUI + '|' + PersContact + '|' + ProduseServicii FROM Furnizori WHERE Cod='F-IMP'"))
         Assert.Contains("Furnizor Importat", Valori(f.DataGridView1, 1))
         f.Close()
     End Sub

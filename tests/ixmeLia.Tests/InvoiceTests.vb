@@ -21,12 +21,12 @@ Public Class InvoiceTests
             setari(k) = config.GetSetting(k)
         Next
         'firma activa, cu sigla, fundal si semnatura/stampila pe care le deseneaza formularele de tiparire
-        If CInt(Scalar("SELECT COUNT(*) FROM Firme WHERE Activ=1")) = 0 Then
-            Scalar("INSERT INTO Firme (Activ, Denumire, PlatitorDeTVA, CodActivare) VALUES (1, N'Firma Facturi SRL', 1, '-')")
+        If CInt(db.Scalar("SELECT COUNT(*) FROM Firme WHERE Activ=1")) = 0 Then
+            db.Scalar("INSERT INTO Firme (Activ, Denumire, PlatitorDeTVA, CodActivare) VALUES (1, N'Firma Facturi SRL', 1, '-')")
         End If
         Using b As New Drawing.Bitmap(40, 20), ms As New IO.MemoryStream
             b.Save(ms, Drawing.Imaging.ImageFormat.Bmp)
-            Scalar("UPDATE Firme SET Sigla=@p0, Fundal=@p0, SemnaturaStampila=@p0 WHERE Activ=1", ms.ToArray())
+            db.Scalar("UPDATE Firme SET Sigla=@p0, Fundal=@p0, SemnaturaStampila=@p0 WHERE Activ=1", ms.ToArray())
         End Using
     End Sub
 
@@ -36,16 +36,6 @@ Public Class InvoiceTests
             config.SaveSetting(k, setari(k))
         Next
     End Sub
-
-    Private Function Scalar(sql As String, ParamArray valori() As Object) As Object
-        Using conn As New SqlConnection(db.ConnectionString), cmd As New SqlCommand(sql, conn)
-            For i = 0 To valori.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valori(i))
-            Next
-            conn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
 
     'Valorile primului rand al interogarii, ca text
     Private Function Rand(sql As String) As String()
@@ -60,7 +50,7 @@ Public Class InvoiceTests
 
     'Autentificare ca administrator nou, prin fereastra de autentificare; intoarce fereastra principala
     Private Function Autentificare(sUtilizator As String) As frmMain
-        Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES (@p0, @p1, N'Administrator', 0)",
+        db.Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES (@p0, @p1, N'Administrator', 0)",
                sUtilizator, RC4.Encrypt("parola1", "RC4_KEY_PLACEHOLDER"))
         Dim login As frmLogin = MyProject.Forms.frmLogin
         login.Show()
@@ -107,13 +97,13 @@ Public Class InvoiceTests
                                            d.Button22.PerformClick()
                                        End Sub)
         f.ToolStripButton1.PerformClick()
-        Return CInt(Scalar("SELECT FacturaID FROM Facturi WHERE Serie='TI' AND Numar=" & nNumar))
+        Return CInt(db.Scalar("SELECT FacturaID FROM Facturi WHERE Serie='TI' AND Numar=" & nNumar))
     End Function
 
     <Fact>
     Public Sub InvoiceWithTwoLinesAndAReceiptIsAddedFromItsTab()
         Ui.Reset()
-        Scalar("INSERT INTO Facturi (Serie, Numar, Data, Cumparator, ValoareFaraTVA, ValoareTVA, Total, Moneda, EchivalentaLEI, Status) " &
+        db.Scalar("INSERT INTO Facturi (Serie, Numar, Data, Cumparator, ValoareFaraTVA, ValoareTVA, Total, Moneda, EchivalentaLEI, Status) " &
                "VALUES ('TI', 9101, @p0, 'Client 9101', 100, 19, 119, 'LEI', 1, 0)", Today)
         Dim f = Autentificare("Facturist")
         Try
@@ -178,7 +168,7 @@ Public Class InvoiceTests
             Assert.Equal(2, liniiIncarcate)
             Assert.Equal({"Doriţi să ştergeţi produsul/serviciul 'Hartie 9201'?"}, Ui.Messages)
             Assert.Equal({"250.00", "47.50", "297.50", "Livrare parţială"}, Rand("SELECT ValoareFaraTVA, ValoareTVA, Total, Mentiuni FROM Facturi WHERE FacturaID=" & id))
-            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM ProduseServiciiFactura WHERE FacturaID=" & id)))
+            Assert.Equal(1, CInt(db.Scalar("SELECT COUNT(*) FROM ProduseServiciiFactura WHERE FacturaID=" & id)))
             Assert.Equal({"Transport 9201", "250.00"}, Rand("SELECT Denumire, Valoare FROM ProduseServiciiFactura WHERE FacturaID=" & id))
             Assert.Equal({"297.50", "0.00", "297.50"}, Rand("SELECT Valoare, Achitat, Rest FROM SituatieFacturi WHERE Serie='TI' AND Numar=9201"))
         Finally
@@ -193,9 +183,9 @@ Public Class InvoiceTests
         Dim f = Autentificare("Casier2")
         Try
             Dim id = AdaugaFactura(f, 9301, False)
-            Dim nSituatie = Scalar("SELECT FacturaID FROM SituatieFacturi WHERE Serie='TI' AND Numar=9301")
-            Scalar("INSERT INTO Chitante (Serie, Numar, Data, Cumparator, Suma, Moneda, EchivalentaLEI, Reprezentand, Status) VALUES ('TV', 9301, @p0, 'Client 9301', 100, 'LEI', 1, 'avans', 0)", Today)
-            Scalar("INSERT INTO Incasari (FacturaID, TipIncasare, Numar, Serie, Data, Valoare, Moneda, EchivalentaLei, Total, Observatii) VALUES (@p0, N'Numerar cu chitanţă', '9301', 'TV', @p1, 100, 'LEI', 1, 100, 'avans')", nSituatie, Today)
+            Dim nSituatie = db.Scalar("SELECT FacturaID FROM SituatieFacturi WHERE Serie='TI' AND Numar=9301")
+            db.Scalar("INSERT INTO Chitante (Serie, Numar, Data, Cumparator, Suma, Moneda, EchivalentaLEI, Reprezentand, Status) VALUES ('TV', 9301, @p0, 'Client 9301', 100, 'LEI', 1, 'avans', 0)", Today)
+            db.Scalar("INSERT INTO Incasari (FacturaID, TipIncasare, Numar, Serie, Data, Valoare, Moneda, EchivalentaLei, Total, Observatii) VALUES (@p0, N'Numerar cu chitanţă', '9301', 'TV', @p1, 100, 'LEI', 1, 100, 'avans')", nSituatie, Today)
             Ui.WhenShown(Of frmFacturaAdd)(Sub(d)
                                                d.CheckBox1.Checked = True : d.TextBox22.Text = "TC" : d.NumericUpDown3.Value = 9301
                                                d.Button22.PerformClick()
@@ -203,7 +193,7 @@ Public Class InvoiceTests
             f.ToolStripButton2.PerformClick()
             Assert.Empty(Ui.Messages)
             Assert.Equal("1", Rand("SELECT Status FROM Chitante WHERE Serie='TV' AND Numar=9301")(0))
-            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Incasari WHERE Serie='TV'")))
+            Assert.Equal(0, CInt(db.Scalar("SELECT COUNT(*) FROM Incasari WHERE Serie='TV'")))
             Assert.Equal({"357.00", "0"}, Rand("SELECT Suma, Status FROM Chitante WHERE Serie='TC' AND Numar=9301"))
             Dim sit = Rand("SELECT FacturaID, Achitat, Rest FROM SituatieFacturi WHERE Serie='TI' AND Numar=9301")
             Assert.Equal({"357.00", "0.00"}, sit.Skip(1))
@@ -224,7 +214,7 @@ Public Class InvoiceTests
             f.ToolStripButton3.PerformClick()
             Assert.Equal("1", Rand("SELECT Status FROM Facturi WHERE FacturaID=" & id)(0))
             Assert.Equal("1", Rand("SELECT Status FROM Chitante WHERE Serie='TC' AND Numar=9501")(0))
-            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM SituatieFacturi WHERE Serie='TI' AND Numar=9501")))
+            Assert.Equal(0, CInt(db.Scalar("SELECT COUNT(*) FROM SituatieFacturi WHERE Serie='TI' AND Numar=9501")))
             f.ToolStripButton3.PerformClick()
             Assert.Equal("Factura este deja anulată!", Ui.Messages.Last())
         Finally

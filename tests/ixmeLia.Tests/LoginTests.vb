@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports System.Drawing
 Imports System.Reflection
 Imports ixmeLia.My
@@ -30,16 +29,6 @@ Public Class LoginTests
         MySettings.Default.UserMyconnectionstring = db.ConnectionString
     End Sub
 
-    Private Function Sql(text As String, ParamArray valori() As Object) As Object
-        Using conn As New SqlConnection(db.ConnectionString), cmd As New SqlCommand(text, conn)
-            For i = 0 To valori.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valori(i))
-            Next
-            conn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
-
     'Fereastra de autentificare, cum o deschide programul la pornire, cu serverul bazei de test
     Private Function Autentificare(utilizator As String, parola As String) As frmLogin
         Dim f As frmLogin = MyProject.Forms.frmLogin
@@ -60,7 +49,7 @@ Public Class LoginTests
 
     <Fact>
     Public Sub FirstLoginOnAnEmptyDatabaseIsAdminAdmin()
-        Sql("DELETE FROM Utilizatori")
+        db.Scalar("DELETE FROM Utilizatori")
         Autentificare("admin", "admin")
         Assert.True(FereastraPrincipala())
         Assert.Empty(Ui.Messages)
@@ -68,8 +57,8 @@ Public Class LoginTests
 
     <Fact>
     Public Sub WrongPasswordIsRefusedAndAdminAdminEndsWithTheFirstUser()
-        Sql("DELETE FROM Utilizatori")
-        Sql("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES ('popescu', @p0, 'Administrator', 0)", RC4.Encrypt("secret", Cheie))
+        db.Scalar("DELETE FROM Utilizatori")
+        db.Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES ('popescu', @p0, 'Administrator', 0)", RC4.Encrypt("secret", Cheie))
 
         Dim f = Autentificare("popescu", "gresit")
         Assert.Equal({"Parola este incorectă!"}, Ui.Messages)
@@ -90,7 +79,7 @@ Public Class LoginTests
 
     <Fact>
     Public Sub NewUserLogsInAndMustChangeThePasswordFirst()
-        Sql("DELETE FROM Utilizatori")
+        db.Scalar("DELETE FROM Utilizatori")
         Dim sAdaugat As String = ""
         Ui.WhenShown(Of frmUtilizatori)(Sub(u)
                                              Ui.WhenShown(Of frmUtilizatoriAdd)(Sub(a)
@@ -108,7 +97,7 @@ Public Class LoginTests
                                          End Sub)
         MyProject.Forms.frmMain.UtilizatoriToolStripMenuItem.PerformClick()
         Assert.Equal("ionescu", sAdaugat)
-        Assert.Equal(1, Sql("SELECT COUNT(*) FROM AlteDrepturi WHERE Meniu='Configurare' AND Drept=0"))
+        Assert.Equal(1, db.Scalar("SELECT COUNT(*) FROM AlteDrepturi WHERE Meniu='Configurare' AND Drept=0"))
 
         Ui.WhenShown(Of frmParola)(Sub(p)
                                         p.TextBox2.Text = "inceput"
@@ -123,14 +112,14 @@ Public Class LoginTests
         f.Button1.PerformClick()
         Application.DoEvents()
         Assert.True(FereastraPrincipala())
-        Assert.Equal(False, Sql("SELECT SchimbaParola FROM Utilizatori WHERE Utilizator='ionescu'"))
-        Assert.Equal(RC4.Encrypt("alta123", Cheie), Sql("SELECT Parola FROM Utilizatori WHERE Utilizator='ionescu'"))
+        Assert.Equal(False, db.Scalar("SELECT SchimbaParola FROM Utilizatori WHERE Utilizator='ionescu'"))
+        Assert.Equal(RC4.Encrypt("alta123", Cheie), db.Scalar("SELECT Parola FROM Utilizatori WHERE Utilizator='ionescu'"))
     End Sub
 
     <Fact>
     Public Sub PasswordChangeRefusesAWrongOldPasswordAndAMismatch()
-        Sql("DELETE FROM Utilizatori")
-        Sql("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES ('vasile', @p0, 'Administrator', 1)", RC4.Encrypt("unu", Cheie))
+        db.Scalar("DELETE FROM Utilizatori")
+        db.Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES ('vasile', @p0, 'Administrator', 1)", RC4.Encrypt("unu", Cheie))
         Dim f As frmLogin = MyProject.Forms.frmLogin
         f.Show()
         f.TextBox1.Text = "vasile"
@@ -146,13 +135,13 @@ Public Class LoginTests
                                     End Sub)
         f.Button3.PerformClick()
         Assert.Equal({"Parola veche este incorectă!", "Parola introdusă pentru confirmare nu corespunde cu cea introdusă!"}, Ui.Messages)
-        Assert.Equal(RC4.Encrypt("unu", Cheie), Sql("SELECT Parola FROM Utilizatori WHERE Utilizator='vasile'"))
-        Assert.Equal(True, Sql("SELECT SchimbaParola FROM Utilizatori WHERE Utilizator='vasile'"))
+        Assert.Equal(RC4.Encrypt("unu", Cheie), db.Scalar("SELECT Parola FROM Utilizatori WHERE Utilizator='vasile'"))
+        Assert.Equal(True, db.Scalar("SELECT SchimbaParola FROM Utilizatori WHERE Utilizator='vasile'"))
     End Sub
 
     <Fact>
     Public Sub CompanyEnteredIsWhatThePrintoutsShow()
-        Sql("DELETE FROM Firme")
+        db.Scalar("DELETE FROM Firme")
         Dim sSigla As String = IO.Path.Combine(IO.Path.GetTempPath(), "ixmeLia-sigla.png")
         Using b As New Bitmap(100, 40), g = Graphics.FromImage(b)
             g.Clear(Color.Red)
@@ -282,7 +271,7 @@ Public Class LoginTests
 
     <Fact>
     Public Sub ServerAndDatabaseChosenAreUsedAtTheNextStart()
-        Sql("DELETE FROM Utilizatori")
+        db.Scalar("DELETE FROM Utilizatori")
         Dim f As frmLogin = MyProject.Forms.frmLogin
         f.Show()
         Application.DoEvents()

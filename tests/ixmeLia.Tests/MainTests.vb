@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports ixmeLia.My
 
 'Fereastra principala: autentificarea duce la frmMain cu datele sesiunii, listele arata ce tine baza de date,
@@ -27,18 +26,11 @@ Public Class MainTests
         Next
     End Sub
 
-    Private Function Scalar(sql As String) As Object
-        Using conn As New SqlConnection(db.ConnectionString), cmd As New SqlCommand(sql, conn)
-            conn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
-
     'Adauga utilizatorul cu parola "parola1"; intoarce UtilizatorID
     Private Function AdaugaUtilizator(sUtilizator As String, sTip As String) As Integer
-        Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES ('" & sUtilizator & "', '" &
+        db.Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES ('" & sUtilizator & "', '" &
                RC4.Encrypt("parola1", "RC4_KEY_PLACEHOLDER") & "', N'" & sTip & "', 0)")
-        Return CInt(Scalar("SELECT UtilizatorID FROM Utilizatori WHERE Utilizator='" & sUtilizator & "'"))
+        Return CInt(db.Scalar("SELECT UtilizatorID FROM Utilizatori WHERE Utilizator='" & sUtilizator & "'"))
     End Function
 
     'Autentificare prin fereastra de autentificare; intoarce fereastra principala
@@ -60,7 +52,7 @@ Public Class MainTests
     <Fact>
     Public Sub LoginReachesTheMainWindowWithTheSessionSet()
         Ui.Reset()
-        Scalar("INSERT INTO Firme (Activ, Denumire, PlatitorDeTVA, CodActivare) VALUES (1, N'Firma Test SRL', 1, '-')")
+        db.Scalar("INSERT INTO Firme (Activ, Denumire, PlatitorDeTVA, CodActivare) VALUES (1, N'Firma Test SRL', 1, '-')")
         Dim id = AdaugaUtilizator("Popescu", "Administrator")
         Dim f = Autentificare("Popescu")
         Try
@@ -69,7 +61,7 @@ Public Class MainTests
             Assert.Equal("Popescu", General.sUtilizatorCurent)
             Assert.Equal(id, General.nUserID)
             Assert.Equal("Administrator", General.sTipUtilizator)
-            Assert.Equal(CStr(Scalar("SELECT Denumire FROM Firme WHERE Activ=1")), General.sDenumireFirma)
+            Assert.Equal(CStr(db.Scalar("SELECT Denumire FROM Firme WHERE Activ=1")), General.sDenumireFirma)
             Assert.True(General.bPlatitorTVA)
             Assert.Equal("#,##0." & New String("0"c, General.GetNumarZecimale()), General.sZecimale)
             Assert.True(General.bDemoVersion)
@@ -83,12 +75,12 @@ Public Class MainTests
     <Fact>
     Public Sub ContractsTabListsTheContractsSaved()
         Ui.Reset()
-        Scalar("INSERT INTO ContracteBeneficiari (Numar, Data, Beneficiar, TermenDePlata, Descriere, DataExpirarii, NotificareInAvans, Locatie, ContractInDerulare, ContractDerulat, Observatii) " &
+        db.Scalar("INSERT INTO ContracteBeneficiari (Numar, Data, Beneficiar, TermenDePlata, Descriere, DataExpirarii, NotificareInAvans, Locatie, ContractInDerulare, ContractDerulat, Observatii) " &
                "VALUES ('C-17', '2024-03-01 00:00:00', N'Beneficiar Unu', 30, N'Servicii', '2024-09-01 00:00:00', 30, N'', 1, 0, N'')")
         AdaugaUtilizator("Georgescu", "Administrator")
         Dim f = Autentificare("Georgescu")
         Try
-            Dim id = CInt(Scalar("SELECT ContractID FROM ContracteBeneficiari WHERE Numar='C-17'"))
+            Dim id = CInt(db.Scalar("SELECT ContractID FROM ContracteBeneficiari WHERE Numar='C-17'"))
             Dim rand = f.DataGridView8.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(1).Value) = "C-17")
             rand.Selected = True
             Assert.Equal(id, CInt(f.DataGridView8.SelectedCells(0).Value))
@@ -104,9 +96,9 @@ Public Class MainTests
     Public Sub RightWithheldFromANormalUserDisablesItsAction()
         Ui.Reset()
         Dim id = AdaugaUtilizator("Ionel", "Utilizator normal")
-        Scalar("INSERT INTO Drepturi (UtilizatorID, Meniu, Adauga, Modifica, Sterge, Anuleaza, Tipareste, Exporta, Expediaza) VALUES (" & id & ", N'Facturi', 1, 1, 1, 0, 1, 1, 1)")
-        Scalar("INSERT INTO AlteDrepturi (UtilizatorID, Meniu, Drept) VALUES (" & id & ", N'Jurnal activitate', 0)")
-        Scalar("INSERT INTO AlteDrepturi (UtilizatorID, Meniu, Drept) VALUES (" & id & ", N'Rapoarte', 1)")
+        db.Scalar("INSERT INTO Drepturi (UtilizatorID, Meniu, Adauga, Modifica, Sterge, Anuleaza, Tipareste, Exporta, Expediaza) VALUES (" & id & ", N'Facturi', 1, 1, 1, 0, 1, 1, 1)")
+        db.Scalar("INSERT INTO AlteDrepturi (UtilizatorID, Meniu, Drept) VALUES (" & id & ", N'Jurnal activitate', 0)")
+        db.Scalar("INSERT INTO AlteDrepturi (UtilizatorID, Meniu, Drept) VALUES (" & id & ", N'Rapoarte', 1)")
         Dim f = Autentificare("Ionel")
         Try
             Assert.Equal("Utilizator normal", General.sTipUtilizator)

@@ -1,15 +1,7 @@
-Imports System.Data.SqlClient
 Imports System.IO
 
 'Ajutoare pentru testele nomenclatoarelor: baza de date, randul din grila, fisierele de import si tiparirea in PDF
 Public Module Nomenclator
-
-    Public Function Scalar(db As DatabaseFixture, sql As String) As Object
-        Using conn As New SqlConnection(db.ConnectionString), cmd As New SqlCommand(sql, conn)
-            conn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
 
     'Deschide lista ca fereastra nemodala si asteapta incarcarea
     Public Function Deschide(Of T As Form)(f As T) As T

@@ -12,7 +12,7 @@ Public Class PSTests
     End Sub
 
     Private Sub Produs(sDenumire As String, sCod As String)
-        Scalar(db, "INSERT INTO ProduseServicii (Denumire, Cod, UnitateMasura, PretUnitar, Observatii, ModificatDe, DataOraModificare) " &
+        db.Scalar("INSERT INTO ProduseServicii (Denumire, Cod, UnitateMasura, PretUnitar, Observatii, ModificatDe, DataOraModificare) " &
                    "VALUES (N'" & sDenumire & "', '" & sCod & "', 'buc', 12.5, '', 'admin', '2024-05-31 10:20:00')")
     End Sub
 
@@ -31,7 +31,7 @@ Public Class PSTests
         f.ToolStripButton6.PerformClick()
         Assert.Equal({"Introduceţi denumirea produsului/serviciului!"}, Ui.Messages)
         Assert.Equal("Hârtie A4", f.DataGridView1.SelectedCells(1).Value)
-        Assert.Equal(23.75D, CDec(Scalar(db, "SELECT PretUnitar FROM ProduseServicii WHERE Cod='P-ADD'")))
+        Assert.Equal(23.75D, CDec(db.Scalar("SELECT PretUnitar FROM ProduseServicii WHERE Cod='P-ADD'")))
         f.Close()
     End Sub
 
@@ -48,7 +48,7 @@ Public Class PSTests
                                     End Sub)
         f.ToolStripButton7.PerformClick()
         Assert.Empty(Ui.Messages)
-        Assert.Equal(99.9D, CDec(Scalar(db, "SELECT PretUnitar FROM ProduseServicii WHERE Cod='P-EDIT'")))
+        Assert.Equal(99.9D, CDec(db.Scalar("SELECT PretUnitar FROM ProduseServicii WHERE Cod='P-EDIT'")))
         f.Close()
     End Sub
 
@@ -74,7 +74,7 @@ Public Class PSTests
         Ui.MessageAnswer = DialogResult.Yes
         f.ToolStripButton8.PerformClick()
         Assert.Equal({"Doriţi să ştergeţi produsul/serviciul 'Produs de Şters'?"}, Ui.Messages)
-        Assert.Equal(0, Scalar(db, "SELECT COUNT(*) FROM ProduseServicii WHERE Cod='P-STERS'"))
+        Assert.Equal(0, db.Scalar("SELECT COUNT(*) FROM ProduseServicii WHERE Cod='P-STERS'"))
         f.Close()
     End Sub
 
@@ -86,7 +86,7 @@ Public Class PSTests
         Dim f = Deschide(MyProject.Forms.frmPS)
         Importa(Of frmPSImp)(Sub() f.ToolStripButton9.PerformClick(), sFisier)
         Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 1 înregistrări!"}, Ui.Messages)
-        Assert.Equal(7.25D, CDec(Scalar(db, "SELECT PretUnitar FROM ProduseServicii WHERE Cod='P-IMP'")))
+        Assert.Equal(7.25D, CDec(db.Scalar("SELECT PretUnitar FROM ProduseServicii WHERE Cod='P-IMP'")))
         Assert.Contains("Produs Importat", Valori(f.DataGridView1, 1))
         f.Close()
     End Sub

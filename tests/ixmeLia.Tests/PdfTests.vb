@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports System.Drawing
 Imports System.IO
 Imports System.Reflection
@@ -26,13 +25,13 @@ Public Class PdfTests
         GetType(ApplicationServices.WindowsFormsApplicationBase).GetMethod("OnStartup", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(MyProject.Application,
             {New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)({}))})
         'firma activa cu sigla, fundal si semnatura/stampila
-        If CInt(Scalar("SELECT COUNT(*) FROM Firme WHERE Activ=1")) = 0 Then
-            Scalar("INSERT INTO Firme (Activ, Denumire, NrRegCom, CIF_CNP, Sediul, Judetul, Banca1, ContIBAN1, CapitalSocial, PlatitorDeTVA, CodActivare) " &
+        If CInt(db.Scalar("SELECT COUNT(*) FROM Firme WHERE Activ=1")) = 0 Then
+            db.Scalar("INSERT INTO Firme (Activ, Denumire, NrRegCom, CIF_CNP, Sediul, Judetul, Banca1, ContIBAN1, CapitalSocial, PlatitorDeTVA, CodActivare) " &
                    "VALUES (1, N'Firma PDF SRL', 'J22/1/2020', 'RO123', N'Str. Lungă 1', N'Iaşi', N'Banca Ţării', 'RO49AAAA', '200 lei', 1, '-')")
         End If
-        Scalar("UPDATE Firme SET Sigla=@p0, Fundal=@p1, SemnaturaStampila=@p2 WHERE Activ=1", Imagine(210, 80), Imagine(435, 130), Imagine(140, 136))
-        If CInt(Scalar("SELECT COUNT(*) FROM Utilizatori WHERE Utilizator='Pdf'")) = 0 Then
-            Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES ('Pdf', @p0, N'Administrator', 0)", RC4.Encrypt("parola1", "RC4_KEY_PLACEHOLDER"))
+        db.Scalar("UPDATE Firme SET Sigla=@p0, Fundal=@p1, SemnaturaStampila=@p2 WHERE Activ=1", Imagine(210, 80), Imagine(435, 130), Imagine(140, 136))
+        If CInt(db.Scalar("SELECT COUNT(*) FROM Utilizatori WHERE Utilizator='Pdf'")) = 0 Then
+            db.Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES ('Pdf', @p0, N'Administrator', 0)", RC4.Encrypt("parola1", "RC4_KEY_PLACEHOLDER"))
         End If
     End Sub
 
@@ -43,16 +42,6 @@ Public Class PdfTests
             config.SaveSetting(k, setari(k))
         Next
     End Sub
-
-    Private Function Scalar(sql As String, ParamArray valori() As Object) As Object
-        Using conn As New SqlConnection(db.ConnectionString), cmd As New SqlCommand(sql, conn)
-            For i = 0 To valori.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valori(i))
-            Next
-            conn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
 
     Private Shared Function Imagine(w As Integer, h As Integer) As Byte()
         Using b As New Bitmap(w, h), g = Graphics.FromImage(b), ms As New MemoryStream
@@ -123,7 +112,7 @@ Public Class PdfTests
 
     <Fact>
     Public Sub ReceiptPdfHoldsTheAmountInFiguresAndWords()
-        Scalar("INSERT INTO Chitante (Serie, Numar, Data, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, Suma, Moneda, EchivalentaLEI, Reprezentand, Status) " &
+        db.Scalar("INSERT INTO Chitante (Serie, Numar, Data, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, Suma, Moneda, EchivalentaLEI, Reprezentand, Status) " &
                "VALUES ('PDFC', 701, '2024-05-10 00:00:00', N'Client Ţest SRL', 'J22/5/2019', 'RO999', N'Str. Florilor 2', N'Cluj', 1234.50, 'LEI', 1, N'contravaloare factura 5', 0)")
         Dim s = Exporta(Function(f) f.DataGridView4, 1, "701", Function(f) f.ToolStripButton16)
         Assert.Contains("CHITANŢĂ DEMO", s)
@@ -136,13 +125,13 @@ Public Class PdfTests
 
     <Fact>
     Public Sub InvoicePdfWithReceiptHoldsLinesTotalsExpeditionAndTheReceiptPage()
-        Scalar("INSERT INTO Facturi (Serie, Numar, Data, Chk_DataScadenta, DataScadenta, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, Contul, Banca, NumeDelegat, SeriaBI_CI, NumarBI_CI, EliberatDe, " &
+        db.Scalar("INSERT INTO Facturi (Serie, Numar, Data, Chk_DataScadenta, DataScadenta, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, Contul, Banca, NumeDelegat, SeriaBI_CI, NumarBI_CI, EliberatDe, " &
                "MijlocDeTranport, NrMijlocDeTransport, DataOraExpeditie, ValoareFaraTVA, ValoareTVA, Total, Mentiuni, Chk_Chitanta, Numar_Chitanta, Serie_Chitanta, Data_Chitanta, Moneda, EchivalentaLEI, " &
                "IntocmitDeNumele, IntocmitDeTipAct, IntocmitDeActSeria, IntocmitDeActNumar, IntocmitDeCNP, Status) VALUES ('PDFF', 702, '2024-05-10 00:00:00', 1, '2024-06-10 00:00:00', N'Client Ţest SRL', " &
                "'J22/5/2019', 'RO999', N'Str. Florilor 2', N'Cluj', 'RO11BBBB', N'Banca Clientului', N'Ion Delegat', 'CJ', '123456', N'SPCLEP Cluj', N'auto', 'CJ-01-ABC', '2024-05-10 12:00:00', " &
                "1000, 190, 1190, N'mentiune de test', 1, 703, 'PDFC', '2024-05-10 00:00:00', 'LEI', 1, N'Maria Emitent', 'CI', 'IS', '654321', '2800101223344', 0)")
-        Dim id = Scalar("SELECT MAX(FacturaID) FROM Facturi WHERE Serie='PDFF'")
-        Scalar("INSERT INTO ProduseServiciiFactura (FacturaID, Denumire, UM, Cantitate, PretUnitarFaraTVA, Valoare, CotaTVA, ValoareTVA) VALUES (@p0, N'Birou lemn', 'buc', 2, 500, 1000, '19%', 190)", id)
+        Dim id = db.Scalar("SELECT MAX(FacturaID) FROM Facturi WHERE Serie='PDFF'")
+        db.Scalar("INSERT INTO ProduseServiciiFactura (FacturaID, Denumire, UM, Cantitate, PretUnitarFaraTVA, Valoare, CotaTVA, ValoareTVA) VALUES (@p0, N'Birou lemn', 'buc', 2, 500, 1000, '19%', 190)", id)
         Dim s = Exporta(Function(f) f.DataGridView3, 1, "702", Function(f) f.ToolStripButton4)
         Assert.Contains("FACTURĂ DEMO", s)
         Assert.Contains("Cumpărător: Client Ţest SRL DEMO", s)
@@ -158,11 +147,11 @@ Public Class PdfTests
 
     <Fact>
     Public Sub ProformaPdfNamesItsOwnNumberAndHoldsItsLines()
-        Scalar("INSERT INTO Proforme (Numar, Data, Chk_DataScadenta, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, Contul, Banca, NumeDelegat, SeriaBI_CI, NumarBI_CI, Eliberat, MijlocDeTranport, " &
+        db.Scalar("INSERT INTO Proforme (Numar, Data, Chk_DataScadenta, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, Contul, Banca, NumeDelegat, SeriaBI_CI, NumarBI_CI, Eliberat, MijlocDeTranport, " &
                "NrMijlocDeTransport, DataOraExpeditie, ValoareFaraTVA, ValoareTVA, Total, Mentiuni, Moneda, EchivalentaLei, IntocmitDeNumele) VALUES (704, '2024-05-11 00:00:00', 0, N'Client Proforma SRL', " &
                "'J1/1/1', 'RO777', N'Str. A 1', N'Alba', 'RO22', N'Banca P', N'Dan', 'AB', '111', N'SPCLEP', N'tren', 'X1', '2024-05-11 10:00:00', 200, 38, 238, N'', 'LEI', 1, N'Maria Emitent')")
-        Dim id = Scalar("SELECT MAX(ProformaID) FROM Proforme WHERE Numar=704")
-        Scalar("INSERT INTO ProduseServiciiProforma (ProformaID, Denumire, UM, Cantitate, PretUnitarFaraTVA, Valoare, CotaTVA, ValoareTVA) VALUES (@p0, N'Scaun', 'buc', 4, 50, 200, '19%', 38)", id)
+        Dim id = db.Scalar("SELECT MAX(ProformaID) FROM Proforme WHERE Numar=704")
+        db.Scalar("INSERT INTO ProduseServiciiProforma (ProformaID, Denumire, UM, Cantitate, PretUnitarFaraTVA, Valoare, CotaTVA, ValoareTVA) VALUES (@p0, N'Scaun', 'buc', 4, 50, 200, '19%', 38)", id)
         Dim s = Exporta(Function(f) f.DataGridView2, 0, "704", Function(f) f.ToolStripButton10)
         Assert.Contains("FACTURĂ PROFORMĂ DEMO", s)
         Assert.Contains("Cumpărător: Client Proforma SRL DEMO", s)
@@ -173,11 +162,11 @@ Public Class PdfTests
 
     <Fact>
     Public Sub DeliveryNotePdfLeavesOutTheExpeditionWhenTheSettingSaysSo()
-        Scalar("INSERT INTO Avize (Serie, Numar, Data, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, Contul, Banca, NumeDelegat, SeriaBI_CI, NumarBI_CI, EliberatDe, MijlocDeTranport, NrMijlocDeTransport, " &
+        db.Scalar("INSERT INTO Avize (Serie, Numar, Data, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, Contul, Banca, NumeDelegat, SeriaBI_CI, NumarBI_CI, EliberatDe, MijlocDeTranport, NrMijlocDeTransport, " &
                "DataOraExpeditie, Total, Mentiuni, IntocmitDeNumele, Status) VALUES ('PDFA', 705, '2024-05-12 00:00:00', N'Client Aviz SRL', 'J2/2/2', 'RO555', N'Str. B 2', N'Bihor', 'RO33', N'Banca A', " &
                "N'Vlad', 'BH', '222', N'SPCLEP BH', N'auto', 'BH-02-XYZ', '2024-05-12 09:00:00', 300, N'', N'Maria Emitent', 0)")
-        Dim id = Scalar("SELECT MAX(AvizID) FROM Avize WHERE Serie='PDFA'")
-        Scalar("INSERT INTO ProduseServiciiAviz (AvizID, Denumire, UM, Cantitate, PretUnitarFaraTVA, Valoare) VALUES (@p0, N'Masă', 'buc', 3, 100, 300)", id)
+        Dim id = db.Scalar("SELECT MAX(AvizID) FROM Avize WHERE Serie='PDFA'")
+        db.Scalar("INSERT INTO ProduseServiciiAviz (AvizID, Denumire, UM, Cantitate, PretUnitarFaraTVA, Valoare) VALUES (@p0, N'Masă', 'buc', 3, 100, 300)", id)
         Dim s As String
         Try
             s = Exporta(Function(f) f.DataGridView10, 1, "705", Function(f) f.ToolStripButton21, Sub(f) TiparesteInfoExpeditie(False))
@@ -193,10 +182,10 @@ Public Class PdfTests
 
     <Fact>
     Public Sub CustomerOrderPdfHoldsItsLinesTotalAndNotes()
-        Scalar("INSERT INTO ComenziClient (Status, Numar, Data, TermenDeLivrare_Chk, TermenDeLivrare, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, Contul, Banca, Total, Mentiuni) " &
+        db.Scalar("INSERT INTO ComenziClient (Status, Numar, Data, TermenDeLivrare_Chk, TermenDeLivrare, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, Contul, Banca, Total, Mentiuni) " &
                "VALUES (N'Nelivrată', 706, '2024-05-13 00:00:00', 1, '2024-05-20 00:00:00', N'Client Comanda SRL', 'J3/3/3', 'RO444', N'Str. C 3', N'Constanţa', 'RO44', N'Banca C', 450, N'urgent')")
-        Dim id = Scalar("SELECT MAX(ComandaClientID) FROM ComenziClient WHERE Numar=706")
-        Scalar("INSERT INTO ProduseCC (ComandaClientID, Cod, Denumire, UM, Cantitate, PretUnitar, Valoare) VALUES (@p0, 'P1', N'Dulap', 'buc', 1, 450, 450)", id)
+        Dim id = db.Scalar("SELECT MAX(ComandaClientID) FROM ComenziClient WHERE Numar=706")
+        db.Scalar("INSERT INTO ProduseCC (ComandaClientID, Cod, Denumire, UM, Cantitate, PretUnitar, Valoare) VALUES (@p0, 'P1', N'Dulap', 'buc', 1, 450, 450)", id)
         Dim s = Exporta(Function(f) f.DataGridView17, 1, "706", Function(f) f.ToolStripButton28)
         Assert.Contains("COMANDĂ DEMO CLIENT", s)
         Assert.Contains("Cumpărător: Client Comanda SRL DEMO", s)
@@ -207,12 +196,12 @@ Public Class PdfTests
 
     <Fact>
     Public Sub EnglishInvoicePdfHoldsBothPartiesLinesAndTotals()
-        Scalar("INSERT INTO Invoices (Status, Number, Date, Currency, BillingName, BillingVAT, BillingAddress, BillingCity, BillingState, BillingZip, BillingPhone, ShippingName, ShippingVAT, " &
+        db.Scalar("INSERT INTO Invoices (Status, Number, Date, Currency, BillingName, BillingVAT, BillingAddress, BillingCity, BillingState, BillingZip, BillingPhone, ShippingName, ShippingVAT, " &
                "ShippingAddress, ShippingCity, ShippingState, ShippingZip, ShippingPhone, SoldBy, OrderNo, DateShipped, FOB, ShippedVia, Terms, Subtotal, TaxRate, SalesTax, ShippingAndHandling, Total, Comments) " &
                "VALUES (0, 707, '2024-05-14 00:00:00', 'EUR', N'Acme Ltd', 'GB123', N'1 High St', N'London', N'LDN', 'N1', '+44 1', N'Acme Depot', 'GB124', N'2 Low St', N'Leeds', N'YK', 'L1', " &
                "'+44 2', N'Maria', 'PO-9', '2024-05-15 00:00:00', 'Cluj', N'DHL', N'30 days', 100, 19, 19, 5, 124, N'thanks')")
-        Dim id = Scalar("SELECT MAX(InvoiceID) FROM Invoices WHERE Number=707")
-        Scalar("INSERT INTO ProduseServiciiInvoice (InvoiceID, Quantity, Description, UnitPrice, Total) VALUES (@p0, 2, N'Widget', 50, 100)", id)
+        Dim id = db.Scalar("SELECT MAX(InvoiceID) FROM Invoices WHERE Number=707")
+        db.Scalar("INSERT INTO ProduseServiciiInvoice (InvoiceID, Quantity, Description, UnitPrice, Total) VALUES (@p0, 2, N'Widget', 50, 100)", id)
         Dim s = Exporta(Function(f) f.DataGridView11, 2, "707", Function(f) f.ToolStripButton34)
         Assert.Contains("INVOICE DEMO", s)
         Assert.Contains("Name: Acme Ltd DEMO", s)
@@ -224,7 +213,7 @@ Public Class PdfTests
 
     <Fact>
     Public Sub CashCountPdfHoldsEachDenominationAndTheTotal()
-        Scalar("INSERT INTO Monetare (Status, Serie, Numar, Data, Magazin, Casa, Buc500LEI, Total500LEI, Buc200LEI, Total200LEI, Buc100LEI, Total100LEI, Buc50LEI, Total50LEI, Buc10LEI, Total10LEI, " &
+        db.Scalar("INSERT INTO Monetare (Status, Serie, Numar, Data, Magazin, Casa, Buc500LEI, Total500LEI, Buc200LEI, Total200LEI, Buc100LEI, Total100LEI, Buc50LEI, Total50LEI, Buc10LEI, Total10LEI, " &
                "Buc5LEI, Total5LEI, Buc1LEU, Total1LEU, Buc50Bani, Total50Bani, Buc10Bani, Total10Bani, Buc5Bani, Total5Bani, Buc1Ban, Total1Ban, Total) " &
                "VALUES (0, 'PDFM', 708, '2024-05-16 00:00:00', N'Magazin 1', N'Casa 1', 1, 500, 0, 0, 2, 200, 0, 0, 3, 30, 0, 0, 4, 4, 1, 0.5, 0, 0, 0, 0, 0, 0, 734.5)")
         Dim s = Exporta(Function(f) f.DataGridView1, 1, "708", Function(f) f.ToolStripButton40)

@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports System.Reflection
 Imports ixmeLia.My
 
@@ -30,22 +29,12 @@ Public Class RaportTests
         Next
     End Sub
 
-    Private Function Scalar(sql As String, ParamArray valori() As Object) As Object
-        Using conn As New SqlConnection(db.ConnectionString), cmd As New SqlCommand(sql, conn)
-            For i = 0 To valori.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valori(i))
-            Next
-            conn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
-
     'Facturi (una in EUR, una anulata, una in aprilie), proforme, chitante, avize, comenzi client si invoices in doua monede
     Private Sub AdaugaDocumente()
-        If CInt(Scalar("SELECT COUNT(*) FROM Firme WHERE Activ=1")) = 0 Then
-            Scalar("INSERT INTO Firme (Activ, Denumire, PlatitorDeTVA, CodActivare) VALUES (1, N'Firma Rapoarte SRL', 1, '-')")
+        If CInt(db.Scalar("SELECT COUNT(*) FROM Firme WHERE Activ=1")) = 0 Then
+            db.Scalar("INSERT INTO Firme (Activ, Denumire, PlatitorDeTVA, CodActivare) VALUES (1, N'Firma Rapoarte SRL', 1, '-')")
         End If
-        Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES ('Rapoarte', @p0, N'Administrator', 0)", RC4.Encrypt("parola1", "RC4_KEY_PLACEHOLDER"))
+        db.Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES ('Rapoarte', @p0, N'Administrator', 0)", RC4.Encrypt("parola1", "RC4_KEY_PLACEHOLDER"))
 
         Dim facturi As New dsFacturiTableAdapters.FacturiTableAdapter()
         Dim factura = Sub(n As Integer, d As Date, sCumparator As String, sJudet As String, v As Decimal, sMoneda As String, curs As Decimal, nStatus As Integer)

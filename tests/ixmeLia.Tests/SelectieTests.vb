@@ -28,11 +28,11 @@ Public Class SelectieTests
     Public Sub SelectButtonHandsTheChosenRowBack()
         Ui.Reset()
         Import.ImportaClienti("Client Ales SRL", "J5/5/2005", "RO505", "Str. Aleasă 5", "Arad", "", "", "", "", "", "", "")
-        Scalar(db, "INSERT INTO Furnizori (Denumire, Cod, NrORC, CIF_CUI, Adresa, Telefon, Fax, Email, PersContact, ProduseServicii, Observatii) VALUES (N'Furnizor Ales', 'FA', '', '', '', '', '', '', '', '', '')")
-        Scalar(db, "INSERT INTO Delegati (Numele, SeriaBI_CI, NumarBI_CI, Eliberat, MijlocDeTransport, NumarMijlocDeTransport) VALUES (N'Delegat Ales', 'AR', '1', '', '', '')")
-        Scalar(db, "INSERT INTO Angajati (NumePrenume, Functia, NrMarca, CIBI_Seria, CIBI_Numarul, CNP, Email, PC_Check) VALUES (N'Angajat Ales', '', '', '', '', '', '', 0)")
-        Scalar(db, "INSERT INTO ProduseServicii (Denumire, Cod, UnitateMasura, PretUnitar) VALUES (N'Produs Ales', 'PA', 'buc', 2)")
-        Scalar(db, "INSERT INTO Conturi (ContIBAN, Banca, Valuta) VALUES ('RO49ALES1B31007593840000', N'Banca Aleasă', 'RON')")
+        db.Scalar("INSERT INTO Furnizori (Denumire, Cod, NrORC, CIF_CUI, Adresa, Telefon, Fax, Email, PersContact, ProduseServicii, Observatii) VALUES (N'Furnizor Ales', 'FA', '', '', '', '', '', '', '', '', '')")
+        db.Scalar("INSERT INTO Delegati (Numele, SeriaBI_CI, NumarBI_CI, Eliberat, MijlocDeTransport, NumarMijlocDeTransport) VALUES (N'Delegat Ales', 'AR', '1', '', '', '')")
+        db.Scalar("INSERT INTO Angajati (NumePrenume, Functia, NrMarca, CIBI_Seria, CIBI_Numarul, CNP, Email, PC_Check) VALUES (N'Angajat Ales', '', '', '', '', '', '', 0)")
+        db.Scalar("INSERT INTO ProduseServicii (Denumire, Cod, UnitateMasura, PretUnitar) VALUES (N'Produs Ales', 'PA', 'buc', 2)")
+        db.Scalar("INSERT INTO Conturi (ContIBAN, Banca, Valuta) VALUES ('RO49ALES1B31007593840000', N'Banca Aleasă', 'RON')")
 
         'cumparatorul chitantei, ales din lista clientilor
         Dim sCumparator As String = ""

@@ -22,14 +22,9 @@ Public Class SituatiiTests
         Next
         Ui.Reset()
         SituatiiDate.Umple()
-        Using conn As New SqlClient.SqlConnection(db.ConnectionString), cmd As New SqlClient.SqlCommand("SELECT COUNT(*) FROM Utilizatori WHERE Utilizator='Situatii'", conn)
-            conn.Open()
-            If CInt(cmd.ExecuteScalar()) = 0 Then
-                cmd.CommandText = "INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES ('Situatii', @p, N'Administrator', 0)"
-                cmd.Parameters.AddWithValue("@p", RC4.Encrypt("parola1", "RC4_KEY_PLACEHOLDER"))
-                cmd.ExecuteNonQuery()
-            End If
-        End Using
+        If CInt(db.Scalar("SELECT COUNT(*) FROM Utilizatori WHERE Utilizator='Situatii'")) = 0 Then
+            db.Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES ('Situatii', @p0, N'Administrator', 0)", RC4.Encrypt("parola1", "RC4_KEY_PLACEHOLDER"))
+        End If
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
