@@ -61,21 +61,6 @@ Public Class CashTests
         End Using
     End Function
 
-    Private Function Autentificare() As frmMain
-        Dim login As frmLogin = MyProject.Forms.frmLogin
-        login.Show()
-        Application.DoEvents()
-        login.ComboBox4.Text = db.Server
-        login.ComboBox3.Text = "pelvoDor"
-        login.TextBox1.Text = "Casa"
-        login.TextBox2.Text = "parola1"
-        login.Button1.PerformClick()
-        For i = 1 To 20
-            Application.DoEvents()
-        Next
-        Return MyProject.Forms.frmMain
-    End Function
-
     'Selecteaza in lista (si in tabul ei) randul cu valoarea data in coloana nCol
     Private Shared Sub Selecteaza(g As DataGridView, nCol As Integer, valoare As Object)
         Dim c As Control = g
@@ -128,7 +113,7 @@ Public Class CashTests
         Ui.Reset()
         db.Scalar("INSERT INTO Clienti (Denumire, NrRegCom, CIF_CNP, Sediul, Judetul) VALUES (N'Cumparator Chitanta SRL', 'J12/3/2015', 'RO4455', N'Str. Lungă 3', N'Cluj')")
         db.Scalar("INSERT INTO Clienti (Denumire, NrRegCom, CIF_CNP, Sediul, Judetul) VALUES (N'Alt Client SRL', 'J1/1/2001', 'RO1', N'Str. Scurtă 1', N'Alba')")
-        Dim f = Autentificare()
+        Dim f = db.Autentificare("Casa")
         Try
             'ce reprezinta suma lipseste; cumparatorul se cauta dupa o parte din nume (Button19) si se alege din lista
             Dim gasiti As New List(Of String)
@@ -176,7 +161,7 @@ Public Class CashTests
         db.Scalar("INSERT INTO SituatieFacturi (Serie, Numar, Data, DataScadenta, Cumparator, NrRegCom, CIF_CNP, Valoare, Achitat, Rest, Status) " &
                "VALUES ('TFS', 4201, '2024-06-03 00:00:00', '2024-07-03 00:00:00', N'Beta Incasari SA', 'J22/9/2001', 'RO777', 1190, 0, 1190, 0)")
         Dim nFacturaID = CInt(db.Scalar("SELECT FacturaID FROM SituatieFacturi WHERE Serie='TFS' AND Numar=4201"))
-        Dim f = Autentificare()
+        Dim f = db.Autentificare("Casa")
         Try
             Selecteaza(f.DataGridView5, 11, nFacturaID)
             'chitanta vine completata cu cumparatorul si restul de plata; se incaseaza doar 400
@@ -210,7 +195,7 @@ Public Class CashTests
         db.Scalar("INSERT INTO FacturiFurnizori (Serie, Numar, Data, Chk_DataScadenta, Furnizor, CIF_CUI, ValoareFaraTVA, ValoareTVA, Total, Moneda, EchivalentaLEI, Valoare, Achitat, Rest, Status) " &
                "VALUES ('TFF', 4301, '2024-06-04 00:00:00', 0, N'Furnizor Casa SRL', 'RO9999', 500, 95, 595, 'LEI', 1, 595, 0, 595, 0)")
         Dim nFacturaID = CInt(db.Scalar("SELECT FacturaID FROM FacturiFurnizori WHERE Serie='TFF' AND Numar=4301"))
-        Dim f = Autentificare()
+        Dim f = db.Autentificare("Casa")
         Try
             Selecteaza(f.DataGridView7, 21, nFacturaID)
             'in numerar: 200 EUR la cursul 5 depasesc restul de plata, 200 LEI intra si in registrul de casa
@@ -247,7 +232,7 @@ Public Class CashTests
         Ui.Reset()
         db.Scalar("INSERT INTO Chitante (Serie, Numar, Data, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, Suma, Moneda, EchivalentaLEI, Reprezentand, Status) " &
                "VALUES ('TCH', 4401, '2024-06-05 00:00:00', N'Tipar Chitanta SRL', 'J5/5/2005', 'RO5544', N'Str. Mare 5', N'Alba', 321, 'LEI', 1, N'marfa livrata', 0)")
-        Dim f = Autentificare()
+        Dim f = db.Autentificare("Casa")
         Try
             Selecteaza(f.DataGridView4, 1, 4401)
             Dim s = Tipareste(Of frmChitanteTip)(Sub() f.ToolStripButton15.PerformClick(), Sub(p) p.ToolStripButton1.PerformClick(), "Tipar Chitanta SRL")
@@ -269,7 +254,7 @@ Public Class CashTests
         db.Scalar("INSERT INTO Incasari (FacturaID, TipIncasare, Numar, Serie, Data, Valoare, Moneda, EchivalentaLei, Total, Observatii) VALUES " &
                "(@p0, N'Ordin de plată', '4502', 'OPX', '2024-06-07 00:00:00', 200, 'LEI', 1, 200, N'prima transa'), " &
                "(@p0, N'Numerar cu chitanţă', '4503', 'TCH', '2024-06-08 00:00:00', 150, 'LEI', 1, 150, N'a doua transa')", nFacturaID)
-        Dim f = Autentificare()
+        Dim f = db.Autentificare("Casa")
         Try
             Selecteaza(f.DataGridView5, 11, nFacturaID)
             Dim s = Tipareste(Of frmIncasariTip)(Sub() f.ToolStripButton46.PerformClick(), Sub(p) p.ToolStripButton1.PerformClick(), "4501/06.06.2024 seria TFI")
@@ -286,7 +271,7 @@ Public Class CashTests
         Ui.Reset()
         db.Scalar("INSERT INTO Casa (TipAct, NrAct, Data, Explicatii, Incasari, Plati) VALUES (N'Numerar cu chitanţă', 'TRC 1', '2001-03-09 00:00:00', N'sold adus', 1000, 0), " &
                "(N'Numerar cu chitanţă', 'TRC 2', '2001-03-10 00:00:00', N'incasare registru', 250, 0), (N'Numerar', 'TRC 3', '2001-03-10 00:00:00', N'plata registru', 0, 100)")
-        Dim f = Autentificare()
+        Dim f = db.Autentificare("Casa")
         Try
             Dim s = Tipareste(Of frmRegistruDeCasaTip)(Sub() f.ToolStripButton43.PerformClick(),
                                                        Sub(p)
@@ -312,7 +297,7 @@ Public Class CashTests
         db.Scalar("INSERT INTO Casa (TipAct, NrAct, Data, Explicatii, Incasari, Plati) VALUES (N'Numerar cu chitanţă', 'TDI 1', '2001-04-02 00:00:00', N'incasare dispozitie', 123.45, 0)")
         Dim sFisier = Path.Combine(Path.GetTempPath(), "ixmeLia-di-" & Guid.NewGuid().ToString("N") & ".pdf")
         Dim sTiparit As String = ""
-        Dim f = Autentificare()
+        Dim f = db.Autentificare("Casa")
         Try
             Selecteaza(f.DataGridView13, 1, "TDI 1")
             'casierul lipseste; apoi exportul PDF si tiparirea (inchiderea previzualizarii inchide si dispozitia)
@@ -347,7 +332,7 @@ Public Class CashTests
         db.Scalar("INSERT INTO Casa (TipAct, NrAct, Data, Explicatii, Incasari, Plati) VALUES (N'Numerar', 'TDP 5', '2001-04-03 00:00:00', N'plata dispozitie', 0, 80.5)")
         Dim sFisier = Path.Combine(Path.GetTempPath(), "ixmeLia-dp-" & Guid.NewGuid().ToString("N") & ".pdf")
         Dim sTiparit As String = ""
-        Dim f = Autentificare()
+        Dim f = db.Autentificare("Casa")
         Try
             Selecteaza(f.DataGridView13, 1, "TDP 5")
             'actul de identitate al beneficiarului lipseste; apoi exportul PDF si tiparirea

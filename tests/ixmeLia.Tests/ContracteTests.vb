@@ -14,21 +14,6 @@ Public Class ContracteTests
         End If
     End Sub
 
-    Private Function Autentificare() As frmMain
-        Dim login As frmLogin = MyProject.Forms.frmLogin
-        login.Show()
-        Application.DoEvents()
-        login.ComboBox4.Text = db.Server
-        login.ComboBox3.Text = "pelvoDor"
-        login.TextBox1.Text = "Contracte"
-        login.TextBox2.Text = "parola1"
-        login.Button1.PerformClick()
-        For i = 1 To 20
-            Application.DoEvents()
-        Next
-        Return MyProject.Forms.frmMain
-    End Function
-
     Private Sub Contract(sTabel As String, sPartener As String, sNumar As String, sNume As String)
         db.Scalar("INSERT INTO " & sTabel & " (Numar, Data, " & sPartener & ", TermenDePlata, Descriere, DataExpirarii, NotificareInAvans, Locatie, ContractInDerulare, ContractDerulat, Observatii, ModificatDe, DataOraModificare) " &
                    "VALUES ('" & sNumar & "', '2024-03-01 00:00:00', N'" & sNume & "', 30, N'servicii', '2024-09-01 00:00:00', 10, N'dosar 1', 1, 0, '', 'Contracte', '2024-03-01 10:00:00')")
@@ -39,7 +24,7 @@ Public Class ContracteTests
         Ui.Reset()
         db.Scalar("INSERT INTO Clienti (Denumire, NrRegCom, CIF_CNP, Sediul, Judetul, Contul, Banca, PersoanaDeContact, Telefon, Fax, Email, Observatii, ModificatDe, DataOraModificare) " &
                    "VALUES (N'Beneficiarul Ales SRL', 'J1', 'RO3000001', 'Str. 1', 'Cluj', '', '', '', '', '', '', '', 'admin', '2024-05-31 10:20:00')")
-        Dim f = Autentificare()
+        Dim f = db.Autentificare("Contracte")
         Try
             f.TabControl1.SelectedTab = f.TabPage11
             Ui.WhenShown(Of frmContracteBeneficiariAdd)(Sub(c)
@@ -68,7 +53,7 @@ Public Class ContracteTests
         Ui.Reset()
         db.Scalar("INSERT INTO Furnizori (Denumire, Cod, NrORC, CIF_CUI, Adresa, Telefon, Fax, Email, PersContact, ProduseServicii, Observatii, ModificatDe, DataOraModificare) " &
                    "VALUES (N'Furnizorul Ales SA', 'F-CONTR', '', '', '', '', '', '', '', '', '', 'admin', '2024-05-31 10:20:00')")
-        Dim f = Autentificare()
+        Dim f = db.Autentificare("Contracte")
         Try
             f.TabControl1.SelectedTab = f.TabPage12
             Ui.WhenShown(Of frmContracteFurnizoriAdd)(Sub(c)
@@ -94,7 +79,7 @@ Public Class ContracteTests
         Ui.Reset()
         Contract("ContracteBeneficiari", "Beneficiar", "CB-EDIT", "Client Contract")
         Contract("ContracteFurnizori", "Furnizor", "CF-EDIT", "Furnizor Contract")
-        Dim f = Autentificare()
+        Dim f = db.Autentificare("Contracte")
         Try
             For Each t In {New With {.Pagina = f.TabPage11, .Lista = f.DataGridView8, .Numar = "CB-EDIT", .Buton = f.ToolStripButton56, .Tabel = "ContracteBeneficiari"},
                            New With {.Pagina = f.TabPage12, .Lista = f.DataGridView16, .Numar = "CF-EDIT", .Buton = f.ToolStripButton61, .Tabel = "ContracteFurnizori"}}
@@ -123,7 +108,7 @@ Public Class ContracteTests
         Ui.Reset()
         Contract("ContracteBeneficiari", "Beneficiar", "CB-STERS", "Client Contract")
         Contract("ContracteFurnizori", "Furnizor", "CF-STERS", "Furnizor Contract")
-        Dim f = Autentificare()
+        Dim f = db.Autentificare("Contracte")
         Try
             Ui.MessageAnswer = DialogResult.Yes
             f.TabControl1.SelectedTab = f.TabPage11
@@ -145,7 +130,7 @@ Public Class ContracteTests
     Public Sub ImportAddsTheContractsOfTheSpreadsheet()
         Ui.Reset()
         Dim cap = {"Numar", "Data", "Partener", "Termen de plata", "Descriere", "Data expirarii", "Notificare", "Locatie", "In derulare", "Derulat", "Observatii"}
-        Dim f = Autentificare()
+        Dim f = db.Autentificare("Contracte")
         Try
             f.TabControl1.SelectedTab = f.TabPage11
             Importa(Of frmContracteBeneficiariImp)(Sub() f.ToolStripButton58.PerformClick(),
@@ -167,7 +152,7 @@ Public Class ContracteTests
         Ui.Reset()
         Contract("ContracteBeneficiari", "Beneficiar", "CB-TIP", "Client Contract Tiparit")
         Contract("ContracteFurnizori", "Furnizor", "CF-TIP", "Furnizor Contract Tiparit")
-        Dim f = Autentificare()
+        Dim f = db.Autentificare("Contracte")
         Try
             f.TabControl1.SelectedTab = f.TabPage11
             Assert.Contains("Client", Tipareste(Of frmContracteBeneficiariTip)(Sub() f.ToolStripButton59.PerformClick(), Sub(p) p.ToolStripButton1.PerformClick(), "CB-TIP"))

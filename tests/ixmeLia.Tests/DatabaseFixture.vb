@@ -50,6 +50,22 @@ Public Class DatabaseFixture
         End Using
     End Function
 
+    'Autentificarea din fereastra de pornire cu serverul bazei de test si parola "parola1"; intoarce fereastra principala
+    Public Function Autentificare(sUtilizator As String) As frmMain
+        Dim login As frmLogin = ixmeLia.My.MyProject.Forms.frmLogin
+        login.Show()
+        Application.DoEvents()
+        login.ComboBox4.Text = Server
+        login.ComboBox3.Text = "pelvoDor"
+        login.TextBox1.Text = sUtilizator
+        login.TextBox2.Text = "parola1"
+        login.Button1.PerformClick()
+        For i = 1 To 20
+            Application.DoEvents()
+        Next
+        Return ixmeLia.My.MyProject.Forms.frmMain
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not standIn.HasExited Then standIn.Kill()
         standIn.WaitForExit()

@@ -35,18 +35,7 @@ Public Class DocumenteTests
         Dim sUtilizator As String = "doc" & Guid.NewGuid().ToString("N").Substring(0, 8)
         db.Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES (@p0, @p1, N'Administrator', 0)",
                sUtilizator, RC4.Encrypt("parola1", "RC4_KEY_PLACEHOLDER"))
-        Dim login As frmLogin = MyProject.Forms.frmLogin
-        login.Show()
-        Application.DoEvents()
-        login.ComboBox4.Text = db.Server
-        login.ComboBox3.Text = "pelvoDor"
-        login.TextBox1.Text = sUtilizator
-        login.TextBox2.Text = "parola1"
-        login.Button1.PerformClick()
-        For i = 1 To 20
-            Application.DoEvents()
-        Next
-        Return MyProject.Forms.frmMain
+        Return db.Autentificare(sUtilizator)
     End Function
 
     'Raspunsul dialogului de linie: denumire, U.M., cantitate si pret (T pentru dialogul proformei sau al avizului)

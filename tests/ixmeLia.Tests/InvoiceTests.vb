@@ -52,18 +52,7 @@ Public Class InvoiceTests
     Private Function Autentificare(sUtilizator As String) As frmMain
         db.Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES (@p0, @p1, N'Administrator', 0)",
                sUtilizator, RC4.Encrypt("parola1", "RC4_KEY_PLACEHOLDER"))
-        Dim login As frmLogin = MyProject.Forms.frmLogin
-        login.Show()
-        Application.DoEvents()
-        login.ComboBox4.Text = db.Server
-        login.ComboBox3.Text = "pelvoDor"
-        login.TextBox1.Text = sUtilizator
-        login.TextBox2.Text = "parola1"
-        login.Button1.PerformClick()
-        For i = 1 To 20
-            Application.DoEvents()
-        Next
-        Return MyProject.Forms.frmMain
+        Return db.Autentificare(sUtilizator)
     End Function
 
     'O linie completata in urmatorul dialog de produse/servicii al facturii, cu cota 19%

@@ -33,28 +33,12 @@ Public Class MainTests
         Return CInt(db.Scalar("SELECT UtilizatorID FROM Utilizatori WHERE Utilizator='" & sUtilizator & "'"))
     End Function
 
-    'Autentificare prin fereastra de autentificare; intoarce fereastra principala
-    Private Function Autentificare(sUtilizator As String) As frmMain
-        Dim login As frmLogin = MyProject.Forms.frmLogin
-        login.Show()
-        Application.DoEvents()
-        login.ComboBox4.Text = db.Server
-        login.ComboBox3.Text = "pelvoDor"
-        login.TextBox1.Text = sUtilizator
-        login.TextBox2.Text = "parola1"
-        login.Button1.PerformClick()
-        For i = 1 To 20
-            Application.DoEvents()
-        Next
-        Return MyProject.Forms.frmMain
-    End Function
-
     <Fact>
     Public Sub LoginReachesTheMainWindowWithTheSessionSet()
         Ui.Reset()
         db.Scalar("INSERT INTO Firme (Activ, Denumire, PlatitorDeTVA, CodActivare) VALUES (1, N'Firma Test SRL', 1, '-')")
         Dim id = AdaugaUtilizator("Popescu", "Administrator")
-        Dim f = Autentificare("Popescu")
+        Dim f = db.Autentificare("Popescu")
         Try
             Assert.True(f.Visible)
             Assert.False(MyProject.Forms.frmLogin.Visible)
@@ -78,7 +62,7 @@ Public Class MainTests
         db.Scalar("INSERT INTO ContracteBeneficiari (Numar, Data, Beneficiar, TermenDePlata, Descriere, DataExpirarii, NotificareInAvans, Locatie, ContractInDerulare, ContractDerulat, Observatii) " &
                "VALUES ('C-17', '2024-03-01 00:00:00', N'Beneficiar Unu', 30, N'Servicii', '2024-09-01 00:00:00', 30, N'', 1, 0, N'')")
         AdaugaUtilizator("Georgescu", "Administrator")
-        Dim f = Autentificare("Georgescu")
+        Dim f = db.Autentificare("Georgescu")
         Try
             Dim id = CInt(db.Scalar("SELECT ContractID FROM ContracteBeneficiari WHERE Numar='C-17'"))
             Dim rand = f.DataGridView8.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(1).Value) = "C-17")
@@ -99,7 +83,7 @@ Public Class MainTests
         db.Scalar("INSERT INTO Drepturi (UtilizatorID, Meniu, Adauga, Modifica, Sterge, Anuleaza, Tipareste, Exporta, Expediaza) VALUES (" & id & ", N'Facturi', 1, 1, 1, 0, 1, 1, 1)")
         db.Scalar("INSERT INTO AlteDrepturi (UtilizatorID, Meniu, Drept) VALUES (" & id & ", N'Jurnal activitate', 0)")
         db.Scalar("INSERT INTO AlteDrepturi (UtilizatorID, Meniu, Drept) VALUES (" & id & ", N'Rapoarte', 1)")
-        Dim f = Autentificare("Ionel")
+        Dim f = db.Autentificare("Ionel")
         Try
             Assert.Equal("Utilizator normal", General.sTipUtilizator)
             Assert.True(f.ToolStripButton1.Enabled)        'Facturi - Adauga

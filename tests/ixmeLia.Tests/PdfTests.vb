@@ -63,18 +63,7 @@ Public Class PdfTests
     Private Function Exporta(grila As Func(Of frmMain, DataGridView), nColNumar As Integer, sNumar As String, buton As Func(Of frmMain, ToolStripButton),
                              Optional umple As Action(Of frmMain) = Nothing) As String
         Ui.Reset()
-        Dim login As frmLogin = MyProject.Forms.frmLogin
-        login.Show()
-        Application.DoEvents()
-        login.ComboBox4.Text = db.Server
-        login.ComboBox3.Text = "pelvoDor"
-        login.TextBox1.Text = "Pdf"
-        login.TextBox2.Text = "parola1"
-        login.Button1.PerformClick()
-        For i = 1 To 20
-            Application.DoEvents()
-        Next
-        Dim f = MyProject.Forms.frmMain
+        Dim f = db.Autentificare("Pdf")
         Try
             If umple IsNot Nothing Then umple(f)
             Dim g = grila(f)

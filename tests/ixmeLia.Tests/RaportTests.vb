@@ -76,18 +76,7 @@ Public Class RaportTests
     'Autentificare ca utilizatorul Rapoarte; intoarce fereastra principala
     Private Function Autentificare() As frmMain
         Ui.Reset()
-        Dim login As frmLogin = MyProject.Forms.frmLogin
-        login.Show()
-        Application.DoEvents()
-        login.ComboBox4.Text = db.Server
-        login.ComboBox3.Text = "pelvoDor"
-        login.TextBox1.Text = "Rapoarte"
-        login.TextBox2.Text = "parola1"
-        login.Button1.PerformClick()
-        For i = 1 To 20
-            Application.DoEvents()
-        Next
-        Return MyProject.Forms.frmMain
+        Return db.Autentificare("Rapoarte")
     End Function
 
     'Raportul deschis din meniul Rapoarte, perioada si filtrele (textele listelor, in ordinea lor) alese in bara lui;

@@ -38,18 +38,7 @@ Public Class SituatiiTests
     'forma apare, apoi forma se inchide
     Private Sub Deschide(sMeniu As String, sForma As String, act As Action(Of Form))
         Ui.Reset()
-        Dim login As frmLogin = MyProject.Forms.frmLogin
-        login.Show()
-        Application.DoEvents()
-        login.ComboBox4.Text = db.Server
-        login.ComboBox3.Text = "pelvoDor"
-        login.TextBox1.Text = "Situatii"
-        login.TextBox2.Text = "parola1"
-        login.Button1.PerformClick()
-        For i = 1 To 20
-            Application.DoEvents()
-        Next
-        Dim main = MyProject.Forms.frmMain
+        Dim main = db.Autentificare("Situatii")
         Dim eroare As ExceptionDispatchInfo = Nothing
         Dim inchide As Action(Of Form) = Sub(f)
                                              Try
