@@ -12,16 +12,11 @@ Public Class CashTests
 
     Private ReadOnly db As DatabaseFixture
     'setarile pe care fereastra de autentificare le salveaza; se refac dupa fiecare test
-    Private ReadOnly chei() As String = {"SalveazaParola", "Server", "BazaDeDate", "Utilizator", "Parola", "StringConnectare"}
-    Private ReadOnly setari As New Dictionary(Of String, String)
+    Private ReadOnly setari As New SetariAutentificare
     Private ReadOnly sAzi As String = Format(Now, "yyyy-MM-dd") & " 00:00:00"
 
     Public Sub New(fixture As DatabaseFixture)
         db = fixture
-        Dim config As New AppSettings(AppSettings.Config.PrivateFile)
-        For Each k In chei
-            setari(k) = config.GetSetting(k)
-        Next
         'fonturile exporturilor PDF se dau la pornirea programului (evenimentul Startup)
         GetType(ApplicationServices.WindowsFormsApplicationBase).GetMethod("OnStartup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(MyProject.Application,
             {New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)({}))})
@@ -36,10 +31,7 @@ Public Class CashTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Dim config As New AppSettings(AppSettings.Config.PrivateFile)
-        For Each k In chei
-            config.SaveSetting(k, setari(k))
-        Next
+        setari.Refa()
     End Sub
 
     'Primul rand al interogarii, ca numere

@@ -11,15 +11,10 @@ Public Class InvoiceTests
     Private ReadOnly db As DatabaseFixture
     Private ReadOnly sAzi As String = Format(Today, "dd.MM.yyyy")
     'setarile pe care fereastra de autentificare le salveaza; se refac dupa fiecare test
-    Private ReadOnly chei() As String = {"SalveazaParola", "Server", "BazaDeDate", "Utilizator", "Parola", "StringConnectare"}
-    Private ReadOnly setari As New Dictionary(Of String, String)
+    Private ReadOnly setari As New SetariAutentificare
 
     Public Sub New(fixture As DatabaseFixture)
         db = fixture
-        Dim config As New AppSettings(AppSettings.Config.PrivateFile)
-        For Each k In chei
-            setari(k) = config.GetSetting(k)
-        Next
         'firma activa, cu sigla, fundal si semnatura/stampila pe care le deseneaza formularele de tiparire
         If CInt(db.Scalar("SELECT COUNT(*) FROM Firme WHERE Activ=1")) = 0 Then
             db.Scalar("INSERT INTO Firme (Activ, Denumire, PlatitorDeTVA, CodActivare) VALUES (1, N'Firma Facturi SRL', 1, '-')")
@@ -31,10 +26,7 @@ Public Class InvoiceTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Dim config As New AppSettings(AppSettings.Config.PrivateFile)
-        For Each k In chei
-            config.SaveSetting(k, setari(k))
-        Next
+        setari.Refa()
     End Sub
 
     'Valorile primului rand al interogarii, ca text

@@ -8,22 +8,14 @@ Public Class MainTests
 
     Private ReadOnly db As DatabaseFixture
     'setarile pe care fereastra de autentificare le salveaza; se refac dupa fiecare test
-    Private ReadOnly chei() As String = {"SalveazaParola", "Server", "BazaDeDate", "Utilizator", "Parola", "StringConnectare"}
-    Private ReadOnly setari As New Dictionary(Of String, String)
+    Private ReadOnly setari As New SetariAutentificare
 
     Public Sub New(fixture As DatabaseFixture)
         db = fixture
-        Dim config As New AppSettings(AppSettings.Config.PrivateFile)
-        For Each k In chei
-            setari(k) = config.GetSetting(k)
-        Next
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Dim config As New AppSettings(AppSettings.Config.PrivateFile)
-        For Each k In chei
-            config.SaveSetting(k, setari(k))
-        Next
+        setari.Refa()
     End Sub
 
     'Adauga utilizatorul cu parola "parola1"; intoarce UtilizatorID

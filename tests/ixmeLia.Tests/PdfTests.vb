@@ -12,15 +12,10 @@ Public Class PdfTests
     Private ReadOnly db As DatabaseFixture
     Private ReadOnly sFisier As String = Path.Combine(Path.GetTempPath(), "ixmeLia-" & Guid.NewGuid().ToString("N") & ".pdf")
     'setarile pe care fereastra de autentificare le salveaza; se refac dupa fiecare test
-    Private ReadOnly chei() As String = {"SalveazaParola", "Server", "BazaDeDate", "Utilizator", "Parola", "StringConnectare"}
-    Private ReadOnly setari As New Dictionary(Of String, String)
+    Private ReadOnly setari As New SetariAutentificare
 
     Public Sub New(fixture As DatabaseFixture)
         db = fixture
-        Dim config As New AppSettings(AppSettings.Config.PrivateFile)
-        For Each k In chei
-            setari(k) = config.GetSetting(k)
-        Next
         'fonturile PDF se dau la pornirea programului (evenimentul Startup)
         GetType(ApplicationServices.WindowsFormsApplicationBase).GetMethod("OnStartup", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(MyProject.Application,
             {New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)({}))})
@@ -37,10 +32,7 @@ Public Class PdfTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         File.Delete(sFisier)
-        Dim config As New AppSettings(AppSettings.Config.PrivateFile)
-        For Each k In chei
-            config.SaveSetting(k, setari(k))
-        Next
+        setari.Refa()
     End Sub
 
     Private Shared Function Imagine(w As Integer, h As Integer) As Byte()

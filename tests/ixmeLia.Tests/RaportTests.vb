@@ -10,23 +10,15 @@ Public Class RaportTests
     Private ReadOnly db As DatabaseFixture
     Private Shared bDocumente As Boolean
     'setarile pe care fereastra de autentificare le salveaza; se refac dupa fiecare test
-    Private ReadOnly chei() As String = {"SalveazaParola", "Server", "BazaDeDate", "Utilizator", "Parola", "StringConnectare"}
-    Private ReadOnly setari As New Dictionary(Of String, String)
+    Private ReadOnly setari As New SetariAutentificare
 
     Public Sub New(fixture As DatabaseFixture)
         db = fixture
-        Dim config As New AppSettings(AppSettings.Config.PrivateFile)
-        For Each k In chei
-            setari(k) = config.GetSetting(k)
-        Next
         If Not bDocumente Then AdaugaDocumente() : bDocumente = True
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Dim config As New AppSettings(AppSettings.Config.PrivateFile)
-        For Each k In chei
-            config.SaveSetting(k, setari(k))
-        Next
+        setari.Refa()
     End Sub
 
     'Facturi (una in EUR, una anulata, una in aprilie), proforme, chitante, avize, comenzi client si invoices in doua monede

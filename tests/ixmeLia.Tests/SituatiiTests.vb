@@ -11,15 +11,10 @@ Public Class SituatiiTests
 
     Private ReadOnly db As DatabaseFixture
     'setarile pe care fereastra de autentificare le salveaza; se refac dupa fiecare test
-    Private ReadOnly chei() As String = {"SalveazaParola", "Server", "BazaDeDate", "Utilizator", "Parola", "StringConnectare"}
-    Private ReadOnly setari As New Dictionary(Of String, String)
+    Private ReadOnly setari As New SetariAutentificare
 
     Public Sub New(fixture As DatabaseFixture)
         db = fixture
-        Dim config As New AppSettings(AppSettings.Config.PrivateFile)
-        For Each k In chei
-            setari(k) = config.GetSetting(k)
-        Next
         Ui.Reset()
         SituatiiDate.Umple()
         If CInt(db.Scalar("SELECT COUNT(*) FROM Utilizatori WHERE Utilizator='Situatii'")) = 0 Then
@@ -28,10 +23,7 @@ Public Class SituatiiTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Dim config As New AppSettings(AppSettings.Config.PrivateFile)
-        For Each k In chei
-            config.SaveSetting(k, setari(k))
-        Next
+        setari.Refa()
     End Sub
 
     'Autentificare, apoi forma cu numele dat se deschide din elementul de meniu al ferestrei principale; actiunea ruleaza cand

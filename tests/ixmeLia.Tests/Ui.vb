@@ -84,3 +84,23 @@ Public Module Ui
         Next
     End Sub
 End Module
+
+'Setarile pe care fereastra de autentificare le salveaza: se citesc cand se creeaza clasa de test, Refa le scrie inapoi
+Public Class SetariAutentificare
+    Private ReadOnly chei() As String = {"SalveazaParola", "Server", "BazaDeDate", "Utilizator", "Parola", "StringConnectare"}
+    Private ReadOnly setari As New Dictionary(Of String, String)
+
+    Public Sub New()
+        Dim config As New AppSettings(AppSettings.Config.PrivateFile)
+        For Each k In chei
+            setari(k) = config.GetSetting(k)
+        Next
+    End Sub
+
+    Public Sub Refa()
+        Dim config As New AppSettings(AppSettings.Config.PrivateFile)
+        For Each k In chei
+            config.SaveSetting(k, setari(k))
+        Next
+    End Sub
+End Class
