@@ -19,36 +19,7 @@ Public Class frmContacte
 
             If e.KeyCode = Keys.A Then
 
-                ContacteBindingSource.AllowNew = True
-                ContacteBindingSource.CancelEdit()
-                ContacteBindingSource.AddNew()
-
-                Dim v As dsContacte.ContacteRow = CType(CType(ContacteBindingSource.Current, DataRowView).Row, dsContacte.ContacteRow)
-
-                Dim NewForm As New frmContacteAdd
-
-                NewForm.FormType = 0
-
-                NewForm.Show(v.ContactID)
-                NewForm.Visible = False
-
-                Dim i As Integer = ContacteBindingSource.Position
-
-                If NewForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
-
-                    Me.ContacteTableAdapter.Fill(Me.DsContacte.Contacte)
-
-                    ContacteBindingSource.Position = i
-
-                    NewForm.Dispose()
-                Else
-
-                    ContacteBindingSource.CancelEdit()
-                    Me.ContacteTableAdapter.Fill(Me.DsContacte.Contacte)
-
-                    ContacteBindingSource.Position = i
-
-                End If
+                ToolStripButton6_Click(sender, e)
 
             End If
 
@@ -232,38 +203,7 @@ Public Class frmContacte
     End Sub
 
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
-
-        If DataGridView1.Rows.Count = 0 Then
-            MsgBox("Lista este goală!", MsgBoxStyle.Exclamation, "Atenţie!") : Exit Sub
-        End If
-
-        Dim v As dsContacte.ContacteRow = CType(CType(ContacteBindingSource.Current, DataRowView).Row, dsContacte.ContacteRow)
-
-        Dim NewForm As New frmContacteAdd
-
-        NewForm.FormType = 1
-
-        NewForm.Show(v.ContactID)
-        NewForm.Visible = False
-
-        Dim i As Integer = ContacteBindingSource.Position
-
-        If NewForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
-
-            Me.ContacteTableAdapter.Fill(Me.DsContacte.Contacte)
-
-            ContacteBindingSource.Position = i
-
-            NewForm.Dispose()
-        Else
-
-            ContacteBindingSource.CancelEdit()
-            Me.ContacteTableAdapter.Fill(Me.DsContacte.Contacte)
-
-            ContacteBindingSource.Position = i
-
-        End If
-
+        ToolStripButton7_Click(sender, e)
     End Sub
 
     Private Sub DataGridView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyDown
@@ -272,22 +212,7 @@ Public Class frmContacte
 
             Case Keys.Delete
 
-                If DataGridView1.Rows.Count = 0 Then
-                    MsgBox("Lista este goală!", MsgBoxStyle.Exclamation, "Atenţie!") : Exit Sub
-                End If
-
-                If MsgBox("Doriţi să ştergeţi contactul '" & Trim(DataGridView1.SelectedCells(1).Value.ToString) & "'?", MsgBoxStyle.YesNo, "Şterge") = vbYes Then
-
-                    Dim v As dsContacte.ContacteRow = CType(CType(ContacteBindingSource.Current, DataRowView).Row, dsContacte.ContacteRow)
-
-                    Validate()
-                    Dim i As Integer = ContacteBindingSource.Position
-                    ContacteTableAdapter.Delete(v.ContactID, v.NumePrenume, v.Functia, v.Firma, v.Telefon_Firma, v.Telefon_Acasa, v.Telefon_Mobil, v.Fax, v.Email, v.ModificatDe, v.DataOraModificare)
-                    Me.ContacteTableAdapter.Fill(Me.DsContacte.Contacte)
-                    ContacteBindingSource.Position = i
-                    ContacteBindingSource.EndEdit()
-
-                End If
+                ToolStripButton8_Click(sender, e)
 
         End Select
 

@@ -20,36 +20,7 @@ Public Class frmFurnizori
 
             If e.KeyCode = Keys.A Then
 
-                FurnizoriBindingSource.AllowNew = True
-                FurnizoriBindingSource.CancelEdit()
-                FurnizoriBindingSource.AddNew()
-
-                Dim v As dsFurnizori.FurnizoriRow = CType(CType(FurnizoriBindingSource.Current, DataRowView).Row, dsFurnizori.FurnizoriRow)
-
-                Dim NewForm As New frmFurnizoriAdd
-
-                NewForm.FormType = 0
-
-                NewForm.Show(v.FurnizorID)
-                NewForm.Visible = False
-
-                Dim i As Integer = FurnizoriBindingSource.Position
-
-                If NewForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
-
-                    Me.FurnizoriTableAdapter.Fill(Me.DsFurnizori.Furnizori)
-
-                    FurnizoriBindingSource.Position = i
-
-                    NewForm.Dispose()
-                Else
-
-                    FurnizoriBindingSource.CancelEdit()
-                    Me.FurnizoriTableAdapter.Fill(Me.DsFurnizori.Furnizori)
-
-                    FurnizoriBindingSource.Position = i
-
-                End If
+                ToolStripButton6_Click(sender, e)
 
             End If
 
@@ -276,32 +247,7 @@ Public Class frmFurnizori
 
         Else
 
-            Dim v As dsFurnizori.FurnizoriRow = CType(CType(FurnizoriBindingSource.Current, DataRowView).Row, dsFurnizori.FurnizoriRow)
-
-            Dim NewForm As New frmFurnizoriAdd
-
-            NewForm.FormType = 1
-
-            NewForm.Show(v.FurnizorID)
-            NewForm.Visible = False
-
-            Dim i As Integer = FurnizoriBindingSource.Position
-
-            If NewForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
-
-                Me.FurnizoriTableAdapter.Fill(Me.DsFurnizori.Furnizori)
-
-                FurnizoriBindingSource.Position = i
-
-                NewForm.Dispose()
-            Else
-
-                FurnizoriBindingSource.CancelEdit()
-                Me.FurnizoriTableAdapter.Fill(Me.DsFurnizori.Furnizori)
-
-                FurnizoriBindingSource.Position = i
-
-            End If
+            ToolStripButton7_Click(sender, e)
 
         End If
 
@@ -313,22 +259,7 @@ Public Class frmFurnizori
 
             Case Keys.Delete
 
-                If DataGridView1.Rows.Count = 0 Then
-                    MsgBox("Lista este goală!", MsgBoxStyle.Exclamation, "Atenţie!") : Exit Sub
-                End If
-
-                If MsgBox("Doriţi să ştergeţi furnizorul '" & Trim(DataGridView1.SelectedCells(1).Value.ToString) & "'?", MsgBoxStyle.YesNo, "Şterge") = vbYes Then
-
-                    Dim v As dsFurnizori.FurnizoriRow = CType(CType(FurnizoriBindingSource.Current, DataRowView).Row, dsFurnizori.FurnizoriRow)
-
-                    Validate()
-                    Dim i As Integer = FurnizoriBindingSource.Position
-                    FurnizoriTableAdapter.Delete(v.FurnizorID, v.Denumire, v.Cod, v.NrORC, v.CIF_CUI, v.Telefon, v.Fax, v.Email, v.PersContact, v.ModificatDe, v.DataOraModificare)
-                    Me.FurnizoriTableAdapter.Fill(Me.DsFurnizori.Furnizori)
-                    FurnizoriBindingSource.Position = i
-                    FurnizoriBindingSource.EndEdit()
-
-                End If
+                ToolStripButton8_Click(sender, e)
 
         End Select
 
