@@ -130,9 +130,6 @@ Public Class frmJurnalActivitate
     End Sub
 
     Private Sub ToolStripTextBox4_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ToolStripTextBox4.KeyPress
-        ' Handled only decides whether the character reaches the box; Enter is tested afterwards,
-        ' so the search still runs.
-        e.Handled = NumbersOnlyTSTB(e.KeyChar, ToolStripTextBox4)
         If e.KeyChar = Chr(Keys.Enter) Then
             Cauta()
             SendKeys.Send("{tab}")

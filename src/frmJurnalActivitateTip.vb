@@ -3,7 +3,7 @@ Imports System.Drawing.Printing
 
 ''' <summary>
 ''' Print preview of the activity log. Rows are read from the grid on frmJurnalActivitate and laid
-''' out 31 per page by PrintPage; the toolbar only changes the preview's StartPage and Zoom.
+''' out 31 per page by PrintPage; the toolbar prints them and changes the preview's StartPage and Zoom.
 ''' </summary>
 Public Class frmJurnalActivitateTip
     Inherits System.Windows.Forms.Form
@@ -52,6 +52,23 @@ Public Class frmJurnalActivitateTip
         ToolStripStatusLabel1.Width = Me.Width * 205 / 640
         ToolStripStatusLabel2.Width = Me.Width * 205 / 640
         ToolStripStatusLabel3.Width = Me.Width * 205 / 640
+    End Sub
+
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+        'print
+        PrintDialog1.AllowPrintToFile = False
+        PrintDialog1.AllowSelection = False
+        PrintDialog1.AllowSomePages = False
+        PrintDialog1.Document = PrintDocument1
+
+        If PrintDialog1.ShowDialog() = DialogResult.OK Then
+            PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' Mono's preview control leaves its own controller on the document, so printing goes
+            ' through the program's standard one and the document is handed back to the preview.
+            PrintDocument1.PrintController = New ControlerTiparire
+            PrintDocument1.Print()
+            PrintPreviewControl1.Document = PrintDocument1
+        End If
     End Sub
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click

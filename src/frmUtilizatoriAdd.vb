@@ -42,7 +42,7 @@ Public Class frmUtilizatoriAdd
 
     Public Sub LoadData()
         PopuleazaComboBoxCuAngajati(ComboBox3)
-        If DataID > 0 Then
+        If FormType = 1 Then 'edit form
             Me.UtilizatoriTableAdapter.FillByUtilizatorID(Me.DsUtilizatori.Utilizatori, frmUtilizatori.DataGridView1.SelectedCells(0).Value)
         End If
     End Sub
@@ -483,7 +483,7 @@ Public Class frmUtilizatoriAdd
 
             While dataReader.Read
 
-                DataGridView1.Rows.Add(dataReader(2).ToString, dataReader(3).ToString, dataReader(4).ToString, dataReader(5).ToString, dataReader(6).ToString, dataReader(7).ToString, dataReader(8).ToString, dataReader(9).ToString)
+                DataGridView1.Rows.Add(dataReader(2).ToString, dataReader(3), dataReader(4), dataReader(5), dataReader(6), dataReader(7), dataReader(8), dataReader(9))
 
             End While
 
@@ -522,7 +522,7 @@ Public Class frmUtilizatoriAdd
 
             While dataReader.Read
 
-                DataGridView3.Rows.Add(dataReader(2).ToString, dataReader(3).ToString, dataReader(4).ToString, dataReader(5).ToString, dataReader(6).ToString, dataReader(7).ToString, dataReader(8).ToString, dataReader(9).ToString)
+                DataGridView3.Rows.Add(dataReader(2).ToString, dataReader(3), dataReader(4), dataReader(5), dataReader(6), dataReader(7), dataReader(8), dataReader(9))
 
             End While
 
@@ -562,7 +562,7 @@ Public Class frmUtilizatoriAdd
 
             While dataReader.Read
 
-                DataGridView2.Rows.Add(dataReader(2).ToString, dataReader(3).ToString)
+                DataGridView2.Rows.Add(dataReader(2).ToString, dataReader(3))
 
             End While
 

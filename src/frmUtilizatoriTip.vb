@@ -62,7 +62,11 @@ Public Class frmUtilizatoriTip
             Me.PrintDocument1.PrinterSettings = Me.PrintDialog1.PrinterSettings
             ' Runs the same PrintPage handler as the preview, which relies on pageCount and
             ' pageTotal having been reset by the previous run.
+            ' Mono's preview control leaves its own controller on the document, so printing goes
+            ' through the program's standard one and the document is handed back to the preview.
+            Me.PrintDocument1.PrintController = New ControlerTiparire
             Me.PrintDocument1.Print()
+            PrintPreviewControl1.Document = PrintDocument1
         End If
     End Sub
 

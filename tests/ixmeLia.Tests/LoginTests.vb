@@ -117,6 +117,49 @@ Public Class LoginTests
     End Sub
 
     <Fact>
+    Public Sub NewUserOpensEmptyWhenTheListHoldsUsers()
+        db.Scalar("DELETE FROM Utilizatori")
+        For Each u In {"ana", "ion"}
+            db.Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, Nume, Functie, NrMarca, Email) VALUES (@p0, @p1, 'Administrator', @p0, 'contabil', '7', @p0)", u, RC4.Encrypt("secret", Cheie))
+        Next
+        Dim campuri As New List(Of String)
+        Ui.WhenShown(Of frmUtilizatori)(Sub(u)
+                                             Ui.WhenShown(Of frmUtilizatoriAdd)(Sub(a)
+                                                                                     campuri.AddRange({a.TextBox1.Text, a.TextBox2.Text, a.ComboBox1.Text, a.ComboBox3.Text, a.TextBox6.Text, a.TextBox4.Text, a.TextBox8.Text})
+                                                                                     a.Close()
+                                                                                 End Sub)
+                                             u.ToolStripButton6.PerformClick()
+                                             u.Close()
+                                         End Sub)
+        MyProject.Forms.frmMain.UtilizatoriToolStripMenuItem.PerformClick()
+        Assert.Equal({"", "", "", "", "", "", ""}, campuri)
+    End Sub
+
+    <Fact>
+    Public Sub EditShowsTheStoredRightsAndSavingKeepsThem()
+        db.Scalar("DELETE FROM Utilizatori")
+        db.Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, Nume, NrMarca) VALUES ('maria', @p0, 'Utilizator normal', 'Maria Pop', '3')", RC4.Encrypt("secret", Cheie))
+        Dim id = db.Scalar("SELECT UtilizatorID FROM Utilizatori WHERE Utilizator='maria'")
+        db.Scalar("INSERT INTO Drepturi (UtilizatorID, Meniu, Adauga, Modifica, Sterge, Anuleaza, Tipareste, Exporta, Expediaza) VALUES (@p0, 'Facturi', 1, 0, 0, 0, 0, 0, 0)", id)
+        db.Scalar("INSERT INTO DrepturiNomenclator (UtilizatorID, Meniu, Importa, Exporta, Adauga, Modifica, Sterge, Expediaza, Tipareste) VALUES (@p0, 'Clienti', 1, 0, 0, 0, 0, 0, 0)", id)
+        db.Scalar("INSERT INTO AlteDrepturi (UtilizatorID, Meniu, Drept) VALUES (@p0, 'Configurare', 1)", id)
+        Dim bife As New List(Of Object)
+        Ui.WhenShown(Of frmUtilizatori)(Sub(u)
+                                             Ui.WhenShown(Of frmUtilizatoriAdd)(Sub(a)
+                                                                                     Application.DoEvents()
+                                                                                     bife.AddRange({a.DataGridView1.Rows(0).Cells(1).Value, a.DataGridView1.Rows(0).Cells(2).Value, a.DataGridView3.Rows(0).Cells(1).Value, a.DataGridView2.Rows(0).Cells(1).Value})
+                                                                                     a.Button2.PerformClick()
+                                                                                 End Sub)
+                                             u.ToolStripButton7.PerformClick()
+                                             u.Close()
+                                         End Sub)
+        MyProject.Forms.frmMain.UtilizatoriToolStripMenuItem.PerformClick()
+        'Mono bifeaza o casuta doar pentru valoarea Boolean True
+        Assert.Equal(New Object() {True, False, True, True}, bife.ToArray())
+        Assert.Equal(3, CInt(db.Scalar("SELECT (SELECT COUNT(*) FROM Drepturi WHERE UtilizatorID=@p0 AND Adauga=1 AND Modifica=0) + (SELECT COUNT(*) FROM DrepturiNomenclator WHERE UtilizatorID=@p0 AND Importa=1) + (SELECT COUNT(*) FROM AlteDrepturi WHERE UtilizatorID=@p0 AND Drept=1)", id)))
+    End Sub
+
+    <Fact>
     Public Sub PasswordChangeRefusesAWrongOldPasswordAndAMismatch()
         db.Scalar("DELETE FROM Utilizatori")
         db.Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES ('vasile', @p0, 'Administrator', 1)", RC4.Encrypt("unu", Cheie))
