@@ -204,9 +204,8 @@ Public Class frmAngajati
         Me.ToolStripTextBox4.Text = ""
         Me.ToolStripTextBox5.Text = ""
         Me.DsAngajati.Clear()
-        ' The grid is bound directly to the table's DefaultView from here on, instead of to
-        ' AngajatiBindingSource.
-        Me.DataGridView1.DataSource = Me.DsAngajati.Angajati.DefaultView
+        ' The grid stays bound to AngajatiBindingSource, whose Current row is the one Modifică and Şterge act on.
+        Me.DataGridView1.DataSource = Me.AngajatiBindingSource
         Me.AngajatiTableAdapter.Fill(Me.DsAngajati.Angajati)
     End Sub
 
@@ -554,7 +553,7 @@ Public Class frmAngajati
         ' Clearing the filters reloads every employee. DsAngajati.Clear empties the tables before
         ' Fill.
         Me.DsAngajati.Clear()
-        Me.DataGridView1.DataSource = Me.DsAngajati.Angajati.DefaultView
+        Me.DataGridView1.DataSource = Me.AngajatiBindingSource
         Me.AngajatiTableAdapter.Fill(Me.DsAngajati.Angajati)
     End Sub
 

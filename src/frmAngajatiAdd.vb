@@ -364,13 +364,15 @@ Public Class frmAngajatiAdd
         Dim MyBitmap As System.Drawing.Bitmap = _
             New System.Drawing.Bitmap(PictureBox2.ClientSize.Width, PictureBox2.ClientSize.Height)
         ' Renders the box as displayed, white margins included, at its client size (600x355 as
-        ' designed). The bitmap is then passed on through the clipboard, replacing its contents.
+        ' designed). The bitmap is then passed on through the clipboard, replacing its contents; Mono's
+        ' clipboard hands an image back only under its type name (not "Bitmap") and reads the bitmap
+        ' itself when frmStatTip asks for it, so it is disposed only after that form closes.
         PictureBox2.DrawToBitmap(MyBitmap, PictureBox2.ClientRectangle)
         Clipboard.Clear()
-        Clipboard.SetImage(MyBitmap)
-        MyBitmap.Dispose()
+        Clipboard.SetDataObject(New DataObject(MyBitmap), True)
 
         frmStatTip.ShowDialog()
+        MyBitmap.Dispose()
 
     End Sub
 
@@ -413,10 +415,10 @@ Public Class frmAngajatiAdd
             New System.Drawing.Bitmap(PictureBox3.ClientSize.Width, PictureBox3.ClientSize.Height)
         PictureBox3.DrawToBitmap(MyBitmap, PictureBox3.ClientRectangle)
         Clipboard.Clear()
-        Clipboard.SetImage(MyBitmap)
-        MyBitmap.Dispose()
+        Clipboard.SetDataObject(New DataObject(MyBitmap), True)
 
         frmStatTip.ShowDialog()
+        MyBitmap.Dispose()
     End Sub
 
 #Region "Text box OnlyNumbers"

@@ -264,10 +264,10 @@ Public Class frmClienti
         ToolStripTextBox5.Text = ""
         ToolStripTextBox6.Text = ""
 
-        ' Opening or closing the search strip clears the filters and reloads every client. From
-        ' here on the grid is bound to the table's DefaultView instead of ClientiBindingSource.
+        ' Opening or closing the search strip clears the filters and reloads every client. The
+        ' grid stays bound to ClientiBindingSource, whose Current row is the one Modifică and Şterge act on.
         DsClienti.Clear()
-        DataGridView1.DataSource = DsClienti.Clienti.DefaultView
+        DataGridView1.DataSource = ClientiBindingSource
         Me.ClientiTableAdapter.Fill(Me.DsClienti.Clienti)
 
     End Sub
@@ -724,9 +724,9 @@ Public Class frmClienti
         ToolStripTextBox6.Text = ""
 
         DsClienti.Clear()
-        ' Clearing the filters reloads the full list and rebinds the grid to the table's
-        ' DefaultView, the same way the search toggle does.
-        DataGridView1.DataSource = DsClienti.Clienti.DefaultView
+        ' Clearing the filters reloads the full list and keeps the grid bound to
+        ' ClientiBindingSource, the same way the search toggle does.
+        DataGridView1.DataSource = ClientiBindingSource
         Me.ClientiTableAdapter.Fill(Me.DsClienti.Clienti)
 
 

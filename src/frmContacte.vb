@@ -181,7 +181,7 @@ Public Class frmContacte
         ToolStripTextBox10.Text = ""
 
         DsContacte.Clear()
-        DataGridView1.DataSource = DsContacte.Contacte.DefaultView
+        DataGridView1.DataSource = ContacteBindingSource
         Me.ContacteTableAdapter.Fill(Me.DsContacte.Contacte)
 
     End Sub
@@ -503,7 +503,7 @@ Public Class frmContacte
         ToolStripTextBox10.Text = ""
 
         DsContacte.Clear()
-        DataGridView1.DataSource = DsContacte.Contacte.DefaultView
+        DataGridView1.DataSource = ContacteBindingSource
         Me.ContacteTableAdapter.Fill(Me.DsContacte.Contacte)
 
     End Sub

@@ -182,9 +182,8 @@ Public Class frmConturi
         Me.ToolStripTextBox3.Text = ""
         Me.ToolStripTextBox4.Text = ""
         Me.DsConturi.Clear()
-        ' From here on, the grid is bound to the table's DefaultView instead of
-        ' ConturiBindingSource.
-        Me.DataGridView1.DataSource = Me.DsConturi.Conturi.DefaultView
+        ' The grid stays bound to ConturiBindingSource, whose Current row is the one Modifică and Şterge act on.
+        Me.DataGridView1.DataSource = Me.ConturiBindingSource
         Me.ConturiTableAdapter.Fill(Me.DsConturi.Conturi)
     End Sub
 
@@ -463,7 +462,7 @@ Public Class frmConturi
         Me.ToolStripTextBox3.Text = ""
         Me.ToolStripTextBox4.Text = ""
         Me.DsConturi.Clear()
-        Me.DataGridView1.DataSource = Me.DsConturi.Conturi.DefaultView
+        Me.DataGridView1.DataSource = Me.ConturiBindingSource
         Me.ConturiTableAdapter.Fill(Me.DsConturi.Conturi)
     End Sub
 

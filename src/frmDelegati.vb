@@ -192,9 +192,8 @@ Public Class frmDelegati
         ToolStripTextBox3.Text = ""
         ToolStripTextBox4.Text = ""
         DsDelegati.Clear()
-        ' From here on the grid is bound to the table's DefaultView instead of
-        ' DelegatiBindingSource.
-        DataGridView1.DataSource = DsDelegati.Delegati.DefaultView
+        ' The grid stays bound to DelegatiBindingSource, whose Current row is the one Modifică and Şterge act on.
+        DataGridView1.DataSource = DelegatiBindingSource
         DelegatiTableAdapter.Fill(DsDelegati.Delegati)
     End Sub
 
@@ -497,7 +496,7 @@ Public Class frmDelegati
         ToolStripTextBox3.Text = ""
         ToolStripTextBox4.Text = ""
         DsDelegati.Clear()
-        DataGridView1.DataSource = DsDelegati.Delegati.DefaultView
+        DataGridView1.DataSource = DelegatiBindingSource
         DelegatiTableAdapter.Fill(DsDelegati.Delegati)
 
     End Sub

@@ -204,7 +204,7 @@ Public Class frmFurnizori
         ToolStripTextBox6.Text = ""
 
         DsFurnizori.Clear()
-        DataGridView1.DataSource = DsFurnizori.Furnizori.DefaultView
+        DataGridView1.DataSource = FurnizoriBindingSource
         Me.FurnizoriTableAdapter.Fill(Me.DsFurnizori.Furnizori)
 
     End Sub
@@ -516,7 +516,7 @@ Public Class frmFurnizori
         ToolStripTextBox6.Text = ""
 
         DsFurnizori.Clear()
-        DataGridView1.DataSource = DsFurnizori.Furnizori.DefaultView
+        DataGridView1.DataSource = FurnizoriBindingSource
         Me.FurnizoriTableAdapter.Fill(Me.DsFurnizori.Furnizori)
 
     End Sub

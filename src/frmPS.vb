@@ -204,7 +204,7 @@ Public Class frmPS
         ' Every toggle clears the search boxes and reloads the full list, so a filter never
         ' survives hiding the bar.
         Me.DsProduseServicii.Clear()
-        DataGridView1.DataSource = Me.DsProduseServicii.ProduseServicii.DefaultView
+        DataGridView1.DataSource = Me.ProduseServiciiBindingSource
 
         '=====================================================================
         'Apelam SP-ul care ne va popula DataGridView-ul 
@@ -570,7 +570,7 @@ Public Class frmPS
         ToolStripTextBox5.Text = ""
 
         Me.DsProduseServicii.Clear()
-        DataGridView1.DataSource = Me.DsProduseServicii.ProduseServicii.DefaultView
+        DataGridView1.DataSource = Me.ProduseServiciiBindingSource
 
         '=====================================================================
         'Apelam SP-ul care ne va popula DataGridView-ul 

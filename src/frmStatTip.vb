@@ -13,7 +13,7 @@ Public Class frmStatTip
     End Sub
 
     Private Sub frmStatTip_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        imgTip = Clipboard.GetImage()
+        imgTip = Clipboard.GetData(GetType(Bitmap).FullName)
         PrintPreviewControl1.Zoom = 1
         ToolStripStatusLabel3.Text = "Zoom: 100%"
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"

@@ -82,6 +82,21 @@ Public Class ConturiTests
     End Sub
 
     <Fact>
+    Public Sub DeleteAfterTheSearchBarRemovesThePickedAccount()
+        Ui.Reset()
+        Cont("RO31CAUT0000000000000001", "Banca Rămasă")
+        Cont("RO31CAUT0000000000000002", "Banca Aleasă")
+        Dim f = Deschide(MyProject.Forms.frmConturi)
+        f.ToolStripButton12.PerformClick()
+        Selecteaza(f.DataGridView1, 1, "RO31CAUT0000000000000002")
+        Ui.MessageAnswer = DialogResult.Yes
+        f.ToolStripButton8.PerformClick()
+        Assert.Equal({"RO31CAUT0000000000000001"}, Valori(f.DataGridView1, 1).Where(Function(s) s.StartsWith("RO31CAUT")))
+        Assert.Equal(0, db.Scalar("SELECT COUNT(*) FROM Conturi WHERE ContIBAN='RO31CAUT0000000000000002'"))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub ImportAddsTheRowsOfTheSpreadsheet()
         Ui.Reset()
         Dim sFisier = FisierImport({"Cont IBAN", "Banca", "Valuta", "Observaţii"},
