@@ -278,12 +278,14 @@ Public Class frmChitanteAdd
 
             SQL.InsertOperatiune("Adăugare chitanţă", "chitanţă", Me.NumericUpDown1.Value.ToString & "/" & Me.DateTimePicker1.Text & " - " & Me.TextBox1.Text)
 
-            'chitanta emisa din situatia facturilor: incasarea se adauga la factura selectata acolo
-            If nOperatie = 2 Then
-                InsertIncasare(CInt(frmMain.DataGridView5.SelectedCells.Item(11).Value), "Numerar cu chitanţă", Me.NumericUpDown1.Value.ToString, Me.TextBox1.Text, Me.DateTimePicker1.Value.ToString, _
+            'chitanta emisa din situatia facturilor (2) sau din lista facturilor (1): incasarea se adauga la factura selectata acolo
+            If nOperatie = 1 Or nOperatie = 2 Then
+                Dim nFacturaID As Integer = If(nOperatie = 2, CInt(frmMain.DataGridView5.SelectedCells.Item(11).Value), _
+                    Get_FacturaIDIncasata(CInt(frmMain.DataGridView3.SelectedCells.Item(1).Value), frmMain.DataGridView3.SelectedCells.Item(0).Value.ToString, frmMain.DataGridView3.SelectedCells.Item(2).Value.ToString))
+                InsertIncasare(nFacturaID, "Numerar cu chitanţă", Me.NumericUpDown1.Value.ToString, Me.TextBox1.Text, Me.DateTimePicker1.Value.ToString, _
                                Me.NumericUpDown2.Value, Me.ComboBox1.Text, Me.NumericUpDown5.Value, _
                                (CDbl(Me.NumericUpDown2.Value) * CDbl(Me.NumericUpDown5.Value)), Me.TextBox3.Text)
-                IncaseazaFactura(CInt(frmMain.DataGridView5.SelectedCells.Item(11).Value), CDbl(Me.NumericUpDown2.Value) * CDbl(Me.NumericUpDown5.Value))
+                IncaseazaFactura(nFacturaID, CDbl(Me.NumericUpDown2.Value) * CDbl(Me.NumericUpDown5.Value))
                 SQL.InsertOperatiune("Adăugare încasare", "încasare", Me.NumericUpDown1.Value.ToString & "/" & Me.DateTimePicker1.Text & " - " & Me.TextBox1.Text)
             End If
         ElseIf FormType = 1 Then    'modificare inregistrare

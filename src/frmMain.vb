@@ -266,6 +266,10 @@ Public Class frmMain
 
     Private Sub FacturaSiChitantaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FacturaSiChitantaToolStripMenuItem.Click
         If ListaGoala(DataGridView3) Then Exit Sub
+        If Not CBool(DataGridView3.SelectedCells(23).Value) Then
+            MsgBox("Factura nu are chitanţă!", MsgBoxStyle.Exclamation, "Atenţie!")
+            Exit Sub
+        End If
         frmFacturaTipFC.ShowDialog()
     End Sub
 
@@ -385,7 +389,7 @@ Public Class frmMain
         dlgChitanteAdd.FormType = 0
         dlgChitanteAdd.DataID = 0
         If dlgChitanteAdd.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            'chitanta intra si in registrul de casa, iar cea emisa din situatie si in incasarile facturii
+            'chitanta intra si in registrul de casa, iar cea emisa din situatie sau din lista facturilor si in incasarile facturii
             IncarcaListele()
             General.SelecteazaInregistrareaCurenta(GetLastAddedID("Chitante"), 15, DataGridView4)
         End If

@@ -321,6 +321,10 @@ Public Class InvoiceTests
             Assert.Empty(Ui.Messages)
             Assert.Equal({"Client 9601", "J40/9601", "RO9601", "357.00", "LEI", "contravaloarea facturii numărul 9601/" & sAzi & " seria TI"},
                          Rand("SELECT Cumparator, NrRegCom, CIF_CNP, Suma, Moneda, Reprezentand FROM Chitante WHERE Serie='TQ'"))
+            'chitanta incaseaza factura: situatia o arata achitata, cu incasarea chitantei
+            Dim sit = Rand("SELECT FacturaID, Achitat, Rest, Status FROM SituatieFacturi WHERE Serie='TI' AND Numar=9601")
+            Assert.Equal({"357.00", "0.00", "2"}, sit.Skip(1))
+            Assert.Equal({sit(0), "357.00"}, Rand("SELECT FacturaID, Total FROM Incasari WHERE Serie='TQ'"))
         Finally
             f.Close()
         End Try
