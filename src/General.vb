@@ -2144,7 +2144,9 @@ Module General
     End Function
     'Sub-ul LeagaTiparireGrafic leaga butonul Print al previzualizarii deschise de DoPrintPreview de tiparirea graficului:
     'sub Mono butonul nu face nimic, iar previzualizarea pune pe document controlerul ei (si cand se redeseneaza), deci dupa
-    'dialogul de tiparire documentul graficului se tipareste printr-un controler standard
+    'dialogul de tiparire graficul se tipareste printr-un document al lui, cu un controler standard. Pagina se deseneaza in
+    'puncte, fara transformare: sub Mono textul nu urmeaza conversia unitatilor (in sutimi de inch textele ies taiate la
+    'margini), iar sub o scalare ca a ControlerTiparire ResetClip-ul ZedGraph strica decuparea si titlul nu se mai vede
     Public Sub LeagaTiparireGrafic(ByVal zgc As ZedGraph.ZedGraphControl)
         Dim ppd As PrintPreviewDialog = Application.OpenForms.OfType(Of PrintPreviewDialog)().LastOrDefault()
         Dim tb As ToolBar = If(ppd Is Nothing, Nothing, ppd.Controls.OfType(Of ToolBar)().FirstOrDefault())
@@ -2154,10 +2156,22 @@ Module General
                                        Dim pd As New PrintDialog
                                        pd.Document = zgc.PrintDocument
                                        If pd.ShowDialog() = DialogResult.OK Then
-                                           Dim pcPrevizualizare As Printing.PrintController = zgc.PrintDocument.PrintController
-                                           zgc.PrintDocument.PrintController = New Printing.StandardPrintController
-                                           zgc.PrintDocument.Print()
-                                           zgc.PrintDocument.PrintController = pcPrevizualizare
+                                           Dim pdGrafic As New Printing.PrintDocument
+                                           pdGrafic.PrinterSettings = zgc.PrintDocument.PrinterSettings
+                                           pdGrafic.DefaultPageSettings = zgc.PrintDocument.DefaultPageSettings
+                                           pdGrafic.PrintController = New Printing.StandardPrintController
+                                           AddHandler pdGrafic.PrintPage, Sub(s As Object, ev As Printing.PrintPageEventArgs)
+                                                                              ' ca ZedGraph: umple marginile pastrand proportiile graficului, dar in puncte (72/100)
+                                                                              Dim dr As RectangleF = zgc.MasterPane.Rect
+                                                                              Dim k As Single = Math.Min(ev.MarginBounds.Width / dr.Width, ev.MarginBounds.Height / dr.Height) * 0.72F
+                                                                              ev.Graphics.PageUnit = GraphicsUnit.Point
+                                                                              zgc.MasterPane.ReSize(ev.Graphics, New RectangleF(ev.MarginBounds.Left * 0.72F, ev.MarginBounds.Top * 0.72F, dr.Width * k, dr.Height * k))
+                                                                              zgc.MasterPane.Draw(ev.Graphics)
+                                                                              Using g As Graphics = zgc.CreateGraphics()
+                                                                                  zgc.MasterPane.ReSize(g, dr)
+                                                                              End Using
+                                                                          End Sub
+                                           pdGrafic.Print()
                                        End If
                                    End Sub
     End Sub

@@ -231,7 +231,8 @@ Public Class SituatiiTests
                      ppd.Close()
                  End Sub)
         Assert.Empty(Ui.Messages)
-        Assert.NotNull(Tiparit(inainte, "trimestrial", "1250", "1190", "559"))
+        'textele intregi: titlul si titlul axei Y ieseau taiate la margini ("c valoare facturi emise trimestrial", "Valoar")
+        Assert.NotNull(Tiparit(inainte, "Grafic valoare facturi emise trimestrial (LEI) - 2019", "Valoare", "1250", "1190", "559"))
     End Sub
 
     <Theory>
