@@ -24,9 +24,9 @@ Public Class frmSituatieFacturiEmiseCumparatorStatus
         dtpPanaLa.Format = DateTimePickerFormat.Custom
         dtpPanaLa.CustomFormat = "dd.MM.yyyy"
         dtpPanaLa.Width = 90
-        ' Mono draws a picker that overflows the toolbar over its first buttons; laid out as a
-        ' flow, the toolbar keeps it in its overflow menu instead.
-        ToolStrip1.LayoutStyle = ToolStripLayoutStyle.Flow
+        ' Mono a asezat bara cand pickerul avea inca latimea implicita (200) si nu o reaseaza singur; altfel pickerul
+        ' trece in overflow si e desenat peste primele butoane
+        ToolStrip1.PerformLayout()
 
         'Populez combobox-ul cu nume de cumparatori
         PopuleazaComboBoxCuTotiCumparatorii(ToolStripComboBox1)

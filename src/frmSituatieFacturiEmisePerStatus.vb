@@ -24,6 +24,9 @@ Public Class frmSituatieFacturiEmisePerStatus
         dtpPanaLa.Format = DateTimePickerFormat.Custom
         dtpPanaLa.CustomFormat = "dd.MM.yyyy"
         dtpPanaLa.Width = 120
+        ' Mono a asezat bara cand pickerul avea inca latimea implicita (200) si nu o reaseaza singur; altfel pickerul
+        ' trece in overflow si e desenat peste primele butoane
+        ToolStrip1.PerformLayout()
         ' Setting the index raises SelectedIndexChanged, so the first report runs here, before
         ' Shown sets the month range.
         If ToolStripComboBox1.Items.Count <> 0 Then

@@ -29,6 +29,9 @@ Public Class frmSituatieFacturiFurnizoriStatus
         dtpPanaLa.Format = DateTimePickerFormat.Custom
         dtpPanaLa.CustomFormat = "dd.MM.yyyy"
         dtpPanaLa.Width = 120
+        ' Mono a asezat bara cand pickerul avea inca latimea implicita (200) si nu o reaseaza singur; altfel pickerul
+        ' trece in overflow si e desenat peste primele butoane
+        ToolStrip1.PerformLayout()
 
         ' Setting the index raises SelectedIndexChanged, so the report already runs here with the
         ' pickers' default dates.

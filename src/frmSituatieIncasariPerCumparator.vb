@@ -31,9 +31,9 @@ Public Class frmSituatieIncasariPerCumparator
         dtpPanaLa.Format = DateTimePickerFormat.Custom
         dtpPanaLa.CustomFormat = "dd.MM.yyyy"
         dtpPanaLa.Width = 120
-        ' Mono draws a picker that overflows the toolbar over its first buttons; laid out as a
-        ' flow, the toolbar keeps it in its overflow menu instead.
-        ToolStrip1.LayoutStyle = ToolStripLayoutStyle.Flow
+        ' Mono a asezat bara cand pickerul avea inca latimea implicita (200) si nu o reaseaza singur; altfel pickerul
+        ' trece in overflow si e desenat peste primele butoane
+        ToolStrip1.PerformLayout()
 
         ' The combo is filled before the first item is selected. Selecting it fires
         ' SelectedIndexChanged, which runs the report with the pickers' default dates before Shown

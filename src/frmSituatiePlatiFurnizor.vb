@@ -37,9 +37,9 @@ Public Class frmSituatiePlatiFurnizor
                 .Width = 120
             End With
         End With
-        ' Mono draws a picker that overflows the toolbar over its first buttons; laid out as a
-        ' flow, the toolbar keeps it in its overflow menu instead.
-        ToolStrip1.LayoutStyle = ToolStripLayoutStyle.Flow
+        ' Mono a asezat bara cand pickerul avea inca latimea implicita (200) si nu o reaseaza singur; altfel pickerul
+        ' trece in overflow si e desenat peste primele butoane
+        ToolStrip1.PerformLayout()
 
         Call PopuleazaComboBoxCuTotiFurnizorii(Me.ToolStripComboBox1)
 
