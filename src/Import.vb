@@ -538,7 +538,8 @@ Module Import
             ' not rows where Serie is NULL.
             MyCommand.Parameters.AddWithValue("@Serie", If(sSerieDocIncasare, ""))
             ' The date goes as text exactly as the caller passed it, and the server converts it
-            ' for the comparison. StergeIncasare and StergeSituatieFacturi instead reformat the
+            ' for the comparison: the callers pass it yyyy-MM-ddTHH:mm:ss, which the server reads
+            ' whatever its language. StergeIncasare and StergeSituatieFacturi instead reformat the
             ' date month-first before sending.
             MyCommand.Parameters.AddWithValue("@Data", If(sDataDocIncasare, ""))
             Dim oFacturaID As Object = MyCommand.ExecuteScalar()

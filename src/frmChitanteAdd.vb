@@ -239,6 +239,8 @@ Public Class frmChitanteAdd
 
         'validare date
         Me.Validate()
+        'ModificatDe si DataOraModificare sunt legate doar de etichete, pe care Mono nu le trece in rand la EndEdit (.NET da)
+        Me.Label55.DataBindings("Text").WriteValue() : Me.Label51.DataBindings("Text").WriteValue()
         'salvare date
         Me.ChitanteBindingSource.EndEdit()
 

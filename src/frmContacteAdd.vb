@@ -103,6 +103,8 @@ Public Class frmContacteAdd
             Label55.Text = Now.ToString("dd.MM.yyyy HH:mm:ss")
             Label51.Text = sUtilizatorCurent
             Me.Validate()
+            'ModificatDe si DataOraModificare sunt legate doar de etichete, pe care Mono nu le trece in rand la EndEdit (.NET da)
+            Label55.DataBindings("Text").WriteValue() : Label51.DataBindings("Text").WriteValue()
             ContacteBindingSource.EndEdit()
             If FormType = 0 Then
                 Dim myStream As New IO.MemoryStream

@@ -95,6 +95,8 @@ Public Class frmDelegatiAdd
 
         'se executa insert sau update in baza de date ptr a reflecta modificarile facute in formular
         Me.Validate()
+        'ModificatDe si DataOraModificare sunt legate doar de etichete, pe care Mono nu le trece in rand la EndEdit (.NET da)
+        Label55.DataBindings("Text").WriteValue() : Label51.DataBindings("Text").WriteValue()
         ' Pushes the bound text into the row before Update runs.
         Me.DelegatiBindingSource.EndEdit()
         If FormType = 0 Then

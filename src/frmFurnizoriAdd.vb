@@ -85,6 +85,8 @@ Public Class frmFurnizoriAdd
 
         'se executa insert sau update in baza de date ptr a reflecta modificarile facute in formular
         Me.Validate()
+        'ModificatDe si DataOraModificare sunt legate doar de etichete, pe care Mono nu le trece in rand la EndEdit (.NET da)
+        Label55.DataBindings("Text").WriteValue() : Label51.DataBindings("Text").WriteValue()
         Me.FurnizoriBindingSource.EndEdit()
         If FormType = 0 Then
             Me.FurnizoriTableAdapter.Insert(TextBox1.Text, TextBox2.Text, TextBox3.Text, TextBox4.Text, TextBox9.Text, TextBox6.Text, TextBox7.Text, _

@@ -418,7 +418,8 @@ Public Class frmMain
             End If
             Dim sNumar As String = .SelectedCells(1).Value.ToString
             Dim sSerie As String = .SelectedCells(0).Value.ToString
-            Dim sData As String = .SelectedCells(2).Value.ToString
+            'data ca text ISO, citit la fel de server (oricare ii e limba) si de CDate
+            Dim sData As String = Format(.SelectedCells(2).Value, "yyyy-MM-ddTHH:mm:ss")
             Dim sChitanta As String = sNumar & "/" & Format(.SelectedCells(2).Value, "dd.MM.yyyy") & " - " & sSerie
             If MsgBox("Doriţi să anulaţi chitanţa '" & sChitanta & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Anulează") = MsgBoxResult.Yes Then
                 Dim nChitantaID As Integer = CInt(.SelectedCells(15).Value)
@@ -776,7 +777,8 @@ Public Class frmMain
         With DataGridView14
             Dim sNumar As String = .SelectedCells(1).Value.ToString
             Dim sSerie As String = .SelectedCells(2).Value.ToString
-            Dim sData As String = .SelectedCells(3).Value.ToString
+            'data ca text ISO, citit la fel de server (oricare ii e limba) si de CDate
+            Dim sData As String = Format(.SelectedCells(3).Value, "yyyy-MM-ddTHH:mm:ss")
             Dim sIncasare As String = sNumar & "/" & Format(.SelectedCells(3).Value, "dd.MM.yyyy") & " - " & sSerie
             If MsgBox("Doriţi să ştergeţi încasarea '" & sIncasare & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Şterge") = MsgBoxResult.Yes Then
                 Dim nFacturaID As Integer = CInt(DataGridView5.SelectedCells(11).Value)

@@ -147,6 +147,9 @@ Public Class frmPlataAdd
                 SQL.InsertOperatiune("Adăugare plată", "plată", TextBox1.Text & "/" & DateTimePicker1.Text)
             End If
         ElseIf FormType = 1 Then
+            'Total e legat doar de Label26, pe care Mono nu il trece in rand la EndEdit (.NET da); legatura nici nu-i
+            'citeste sub Mono textul cu separator de mii ("1.350,00"), asa ca se scrie in rand cum il arata eticheta
+            DsPlati.Plati(0).Total = CDec(Label26.Text)
             PlatiTableAdapter.Update(DsPlati.Plati)
 
             If TextBox2.Text <> "" Then

@@ -220,6 +220,58 @@ Public Class CashTests
     End Sub
 
     <Fact>
+    Public Sub CollectionWithAReceiptIsDeletedAndTheInvoiceOwesItAgain()
+        Ui.Reset()
+        db.Scalar("INSERT INTO SituatieFacturi (Serie, Numar, Data, DataScadenta, Cumparator, NrRegCom, CIF_CNP, Valoare, Achitat, Rest, Status) " &
+               "VALUES ('TFS', 4601, '2024-06-14 00:00:00', '2024-07-14 00:00:00', N'Delta Incasari SRL', 'J3/4/2005', 'RO666', 2380, 1380, 1000, 1)")
+        Dim nFacturaID = CInt(db.Scalar("SELECT FacturaID FROM SituatieFacturi WHERE Serie='TFS' AND Numar=4601"))
+        db.Scalar("INSERT INTO Chitante (Serie, Numar, Data, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, Suma, Moneda, EchivalentaLEI, Reprezentand, Status) " &
+               "VALUES ('TCH', 4602, '2024-06-15 00:00:00', N'Delta Incasari SRL', 'J3/4/2005', 'RO666', N'Str. Mică 2', N'Alba', 1380, 'LEI', 1, N'factura 4601', 0)")
+        db.Scalar("INSERT INTO Incasari (FacturaID, TipIncasare, Numar, Serie, Data, Valoare, Moneda, EchivalentaLei, Total, Observatii) " &
+               "VALUES (@p0, N'Numerar cu chitanţă', '4602', 'TCH', '2024-06-15 00:00:00', 1380, 'LEI', 1, 1380, N'factura 4601')", nFacturaID)
+        Dim f = db.Autentificare("Casa")
+        Try
+            'incasarea facuta cu chitanta se sterge: factura are iar de plata tot, chitanta se anuleaza
+            Selecteaza(f.DataGridView5, 11, nFacturaID)
+            Selecteaza(f.DataGridView14, 1, "4602")
+            Ui.MessageAnswer = DialogResult.Yes
+            f.ToolStripButton47.PerformClick()
+            Assert.Equal({"Doriţi să ştergeţi încasarea '4602/15.06.2024 - TCH'?"}, Ui.Messages)
+            Assert.Equal({0D, 2380D}, Rand("SELECT Achitat, Rest FROM SituatieFacturi WHERE FacturaID=" & nFacturaID))
+            Assert.Equal(2380D, CDec(f.DataGridView5.SelectedCells(9).Value))
+            Assert.Equal(0, CInt(db.Scalar("SELECT COUNT(*) FROM Incasari WHERE FacturaID=" & nFacturaID)))
+            Assert.Equal(1, CInt(db.Scalar("SELECT Status FROM Chitante WHERE Serie='TCH' AND Numar=4602")))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SupplierPaymentValueIsEditedWithItsTotal()
+        Ui.Reset()
+        db.Scalar("INSERT INTO FacturiFurnizori (Serie, Numar, Data, Chk_DataScadenta, Furnizor, CIF_CUI, ValoareFaraTVA, ValoareTVA, Total, Moneda, EchivalentaLEI, Valoare, Achitat, Rest, Status) " &
+               "VALUES ('TFF', 4701, '2024-06-16 00:00:00', 0, N'Furnizor Modificat SRL', 'RO9898', 1680.67, 319.33, 2000, 'LEI', 1, 2000, 1200, 800, 1)")
+        Dim nFacturaID = CInt(db.Scalar("SELECT FacturaID FROM FacturiFurnizori WHERE Serie='TFF' AND Numar=4701"))
+        db.Scalar("INSERT INTO Plati (FacturaID, ModalitateDePlata, Data, Numar, Serie, Reprezentand, Valoare, Moneda, EchivalentaLei, Total, Observatii) " &
+               "VALUES (@p0, N'Numerar', '2024-06-16 00:00:00', '4702', 'TDP', N'plata numerar TFF', 1200, 'LEI', 1, 1200, '')", nFacturaID)
+        Dim f = db.Autentificare("Casa")
+        Try
+            'valoarea platii creste; totalul ei in LEI si restul facturii o urmeaza
+            Selecteaza(f.DataGridView7, 21, nFacturaID)
+            Ui.WhenShown(Of frmPlataAdd)(Sub(p)
+                                            p.NumericUpDown2.Focus() : p.NumericUpDown2.Value = 1350
+                                            p.Button22.Focus() : p.Button22.PerformClick()
+                                        End Sub)
+            f.ToolStripButton53.PerformClick()
+            Assert.Empty(Ui.Messages)
+            Assert.Equal({1350D, 1350D}, Rand("SELECT Valoare, Total FROM Plati WHERE FacturaID=" & nFacturaID))
+            Assert.Equal({1350D, 650D}, Rand("SELECT Achitat, Rest FROM FacturiFurnizori WHERE FacturaID=" & nFacturaID))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ReceiptIsPrinted()
         Ui.Reset()
         db.Scalar("INSERT INTO Chitante (Serie, Numar, Data, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, Suma, Moneda, EchivalentaLEI, Reprezentand, Status) " &
