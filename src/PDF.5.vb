@@ -291,9 +291,9 @@ Partial Module PDF
             gfx.DrawString(CDbl(arr(nIndice)).ToString(General.sZecimale), arial12, XBrushes.Black, New XRect(nLeftMargin + 638, nTopMargin + 276 + (i - 1) * LINII_PE_PAGINA, 112, LINII_PE_PAGINA), XStringFormats.Center)
             ' The payable total is the plain sum of the value column.
             TotalValoareInclusivTVA += CDbl(arr(nIndice))
-            ' Each product takes six consecutive entries in arr: name, unit, quantity, unit price,
-            ' value and one more that is skipped here.
-            nIndice += 2
+            ' Each product takes five consecutive entries in arr: name, unit, quantity, unit price
+            ' and value.
+            nIndice += 1
 
             ' An empty or missing setting means no separator line. When set, the line is drawn at
             ' the top edge of each row.

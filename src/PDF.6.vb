@@ -95,7 +95,7 @@ Partial Module PDF
         Dim sInfoInvoice As String = "Invoice No. " & invoicedgrid.SelectedCells(2).Value.ToString & vbNewLine & "Date: " & Format(invoicedgrid.SelectedCells(3).Value, "dd.MM.yyyy")
         tf.DrawString(sInfoInvoice, font_norm, XBrushes.Black, xlayout, XStringFormats.TopLeft)
 
-        xlayout = New XRect(nLeft_Margin, nTop_Margin + 155, 370, 75)
+        xlayout = New XRect(nLeft_Margin, nTop_Margin + 155, 370, 85)
         Dim sInfoTO As String = ""
         If bDemoVersion = True Then
             sInfoTO = "TO: " & vbNewLine & "Name: " & invoicedgrid.SelectedCells(5).Value.ToString & " DEMO" & vbNewLine & "VAT#: " & invoicedgrid.SelectedCells(6).Value.ToString & vbNewLine & "Address: " & invoicedgrid.SelectedCells(7).Value.ToString & vbNewLine & "City: " & invoicedgrid.SelectedCells(8).Value.ToString & ", State: " & invoicedgrid.SelectedCells(9).Value.ToString & ", Zip code: " & invoicedgrid.SelectedCells(10).Value.ToString & vbNewLine & "Phone: " & invoicedgrid.SelectedCells(11).Value.ToString
@@ -104,7 +104,7 @@ Partial Module PDF
         End If
         tf.DrawString(sInfoTO, font_norm, XBrushes.Black, xlayout, XStringFormats.TopLeft)
 
-        xlayout = New XRect(nLeft_Margin + 380, nTop_Margin + 155, 370, 75)
+        xlayout = New XRect(nLeft_Margin + 380, nTop_Margin + 155, 370, 85)
         Dim sInfoSHIP As String = ""
         If bDemoVersion = True Then
             sInfoSHIP = "SHIP TO: " & vbNewLine & invoicedgrid.SelectedCells(12).Value.ToString & " DEMO" & vbNewLine & "VAT#: " & invoicedgrid.SelectedCells(13).Value.ToString & vbNewLine & "Address: " & invoicedgrid.SelectedCells(14).Value.ToString & vbNewLine & "City: " & invoicedgrid.SelectedCells(15).Value.ToString & ", State: " & invoicedgrid.SelectedCells(16).Value.ToString & ", Zip code: " & invoicedgrid.SelectedCells(17).Value.ToString & vbNewLine & "Phone: " & invoicedgrid.SelectedCells(18).Value.ToString
@@ -324,7 +324,7 @@ Partial Module PDF
 
         ' Create layout rectangle...
         gfx.DrawRectangle(xpen, nLeft_Margin + 270, nTop_Margin + 60, 210, 75)
-        xlayout = New XRect(nLeft_Margin + 270 + 3, nTop_Margin + 60 + 3, 210, 45)
+        xlayout = New XRect(nLeft_Margin + 270 + 3, nTop_Margin + 60 + 3, 210, 72)
         Dim sInfoMon As String = "Nr.: " & invoicedgrid.SelectedCells(1).Value.ToString & vbNewLine & "Serie: " & invoicedgrid.SelectedCells(0).Value.ToString & vbNewLine & "Data: " & Format(invoicedgrid.SelectedCells(2).Value, "dd.MM.yyyy") & vbNewLine & "Magazin: " & invoicedgrid.SelectedCells(3).Value.ToString & vbNewLine & "Casa: " & invoicedgrid.SelectedCells(4).Value.ToString
         tf.DrawString(sInfoMon, font_norm, XBrushes.Black, xlayout, XStringFormats.TopLeft)
 

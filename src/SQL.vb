@@ -404,6 +404,29 @@ Module SQL
         End Try
     End Sub
 
+    'Datele delegatului ales, din nomenclatorul de delegati, in campurile documentului: seria si numarul actului,
+    'eliberat de, mijlocul de transport si numarul lui (ca in frmFacturareMultipla)
+    Public Sub CompleteazaDateDelegat(sNumele As String, ParamArray tbCampuri() As TextBox)
+        Dim sConnString As String = My.Settings.pelvoDorConnectionString
+        Dim sqlComm As New SqlCommand : frmMain.Cursor = Cursors.WaitCursor
+        Dim sqlConn As New SqlClient.SqlConnection(sConnString)
+
+        Try
+            sqlConn.Open() : sqlComm = sqlConn.CreateCommand
+            sqlComm.CommandText = "SELECT SeriaBI_CI, NumarBI_CI, Eliberat, MijlocDeTransport, NumarMijlocDeTransport FROM Delegati WHERE Numele=@Numele"
+            sqlComm.Parameters.AddWithValue("@Numele", sNumele)
+            Dim sqlRead As SqlDataReader = sqlComm.ExecuteReader()
+            While sqlRead.Read()
+                For i As Integer = 0 To tbCampuri.Length - 1 : tbCampuri(i).Text = sqlRead.Item(i).ToString() : Next
+            End While : sqlRead.Close() : frmMain.Cursor = Cursors.Arrow
+        Catch sqlException As Exception
+            frmMain.Cursor = Cursors.Arrow
+            MsgBox("Eroare (CompleteazaDateDelegat): " & vbCrLf & "Sursă: " & sqlException.Source & vbCrLf & "Mesaj: " & sqlException.Message, MsgBoxStyle.Exclamation, "pelvoDor PRO")
+        Finally
+            sqlConn.Close() : sqlConn.Dispose() : sqlComm.Dispose()
+        End Try
+    End Sub
+
     Public Sub AnuleazaChitanta(nTheChitantaID As Integer)
         Dim sConnString As String = My.Settings.pelvoDorConnectionString
         Dim sqlUPDATE As New SqlCommand : frmMain.Cursor = Cursors.WaitCursor

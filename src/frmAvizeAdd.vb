@@ -275,6 +275,11 @@ Public Class frmAvizeAdd
         'datele cumparatorului din nomenclatorul de clienti, numai dupa afisarea formularului
         If bLoaded Then GetClientInfo()
     End Sub
+
+    Private Sub ComboBox6_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox6.SelectedIndexChanged
+        'datele delegatului din nomenclatorul de delegati, numai dupa afisarea formularului
+        If bLoaded Then CompleteazaDateDelegat(ComboBox6.Text, TextBox13, TextBox14, TextBox15, TextBox16, TextBox17)
+    End Sub
 #End Region
 
 End Class

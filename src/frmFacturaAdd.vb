@@ -69,6 +69,14 @@ Partial Public Class frmFacturaAdd
             End If
             ComboBox1.Text = "LEI"
 
+            'datele implicite: intocmit de si mentiunile facturii
+            ComboBox5.Text = asSettings.GetSetting("sNumeElaborator")
+            ComboBox2.Text = asSettings.GetSetting("sTipActIdentitateElaborator")
+            TextBox3.Text = asSettings.GetSetting("sSeriaActIdentitateElaborator")
+            TextBox4.Text = asSettings.GetSetting("sNrActIdentitateElaborator")
+            TextBox9.Text = asSettings.GetSetting("sCNPElaborator")
+            TextBox18.Text = asSettings.GetSetting("sMentiuniFactura")
+
             Dim gTotal1 As Double = 0
             Label24.Text = gTotal1.ToString(sZecimale)
             Label21.Text = gTotal1.ToString(sZecimale)
@@ -163,6 +171,11 @@ Partial Public Class frmFacturaAdd
     Private Sub ComboBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox4.SelectedIndexChanged
         'datele cumparatorului din nomenclatorul de clienti, numai dupa afisarea formularului
         If bLoaded Then GetClientInfo()
+    End Sub
+
+    Private Sub ComboBox6_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox6.SelectedIndexChanged
+        'datele delegatului din nomenclatorul de delegati, numai dupa afisarea formularului
+        If bLoaded Then CompleteazaDateDelegat(ComboBox6.Text, TextBox13, TextBox14, TextBox15, TextBox16, TextBox17)
     End Sub
 
     ''' <summary>

@@ -280,6 +280,11 @@ Public Class frmProformaAdd
         If bLoaded Then GetClientInfo()
     End Sub
 
+    Private Sub ComboBox6_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox6.SelectedIndexChanged
+        'datele delegatului din nomenclatorul de delegati, numai dupa afisarea formularului
+        If bLoaded Then CompleteazaDateDelegat(ComboBox6.Text, TextBox13, TextBox14, TextBox15, TextBox16, TextBox17)
+    End Sub
+
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         If ComboBox1.Text = "LEI" Then NumericUpDown5.Value = 1.0
     End Sub

@@ -162,6 +162,16 @@ Public Class PdfTests
     End Sub
 
     <Fact>
+    Public Sub DeliveryNotePdfWithTwoLinesHoldsBoth()
+        db.Scalar("INSERT INTO Avize (Serie, Numar, Data, Cumparator, DataOraExpeditie, Total, Mentiuni, Status) VALUES ('PDFA', 709, '2024-05-17 00:00:00', N'Client Aviz SRL', '2024-05-17 09:00:00', 500, N'', 0)")
+        Dim id = db.Scalar("SELECT MAX(AvizID) FROM Avize WHERE Numar=709")
+        db.Scalar("INSERT INTO ProduseServiciiAviz (AvizID, Denumire, UM, Cantitate, PretUnitarFaraTVA, Valoare) VALUES (@p0, N'Masă', 'buc', 3, 100, 300), (@p0, N'Raft', 'buc', 2, 100, 200)", id)
+        Dim s = Exporta(Function(f) f.DataGridView10, 1, "709", Function(f) f.ToolStripButton21)
+        Assert.Matches("Masă\s+1\s+buc\s+3,000\s+100,00\s+300,00", s)
+        Assert.Matches("Raft\s+2\s+buc\s+2,000\s+100,00\s+200,00", s)
+    End Sub
+
+    <Fact>
     Public Sub CustomerOrderPdfHoldsItsLinesTotalAndNotes()
         db.Scalar("INSERT INTO ComenziClient (Status, Numar, Data, TermenDeLivrare_Chk, TermenDeLivrare, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, Contul, Banca, Total, Mentiuni) " &
                "VALUES (N'Nelivrată', 706, '2024-05-13 00:00:00', 1, '2024-05-20 00:00:00', N'Client Comanda SRL', 'J3/3/3', 'RO444', N'Str. C 3', N'Constanţa', 'RO44', N'Banca C', 450, N'urgent')")
@@ -187,6 +197,7 @@ Public Class PdfTests
         Assert.Contains("INVOICE DEMO", s)
         Assert.Contains("Name: Acme Ltd DEMO", s)
         Assert.Contains("Acme Depot DEMO", s)
+        Assert.Matches("Phone: \+44 1\s+Phone: \+44 2", s)
         Assert.Matches("Widget\s+2,000\s+50,00\s+100,00", s)
         Assert.Matches("TOTAL:\s+EUR 124,00", s)
         Assert.Equal(3, Imagini())   'sigla, fundal, stampila
@@ -199,6 +210,7 @@ Public Class PdfTests
                "VALUES (0, 'PDFM', 708, '2024-05-16 00:00:00', N'Magazin 1', N'Casa 1', 1, 500, 0, 0, 2, 200, 0, 0, 3, 30, 0, 0, 4, 4, 1, 0.5, 0, 0, 0, 0, 0, 0, 734.5)")
         Dim s = Exporta(Function(f) f.DataGridView1, 1, "708", Function(f) f.ToolStripButton40)
         Assert.Contains("MONETAR DEMO", s)
+        Assert.Matches("Magazin: Magazin 1\s+Casa: Casa 1", s)
         Assert.Matches("2\s+buc. X 100 LEI\s+200", s)
         Assert.Matches("1\s+buc. X 50 bani\s+0,50", s)
         Assert.Contains("TOTAL: 734,50 LEI", s)
