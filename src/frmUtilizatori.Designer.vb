@@ -226,6 +226,7 @@ Partial Class frmUtilizatori
         Me.DataGridView1.Location = New System.Drawing.Point(0, 39)
         Me.DataGridView1.MultiSelect = False
         Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.ReadOnly = True ' Mono opens a cell editor on a second click despite EditProgrammatically
         Me.DataGridView1.RowHeadersVisible = False
         Me.DataGridView1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DataGridView1.Size = New System.Drawing.Size(792, 512)

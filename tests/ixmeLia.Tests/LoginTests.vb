@@ -144,16 +144,20 @@ Public Class LoginTests
         db.Scalar("INSERT INTO DrepturiNomenclator (UtilizatorID, Meniu, Importa, Exporta, Adauga, Modifica, Sterge, Expediaza, Tipareste) VALUES (@p0, 'Clienti', 1, 0, 0, 0, 0, 0, 0)", id)
         db.Scalar("INSERT INTO AlteDrepturi (UtilizatorID, Meniu, Drept) VALUES (@p0, 'Configurare', 1)", id)
         Dim bife As New List(Of Object)
+        Dim eroare As Exception = Nothing
         Ui.WhenShown(Of frmUtilizatori)(Sub(u)
                                              Ui.WhenShown(Of frmUtilizatoriAdd)(Sub(a)
                                                                                      Application.DoEvents()
                                                                                      bife.AddRange({a.DataGridView1.Rows(0).Cells(1).Value, a.DataGridView1.Rows(0).Cells(2).Value, a.DataGridView3.Rows(0).Cells(1).Value, a.DataGridView2.Rows(0).Cells(1).Value})
                                                                                      a.Button2.PerformClick()
                                                                                  End Sub)
-                                             u.ToolStripButton7.PerformClick()
+                                             'un clic pe randul curent: Mono deschide atunci editorul celulei, oricare ar fi EditMode
+                                             u.DataGridView1.BeginEdit(True)
+                                             eroare = Record.Exception(Sub() u.ToolStripButton7.PerformClick())
                                              u.Close()
                                          End Sub)
         MyProject.Forms.frmMain.UtilizatoriToolStripMenuItem.PerformClick()
+        Assert.Null(eroare)
         'Mono bifeaza o casuta doar pentru valoarea Boolean True
         Assert.Equal(New Object() {True, False, True, True}, bife.ToArray())
         Assert.Equal(3, CInt(db.Scalar("SELECT (SELECT COUNT(*) FROM Drepturi WHERE UtilizatorID=@p0 AND Adauga=1 AND Modifica=0) + (SELECT COUNT(*) FROM DrepturiNomenclator WHERE UtilizatorID=@p0 AND Importa=1) + (SELECT COUNT(*) FROM AlteDrepturi WHERE UtilizatorID=@p0 AND Drept=1)", id)))
