@@ -1,20 +1,8 @@
-Imports System.Data.SqlClient
-
 'Documentele anului 2019 pentru situatii, grafice si cautarea avansata, puse in baza de date prin inserarile programului
 '(adaptoarele, Import, Invoices), in LEI si EUR, unele anulate; o singura data pe baza de date
 Public Module SituatiiDate
 
     Public Const An As Integer = 2019
-
-    Private Function Scalar(sql As String, ParamArray valori() As Object) As Object
-        Using conn As New SqlConnection(ixmeLia.My.MySettings.Default.pelvoDorConnectionString), cmd As New SqlCommand(sql, conn)
-            For i = 0 To valori.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valori(i))
-            Next
-            conn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
 
     'Factura ca in frmFacturareMultipla, cu o linie; randul din SituatieFacturi daca nu e anulata; intoarce FacturaID
     Private Function Factura(nr As Integer, data As Date, sCumparator As String, sProdus As String, dFaraTVA As Double, sMoneda As String, dCurs As Double,
@@ -61,8 +49,8 @@ Public Module SituatiiDate
         adapter.RecalculeazaPlati(id)
     End Sub
 
-    Public Sub Umple()
-        If CInt(Scalar("SELECT COUNT(*) FROM Facturi WHERE Serie='SIT'")) > 0 Then Exit Sub
+    Public Sub Umple(db As DatabaseFixture)
+        If CInt(db.Scalar("SELECT COUNT(*) FROM Facturi WHERE Serie='SIT'")) > 0 Then Exit Sub
         Factura(1, #1/15/2019 10:00#, "Alfa SRL", "Hârtie A4", 100, "LEI", 1, 0, 119)
         Factura(2, #2/20/2019 11:00#, "Beta SRL", "Toner negru", 200, "EUR", 4.75, 0, 500)
         Factura(3, #4/10/2019 12:00#, "Alfa SRL", "Hârtie A4", 1000, "LEI", 1, 0, 0)

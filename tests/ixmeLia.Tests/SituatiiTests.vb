@@ -16,7 +16,7 @@ Public Class SituatiiTests
     Public Sub New(fixture As DatabaseFixture)
         db = fixture
         Ui.Reset()
-        SituatiiDate.Umple()
+        SituatiiDate.Umple(db)
         If CInt(db.Scalar("SELECT COUNT(*) FROM Utilizatori WHERE Utilizator='Situatii'")) = 0 Then
             db.Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES ('Situatii', @p0, N'Administrator', 0)", RC4.Encrypt("parola1", "RC4_KEY_PLACEHOLDER"))
         End If
