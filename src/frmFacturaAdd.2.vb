@@ -274,7 +274,7 @@ Partial Public Class frmFacturaAdd
 
                 If CheckBox1.CheckState = CheckState.Checked Then       ' plata cu chitanta (se adauga si in tabela cu incasari)
 
-                    Import.InsertSituatieFacturi(TextBox1.Text, NumericUpDown1.Value, DateTimePicker1.Value, DataIncasare, ComboBox4.Text, TextBox6.Text, TextBox7.Text, CDbl(Label26.Text) * NumericUpDown5.Value, CDbl(Label26.Text) * NumericUpDown5.Value, 0, 0)
+                    Import.InsertSituatieFacturi(TextBox1.Text, NumericUpDown1.Value, DateTimePicker1.Value, DataIncasare, ComboBox4.Text, TextBox6.Text, TextBox7.Text, CDbl(Label26.Text) * NumericUpDown5.Value, CDbl(Label26.Text) * NumericUpDown5.Value, 0, 2)
 
                     ' Get_FacturaIDIncasata is looked up from the new number, series and date, and
                     ' in every path here it is called only after InsertSituatieFacturi has written
@@ -317,8 +317,8 @@ Partial Public Class frmFacturaAdd
                         ' replaces its settlement row instead of leaving a row under the old key.
                         ' Every edit branch below follows the same delete-then-insert pattern.
                         Import.StergeSituatieFacturi(frmMain.DataGridView3.SelectedCells(1).Value, frmMain.DataGridView3.SelectedCells(0).Value.ToString, frmMain.DataGridView3.SelectedCells(2).Value.ToString)
-                        ' Edit paths that keep a receipt pass 2 as the last argument, where the
-                        ' add path and the paths without a receipt pass 0.
+                        ' Paths with a receipt pass 2 (collected) as the last argument, those
+                        ' without a receipt 0.
                         Import.InsertSituatieFacturi(TextBox1.Text, NumericUpDown1.Value, DateTimePicker1.Value, DataIncasare, ComboBox4.Text, TextBox6.Text, TextBox7.Text, CDbl(Label26.Text) * NumericUpDown5.Value, CDbl(Label26.Text) * NumericUpDown5.Value, 0, 2)
 
                         Import.InsertIncasare(General.Get_FacturaIDIncasata(NumericUpDown1.Value, TextBox1.Text, DateTimePicker1.Value.ToString), "Numerar cu chitanţă", NumericUpDown3.Value.ToString, TextBox22.Text, DateTimePicker3.Value.ToString, CDbl(Label26.Text), ComboBox1.Text, NumericUpDown5.Value, CDbl(Label26.Text) * NumericUpDown5.Value, "contravaloarea facturii numărul " & NumericUpDown1.Value & "/" & Format(DateTimePicker1.Value, "dd.MM.yyyy") & " seria " & TextBox1.Text)

@@ -334,7 +334,7 @@ Public Class frmFacturareMultipla
                 ' Balance and cash amounts are in lei, total times rate. For example, 100.00 EUR
                 ' at 4.9750 gives 497.50. With a receipt, the lei total fills both amount
                 ' arguments.
-                Import.InsertSituatieFacturi(TextBox1.Text, nrFact, DateTimePicker1.Value, dFact, DataGridView1.Rows(i1).Cells(0).Value.ToString, DataGridView1.Rows(i1).Cells(1).Value.ToString, DataGridView1.Rows(i1).Cells(2).Value.ToString, CDbl(Label26.Text) * CType(NumericUpDown5.Value, Double), CDbl(Label26.Text) * CType(NumericUpDown5.Value, Double), 0, 0)
+                Import.InsertSituatieFacturi(TextBox1.Text, nrFact, DateTimePicker1.Value, dFact, DataGridView1.Rows(i1).Cells(0).Value.ToString, DataGridView1.Rows(i1).Cells(1).Value.ToString, DataGridView1.Rows(i1).Cells(2).Value.ToString, CDbl(Label26.Text) * CType(NumericUpDown5.Value, Double), CDbl(Label26.Text) * CType(NumericUpDown5.Value, Double), 0, 2)
                 ' Needs the invoice inserted above, since it is looked up by number, series and
                 ' date text. The payment amount stays in the invoice currency, with the rate and
                 ' the lei value beside it.

@@ -111,8 +111,8 @@ Public Class InvoiceTests
             Assert.Equal({"1.000", "200.00", "19%", "38.00"}, Rand("SELECT Cantitate, PretUnitarFaraTVA, CotaTVA, ValoareTVA FROM ProduseServiciiFactura WHERE Denumire='Transport 9102' AND FacturaID=" & r(0)))
             'chitanta, incasarea, registrul de casa, situatia (achitata) si clientul nou
             Assert.Equal({"Client 9102", "357.00", "0"}, Rand("SELECT Cumparator, Suma, Status FROM Chitante WHERE Serie='TC' AND Numar=9102"))
-            Dim sit = Rand("SELECT FacturaID, Valoare, Achitat, Rest FROM SituatieFacturi WHERE Serie='TI' AND Numar=9102")
-            Assert.Equal({"357.00", "357.00", "0.00"}, sit.Skip(1))
+            Dim sit = Rand("SELECT FacturaID, Valoare, Achitat, Rest, Status FROM SituatieFacturi WHERE Serie='TI' AND Numar=9102")
+            Assert.Equal({"357.00", "357.00", "0.00", "2"}, sit.Skip(1))
             Assert.Equal({sit(0), "357.00"}, Rand("SELECT FacturaID, Total FROM Incasari WHERE Serie='TC' AND Numar='9102'"))
             Assert.Equal("357.00", Rand("SELECT Incasari FROM Casa WHERE NrAct='TC 9102'")(0))
             Assert.Equal("RO9102", Rand("SELECT CIF_CNP FROM Clienti WHERE Denumire='Client 9102'")(0))
@@ -298,7 +298,7 @@ Public Class InvoiceTests
                 Assert.Equal({"95.20", "True"}, r.Skip(2).Take(2))
                 Assert.Equal({"Abonament 97", "80.00"}, Rand("SELECT Denumire, Valoare FROM ProduseServiciiFactura WHERE FacturaID=" & r(0)))
                 Assert.Equal({"Cumparator " & n, "95.20"}, Rand("SELECT Cumparator, Suma FROM Chitante WHERE Serie='TR' AND Numar=" & r(4)))
-                Assert.Equal({"95.20", "0.00"}, Rand("SELECT Achitat, Rest FROM SituatieFacturi WHERE Serie='TM' AND Numar=" & r(1)))
+                Assert.Equal({"95.20", "0.00", "2"}, Rand("SELECT Achitat, Rest, Status FROM SituatieFacturi WHERE Serie='TM' AND Numar=" & r(1)))
             Next
             'lista tabului arata facturile noi
             Assert.Equal(2, f.DataGridView3.Rows.Cast(Of DataGridViewRow).Count(Function(x) CStr(x.Cells(0).Value) = "TM"))
