@@ -405,7 +405,8 @@ Module SQL
     End Sub
 
     'Datele delegatului ales, din nomenclatorul de delegati, in campurile documentului: seria si numarul actului,
-    'eliberat de, mijlocul de transport si numarul lui (ca in frmFacturareMultipla)
+    'eliberat de, mijlocul de transport si numarul lui. La mai multi delegati cu acelasi nume castiga ultimul; fara
+    'potrivire campurile raman cum erau
     Public Sub CompleteazaDateDelegat(sNumele As String, ParamArray tbCampuri() As TextBox)
         Dim sConnString As String = My.Settings.pelvoDorConnectionString
         Dim sqlComm As New SqlCommand : frmMain.Cursor = Cursors.WaitCursor

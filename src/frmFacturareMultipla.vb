@@ -442,41 +442,7 @@ Public Class frmFacturareMultipla
     End Sub
 
     Private Sub ComboBox6_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox6.SelectedIndexChanged
-        Dim nameConnect As String = My.Settings.pelvoDorConnectionString
-        Dim dbConnect As SqlConnection
-        Dim dbCommand As New SqlCommand
-        Dim dbReader As SqlDataReader
-
-        'gaseste Delegat in DB
-        Me.Cursor = Cursors.WaitCursor
-        dbConnect = New SqlConnection(nameConnect)
-        Try
-            dbConnect.Open()
-            ' get record
-            dbCommand = dbConnect.CreateCommand
-            'Select Delegat
-            dbCommand.CommandText = "SELECT SeriaBI_CI, NumarBI_CI, Eliberat, MijlocDeTransport, NumarMijlocDeTransport FROM Delegati WHERE Numele=@Numele"
-            dbCommand.Parameters.AddWithValue("@Numele", ComboBox6.Text)
-            dbReader = dbCommand.ExecuteReader
-            ' If several rows share the name, the last one wins. With no match, the text boxes
-            ' keep their previous values.
-            While dbReader.Read()
-                TextBox13.Text = dbReader(0).ToString
-                TextBox14.Text = dbReader(1).ToString
-                TextBox15.Text = dbReader(2).ToString
-                TextBox16.Text = dbReader(3).ToString
-                TextBox17.Text = dbReader(4).ToString
-            End While
-            dbReader.Close()
-            Me.Cursor = Cursors.Arrow
-        Catch ex As Exception
-            Me.Cursor = Cursors.Arrow
-            MsgBox("Eroare (GetDelegatInfo): " & vbNewLine & "Sursă: " & ex.Source & vbNewLine & "Mesaj: " & ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
-        Finally
-            dbConnect.Close()
-            dbConnect.Dispose()
-            dbCommand.Dispose()
-        End Try
+        CompleteazaDateDelegat(ComboBox6.Text, TextBox13, TextBox14, TextBox15, TextBox16, TextBox17)
     End Sub
     Private Sub ComboBox5_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox5.SelectedIndexChanged
         Dim nameConnect As String = My.Settings.pelvoDorConnectionString
