@@ -2056,6 +2056,19 @@ Module General
             nudTheNumericUpDown.DecimalPlaces = CInt(config.GetSetting("nNumarZecimale"))
         End If
     End Sub
+    'Sub Mono o cifra tastata peste textul neschimbat de la ultima afisare (0 inlocuit cu 3) nu ajunge in Value:
+    'fiecare NumericUpDown din ctlContainer ia, la plecarea din caseta, numarul din textul lui
+    Public Sub PreiaNumereleTastate(ByVal ctlContainer As Control)
+        For Each ctl As Control In ctlContainer.Controls
+            If TypeOf ctl Is NumericUpDown Then AddHandler ctl.Leave, AddressOf NumericUpDown_Leave
+            PreiaNumereleTastate(ctl)
+        Next
+    End Sub
+    Private Sub NumericUpDown_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim n As NumericUpDown = CType(sender, NumericUpDown)
+        Dim d As Decimal
+        If Decimal.TryParse(n.Text, d) Then n.Value = Math.Min(Math.Max(d, n.Minimum), n.Maximum)
+    End Sub
     'Subrutina FillComboBoxWithGestiuni incarca gestiunile in cbComboBox
     Public Sub FillComboBoxWithGestiuni(ByVal cbComboBox As ComboBox)
         Dim sConn As String = My.Settings.pelvoDorConnectionString

@@ -246,6 +246,7 @@ Public Class frmAddFirma
     End Sub
 
     Private Sub frmAddFirma_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        PreiaNumereleTastate(Me)
         InitializareForma()
         LoadData()
     End Sub

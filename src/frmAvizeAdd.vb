@@ -109,6 +109,7 @@ Public Class frmAvizeAdd
     End Sub
 
     Private Sub frmAvizeAdd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        PreiaNumereleTastate(Me)
         LoadData()
         SetZeroTime(DateTimePicker1)
         InitializareForma()

@@ -9,6 +9,7 @@ Public Class frmAvizePSAdd
     End Sub
 
     Private Sub frmAvizePSAdd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        PreiaNumereleTastate(Me)
         SetNUDDecimalPlaces(NumericUpDown1)
         SetNUDDecimalPlaces(NumericUpDown2)
 

@@ -105,6 +105,7 @@ Public Class frmCCAdd
     End Sub
 
     Private Sub frmCCAdd_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        PreiaNumereleTastate(Me)
         DateTimePicker1.Format = DateTimePickerFormat.Custom
         DateTimePicker1.CustomFormat = ("dd.MM.yyyy")
         SetZeroTime(DateTimePicker1)

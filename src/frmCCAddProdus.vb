@@ -34,6 +34,7 @@ Public Class frmCCAddProdus
     End Sub
 
     Private Sub frmCCAddProdus_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        PreiaNumereleTastate(Me)
         Dim sSplit() As String
 
         Call SetNUDDecimalPlaces(NumericUpDown1)

@@ -120,6 +120,7 @@ Public Class frmChitanteAdd
     End Sub
 
     Private Sub frmChitanteAdd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        PreiaNumereleTastate(Me)
         InitializareForma()
 
         LoadData()

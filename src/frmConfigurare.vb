@@ -5,6 +5,7 @@ Public Class frmConfigurare
     End Sub
 
     Private Sub frmConfigurare_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        PreiaNumereleTastate(Me)
         Try
             IncarcaFirme()
         Catch ex As Exception

@@ -102,6 +102,7 @@ Public Class frmContracteBeneficiariAdd
     End Sub
     '-------------------- Form: Load --------------------
     Private Sub frmContracteBeneficiari_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        PreiaNumereleTastate(Me)
         'Set format pentru Data
         DateTimePicker1.Format = DateTimePickerFormat.Custom
         DateTimePicker1.CustomFormat = "dd.MM.yyyy"

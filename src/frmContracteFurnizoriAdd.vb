@@ -109,6 +109,7 @@ Public Class frmContracteFurnizoriAdd
     End Sub
 
     Private Sub frmContracteFurnizoriAdd_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        PreiaNumereleTastate(Me)
         DateTimePicker1.Format = DateTimePickerFormat.Custom
         DateTimePicker1.CustomFormat = "dd.MM.yyyy"
         ' The format is set before LoadData, so dates loaded in edit mode display as

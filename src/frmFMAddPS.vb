@@ -256,6 +256,7 @@ Public Class frmFMAddPS
     End Sub
 
     Private Sub frmAddPSFac_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        PreiaNumereleTastate(Me)
 
         'seteaza numarul de zecimale pentru Numeric up/down-uri
         SetNUDDecimalPlaces(NumericUpDown1)

@@ -113,6 +113,7 @@ Partial Public Class frmFacturaAdd
     End Sub
 
     Private Sub frmFacturaAdd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        PreiaNumereleTastate(Me)
         SetZeroTime(DateTimePicker1)
         SetZeroTime(DateTimePicker3)
         SetZeroTime(DateTimePicker4)

@@ -188,6 +188,7 @@ a:
     End Sub
 
     Private Sub frmAddPSFac_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        PreiaNumereleTastate(Me)
         General.SetNUDDecimalPlaces(NumericUpDown1)
         General.SetNUDDecimalPlaces(NumericUpDown2)
         ' The totals start as the zero price, shown in the decimal format just applied to the

@@ -14,6 +14,7 @@ Public Class frmFacturareMultipla
     End Sub
 
     Private Sub frmFacturareMultipla_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        PreiaNumereleTastate(Me)
         Dim asSettings As New AppSettings(AppSettings.Config.PrivateFile)
         'Setarile de format - numai data
         DateTimePicker1.Format = DateTimePickerFormat.Custom

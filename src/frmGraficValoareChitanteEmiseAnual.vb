@@ -68,7 +68,7 @@ Public Class frmGraficValoareChitanteEmiseAnual
 
         ' Generează datele; formula: valoarea * echivalentaLEI
         Dim LabelsX As String() = {"Ian", "Feb", "Mar", "Apr", "Mai", "Iun", "Iul", "Aug", "Sep", "Oct", "Noi", "Dec"}
-        Dim values(0 To 12) As Double
+        Dim values(0 To 11) As Double
         ' Index i holds month i+1, in the same order as LabelsX.
         values(0) = GetTotalLunar("01", Me.ToolStripComboBox2.Text)
         values(1) = GetTotalLunar("02", Me.ToolStripComboBox2.Text)

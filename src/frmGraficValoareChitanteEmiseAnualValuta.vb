@@ -72,7 +72,7 @@ Public Class frmGraficValoareChitanteEmiseAnualValuta
         myPane.YAxis.Title.Text = "Valoare"
 
         Dim luni As String() = {"Ian", "Feb", "Mar", "Apr", "Mai", "Iun", "Iul", "Aug", "Sep", "Oct", "Noi", "Dec"}
-        Dim val As Double() = New Double(12) {}
+        Dim val As Double() = New Double(11) {}
         'Get Value
         val(0) = GetTotalLunarValuta("01", ToolStripComboBox2.Text, ToolStripComboBox1.Text)
         ' Each month opens its own connection, so one redraw makes twelve queries and can show up

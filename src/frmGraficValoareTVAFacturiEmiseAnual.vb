@@ -77,7 +77,7 @@ Public Class frmGraficValoareTVAFacturiEmiseAnual
         Dim labels As String() = {"Ian", "Feb", "Mar", "Apr", "Mai", "Iun", "Iul", "Aug", "Sep", "Oct", "Noi", "Dec"}
 
         'calculeaza valorile pentru fiecare luna
-        Dim y(12) As Double
+        Dim y(11) As Double
         ' Month and year are sent as text. SQL Server converts them to match the integer results
         ' of MONTH and YEAR, so "01" matches January.
         y(0) = GetTotalLunar("01", ToolStripComboBox2.Text) 'Ianuarie

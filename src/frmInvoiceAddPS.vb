@@ -22,6 +22,7 @@ Public Class frmInvoiceAddPS
 	End Sub
 
 	Private Sub frmInvoiceAddPS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+		PreiaNumereleTastate(Me)
 		'niveluri zecimale
 		SetNUDDecimalPlaces(NumericUpDown1)
 		SetNUDDecimalPlaces(NumericUpDown2)

@@ -117,6 +117,7 @@ Public Class frmPSAdd
     End Sub
 
     Private Sub frmPSAdd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        PreiaNumereleTastate(Me)
         ' Captions and rights are set first. In edit mode LoadData then overwrites the user labels
         ' from the stored row.
         Call InitializareForma()

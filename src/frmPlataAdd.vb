@@ -55,6 +55,7 @@ Public Class frmPlataAdd
     End Sub
 
     Private Sub frmPlataAdd_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        PreiaNumereleTastate(Me)
         InitializareForma()
 
         LoadData()

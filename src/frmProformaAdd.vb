@@ -112,6 +112,7 @@ Public Class frmProformaAdd
     End Sub
 
     Private Sub frmProformaAdd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        PreiaNumereleTastate(Me)
         LoadData()
         SetZeroTime(DateTimePicker1)
         SetZeroTime(DateTimePicker4)

@@ -256,6 +256,7 @@ Public Class frmProformaAddProdus
     End Sub
 
     Private Sub frmProformaAddProdus_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        PreiaNumereleTastate(Me)
         ' set decimals
         SetNUDDecimalPlaces(NumericUpDown1)
         SetNUDDecimalPlaces(NumericUpDown2)

@@ -123,6 +123,34 @@ Public Class InvoiceTests
         End Try
     End Sub
 
+    'O cantitate si un pret tastate dintr-o singura tasta peste valoarea afisata in dialogul liniei ajung in linia facturii
+    <Fact>
+    Public Sub OneKeystrokeQuantityAndPriceAreKeptByTheLineDialog()
+        Ui.Reset()
+        Dim f = Autentificare("Tastator")
+        Try
+            Ui.WhenShown(Of frmFacturaAddPS)(Sub(p)
+                                                 p.ComboBox3.Text = "Hartie 9701" : p.ComboBox1.Text = "buc." : p.ComboBox2.SelectedIndex = 3
+                                                 p.NumericUpDown1.Focus() : p.NumericUpDown1.Text = "4"
+                                                 p.NumericUpDown2.Focus() : p.NumericUpDown2.Text = "7"
+                                                 p.Button2.Focus() : p.Button2.PerformClick()
+                                                 If p.Visible Then p.Button1.PerformClick()   'linia refuzata: fara ea
+                                             End Sub)
+            Ui.WhenShown(Of frmFacturaAdd)(Sub(d)
+                                               d.TextBox1.Text = "TI" : d.NumericUpDown1.Value = 9701
+                                               Cumparator(d, 9701)
+                                               d.Button1.PerformClick()
+                                               d.Button22.PerformClick()
+                                               If d.Visible Then d.Close()
+                                           End Sub)
+            f.ToolStripButton1.PerformClick()
+            Assert.Empty(Ui.Messages)
+            Assert.Equal({"4.000", "7.00", "28.00"}, Rand("SELECT Cantitate, PretUnitarFaraTVA, Valoare FROM ProduseServiciiFactura WHERE Denumire='Hartie 9701'"))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub InvoiceIsEditedItsLinesReplaced()
         Ui.Reset()

@@ -158,9 +158,9 @@ Public Class SituatiiTests
     <InlineData("GraficFacturiEmiseTrimestrialToolStripMenuItem", "frmGraficValoareFacturiEmiseTrimestrial", "", "1249,5;1190;559,3;0")>
     <InlineData("GraficFacturiEmiseBimestrialToolStripMenuItem", "frmGraficValoareFacturiEmiseBimestrial", "", "1249,5;1190;0;559,3;0;0")>
     <InlineData("GraficFaraTVAFacturiEmiseAnualToolStripMenuItem", "frmGraficValoareFaraTVAFacturiEmiseAnual", "", "100;950;0;1000;0;0;470;0;0;0;0;0")>
-    <InlineData("GraficTVAFacturiEmiseAnualToolStripMenuItem", "frmGraficValoareTVAFacturiEmiseAnual", "", "19;180,5;0;190;0;0;89,3;0;0;0;0;0;0")>
-    <InlineData("GraficChitanteEmiseAnualToolStripMenuItem", "frmGraficValoareChitanteEmiseAnual", "", "119;0;476;0;0;0;0;0;0;0;0;0;0")>
-    <InlineData("GraficChitanteEmiseAnualValutaToolStripMenuItem", "frmGraficValoareChitanteEmiseAnualValuta", "EUR", "0;0;100;0;0;0;0;0;0;0;0;0;0")>
+    <InlineData("GraficTVAFacturiEmiseAnualToolStripMenuItem", "frmGraficValoareTVAFacturiEmiseAnual", "", "19;180,5;0;190;0;0;89,3;0;0;0;0;0")>
+    <InlineData("GraficChitanteEmiseAnualToolStripMenuItem", "frmGraficValoareChitanteEmiseAnual", "", "119;0;476;0;0;0;0;0;0;0;0;0")>
+    <InlineData("GraficChitanteEmiseAnualValutaToolStripMenuItem", "frmGraficValoareChitanteEmiseAnualValuta", "EUR", "0;0;100;0;0;0;0;0;0;0;0;0")>
     Public Sub ChartDrawsTheYearsValuesWithoutTheCancelledDocuments(sMeniu As String, sForma As String, sValuta As String, sValori As String)
         Dim valori As String = Nothing, sTitlu As String = Nothing
         Deschide(sMeniu, sForma, Sub(f)
