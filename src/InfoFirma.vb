@@ -98,7 +98,8 @@ Module InfoFirma
             ' own connection and resets the cursor to the arrow.
             sqlcom.Parameters.AddWithValue("@Denumire", Get_InfoFirma("Denumire"))
 
-            Dim ImageData As Byte() = CType(sqlcom.ExecuteScalar(), Byte())
+            Dim oImageData As Object = sqlcom.ExecuteScalar()
+            Dim ImageData As Byte() = If(IsDBNull(oImageData), Nothing, CType(oImageData, Byte()))
             ' When no row matches, the query yields Nothing, so the caller gets Nothing.
             If Not ImageData Is Nothing Then
                 ' The stream stays open because an Image loaded with Image.FromStream needs its
