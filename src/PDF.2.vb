@@ -692,7 +692,7 @@ Partial Module PDF
                 myдокумент.DrawRectangle(PenSubtire, x, y + 260, 40, 16)
                 myдокумент.DrawString("0", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 260, 40, 16), PdfSharp.Drawing.XStringFormats.Center)
                 myдокумент.DrawRectangle(PenSubtire, x + 40, y + 260, 254, 16)
-                myдокумент.DrawString("1", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 40, y + 260, 142, 16), PdfSharp.Drawing.XStringFormats.Center)
+                myдокумент.DrawString("1", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 40, y + 260, 254, 16), PdfSharp.Drawing.XStringFormats.Center)
                 myдокумент.DrawRectangle(PenSubtire, x + 294, y + 260, 40, 16)
                 myдокумент.DrawString("2", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 294, y + 260, 40, 16), PdfSharp.Drawing.XStringFormats.Center)
                 myдокумент.DrawRectangle(PenSubtire, x + 334, y + 260, 80, 16)
@@ -1135,7 +1135,7 @@ Partial Module PDF
                 nIndexCol = nIndexCol + 2
 
                 nTotalCol5 = nTotalCol5 + 0
-                nIndexCol = nIndexCol + 2
+                nIndexCol = nIndexCol + 1
 
                 'tiparește linia de delimitare
                 If mySettingsXML.GetSetting("bLinieDespartitoare") <> "" Then
@@ -1146,6 +1146,7 @@ Partial Module PDF
             Next
             ' With nTotalCol5 at 0, this equals nTotalCol2.
             nTotalCol7 = nTotalCol2 + nTotalCol5
+            nTotalCol3 = nTotalCol4 + nTotalCol6
 
 
             '''''''''''
@@ -1233,12 +1234,12 @@ Partial Module PDF
             ' The receipt is the second page of the same document and is drawn with its own
             ' XGraphics and XTextFormatter.
             mypageChitanta = mydoc.AddPage
-            myдокументChitanta = PdfSharp.Drawing.XGraphics.FromPdfPage(mypageChitanta)
-            ' Create a string formatting object
-            rendererChitanta = New PdfSharp.Drawing.Layout.XTextFormatter(myдокументChitanta)
             ' Format
             mypageChitanta.Width = 820
             mypageChitanta.Height = 1070
+            myдокументChitanta = PdfSharp.Drawing.XGraphics.FromPdfPage(mypageChitanta)
+            ' Create a string formatting object
+            rendererChitanta = New PdfSharp.Drawing.Layout.XTextFormatter(myдокументChitanta)
 
             ' Every receipt element except the stamp image and the cancelled mark adds this
             ' offset, so changing it moves the form but not those two.
