@@ -616,7 +616,7 @@ Module SQL
             sqlINSERT.Parameters.Add("@Utilizator", SqlDbType.NVarChar, 150, "Utilizator")
             sqlINSERT.Parameters("@Utilizator").Value = General.sUtilizatorCurent
             sqlINSERT.Parameters.Add("@DataOraOperatiune", SqlDbType.SmallDateTime)
-            sqlINSERT.Parameters("@DataOraOperatiune").Value = CDate(Now.ToString("dd.MM.yyyy HH:mm:ss"))
+            sqlINSERT.Parameters("@DataOraOperatiune").Value = Now
 
             sqlINSERT.ExecuteNonQuery() : sqlConn.Close()
 
@@ -624,6 +624,8 @@ Module SQL
         Catch sqlException As Exception
             frmMain.Cursor = Cursors.Arrow
             MsgBox("Eroare (InsertOperatiune): " & vbCrLf & "Sursă: " & sqlException.Source & vbCrLf & "Mesaj: " & sqlException.Message, MsgBoxStyle.Exclamation, "Eroare SQL!")
+        Finally
+            sqlConn.Close() : sqlConn.Dispose() : sqlINSERT.Dispose()
         End Try
     End Sub
 
