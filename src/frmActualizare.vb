@@ -66,7 +66,7 @@ Public Class frmActualizare
                         Do
                             sLine = sr.ReadLine()
                             ' Write to file
-                            sw.WriteLine(sLine)
+                            If sLine IsNot Nothing Then sw.WriteLine(sLine)
                         Loop Until sLine Is Nothing
                         ' Cleanup
                         sr.Close()
@@ -75,6 +75,7 @@ Public Class frmActualizare
                 End Using
             Catch ex As Exception
                 MsgBox(ex.Message)
+                Continue For
             End Try
 
             ExecutaScriptUpdate(sDirectorDest.TrimEnd("\"c) & GetFileNameFromURL(sBaseURL))
@@ -140,11 +141,12 @@ Public Class frmActualizare
 #End Region
 
     Private Sub GetLastVersion()
+        Dim r As System.Net.HttpWebResponse = Nothing
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim req As System.Net.HttpWebRequest
             req = CType(System.Net.WebRequest.Create("http://www.updates.example/download/ixmeLia.txt"), Net.HttpWebRequest)
-            Dim r As System.Net.HttpWebResponse = CType(req.GetResponse, Net.HttpWebResponse)
+            r = CType(req.GetResponse, Net.HttpWebResponse)
             Dim reader As New System.IO.StreamReader(r.GetResponseStream())
             Dim line As String = reader.ReadLine
             Dim s As String = ""
@@ -161,6 +163,8 @@ Public Class frmActualizare
         Catch
             Me.Cursor = Cursors.Arrow
             MsgBox("A apărut o eroare în timpul conectării!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
+        Finally
+            If r IsNot Nothing Then r.Close()
         End Try
     End Sub
 
@@ -182,7 +186,7 @@ Public Class frmActualizare
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             Me.Cursor = Cursors.Arrow
-            If Mid(ex.Message, 1, 31) = "There is already an object named" Then
+            If Mid(ex.Message, 1, 32) <> "There is already an object named" Then
                 MsgBox("Eroare (ExecutaScriptUpdate): " & ex.Source & ": " & ex.Message, MsgBoxStyle.Exclamation, "Eroare SQL")
             End If
         Finally
