@@ -188,17 +188,17 @@ Public Class frmAddFirma
             'Logo
             Dim ms1 As New System.IO.MemoryStream
             Me.PictureBox1.Image.Save(ms1, System.Drawing.Imaging.ImageFormat.Bmp)
-            Dim bytImage() As Byte = ms1.GetBuffer
+            Dim bytImage() As Byte = ms1.ToArray
 
             'Background
             Dim ms2 As New System.IO.MemoryStream
             Me.PictureBox3.Image.Save(ms2, System.Drawing.Imaging.ImageFormat.Bmp)
-            Dim bytFundal() As Byte = ms2.GetBuffer
+            Dim bytFundal() As Byte = ms2.ToArray
 
             'Signature and stamp
             Dim ms3 As New System.IO.MemoryStream
             Me.PictureBox2.Image.Save(ms3, System.Drawing.Imaging.ImageFormat.Bmp)
-            Dim bytSemnaturaStampila() As Byte = ms3.GetBuffer
+            Dim bytSemnaturaStampila() As Byte = ms3.ToArray
 
 
             ' Starting numbers come from NumericUpDown controls limited to 1..2147483647.
@@ -660,8 +660,8 @@ Public Class frmAddFirma
             picBox.SizeMode = pSizeMode
             If System.IO.File.Exists(ImagePath) Then
                 'Create an image from the image path
-                Dim originalImage As System.Drawing.Bitmap = CType(System.Drawing.Bitmap.FromFile(ImagePath), System.Drawing.Bitmap)
-                ' Bitmap.FromFile keeps the file locked until the bitmap is disposed, which is why
+                Dim originalImage As System.Drawing.Image = System.Drawing.Image.FromFile(ImagePath)
+                ' Image.FromFile keeps the file locked until the image is disposed, which is why
                 ' the original is disposed once it has been drawn into the copy.
                 Dim resizedImage As System.Drawing.Bitmap
                 Dim drawing As System.Drawing.Graphics
