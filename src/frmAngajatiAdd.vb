@@ -177,19 +177,19 @@ Public Class frmAngajatiAdd
             Me.PictureBox1.Image.Save(MemStream, System.Drawing.Imaging.ImageFormat.Bmp)
             'get a byte array returned
             Dim ByteArray() As Byte
-            ByteArray = MemStream.GetBuffer
+            ByteArray = MemStream.ToArray
 
             'save the image to the stream
             Me.PictureBox2.Image.Save(MemStream2, System.Drawing.Imaging.ImageFormat.Bmp)
             'get a byte array returned
             Dim ByteArray2() As Byte
-            ByteArray2 = MemStream2.GetBuffer
+            ByteArray2 = MemStream2.ToArray
 
             'save the image to the stream
             Me.PictureBox3.Image.Save(MemStream3, System.Drawing.Imaging.ImageFormat.Bmp)
             'get a byte array returned
             Dim ByteArray3() As Byte
-            ByteArray3 = MemStream3.GetBuffer
+            ByteArray3 = MemStream3.ToArray
 
             ' The picture arguments are not in PictureBox order: the photo comes first, then the
             ' remarks, then the ID card scan (ByteArray3) before the licence scan (ByteArray2).
@@ -210,7 +210,7 @@ Public Class frmAngajatiAdd
             Me.PictureBox1.Image.Save(MemStream, System.Drawing.Imaging.ImageFormat.Bmp)
             'get a byte array returned
             Dim ByteArray() As Byte
-            ByteArray = MemStream.GetBuffer
+            ByteArray = MemStream.ToArray
 
             ' The record to update is taken from the first selected cell of frmAngajati's grid,
             ' not from DataID, so that cell must hold this employee's ID while the dialog is open.
@@ -228,7 +228,7 @@ Public Class frmAngajatiAdd
                 Me.PictureBox2.Image.Save(MemStream2, System.Drawing.Imaging.ImageFormat.Bmp)
                 'get a byte array returned
                 Dim ByteArray2() As Byte
-                ByteArray2 = MemStream2.GetBuffer
+                ByteArray2 = MemStream2.ToArray
 
                 Me.AngajatiTableAdapter.UpdatePC(ByteArray2, CInt(frmAngajati.DataGridView1.SelectedCells.Item(0).Value))
 
@@ -245,7 +245,7 @@ Public Class frmAngajatiAdd
                 Me.PictureBox3.Image.Save(MemStream3, System.Drawing.Imaging.ImageFormat.Bmp)
                 'get a byte array returned
                 Dim ByteArray3() As Byte
-                ByteArray3 = MemStream3.GetBuffer
+                ByteArray3 = MemStream3.ToArray
 
                 Me.AngajatiTableAdapter.UpdateCI(ByteArray3, CInt(frmAngajati.DataGridView1.SelectedCells.Item(0).Value))
 
