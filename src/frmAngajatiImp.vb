@@ -2,11 +2,14 @@ Imports System.Xml
 Imports System.Data.SqlTypes
 Imports System.Data.SqlClient
 Imports System.IO
+Imports System.Globalization
 
 ''' <summary>
 ''' Imports employees from an XML spreadsheet, one database insert per row of 15 cells.
 ''' </summary>
 Public Class frmAngajatiImp
+    Private bImportReusit As Boolean = False
+
     Private Sub frmAngajatiImp_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Me.Dispose()
     End Sub
@@ -64,13 +67,14 @@ Public Class frmAngajatiImp
             Else
                 bSkip1Row = False
             End If
+            Dim rReader As XmlTextReader = Nothing
             Try
                 Cursor = Cursors.WaitCursor
                 bRowOK = False
                 bValueOK = False
                 i = 0
 
-                Dim rReader As XmlTextReader = New XmlTextReader(TextBox1.Text)
+                rReader = New XmlTextReader(TextBox1.Text)
                 ' With no resolver, external DTDs and entities named in the file are not fetched.
                 rReader.XmlResolver = Nothing
                 Do While rReader.Read
@@ -82,17 +86,17 @@ Public Class frmAngajatiImp
                             ' ignored. bTable is never reset.
                             If rReader.Name = "Row" And bTable = False Then
                                 bTable = True
+                                If bSkip1Row = False Then bRowOK = True
                             End If
                         Case XmlNodeType.Text
                             ' The insert runs on the text node after a row's 15th value, before
                             ' that node is read. The same node then becomes value 1 of the next
-                            ' row. So the last row is saved only if some text follows it, such as
-                            ' inside WorksheetOptions.
+                            ' row. A last row that no text follows is saved after the loop.
                             If bValueOK = True Then
                                 ImportListaAngajati(sNumePrenume, sFunctia, sNrMarca, sCIBI_Seria, sCIBI_Numarul, sCNP, sAdresa, sTelefonFix, sTelefonMobil, sEmail, bPC_Check, sPC_Seria, sPC_Categoria, sPC_DataElib, sMentiuni)
-                                ' The count includes rows whose insert failed. ImportListaAngajati
-                                ' shows its own error and does not throw.
-                                iContorImp += 1
+                                ' ImportListaAngajati shows its own error and does not throw, so
+                                ' only the rows it reports as inserted are counted.
+                                If bImportReusit Then iContorImp += 1
                                 bValueOK = False
                                 ' WorksheetOptions follows the Table in an Excel XML spreadsheet.
                                 ' Once it is seen, the import stops after the pending row is
@@ -145,9 +149,9 @@ Public Class frmAngajatiImp
                                 End Select
                             End If
 
-                            ' This block runs after the field block on purpose: the node that sets
-                            ' bRowOK is not stored as a field. With the header skipped, 15 text
-                            ' nodes are counted off before fields are taken.
+                            ' This block runs after the field block on purpose: with the header
+                            ' skipped, 15 text nodes are counted off and the one that sets bRowOK
+                            ' is not stored as a field. Without it, bRowOK is set at the first Row.
                             If bTable = True Then
                                 If bSkip1Row = True Then
                                     i += 1
@@ -163,12 +167,18 @@ Public Class frmAngajatiImp
                     End Select
                 Loop
                 rReader.Close()
+                If bValueOK = True Then
+                    ImportListaAngajati(sNumePrenume, sFunctia, sNrMarca, sCIBI_Seria, sCIBI_Numarul, sCNP, sAdresa, sTelefonFix, sTelefonMobil, sEmail, bPC_Check, sPC_Seria, sPC_Categoria, sPC_DataElib, sMentiuni)
+                    If bImportReusit Then iContorImp += 1
+                    bValueOK = False
+                End If
 
                 Try
                     frmAngajati.AngajatiTableAdapter.Fill(frmAngajati.DsAngajati.Angajati)
                 Catch exc As Exception
                     MsgBox("Eroare: " & exc.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
                     Me.Close()
+                    Exit Sub
                 End Try
 
                 Application.DoEvents()
@@ -176,12 +186,13 @@ Public Class frmAngajatiImp
                 MsgBox("Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate " & CStr(iContorImp) & " înregistrări!", MsgBoxStyle.Information, "pelvoDor PRO")
                 Me.Close()
             Catch exc As Exception
+                If rReader IsNot Nothing Then rReader.Close()
                 ' The list is refreshed even on failure, because rows inserted before the error
                 ' are already saved.
                 Try
                     frmAngajati.AngajatiTableAdapter.Fill(frmAngajati.DsAngajati.Angajati)
                 Catch exc2 As Exception
-                    MsgBox("Eroare: " & exc.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
+                    MsgBox("Eroare: " & exc2.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
                     Me.Close()
                 End Try
 
@@ -203,6 +214,7 @@ Public Class frmAngajatiImp
         Dim dtNULL As SqlDateTime = SqlDateTime.Null
 
         Cursor = Cursors.WaitCursor
+        bImportReusit = False
 
         Dim m_sqlConn As New SqlConnection(m_sConnString)
 
@@ -268,12 +280,13 @@ Public Class frmAngajatiImp
             sqlCmd.Parameters.Add("@ModificatDe", SqlDbType.VarChar, 150, "ModificatDe")
             sqlCmd.Parameters("@ModificatDe").Value = sUtilizatorCurent
             sqlCmd.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            ' The time goes through text and back, so parsing depends on the current culture.
+            ' The time goes through text and back with the invariant culture, dropping fractions of a second.
             ' SmallDateTime keeps minutes only. For example, 14:30:29 becomes 14:30 and 14:30:30
             ' becomes 14:31.
-            sqlCmd.Parameters("@DataOraModificare").Value = CType(Now.ToString("dd.MM.yyyy HH:mm:ss"), Date)
+            sqlCmd.Parameters("@DataOraModificare").Value = Date.ParseExact(Now.ToString("dd.MM.yyyy HH:mm:ss", CultureInfo.InvariantCulture), "dd.MM.yyyy HH:mm:ss", CultureInfo.InvariantCulture)
 
             sqlCmd.ExecuteNonQuery()
+            bImportReusit = True
 
             Cursor = Cursors.Arrow
         Catch exc As Exception
