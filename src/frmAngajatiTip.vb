@@ -84,9 +84,11 @@ Public Class frmAngajatiTip
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         ' This uses the page total from the most recent render.
-        PrintPreviewControl1.StartPage = (nNrOfPages - 1)
-        DisplayPage = nNrOfPages - 1
-        ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1 'display page number in statusStrip
+        If nNrOfPages > 0 Then
+            PrintPreviewControl1.StartPage = (nNrOfPages - 1)
+            DisplayPage = nNrOfPages - 1
+            ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1 'display page number in statusStrip
+        End If
 
     End Sub
 
@@ -166,6 +168,7 @@ Public Class frmAngajatiTip
         Dim r1 As New RectangleF(xPos1, yPos1, 275, 40) 'define rectangle for company name field
 
         Dim strFormat As New StringFormat(StringFormatFlags.NoClip) 'define stringFormat to center data in rectangles
+        Try
         Dim CRegObj As New AppSettings(AppSettings.Config.PrivateFile)
         strFormat.Alignment = StringAlignment.Center 'align center
         strFormat.HotkeyPrefix = Drawing.Text.HotkeyPrefix.None
@@ -504,6 +507,13 @@ Public Class frmAngajatiTip
             cCount = 1
             e.HasMorePages = False
         End If
+        Finally
+            font1.Dispose()
+            font2.Dispose()
+            font3.Dispose()
+            font4.Dispose()
+            strFormat.Dispose()
+        End Try
 
     End Sub
 
