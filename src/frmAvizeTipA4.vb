@@ -209,6 +209,8 @@ Public Class frmAvizeTipA4
                 Dim fontAnulat As New Font("Arial", 72, FontStyle.Bold, GraphicsUnit.Point)
                 Dim brushcolor As New SolidBrush(Color.LightPink)
                 e.Graphics.DrawString("ANULAT", fontAnulat, brushcolor, rtAntet, stringFormat)
+                fontAnulat.Dispose()
+                brushcolor.Dispose()
                 '*** END ANULAT
             End If
 
@@ -328,21 +330,24 @@ Public Class frmAvizeTipA4
             Dim j As Integer = m.Length / 5
 
             nLinie = 1
-            ' The test is at the end of the loop, so the body runs once before j is checked.
-            Do
+            ' The test is at the start of the loop, so the body does not run when j is 0.
+            Do While nLinie <= j
 
                 'Nr. crt.
+                stringFormat.Dispose()
                 stringFormat = New StringFormat(StringFormatFlags.NoClip)
                 stringFormat.Alignment = StringAlignment.Center
                 rtAntet = New RectangleF(x, y + 276 + (nLinie - 1) * nInaltime, 40, nInaltime)
                 e.Graphics.DrawString(CStr(nLinie), fontNormal, brush, rtAntet, stringFormat)
                 'Denumire produs
+                stringFormat.Dispose()
                 stringFormat = New StringFormat(StringFormatFlags.NoClip)
                 stringFormat.Alignment = StringAlignment.Near
                 rtAntet = New RectangleF(x + 40, y + 276 + (nLinie - 1) * nInaltime, 362, nInaltime)
                 e.Graphics.DrawString(CStr(m(nLen)), fontNormal, brush, rtAntet, stringFormat)
                 nLen = nLen + 1
                 'U.M.
+                stringFormat.Dispose()
                 stringFormat = New StringFormat(StringFormatFlags.NoClip)
                 stringFormat.Alignment = StringAlignment.Center
                 rtAntet = New RectangleF(x + 402, y + 276 + (nLinie - 1) * nInaltime, 40, nInaltime)
@@ -373,7 +378,7 @@ Public Class frmAvizeTipA4
 
                 nLinie = nLinie + 1
 
-            Loop Until nLinie > j
+            Loop
 
             ' nTva is never changed from 0, so the total equals the sum of the line values.
             nTotal = nChibzuit + nTva
@@ -428,6 +433,11 @@ Public Class frmAvizeTipA4
 
             brush.Dispose()
             pen.Dispose()
+            stringFormat.Dispose()
+            fontTitlu.Dispose()
+            fontSubtitlu.Dispose()
+            fontNormal.Dispose()
+            fontMica.Dispose()
 
         End With
 
