@@ -227,6 +227,8 @@ Public Class frmAvizeTipA5
             Dim myFontAnulat As Font = New Font("Arial", 72, FontStyle.Bold, GraphicsUnit.Point)
             Dim culAnulat As SolidBrush = New SolidBrush(Color.LightPink)
             e.Graphics.DrawString("ANULAT", myFontAnulat, culAnulat, r, txtFormat)
+            myFontAnulat.Dispose()
+            culAnulat.Dispose()
         End If
 
         nTotalFaraTVA = 0
@@ -311,6 +313,7 @@ Public Class frmAvizeTipA5
         nNrPoz = arr.Length / 5
 
         For i = 1 To nNrPoz
+            txtFormat.Dispose()
             txtFormat = New StringFormat(StringFormatFlags.NoClip)
             txtFormat.Alignment = StringAlignment.Center
             ' Row i starts at 205 + (i - 1) * nNumarLinii. Nothing checks the row count against
@@ -319,12 +322,14 @@ Public Class frmAvizeTipA5
             r = New RectangleF(nLeft, nTop + 205 + (i - 1) * nNumarLinii, 40, nNumarLinii) 'rectangle
             e.Graphics.DrawString(i.ToString, myFontC, culTextFactura, r, txtFormat)
 
+            txtFormat.Dispose()
             txtFormat = New StringFormat(StringFormatFlags.NoClip)
             txtFormat.Alignment = StringAlignment.Near
             r = New RectangleF(nLeft + 40, nTop + 205 + (i - 1) * nNumarLinii, 362, nNumarLinii) 'rectangle
             ' y is never reset inside the loop and advances five times per item, keeping it
             ' aligned with the five-string groups in arr.
             e.Graphics.DrawString(arr(y), myFontC, culTextFactura, r, txtFormat) : y = y + 1
+            txtFormat.Dispose()
             txtFormat = New StringFormat(StringFormatFlags.NoClip)
             txtFormat.Alignment = StringAlignment.Center
             r = New RectangleF(nLeft + 402, nTop + 205 + (i - 1) * nNumarLinii, 40, nNumarLinii) 'rectangle
@@ -408,6 +413,11 @@ Public Class frmAvizeTipA5
 
         culTextFactura.Dispose()
         culLiniiFactura.Dispose()
+        myFontA.Dispose()
+        myFontB.Dispose()
+        myFontC.Dispose()
+        myFontD.Dispose()
+        txtFormat.Dispose()
         ' All items must fit on this page, because a second page is never requested.
         e.HasMorePages = False
 
