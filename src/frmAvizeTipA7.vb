@@ -247,6 +247,8 @@ Public Class frmAvizeTipA7
             Dim SmallW As New SolidBrush(Color.LightPink)
 
             e.Graphics.DrawString("ANULAT", SamllO, SmallW, rect, sf)
+            SamllO.Dispose()
+            SmallW.Dispose()
         End If
 
         ' nTotal_TVA_1 is never added to, so the total to pay equals the sum of the item values.
@@ -341,13 +343,13 @@ Public Class frmAvizeTipA7
         Get_PS_Aviz(DataGridView10.SelectedCells.Item(27).Value.ToString()) 'sIDAvizGenerat
         sGetDetailsAvize = General.arr.ToArray(GetType(String))
 
-        ' Do...Loop Until runs its body once before testing, so an empty item list still reads
-        ' entry 0 and throws. The count assumes five strings per item; a partial last group is not
-        ' checked.
+        ' Do Until tests before the body, so an empty item list draws no rows. The count assumes
+        ' five strings per item; a partial last group is not checked.
         NumarMaxinR = sGetDetailsAvize.Length / 5
 
-        Do
+        Do Until K > NumarMaxinR
             'Numar Crt
+            sf.Dispose()
             sf = New StringFormat(StringFormatFlags.NoClip)
             sf.Alignment = StringAlignment.Center
             ' Row K starts at iy + 125 + (K - 1) * nTextRand. With the default height of 24, row 3
@@ -356,12 +358,14 @@ Public Class frmAvizeTipA7
             rect = New RectangleF(ix, iy + 125 + (K - 1) * nTextRand, 40, nTextRand)
             e.Graphics.DrawString(K.ToString(), oFontN7, oTextBrush, rect, sf)
             'Denumire
+            sf.Dispose()
             sf = New StringFormat(StringFormatFlags.NoClip)
             sf.Alignment = StringAlignment.Near
             rect = New RectangleF(ix + 40, iy + 125 + (K - 1) * nTextRand, 362, nTextRand)
             e.Graphics.DrawString(sGetDetailsAvize(nIndex), oFontN7, oTextBrush, rect, sf)
             nIndex = nIndex + 1
             'U.M.
+            sf.Dispose()
             sf = New StringFormat(StringFormatFlags.NoClip)
             sf.Alignment = StringAlignment.Center
             rect = New RectangleF(ix + 402, iy + 125 + (K - 1) * nTextRand, 40, nTextRand)
@@ -394,7 +398,7 @@ Public Class frmAvizeTipA7
             End If
             K = K + 1
 
-        Loop Until K > NumarMaxinR
+        Loop
 
         'Total de plata
         nTotal_Valoare = nTotal_Net + nTotal_TVA_1
@@ -460,6 +464,11 @@ Public Class frmAvizeTipA7
 
         oTextBrush.Dispose()
         oLinePen.Dispose()
+        sf.Dispose()
+        oFontB10.Dispose()
+        oFontB8.Dispose()
+        oFontN7.Dispose()
+        oFontN6.Dispose()
 
         ' Only one page is ever produced, which matches the page count shown in the status bar.
         e.HasMorePages = False
