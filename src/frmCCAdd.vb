@@ -255,9 +255,9 @@ Public Class frmCCAdd
         End If
 
         Me.Cursor = Cursors.WaitCursor
-        ' CDate(Label55.Text) reads this back at save time, so the format must stay parseable
-        ' under the current culture.
-        Label55.Text = Now().ToString("dd.MM.yyyy HH:mm:ss")
+        ' Label55.Text is read back at save time with this exact format, so the format must stay
+        ' the same in both places.
+        Label55.Text = Now().ToString("dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
         Label51.Text = sUtilizatorCurent
 
         ' The grid is flattened row by row into arr. With 2 rows and 6 columns that gives 12
@@ -292,7 +292,7 @@ Public Class frmCCAdd
             ComenziClientTableAdapter.Insert(ComboBox1.Text, Convert.ToInt32(NumericUpDown1.Value), DateTimePicker1.Value, CheckBox2.Checked, _
                                               sDataComenziClientDeLivrare, ComboBox2.Text, TextBox6.Text, TextBox7.Text, TextBox8.Text, _
                                               ComboBox3.Text, TextBox10.Text, TextBox11.Text, _
-                                              CDbl(lblTotal.Text), TextBox1.Text, Label51.Text, CDate(Label55.Text))
+                                              CDbl(lblTotal.Text), TextBox1.Text, Label51.Text, DateTime.ParseExact(Label55.Text, "dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture))
             ' The log entry identifies the order as number/date, using the date text exactly as
             ' the picker shows it.
             SQL.InsertOperatiune("Adăugare comandă client", "comandă client", NumericUpDown1.Value.ToString & "/" & DateTimePicker1.Text)
@@ -300,7 +300,7 @@ Public Class frmCCAdd
             ComenziClientTableAdapter.UpdateComandaClient(ComboBox1.Text, Convert.ToInt32(NumericUpDown1.Value), DateTimePicker1.Value, CheckBox2.Checked, _
                                                           sDataComenziClientDeLivrare, ComboBox2.Text, TextBox6.Text, TextBox7.Text, TextBox8.Text, _
                                                           ComboBox3.Text, TextBox10.Text, TextBox11.Text, _
-                                                          CDbl(lblTotal.Text), TextBox1.Text, Label51.Text, CDate(Label55.Text), _
+                                                          CDbl(lblTotal.Text), TextBox1.Text, Label51.Text, DateTime.ParseExact(Label55.Text, "dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture), _
                                                           CInt(frmMain.DataGridView17.SelectedCells(16).Value))
             SQL.InsertOperatiune("Modificare comandă client", "comandă client", NumericUpDown1.Value.ToString & "/" & DateTimePicker1.Text)
         End If
@@ -347,7 +347,7 @@ Public Class frmCCAdd
             Exit Sub
         End If
         If MsgBox("Doriţi să ştergeţi produsul '" & _
-                Trim(DataGridView1.SelectedCells(1).Value.ToString) & "'?", _
+                Trim(DataGridView1.CurrentRow.Cells(1).Value.ToString) & "'?", _
                 vbQuestion + vbYesNo, "Şterge") = vbYes Then
             ' With full-row selection the current row is the one whose name was shown in the
             ' prompt.
