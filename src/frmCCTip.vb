@@ -276,6 +276,7 @@ Public Class frmCCTip
         ' 18 strings give 3 rows.
         i_b = nProdse.Length / i_a
         For i = 1 To i_b
+            oFormat.Dispose()
             oFormat = New StringFormat(StringFormatFlags.NoClip)
             oFormat.Alignment = StringAlignment.Center
             oString = i.ToString
@@ -292,6 +293,7 @@ Public Class frmCCTip
             e.Graphics.DrawString(oString, fx3, nCuloareText, oRectangle, oFormat)
             x = x + 1
             'oformat pt alinierea la stanga
+            oFormat.Dispose()
             oFormat = New StringFormat(StringFormatFlags.NoClip)
             oFormat.Alignment = StringAlignment.Near
             oString = nProdse(x)
@@ -299,6 +301,7 @@ Public Class frmCCTip
             e.Graphics.DrawString(oString, fx3, nCuloareText, oRectangle, oFormat)
             x = x + 1
             'oformat pt alinierea la centru
+            oFormat.Dispose()
             oFormat = New StringFormat(StringFormatFlags.NoClip)
             oFormat.Alignment = StringAlignment.Center
             oString = nProdse(x)
@@ -354,6 +357,11 @@ Public Class frmCCTip
         ' release objects 
         nCuloareText.Dispose()
         nCuloareLinie.Dispose()
+        oFormat.Dispose()
+        fx1.Dispose()
+        fx2.Dispose()
+        fx3.Dispose()
+        fx4.Dispose()
         ' The layout is always one page, which matches the fixed "Număr de pagini: 1" status text.
         e.HasMorePages = False
 
