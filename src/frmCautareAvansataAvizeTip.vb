@@ -94,9 +94,11 @@ Public Class frmCautareAvansataAvizeTip
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
-        ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
+        If nNrOfPages > 0 Then
+            PrintPreviewControl1.StartPage = nNrOfPages - 1
+            DisplayPage = nNrOfPages - 1
+            ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
+        End If
     End Sub
 
     Private Sub LătimeaPaginiiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LătimeaPaginiiToolStripMenuItem.Click
@@ -158,7 +160,7 @@ Public Class frmCautareAvansataAvizeTip
         ' current row count.
         If pageTotal = 0 Then
             linesPerPage = 10
-            pageTotal = CInt(Math.Ceiling(dbGridView.Rows.Count() / linesPerPage))
+            pageTotal = CInt(Math.Ceiling(dbGridView.Rows.Count() / (linesPerPage + 1)))
 
             'Se printeaza numarul de pagini
             nNrOfPages = pageTotal
@@ -417,6 +419,7 @@ Public Class frmCautareAvansataAvizeTip
                     pageTotal = 0
                     nCounter = 1
                     e.HasMorePages = False
+                    DisposeAll(fontHead1, fontHead2, fontTextNormal, fontTextNormal2, fontTextNormal3, fontTextBold, drawFormat)
                     Exit Sub
                 Else
                     YPos = CType(TopMargin + (nCounter * 60) + 105, Integer)
@@ -481,5 +484,6 @@ Public Class frmCautareAvansataAvizeTip
             End If
         End If
 
+        DisposeAll(fontHead1, fontHead2, fontTextNormal, fontTextNormal2, fontTextNormal3, fontTextBold, drawFormat)
     End Sub
 End Class
