@@ -97,8 +97,8 @@ Public Class frmCautareAvansataCCTip
 
     'last page
     Private Sub ToolStripButton5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        PrintPreviewControl1.StartPage = Math.Max(nNrOfPages - 1, 0)
+        DisplayPage = Math.Max(nNrOfPages - 1, 0)
         ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
     End Sub
 
@@ -175,7 +175,7 @@ Public Class frmCautareAvansataCCTip
         If pageTotal = 0 Then
             linesPerPage = 10
             ' Rounded up, so 25 rows give 3 pages.
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            pageTotal = Math.Ceiling(dbGridView.Rows.Count / (linesPerPage + 1))
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
         End If
@@ -336,6 +336,7 @@ Public Class frmCautareAvansataCCTip
             pageTotal = 0
             rowReprint = 1
             e.HasMorePages = False
+            DisposeAll(FontArial14B, FontArial11B, FontArial10, FontArial9, FontArial8, prArial8B, drawFormat)
             Exit Sub
         End If
 
@@ -400,6 +401,7 @@ Public Class frmCautareAvansataCCTip
                 pageTotal = 0
                 rowReprint = 1
                 e.HasMorePages = False
+                DisposeAll(FontArial14B, FontArial11B, FontArial10, FontArial9, FontArial8, prArial8B, drawFormat)
                 Exit Sub
             End If
 
@@ -455,7 +457,7 @@ Public Class frmCautareAvansataCCTip
         pageCount = pageCount + 1
 
         ' This is reached only when a page was filled completely. Whether another page follows
-        ' depends on pageTotal, which was computed with 10 rows per page.
+        ' depends on pageTotal, which was computed with linesPerPage + 1 rows per page.
         If pageCount < pageTotal Then
             e.HasMorePages = True
         Else
@@ -464,6 +466,7 @@ Public Class frmCautareAvansataCCTip
             rowReprint = 1
             e.HasMorePages = False
         End If
+        DisposeAll(FontArial14B, FontArial11B, FontArial10, FontArial9, FontArial8, prArial8B, drawFormat)
     End Sub
 
 End Class
