@@ -97,9 +97,11 @@ Public Class frmCautareAvansataFacturiTip
     End Sub
 
     Private Sub ToolStripButton5_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton5.Click
-        PrintPreviewControl1.StartPage = nNrOfPages - 1 'Display last page of document
-        DisplayPage = nNrOfPages - 1
-        ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
+        If nNrOfPages > 0 Then
+            PrintPreviewControl1.StartPage = nNrOfPages - 1 'Display last page of document
+            DisplayPage = nNrOfPages - 1
+            ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
+        End If
     End Sub
 
     Private Sub LătimeaPaginiiToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles LătimeaPaginiiToolStripMenuItem.Click
@@ -184,6 +186,7 @@ Public Class frmCautareAvansataFacturiTip
 
         'create string format for printing
         Dim sf As StringFormat = New StringFormat(StringFormatFlags.NoClip)
+        Try
         ' The top-left box shows the text of setting "Denumire" from the private settings file. It
         ' is read again for every page.
         Dim ap As AppSettings = New AppSettings(AppSettings.Config.PrivateFile)
@@ -491,5 +494,14 @@ Public Class frmCautareAvansataFacturiTip
                 e.HasMorePages = False
             End If
         End If
+        Finally
+            sf.Dispose()
+            fntTitlu.Dispose()
+            fntTitlu10.Dispose()
+            fntDate1.Dispose()
+            fntDate2.Dispose()
+            fntDate5.Dispose()
+            fntDate3.Dispose()
+        End Try
     End Sub
 End Class
