@@ -79,9 +79,11 @@ Public Class frmCautareAvansataInvoiceTip
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
-        ToolStripStatusLabel1.Text = "Pagina curentă: " & CStr(DisplayPage + 1)
+        If nNrOfPages > 0 Then
+            PrintPreviewControl1.StartPage = nNrOfPages - 1
+            DisplayPage = nNrOfPages - 1
+            ToolStripStatusLabel1.Text = "Pagina curentă: " & CStr(DisplayPage + 1)
+        End If
     End Sub
 
     Private Sub LătimeaPaginiiToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LătimeaPaginiiToolStripMenuItem.Click
@@ -154,6 +156,7 @@ Public Class frmCautareAvansataInvoiceTip
         ' The first header cell shows the "Denumire" setting, centered in a 275 by 40 box.
         Dim singleCellRectID As New RectangleF(leftMargin, topMargin, 275, 40)
         Dim format1 As New StringFormat(StringFormatFlags.NoClip)
+        Try
         Dim setting As AppSettings = New AppSettings(AppSettings.Config.PrivateFile)
 
         format1.Alignment = StringAlignment.Center
@@ -388,5 +391,14 @@ Public Class frmCautareAvansataInvoiceTip
                 e.HasMorePages = False '   printing complete 
             End If
         End If
+        Finally
+            format1.Dispose()
+            fntTitlu.Dispose()
+            fntFirmaExpert.Dispose()
+            fntTextAntet.Dispose()
+            fntTextLinie.Dispose()
+            fntText.Dispose()
+            fntTextAntetBold.Dispose()
+        End Try
     End Sub
 End Class
