@@ -84,6 +84,7 @@ Public Class frmCautareAvansataProformeTip
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
+        If nNrOfPages = 0 Then Exit Sub
         PrintPreviewControl1.StartPage = nNrOfPages - 1
         DisplayPage = nNrOfPages - 1
         ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
@@ -169,6 +170,7 @@ Public Class frmCautareAvansataProformeTip
         ' NoClip lets text that does not fit a cell run past its rectangle instead of being cut
         ' off. HotkeyPrefix.None prints an "&" in the data as a literal character.
         Dim strFormat As StringFormat = New StringFormat(StringFormatFlags.NoClip)
+        Try
         Dim ReadConfig As New AppSettings(AppSettings.Config.PrivateFile)
         strFormat.Alignment = StringAlignment.Center
         strFormat.HotkeyPrefix = System.Drawing.Text.HotkeyPrefix.None
@@ -439,5 +441,14 @@ Public Class frmCautareAvansataProformeTip
                 e.HasMorePages = False
             End If
         End If
+        Finally
+            contentFont.Dispose()
+            contentFont0.Dispose()
+            contentFont1.Dispose()
+            contentFont2.Dispose()
+            contentFont3.Dispose()
+            contentFont4.Dispose()
+            strFormat.Dispose()
+        End Try
     End Sub
 End Class
