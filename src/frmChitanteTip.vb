@@ -272,6 +272,8 @@ Public Class frmChitanteTip
             Dim SliganCifre As Font = New System.Drawing.Font("Arial", 48, FontStyle.Bold, GraphicsUnit.Point)
             Dim AlbPal As SolidBrush = New SolidBrush(Color.LightPink)
             e.Graphics.DrawString("ANULAT", SliganCifre, AlbPal, TextArea, sFormat)
+            SliganCifre.Dispose()
+            AlbPal.Dispose()
         End If
         TextArea = New RectangleF(iLeft, iTop + 170, 750, 60)
         If General.bDemoVersion = True Then
@@ -299,6 +301,11 @@ Public Class frmChitanteTip
 
         Pen.Dispose()
         line.Dispose()
+        SerieMedium.Dispose()
+        SerieBoldMedium.Dispose()
+        SerieSmall.Dispose()
+        SerieSmallMini.Dispose()
+        sFormat.Dispose()
 
         ' A receipt is always one page, matching the page count shown at the top of this handler.
         e.HasMorePages = False
