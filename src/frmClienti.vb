@@ -23,7 +23,7 @@ Public Class frmClienti
         ' KeyPreview is set on the form, so this runs before the grid sees the key.
         If Control.ModifierKeys And Keys.Control Then
 
-            If e.KeyCode = Keys.A Then
+            If e.KeyCode = Keys.A AndAlso ToolStripButton6.Enabled Then
 
                 ' Ctrl+A runs the same steps as the Add button.
                 ClientiBindingSource.AllowNew = True
@@ -83,7 +83,7 @@ Public Class frmClienti
         Catch ex As Exception
             ' If the first load fails, the form closes after the message.
             MsgBox("Eroare: " & ex.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
-            Me.Close()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
 
         End Try
 
@@ -310,6 +310,8 @@ Public Class frmClienti
 
         Else
 
+            If Not ToolStripButton7.Enabled Then Exit Sub
+
             Dim v As dsClienti.ClientiRow = CType(CType(ClientiBindingSource.Current, DataRowView).Row, dsClienti.ClientiRow)
 
             Dim NewForm As New frmClientiAdd
@@ -346,6 +348,8 @@ Public Class frmClienti
         Select Case e.KeyCode
 
             Case Keys.Delete
+
+                If Not ToolStripButton8.Enabled Then Exit Sub
 
                 If DataGridView1.Rows.Count = 0 Then
                     MsgBox("Lista este goală!", MsgBoxStyle.Exclamation, "Atenţie!") : Exit Sub
@@ -407,17 +411,17 @@ Public Class frmClienti
             Try
 
                 ' Only the last characters of the name choose the format. The comparison is
-                ' case-sensitive under the default Option Compare Binary, so a name ending in
-                ' ".HTML" matches no branch and nothing is written.
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5) = ".html" Then
+                ' made on the lower-cased name, so a name ending in ".HTML" is treated the
+                ' same as ".html".
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     ExportaHTML(SaveFileDialog1.FileName, DataGridView1, "Nomenclator clienţi")
                 End If
 
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".txt" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     ExportaTXT(SaveFileDialog1.FileName, DataGridView1, "Nomenclator clienţi")
                 End If
 
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".xml" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     ExportaClienti(SaveFileDialog1.FileName)
                 End If
 
@@ -450,7 +454,7 @@ Public Class frmClienti
         objWrit.Write(" <DocumentProperties xmlns=""urn:schemas-microsoft-com:office:office"">")
         objWrit.Write("  <Author>pelvoDor PRO</Author>")
         objWrit.Write("  <LastAuthor>pelvoDor PRO</LastAuthor>")
-        objWrit.Write("  <Created>" & Format(Now, "yyyy-MM-dd") & "T" & Format(Now, "HH:mm:ss") & "Z</Created>")
+        objWrit.Write("  <Created>" & Format(Now.ToUniversalTime(), "yyyy-MM-dd") & "T" & Format(Now.ToUniversalTime(), "HH:mm:ss") & "Z</Created>")
         objWrit.Write("  <Version>12.00</Version>")
         objWrit.Write(" </DocumentProperties>")
         objWrit.Write(" <ExcelWorkbook xmlns=""urn:schemas-microsoft-com:office:excel"">")
@@ -523,7 +527,7 @@ Public Class frmClienti
                     objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
 
                 Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(1).ToString & "</Data></Cell>")
+                    objWrit.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(sqlRD.Item(1).ToString) & "</Data></Cell>")
                 End If
 
                 If sqlRD.Item(2).ToString = "" Then
@@ -531,7 +535,7 @@ Public Class frmClienti
                     objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
 
                 Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(2).ToString & "</Data></Cell>")
+                    objWrit.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(sqlRD.Item(2).ToString) & "</Data></Cell>")
                 End If
 
                 If sqlRD.Item(3).ToString = "" Then
@@ -539,7 +543,7 @@ Public Class frmClienti
                     objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
 
                 Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(3).ToString & "</Data></Cell>")
+                    objWrit.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(sqlRD.Item(3).ToString) & "</Data></Cell>")
                 End If
 
                 If sqlRD.Item(4).ToString = "" Then
@@ -547,7 +551,7 @@ Public Class frmClienti
                     objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
 
                 Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(4).ToString & "</Data></Cell>")
+                    objWrit.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(sqlRD.Item(4).ToString) & "</Data></Cell>")
                 End If
 
                 If sqlRD.Item(5).ToString = "" Then
@@ -555,7 +559,7 @@ Public Class frmClienti
                     objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
 
                 Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(5).ToString & "</Data></Cell>")
+                    objWrit.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(sqlRD.Item(5).ToString) & "</Data></Cell>")
                 End If
 
                 If sqlRD.Item(6).ToString = "" Then
@@ -563,7 +567,7 @@ Public Class frmClienti
                     objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
 
                 Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(6).ToString & "</Data></Cell>")
+                    objWrit.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(sqlRD.Item(6).ToString) & "</Data></Cell>")
                 End If
 
                 If sqlRD.Item(7).ToString = "" Then
@@ -571,7 +575,7 @@ Public Class frmClienti
                     objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
 
                 Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(7).ToString & "</Data></Cell>")
+                    objWrit.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(sqlRD.Item(7).ToString) & "</Data></Cell>")
                 End If
 
                 If sqlRD.Item(8).ToString = "" Then
@@ -579,7 +583,7 @@ Public Class frmClienti
                     objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
 
                 Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(8).ToString & "</Data></Cell>")
+                    objWrit.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(sqlRD.Item(8).ToString) & "</Data></Cell>")
                 End If
 
                 If sqlRD.Item(9).ToString = "" Then
@@ -587,7 +591,7 @@ Public Class frmClienti
                     objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
 
                 Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(9).ToString & "</Data></Cell>")
+                    objWrit.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(sqlRD.Item(9).ToString) & "</Data></Cell>")
                 End If
 
                 If sqlRD.Item(10).ToString = "" Then
@@ -595,7 +599,7 @@ Public Class frmClienti
                     objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
 
                 Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(10).ToString & "</Data></Cell>")
+                    objWrit.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(sqlRD.Item(10).ToString) & "</Data></Cell>")
                 End If
 
                 If sqlRD.Item(11).ToString = "" Then
@@ -603,7 +607,7 @@ Public Class frmClienti
                     objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
 
                 Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(11).ToString & "</Data></Cell>")
+                    objWrit.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(sqlRD.Item(11).ToString) & "</Data></Cell>")
                 End If
 
                 If sqlRD.Item(12).ToString = "" Then
@@ -611,7 +615,7 @@ Public Class frmClienti
                     objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
 
                 Else
-                    objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(12).ToString & "</Data></Cell>")
+                    objWrit.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(sqlRD.Item(12).ToString) & "</Data></Cell>")
                 End If
 
                 objWrit.Write("</Row>")
