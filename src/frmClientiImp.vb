@@ -69,6 +69,7 @@ Public Class frmClientiImp
             reader.XmlResolver = Nothing
             ' Row elements are not used as record boundaries: every twelve text nodes make one
             ' record, so a cell with no text shifts the later fields left.
+            Try
             While reader.Read
                 Select Case reader.NodeType
                     Case Xml.XmlNodeType.Element
@@ -80,14 +81,14 @@ Public Class frmClientiImp
                         ' never collected.
                         If reader.Name = "Row" And Not fffRowStart Then
                             fffRowStart = True
+                            If Not fffIgnoreFirstRow Then fffStartRow = True
                         End If
 
                     Case Xml.XmlNodeType.Text
-                        ' A finished record is only sent when the next text node arrives. That
+                        ' A finished record is sent when the next text node arrives, or after the loop. That
                         ' node is then also stored as field 1 of the following record.
                         If fffStartCell Then
-                            Call Import.ImportaClienti(fff1, fff2, fff3, fff4, fff5, fff6, fff7, fff8, fff9, fff10, fff11, fff12)
-                            fffNr = fffNr + 1
+                            If Import.ImportaClienti(fff1, fff2, fff3, fff4, fff5, fff6, fff7, fff8, fff9, fff10, fff11, fff12) Then fffNr = fffNr + 1
                             fffStartCell = False
                             ' WorksheetOptions follows the table. Its first text node flushes the
                             ' last row, and the loop stops so option values are not read as data.
@@ -133,7 +134,14 @@ Public Class frmClientiImp
 
                 End Select
             End While
-            reader.Close()
+            Finally
+                reader.Close()
+            End Try
+
+            If fffStartCell Then
+                If Import.ImportaClienti(fff1, fff2, fff3, fff4, fff5, fff6, fff7, fff8, fff9, fff10, fff11, fff12) Then fffNr = fffNr + 1
+                fffStartCell = False
+            End If
 
             Try
                 ' The client list is refilled so the imported records appear there.
@@ -141,6 +149,7 @@ Public Class frmClientiImp
             Catch ex As Exception
                 MsgBox("Eroare: " & ex.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
                 Me.Close()
+                Exit Sub
             End Try
 
             Application.DoEvents()
@@ -153,7 +162,7 @@ Public Class frmClientiImp
                 ' Records sent before the error are already added, so the list is still refilled.
                 frmClienti.ClientiTableAdapter.Fill(frmClienti.DsClienti.Clienti)
             Catch ex2 As Exception
-                MsgBox("Eroare: " & ex.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
+                MsgBox("Eroare: " & ex2.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
                 Me.Close()
 
             End Try
