@@ -93,8 +93,8 @@ Public Class frmClientiTip
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         'implementare functie pentru ultima pagina
-        PrintPreviewControl1.StartPage = nNrOfPages - 1 'afisare pagina setata in printPreview
-        DisplayPage = nNrOfPages - 1 'stocare pagina curenta
+        PrintPreviewControl1.StartPage = Math.Max(nNrOfPages - 1, 0) 'afisare pagina setata in printPreview
+        DisplayPage = Math.Max(nNrOfPages - 1, 0) 'stocare pagina curenta
         ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
     End Sub
 
@@ -177,6 +177,7 @@ Public Class frmClientiTip
         ' NoClip lets long text spill past its cell instead of being cut off.
         Dim Format As New StringFormat(StringFormatFlags.NoClip)
         Dim REGISTRY_settings As New AppSettings(AppSettings.Config.PrivateFile)
+        Try
 
         ' Only horizontal centering is set. LineAlignment stays Near, so vertical placement comes
         ' from the +5, +10 and +45 offsets on the text rectangles.
@@ -509,6 +510,13 @@ Public Class frmClientiTip
             k = 1
             e.HasMorePages = False
         End If
+        Finally
+            f1.Dispose()
+            f2.Dispose()
+            f3.Dispose()
+            f4.Dispose()
+            Format.Dispose()
+        End Try
     End Sub
 
 End Class
