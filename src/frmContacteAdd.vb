@@ -100,7 +100,7 @@ Public Class frmContacteAdd
             TextBox1.Focus()
             FlashTextBox(TextBox1)
         Else
-            Label55.Text = Now.ToString("dd.MM.yyyy HH:mm:ss")
+            Label55.Text = Now.ToString("dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
             Label51.Text = sUtilizatorCurent
             Me.Validate()
             'ModificatDe si DataOraModificare sunt legate doar de etichete, pe care Mono nu le trece in rand la EndEdit (.NET da)
@@ -109,9 +109,9 @@ Public Class frmContacteAdd
             If FormType = 0 Then
                 Dim myStream As New IO.MemoryStream
                 PictureBox1.Image.Save(myStream, System.Drawing.Imaging.ImageFormat.Bmp)
-                Dim buffer() As Byte = myStream.GetBuffer
+                Dim buffer() As Byte = myStream.ToArray
                 ContacteTableAdapter.Insert(TextBox1.Text, TextBox2.Text, TextBox3.Text, TextBox10.Text, TextBox4.Text, TextBox5.Text, _
-                                            TextBox6.Text, TextBox8.Text, TextBox11.Text, buffer, TextBox7.Text, Label51.Text, CDate(Label55.Text))
+                                            TextBox6.Text, TextBox8.Text, TextBox11.Text, buffer, TextBox7.Text, Label51.Text, DateTime.ParseExact(Label55.Text, "dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture))
                 myStream.Close()
             ElseIf FormType = 1 Then
                 ContacteTableAdapter.Update(DsContacte.Contacte)
