@@ -4,6 +4,8 @@ Imports System.IO
 
 Public Class frmContacteImp
 
+    Private bImportReusit As Boolean = False
+
 
     Private Sub frmContacteImp_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Me.Dispose()
@@ -44,6 +46,7 @@ Public Class frmContacteImp
         Dim sEmail As String = ""
         Dim sAdresa As String = ""
         Dim sObservatii As String = ""
+        Dim RowXmlReader As XmlReader = Nothing
 
         If TextBox1.Text = "" Then
             MsgBox("Selectaţi fişierul de importat!", MsgBoxStyle.Exclamation, "Atenţie!")
@@ -65,7 +68,6 @@ Public Class frmContacteImp
             CurrColumn = 0
 
             'Open a textreader on the XML file
-            Dim RowXmlReader As XmlReader
             ' With no resolver, no external DTD or entity is fetched while reading the file.
             RowXmlReader = New XmlTextReader(TextBox1.Text) With {.XmlResolver = Nothing}
             ' Only Text nodes drive the parse; whitespace between tags comes back as Whitespace
@@ -84,14 +86,14 @@ Public Class frmContacteImp
                             HasRow = True
                         End If
                     Case XmlNodeType.Text
-                        ' A finished record is inserted only when another Text node follows its
-                        ' 10th cell. That check runs before the column read, so this same node
-                        ' then becomes column 1 of the next record.
+                        ' A finished record is inserted when another Text node follows its
+                        ' 10th cell, or after the loop. That check runs before the column read, so
+                        ' this same node then becomes column 1 of the next record.
                         If HasData = True Then
                             ImportContacte(sNumePrenume, sFunctia, sFirma, sTelefon_Firma, sTelefon_Acasa, sTelefon_Mobil, sFax, sEmail, sAdresa, sObservatii)
                             ' ImportContacte reports its own errors and does not rethrow, so this
-                            ' count also includes rows whose insert failed.
-                            iCount = iCount + 1
+                            ' count takes only the rows it reports as inserted.
+                            If bImportReusit Then iCount = iCount + 1
                             HasData = False
                             If HasCapTabel = True Then
                                 Exit Do
@@ -130,18 +132,28 @@ Public Class frmContacteImp
                                     LoadData = True
                                 End If
                             Else
-                                LoadData = True
+                                If LoadData = False Then
+                                    LoadData = True
+                                    CurrColumn = 1
+                                    sNumePrenume = RowXmlReader.Value.ToString
+                                End If
                             End If
                         End If
                 End Select
             Loop
             RowXmlReader.Close()
+            If HasData = True Then
+                ImportContacte(sNumePrenume, sFunctia, sFirma, sTelefon_Firma, sTelefon_Acasa, sTelefon_Mobil, sFax, sEmail, sAdresa, sObservatii)
+                If bImportReusit Then iCount = iCount + 1
+                HasData = False
+            End If
             Try
                 ' This reloads the contact list's dataset so the imported rows appear there.
                 frmContacte.ContacteTableAdapter.Fill(frmContacte.DsContacte.Contacte)
             Catch myerror As Exception
                 MsgBox("Eroare: " & myerror.Message & vbNewLine & "A apărut o eroare în timpul conectării la server!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
                 Me.Close()
+                Exit Sub
             End Try
 
             Application.DoEvents()
@@ -149,12 +161,15 @@ Public Class frmContacteImp
             MsgBox("Importul datelor a fost efectuat!" & vbNewLine & "Au fost adăugate " & CStr(iCount) & " înregistrări!", MsgBoxStyle.Information, "pelvoDor PRO")
             Me.Close()
         Catch myerror As Exception
+            If RowXmlReader IsNot Nothing Then
+                RowXmlReader.Close()
+            End If
             ' The list is reloaded even after a failure, so rows inserted before the error still
             ' show.
             Try
                 frmContacte.ContacteTableAdapter.Fill(frmContacte.DsContacte.Contacte)
             Catch myerror2 As Exception
-                MsgBox("Eroare: " & myerror.Message & vbNewLine & "A apărut o eroare în timpul conectării la server!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
+                MsgBox("Eroare: " & myerror2.Message & vbNewLine & "A apărut o eroare în timpul conectării la server!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
                 Me.Close()
             End Try
             Application.DoEvents()
@@ -175,6 +190,7 @@ Public Class frmContacteImp
         Dim MyCommand As New SqlCommand
 
         Me.Cursor = Cursors.WaitCursor
+        bImportReusit = False
         MySqlConnection = New SqlConnection(MyConnectionString)
 
         Try
@@ -220,16 +236,17 @@ Public Class frmContacteImp
             MyCommand.Parameters("@ModificatDe").Value = General.sUtilizatorCurent
 
             MyCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            ' Formatting then parsing drops fractions of a second; SmallDateTime also keeps only
-            ' whole minutes.
-            MyCommand.Parameters("@DataOraModificare").Value = CDate(Now.ToString("dd.MM.yyyy HH:mm:ss"))
+            ' SmallDateTime keeps only whole minutes.
+            MyCommand.Parameters("@DataOraModificare").Value = Now
 
             MyCommand.ExecuteNonQuery()
+            bImportReusit = True
             MySqlConnection.Close()
 
             Me.Cursor = Cursors.Arrow
 
         Catch myerror As Exception
+            MySqlConnection.Close()
             Me.Cursor = Cursors.Arrow
             MsgBox("Eroare (ImportContacte): " & vbNewLine & "Sursă: " & myerror.Source & vbNewLine & "Mesaj: " & myerror.Message, MsgBoxStyle.Exclamation, "Eroare la conexiune!")
             Exit Sub
