@@ -75,9 +75,11 @@ Public Class frmContacteTip
     End Sub
     
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
-        ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
+        If nNrOfPages > 0 Then
+            PrintPreviewControl1.StartPage = nNrOfPages - 1
+            DisplayPage = nNrOfPages - 1
+            ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
+        End If
     End Sub
 
     Private Sub LătimeaPaginiiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LătimeaPaginiiToolStripMenuItem.Click
@@ -280,6 +282,7 @@ Public Class frmContacteTip
             pageTotal = 0
             k = 1
             e.HasMorePages = False
+            DisposeAll(fntBigBold, fntTitleBold, fntTitle, fntText, sf)
             Exit Sub
         End If
 
@@ -352,6 +355,7 @@ Public Class frmContacteTip
                 pageTotal = 0
                 k = 1
                 e.HasMorePages = False
+                DisposeAll(fntBigBold, fntTitleBold, fntTitle, fntText, sf)
                 Exit Sub
             End If
             ' Table main dreptunghi
@@ -422,6 +426,7 @@ Public Class frmContacteTip
             k = 1
             e.HasMorePages = False
         End If
+        DisposeAll(fntBigBold, fntTitleBold, fntTitle, fntText, sf)
     End Sub
 
 End Class
