@@ -1,5 +1,6 @@
 Public Class frmContracteBeneficiariAdd
     Dim bAdaugaNewScan = False
+    Dim bNotOK As Boolean
     Public FormType As Integer
 
     '-------------------- Procedura: InitializareForma --------------------
@@ -140,9 +141,11 @@ Public Class frmContracteBeneficiariAdd
 
         ' In add mode, the file name and the full path both go to the insert. The edit branch
         ' leaves them to UpdateScan.
+        bNotOK = False
         If FormType = 0 Then
             'Adăugare contract beneficiar
             InsertContractBeneficiar(TextBox7.Text, DateTimePicker2.Value, ComboBox4.Text, NumericUpDown2.Value, TextBox4.Text, DateTimePicker1.Value, NumericUpDown3.Value, TextBox5.Text, TextBox6.Text, TextBox1.Text, RadioButton2.Checked, RadioButton1.Checked, TextBox3.Text)
+            If bNotOK = True Then Exit Sub
 
             'Inseram operatiunea in Jurnal
             InsertOperatiune("Adăugare contract beneficiar", "contract", TextBox7.Text & "/" & DateTimePicker2.Text)
@@ -150,6 +153,7 @@ Public Class frmContracteBeneficiariAdd
         ElseIf FormType = 1 Then
             'Update contract beneficiar
             UpdateContractBeneficiar(TextBox7.Text, DateTimePicker2.Value, ComboBox4.Text, NumericUpDown2.Value, TextBox4.Text, DateTimePicker1.Value, NumericUpDown3.Value, TextBox1.Text, RadioButton2.Checked, RadioButton1.Checked, TextBox3.Text)
+            If bNotOK = True Then Exit Sub
 
             'Update scan doar dacă s-a făcut schimbarea fișierul
             If bAdaugaNewScan = True Then
@@ -201,13 +205,13 @@ Public Class frmContracteBeneficiariAdd
             If TextBox6.Text <> "" Then
                 Process.Start(TextBox6.Text)
             Else
+                Dim mySqlConnection As SqlClient.SqlConnection = Nothing
                 Try
-                    ' ".PDF" is appended so the shell opens the copy with the PDF handler,
-                    ' whatever the attachment's own extension was. The result is a new path beside
+                    ' The stored file name's extension is appended so the shell opens the copy
+                    ' with the matching handler. The result is a new path beside
                     ' the empty file that GetTempFileName creates.
-                    Dim filePath As String = System.IO.Path.GetTempFileName() & ".PDF"
+                    Dim filePath As String = System.IO.Path.GetTempFileName() & System.IO.Path.GetExtension(TextBox5.Text)
                     Dim sConnection As String = My.Settings.pelvoDorConnectionString
-                    Dim mySqlConnection As SqlClient.SqlConnection
                     Dim mySqlCommand As New SqlClient.SqlCommand
                     mySqlConnection = New SqlClient.SqlConnection(sConnection)
                     mySqlConnection.Open()
@@ -227,13 +231,15 @@ Public Class frmContracteBeneficiariAdd
                             fs.Close()
                         End Using
 
-                        ' Deschide fișierul PDF
+                        ' Deschide fișierul
                         Process.Start(filePath)
                     End If
 
                     mySqlConnection.Close()
                 Catch ex As Exception
                     MsgBox(ex.Message)
+                Finally
+                    If mySqlConnection IsNot Nothing Then mySqlConnection.Dispose()
                 End Try
             End If
         End If
@@ -368,13 +374,14 @@ Public Class frmContracteBeneficiariAdd
             mySqlCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime) 'DataOraModificare
             ' The smalldatetime type keeps minutes only, so the server rounds away the seconds in
             ' this string.
-            mySqlCommand.Parameters("@DataOraModificare").Value = CDate(Now.ToString("dd.MM.yyyy HH:mm:ss"))
+            mySqlCommand.Parameters("@DataOraModificare").Value = Date.ParseExact(Now.ToString("dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture), "dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
 
             mySqlCommand.ExecuteNonQuery()
 
             Cursor = Cursors.Arrow
         Catch ex As System.Exception
             Cursor = Cursors.Arrow
+            bNotOK = True
             MsgBox("Eroare (ImportContractBeneficiar): " & vbCrLf & _
                     "Sursă: " & ex.Source & vbCrLf & _
                     "Mesaj: " & ex.Message, MsgBoxStyle.Exclamation, "Eroare la conexiune!")
@@ -437,13 +444,14 @@ Public Class frmContracteBeneficiariAdd
             mySqlCommand.Parameters("@ModificatDe").Value = sUtilizatorCurent
 
             mySqlCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime) 'DataOraModificare
-            mySqlCommand.Parameters("@DataOraModificare").Value = CDate(Now.ToString("dd.MM.yyyy HH:mm:ss"))
+            mySqlCommand.Parameters("@DataOraModificare").Value = Date.ParseExact(Now.ToString("dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture), "dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
 
             mySqlCommand.ExecuteNonQuery()
 
             Cursor = Cursors.Arrow
         Catch ex As System.Exception
             Cursor = Cursors.Arrow
+            bNotOK = True
             MsgBox("Eroare (ImportContractBeneficiar): " & vbCrLf & _
                     "Sursă: " & ex.Source & vbCrLf & _
                     "Mesaj: " & ex.Message, MsgBoxStyle.Exclamation, "Eroare la conexiune!")
