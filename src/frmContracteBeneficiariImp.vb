@@ -5,6 +5,8 @@ Imports Microsoft.Office.Interop
 ''' </summary>
 Public Class frmContracteBeneficiariImp
 
+    Private bImportReusit As Boolean = False
+
     ''' <summary>
     ''' The form is disposed on close, so each import needs a new instance.
     ''' </summary>
@@ -70,6 +72,7 @@ Public Class frmContracteBeneficiariImp
             IgnoraPrimulRand = False    'Primul rand va fi importat ca date
         End If
 
+        Dim reader As Xml.XmlReader = Nothing
         Try
             Me.Cursor = Cursors.WaitCursor
             InRow = False
@@ -80,7 +83,7 @@ Public Class frmContracteBeneficiariImp
             ' The reader neither processes a DTD nor resolves external resources.
             textReader.DtdProcessing = Xml.DtdProcessing.Ignore
             textReader.XmlResolver = Nothing
-            Dim reader As Xml.XmlReader = textReader
+            reader = textReader
 
             While reader.Read()
                 Select Case reader.NodeType
@@ -93,18 +96,19 @@ Public Class frmContracteBeneficiariImp
                         ' count.
                         If reader.Name = "Row" And Not RowStart Then
                             RowStart = True
+                            If Not IgnoraPrimulRand Then InRow = True
                         End If
                     Case Xml.XmlNodeType.Text
-                        ' A row is imported only when the next text node arrives, after its 11th
+                        ' A row is imported when the next text node arrives, after its 11th
                         ' cell has set InCell. That text node is then stored below as cell 1 of
                         ' the following row. With a header and 3 data rows, the inserts fire at
                         ' the first text of data rows 2 and 3, and at the first text after
-                        ' WorksheetOptions.
+                        ' WorksheetOptions, or after the loop when no text follows.
                         If InCell = True Then    'Daca se finalizeaza un rand, se face un import
                             ImportContractBeneficiar(sNumar, sData, sBeneficiar, nTermenDePlata, sDescriere, sDataExpirarii, nNotificareInAvans, sLocatie, bContractInDerulare, bContractDerulat, sObservatii)
                             ' ImportContractBeneficiar shows its own errors and does not rethrow,
-                            ' so this counter grows for every row passed to it.
-                            nContracteImportate += 1
+                            ' so this counter grows only for rows it reports as inserted.
+                            If bImportReusit Then nContracteImportate += 1
                             InCell = False                   'Resetez pentru a nu mai importa
                             ' Once WorksheetOptions has been seen, the pending row is the last
                             ' one, so reading stops. Only the first worksheet is imported.
@@ -170,6 +174,11 @@ Public Class frmContracteBeneficiariImp
                 End Select
             End While
             reader.Close()
+            If InCell = True Then
+                ImportContractBeneficiar(sNumar, sData, sBeneficiar, nTermenDePlata, sDescriere, sDataExpirarii, nNotificareInAvans, sLocatie, bContractInDerulare, bContractDerulat, sObservatii)
+                If bImportReusit Then nContracteImportate += 1
+                InCell = False
+            End If
             Application.DoEvents()
             Me.Cursor = Cursors.Arrow
             MsgBox("Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate " & nContracteImportate & " înregistrări!", MsgBoxStyle.Information, "pelvoDor PRO")
@@ -177,6 +186,7 @@ Public Class frmContracteBeneficiariImp
         Catch ex As Exception
             Application.DoEvents()
             Me.Cursor = Cursors.Arrow
+            If reader IsNot Nothing Then reader.Close()
             MsgBox("Error: " & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "pelvoDor PRO")
             Me.Close()
         End Try
@@ -195,6 +205,7 @@ Public Class frmContracteBeneficiariImp
 
         Me.Cursor = Cursors.WaitCursor
 
+        bImportReusit = False
         objCon = New SqlClient.SqlConnection(sCon)
         ' Each row opens its own connection and runs its own insert, with no shared transaction.
         Try
@@ -240,10 +251,10 @@ Public Class frmContracteBeneficiariImp
             objCmd.Parameters.Add("@ModificatDe", SqlDbType.NVarChar, 150, "ModificatDe")
             objCmd.Parameters("@ModificatDe").Value = sUtilizatorCurent
             objCmd.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            ' The time is formatted as dd.MM.yyyy and parsed back, so the current culture must
-            ' accept that order. SmallDateTime keeps only the minute.
-            objCmd.Parameters("@DataOraModificare").Value = CDate(Now.ToString("dd.MM.yyyy HH:mm:ss"))
+            ' SmallDateTime keeps only the minute.
+            objCmd.Parameters("@DataOraModificare").Value = Now
             objCmd.ExecuteNonQuery()
+            bImportReusit = True
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             Me.Cursor = Cursors.Arrow
