@@ -107,8 +107,8 @@ Public Class frmContracteBeneficiariTip
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
 
         ' Relies on nNrOfPages set by PrintPage.
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        PrintPreviewControl1.StartPage = Math.Max(0, nNrOfPages - 1)
+        DisplayPage = Math.Max(0, nNrOfPages - 1)
         ' Last page
 
         ToolStripStatusLabel1.Text = "Pagina curentă: " & CStr(DisplayPage + 1)
@@ -157,7 +157,7 @@ Public Class frmContracteBeneficiariTip
     End Sub
     '#################################################################
     Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
-        ' Closing raises FormClosing, which disposes the form.
+        ' Closing raises FormClosing, which schedules the disposal of the form.
         Me.Close()
 
     End Sub
@@ -184,13 +184,13 @@ Public Class frmContracteBeneficiariTip
         Dim fontFirma As New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point)
         Dim fontColoana As New Font("Arial", 9, FontStyle.Regular, GraphicsUnit.Point)
 
-        ' pageTotal = 0 marks the first page of a run. With 61 rows, Ceiling(61 / 30) = 3.
+        ' pageTotal = 0 marks the first page of a run. With 61 rows, Ceiling(61 / 31) = 2.
         If pageTotal = 0 Then
             ' total items/page to print
             linesPerPage = 30
 
             ' total pagini = NrIt/ItperPag
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            pageTotal = Math.Ceiling(dbGridView.Rows.Count / (linesPerPage + 1))
             ' Navigation reads this copy, which survives the reset at the end of the run. Until a
             ' page has been rendered it stays 0, so Next does nothing.
             nNrOfPages = pageTotal
@@ -201,6 +201,7 @@ Public Class frmContracteBeneficiariTip
         ' NoClip lets text run past its rectangle instead of being cut off. Text is centered
         ' horizontally and stays top-aligned vertically.
         Dim strFormat As StringFormat = New StringFormat(StringFormatFlags.NoClip)
+        Try
 
         Dim sett As AppSettings = New AppSettings(AppSettings.Config.PrivateFile)
 
@@ -442,6 +443,13 @@ Public Class frmContracteBeneficiariTip
                 e.HasMorePages = False
             End If
         End If
+        Finally
+            strFormat.Dispose()
+            fontHead.Dispose()
+            fontSec.Dispose()
+            fontFirma.Dispose()
+            fontColoana.Dispose()
+        End Try
     End Sub
     
 End Class
