@@ -11,6 +11,8 @@ Imports System.IO
 
 Public Class frmContracteFurnizoriImp
 
+    Private bImportReusit As Boolean = False
+
     Private Sub frmContracteFurnizoriImp_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         MyBase.Dispose()
     End Sub
@@ -68,6 +70,7 @@ Public Class frmContracteFurnizoriImp
             bIgnoreFirstRow = False
         End If
 
+        Dim xmlReader As XmlReader = Nothing
         Try
             Me.Cursor = Cursors.WaitCursor
             bRowData = False
@@ -75,7 +78,7 @@ Public Class frmContracteFurnizoriImp
             nCountColoane = 0
             ' A DTD in the file makes Read throw, and with no resolver no external resources are
             ' loaded.
-            Dim xmlReader As XmlReader = New XmlTextReader(TextBox1.Text) With {.DtdProcessing = DtdProcessing.Prohibit, .XmlResolver = Nothing}
+            xmlReader = New XmlTextReader(TextBox1.Text) With {.DtdProcessing = DtdProcessing.Prohibit, .XmlResolver = Nothing}
             While xmlReader.Read()
                 Select Case xmlReader.NodeType
                     Case XmlNodeType.Element
@@ -87,17 +90,19 @@ Public Class frmContracteFurnizoriImp
                         ' Row is ignored.
                         If xmlReader.Name = "Row" And bNextRow = False Then
                             bNextRow = True
+                            If Not bIgnoreFirstRow Then bRowData = True
                         End If
                     ' Columns are counted by text nodes, not by Cell elements. An empty cell
                     ' yields no text and shifts every later value one column to the left.
                     ' Whitespace between elements arrives as a different node type and is ignored.
                     Case XmlNodeType.Text
-                        ' The row finished by its 11th cell is saved only when the next text node
-                        ' arrives, not at the end of the row. Once WorksheetOptions has been seen,
-                        ' reading stops right after this save.
+                        ' The row finished by its 11th cell is saved when the next text node
+                        ' arrives, not at the end of the row, or after the loop when no text
+                        ' follows. Once WorksheetOptions has been seen, reading stops right after
+                        ' this save.
                         If bNextRecord Then
                             Call ImportContractFurnizor(sNumar, sData, sFurnizor, nTermenDePlata, sDescriere, sDataExpirarii, nNotificareInAvans, sLocatie, bContractInDerulare, bContractDerulat, sObservatii)
-                            nContor = nContor + 1
+                            If bImportReusit Then nContor = nContor + 1
                             bNextRecord = False
                             If bCheckWorkSheetOptions Then
                                 Exit While
@@ -106,7 +111,8 @@ Public Class frmContracteFurnizoriImp
 
                         ' These blocks must stay in this order. The header's last text sets
                         ' bRowData further down, after this check has already passed, so that
-                        ' header title is never stored as data.
+                        ' header title is never stored as data. Without a header, the first Row
+                        ' sets it.
                         If bRowData Then
                             nCountColoane = nCountColoane + 1
                             ' Column order is fixed: number, date, supplier, payment term,
@@ -151,12 +157,20 @@ Public Class frmContracteFurnizoriImp
             End While
 
             xmlReader.Close()
+            If bNextRecord Then
+                Call ImportContractFurnizor(sNumar, sData, sFurnizor, nTermenDePlata, sDescriere, sDataExpirarii, nNotificareInAvans, sLocatie, bContractInDerulare, bContractDerulat, sObservatii)
+                If bImportReusit Then nContor = nContor + 1
+                bNextRecord = False
+            End If
             System.Windows.Forms.Application.DoEvents()
             Me.Cursor = Cursors.Arrow
 
             MsgBox("Importul datelor a fost efectuat!" + vbCrLf + "Au fost adăugate " & CStr(nContor) & " înregistrări!", vbInformation, "pelvoDor PRO")
             Me.Close()
         Catch ex As Exception
+            If xmlReader IsNot Nothing Then
+                xmlReader.Close()
+            End If
             System.Windows.Forms.Application.DoEvents()
             Me.Cursor = Cursors.Arrow
 
@@ -179,6 +193,7 @@ Public Class frmContracteFurnizoriImp
 
 
         Me.Cursor = Cursors.WaitCursor
+        bImportReusit = False
         cnn = New SqlConnection(strConnectionString)
         Try
             Dim mySQLCmd As String
@@ -230,6 +245,7 @@ Public Class frmContracteFurnizoriImp
             ' SmallDateTime keeps the local time only to the minute.
             cmdInsertCmd.Parameters("@DataOraModificare").Value = Now
             cmdInsertCmd.ExecuteNonQuery()
+            bImportReusit = True
 
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
