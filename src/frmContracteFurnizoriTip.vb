@@ -86,9 +86,11 @@ Public Class frmContracteFurnizoriTip
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
-        ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
+        If nNrOfPages > 0 Then
+            PrintPreviewControl1.StartPage = nNrOfPages - 1
+            DisplayPage = nNrOfPages - 1
+            ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
+        End If
     End Sub
 
     Private Sub LătimeaPaginiiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LătimeaPaginiiToolStripMenuItem.Click
@@ -296,6 +298,11 @@ Public Class frmContracteFurnizoriTip
                     pageTotal = 0
                     iLine = 1
                     e.HasMorePages = False
+                    frTitlu.Dispose()
+                    frHead.Dispose()
+                    frSubtitlu.Dispose()
+                    frDetaliu.Dispose()
+                    sfCentru.Dispose()
                     Exit Sub
                 Else
                     yPos = topMargin + (iLine * 30) + 90
@@ -346,6 +353,11 @@ Public Class frmContracteFurnizoriTip
                 e.HasMorePages = False
             End If
         End If
+        frTitlu.Dispose()
+        frHead.Dispose()
+        frSubtitlu.Dispose()
+        frDetaliu.Dispose()
+        sfCentru.Dispose()
     End Sub
 
 End Class
