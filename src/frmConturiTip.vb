@@ -91,8 +91,8 @@ Public Class frmConturiTip
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        PrintPreviewControl1.StartPage = Math.Max(0, nNrOfPages - 1)
+        DisplayPage = Math.Max(0, nNrOfPages - 1)
         ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
     End Sub
 
@@ -152,13 +152,15 @@ Public Class frmConturiTip
         Dim font12bold As New Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point)
         Dim font12 As New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point)
         Dim font10 As New Font("Arial", 9, FontStyle.Regular, GraphicsUnit.Point)
+        Dim fmt As New StringFormat(StringFormatFlags.NoClip)
+        Try
 
 
         ' Runs only on the first page of a run, since the end of every run sets pageTotal back to
         ' 0.
         If pageTotal = 0 Then
             linesPerPage = 30
-            pageTotal = CInt(System.Math.Ceiling((dbGridView.Rows.Count) / linesPerPage))
+            pageTotal = CInt(System.Math.Ceiling((dbGridView.Rows.Count) / (linesPerPage + 1)))
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
         End If
@@ -166,7 +168,6 @@ Public Class frmConturiTip
         '-----------------------------------------------------------------------------------------
 
         Dim rectPrintingArea As New RectangleF(leftMargin, topMargin, 275, 60)
-        Dim fmt As New StringFormat(StringFormatFlags.NoClip)
         Dim set1 As New AppSettings(AppSettings.Config.PrivateFile)
 
         fmt.Alignment = StringAlignment.Center
@@ -318,6 +319,13 @@ Public Class frmConturiTip
             e.HasMorePages = False
             Exit Sub
         End If
+        Finally
+            font16bold.Dispose()
+            font12bold.Dispose()
+            font12.Dispose()
+            font10.Dispose()
+            fmt.Dispose()
+        End Try
     End Sub
 
 
