@@ -89,8 +89,8 @@ Public Class frmDelegatiAdd
             Exit Sub
         End If
 
-        ' The Insert call reads this label back through CDate, so the format must stay parseable.
-        Label55.Text = Now.ToString("dd.MM.yyyy HH:mm:ss")
+        ' The Insert call parses this label back with the same exact format, so the format must stay parseable.
+        Label55.Text = Now.ToString("dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
         Label51.Text = sUtilizatorCurent
 
         'se executa insert sau update in baza de date ptr a reflecta modificarile facute in formular
@@ -100,7 +100,7 @@ Public Class frmDelegatiAdd
         ' Pushes the bound text into the row before Update runs.
         Me.DelegatiBindingSource.EndEdit()
         If FormType = 0 Then
-            Me.DelegatiTableAdapter.Insert(TextBox1.Text, TextBox2.Text, TextBox3.Text, TextBox4.Text, TextBox5.Text, TextBox6.Text, Label51.Text, CDate(Label55.Text))
+            Me.DelegatiTableAdapter.Insert(TextBox1.Text, TextBox2.Text, TextBox3.Text, TextBox4.Text, TextBox5.Text, TextBox6.Text, Label51.Text, DateTime.ParseExact(Label55.Text, "dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture))
         ElseIf FormType = 1 Then
             Me.DelegatiTableAdapter.Update(Me.DsDelegati.Delegati)
         End If
