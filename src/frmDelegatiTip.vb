@@ -74,9 +74,11 @@ Public Class frmDelegatiTip
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
-        ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
+        If nNrOfPages > 0 Then
+            PrintPreviewControl1.StartPage = nNrOfPages - 1
+            DisplayPage = nNrOfPages - 1
+            ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
+        End If
     End Sub
 
     Private Sub LătimeaPaginiiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LătimeaPaginiiToolStripMenuItem.Click
@@ -134,10 +136,10 @@ Public Class frmDelegatiTip
 
         ' pageTotal = 0 marks the start of a run, because every ending path below resets it. The
         ' preview and the print dialog each render the document from page 0 again. Example: 65
-        ' rows / 30 gives 3 pages.
+        ' rows / 31 gives 3 pages.
         If pageTotal = 0 Then
             linesPerPage = 30
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            pageTotal = Math.Ceiling(dbGridView.Rows.Count / (linesPerPage + 1))
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
         End If
@@ -147,6 +149,7 @@ Public Class frmDelegatiTip
         Dim RectF As New RectangleF(MarginX, MarginY, 275, 60)
         Dim format1 As New StringFormat(StringFormatFlags.NoClip)
         Dim objAppConfig As New ixmeLia.AppSettings(AppSettings.Config.PrivateFile)
+        Try
 
         format1.Alignment = StringAlignment.Center
         format1.HotkeyPrefix = Drawing.Text.HotkeyPrefix.None
@@ -321,6 +324,14 @@ Public Class frmDelegatiTip
             Line = 1
             e.HasMorePages = False
         End If
+
+        Finally
+            format1.Dispose()
+            TitleFont.Dispose()
+            TextFont.Dispose()
+            TextCellFont.Dispose()
+            TextCellFont1.Dispose()
+        End Try
 
     End Sub
 
