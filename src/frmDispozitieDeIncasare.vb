@@ -174,9 +174,9 @@ Public Class frmDispozitieDeIncasare
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             Try
-                ' The comparison is case-sensitive, so a name ending in ".PDF" is neither written
-                ' nor opened.
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".pdf" Then
+                ' The comparison ignores case, so a name ending in ".PDF" is also written and
+                ' opened.
+                If String.Equals(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4), ".pdf", StringComparison.OrdinalIgnoreCase) Then
                     ExportaPDF_DI(SaveFileDialog1.FileName) 'PDF
                     ' This opens the file with its associated viewer. A failure here is reported
                     ' by the same handler as a failed export.
