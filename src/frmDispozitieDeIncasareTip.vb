@@ -236,6 +236,11 @@ Public Class frmDispozitieDeIncasareTip
 
         myBrush3.Dispose()
         myPen.Dispose()
+        newFont.Dispose()
+        newFont2.Dispose()
+        newFont3p5.Dispose()
+        newFont3Minus.Dispose()
+        sf.Dispose()
         ' The order always fits on one page, so printing stops after this call.
         e.HasMorePages = False
     End Sub
