@@ -261,6 +261,12 @@ Public Class frmDispozitieDePlataTip
         ' The brush and pen are created on every call, so they are released on every call.
         MyBrush.Dispose()
         MyPen.Dispose()
+        MyFont1.Dispose()
+        MyFont2.Dispose()
+        MyFont3.Dispose()
+        MyFont4.Dispose()
+        MyFont5.Dispose()
+        MyFormat.Dispose()
 
         e.HasMorePages = False
 
