@@ -203,9 +203,11 @@ Partial Public Class frmFacturaAdd
         If DataGridView3.Rows.Count = 0 Then
             ' 48 + 0 shows an exclamation icon with only an OK button.
             MsgBox("Lista cu produse/servicii este goală!", 48 + 0, "Atenţie!")
+        ElseIf DataGridView3.CurrentRow Is Nothing Then
+            ' do nothing
         Else
             ' 4 + 32 shows Yes/No buttons with a question icon; only Yes removes the row.
-            If MsgBox("Doriţi să ştergeţi produsul/serviciul '" & DataGridView3.SelectedCells.Item(0).Value.ToString & "'?", 4 + 32, "Şterge") = MsgBoxResult.Yes Then
+            If MsgBox("Doriţi să ştergeţi produsul/serviciul '" & Convert.ToString(DataGridView3.CurrentRow.Cells(0).Value) & "'?", 4 + 32, "Şterge") = MsgBoxResult.Yes Then
                 Me.DataGridView3.Rows.Remove(DataGridView3.CurrentRow)
                 ' Runs after the removal so the totals cover only the remaining rows.
                 CalculeazaTotaluri(ComboBox1, DataGridView3, Label24, Label21, Label26)
