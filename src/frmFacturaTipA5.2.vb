@@ -36,6 +36,9 @@ Partial Public Class frmFacturaTipA5
         Dim NormalFontBold As New Font("Arial", 8, FontStyle.Bold, GraphicsUnit.Point)
         Dim NormalFont As New Font("Arial", 7, FontStyle.Regular, GraphicsUnit.Point)
         Dim AnulatFont As New Font("Arial", 6, FontStyle.Regular, GraphicsUnit.Point)
+        Dim myBrush As SolidBrush = Nothing
+        Dim myPen As Pen = Nothing
+        Try
 
         ' nNumarLinii	
         If mySettings.GetSetting("nNumarLiniiText") = "" Then
@@ -53,7 +56,6 @@ Partial Public Class frmFacturaTipA5
         ' False.
         ToolStripStatusLabel2.Text = "Număr de pagini: 1"
 
-        Dim myBrush As SolidBrush
         If mySettings.GetSetting("nCuloareTextFactura") = "" Then
             myBrush = New SolidBrush(Color.Black)
         Else
@@ -63,7 +65,6 @@ Partial Public Class frmFacturaTipA5
         End If
 
         ' Culoare formulare
-        Dim myPen As Pen
         If mySettings.GetSetting("nCuloareLiniiFactura") = "" Then
             myPen = New Pen(Color.Black)
         Else
@@ -370,6 +371,8 @@ Partial Public Class frmFacturaTipA5
             Dim sfont As New Font("Arial", 72, FontStyle.Bold, GraphicsUnit.Point) ' Creiem un font nou
             Dim sBrush As New SolidBrush(Color.LightPink)
             e.Graphics.DrawString("ANULAT", sfont, sBrush, rectF1, format)
+            sfont.Dispose()
+            sBrush.Dispose()
         End If
 
 
@@ -513,6 +516,7 @@ Partial Public Class frmFacturaTipA5
                         ' Each cell gets a fresh StringFormat, which resets the alignment; it is
                         ' then set per column. NoClip lets a name that wraps to more lines than
                         ' the row allows print on into the next row's space.
+                        format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Center
                         ' Row i starts at 205 + (i - 1) × nLinieText. With the default of 24, row
@@ -521,6 +525,7 @@ Partial Public Class frmFacturaTipA5
                         rectF1 = New System.Drawing.RectangleF(PozitieX, PozitieY + 205 + (i - 1) * nLinieText, 30, nLinieText)
                         e.Graphics.DrawString(i.ToString, NormalFont, myBrush, rectF1, format)
 
+                        format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Near
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 30, PozitieY + 205 + (i - 1) * nLinieText, 140, nLinieText)
@@ -530,6 +535,7 @@ Partial Public Class frmFacturaTipA5
                         ' must land on the next line's name, a multiple of 7, at the end of each
                         ' pass.
                         nSetareTVA = nSetareTVA + 1
+                        format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Center
 
@@ -896,17 +902,20 @@ Partial Public Class frmFacturaTipA5
                     nTotalLinii = a.Length / 7
                     i = 1
                     Do
+                        format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Center
                         rectF1 = New System.Drawing.RectangleF(PozitieX, PozitieY + 205 + (i - 1) * nLinieText, 30, nLinieText)
                         e.Graphics.DrawString(i.ToString, NormalFont, myBrush, rectF1, format)
 
+                        format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Near
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 30, PozitieY + 205 + (i - 1) * nLinieText, 220, nLinieText)
                         e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
 
                         nSetareTVA = nSetareTVA + 1
+                        format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Center
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 250, PozitieY + 205 + (i - 1) * nLinieText, 40, nLinieText)
@@ -1218,17 +1227,20 @@ Partial Public Class frmFacturaTipA5
                     nTotalLinii = a.Length / 7
                     i = 1
                     Do
+                        format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Center
                         rectF1 = New System.Drawing.RectangleF(PozitieX, PozitieY + 205 + (i - 1) * nLinieText, 40, nLinieText)
                         e.Graphics.DrawString(i.ToString, NormalFont, myBrush, rectF1, format)
 
+                        format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Near
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 40, PozitieY + 205 + (i - 1) * nLinieText, 254, nLinieText)
                         e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
 
                         nSetareTVA = nSetareTVA + 1
+                        format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Center
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 294, PozitieY + 205 + (i - 1) * nLinieText, 40, nLinieText)
@@ -1531,17 +1543,20 @@ Partial Public Class frmFacturaTipA5
                     nTotalLinii = a.Length / 7
                     i = 1
                     Do
+                        format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Center
                         rectF1 = New System.Drawing.RectangleF(PozitieX, PozitieY + 205 + (i - 1) * nLinieText, 40, nLinieText)
                         e.Graphics.DrawString(i.ToString, NormalFont, myBrush, rectF1, format)
 
+                        format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Near
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 40, PozitieY + 205 + (i - 1) * nLinieText, 142, nLinieText)
                         e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
 
                         nSetareTVA = nSetareTVA + 1
+                        format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Center
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 182, PozitieY + 205 + (i - 1) * nLinieText, 40, nLinieText)
@@ -1841,17 +1856,20 @@ Partial Public Class frmFacturaTipA5
                 nTotalLinii = a.Length / 7
                 i = 1
                 Do
+                    format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Center
                     rectF1 = New System.Drawing.RectangleF(PozitieX, PozitieY + 205 + (i - 1) * nLinieText, 30, nLinieText)
                     e.Graphics.DrawString(i.ToString, NormalFont, myBrush, rectF1, format)
 
+                    format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Near
                     rectF1 = New System.Drawing.RectangleF(PozitieX + 30, PozitieY + 205 + (i - 1) * nLinieText, 300, nLinieText)
                     e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
 
                     nSetareTVA = nSetareTVA + 1
+                    format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Center
                     rectF1 = New System.Drawing.RectangleF(PozitieX + 330, PozitieY + 205 + (i - 1) * nLinieText, 40, nLinieText)
@@ -2053,17 +2071,20 @@ Partial Public Class frmFacturaTipA5
                 nTotalLinii = a.Length / 7
                 i = 1
                 Do
+                    format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Center
                     rectF1 = New System.Drawing.RectangleF(PozitieX, PozitieY + 205 + (i - 1) * nLinieText, 40, nLinieText)
                     e.Graphics.DrawString(i.ToString, NormalFont, myBrush, rectF1, format)
 
+                    format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Near
                     rectF1 = New System.Drawing.RectangleF(PozitieX + 40, PozitieY + 205 + (i - 1) * nLinieText, 362, nLinieText)
                     e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
 
                     nSetareTVA = nSetareTVA + 1
+                    format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Center
                     rectF1 = New System.Drawing.RectangleF(PozitieX + 402, PozitieY + 205 + (i - 1) * nLinieText, 40, nLinieText)
@@ -2223,9 +2244,13 @@ Partial Public Class frmFacturaTipA5
                 Dim sfont As New Font("Arial", 72, FontStyle.Bold, GraphicsUnit.Point) ' Creiem un font nou
                 Dim sBrush As New SolidBrush(Color.LightPink)
                 e.Graphics.DrawString("ANULAT", sfont, sBrush, PozitieX + 600, PozitieY, sNewStringFormat)
+                sfont.Dispose()
+                sBrush.Dispose()
+                sNewStringFormat.Dispose()
             End If
 
             ' Date furnizor
+            sFurnizor = ""
             If InfoFirma.Get_InfoFirma("Denumire") <> "" Then If bDemoVersion Then sFurnizor = "Furnizor: " & InfoFirma.Get_InfoFirma("Denumire") & " DEMO" Else sFurnizor = "Furnizor: " & sDenumireFirma
             If InfoFirma.Get_InfoFirma("NrRegCom") <> "" Then sFurnizor = sFurnizor & ControlChars.NewLine & "Nr. Reg. Com.: " & InfoFirma.Get_InfoFirma("NrRegCom")
             If InfoFirma.Get_InfoFirma("CIF_CNP") <> "" Then sFurnizor = sFurnizor & ControlChars.NewLine & "C.I.F. / C.N.P.: " & InfoFirma.Get_InfoFirma("CIF_CNP")
@@ -2345,9 +2370,16 @@ Partial Public Class frmFacturaTipA5
             e.Graphics.DrawString("Casier,", NormalFont, myBrush, rectF1, format)
         End If
 
-        ' Eliberare resurse
-        myBrush.Dispose()
-        myPen.Dispose()
+        format.Dispose()
+        Finally
+            ' Eliberare resurse
+            If myBrush IsNot Nothing Then myBrush.Dispose()
+            If myPen IsNot Nothing Then myPen.Dispose()
+            TitluFont.Dispose()
+            NormalFontBold.Dispose()
+            NormalFont.Dispose()
+            AnulatFont.Dispose()
+        End Try
 
         ' Only one page is printed per run: PrintPage is not raised again, and product lines that
         ' do not fit are not carried onto another page.
