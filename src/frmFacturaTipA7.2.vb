@@ -352,6 +352,8 @@ Partial Public Class frmFacturaTipA7
             Dim voidFont As New Font("Arial", 72, FontStyle.Bold, GraphicsUnit.Point)
             Dim voidBrush As New SolidBrush(Drawing.Color.LightPink)
             e.Graphics.DrawString("ANULAT", voidFont, voidBrush, rectF1, strFormat)
+            voidFont.Dispose()
+            voidBrush.Dispose()
         End If
         ' sVencimentoPlata collects the due date from cell 4 when cell 3 is true, then the
         ' free text of cell 22. Whether it ends up empty decides the height of the product box
@@ -527,6 +529,7 @@ Partial Public Class frmFacturaTipA7
                         ' A fresh StringFormat per row resets the alignment set by the
                         ' previous row. NoClip lets a long name wrap below its row height
                         ' instead of being cut.
+                        strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
                         strFormat.Alignment = StringAlignment.Center
                         ' Row n starts at nTop + 125 + (n − 1) × row height. At the default
@@ -537,6 +540,7 @@ Partial Public Class frmFacturaTipA7
                         rectF1 = New RectangleF(nLeft, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 30, nMarime_Nume_Buc)
                         e.Graphics.DrawString(nBuc.ToString, fontNormalNoBold, sbrush, rectF1, strFormat)
 
+                        strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
                         strFormat.Alignment = StringAlignment.Near
                         rectF1 = New RectangleF(nLeft + 30, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 140, nMarime_Nume_Buc)
@@ -546,6 +550,7 @@ Partial Public Class frmFacturaTipA7
                         nPs = nPs + 1
 
                         'UM
+                        strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
                         ' Center stays in effect for every remaining cell of the row: unit,
                         ' quantity, prices, rate and amounts.
@@ -931,11 +936,13 @@ Partial Public Class frmFacturaTipA7
                     nMax = sArr.Length / 7
                     nBuc = 1
                     Do
+                        strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
                         strFormat.Alignment = StringAlignment.Center
                         rectF1 = New RectangleF(nLeft, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 30, nMarime_Nume_Buc)
                         e.Graphics.DrawString(nBuc.ToString, fontNormalNoBold, sbrush, rectF1, strFormat)
 
+                        strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
                         strFormat.Alignment = StringAlignment.Near
                         ' The name column is 220 wide here, so long names wrap later than in
@@ -945,6 +952,7 @@ Partial Public Class frmFacturaTipA7
                         nPs = nPs + 1
 
                         'UM
+                        strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
                         strFormat.Alignment = StringAlignment.Center
                         rectF1 = New RectangleF(nLeft + 250, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 40, nMarime_Nume_Buc)
@@ -1286,6 +1294,7 @@ Partial Public Class frmFacturaTipA7
                     nMax = sArr.Length / 7
                     nBuc = 1
                     Do
+                        strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
                         strFormat.Alignment = StringAlignment.Center
                         ' Rows use the same vertical spacing; only the column offsets and
@@ -1293,6 +1302,7 @@ Partial Public Class frmFacturaTipA7
                         rectF1 = New RectangleF(nLeft, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 40, nMarime_Nume_Buc)
                         e.Graphics.DrawString(nBuc.ToString, fontNormalNoBold, sbrush, rectF1, strFormat)
 
+                        strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
                         strFormat.Alignment = StringAlignment.Near
                         rectF1 = New RectangleF(nLeft + 40, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 142, nMarime_Nume_Buc)
@@ -1300,6 +1310,7 @@ Partial Public Class frmFacturaTipA7
                         nPs = nPs + 1
 
                         'UM
+                        strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
                         strFormat.Alignment = StringAlignment.Center
                         rectF1 = New RectangleF(nLeft + 182, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 40, nMarime_Nume_Buc)
@@ -1632,11 +1643,13 @@ Partial Public Class frmFacturaTipA7
                     nMax = sArr.Length / 7
                     nBuc = 1
                     Do
+                        strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
                         strFormat.Alignment = StringAlignment.Center
                         rectF1 = New RectangleF(nLeft, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 40, nMarime_Nume_Buc)
                         e.Graphics.DrawString(nBuc.ToString, fontNormalNoBold, sbrush, rectF1, strFormat)
 
+                        strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
                         strFormat.Alignment = StringAlignment.Near
                         ' The name column is 254 wide here.
@@ -1645,6 +1658,7 @@ Partial Public Class frmFacturaTipA7
                         nPs = nPs + 1
 
                         'UM
+                        strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
                         strFormat.Alignment = StringAlignment.Center
                         rectF1 = New RectangleF(nLeft + 294, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 40, nMarime_Nume_Buc)
@@ -1963,11 +1977,13 @@ Partial Public Class frmFacturaTipA7
                 nBuc = 1
                 ' Rows use the same vertical spacing; the name column is 300 wide.
                 Do
+                    strFormat.Dispose()
                     strFormat = New StringFormat(StringFormatFlags.NoClip)
                     strFormat.Alignment = StringAlignment.Center
                     rectF1 = New RectangleF(nLeft, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 30, nMarime_Nume_Buc)
                     e.Graphics.DrawString(nBuc.ToString, fontNormalNoBold, sbrush, rectF1, strFormat)
 
+                    strFormat.Dispose()
                     strFormat = New StringFormat(StringFormatFlags.NoClip)
                     strFormat.Alignment = StringAlignment.Near
                     rectF1 = New RectangleF(nLeft + 30, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 300, nMarime_Nume_Buc)
@@ -1975,6 +1991,7 @@ Partial Public Class frmFacturaTipA7
                     nPs = nPs + 1
 
                     'UM
+                    strFormat.Dispose()
                     strFormat = New StringFormat(StringFormatFlags.NoClip)
                     strFormat.Alignment = StringAlignment.Center
                     rectF1 = New RectangleF(nLeft + 330, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 40, nMarime_Nume_Buc)
@@ -2201,11 +2218,13 @@ Partial Public Class frmFacturaTipA7
                 nBuc = 1
                 ' The name column is 362 wide; the vertical spacing is unchanged.
                 Do
+                    strFormat.Dispose()
                     strFormat = New StringFormat(StringFormatFlags.NoClip)
                     strFormat.Alignment = StringAlignment.Center
                     rectF1 = New RectangleF(nLeft, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 40, nMarime_Nume_Buc)
                     e.Graphics.DrawString(nBuc.ToString, fontNormalNoBold, sbrush, rectF1, strFormat)
 
+                    strFormat.Dispose()
                     strFormat = New StringFormat(StringFormatFlags.NoClip)
                     strFormat.Alignment = StringAlignment.Near
                     rectF1 = New RectangleF(nLeft + 40, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 362, nMarime_Nume_Buc)
@@ -2213,6 +2232,7 @@ Partial Public Class frmFacturaTipA7
                     nPs = nPs + 1
 
                     'UM
+                    strFormat.Dispose()
                     strFormat = New StringFormat(StringFormatFlags.NoClip)
                     strFormat.Alignment = StringAlignment.Center
                     rectF1 = New RectangleF(nLeft + 402, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 40, nMarime_Nume_Buc)
@@ -2367,10 +2387,14 @@ Partial Public Class frmFacturaTipA7
                 Dim voidFont As New Font("Arial", 48, FontStyle.Bold, GraphicsUnit.Point)
                 Dim voidBrush As New SolidBrush(Drawing.Color.LightPink)
                 e.Graphics.DrawString("ANULAT", voidFont, voidBrush, nLeft + 610, nTop, strFormatV)
+                voidFont.Dispose()
+                voidBrush.Dispose()
+                strFormatV.Dispose()
             End If
 
             ' Each supplier line below is added only when its field is filled; no bank
             ' accounts or work point are added here.
+            sInfoFirma = ""
             If InfoFirma.Get_InfoFirma("Denumire") <> "" Then
                 If General.bDemoVersion = True Then
                     sInfoFirma = "Furnizor: " & InfoFirma.Get_InfoFirma("Denumire") & " DEMO"
@@ -2512,6 +2536,11 @@ Partial Public Class frmFacturaTipA7
         ' end of each call.
         sbrush.Dispose()
         nPen.Dispose()
+        fontAntet.Dispose()
+        fontAntet1.Dispose()
+        fontNormalNoBold.Dispose()
+        fontNormalNoBold1.Dispose()
+        strFormat.Dispose()
 
         ' Single-page document: lines that do not fit in the product box are not carried over
         ' to a further page.
