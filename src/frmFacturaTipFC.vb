@@ -655,6 +655,7 @@ Public Class frmFacturaTipFC
 
                     For line = 1 To dim_fakt
                         'Nr. crt.
+                        strFormatPage1Mic.Dispose()
                         strFormatPage1Mic = New StringFormat(StringFormatFlags.NoClip)
                         ' The row top is 35 + 276 + (line - 1) × nNumarLiniiText; with the default
                         ' 30 the third line starts at 371. The StringFormat is recreated per cell
@@ -662,10 +663,12 @@ Public Class frmFacturaTipFC
                         strFormatPage1Mic.Alignment = StringAlignment.Center : rectPage1Mic = New RectangleF(nPozitieStartX, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 40, nNumarLiniiText)
                         e.Graphics.DrawString(line.ToString, font, myBrush, rectPage1Mic, strFormatPage1Mic)
                         'Denumire
+                        strFormatPage1Mic.Dispose()
                         strFormatPage1Mic = New StringFormat(StringFormatFlags.NoClip)
                         strFormatPage1Mic.Alignment = StringAlignment.Near : rectPage1Mic = New RectangleF(nPozitieStartX + 40, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 142, nNumarLiniiText)
                         e.Graphics.DrawString(strArr_buff1(z), font, myBrush, rectPage1Mic, strFormatPage1Mic) : z = z + 1
                         'UM
+                        strFormatPage1Mic.Dispose()
                         strFormatPage1Mic = New StringFormat(StringFormatFlags.NoClip)
                         strFormatPage1Mic.Alignment = StringAlignment.Center : rectPage1Mic = New RectangleF(nPozitieStartX + 182, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 40, nNumarLiniiText)
                         e.Graphics.DrawString(strArr_buff1(z), font, myBrush, rectPage1Mic, strFormatPage1Mic) : z = z + 1
@@ -1061,16 +1064,19 @@ Public Class frmFacturaTipFC
 
                     For line = 1 To dim_fakt
                         'Nr. crt.
+                        strFormatPage1Mic.Dispose()
                         strFormatPage1Mic = New StringFormat(StringFormatFlags.NoClip)
                         strFormatPage1Mic.Alignment = StringAlignment.Center
                         rectPage1Mic = New RectangleF(nPozitieStartX, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 40, nNumarLiniiText)
                         e.Graphics.DrawString(line.ToString, font, myBrush, rectPage1Mic, strFormatPage1Mic)
                         'Denumire
+                        strFormatPage1Mic.Dispose()
                         strFormatPage1Mic = New StringFormat(StringFormatFlags.NoClip)
                         strFormatPage1Mic.Alignment = StringAlignment.Near
                         rectPage1Mic = New RectangleF(nPozitieStartX + 40, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 254, nNumarLiniiText)
                         e.Graphics.DrawString(strArr_buff1(z), font, myBrush, rectPage1Mic, strFormatPage1Mic) : z = z + 1
                         'UM
+                        strFormatPage1Mic.Dispose()
                         strFormatPage1Mic = New StringFormat(StringFormatFlags.NoClip)
                         strFormatPage1Mic.Alignment = StringAlignment.Center
                         rectPage1Mic = New RectangleF(nPozitieStartX + 294, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 40, nNumarLiniiText)
@@ -1389,14 +1395,17 @@ Public Class frmFacturaTipFC
 
                 For line = 1 To dim_fakt
                     'Nr. crt.
+                    strFormatPage1Mic.Dispose()
                     strFormatPage1Mic = New StringFormat(StringFormatFlags.NoClip)
                     strFormatPage1Mic.Alignment = StringAlignment.Center : rectPage1Mic = New RectangleF(nPozitieStartX, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 40, nNumarLiniiText)
                     e.Graphics.DrawString(line.ToString, font, myBrush, rectPage1Mic, strFormatPage1Mic)
                     'Denumire
+                    strFormatPage1Mic.Dispose()
                     strFormatPage1Mic = New StringFormat(StringFormatFlags.NoClip)
                     strFormatPage1Mic.Alignment = StringAlignment.Near : rectPage1Mic = New RectangleF(nPozitieStartX + 40, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 362, nNumarLiniiText)
                     e.Graphics.DrawString(strArr_buff1(z), font, myBrush, rectPage1Mic, strFormatPage1Mic) : z = z + 1
                     'UM
+                    strFormatPage1Mic.Dispose()
                     strFormatPage1Mic = New StringFormat(StringFormatFlags.NoClip)
                     strFormatPage1Mic.Alignment = StringAlignment.Center : rectPage1Mic = New RectangleF(nPozitieStartX + 402, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 40, nNumarLiniiText)
                     e.Graphics.DrawString(strArr_buff1(z), font, myBrush, rectPage1Mic, strFormatPage1Mic) : z = z + 1
@@ -1731,12 +1740,20 @@ Public Class frmFacturaTipFC
             e.Graphics.DrawImage(GetImageFromDatabase("Sigla"), New RectangleF(nPozitieStartX + 530, nPozitieStartY + 10, 210, 80))
 
             'end logo invoice
+            strFormat.Dispose()
         End If
 
         ' The brush and pen are created from the settings on every page, so they are released on
         ' every page.
         myBrush.Dispose()
         myPen.Dispose()
+        fontTitluFactura.Dispose()
+        fontNumeFurnizor.Dispose()
+        font.Dispose()
+        fontSmall.Dispose()
+        If strFormatPage1Mic IsNot Nothing Then strFormatPage1Mic.Dispose()
+        If fontNotaAnulat IsNot Nothing Then fontNotaAnulat.Dispose()
+        If brushNotaAnulat IsNot Nothing Then brushNotaAnulat.Dispose()
 
         'increments the page number so the program will know
         'when to stop printing
