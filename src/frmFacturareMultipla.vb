@@ -276,6 +276,8 @@ Public Class frmFacturareMultipla
 
         'afişare progress bar
         Me.Cursor = Cursors.WaitCursor
+        Button2.Enabled = False
+        Button4.Enabled = False
         ProgressBar1.Visible = True
         ProgressBar1.Minimum = 0
         ' Maximum is the last buyer index because Value is set to the loop index. With one buyer
