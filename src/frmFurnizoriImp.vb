@@ -65,6 +65,7 @@ Public Class frmFurnizoriImp
                 IgnoreFirstRow = False
             End If
 
+            Dim reader As XmlTextReader = Nothing
             Try
                 Me.Cursor = Cursors.WaitCursor
 
@@ -73,7 +74,7 @@ Public Class frmFurnizoriImp
 
                 IndexCell = 0
 
-                Dim reader As New XmlTextReader(TextBox1.Text)
+                reader = New XmlTextReader(TextBox1.Text)
                 ' No external resources such as a DTD are fetched while reading.
                 reader.XmlResolver = Nothing
                 ' Citeste XML
@@ -85,15 +86,15 @@ Public Class frmFurnizoriImp
                             End If
                             If reader.Name = "Row" And RowTag = False Then
                                 RowTag = True
+                                If Not IgnoreFirstRow Then SecondFirstRow = True
                             End If
                         Case XmlNodeType.Text
                             ' A record is written only when the text node after its 11th cell
                             ' arrives, so each row is saved one text node late. The last row
-                            ' relies on text inside WorksheetOptions to be written.
+                            ' is written after the loop if no text node follows it.
                             If SecondRow Then
-                                Import.ImportFurnizori(Den, Adres, Oras, Codjud, Tara, Telef, Fax, Email, Cui, _
-                                                                      Reg, Banca)
-                                Contor += 1
+                                If Import.ImportFurnizori(Den, Adres, Oras, Codjud, Tara, Telef, Fax, Email, Cui, _
+                                                                      Reg, Banca) Then Contor += 1
                                 SecondRow = False
                                 ' WorksheetOptions comes after the table in the file. Once it has
                                 ' been seen, the record just written is treated as the last one
@@ -103,7 +104,8 @@ Public Class frmFurnizoriImp
                                 End If
                             End If
                             ' This block runs before the RowTag block so that the text ending the
-                            ' header skip is not also read as cell 1. After a record is written
+                            ' header skip is not also read as cell 1; without a header the first
+                            ' Row element starts the capture. After a record is written
                             ' above, the same text node falls through here as cell 1 of the next
                             ' row.
                             If SecondFirstRow Then
@@ -158,6 +160,11 @@ Public Class frmFurnizoriImp
                             End If
                     End Select
                 Loop
+                If SecondRow Then
+                    If Import.ImportFurnizori(Den, Adres, Oras, Codjud, Tara, Telef, Fax, Email, Cui, _
+                                                          Reg, Banca) Then Contor += 1
+                    SecondRow = False
+                End If
                 ' Ferim fisier
                 reader.Close()
                 Try
@@ -165,6 +172,7 @@ Public Class frmFurnizoriImp
                 Catch ex As Exception
                     MsgBox("Eroare: " & ex.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
                     Me.Close()
+                    Exit Sub
                 End Try
                 Application.DoEvents()
                 Me.Cursor = Cursors.Arrow
@@ -173,12 +181,13 @@ Public Class frmFurnizoriImp
                     MsgBoxStyle.OkOnly Or MsgBoxStyle.Information, "pelvoDor PRO")
                 Me.Close()
             Catch ex As Exception
+                If reader IsNot Nothing Then reader.Close()
                 ' Records written before the error stay written, so the supplier list is refreshed
                 ' on this path too.
                 Try
                     frmFurnizori.FurnizoriTableAdapter.Fill(frmFurnizori.DsFurnizori.Furnizori)
                 Catch ex2 As Exception
-                    MsgBox("Eroare: " & ex.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
+                    MsgBox("Eroare: " & ex2.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
                     Me.Close()
                 End Try
                 Application.DoEvents()
