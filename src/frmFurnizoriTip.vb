@@ -70,9 +70,11 @@ Public Class frmFurnizoriTip
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
-        ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
+        If nNrOfPages > 0 Then
+            PrintPreviewControl1.StartPage = nNrOfPages - 1
+            DisplayPage = nNrOfPages - 1
+            ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
+        End If
     End Sub
 
     Private Sub LătimeaPaginiiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LătimeaPaginiiToolStripMenuItem.Click
@@ -125,10 +127,11 @@ Public Class frmFurnizoriTip
         Dim lineCount As Integer = 1
 
         'Declaraţii pentru diferitele stiluri ale textului tipărit
-        Dim Font As New Font("Arial", 14, FontStyle.Bold, GraphicsUnit.Point)
-        Dim Font1 As New Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point)
-        Dim Font2 As New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point)
-        Dim Font3 As New Font("Arial", 9, FontStyle.Regular, GraphicsUnit.Point)
+        Using Font As New Font("Arial", 14, FontStyle.Bold, GraphicsUnit.Point), _
+              Font1 As New Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point), _
+              Font2 As New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point), _
+              Font3 As New Font("Arial", 9, FontStyle.Regular, GraphicsUnit.Point), _
+              drawFormat As New StringFormat(StringFormatFlags.NoClip)
 
         ' pageTotal is 0 only on the first page of a run, because every way out of the last page
         ' sets it back to 0.
@@ -155,7 +158,6 @@ Public Class frmFurnizoriTip
         ' The top band is three cells of 275, 525 and 200, also 1000 wide, holding the company
         ' name, the title and the page number.
         s = New RectangleF(xPos, yPos, 275, 40)
-        Dim drawFormat As New StringFormat(StringFormatFlags.NoClip)
         Dim lAppSettings As New AppSettings(AppSettings.Config.PrivateFile)
         drawFormat.Alignment = StringAlignment.Center
         drawFormat.HotkeyPrefix = Drawing.Text.HotkeyPrefix.None
@@ -382,6 +384,7 @@ Public Class frmFurnizoriTip
             lineCount = 1
             e.HasMorePages = False
         End If
+        End Using
     End Sub
 
     Private Sub frmFurnizoriTip_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
