@@ -36,7 +36,9 @@ Public Class frmGraficValoareFacturiEmiseBimestrial
             Try
                 ' The image format is taken from the chosen file name.
                 Dim ImgFmt As System.Drawing.Imaging.ImageFormat = General.GetImageFormat(SaveFileDialog1.FileName)
-                ZedGraphControl1.GetImage().Save(SaveFileDialog1.FileName, ImgFmt)
+                Using imgGrafic As Image = ZedGraphControl1.GetImage()
+                    imgGrafic.Save(SaveFileDialog1.FileName, ImgFmt)
+                End Using
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare în timp ce încercam să export graficul." & vbCrLf & ex.Message, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
@@ -134,7 +136,7 @@ Public Class frmGraficValoareFacturiEmiseBimestrial
         Dim MyReader As SqlDataReader
 
         'SELECT-ul pentru anii in care exista facturi
-        sSQL = "SELECT DISTINCT YEAR(Data) FROM Facturi WHERE Status<>1"
+        sSQL = "SELECT DISTINCT YEAR(Data) FROM Facturi WHERE Status<>1 ORDER BY YEAR(Data)"
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -150,8 +152,8 @@ Public Class frmGraficValoareFacturiEmiseBimestrial
             cbComboBox.Items.Clear()
 
             Do While MyReader.Read()
-                ' The years are stored as text. The query has no ORDER BY, so the first entry is
-                ' whatever year the server returns first.
+                ' The years are stored as text. The query orders them ascending, so the first entry is
+                ' the earliest year.
                 cbComboBox.Items.Add(MyReader.Item(0).ToString)
             Loop
 
