@@ -41,7 +41,9 @@ Public Class frmGraficValoareFacturiEmiseSemestrial
                 ' Only the file name is passed, so the dialog filter matters only through the
                 ' extension it adds.
                 [IF] = General.GetImageFormat(SaveFileDialog1.FileName)
-                ZedGraphControl1.GetImage.Save(SaveFileDialog1.FileName, [IF])
+                Using imgGrafic As Image = ZedGraphControl1.GetImage()
+                    imgGrafic.Save(SaveFileDialog1.FileName, [IF])
+                End Using
 
             Catch SavePictureException As Exception
                 MessageBox.Show("A apărut o eroare în timp ce încercam să export graficul." & vbNewLine & SavePictureException.Message, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, _
@@ -80,7 +82,7 @@ Public Class frmGraficValoareFacturiEmiseSemestrial
         x(0) = "Semestrul I"
         x(1) = "Semestrul II"
 
-        Dim y(2) As Double
+        Dim y(1) As Double
         ' Each month is a separate query on its own connection, so one year costs twelve round
         ' trips. A failing month counts as 0 and shows its own message box.
         y(0) = ( _
@@ -153,9 +155,8 @@ Public Class frmGraficValoareFacturiEmiseSemestrial
         Try
             scn.Open()
             scm = scn.CreateCommand
-            ' Without ORDER BY the year order is whatever the server returns, so index 0 is not
-            ' guaranteed to be the earliest or latest year.
-            scm.CommandText = "SELECT DISTINCT YEAR(Data) FROM Facturi WHERE Status<>1"
+            ' ORDER BY lists the years ascending, so index 0 is the earliest year.
+            scm.CommandText = "SELECT DISTINCT YEAR(Data) FROM Facturi WHERE Status<>1 ORDER BY YEAR(Data)"
             sdr = scm.ExecuteReader
 
             ' The list is cleared only after the query succeeds, so on failure the previous years

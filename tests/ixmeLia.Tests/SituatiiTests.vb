@@ -153,7 +153,7 @@ Public Class SituatiiTests
     <Theory>
     <InlineData("GraficFacturiEmiseAnualToolStripMenuItem", "frmGraficValoareFacturiEmiseAnual", "", "119;1130,5;0;1190;0;0;559,3;0;0;0;0;0")>
     <InlineData("GraficFacturiEmiseAnualValutaToolStripMenuItem", "frmGraficValoareFacturiEmiseAnualValuta", "EUR", "0;238;0;0;0;0;119;0;0;0;0;0")>
-    <InlineData("GraficFacturiEmiseSemestrialToolStripMenuItem", "frmGraficValoareFacturiEmiseSemestrial", "", "2439,5;559,3;0")>
+    <InlineData("GraficFacturiEmiseSemestrialToolStripMenuItem", "frmGraficValoareFacturiEmiseSemestrial", "", "2439,5;559,3")>
     <InlineData("GraficFacturiEmiseCuaternarToolStripMenuItem", "frmGraficValoareFacturiEmiseCuaternar", "", "2439,5;559,3;0")>
     <InlineData("GraficFacturiEmiseTrimestrialToolStripMenuItem", "frmGraficValoareFacturiEmiseTrimestrial", "", "1249,5;1190;559,3;0")>
     <InlineData("GraficFacturiEmiseBimestrialToolStripMenuItem", "frmGraficValoareFacturiEmiseBimestrial", "", "1249,5;1190;0;559,3;0;0")>
