@@ -31,7 +31,9 @@ Public Class frmGraficValoareFaraTVAFacturiEmiseAnual
                 ' The image format comes from the chosen file name. Any failure, here or in Save,
                 ' is reported and the chart is left as it is.
                 Dim theFormat As System.Drawing.Imaging.ImageFormat = General.GetImageFormat(SaveFileDialog1.FileName)
-                Me.ZedGraphControl1.GetImage.Save(SaveFileDialog1.FileName, theFormat)
+                Using theImage As Image = Me.ZedGraphControl1.GetImage
+                    theImage.Save(SaveFileDialog1.FileName, theFormat)
+                End Using
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare în timp ce încercam să export graficul." + vbNewLine + ex.Message, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
@@ -132,9 +134,8 @@ Public Class frmGraficValoareFaraTVAFacturiEmiseAnual
             sqlConn.Open()
             sqlQuery = sqlConn.CreateCommand
             ' The Status<>1 filter must stay the same as in GetTotalLunar, so every listed year
-            ' matches the bars drawn for it. DISTINCT has no ORDER BY, so row order is not
-            ' guaranteed.
-            sqlQuery.CommandText = "SELECT DISTINCT YEAR(Data) FROM Facturi WHERE Status<>1"
+            ' matches the bars drawn for it. ORDER BY lists the years ascending.
+            sqlQuery.CommandText = "SELECT DISTINCT YEAR(Data) FROM Facturi WHERE Status<>1 ORDER BY YEAR(Data)"
             Dim theDataReader As SqlDataReader = sqlQuery.ExecuteReader
             cbComboBox.Items.Clear()
             While theDataReader.Read
