@@ -81,9 +81,11 @@ Public Class frmIncasariTip
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
-        ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
+        If nNrOfPages > 0 Then
+            PrintPreviewControl1.StartPage = nNrOfPages - 1
+            DisplayPage = nNrOfPages - 1
+            ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
+        End If
     End Sub
 
     Private Sub LătimeaPaginiiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LătimeaPaginiiToolStripMenuItem.Click
@@ -150,11 +152,11 @@ Public Class frmIncasariTip
         ' Calculate the number of pages.  
         If pageTotal = 0 Then
             ' Each page holds linesPerPage + 1 = 15 data rows: one drawn before the While loop and
-            ' iX = 1 to 14 inside it. The page count, however, divides by 14.
+            ' iX = 1 to 14 inside it. The page count divides by the same 15.
             linesPerPage = 14
             ' This is computed only once per pass, when pageTotal is 0. For example, 30 rows give
-            ' Ceiling(30 / 14) = 3. With no rows it gives 0.
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            ' Ceiling(30 / 15) = 2. With no rows it gives 0.
+            pageTotal = Math.Ceiling(dbGridView.Rows.Count / (linesPerPage + 1))
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
         End If
@@ -350,6 +352,11 @@ Public Class frmIncasariTip
                     pageTotal = 0
                     iX = 1
                     e.HasMorePages = False
+                    baseFont0.Dispose()
+                    baseFont1.Dispose()
+                    baseFont2.Dispose()
+                    baseFont3.Dispose()
+                    textFormat.Dispose()
                     Exit Sub
                 End If
 
@@ -420,5 +427,10 @@ Public Class frmIncasariTip
                 e.HasMorePages = False
             End If
         End If
+        baseFont0.Dispose()
+        baseFont1.Dispose()
+        baseFont2.Dispose()
+        baseFont3.Dispose()
+        textFormat.Dispose()
     End Sub
 End Class
