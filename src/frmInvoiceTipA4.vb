@@ -333,6 +333,7 @@ Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As S
     For p = 1 To NrLinieXml
         ' Each cell gets a fresh format, so alignment set here does not carry over from the totals
         ' code.
+        dStringFormat.Dispose()
         dStringFormat = New StringFormat(StringFormatFlags.NoClip)
         dStringFormat.Alignment = StringAlignment.Center
         ' Rows stack down from the top of the body box. With the default height of 30, row 3
@@ -341,12 +342,14 @@ Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As S
         e.Graphics.DrawString(stringArray_Denumire_Cant_P_UM_P_To(Index), FontText, CuloareText, rectBox, dStringFormat)
         Index += 1
 
+        dStringFormat.Dispose()
         dStringFormat = New StringFormat(StringFormatFlags.NoClip)
         dStringFormat.Alignment = StringAlignment.Near
         rectBox = New RectangleF(nHM + 125, nVM + 365 + (p - 1) * nNumarLiniiText, 375, nNumarLiniiText)
         e.Graphics.DrawString(stringArray_Denumire_Cant_P_UM_P_To(Index), FontText, CuloareText, rectBox, dStringFormat)
         Index += 1
 
+        dStringFormat.Dispose()
         dStringFormat = New StringFormat(StringFormatFlags.NoClip)
         dStringFormat.Alignment = StringAlignment.Center
         rectBox = New RectangleF(nHM + 500, nVM + 365 + (p - 1) * nNumarLiniiText, 125, nNumarLiniiText)
@@ -427,6 +430,11 @@ Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As S
     ' The brush and pen are created for each page event and released here.
     CuloareText.Dispose()
     CuloareLinie.Dispose()
+    dStringFormat.Dispose()
+    FontAntet.Dispose()
+    FontAntet1.Dispose()
+    FontText.Dispose()
+    FontDesigned.Dispose()
 
     ' Only one page is ever produced. This is why the status bar always reports one page and
     ' copies are never split across pages.
