@@ -23,8 +23,7 @@ Public Class frmInvoicesReportBillingNameCurrencyTip
         ' The table spans x 35..1035, so it is laid out for landscape. This must be set before the
         ' preview renders its pages.
         PrintDocument1.DefaultPageSettings.Landscape = True
-        ' The document name is set to the page count as text, computed with the same 21-row
-        ' divisor as PrintPage.
+        ' The document name is set to a page count as text, computed with a 21-row divisor.
         PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 21))
     End Sub
 
@@ -81,8 +80,8 @@ Public Class frmInvoicesReportBillingNameCurrencyTip
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         ' This relies on nNrOfPages having been set by a rendered preview.
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        PrintPreviewControl1.StartPage = Math.Max(nNrOfPages - 1, 0)
+        DisplayPage = Math.Max(nNrOfPages - 1, 0)
         ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
     End Sub
 
@@ -145,7 +144,7 @@ Public Class frmInvoicesReportBillingNameCurrencyTip
         ' preview has rendered.
         If pageTotal = 0 Then
             linesPerPage = 21
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            pageTotal = Math.Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1))
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
         End If
@@ -154,6 +153,7 @@ Public Class frmInvoicesReportBillingNameCurrencyTip
         Dim Rect1 As New RectangleF(leftMargin, topMargin, 275, 40)
         Dim format1 As New StringFormat(StringFormatFlags.NoClip)
         Dim HelpFile = New AppSettings(AppSettings.Config.PrivateFile)
+        Try
 
         format1.Alignment = StringAlignment.Center
         ' Without this, the "&" in "S&h:" and "Shipping & handling" would be taken as a hotkey
@@ -374,9 +374,9 @@ Public Class frmInvoicesReportBillingNameCurrencyTip
             ' pageCount advances only after a full page of 22 slots, because the totals branch
             ' above exits early.
             pageCount = pageCount + 1
-            ' pageTotal is Ceiling(Rows.Count / 21), while each page consumes 22 rows. For
-            ' example, with 42 rows, pageTotal is 2, page 1 shows rows 0..21 and page 2 ends with
-            ' the totals in slot 20.
+            ' pageTotal is Ceiling((Rows.Count + 1) / 22), since each page consumes 22 slots and the
+            ' totals take one. For example, with 42 rows, pageTotal is 2, page 1 shows rows 0..21
+            ' and page 2 ends with the totals in slot 20.
             If pageCount < pageTotal Then
                 e.HasMorePages = True
             Else
@@ -386,6 +386,19 @@ Public Class frmInvoicesReportBillingNameCurrencyTip
                 e.HasMorePages = False
             End If
         End If
+        Finally
+            fntTitle.Dispose()
+            fntSubtitle.Dispose()
+            fntReport.Dispose()
+            fntLines.Dispose()
+            fntBold.Dispose()
+            format1.Dispose()
+        End Try
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
     End Sub
 
 End Class
