@@ -60,15 +60,15 @@ Public Class frmInvoicesReportCurrency
         SaveFileDialog1.RestoreDirectory = True
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             Try
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5) = ".html" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     General.ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
                 End If
 
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".txt" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     General.ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
                 End If
 
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".xml" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     General.ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
                 End If
             Catch ex As Exception
@@ -122,8 +122,8 @@ Public Class frmInvoicesReportCurrency
             SQLData.SelectCommand.Parameters.AddWithValue("@Currency", Me.ToolStripComboBox1.Text)
             SQLData.SelectCommand.Parameters.Add("@DeLa", SqlDbType.DateTime).Value = dtpDeLa.Value
             ' BETWEEN includes both ends, so the upper bound is pushed late into the chosen day to
-            ' take in invoices stamped with a time that day; picking 31.01 gives 31.01 23:59:29.
-            SQLData.SelectCommand.Parameters.Add("@PanaLa", SqlDbType.DateTime).Value = dtpPanaLa.Value.Date.AddHours(23).AddMinutes(59).AddSeconds(29)
+            ' take in invoices stamped with a time that day; picking 31.01 gives 31.01 23:59:59.997.
+            SQLData.SelectCommand.Parameters.Add("@PanaLa", SqlDbType.DateTime).Value = dtpPanaLa.Value.Date.AddDays(1).AddMilliseconds(-3)
             SQLBuilder = New SqlCommandBuilder(SQLData)
 
             DataTable = New Data.DataTable
