@@ -83,9 +83,11 @@ Public Class frmInvoicesReportCurrencyTip
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         ' Jumps to the zero-based index of the last page reported by the latest render.
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
-        ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
+        If nNrOfPages > 0 Then
+            PrintPreviewControl1.StartPage = nNrOfPages - 1
+            DisplayPage = nNrOfPages - 1
+            ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
+        End If
     End Sub
 
     Private Sub LătimeaPaginiiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LătimeaPaginiiToolStripMenuItem.Click
@@ -149,7 +151,7 @@ Public Class frmInvoicesReportCurrencyTip
         ' The result feeds the page boxes and nNrOfPages, which the navigation buttons rely on.
         If pageTotal = 0 Then
             linesPerPage = 21
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            pageTotal = Math.Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1))
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
         End If
@@ -157,6 +159,7 @@ Public Class frmInvoicesReportCurrencyTip
         Dim r As New RectangleF(x, y, 275, 40)
         ' NoClip lets long text spill past its cell instead of being cut at the rectangle edge.
         Dim format As New StringFormat(StringFormatFlags.NoClip)
+        Try
         Dim settings As AppSettings = New AppSettings(AppSettings.Config.PrivateFile)
 
         format.Alignment = StringAlignment.Center
@@ -428,5 +431,18 @@ Public Class frmInvoicesReportCurrencyTip
                 e.HasMorePages = False
             End If
         End If
+        Finally
+            f1.Dispose()
+            f2.Dispose()
+            f3.Dispose()
+            f4.Dispose()
+            f5.Dispose()
+            format.Dispose()
+        End Try
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
     End Sub
 End Class
