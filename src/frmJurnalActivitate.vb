@@ -15,8 +15,9 @@ Public Class frmJurnalActivitate
             Me.JurnalActivitateTableAdapter.Fill(Me.DsJurnalActivitate.JurnalActivitate)
         Catch ex As Exception
             MsgBox("Eroare: " & ex.Message & vbCrLf & "A apărut o eroare în timpul conectării la server!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
-            ' Closing from Load leaves the window unshown when the first fill fails.
-            Me.Close()
+            ' The close is posted, so it runs once ShowDialog has shown the window, as any other
+            ' close; a close from Load itself would dispose the form while ShowDialog still uses it.
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
         End Try
     End Sub
 
@@ -80,15 +81,14 @@ Public Class frmJurnalActivitate
         SaveFileDialog1.RestoreDirectory = True
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             Try
-                ' The extension test is case-sensitive. "raport.HTML" matches none of the three
-                ' checks, so no file is written and no message is shown.
-                If Strings.Right(SaveFileDialog1.FileName, 5) = ".html" Then
+                ' The extension test ignores case, so "raport.HTML" is exported as HTML.
+                If Strings.Right(SaveFileDialog1.FileName, 5).ToLowerInvariant() = ".html" Then
                     General.ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, "Jurnal activitate")
                 End If
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".txt" Then
+                If Strings.Right(SaveFileDialog1.FileName, 4).ToLowerInvariant() = ".txt" Then
                     General.ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, "Jurnal activitate")
                 End If
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".xml" Then
+                If Strings.Right(SaveFileDialog1.FileName, 4).ToLowerInvariant() = ".xml" Then
                     General.ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
                 End If
             Catch ex As Exception
@@ -154,7 +154,11 @@ Public Class frmJurnalActivitate
         ' Binding the grid straight to the table's view replaces the BindingSource as its source.
         ' The columns still map by DataPropertyName.
         Me.DataGridView1.DataSource = Me.DsJurnalActivitate.JurnalActivitate.DefaultView
-        Me.JurnalActivitateTableAdapter.Fill(Me.DsJurnalActivitate.JurnalActivitate)
+        Try
+            Me.JurnalActivitateTableAdapter.Fill(Me.DsJurnalActivitate.JurnalActivitate)
+        Catch ex As Exception
+            MsgBox("Eroare: " & ex.Message & vbCrLf & "A apărut o eroare în timpul conectării la server!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
+        End Try
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
