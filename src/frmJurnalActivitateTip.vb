@@ -108,8 +108,8 @@ Public Class frmJurnalActivitateTip
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         'Last Page
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        PrintPreviewControl1.StartPage = Max(nNrOfPages - 1, 0)
+        DisplayPage = Max(nNrOfPages - 1, 0)
         ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
     End Sub
 
@@ -173,6 +173,8 @@ Public Class frmJurnalActivitateTip
         Dim FontHead As New Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point)
         Dim FontColHead As New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point)
         Dim FontItem As New Font("Arial", 9, FontStyle.Regular, GraphicsUnit.Point)
+        Dim strFormat As New StringFormat(StringFormatFlags.NoClip)
+        Try
 
         'if this is the first page, calculate the page count
         If pageTotal = 0 Then
@@ -186,7 +188,6 @@ Public Class frmJurnalActivitateTip
 
         ' Three header boxes, 275 + 275 + 200 = 750, match the five 150-wide table columns.
         Dim RectF As System.Drawing.RectangleF = New System.Drawing.RectangleF(pLeft, pTop, 275, 60)
-        Dim strFormat As New StringFormat(StringFormatFlags.NoClip)
         Dim appSett As New AppSettings(AppSettings.Config.PrivateFile)
         strFormat.Alignment = StringAlignment.Center
         strFormat.HotkeyPrefix = Drawing.Text.HotkeyPrefix.None
@@ -340,5 +341,12 @@ Public Class frmJurnalActivitateTip
             nLinesThisPage = 1
             e.HasMorePages = False
         End If
+        Finally
+            FontTitlu.Dispose()
+            FontHead.Dispose()
+            FontColHead.Dispose()
+            FontItem.Dispose()
+            strFormat.Dispose()
+        End Try
     End Sub
 End Class
