@@ -88,7 +88,7 @@ Public Class frmLogin
         End Try
 
         If SQL.NumaraUtilizatori() = 0 Then
-            If TextBox1.Text <> "admin" And TextBox2.Text <> "admin" Then
+            If TextBox1.Text <> "admin" Or TextBox2.Text <> "admin" Then
                 If TextBox1.Text = "" Then
                     TabControl1.SelectTab(0)
                     Me.Cursor = Cursors.Arrow
@@ -183,7 +183,7 @@ Public Class frmLogin
         Me.Cursor = Cursors.WaitCursor
         ComboBox4.Items.Clear()
         Dim subKey As String = "SOFTWARE\Microsoft\Microsoft SQL Server"
-        If IntPtr.Size = 8 Then
+        If IntPtr.Size = 8 AndAlso Registry.LocalMachine.OpenSubKey(subKey) Is Nothing Then
             subKey = "SOFTWARE\Wow6432Node\Microsoft\Microsoft SQL Server"
         End If
         Dim regKey As RegistryKey
