@@ -215,6 +215,8 @@ Public Class frmMonetarTip
             Dim fontDemo As Font = New Font("Arial", 48, FontStyle.Bold, GraphicsUnit.Point)
             Dim brushDemo As SolidBrush = New SolidBrush(Color.LightPink)
             e.Graphics.DrawString("DEMO", fontDemo, brushDemo, rect, strformat)
+            fontDemo.Dispose()
+            brushDemo.Dispose()
         End If
 
         '+---Corpul documentului ---+
@@ -251,6 +253,7 @@ Public Class frmMonetarTip
         e.Graphics.DrawImage(InfoFirma.GetImageFromDatabase("Sigla"), New RectangleF(nCoordX + 530, nCoordY + 10, 210, 80))
 
         '++++++++++++++++++++++++++++ COPIE ++++++++++++++++++++++++++++++++++++++
+        strformat.Dispose()
         strformat = New StringFormat(StringFormatFlags.NoClip)
         str = ""
         strformat.Alignment = StringAlignment.Near
@@ -315,6 +318,8 @@ Public Class frmMonetarTip
             Dim fontDemo As Font = New Font("Arial", 48, FontStyle.Bold, GraphicsUnit.Point)
             Dim brushDemo As SolidBrush = New SolidBrush(Color.LightPink)
             e.Graphics.DrawString("DEMO", fontDemo, brushDemo, rect, strformat)
+            fontDemo.Dispose()
+            brushDemo.Dispose()
         End If
 
         '+---Corpul documentului ---+
@@ -346,9 +351,14 @@ Public Class frmMonetarTip
         e.Graphics.DrawString("Semnătura,", font2, brush, rect, strformat)
         e.Graphics.DrawImage(InfoFirma.GetImageFromDatabase("Sigla"), New RectangleF(nCoordX + 530, nCoordY + 10, 210, 80))
 
-        ' Only the configured brush and pen are disposed here.
+        ' The configured brush and pen, the fonts and the string format are disposed here.
         brush.Dispose()
         prLiniiTabel.Dispose()
+        font.Dispose()
+        font1.Dispose()
+        font2.Dispose()
+        font3.Dispose()
+        strformat.Dispose()
 
         ' The copy shares this page, so one page is always enough.
         e.HasMorePages = False
