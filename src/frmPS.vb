@@ -14,7 +14,7 @@ Public Class frmPS
     Private Sub frmPS_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview is on, so Ctrl+A reaches the form before the grid and mirrors the Add button.
         If (Control.ModifierKeys And Keys.Control) > 0 Then
-            If e.KeyCode = Keys.A Then
+            If e.KeyCode = Keys.A AndAlso Me.ToolStripButton6.Enabled Then
                 Dim frm As New frmPSAdd
                 ' 0 is what every add path passes. The edit paths pass 1.
                 frm.FormType = 0
@@ -44,7 +44,7 @@ Public Class frmPS
             MsgBox("Eroare: " & eX.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
 
             ' A failed initial load closes the window instead of showing an empty list.
-            Me.Close()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
 
         End Try
         '=====================================================================
@@ -254,6 +254,8 @@ Public Class frmPS
             Exit Sub
         End If
 
+        If Not Me.ToolStripButton7.Enabled Then Exit Sub
+
         Dim nRow As Integer
         nRow = Me.DataGridView1.SelectedCells(0).Value
 
@@ -274,6 +276,8 @@ Public Class frmPS
             Case Keys.Delete
 
                 ' The Delete key repeats the delete-button flow.
+                If Not Me.ToolStripButton8.Enabled Then Exit Sub
+
                 If Me.DataGridView1.Rows.Count = 0 Then
                     MsgBox("Lista este goală!", MsgBoxStyle.Exclamation, "Atenţie!")
                     Exit Sub
@@ -344,17 +348,17 @@ Public Class frmPS
 
             Try
 
-                ' The extension check is exact and case-sensitive. A name ending in ".HTML" or any
-                ' other extension matches no branch and writes nothing.
-                If Strings.Right(SaveFileDialog1.FileName, 5) = ".html" Then
+                ' The extension check is made on the lower-cased name, so ".HTML" counts as ".html".
+                ' Any other extension matches no branch and writes nothing.
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     ' HTML and text exports take the rows shown in the grid. The XML export below
                     ' queries the whole table, ignoring any search filter.
                     ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, "Nomenclator produse/servicii")
                 End If
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".txt" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, "Nomenclator produse/servicii")
                 End If
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".xml" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     ExportaProduseServicii(SaveFileDialog1.FileName)
                 End If
 
@@ -385,7 +389,7 @@ Public Class frmPS
         objWriter.Write(" <DocumentProperties xmlns=""urn:schemas-microsoft-com:office:office"">")
         objWriter.Write("  <Author>pelvoDor PRO</Author>")
         objWriter.Write("  <LastAuthor>pelvoDor PRO</LastAuthor>")
-        objWriter.Write("  <Created>" & Format(Now(), "yyyy-MM-dd") & "T" & Format(Now(), "HH:mm:ss") & "Z" & "</Created>")
+        objWriter.Write("  <Created>" & Format(Now().ToUniversalTime(), "yyyy-MM-dd") & "T" & Format(Now().ToUniversalTime(), "HH:mm:ss") & "Z" & "</Created>")
         objWriter.Write("  <Version>12.00</Version>")
         objWriter.Write(" </DocumentProperties>")
         objWriter.Write(" <ExcelWorkbook xmlns=""urn:schemas-microsoft-com:office:excel"">")
@@ -450,31 +454,31 @@ Public Class frmPS
                 If objDataReader(1).ToString = "" Then
                     objWriter.Write("<Cell><Data ss:Type=""String"">-</Data></Cell>")
                 Else
-                    objWriter.Write("<Cell><Data ss:Type=""String"">" & objDataReader(1).ToString & "</Data></Cell>")
+                    objWriter.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(objDataReader(1).ToString) & "</Data></Cell>")
                 End If
 
                 If objDataReader(2).ToString = "" Then
                     objWriter.Write("<Cell><Data ss:Type=""String"">-</Data></Cell>")
                 Else
-                    objWriter.Write("<Cell><Data ss:Type=""String"">" & objDataReader(2).ToString & "</Data></Cell>")
+                    objWriter.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(objDataReader(2).ToString) & "</Data></Cell>")
                 End If
 
                 If objDataReader(3).ToString = "" Then
                     objWriter.Write("<Cell><Data ss:Type=""String"">-</Data></Cell>")
                 Else
-                    objWriter.Write("<Cell><Data ss:Type=""String"">" & objDataReader(3).ToString & "</Data></Cell>")
+                    objWriter.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(objDataReader(3).ToString) & "</Data></Cell>")
                 End If
 
                 If objDataReader(4).ToString = "" Then
                     objWriter.Write("<Cell><Data ss:Type=""String"">-</Data></Cell>")
                 Else
-                    objWriter.Write("<Cell><Data ss:Type=""String"">" & objDataReader(4).ToString & "</Data></Cell>")
+                    objWriter.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(objDataReader(4).ToString) & "</Data></Cell>")
                 End If
 
                 If objDataReader(5).ToString = "" Then
                     objWriter.Write("<Cell><Data ss:Type=""String"">-</Data></Cell>")
                 Else
-                    objWriter.Write("<Cell><Data ss:Type=""String"">" & objDataReader(5).ToString & "</Data></Cell>")
+                    objWriter.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(objDataReader(5).ToString) & "</Data></Cell>")
                 End If
 
                 objWriter.Write("</Row>")
