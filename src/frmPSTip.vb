@@ -66,9 +66,11 @@ Public Class frmPSTip
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         'last page
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
-        ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
+        If nNrOfPages > 0 Then
+            PrintPreviewControl1.StartPage = nNrOfPages - 1
+            DisplayPage = nNrOfPages - 1
+            ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
+        End If
     End Sub
 
     Private Sub LătimeaPaginiiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LătimeaPaginiiToolStripMenuItem.Click
@@ -294,6 +296,7 @@ Public Class frmPSTip
                     pageTotal = 0
                     i = 1
                     e.HasMorePages = False
+                    nFntInfoFirma.Dispose() : nFntInfoClient.Dispose() : nFntNrFact.Dispose() : nFntDetalii.Dispose() : drawFormat.Dispose()
                     Exit Sub
                 Else
                     'print the reminder of details
@@ -335,6 +338,7 @@ Public Class frmPSTip
                 e.HasMorePages = False
             End If
         End If
+        nFntInfoFirma.Dispose() : nFntInfoClient.Dispose() : nFntNrFact.Dispose() : nFntDetalii.Dispose() : drawFormat.Dispose()
     End Sub
 
     Private Sub frmPSTip_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
