@@ -207,6 +207,7 @@ Public Class frmProformaAddProdus
             ' Setting the price fires NumericUpDown2_ValueChanged, which refreshes the totals.
             NumericUpDown2.Value = CDbl(strArray(2)) ' pret
         End If
+        arr.Clear()
         bSelectButt = False
     End Sub
 
@@ -268,9 +269,9 @@ Public Class frmProformaAddProdus
         Label10.Text = NumericUpDown2.Text
 
         If Not bPlatitorTVA Then
-            ' Index 10 is "T.V.A. inclus", which adds no VAT, and index 3 below is "19%"; these
+            ' Index 11 is "Neplătitor T.V.A.", which adds no VAT, and index 3 below is "19%"; these
             ' indexes follow the designer item order.
-            ComboBox2.SelectedIndex = 10
+            ComboBox2.SelectedIndex = 11
             ComboBox2.Enabled = False
             Button4.Enabled = False
         Else
@@ -289,7 +290,7 @@ Public Class frmProformaAddProdus
             ComboBox1.Text = strArray(1)
 
             If Not bPlatitorTVA Then
-                ComboBox2.SelectedIndex = 10
+                ComboBox2.SelectedIndex = 11
                 ComboBox2.Enabled = False
             Else
                 ' pupulare cota tva
