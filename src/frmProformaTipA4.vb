@@ -416,17 +416,20 @@ Public Class frmProformaTipA4
                 For iCaracOrdonata = 1 To PattsArray.Length / 7
                     ' A fresh StringFormat per cell fixes the alignment for that cell. After the
                     ' loop DrawFormat holds whatever was set last, hence the reset further on.
+                    DrawFormat.Dispose()
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                     DrawFormat.Alignment = StringAlignment.Center
                     ' The row top is y + 276 + (k - 1) * nNumarLiniiText. At height 30, row 3
                     ' starts at 35 + 276 + 60 = 371.
                     rect = New RectangleF(x, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 40, nNumarLiniiText)
                     e.Graphics.DrawString(iCaracOrdonata.ToString, Font9, udtBrushText, rect, DrawFormat)
+                    DrawFormat.Dispose()
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                     DrawFormat.Alignment = StringAlignment.Near
                     rect = New RectangleF(x + 40, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 142, nNumarLiniiText)
                     e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
                     iControlText = iControlText + 1
+                    DrawFormat.Dispose()
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                     DrawFormat.Alignment = StringAlignment.Center
                     rect = New RectangleF(x + 182, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 40, nNumarLiniiText)
@@ -730,15 +733,18 @@ Public Class frmProformaTipA4
                 Dim PattsArray() As String = CType(arr.ToArray(GetType(String)), String())
 
                 For iCaracOrdonata = 1 To PattsArray.Length / 7
+                    DrawFormat.Dispose()
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                     DrawFormat.Alignment = StringAlignment.Center
                     rect = New RectangleF(x, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 40, nNumarLiniiText)
                     e.Graphics.DrawString(iCaracOrdonata.ToString, Font9, udtBrushText, rect, DrawFormat)
+                    DrawFormat.Dispose()
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                     DrawFormat.Alignment = StringAlignment.Near
                     rect = New RectangleF(x + 40, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 254, nNumarLiniiText)
                     e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
                     iControlText = iControlText + 1
+                    DrawFormat.Dispose()
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                     DrawFormat.Alignment = StringAlignment.Center
                     rect = New RectangleF(x + 294, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 40, nNumarLiniiText)
@@ -995,15 +1001,18 @@ Public Class frmProformaTipA4
             Dim PattsArray() As String = CType(arr.ToArray(GetType(String)), String())
 
             For iCaracOrdonata = 1 To PattsArray.Length / 7
+                DrawFormat.Dispose()
                 DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                 DrawFormat.Alignment = StringAlignment.Center
                 rect = New RectangleF(x, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 40, nNumarLiniiText)
                 e.Graphics.DrawString(iCaracOrdonata.ToString, Font9, udtBrushText, rect, DrawFormat)
+                DrawFormat.Dispose()
                 DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                 DrawFormat.Alignment = StringAlignment.Near
                 rect = New RectangleF(x + 40, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 362, nNumarLiniiText)
                 e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
                 iControlText = iControlText + 1
+                DrawFormat.Dispose()
                 DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                 DrawFormat.Alignment = StringAlignment.Center
                 rect = New RectangleF(x + 402, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 40, nNumarLiniiText)
@@ -1041,7 +1050,7 @@ Public Class frmProformaTipA4
                             e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
                                                 "[" & CStr((CDbl(PattsArray(iControlText - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PattsArray(iControlText - 2)) & " LEI]", Font9, udtBrushText, rect, DrawFormat)
                         Else
-                            e.Graphics.DrawString(CStr((CDbl(PattsArray(iControlText - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PattsArray(iControlText - 2)), Font9, udtBrushText, rect, DrawFormat)
+                            e.Graphics.DrawString(CStr(PattsArray(iControlText - 1) * PattsArray(iControlText - 2)), Font9, udtBrushText, rect, DrawFormat)
                         End If
                     End If
                 Else
@@ -1082,7 +1091,7 @@ Public Class frmProformaTipA4
             e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
             e.Graphics.DrawString("Semnătura şi ştampila furnizorului", Font9, udtBrushText, rect, DrawFormat)
 
-            If DataGridView1.SelectedCells.Item(24).Value.ToString <> "||||" Then
+            If DataGridView1.SelectedCells.Item(24).Value.ToString <> "" Then
                 rect = New RectangleF(x, y + iNextPS + 83, 140, 53)
                 e.Graphics.DrawString("Întocmit de:" & vbCrLf & DataGridView1.SelectedCells.Item(24).Value.ToString & vbCrLf & DataGridView1.SelectedCells.Item(25).Value.ToString & " seria " & DataGridView1.SelectedCells.Item(26).Value.ToString & " nr. " & DataGridView1.SelectedCells.Item(27).Value.ToString & " CNP: " & DataGridView1.SelectedCells.Item(28).Value.ToString, Font8, udtBrushText, rect, DrawFormat)
             End If
@@ -1141,6 +1150,11 @@ Public Class frmProformaTipA4
 
         udtBrushText.Dispose()
         udtPenLine.Dispose()
+        DrawFormat.Dispose()
+        FontA4.Dispose()
+        Font10.Dispose()
+        Font9.Dispose()
+        Font8.Dispose()
         ' Always one page. Items beyond the body height keep going down the same page rather than
         ' moving to another one.
         e.HasMorePages = False
