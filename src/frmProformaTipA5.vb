@@ -457,6 +457,7 @@ Public Class frmProformaTipA5
                 For i = 1 To nNumarArticole
 
                     ' nr. crt
+                    myStringFormat.Dispose()
                     myStringFormat = New StringFormat(StringFormatFlags.NoClip)
                     myStringFormat.Alignment = StringAlignment.Center
                     ' Row i starts at ty + 205 + (i − 1) × nNumarLinii. With 24, row 3 starts at
@@ -467,6 +468,7 @@ Public Class frmProformaTipA5
                     e.Graphics.DrawString(i.ToString, standardFont, myBrush, rect1, myStringFormat)
 
                     ' nume produs
+                    myStringFormat.Dispose()
                     myStringFormat = New StringFormat(StringFormatFlags.NoClip)
                     myStringFormat.Alignment = StringAlignment.Near
                     rect1 = New RectangleF(lx + 40, ty + 205 + ((i - 1) * nNumarLinii), 142, nNumarLinii)
@@ -474,6 +476,7 @@ Public Class frmProformaTipA5
                     Aici += 1
 
                     ' um
+                    myStringFormat.Dispose()
                     myStringFormat = New StringFormat(StringFormatFlags.NoClip)
                     myStringFormat.Alignment = StringAlignment.Center
                     rect1 = New RectangleF(lx + 182, ty + 205 + ((i - 1) * nNumarLinii), 40, nNumarLinii)
@@ -800,12 +803,14 @@ Public Class frmProformaTipA5
                 For i = 1 To nNumarArticole
 
                     ' nr. crt
+                    myStringFormat.Dispose()
                     myStringFormat = New StringFormat(StringFormatFlags.NoClip)
                     myStringFormat.Alignment = StringAlignment.Center
                     rect1 = New RectangleF(lx, ty + 205 + ((i - 1) * nNumarLinii), 40, nNumarLinii)
                     e.Graphics.DrawString(i.ToString, standardFont, myBrush, rect1, myStringFormat)
 
                     ' numeproduselor
+                    myStringFormat.Dispose()
                     myStringFormat = New StringFormat(StringFormatFlags.NoClip)
                     myStringFormat.Alignment = StringAlignment.Near
                     rect1 = New RectangleF(lx + 40, ty + 205 + ((i - 1) * nNumarLinii), 254, nNumarLinii)
@@ -813,6 +818,7 @@ Public Class frmProformaTipA5
                     Aici += 1
 
                     ' um
+                    myStringFormat.Dispose()
                     myStringFormat = New StringFormat(StringFormatFlags.NoClip)
                     myStringFormat.Alignment = StringAlignment.Center
                     rect1 = New RectangleF(lx + 294, ty + 205 + ((i - 1) * nNumarLinii), 40, nNumarLinii)
@@ -1094,12 +1100,14 @@ Public Class frmProformaTipA5
             For i = 1 To nNumarArticole
 
                 ' nr. crt
+                myStringFormat.Dispose()
                 myStringFormat = New StringFormat(StringFormatFlags.NoClip)
                 myStringFormat.Alignment = StringAlignment.Center
                 rect1 = New RectangleF(lx, ty + 205 + ((i - 1) * nNumarLinii), 40, nNumarLinii)
                 e.Graphics.DrawString(i.ToString, standardFont, myBrush, rect1, myStringFormat)
 
                 ' produse
+                myStringFormat.Dispose()
                 myStringFormat = New StringFormat(StringFormatFlags.NoClip)
                 myStringFormat.Alignment = StringAlignment.Near
                 rect1 = New RectangleF(lx + 40, ty + 205 + ((i - 1) * nNumarLinii), 362, nNumarLinii)
@@ -1107,6 +1115,7 @@ Public Class frmProformaTipA5
                 Aici += 1
 
                 ' um
+                myStringFormat.Dispose()
                 myStringFormat = New StringFormat(StringFormatFlags.NoClip)
                 myStringFormat.Alignment = StringAlignment.Center
                 rect1 = New RectangleF(lx + 402, ty + 205 + ((i - 1) * nNumarLinii), 40, nNumarLinii)
@@ -1251,6 +1260,11 @@ Public Class frmProformaTipA5
         ' released before it returns.
         myBrush.Dispose()
         myLinePen.Dispose()
+        titleFont.Dispose()
+        secondaryTitleFont.Dispose()
+        standardFont.Dispose()
+        standardFont_2.Dispose()
+        myStringFormat.Dispose()
 
         ' nr. pagina pentru randul urmator
         e.HasMorePages = False
