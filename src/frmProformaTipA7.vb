@@ -569,6 +569,7 @@ Public Class frmProformaTipA7
                 Do
                     '----Prima casuta
                     ' nr. crt.
+                    format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Center
                     ' Rows start 125 below the top margin and move down by sb each. With sb = 24,
@@ -579,6 +580,7 @@ Public Class frmProformaTipA7
                     r1.Width = 40
                     e.Graphics.DrawString(i.ToString, Font1, SolidBrush, r1, format)
                     ' Den.
+                    format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Near
                     r1.Y = marginY + 90 + 35 + (i - 1) * sb
@@ -588,6 +590,7 @@ Public Class frmProformaTipA7
                     e.Graphics.DrawString(mytable(readIndex), Font1, SolidBrush, r1, format)
                     readIndex = readIndex + 1
                     ' U.M.
+                    format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Center
                     r1.Y = marginY + 90 + 35 + (i - 1) * sb
@@ -1006,6 +1009,7 @@ Public Class frmProformaTipA7
                 Do
                     '----Prima casuta
                     ' nr. crt.
+                    format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Center
                     r1.Y = marginY + 90 + 35 + (i - 1) * sb
@@ -1014,6 +1018,7 @@ Public Class frmProformaTipA7
                     r1.Width = 40
                     e.Graphics.DrawString(i.ToString, Font1, SolidBrush, r1, format)
                     ' Den.
+                    format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Near
                     r1.Y = marginY + 90 + 35 + (i - 1) * sb
@@ -1023,6 +1028,7 @@ Public Class frmProformaTipA7
                     e.Graphics.DrawString(mytable(readIndex), Font1, SolidBrush, r1, format)
                     readIndex = readIndex + 1
                     ' U.M.
+                    format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Center
                     r1.Y = marginY + 90 + 35 + (i - 1) * sb
@@ -1386,6 +1392,7 @@ Public Class frmProformaTipA7
             Do
                 '----Prima casuta
                 ' nr. crt.
+                format.Dispose()
                 format = New StringFormat(StringFormatFlags.NoClip)
                 format.Alignment = StringAlignment.Center
                 r1.Y = marginY + 90 + 35 + (i - 1) * sb
@@ -1394,6 +1401,7 @@ Public Class frmProformaTipA7
                 r1.Width = 40
                 e.Graphics.DrawString(i.ToString, Font1, SolidBrush, r1, format)
                 ' Den.
+                format.Dispose()
                 format = New StringFormat(StringFormatFlags.NoClip)
                 format.Alignment = StringAlignment.Near
                 r1.Y = marginY + 90 + 35 + (i - 1) * sb
@@ -1403,6 +1411,7 @@ Public Class frmProformaTipA7
                 e.Graphics.DrawString(mytable(readIndex), Font1, SolidBrush, r1, format)
                 readIndex = readIndex + 1
                 ' U.M.
+                format.Dispose()
                 format = New StringFormat(StringFormatFlags.NoClip)
                 format.Alignment = StringAlignment.Center
                 r1.Y = marginY + 90 + 35 + (i - 1) * sb
@@ -1573,6 +1582,11 @@ Public Class frmProformaTipA7
 
         SolidBrush.Dispose()
         ThinPen.Dispose()
+        FontH.Dispose()
+        FontT.Dispose()
+        Font1.Dispose()
+        Font2.Dispose()
+        format.Dispose()
         ' Only one page is produced, matching the page count set in the status bar.
         e.HasMorePages = False
 
