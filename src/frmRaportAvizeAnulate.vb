@@ -52,15 +52,15 @@ Public Class frmRaportAvizeAnulate
         SaveFileDialog1.RestoreDirectory = True
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
-                ' Matching is case-sensitive and by suffix, so a name ending in another case or
+                ' Matching ignores case and is by suffix, so a name ending in another
                 ' extension exports nothing and shows no message.
-                If Strings.Right(SaveFileDialog1.FileName, 5) = ".html" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".txt" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".xml" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     ExportXML(SaveFileDialog1.FileName, DataGridView1)
                 End If
             Catch ex As Exception
@@ -90,7 +90,7 @@ Public Class frmRaportAvizeAnulate
             ' Drops the sub-second part, so 10:15:42.730 becomes 10:15:42. The time of day itself
             ' is kept.
             da.SelectCommand.Parameters.Add("@DeLa", SqlDbType.DateTime).Value = New Date(dtpDeLa.Value.Ticks - dtpDeLa.Value.Ticks Mod TimeSpan.TicksPerSecond)
-            da.SelectCommand.Parameters.Add("@PanaLa", SqlDbType.DateTime).Value = dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 29))
+            da.SelectCommand.Parameters.Add("@PanaLa", SqlDbType.DateTime).Value = dtpPanaLa.Value.Date.Add(New TimeSpan(0, 23, 59, 59, 997))
             Dim cb As SqlCommandBuilder = New SqlCommandBuilder(da)
             Dim dt As DataTable = New DataTable()
             dt.Locale = System.Globalization.CultureInfo.InvariantCulture
