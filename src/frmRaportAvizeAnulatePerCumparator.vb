@@ -56,10 +56,10 @@ Public Class frmRaportAvizeAnulatePerCumparator
         SaveFileDialog1.RestoreDirectory = True
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
-                ' The ending of the chosen name picks the exporter. The test is case-sensitive.
-                If Strings.Right(SaveFileDialog1.FileName, 5) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".xml" Then ExportXML(SaveFileDialog1.FileName, DataGridView1)
+                ' The ending of the chosen name picks the exporter. The test ignores case.
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then ExportXML(SaveFileDialog1.FileName, DataGridView1)
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
@@ -83,14 +83,15 @@ Public Class frmRaportAvizeAnulatePerCumparator
         Dim MySQLConn As New SqlClient.SqlConnection(MyConnectionString)
         Try
             MySQLConn.Open()
-            ' The buyer goes in as a parameter, but both dates are written into the SQL text as
-            ' MM/dd/yyyy, so the server must read them month-first. The start keeps the picker's
+            ' The buyer and both dates go in as parameters. The start keeps the picker's
             ' time of day. The end is the last chosen day with a fixed time appended. Status=1
             ' limits the list to the same notes the buyer list is built from.
-            Dim MySQLStr As String = "SELECT Serie, Numar AS [Număr], CONVERT(CHAR(10), Data, 104) AS [Data], Cumparator AS [Cumpărător], NrRegCom AS [Nr. ordine Reg. Com.], CIF_CNP AS [CIF / CNP], Total FROM Avize WHERE Status=1 AND Cumparator=@Cumparator AND Data BETWEEN '" & Format(dtpDeLa.Value, "MM/dd/yyyy HH:mm:ss") & "' AND '" & Format(dtpPanaLa.Value, "MM/dd/yyyy") & " 23:59:29'"
+            Dim MySQLStr As String = "SELECT Serie, Numar AS [Număr], CONVERT(CHAR(10), Data, 104) AS [Data], Cumparator AS [Cumpărător], NrRegCom AS [Nr. ordine Reg. Com.], CIF_CNP AS [CIF / CNP], Total FROM Avize WHERE Status=1 AND Cumparator=@Cumparator AND Data BETWEEN @DeLa AND @PanaLa"
             DataGridView1.Columns.Clear()
             Dim dad1 As New SqlClient.SqlDataAdapter(MySQLStr, MySQLConn)
             dad1.SelectCommand.Parameters.AddWithValue("@Cumparator", ToolStripComboBox1.Text)
+            dad1.SelectCommand.Parameters.AddWithValue("@DeLa", dtpDeLa.Value.AddTicks(-(dtpDeLa.Value.Ticks Mod TimeSpan.TicksPerSecond)))
+            dad1.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 59)))
             Dim cmd1 As New SqlClient.SqlCommandBuilder(dad1)
             Dim dt1 As New DataTable
             dt1.Locale = System.Globalization.CultureInfo.InvariantCulture
