@@ -66,8 +66,8 @@ Public Class frmRaportAvizeAnulatePerCumparatorTip
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         ' This relies on nNrOfPages having been set by a rendered preview.
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        DisplayPage = Math.Max(nNrOfPages - 1, 0)
+        PrintPreviewControl1.StartPage = DisplayPage
         ToolStripStatusLabel1.Text = "Pagina curentă: " & (DisplayPage + 1)
     End Sub
 #End Region
@@ -130,6 +130,7 @@ Public Class frmRaportAvizeAnulatePerCumparatorTip
 
         Dim currentTextRectangle As RectangleF
         Dim objStringFormat As New StringFormat(StringFormatFlags.NoClip)
+        Try
 
 
         ' pageTotal = 0 marks the first page of a run. Every path that ends the document sets it
@@ -137,9 +138,10 @@ Public Class frmRaportAvizeAnulatePerCumparatorTip
         ' from page 1.
         If pageTotal = 0 Then
             linesPerPage = 29
-            ' The count divides by 29, not by the 30 rows drawn per page: 58 rows gives 2 pages.
-            ' The Double from Ceiling is converted implicitly to Integer.
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            ' Each page draws linesPerPage + 1 = 30 slots and the total takes the slot after the
+            ' last row: 59 rows gives Ceiling(60 / 30) = 2 pages. The Double from Ceiling is
+            ' converted implicitly to Integer.
+            pageTotal = Math.Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1))
 
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
@@ -369,6 +371,19 @@ Public Class frmRaportAvizeAnulatePerCumparatorTip
             End If
         End If
         '-----------------------------------------
+        Finally
+            fontTextObj.Dispose()
+            fontAntet0.Dispose()
+            fontTextItem.Dispose()
+            fontTextData.Dispose()
+            fontAntet.Dispose()
+            objStringFormat.Dispose()
+        End Try
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
