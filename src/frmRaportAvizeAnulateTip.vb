@@ -57,8 +57,8 @@ Public Class frmRaportAvizeAnulateTip
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        PrintPreviewControl1.StartPage = Math.Max(0, nNrOfPages - 1)
+        DisplayPage = Math.Max(0, nNrOfPages - 1)
         ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
     End Sub
 
@@ -121,7 +121,7 @@ Public Class frmRaportAvizeAnulateTip
         ' so page navigation depends on the preview having rendered.
         If pageTotal = 0 Then
             linesPerPage = 30
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            pageTotal = Math.Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1))
             nNrOfPages = pageTotal
 
             'Optinere numar de pagini
@@ -133,6 +133,7 @@ Public Class frmRaportAvizeAnulateTip
         Dim areaRect As New RectangleF(leftMargin, topMargin, 275, 60)
         Dim myFormat As New StringFormat(StringFormatFlags.NoClip)
         Dim AppSet As New AppSettings(AppSettings.Config.PrivateFile)
+        Try
         myFormat.Alignment = StringAlignment.Center
         myFormat.HotkeyPrefix = Drawing.Text.HotkeyPrefix.None
         Dim sDenumireTitle As String
@@ -364,6 +365,19 @@ Public Class frmRaportAvizeAnulateTip
 
             End If
         End If
+        Finally
+            myFont.Dispose()
+            myFontTitleComp.Dispose()
+            myFontAntet.Dispose()
+            myFontColval.Dispose()
+            myFontColvalBold.Dispose()
+            myFormat.Dispose()
+        End Try
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
