@@ -46,11 +46,11 @@ Public Class frmRaportAvizeEmise
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             Try
-                ' The extension match is case-sensitive; a name matching none of the three writes
+                ' The extension match is case-insensitive; a name matching none of the three writes
                 ' nothing.
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5) = ".html" Then General.ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".txt" Then General.ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".xml" Then General.ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then General.ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then General.ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then General.ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
@@ -81,7 +81,7 @@ Public Class frmRaportAvizeEmise
             nAdapter.SelectCommand.Parameters.Add("@DeLa", SqlDbType.DateTime).Value = dDeLa
             ' BETWEEN includes both ends; .Date drops the picker's time of day before the
             ' end-of-day time is added.
-            nAdapter.SelectCommand.Parameters.Add("@PanaLa", SqlDbType.DateTime).Value = dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 29))
+            nAdapter.SelectCommand.Parameters.Add("@PanaLa", SqlDbType.DateTime).Value = dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 59))
             Dim nBuilder As New SqlClient.SqlCommandBuilder(nAdapter)
             Dim dsDeviz As New DataTable
             dsDeviz.Locale = Globalization.CultureInfo.InvariantCulture
