@@ -69,8 +69,8 @@ Public Class frmRaportAvizeEmisePerCumparatorTip
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        PrintPreviewControl1.StartPage = Math.Max(nNrOfPages - 1, 0)
+        DisplayPage = Math.Max(nNrOfPages - 1, 0)
         ToolStripStatusLabel1.Text = "Pagina curentă: " & CStr(DisplayPage + 1)
     End Sub
 
@@ -141,8 +141,9 @@ Public Class frmRaportAvizeEmisePerCumparatorTip
             ' pageTotal = 0 marks the start of a print run, so the count is taken once per run.
             ' nNrOfPages keeps the value for page navigation after pageTotal is reset.
             linesPerPage = 29
-            ' For example, 58 rows give Ceiling(58 / 29) = 2.
-            pageTotal = CInt(Math.Ceiling(dbGridView.Rows.Count / linesPerPage))
+            ' Each page holds linesPerPage + 1 = 30 slots, and the total line takes one slot.
+            ' For example, 58 rows give Ceiling(59 / 30) = 2.
+            pageTotal = CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1)))
             ' nNrOfPages is set only here, so the navigation buttons use the count from the last
             ' rendering.
             nNrOfPages = pageTotal
@@ -314,6 +315,7 @@ Public Class frmRaportAvizeEmisePerCumparatorTip
                     DataArr = 1
                     e.HasMorePages = False
                     ' Don't wish to get into endless loop.
+                    DisposeAll(pfnFont, pfnFont1, pfnFont2, pfnFont3, pfnFontTotal, strFormat)
                     Exit Sub
                 End If
                 '
@@ -360,6 +362,12 @@ Public Class frmRaportAvizeEmisePerCumparatorTip
             '
         End If
         '
+        DisposeAll(pfnFont, pfnFont1, pfnFont2, pfnFont3, pfnFontTotal, strFormat)
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
