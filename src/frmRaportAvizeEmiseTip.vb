@@ -58,8 +58,8 @@ Public Class frmRaportAvizeEmiseTip
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         ' Relies on nNrOfPages from the last rendering run.
-        PrintPreviewControl1.StartPage = (nNrOfPages - 1)
-        DisplayPage = (nNrOfPages - 1)
+        PrintPreviewControl1.StartPage = Math.Max(nNrOfPages - 1, 0)
+        DisplayPage = Math.Max(nNrOfPages - 1, 0)
         ToolStripStatusLabel1.Text = "Pagina curentă: " & (DisplayPage + 1)
     End Sub
 
@@ -126,9 +126,10 @@ Public Class frmRaportAvizeEmiseTip
         ' and a later Print each start again from page 1.
         If pageTotal = 0 Then
             linesPerPage = 30
-            ' Uses 30 rows per page, not 31. For 65 rows, Ceiling(2.17) gives 3, and nNrOfPages
-            ' keeps this value for the navigation buttons.
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            ' Each page holds linesPerPage + 1 = 31 rows, and the total takes the slot after the
+            ' last row. For 65 rows, 65 \ 31 + 1 gives 3, and nNrOfPages keeps this value for the
+            ' navigation buttons.
+            pageTotal = dbGridView.Rows.Count \ (linesPerPage + 1) + 1
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
         End If
@@ -339,6 +340,7 @@ Public Class frmRaportAvizeEmiseTip
                     pageTotal = 0
                     lin = 1
                     e.HasMorePages = False
+                    DisposeAll(fTitluMare, fTitlu, fNormal, fRegular, fBold, strFormat)
                     ' Returns at once so the pageCount increment below cannot undo the reset.
                     Return
                 Else
@@ -397,6 +399,12 @@ Public Class frmRaportAvizeEmiseTip
                 e.HasMorePages = False
             End If
         End If
+        DisposeAll(fTitluMare, fTitlu, fNormal, fRegular, fBold, strFormat)
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
     End Sub
 
 
