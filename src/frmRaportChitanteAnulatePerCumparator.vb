@@ -54,15 +54,15 @@ Public Class frmRaportChitanteAnulatePerCumparator
         SaveFileDialog1.RestoreDirectory = True
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             Try
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5) = ".html" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
 
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".txt" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
 
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".xml" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     ExportXML(SaveFileDialog1.FileName, DataGridView1)
                 End If
 
@@ -105,7 +105,7 @@ Public Class frmRaportChitanteAnulatePerCumparator
             dataApater.SelectCommand.Parameters.AddWithValue("@DeLa", dtpDeLa.Value)
             ' Moves the upper bound to late on the chosen day, so that receipts carrying a time of
             ' day on that date still fall inside the inclusive BETWEEN.
-            dataApater.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 29)))
+            dataApater.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 59)))
             Dim commandbuilder As New SqlClient.SqlCommandBuilder(dataApater)
             Dim ds As New DataTable
             ds.Locale = System.Globalization.CultureInfo.InvariantCulture
