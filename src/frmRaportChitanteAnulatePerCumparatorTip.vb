@@ -157,6 +157,7 @@ Public Class frmRaportChitanteAnulatePerCumparatorTip
         End If
         Dim boundsf As New RectangleF(leftMargin, topMargin, 275, 90)
         Dim sf As New StringFormat(StringFormatFlags.NoClip)
+        Try
         Dim settings As New AppSettings(AppSettings.Config.PrivateFile)
         sf.Alignment = StringAlignment.Center
         sf.HotkeyPrefix = Drawing.Text.HotkeyPrefix.None
@@ -320,7 +321,20 @@ Public Class frmRaportChitanteAnulatePerCumparatorTip
                 e.HasMorePages = False
             End If
         End If
+        Finally
+            newFont_H1.Dispose()
+            newFont_H2.Dispose()
+            newFont_L.Dispose()
+            newFont_R.Dispose()
+            newFont_T.Dispose()
+            sf.Dispose()
+        End Try
 
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
