@@ -80,8 +80,8 @@ Public Class frmRaportChitanteAnulateTip
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         ' Show last page
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        DisplayPage = Math.Max(nNrOfPages - 1, 0)
+        PrintPreviewControl1.StartPage = DisplayPage
         ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
     End Sub
 
@@ -139,12 +139,12 @@ Public Class frmRaportChitanteAnulateTip
         ' pageTotal is 0 only before the first page of a run, so the page count is worked out once
         ' per run.
         If Me.pageTotal = 0 Then
-            ' Must match the divisor of 30 used in Load, so the document name and the status bar
-            ' show the same page count.
+            ' Each page holds linesPerPage + 1 rows, and the total takes the slot after the last
+            ' row.
             Me.linesPerPage = 30 'Number of lines of records in a page
 
             ' Page total
-            Me.pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            Me.pageTotal = Math.Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1))
 
             ' Kept apart from pageTotal because pageTotal is reset to 0 after the last page, while
             ' the navigation buttons still need the count.
@@ -368,6 +368,7 @@ Public Class frmRaportChitanteAnulateTip
 
                     temp = 1
                     e.HasMorePages = False
+                    DisposeAll(hFont, tabFont, regFont, tabFont8, boldFont, strFormat)
                     Exit Sub
 
                 Else
@@ -429,6 +430,13 @@ Public Class frmRaportChitanteAnulateTip
 
         End If
 
+        DisposeAll(hFont, tabFont, regFont, tabFont8, boldFont, strFormat)
+
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
