@@ -72,9 +72,9 @@ Public Class frmRaportChitanteEmiseCumparatorValuta
             Try
                 ' The format is chosen from the file name's ending. A name ending in none of these
                 ' three writes nothing.
-                If Strings.Right(SaveFileDialog1.FileName, 5) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".xml" Then ExportXML(SaveFileDialog1.FileName, DataGridView1)
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then ExportXML(SaveFileDialog1.FileName, DataGridView1)
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
@@ -114,8 +114,8 @@ Public Class frmRaportChitanteEmiseCumparatorValuta
                                    "FROM Chitante WHERE Status<>1 " & _
                                    "AND Moneda=@Moneda " & _
                                    "AND Cumparator=@Cumparator " & _
-                                   "AND Data BETWEEN '" & Format(dtpDeLa.Value, "MM/dd/yyyy HH:mm:ss") & "' " & _
-                                   "AND '" & Format(dtpPanaLa.Value, "MM/dd/yyyy") & " 23:59:59'"
+                                   "AND Data BETWEEN @DeLa " & _
+                                   "AND @PanaLa"
 
             DataGridView1.Columns.Clear()
             Dim oDataAdapter As New SqlClient.SqlDataAdapter(strsql, oConnection)
@@ -123,6 +123,8 @@ Public Class frmRaportChitanteEmiseCumparatorValuta
             ' queries.
             oDataAdapter.SelectCommand.Parameters.AddWithValue("@Moneda", ToolStripComboBox2.Text)
             oDataAdapter.SelectCommand.Parameters.AddWithValue("@Cumparator", ToolStripComboBox1.Text)
+            oDataAdapter.SelectCommand.Parameters.AddWithValue("@DeLa", dtpDeLa.Value)
+            oDataAdapter.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.AddSeconds(86399))
             Dim oSqlCommandBuilder As New SqlClient.SqlCommandBuilder(oDataAdapter)
 
             'Umple tabela cu date
