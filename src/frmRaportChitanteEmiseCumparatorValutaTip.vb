@@ -79,6 +79,7 @@ Public Class frmRaportChitanteEmiseCumparatorValutaTip
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
+        If nNrOfPages < 1 Then Exit Sub
         PrintPreviewControl1.StartPage = nNrOfPages - 1
         DisplayPage = nNrOfPages - 1
         ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
@@ -136,11 +137,11 @@ Public Class frmRaportChitanteEmiseCumparatorValutaTip
         Dim yTopPos As Single = 35.0
         Dim str As String = ""
         ' pageTotal = 0 marks the start of a render run. Every finishing path resets it, so the
-        ' next preview or print counts pages again. Pages are counted at 19 rows each, e.g. 40
-        ' rows give Ceiling(40 / 19) = 3.
+        ' next preview or print counts pages again. Each page holds linesPerPage + 1 = 20 rows and
+        ' the total takes one more slot, e.g. 40 rows give Ceiling(41 / 20) = 3.
         If pageTotal = 0 Then
             linesPerPage = 19
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            pageTotal = Math.Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1))
             ' nNrOfPages keeps the count for the navigation buttons after pageTotal is reset at
             ' the end of the run. It stays 0 until the first render.
             nNrOfPages = pageTotal
@@ -154,6 +155,7 @@ Public Class frmRaportChitanteEmiseCumparatorValutaTip
         ' Load.
         Dim recArea As New RectangleF(xPos, yTopPos, 275, 85)
         Dim sf As New Drawing.StringFormat(StringFormatFlags.NoClip)
+        Try
 
 
         Dim xSettings As New AppSettings(AppSettings.Config.PrivateFile)
@@ -367,5 +369,18 @@ Public Class frmRaportChitanteEmiseCumparatorValutaTip
                 e.HasMorePages = False
             End If
         End If
+        Finally
+            sf.Dispose()
+            fntAriel12BoldU.Dispose()
+            fntAriel10BoldU.Dispose()
+            fntAriel10Normal.Dispose()
+            fntAriel9Normal.Dispose()
+            fntAriel9BoldU.Dispose()
+        End Try
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
     End Sub
 End Class
