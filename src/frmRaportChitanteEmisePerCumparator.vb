@@ -50,11 +50,11 @@ Public Class frmRaportChitanteEmisePerCumparator
 
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
-                ' The extension test is case-sensitive; a name ending in any other text writes
+                ' The extension test is case-insensitive; a name ending in any other text writes
                 ' nothing and shows no message.
-                If Microsoft.VisualBasic.Strings.Right(SaveFileDialog1.FileName, 5) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                If Microsoft.VisualBasic.Strings.Right(SaveFileDialog1.FileName, 4) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                If Microsoft.VisualBasic.Strings.Right(SaveFileDialog1.FileName, 4) = ".xml" Then ExportXML(SaveFileDialog1.FileName, DataGridView1)
+                If LCase(Microsoft.VisualBasic.Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
+                If LCase(Microsoft.VisualBasic.Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
+                If LCase(Microsoft.VisualBasic.Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then ExportXML(SaveFileDialog1.FileName, DataGridView1)
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
@@ -82,8 +82,8 @@ Public Class frmRaportChitanteEmisePerCumparator
 
             Dim myCommand As New SqlClient.SqlDataAdapter(Query, myConnection)
             myCommand.SelectCommand.Parameters.AddWithValue("@Cumparator", ToolStripComboBox1.Text)
-            myCommand.SelectCommand.Parameters.AddWithValue("@DeLa", Format(dtpDeLa.Value, "MM/dd/yyyy HH:mm:ss"))
-            myCommand.SelectCommand.Parameters.AddWithValue("@PanaLa", Format(dtpPanaLa.Value, "MM/dd/yyyy") & " 23:59:29")
+            myCommand.SelectCommand.Parameters.AddWithValue("@DeLa", dtpDeLa.Value)
+            myCommand.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 59)))
             Dim myCommandBuilder As SqlClient.SqlCommandBuilder = New SqlClient.SqlCommandBuilder(myCommand)
             Dim myData As New DataTable
             myData.Locale = Globalization.CultureInfo.InvariantCulture
