@@ -64,6 +64,7 @@ Public Class frmRaportChitanteEmisePerCumparatorTip
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
+        If nNrOfPages = 0 Then Return
         PrintPreviewControl1.StartPage = nNrOfPages - 1
         DisplayPage = nNrOfPages - 1
         ToolStripStatusLabel1.Text = "Pagina curentă: " & CStr(DisplayPage + 1)
@@ -124,12 +125,12 @@ Public Class frmRaportChitanteEmisePerCumparatorTip
         PageFonts(4) = New Font("Arial", 9, FontStyle.Bold, GraphicsUnit.Point)
 
         ' A pageTotal of 0 marks the first page of a run, so the page count is rebuilt from the
-        ' current grid each time. The count is Ceiling(Rows.Count / 29): 58 rows give 2 and 59
-        ' give 3.
+        ' current grid each time. A page holds linesPerPage + 1 = 30 rows and the Total line needs
+        ' a slot, so the count is Rows.Count \ 30 + 1: 59 rows give 2 and 60 give 3.
         If pageTotal = 0 Then
             linesPerPage = 29
 
-            pageTotal = CInt(Math.Ceiling(dbGridView.Rows.Count / linesPerPage))
+            pageTotal = dbGridView.Rows.Count \ (linesPerPage + 1) + 1
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
         End If
@@ -243,6 +244,7 @@ Public Class frmRaportChitanteEmisePerCumparatorTip
             pageTotal = 0
             nItemN = 1
             e.HasMorePages = False
+            ReleasePageResources(PageFonts, sfFormat)
             Exit Sub
         End If
 
@@ -299,6 +301,7 @@ Public Class frmRaportChitanteEmisePerCumparatorTip
                 pageTotal = 0
                 nItemN = 1
                 e.HasMorePages = False
+                ReleasePageResources(PageFonts, sfFormat)
                 Exit Sub
             End If
 
@@ -330,8 +333,8 @@ Public Class frmRaportChitanteEmisePerCumparatorTip
         End While
 
         pageCount += 1
-        ' pageTotal and nNrOfPages come from the 29-per-page count, while each page moves forward
-        ' 30 rows.
+        ' pageTotal and nNrOfPages come from the 30-per-page count, matching the 30 rows each page
+        ' moves forward.
         If pageCount < pageTotal Then
             e.HasMorePages = True
         Else
@@ -340,7 +343,20 @@ Public Class frmRaportChitanteEmisePerCumparatorTip
             nItemN = 1
             e.HasMorePages = False
         End If
+        ReleasePageResources(PageFonts, sfFormat)
 
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
+    End Sub
+
+    Private Sub ReleasePageResources(ByVal fonts() As Font, ByVal format As StringFormat)
+        For Each f As Font In fonts
+            f.Dispose()
+        Next
+        format.Dispose()
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
