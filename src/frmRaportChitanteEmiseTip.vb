@@ -129,9 +129,10 @@ Public Class frmRaportChitanteEmiseTip
             ' changes both the slot count and which grid row starts each page.
             linesPerPage = 30
 
-            ' This runs only while pageTotal is 0, that is, at the start of a pass. Rows.Count /
-            ' linesPerPage is a floating division and Ceiling rounds up, so 61 rows give 3.
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            ' This runs only while pageTotal is 0, that is, at the start of a pass. Each page holds
+            ' linesPerPage + 1 rows and the total takes the slot after the last row, so 61 rows
+            ' give 2 and 62 rows give 3.
+            pageTotal = dbGridView.Rows.Count \ (linesPerPage + 1) + 1
             ' nNrOfPages keeps the count for the navigation buttons after pageTotal is cleared at
             ' the end of the pass.
             nNrOfPages = pageTotal
@@ -345,6 +346,7 @@ Public Class frmRaportChitanteEmiseTip
                     pageTotal = 0
                     k = 1
                     e.HasMorePages = False
+                    DisposeAll(font16, font11, fontTmp, font10, font10bold, sf)
                     Exit Sub
                 End If
 
@@ -415,6 +417,12 @@ Public Class frmRaportChitanteEmiseTip
                 e.HasMorePages = False
             End If
         End If
+        DisposeAll(font16, font11, fontTmp, font10, font10bold, sf)
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
