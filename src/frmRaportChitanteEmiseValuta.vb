@@ -49,11 +49,11 @@ Public Class frmRaportChitanteEmiseValuta
 
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
-                ' The ending of the chosen name picks the exporter, and the comparison is
-                ' case-sensitive.
-                If Microsoft.VisualBasic.Strings.Right(SaveFileDialog1.FileName, 5) = ".html" Then General.ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
-                If Microsoft.VisualBasic.Strings.Right(SaveFileDialog1.FileName, 4) = ".txt" Then General.ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
-                If Microsoft.VisualBasic.Strings.Right(SaveFileDialog1.FileName, 4) = ".xml" Then General.ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
+                ' The ending of the chosen name picks the exporter, and the comparison ignores
+                ' case.
+                If LCase(Microsoft.VisualBasic.Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then General.ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
+                If LCase(Microsoft.VisualBasic.Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then General.ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
+                If LCase(Microsoft.VisualBasic.Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then General.ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
