@@ -171,8 +171,9 @@ Public Class frmRaportChitanteEmiseValutaTip
             ' calculeaza numerul total de pagini de printat
             linesPerPage = 19
             ' This is computed once per rendering, on the first page, because pageTotal is 0 only
-            ' then. For example, 45 rows gives Ceiling(45 / 19) = 3.
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            ' then. Each page holds linesPerPage + 1 slots and the total takes one slot, so for
+            ' example 45 rows gives Ceiling(46 / 20) = 3.
+            pageTotal = Math.Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1))
             ' pageTotal is reset to 0 after the last page, so this copy is what keeps the page
             ' count for the navigation buttons.
             nNrOfPages = pageTotal
@@ -374,6 +375,7 @@ Public Class frmRaportChitanteEmiseValutaTip
                     pageTotal = 0
                     nLinesPrinted = 1
                     e.HasMorePages = False
+                    DisposeAll(drawFont, drawFontTitle, drawFontData, drawFontData1, drawFontDataBold, printFormat)
                     Exit Sub
                 End If
 
@@ -439,5 +441,11 @@ Public Class frmRaportChitanteEmiseValutaTip
                 e.HasMorePages = False
             End If
         End If
+        DisposeAll(drawFont, drawFontTitle, drawFontData, drawFontData1, drawFontDataBold, printFormat)
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
     End Sub
 End Class
