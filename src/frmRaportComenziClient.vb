@@ -45,13 +45,13 @@ Public Class frmRaportComenziClient
         SaveFileDialog1.RestoreDirectory = True
         If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             Try
-                ' The extension check is exact and case-sensitive. A name ending in anything else,
-                ' or in ".HTML", exports nothing and shows no message.
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5) = ".html" Then _
+                ' The extension check ignores case. A name ending in anything else
+                ' exports nothing and shows no message.
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then _
                     ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".txt" Then _
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then _
                     ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".xml" Then _
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then _
                     ExportXML(SaveFileDialog1.FileName, DataGridView1)
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
