@@ -139,7 +139,7 @@ Public Class frmRaportComenziClientCumparatorStatusTip
             ' - obtine numarul liniilor pentru o pagina
             linesPerPage = 30
             'stabileste cate pagini sunt
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            pageTotal = Math.Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1))
             ' pageTotal goes back to 0 at the end of each run, so this copy is what the page
             ' buttons use.
             nNrOfPages = pageTotal
@@ -151,6 +151,7 @@ Public Class frmRaportComenziClientCumparatorStatusTip
         Dim Rect As New RectangleF(XPosition, YPosition, 275, 60)
         ' NoClip lets long cell text spill past its cell rather than being cut at the border.
         Dim sf As StringFormat = New StringFormat(StringFormatFlags.NoClip)
+        Try
         '=========================================================
         Dim settings As New AppSettings(AppSettings.Config.PrivateFile)
         'Alineaza textul in mijloc (pe center)
@@ -425,6 +426,19 @@ Public Class frmRaportComenziClientCumparatorStatusTip
             e.HasMorePages = False
         End If
 
+        Finally
+            sf.Dispose()
+            RapFontArial12Bold.Dispose()
+            RapFontArial11Bold.Dispose()
+            RapFontArial10Regular.Dispose()
+            RapFontArial9Regular.Dispose()
+            RapFontArial9Bold.Dispose()
+        End Try
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
