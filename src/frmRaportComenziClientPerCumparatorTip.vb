@@ -121,7 +121,7 @@ Public Class frmRaportComenziClientPerCumparatorTip
             ' (linesPerPage + 1) plus k_crt 1..linesPerPage, and it matches the 31 grid rows drawn
             ' below.
             linesPerPage = 30
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            pageTotal = Math.Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1))
             ' pageTotal is cleared at the end of every run, so the navigation buttons read this
             ' copy instead.
             nNrOfPages = pageTotal
@@ -334,6 +334,7 @@ Public Class frmRaportComenziClientPerCumparatorTip
                     pageTotal = 0
                     k_crt = 1
                     e.HasMorePages = False
+                    DisposeAll(fontHeader, fontDenumireFirma, fontListItems, fontListSmallItems, fontListSmallBoldItems, sf)
                     Exit Sub
                 Else
                     'print fields value for other rows in page
@@ -393,6 +394,12 @@ Public Class frmRaportComenziClientPerCumparatorTip
                 e.HasMorePages = False
             End If
         End If
+        DisposeAll(fontHeader, fontDenumireFirma, fontListItems, fontListSmallItems, fontListSmallBoldItems, sf)
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
     End Sub
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         ' AllowSomePages is False, so the whole document is always printed. The chosen printer
