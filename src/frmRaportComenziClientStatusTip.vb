@@ -126,9 +126,9 @@ Public Class frmRaportComenziClientStatusTip
         ' alike.
         If Me.pageTotal = 0 Then
             Me.linesPerPage = 30
-            ' Pages are counted at 30 rows each, for example 65 rows give Ceiling(65 / 30) = 3
-            ' pages.
-            Me.pageTotal = Ceiling(Me.dbGridView.Rows.Count / Me.linesPerPage)
+            ' Pages are counted at linesPerPage + 1 = 31 rows each, and the total takes the slot
+            ' after the last row, for example 65 rows give Ceiling(66 / 31) = 3 pages.
+            Me.pageTotal = Ceiling((Me.dbGridView.Rows.Count + 1) / (Me.linesPerPage + 1))
             ' The navigation buttons read nNrOfPages, so it holds 0 until the first page has been
             ' rendered.
             Me.nNrOfPages = Me.pageTotal
@@ -143,6 +143,7 @@ Public Class frmRaportComenziClientStatusTip
         Dim rectTitleBox As New RectangleF(_MarginLeft, _MarginTop, 275, LineHeight * 2)
         ' NoClip lets text spill past its cell instead of being cut off.
         Dim format As New StringFormat(StringFormatFlags.NoClip)
+        Try
         Dim AppSetts As New AppSettings(AppSettings.Config.PrivateFile)
         Dim frmText As String
         format.Alignment = StringAlignment.Center
@@ -556,6 +557,19 @@ Public Class frmRaportComenziClientStatusTip
                 e.HasMorePages = False
             End If
         End If
+        Finally
+            format.Dispose()
+            printFont.Dispose()
+            printFontMic.Dispose()
+            printFontCautare.Dispose()
+            printFontDetaliu.Dispose()
+            printFontBold.Dispose()
+        End Try
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
