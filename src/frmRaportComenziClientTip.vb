@@ -115,23 +115,24 @@ Public Class frmRaportComenziClientTip
         Dim valoareCrt As String = ""
         Dim i, j, rowCount As Integer
         rowCount = 1
-        Dim titlu As New Font("Arial", 14, FontStyle.Bold, GraphicsUnit.Point)
-        Dim subTitlu As New Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point)
-        Dim textNormal As New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point)
-        Dim textNormal9 As New Font("Arial", 9, FontStyle.Regular, GraphicsUnit.Point)
-        Dim textBold9 As New Font("Arial", 9, FontStyle.Bold, GraphicsUnit.Point)
+        Using titlu As New Font("Arial", 14, FontStyle.Bold, GraphicsUnit.Point), _
+              subTitlu As New Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point), _
+              textNormal As New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point), _
+              textNormal9 As New Font("Arial", 9, FontStyle.Regular, GraphicsUnit.Point), _
+              textBold9 As New Font("Arial", 9, FontStyle.Bold, GraphicsUnit.Point)
         If pageTotal = 0 Then
             linesPerPage = 30
             ' This runs only on the first page of a run, because pageTotal is reset to 0 when a
-            ' run ends. Example: 61 rows / 30 = 2.03, which rounds up to 3.
-            pageTotal = CInt(Math.Ceiling(CDbl(dbGridView.Rows.Count / linesPerPage)))
+            ' run ends. Each page holds 31 slots and the total needs one slot after the last row.
+            ' Example: (61 + 1) / 31 = 2.
+            pageTotal = CInt(Math.Ceiling(CDbl((dbGridView.Rows.Count + 1) / (linesPerPage + 1))))
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & CStr(pageTotal)
         End If
         'definesc zona pentru antet
         Dim zonaAntet As New RectangleF(leftMargin, topMargin, 275, 60)
         ' NoClip lets long text wrap past the 30-unit cell height instead of being cut off.
-        Dim centerFormat As New StringFormat(StringFormatFlags.NoClip)
+        Using centerFormat As New StringFormat(StringFormatFlags.NoClip)
         Dim setariApp As New AppSettings(AppSettings.Config.PrivateFile)
         centerFormat.Alignment = StringAlignment.Center
         ' With no hotkey prefix, an "&" in a company or client name prints as written.
@@ -340,8 +341,8 @@ Public Class frmRaportComenziClientTip
                 rowCount = rowCount + 1
             End While
             pageCount = pageCount + 1
-            ' pageTotal comes from the 30-line division above, while each page consumes 31 rows.
-            ' This comparison alone decides whether another page is requested.
+            ' pageTotal comes from the 31-slot division above, matching the 31 rows each page
+            ' consumes. This comparison alone decides whether another page is requested.
             If pageCount < pageTotal Then
                 'scriu pagina curenta si cer sa printez mai departe
                 e.HasMorePages = True
@@ -353,6 +354,13 @@ Public Class frmRaportComenziClientTip
                 e.HasMorePages = False
             End If
         End If
+        End Using
+        End Using
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
