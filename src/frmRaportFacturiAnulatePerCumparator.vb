@@ -55,11 +55,11 @@ Public Class frmRaportFacturiAnulatePerCumparator
         If Me.SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK _
         Then
             Try
-                ' The extension check is case-sensitive and picks exactly one exporter.
-                If Strings.Right(Me.SaveFileDialog1.FileName, 5) = ".html" Then _
+                ' The extension check ignores case and picks exactly one exporter.
+                If Strings.Right(Me.SaveFileDialog1.FileName, 5).ToLowerInvariant() = ".html" Then _
                 ExportaHTML(Me.SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
-                If Strings.Right(Me.SaveFileDialog1.FileName, 4) = ".txt" Then ExportaTXT(Me.SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
-                If Strings.Right(Me.SaveFileDialog1.FileName, 4) = ".xml" Then ExportXML(Me.SaveFileDialog1.FileName, Me.DataGridView1)
+                If Strings.Right(Me.SaveFileDialog1.FileName, 4).ToLowerInvariant() = ".txt" Then ExportaTXT(Me.SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
+                If Strings.Right(Me.SaveFileDialog1.FileName, 4).ToLowerInvariant() = ".xml" Then ExportXML(Me.SaveFileDialog1.FileName, Me.DataGridView1)
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
