@@ -94,9 +94,9 @@ Public Class frmRaportFacturiAnulatePerCumparatorTip
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
+        PrintPreviewControl1.StartPage = Math.Max(nNrOfPages - 1, 0)
 
-        DisplayPage = nNrOfPages - 1
+        DisplayPage = Math.Max(nNrOfPages - 1, 0)
 
         ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
 
@@ -160,6 +160,11 @@ Public Class frmRaportFacturiAnulatePerCumparatorTip
         Me.Close()
     End Sub
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
+    End Sub
+
     ''' <summary>
     ''' Called once per page, both for the preview and for printing. Page state lives in class
     ''' fields, so every run must end with pageCount and pageTotal back at 0, or the next run starts
@@ -184,9 +189,9 @@ Public Class frmRaportFacturiAnulatePerCumparatorTip
         ' pageTotal is 0 only on the first page of a run.
         If pageTotal = 0 Then
             linesPerPage = 19
-            ' 45 rows give Ceiling(45 / 19) = 3 pages. This runs once per print run, because
-            ' pageTotal is 0 only on the first page.
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            ' 45 rows give 45 \ 20 + 1 = 3 pages, counting the totals line. This runs once per
+            ' print run, because pageTotal is 0 only on the first page.
+            pageTotal = dbGridView.Rows.Count \ (linesPerPage + 1) + 1
 
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
@@ -387,6 +392,7 @@ Public Class frmRaportFacturiAnulatePerCumparatorTip
                     e.HasMorePages = False
                     ' Leaves before the pageCount step below; the reset above has already set the
                     ' state for the next run.
+                    DisposeAll(font16bold, font13bold, font12normal, font10norm, font10bold, format)
                     Exit Sub
 
                 Else
@@ -439,6 +445,7 @@ Public Class frmRaportFacturiAnulatePerCumparatorTip
                 e.HasMorePages = False
             End If
         End If
+        DisposeAll(font16bold, font13bold, font12normal, font10norm, font10bold, format)
     End Sub
 
 
