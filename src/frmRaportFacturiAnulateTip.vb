@@ -137,6 +137,11 @@ Public Class frmRaportFacturiAnulateTip
         ' Inchide fereastra
         Me.Close()
     End Sub
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
+    End Sub
+
     ''' <summary>
     ''' Draws one page of the report per call: the header, column headings, 22 bands of up to 22
     ''' invoice rows, and the totals row after the last invoice.
@@ -154,22 +159,23 @@ Public Class frmRaportFacturiAnulateTip
         Dim font3 As Font = New Font("Arial", 9, FontStyle.Regular, GraphicsUnit.Point)
         Dim font4 As Font = New Font("Arial", 9, FontStyle.Bold, GraphicsUnit.Point)
         Dim r1 As RectangleF
+        Dim drawFormatFac As New StringFormat(StringFormatFlags.NoClip)
+        Try
 
         ' pageTotal is 0 only on the first page of a run, because every end-of-document path
         ' resets it. nNrOfPages keeps the count after that reset so the navigation buttons can use
         ' it.
         If pageTotal = 0 Then
             linesPerPage = 21
-            ' Math.Ceiling returns a Double, which is converted to Integer here; 50 rows give 50 /
-            ' 21 = 2.38, so 3 pages.
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count() / linesPerPage)
+            ' Math.Ceiling returns a Double, which is converted to Integer here; 50 rows plus the
+            ' totals row give 51 / 22 = 2.32, so 3 pages.
+            pageTotal = Math.Ceiling((dbGridView.Rows.Count() + 1) / (linesPerPage + 1))
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " + CStr(pageTotal)
         End If
 
         ' Print antet
         r1 = New RectangleF(leftMargin, topMargin, 275, 40)
-        Dim drawFormatFac As New StringFormat(StringFormatFlags.NoClip)
         ' The company name comes from the "Denumire" setting in the private configuration file.
         Dim cfgIn As New AppSettings(AppSettings.Config.PrivateFile)
         drawFormatFac.Alignment = StringAlignment.Center
@@ -490,5 +496,13 @@ Public Class frmRaportFacturiAnulateTip
 
         End If
 
+        Finally
+            fontTitle.Dispose()
+            font1.Dispose()
+            font2.Dispose()
+            font3.Dispose()
+            font4.Dispose()
+            drawFormatFac.Dispose()
+        End Try
     End Sub
 End Class
