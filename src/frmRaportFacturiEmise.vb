@@ -55,11 +55,11 @@ Public Class frmRaportFacturiEmise
         SaveFileDialog1.RestoreDirectory = True
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
-                ' The checks are case-sensitive. A name with any other ending writes no file and
+                ' The checks ignore case. A name with any other ending writes no file and
                 ' shows no message.
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".xml" Then ExportXML(SaveFileDialog1.FileName, DataGridView1)
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then ExportXML(SaveFileDialog1.FileName, DataGridView1)
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", _
                                 "Eroare la export", MessageBoxButtons.OK, _
@@ -107,10 +107,10 @@ Public Class frmRaportFacturiEmise
             ' defaults.
             rs2.SelectCommand.Parameters.Add("@DeLa", SqlDbType.DateTime).Value = _
                 dtpDeLa.Value.Date.Add(New TimeSpan(dtpDeLa.Value.Hour, dtpDeLa.Value.Minute, dtpDeLa.Value.Second))
-            ' BETWEEN includes both ends, so the end bound is moved late into the chosen day to
+            ' BETWEEN includes both ends, so the end bound is moved to the end of the chosen day to
             ' take in that day's invoices.
             rs2.SelectCommand.Parameters.Add("@PanaLa", SqlDbType.DateTime).Value = _
-                dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 29))
+                dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 59))
 
             builder = New SqlCommandBuilder(rs2)
 
