@@ -134,6 +134,11 @@ Public Class frmRaportFacturiEmisePerCumparatorTip
         Me.Close()
     End Sub
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
+    End Sub
+
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim leftMargin As Single = 35
         Dim topMargin As Single = 35
@@ -151,10 +156,10 @@ Public Class frmRaportFacturiEmisePerCumparatorTip
         If pageTotal = 0 Then
             'Calculeaza nr de pagini
             linesPerPage = 19
-            ' The page count divides by linesPerPage (19), while each page actually takes
-            ' linesPerPage + 1 = 20 rows, one before the loop and 19 inside it. For example, 45
-            ' rows give pageTotal 3. Zero rows give 0.
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            ' Each page takes linesPerPage + 1 = 20 rows, one before the loop and 19 inside it,
+            ' and the totals line takes the slot after the last row. For example, 45 rows give
+            ' pageTotal 3. Zero rows give 1.
+            pageTotal = (dbGridView.Rows.Count \ (linesPerPage + 1)) + 1
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
         End If
@@ -280,6 +285,7 @@ Public Class frmRaportFacturiEmisePerCumparatorTip
             pageTotal = 0
             lineCount = 1
             e.HasMorePages = False
+            DisposeAll(drawTitleFont, drawTitleFont2, drawFont, drawFont2, drawFont3, drawFormat)
             Exit Sub
         End If
         ' The first row is drawn before the loop because lineCount starts at 1.
@@ -342,6 +348,7 @@ Public Class frmRaportFacturiEmisePerCumparatorTip
                 pageTotal = 0
                 lineCount = 1
                 e.HasMorePages = False
+                DisposeAll(drawTitleFont, drawTitleFont2, drawFont, drawFont2, drawFont3, drawFormat)
                 Exit Sub
             End If
             ' The row index is the page start plus lineCount, so one page covers 20 consecutive
@@ -392,6 +399,7 @@ Public Class frmRaportFacturiEmisePerCumparatorTip
             lineCount = 1
             e.HasMorePages = False
         End If
+        DisposeAll(drawTitleFont, drawTitleFont2, drawFont, drawFont2, drawFont3, drawFormat)
     End Sub
 
 End Class
