@@ -51,11 +51,11 @@ Public Class frmRaportFacturiEmisePerJudet
         SaveFileDialog1.RestoreDirectory = True
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             Try
-                ' The comparison is case-sensitive. A name ending otherwise matches none of the
+                ' The comparison ignores case. A name ending otherwise matches none of the
                 ' three checks and no file is written.
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".xml" Then ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
@@ -82,7 +82,7 @@ Public Class frmRaportFacturiEmisePerJudet
         Try
             cn.Open()
             ' Amounts are multiplied by EchivalentaLEI and rounded to two decimals, so every total
-            ' is in LEI. The dates go into the text in month-first form, and the end bound
+            ' is in LEI. The dates go as parameters, and the end bound
             ' includes the whole last day. Status 1 rows are excluded here and in the county list
             ' alike.
             myCmd = "SELECT Serie, Numar AS [Număr], " & _
@@ -93,17 +93,15 @@ Public Class frmRaportFacturiEmisePerJudet
                     "CONVERT(DECIMAL(10,2),ValoareFaraTVA*EchivalentaLEI) AS [Valoare fără TVA], " & _
                     "CONVERT(DECIMAL(10,2),ValoareTVA*EchivalentaLEI) AS [Valoare TVA], " & _
                     "CONVERT(DECIMAL(10,2),Total*EchivalentaLEI) AS [Total] " & _
-                    "FROM Facturi WHERE Status<>1 AND Judetul=@Judetul AND Data BETWEEN '" _
-                    & Format(dtpDeLa.Value, "MM/dd/yyyy HH:mm:ss") _
-                    & "' AND '" _
-                    & Format(dtpPanaLa.Value, "MM/dd/yyyy") _
-                    & " 23:59:29'"
+                    "FROM Facturi WHERE Status<>1 AND Judetul=@Judetul AND Data BETWEEN @DeLa AND @PanaLa"
 
             ' Columns are regenerated from the new table, since headers come from the SELECT
             ' aliases.
             DataGridView1.Columns.Clear()
             Dim com As New SqlDataAdapter(myCmd, cn)
             com.SelectCommand.Parameters.AddWithValue("@Judetul", ToolStripComboBox1.Text)
+            com.SelectCommand.Parameters.AddWithValue("@DeLa", dtpDeLa.Value.AddTicks(-(dtpDeLa.Value.Ticks Mod TimeSpan.TicksPerSecond)))
+            com.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 59)))
             Dim comb As New SqlCommandBuilder(com)
             Dim dt As New DataTable
             dt.Locale = CultureInfo.InvariantCulture
