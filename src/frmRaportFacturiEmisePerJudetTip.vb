@@ -87,9 +87,11 @@ Public Class frmRaportFacturiEmisePerJudetTip
         End If
     End Sub
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
-        ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
+        If nNrOfPages > 0 Then
+            PrintPreviewControl1.StartPage = nNrOfPages - 1
+            DisplayPage = nNrOfPages - 1
+            ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
+        End If
     End Sub
     Private Sub LătimeaPaginiiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LătimeaPaginiiToolStripMenuItem.Click
         ' Assigning Zoom in the other items switches AutoZoom off again, so they also leave Auto
@@ -124,6 +126,11 @@ Public Class frmRaportFacturiEmisePerJudetTip
         Me.Close()
     End Sub
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
+    End Sub
+
     ''' <summary>
     ''' Draws one landscape page in hundredths of an inch. The header strip is 85 high, the column
     ''' titles 45, and each of the 20 row slots 30, so the last slot ends at 35 + 130 + 600 = 765.
@@ -149,14 +156,15 @@ Public Class frmRaportFacturiEmisePerJudetTip
         ' nNrOfPages for navigation.
         If pageTotal = 0 Then
             linesPerPage = 19 'should calculate based on font used and print area
-            ' Example: 45 rows / 19 gives Ceiling(2.37) = 3.
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            ' Example: 45 rows \ 20 + 1 gives 3. The + 1 leaves room for the totals row.
+            pageTotal = dbGridView.Rows.Count \ (linesPerPage + 1) + 1
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
         End If
 
         RectPrint = New RectangleF(leftmargin, topmargin, 275, 85)
         Dim SF As New StringFormat(StringFormatFlags.NoClip)
+        Try
         ' The company name in the left header box is the "Denumire" setting from the private
         ' settings file, read again for every page.
         Dim settings As New AppSettings(AppSettings.Config.PrivateFile)
@@ -399,5 +407,13 @@ Public Class frmRaportFacturiEmisePerJudetTip
             nLinieNr = 1
             e.HasMorePages = False
         End If
+        Finally
+            SF.Dispose()
+            printFontTitlu.Dispose()
+            printFontAntet.Dispose()
+            printFontTextCorp.Dispose()
+            printFontTextCorpMic.Dispose()
+            fontTotal.Dispose()
+        End Try
     End Sub
 End Class
