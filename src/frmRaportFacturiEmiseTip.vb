@@ -121,6 +121,11 @@ Public Class frmRaportFacturiEmiseTip
     Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
         Me.Close()
     End Sub
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
+    End Sub
+
     ' Set page coordinates
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim x As Single = 35
@@ -136,10 +141,11 @@ Public Class frmRaportFacturiEmiseTip
         Dim Font5 As New Font("Arial", 9, FontStyle.Bold, GraphicsUnit.Point)
         Dim myRectangleF As RectangleF                   'definesc obiect dreptunghi
         Dim sf As StringFormat                           'definesc obiect formatare siruri
+        Try
         ' Set the page coordinates
         If pageTotal = 0 Then
             linesPerPage = 21
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            pageTotal = Math.Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1))
             ' nNrOfPages keeps the count for the navigation buttons after pageTotal is zeroed at
             ' the end of the run.
             nNrOfPages = pageTotal
@@ -423,6 +429,14 @@ Public Class frmRaportFacturiEmiseTip
             k = 1
             e.HasMorePages = False
         End If
+        Finally
+            Font1.Dispose()
+            Font2.Dispose()
+            Font3.Dispose()
+            Font4.Dispose()
+            Font5.Dispose()
+            If sf IsNot Nothing Then sf.Dispose()
+        End Try
     End Sub
 
 
