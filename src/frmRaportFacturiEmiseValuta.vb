@@ -53,15 +53,15 @@ Public Class frmRaportFacturiEmiseValuta
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             Try
-                ' The extension test is case-sensitive; a name ending in none of the three exports
+                ' The extension test is case-insensitive; a name ending in none of the three exports
                 ' nothing and shows no message.
-                If Strings.Right(SaveFileDialog1.FileName, 5) = ".html" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     General.ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".txt" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     General.ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".xml" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     General.ExportXML(SaveFileDialog1.FileName, DataGridView1)
                 End If
             Catch ex As Exception
@@ -105,7 +105,7 @@ Public Class frmRaportFacturiEmiseValuta
             ' Drops fractions of a second so the parameter carries whole seconds; the picker's
             ' time of day is kept.
             dataAdapter.SelectCommand.Parameters.AddWithValue("@DeLa", dtpDeLa.Value.AddTicks(-(dtpDeLa.Value.Ticks Mod TimeSpan.TicksPerSecond)))
-            dataAdapter.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 29)))
+            dataAdapter.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 59)))
             Dim commandBulder As New SqlClient.SqlCommandBuilder(dataAdapter)
             Dim table As New DataTable()
 
