@@ -191,6 +191,11 @@ Public Class frmRaportFacturiEmiseValutaTip
     Private linesPerPage As Integer
     Dim dbGridView As DataGridView
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
+    End Sub
+
     ''' <summary>
     ''' Event handler for formatting and printing the page
     ''' </summary>
@@ -219,11 +224,11 @@ Public Class frmRaportFacturiEmiseValutaTip
             ' linesPerPage is the last slot index, so each page holds linesPerPage + 1 = 20 rows
             ' and page k starts at grid row k * 20.
             Me.linesPerPage = 19
-            ' ceiling(Count / 19) is never less than the number of pages the 20-row layout draws,
+            ' ceiling((Count + 1) / 20) equals the number of pages the 20-row layout draws,
             ' which is one slot per row plus one for totals. So HasMorePages never cuts the pass
             ' short, and the pass ends on the page that draws the totals row. For example, 45 rows
-            ' gives ceiling(45 / 19) = 3.
-            Me.pageTotal = Math.Ceiling(dbGridView.Rows.Count / Me.linesPerPage)
+            ' gives ceiling(46 / 20) = 3.
+            Me.pageTotal = Math.Ceiling((dbGridView.Rows.Count + 1) / (Me.linesPerPage + 1))
             Me.nNrOfPages = Me.pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
         End If
@@ -424,6 +429,7 @@ Public Class frmRaportFacturiEmiseValutaTip
                 Me.pageTotal = 0
                 nLn = 1
                 e.HasMorePages = False
+                DisposeAll(fntReport, fntBig, fntNormal, fntSmall, fntSmallBold, format1)
                 Exit Sub
         End If
         'Aceasta NU este ultima pagina
@@ -504,6 +510,7 @@ Public Class frmRaportFacturiEmiseValutaTip
                 Me.pageTotal = 0
                 nLn = 1
                 e.HasMorePages = False
+                DisposeAll(fntReport, fntBig, fntNormal, fntSmall, fntSmallBold, format1)
                 Exit Sub
             End If
             'Coordonata Y a randului
@@ -574,6 +581,7 @@ Public Class frmRaportFacturiEmiseValutaTip
             nLn = 1
             e.HasMorePages = False
         End If
+        DisposeAll(fntReport, fntBig, fntNormal, fntSmall, fntSmallBold, format1)
 
     End Sub
 
