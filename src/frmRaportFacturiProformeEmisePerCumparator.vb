@@ -53,11 +53,11 @@ Public Class frmRaportFacturiProformeEmisePerCumparator
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             Try
-                ' The extension check is case-sensitive. A name ending in ".HTML" matches none of
+                ' The extension check ignores case. A name with another ending matches none of
                 ' these tests, and no file is written.
-                If Strings.Right(SaveFileDialog1.FileName, 5) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".xml" Then ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
@@ -86,13 +86,15 @@ Public Class frmRaportFacturiProformeEmisePerCumparator
             ' and gets a fixed late time, so rows from that last day are included. Amounts are
             ' converted to lei through EchivalentaLEI and cast to DECIMAL(10,2), which allows at
             ' most 8 integer digits. A larger value raises an error that is caught below.
-            sSQL = "SELECT Numar AS [Număr], CONVERT(CHAR(10), Data, 104) AS [Data], CONVERT(CHAR(10), DataScadenta, 104) AS [Data scadentă], Cumparator AS [Cumpărător], NrRegCom AS [Nr. ordine Reg. Com.], CIF_CNP AS [CIF / CNP], CONVERT(DECIMAL(10,2),ValoareFaraTVA*EchivalentaLEI) AS [Valoare fără TVA], CONVERT(DECIMAL(10,2),ValoareTVA*EchivalentaLEI) AS [Valoare TVA], CONVERT(DECIMAL(10,2),Total*EchivalentaLEI) AS [Total] FROM Proforme WHERE Cumparator=@Cumparator AND Data BETWEEN '" & Format(dtpDeLa.Value, "MM/dd/yyyy HH:mm:ss") & "' AND '" & Format(dtpPanaLa.Value, "MM/dd/yyyy") & " 23:59:29'"
+            sSQL = "SELECT Numar AS [Număr], CONVERT(CHAR(10), Data, 104) AS [Data], CONVERT(CHAR(10), DataScadenta, 104) AS [Data scadentă], Cumparator AS [Cumpărător], NrRegCom AS [Nr. ordine Reg. Com.], CIF_CNP AS [CIF / CNP], CONVERT(DECIMAL(10,2),ValoareFaraTVA*EchivalentaLEI) AS [Valoare fără TVA], CONVERT(DECIMAL(10,2),ValoareTVA*EchivalentaLEI) AS [Valoare TVA], CONVERT(DECIMAL(10,2),Total*EchivalentaLEI) AS [Total] FROM Proforme WHERE Cumparator=@Cumparator AND Data BETWEEN @DeLa AND @PanaLa"
             DataGridView1.Columns.Clear()
 
             ' Data adapter details
             Dim da As New SqlDataAdapter(sSQL, connection)
             ' The buyer name is sent as a parameter taken from the combo's text.
             da.SelectCommand.Parameters.AddWithValue("@Cumparator", ToolStripComboBox1.Text)
+            da.SelectCommand.Parameters.AddWithValue("@DeLa", dtpDeLa.Value.AddTicks(-(dtpDeLa.Value.Ticks Mod TimeSpan.TicksPerSecond)))
+            da.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 59)))
             Dim cmdBuilder As SqlCommandBuilder = New SqlCommandBuilder(da)
 
             ' Populate a new data table.
@@ -150,9 +152,9 @@ Public Class frmRaportFacturiProformeEmisePerCumparator
             connection.Open()
 
             cmd = connection.CreateCommand
-            ' Buyer names come from Facturi, not Proforme, so only names found there can be
-            ' picked. DISTINCT without ORDER BY gives no fixed order.
-            cmd.CommandText = "SELECT DISTINCT Cumparator FROM Facturi WHERE Status<>1"
+            ' Buyer names come from Facturi and Proforme, so names found in either can be
+            ' picked. UNION without ORDER BY gives no fixed order.
+            cmd.CommandText = "SELECT Cumparator FROM Facturi WHERE Status<>1 UNION SELECT Cumparator FROM Proforme"
 
             Dim dr As SqlDataReader = cmd.ExecuteReader
 
