@@ -89,8 +89,8 @@ Public Class frmRaportFacturiProformeEmisePerCumparatorTip
     ''' </summary>
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         'ultima pagina
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        PrintPreviewControl1.StartPage = Math.Max(0, nNrOfPages - 1)
+        DisplayPage = Math.Max(0, nNrOfPages - 1)
         ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
     End Sub
 
@@ -135,6 +135,11 @@ Public Class frmRaportFacturiProformeEmisePerCumparatorTip
         Me.Close()
     End Sub
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
+    End Sub
+
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim a, y As Single
         Dim s As String = ""
@@ -150,10 +155,10 @@ Public Class frmRaportFacturiProformeEmisePerCumparatorTip
         Dim font3 As New Font("Arial", 9, FontStyle.Bold, GraphicsUnit.Point)
 
         ' pageTotal is 0 only at the start of a run, so the count is worked out once per run.
-        ' Example: 45 rows gives Ceiling(45 / 19) = 3 pages.
+        ' Example: 45 rows plus the totals row gives Ceiling(46 / 20) = 3 pages.
         If pageTotal = 0 Then
             linesPerPage = 19
-            pageTotal = CInt(Math.Ceiling(dbGridView.Rows.Count / linesPerPage))
+            pageTotal = CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1)))
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
         End If
@@ -364,6 +369,7 @@ Public Class frmRaportFacturiProformeEmisePerCumparatorTip
                     e.HasMorePages = False
                     ' Exit Sub skips the pageCount increment below. The state has already been
                     ' reset for the next run.
+                    DisposeAll(font1, font2, fontS, fontL, font3, sf1)
                     Exit Sub
                 Else
 
@@ -412,8 +418,8 @@ Public Class frmRaportFacturiProformeEmisePerCumparatorTip
             ' The page filled all 20 slots without reaching the end. With 45 rows, pages 0 and 1
             ' hold rows 0 to 39, and page 2 holds rows 40 to 44 plus the totals.
             pageCount += 1
-            ' pageTotal is Ceiling(Rows.Count / 19), while each page holds 20 rows. Once pageCount
-            ' reaches it, printing stops, even if more rows remain.
+            ' pageTotal is Ceiling((Rows.Count + 1) / 20), counting the totals slot. Once pageCount
+            ' reaches it, printing stops.
             If pageCount < pageTotal Then
                 e.HasMorePages = True
             Else
@@ -424,6 +430,7 @@ Public Class frmRaportFacturiProformeEmisePerCumparatorTip
             End If
         End If
 
+        DisposeAll(font1, font2, fontS, fontL, font3, sf1)
     End Sub
 
 End Class
