@@ -59,15 +59,15 @@ Public Class frmRaportProduseServicii
         SaveFileDialog1.RestoreDirectory = True
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             Try
-                ' The format is chosen from the end of the file name, compared case-sensitively. A
-                ' name with any other ending writes nothing and shows no message.
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5) = ".html" Then
+                ' The format is chosen from the end of the file name, compared without regard to
+                ' case. A name with any other ending writes nothing and shows no message.
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".txt" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".xml" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     ExportXML(SaveFileDialog1.FileName, DataGridView1)
                 End If
             Catch ex As Exception
