@@ -135,6 +135,11 @@ Public Class frmRaportProduseServiciiTip
         Me.Close()
     End Sub
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
+    End Sub
+
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
         ' PrintPage graphics default to units of 1/100 inch. The 35 margin is therefore 0.35 in,
@@ -156,10 +161,10 @@ Public Class frmRaportProduseServiciiTip
 
         ' pageTotal is 0 only on the first page of a run, because every run ends by resetting it.
         ' So the count is recomputed from the current grid each time the preview or the printer
-        ' renders. With 25 rows this gives Ceiling(2.5) = 3.
+        ' renders. With 25 rows this gives 25 \ 11 + 1 = 3.
         If pageTotal = 0 Then
             linesPerPage = 10
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            pageTotal = dbGridView.Rows.Count \ (linesPerPage + 1) + 1
             ' nNrOfPages keeps the count for the navigation buttons after pageTotal is reset to 0
             ' at the end of the run. Until the first page has been rendered it is 0.
             nNrOfPages = pageTotal
@@ -172,6 +177,7 @@ Public Class frmRaportProduseServiciiTip
         ' ampersand in the company name or in a cell print as itself rather than underlining the
         ' next letter.
         Dim cellFormat As New StringFormat(StringFormatFlags.NoClip)
+        Try
         Dim settings As New AppSettings(AppSettings.Config.PrivateFile)
 
         cellFormat.Alignment = StringAlignment.Center
@@ -616,6 +622,16 @@ Public Class frmRaportProduseServiciiTip
             End If
 
         End If
+
+        Finally
+            fontHeader.Dispose()
+            fontTitleSMB.Dispose()
+            fontHeaderSMB.Dispose()
+            fontHeaderDescrip.Dispose()
+            fontCompletions.Dispose()
+            fontSMB.Dispose()
+            cellFormat.Dispose()
+        End Try
 
     End Sub
 
