@@ -147,6 +147,11 @@ Public Class frmRaportProformeEmiseTip
         Me.Close()
     End Sub
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
+    End Sub
+
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
         ' With the default page units of 1/100 inch, the table is 1000 wide, so it spans 35 to
@@ -425,6 +430,7 @@ Public Class frmRaportProformeEmiseTip
                     k = 1
 
                     e.HasMorePages = False
+                    DisposeAll(fontAntet, fontTitlu, fontNumeColoana, fontDateTabel, fontTotal, stringFormat)
                     Exit Sub
 
                 Else
@@ -489,6 +495,8 @@ Public Class frmRaportProformeEmiseTip
             End If
 
         End If 'control total pagini rand (tabel)
+
+        DisposeAll(fontAntet, fontTitlu, fontNumeColoana, fontDateTabel, fontTotal, stringFormat)
 
     End Sub
 
