@@ -113,8 +113,8 @@ Public Class frmRaportSituatieFacturiFurnizoriTip
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         ' This takes the last page from nNrOfPages as set by the most recent render.
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        PrintPreviewControl1.StartPage = Math.Max(nNrOfPages - 1, 0)
+        DisplayPage = Math.Max(nNrOfPages - 1, 0)
 
         ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
     End Sub
@@ -160,6 +160,11 @@ Public Class frmRaportSituatieFacturiFurnizoriTip
         Me.Close()
     End Sub
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
+    End Sub
+
     ''' <summary>
     ''' This is called once per page. pageCount and pageTotal are fields because they must survive
     ''' between calls. Coordinates are in the Graphics default unit, hundredths of an inch, on a
@@ -191,9 +196,10 @@ Public Class frmRaportSituatieFacturiFurnizoriTip
         If pageTotal = 0 Then
             linesPerPage = 10
 
-            ' Math.Ceiling returns a Double that is converted to Integer here. Example: 25 rows /
-            ' 10 = 2.5, which gives 3.
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            ' Math.Ceiling returns a Double that is converted to Integer here. A page holds
+            ' linesPerPage + 1 rows and the totals row takes one more slot. Example: (25 + 1) /
+            ' 11 = 2.36, which gives 3.
+            pageTotal = Math.Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1))
 
             ' nNrOfPages is filled only here, during the first page render. Until the preview has
             ' drawn once it is 0, which the next and last page buttons rely on.
@@ -205,6 +211,7 @@ Public Class frmRaportSituatieFacturiFurnizoriTip
         ' title taken from the source form's caption, and the page number.
         Dim rectPrintingArea As New System.Drawing.RectangleF(leftMargin, topMargin, 275, 40)
         Dim strFormat As New StringFormat(StringFormatFlags.NoClip)
+        Try
         Dim g As New AppSettings(AppSettings.Config.PrivateFile)
         strFormat.Alignment = StringAlignment.Center
         ' With HotkeyPrefix.None, an '&' in the data prints as itself and does not underline the
@@ -578,6 +585,16 @@ Public Class frmRaportSituatieFacturiFurnizoriTip
             p = 1
             e.HasMorePages = False
         End If
+
+        Finally
+            fLargeFont.Dispose()
+            fMidFont.Dispose()
+            fSmallFont.Dispose()
+            fFontLine.Dispose()
+            fFontTable.Dispose()
+            fFontHead.Dispose()
+            strFormat.Dispose()
+        End Try
 
     End Sub
 End Class
