@@ -68,11 +68,9 @@ Module Import
             ' ModificatDe takes whatever sUtilizatorCurent holds at the moment of the call.
             MyCommand.Parameters.Item("@ModificatDe").Value = sUtilizatorCurent
             MyCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            ' Now is turned into dd.MM.yyyy HH:mm:ss text and parsed back by CDate using the
-            ' current culture. The round trip therefore relies on that culture reading
-            ' day.month.year, and it drops fractions of a second. The smalldatetime column then
-            ' rounds to the minute: 14:30:29 is stored as 14:30, and 14:30:30 as 14:31.
-            MyCommand.Parameters.Item("@DataOraModificare").Value = CDate(Now.ToString("dd.MM.yyyy HH:mm:ss"))
+            ' The smalldatetime column rounds Now to the minute: 14:30:29 is stored as 14:30, and
+            ' 14:30:30 as 14:31.
+            MyCommand.Parameters.Item("@DataOraModificare").Value = Now
 
             MyCommand.ExecuteNonQuery()
 
@@ -433,7 +431,7 @@ Module Import
             MyCommand.Parameters.Add("@ModificatDe", SqlDbType.NVarChar, 150, "ModificatDe")
             MyCommand.Parameters.Item("@ModificatDe").Value = sUtilizatorCurent
             MyCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            MyCommand.Parameters.Item("@DataOraModificare").Value = CDate(Now.ToString("dd.MM.yyyy HH:mm:ss"))
+            MyCommand.Parameters.Item("@DataOraModificare").Value = Now
 
             MyCommand.ExecuteNonQuery()
             frmMain.Cursor = Cursors.Arrow
@@ -495,7 +493,7 @@ Module Import
             ' the last change, not the creation.
             MyCommand.Parameters.Item("@ModificatDe").Value = sUtilizatorCurent
             MyCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            MyCommand.Parameters.Item("@DataOraModificare").Value = CDate(Now.ToString("dd.MM.yyyy HH:mm:ss"))
+            MyCommand.Parameters.Item("@DataOraModificare").Value = Now
 
             MyCommand.ExecuteNonQuery()
             frmMain.Cursor = Cursors.Arrow
@@ -683,10 +681,9 @@ Module Import
             MyCommand.Connection = MyConnection
             MyCommand.CommandText = "DELETE FROM SituatieFacturi WHERE Numar=" & nNumarFactura.ToString() & " AND Serie=@Serie AND Data=@Data"
             MyCommand.Parameters.AddWithValue("@Serie", If(sSerieFactura, ""))
-            ' The date is sent as month-first text, and the server converts it to compare with
-            ' Data. The stored smalldatetime is minute-precise, so the text has to name the same
-            ' minute the row was saved with.
-            MyCommand.Parameters.AddWithValue("@Data", Format(CDate(sDataFactura), "MM/dd/yyyy HH:mm:ss"))
+            ' The date is sent as a smalldatetime, which is minute-precise like the stored Data, so
+            ' it has to name the same minute the row was saved with.
+            MyCommand.Parameters.Add("@Data", SqlDbType.SmallDateTime).Value = CDate(sDataFactura)
             MyCommand.ExecuteNonQuery()
             frmMain.Cursor = Cursors.Arrow
         Catch MyException As System.Exception
@@ -716,9 +713,9 @@ Module Import
             MyCommand.Connection = MyConnection
             MyCommand.CommandText = "DELETE FROM Incasari WHERE Numar=" & nNrDocIncasare.ToString() & " AND Serie=@Serie AND Data=@Data"
             MyCommand.Parameters.AddWithValue("@Serie", If(sSerieDocIncasare, ""))
-            ' As in StergeSituatieFacturi, the date goes as month-first text and must match the
+            ' As in StergeSituatieFacturi, the date goes as a smalldatetime and must match the
             ' stored minute exactly.
-            MyCommand.Parameters.AddWithValue("@Data", Format(CDate(sDataDocIncasare), "MM/dd/yyyy HH:mm:ss"))
+            MyCommand.Parameters.Add("@Data", SqlDbType.SmallDateTime).Value = CDate(sDataDocIncasare)
             MyCommand.ExecuteNonQuery()
             frmMain.Cursor = Cursors.Arrow
         Catch MyException As System.Exception
@@ -958,7 +955,7 @@ Module Import
     ''' Inserts one client per call without looking for an existing one. Whether a repeated CIF_CNP
     ''' is refused depends only on the table.
     ''' </summary>
-    Public Sub ImportaClienti(ByVal sDenumire As String, ByVal sNrRegCom As String, ByVal sCIF_CNP As String, ByVal sSediul As String, ByVal sJudetul As String, ByVal sContul As String, ByVal sBanca As String, ByVal sPersoanaDeContact As String, ByVal sTelefon As String, ByVal sFax As String, ByVal sEmail As String, ByVal sObservatii As String)
+    Public Function ImportaClienti(ByVal sDenumire As String, ByVal sNrRegCom As String, ByVal sCIF_CNP As String, ByVal sSediul As String, ByVal sJudetul As String, ByVal sContul As String, ByVal sBanca As String, ByVal sPersoanaDeContact As String, ByVal sTelefon As String, ByVal sFax As String, ByVal sEmail As String, ByVal sObservatii As String) As Boolean
         Dim sConnString As String = My.Settings.pelvoDorConnectionString
         Dim MyConnection As SqlClient.SqlConnection
         Dim MyCommand As New SqlClient.SqlCommand
@@ -1001,9 +998,10 @@ Module Import
             MyCommand.Parameters.Add("@ModificatDe", SqlDbType.VarChar, 10, "ModificatDe")
             MyCommand.Parameters.Item("@ModificatDe").Value = sUtilizatorCurent
             MyCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            MyCommand.Parameters.Item("@DataOraModificare").Value = CDate(Now.ToString("dd.MM.yyyy HH:mm:ss"))
+            MyCommand.Parameters.Item("@DataOraModificare").Value = Now
 
             MyCommand.ExecuteNonQuery()
+            ImportaClienti = True
             frmMain.Cursor = Cursors.Arrow
         Catch MyException As System.Exception
             frmMain.Cursor = Cursors.Arrow
@@ -1013,7 +1011,7 @@ Module Import
             MyConnection.Dispose()
             MyCommand.Dispose()
         End Try
-    End Sub
+    End Function
 #End Region
 
 #Region "ImportFurnizori"
@@ -1021,7 +1019,7 @@ Module Import
     ''' Inserts one supplier per call, with no lookup for an existing one. The address, the product
     ''' list and the remarks are sent in full.
     ''' </summary>
-    Public Sub ImportFurnizori(ByVal sDenumire As String, ByVal sCod As String, ByVal sNrORC As String, ByVal sCIF_CUI As String, ByVal sAdresa As String, ByVal sTelefon As String, ByVal sFax As String, ByVal sEmail As String, ByVal sPersContact As String, ByVal sProduseServicii As String, ByVal sObservatii As String)
+    Public Function ImportFurnizori(ByVal sDenumire As String, ByVal sCod As String, ByVal sNrORC As String, ByVal sCIF_CUI As String, ByVal sAdresa As String, ByVal sTelefon As String, ByVal sFax As String, ByVal sEmail As String, ByVal sPersContact As String, ByVal sProduseServicii As String, ByVal sObservatii As String) As Boolean
             Dim sConnString As String = My.Settings.pelvoDorConnectionString
             Dim MyConnection As SqlClient.SqlConnection
             Dim MyCommand As New SqlClient.SqlCommand
@@ -1060,9 +1058,10 @@ Module Import
             MyCommand.Parameters.Add("@ModificatDe", SqlDbType.VarChar, 10, "ModificatDe")
             MyCommand.Parameters.Item("@ModificatDe").Value = sUtilizatorCurent
             MyCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            MyCommand.Parameters.Item("@DataOraModificare").Value = CDate(Now.ToString("dd.MM.yyyy HH:mm:ss"))
+            MyCommand.Parameters.Item("@DataOraModificare").Value = Now
 
             MyCommand.ExecuteNonQuery()
+            ImportFurnizori = True
             frmMain.Cursor = Cursors.Arrow
             Catch MyException As System.Exception
                 frmMain.Cursor = Cursors.Arrow
@@ -1072,7 +1071,7 @@ Module Import
                 MyConnection.Dispose()
                 MyCommand.Dispose()
             End Try
-    End Sub
+    End Function
 
 #End Region
 
@@ -1080,7 +1079,7 @@ Module Import
     ''' <summary>
     ''' Inserts one delegate per call, with no lookup for an existing one.
     ''' </summary>
-    Public Sub ImportDelegat(ByVal sNumele As String, ByVal sSeriaBI_CI As String, ByVal sNumarBI_CI As String, ByVal sEliberat As String, ByVal sMijlocDeTransport As String, ByVal sNumarMijlocDeTransport As String)
+    Public Function ImportDelegat(ByVal sNumele As String, ByVal sSeriaBI_CI As String, ByVal sNumarBI_CI As String, ByVal sEliberat As String, ByVal sMijlocDeTransport As String, ByVal sNumarMijlocDeTransport As String) As Boolean
         Dim sConnString As String = My.Settings.pelvoDorConnectionString
         Dim MyConnection As SqlClient.SqlConnection
         Dim MyCommand As New SqlClient.SqlCommand
@@ -1111,9 +1110,10 @@ Module Import
             MyCommand.Parameters.Add("@ModificatDe", SqlDbType.VarChar, 150, "ModificatDe")
             MyCommand.Parameters.Item("@ModificatDe").Value = sUtilizatorCurent
             MyCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            MyCommand.Parameters.Item("@DataOraModificare").Value = CDate(Now.ToString("dd.MM.yyyy HH:mm:ss"))
+            MyCommand.Parameters.Item("@DataOraModificare").Value = Now
 
             MyCommand.ExecuteNonQuery()
+            ImportDelegat = True
             frmMain.Cursor = Cursors.Arrow
         Catch MyException As System.Exception
             frmMain.Cursor = Cursors.Arrow
@@ -1123,7 +1123,7 @@ Module Import
             MyConnection.Dispose()
             MyCommand.Dispose()
         End Try
-    End Sub
+    End Function
 #End Region
 
 #Region "ImportaProdusServiciu"
@@ -1131,7 +1131,7 @@ Module Import
     ''' Inserts one product or service per call, with no lookup for an existing code. The name is
     ''' sent in full as nvarchar(max).
     ''' </summary>
-    Public Sub ImportaProdusServiciu(ByVal sDenumirePS As String, ByVal sCodPS As String, ByVal sUnitateDeMasuraPS As String, ByVal dPretUnitarPS As Double, ByVal sObservatiiPS As String)
+    Public Function ImportaProdusServiciu(ByVal sDenumirePS As String, ByVal sCodPS As String, ByVal sUnitateDeMasuraPS As String, ByVal dPretUnitarPS As Double, ByVal sObservatiiPS As String) As Boolean
         Dim sConnString As String = My.Settings.pelvoDorConnectionString
         Dim MyConnection As SqlClient.SqlConnection
         Dim MyCommand As New SqlClient.SqlCommand
@@ -1158,9 +1158,10 @@ Module Import
             MyCommand.Parameters.Add("@ModificatDe", SqlDbType.VarChar, 10, "ModificatDe")
             MyCommand.Parameters.Item("@ModificatDe").Value = sUtilizatorCurent
             MyCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            MyCommand.Parameters.Item("@DataOraModificare").Value = CDate(Now.ToString("dd.MM.yyyy HH:mm:ss"))
+            MyCommand.Parameters.Item("@DataOraModificare").Value = Now
 
             MyCommand.ExecuteNonQuery()
+            ImportaProdusServiciu = True
             ' The connection is closed here and again in Finally. A second Close on a closed
             ' connection has no effect.
             MyConnection.Close()
@@ -1173,7 +1174,7 @@ Module Import
             MyConnection.Dispose()
             MyCommand.Dispose()
         End Try
-    End Sub
+    End Function
 #End Region
 
 #End Region
