@@ -106,7 +106,7 @@ Public Class frmMain
         SaveFileDialog1.RestoreDirectory = True
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             Try
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".pdf" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".pdf" Then
                     ExportaDocument(SaveFileDialog1.FileName)
                     Process.Start(SaveFileDialog1.FileName)
                 End If
