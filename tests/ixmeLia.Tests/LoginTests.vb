@@ -50,7 +50,12 @@ Public Class LoginTests
     <Fact>
     Public Sub FirstLoginOnAnEmptyDatabaseIsAdminAdmin()
         db.Scalar("DELETE FROM Utilizatori")
-        Autentificare("admin", "admin")
+        Dim f = Autentificare("admin", "gresit")
+        Assert.False(FereastraPrincipala())
+        Ui.Reset()
+        f.TextBox2.Text = "admin"
+        f.Button1.PerformClick()
+        Application.DoEvents()
         Assert.True(FereastraPrincipala())
         Assert.Empty(Ui.Messages)
     End Sub
