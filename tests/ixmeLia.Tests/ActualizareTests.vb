@@ -69,4 +69,28 @@ Public Class ActualizareTests
         End Try
         Assert.Contains("A apărut o eroare în timpul conectării!", Ui.Messages)
     End Sub
+
+    <Fact>
+    Public Sub AScriptThatFailsShowsItsError()
+        Ui.Reset()
+        Dim sFolder As String = IO.Path.Combine(web.Folder, "www.updates.example", "download")
+        Dim sLista As String = IO.Path.Combine(sFolder, "lista_update.txt")
+        Dim sInainte As String = IO.File.ReadAllText(sLista)
+        IO.File.WriteAllText(IO.Path.Combine(sFolder, "eroare.sql"), "INSERT INTO TabelaLipsa (X) VALUES (1)")
+        IO.File.WriteAllText(sLista, "eroare.sql")
+        Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "ixmeLia-update-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(sDir)
+        Try
+            Dim f As frmActualizare = MyProject.Forms.frmActualizare
+            f.Show()
+            Application.DoEvents()
+            Ui.WhenFileDialog(sDir)
+            f.Button3.PerformClick()
+            f.Close()
+        Finally
+            IO.File.WriteAllText(sLista, sInainte)
+            IO.Directory.Delete(sDir, True)
+        End Try
+        Assert.Contains(Ui.Messages, Function(m) m.StartsWith("Eroare (ExecutaScriptUpdate)") AndAlso m.Contains("TabelaLipsa"))
+    End Sub
 End Class
