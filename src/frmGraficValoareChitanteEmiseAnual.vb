@@ -33,7 +33,9 @@ Public Class frmGraficValoareChitanteEmiseAnual
             Try
                 ' The image format is chosen from the file name, not from FilterIndex.
                 Dim imgFormat As System.Drawing.Imaging.ImageFormat = General.GetImageFormat(SaveFileDialog1.FileName)
-                ZedGraphControl1.GetImage().Save(SaveFileDialog1.FileName, imgFormat)
+                Using imgGrafic As Image = ZedGraphControl1.GetImage()
+                    imgGrafic.Save(SaveFileDialog1.FileName, imgFormat)
+                End Using
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare în timp ce încercam să export graficul." & vbCrLf & ex.Message, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
@@ -127,7 +129,7 @@ Public Class frmGraficValoareChitanteEmiseAnual
             cmd = cn.CreateCommand
             ' Uses the same Status<>1 filter as GetTotalLunar, so every listed year has at least
             ' one counted receipt.
-            cmd.CommandText = "SELECT DISTINCT YEAR(Data) FROM Chitante WHERE Status<>1"
+            cmd.CommandText = "SELECT DISTINCT YEAR(Data) FROM Chitante WHERE Status<>1 ORDER BY YEAR(Data)"
             dtrReader = cmd.ExecuteReader()
             cbComboBox.Items.Clear()
 
