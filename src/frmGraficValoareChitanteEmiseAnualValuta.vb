@@ -40,7 +40,9 @@ Public Class frmGraficValoareChitanteEmiseAnualValuta
             Dim ifrm As ImageFormat
             Try
                 ifrm = General.GetImageFormat(SaveFileDialog1.FileName)
-                ZedGraphControl1.GetImage().Save(SaveFileDialog1.FileName, ifrm)
+                Using imgGrafic As Image = ZedGraphControl1.GetImage()
+                    imgGrafic.Save(SaveFileDialog1.FileName, ifrm)
+                End Using
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare în timp ce încercam să export graficul." & vbCrLf + ex.Message, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
@@ -118,8 +120,8 @@ Public Class frmGraficValoareChitanteEmiseAnualValuta
     End Sub
 
     Private Sub frmGraficValoareChitanteEmiseAnualValuta_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
-        ' Reselects the first year once the form is on screen. The year list has no ORDER BY, so
-        ' the first year is whatever order the server returns.
+        ' Reselects the first year once the form is on screen. The year list is ordered ascending,
+        ' so the first year is the earliest.
         If ToolStripComboBox2.Items.Count <> 0 Then
             Me.ToolStripComboBox2.SelectedIndex = 0
         End If
@@ -138,7 +140,7 @@ Public Class frmGraficValoareChitanteEmiseAnualValuta
             cmd = conn.CreateCommand()
             ' Receipts with Status 1 are left out here, as in GetTotalLunarValuta, so the years
             ' listed match the totals drawn.
-            cmd.CommandText = "SELECT DISTINCT YEAR(Data) FROM Chitante WHERE Status<>1"
+            cmd.CommandText = "SELECT DISTINCT YEAR(Data) FROM Chitante WHERE Status<>1 ORDER BY YEAR(Data)"
             Dim reader As SqlDataReader = cmd.ExecuteReader()
             ' The list is cleared before filling so a repeated call does not duplicate years.
             cbComboBox.Items.Clear()
