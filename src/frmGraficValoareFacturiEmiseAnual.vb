@@ -33,7 +33,9 @@ Public Class frmGraficValoareFacturiEmiseAnual
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
                 Dim format As System.Drawing.Imaging.ImageFormat = General.GetImageFormat(SaveFileDialog1.FileName)
-                ZedGraphControl1.GetImage().Save(SaveFileDialog1.FileName, format)
+                Using imgGrafic As Image = ZedGraphControl1.GetImage()
+                    imgGrafic.Save(SaveFileDialog1.FileName, format)
+                End Using
             Catch ex As System.Exception
                 MessageBox.Show("A apărut o eroare în timp ce încercam să export graficul." & vbNewLine & ex.Message, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
@@ -138,9 +140,9 @@ Public Class frmGraficValoareFacturiEmiseAnual
 
             myCommand = myConnection.CreateCommand
             ' Uses the same Status<>1 filter as GetTotalLunar, so every listed year has rows
-            ' behind its totals. Without ORDER BY, the item order, and therefore which year index
-            ' 0 selects, is up to the server.
-            myCommand.CommandText = "SELECT DISTINCT YEAR(Data) FROM Facturi WHERE Status<>1"
+            ' behind its totals. ORDER BY lists the years ascending, so index 0 selects the
+            ' earliest year.
+            myCommand.CommandText = "SELECT DISTINCT YEAR(Data) FROM Facturi WHERE Status<>1 ORDER BY YEAR(Data)"
 
             Dim dr As SqlDataReader
 
