@@ -43,7 +43,9 @@ Public Class frmGraficValoareFacturiEmiseAnualValuta
                 ' The image format comes from the chosen file name, so the filter picked matters
                 ' only through the extension it gives that name.
                 Dim fm As System.Drawing.Imaging.ImageFormat = General.GetImageFormat(SaveFileDialog1.FileName)
-                ZedGraphControl1.GetImage.Save(Me.SaveFileDialog1.FileName, fm)
+                Using imgGrafic As Image = ZedGraphControl1.GetImage()
+                    imgGrafic.Save(Me.SaveFileDialog1.FileName, fm)
+                End Using
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare în timp ce încercam să export graficul." & vbCrLf & ex.Message, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
@@ -142,9 +144,8 @@ Public Class frmGraficValoareFacturiEmiseAnualValuta
         Try
             con.Open()
             cmd = con.CreateCommand
-            ' There is no ORDER BY, so index 0 is whichever year SQL Server returns first, not
-            ' necessarily the earliest or latest.
-            cmd.CommandText = "SELECT DISTINCT YEAR(Data) FROM Facturi WHERE Status<>1"
+            ' ORDER BY lists the years ascending, so index 0 is the earliest year.
+            cmd.CommandText = "SELECT DISTINCT YEAR(Data) FROM Facturi WHERE Status<>1 ORDER BY YEAR(Data)"
             dr = cmd.ExecuteReader
             ' The list is cleared only after the query has run, so a failed query keeps the
             ' previous items.
