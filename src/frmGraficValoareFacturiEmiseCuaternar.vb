@@ -33,7 +33,9 @@ Public Class frmGraficValoareFacturiEmiseCuaternar
                 ' The image format comes from the chosen file name, and any save error is shown
                 ' instead of thrown.
                 Dim imageFormat As Imaging.ImageFormat = General.GetImageFormat(SaveFileDialog1.FileName)
-                ZedGraphControl1.GetImage.Save(SaveFileDialog1.FileName, imageFormat)
+                Using imgGrafic As Image = ZedGraphControl1.GetImage()
+                    imgGrafic.Save(SaveFileDialog1.FileName, imageFormat)
+                End Using
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare în timp ce încercam să export graficul." & vbNewLine & ex.Message, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
@@ -109,7 +111,7 @@ Public Class frmGraficValoareFacturiEmiseCuaternar
         Try
             cE.Open()
             cmd = cE.CreateCommand
-            cmd.CommandText = "SELECT DISTINCT YEAR(Data) FROM Facturi WHERE Status<>1"
+            cmd.CommandText = "SELECT DISTINCT YEAR(Data) FROM Facturi WHERE Status<>1 ORDER BY YEAR(Data)"
             da = cmd.ExecuteReader
             ' The list is cleared only after the query succeeds. On failure it keeps its earlier
             ' items.
