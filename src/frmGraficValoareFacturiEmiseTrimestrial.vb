@@ -20,8 +20,7 @@ Public Class frmGraficValoareFacturiEmiseTrimestrial
         Call PopuleazaComboBoxCuTotiAnii(Me.ToolStripComboBox2)
         If Me.ToolStripComboBox2.Items.Count <> 0 Then
             ' With no years, the index stays -1, SelectedIndexChanged never fires and no chart is
-            ' drawn. The query has no ORDER BY, so index 0 is whichever year the server returns
-            ' first.
+            ' drawn. The query orders the years ascending, so index 0 is the earliest year.
             Me.ToolStripComboBox2.SelectedIndex = 0
         End If
 
@@ -42,7 +41,9 @@ Public Class frmGraficValoareFacturiEmiseTrimestrial
             Dim imgformat As ImageFormat
             Try
                 imgformat = GetImageFormat(Me.SaveFileDialog1.FileName)       ' get proper image format from the file name
-                Me.ZedGraphControl1.GetImage().Save(Me.SaveFileDialog1.FileName, imgformat) 'grab a Bitmap and save it to the file
+                Using imgGrafic As Image = Me.ZedGraphControl1.GetImage() 'grab a Bitmap and save it to the file
+                    imgGrafic.Save(Me.SaveFileDialog1.FileName, imgformat)
+                End Using
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare în timp ce încercam să export graficul." & Chr(13) & Chr(10) & ex.Message, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
@@ -150,7 +151,7 @@ Public Class frmGraficValoareFacturiEmiseTrimestrial
         Try
             myConnection.Open()
             sqlCMD = myConnection.CreateCommand
-            sqlCMD.CommandText = "SELECT DISTINCT YEAR(Data) FROM Facturi WHERE Status<>1"
+            sqlCMD.CommandText = "SELECT DISTINCT YEAR(Data) FROM Facturi WHERE Status<>1 ORDER BY YEAR(Data)"
             Dim myReader As SqlDataReader = sqlCMD.ExecuteReader
                 cbComboBox.Items.Clear()
                 While myReader.Read
