@@ -33,7 +33,9 @@ Public Class frmGraficValoareTVAFacturiEmiseAnual
         End If
         Try
             Dim image_format As Imaging.ImageFormat = GetImageFormat(SaveFileDialog1.FileName)
-            ZedGraphControl1.GetImage().Save(SaveFileDialog1.FileName, image_format)
+            Using imgGrafic As Image = ZedGraphControl1.GetImage()
+                imgGrafic.Save(SaveFileDialog1.FileName, image_format)
+            End Using
         Catch ex As Exception
             MessageBox.Show("A apărut o eroare în timp ce încercam să export graficul." & vbCrLf & ex.Message, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
@@ -142,9 +144,8 @@ Public Class frmGraficValoareTVAFacturiEmiseAnual
             cnMyConnection.Open()
             cmdMyCommand = cnMyConnection.CreateCommand
             ' Invoices with Status 1 are left out here and in GetTotalLunar, so the year list and
-            ' the totals agree. There is no ORDER BY, so the first year in the list has no set
-            ' position.
-            cmdMyCommand.CommandText = "SELECT DISTINCT YEAR(Data) FROM Facturi WHERE Status<>1"
+            ' the totals agree. ORDER BY lists the years ascending, so the first is the earliest.
+            cmdMyCommand.CommandText = "SELECT DISTINCT YEAR(Data) FROM Facturi WHERE Status<>1 ORDER BY YEAR(Data)"
             Dim precRd As SqlDataReader = cmdMyCommand.ExecuteReader()
             cbComboBox.Items.Clear()
             While precRd.Read()
