@@ -419,6 +419,13 @@ Public Class frmRegistruDeCasaTip
 
         Next j
 
+        fnt_Title.Dispose()
+        fnt_Subtitle.Dispose()
+        fnt_LineItems.Dispose()
+        fnt_header.Dispose()
+        fnt_zi.Dispose()
+        sf.Dispose()
+
         pageCount += 1
         ' pageTotal is 1, so the first page always ends the document. Resetting the counters lets
         ' the next preview refresh or print start from the top.
