@@ -333,6 +333,27 @@ Public Class DocumenteTests
     End Sub
 
     <Fact>
+    Public Sub DeliveryNoteWithoutLinesPrintsItsPage()
+        Ui.Reset()
+        'un aviz fara nicio linie de produs: tabelul ramane gol, pagina A4 si A7 se tipareste
+        If CInt(db.Scalar("SELECT COUNT(*) FROM Firme WHERE Activ=1")) = 0 Then
+            db.Scalar("INSERT INTO Firme (Activ, Denumire, PlatitorDeTVA, CodActivare) VALUES (1, N'Firma Tipar SRL', 1, '-')")
+        End If
+        db.Scalar("UPDATE Firme SET Sigla=@p0, Fundal=@p1, SemnaturaStampila=@p2 WHERE Activ=1", Imagine(210, 80), Imagine(435, 130), Imagine(140, 136))
+        Dim nAviz = CInt(db.Scalar("INSERT INTO Avize (Serie, Numar, Data, Cumparator, DataOraExpeditie, Total, Status) " &
+                                "VALUES ('TG', 9104, '" & sAzi & "', N'Client Gol', '" & sAzi & "', 0, 0); SELECT SCOPE_IDENTITY()"))
+        Dim f = Autentificare()
+        Try
+            General.SelecteazaInregistrareaCurenta(nAviz, 27, f.DataGridView10)
+            Assert.Equal(1, Pagini(Of frmAvizeTipA4)(Sub() f.AvizA4ToolStripMenuItem.PerformClick()))
+            Assert.Equal(1, Pagini(Of frmAvizeTipA7)(Sub() f.AvizA7ToolStripMenuItem.PerformClick()))
+            Assert.Empty(Ui.Messages)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DeliveryNoteBecomesAnInvoice()
         Ui.Reset()
         Dim nAviz = CInt(db.Scalar("INSERT INTO Avize (Serie, Numar, Data, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, NumeDelegat, SeriaBI_CI, NumarBI_CI, DataOraExpeditie, Total, Status) " &
