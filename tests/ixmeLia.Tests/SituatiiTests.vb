@@ -177,6 +177,26 @@ Public Class SituatiiTests
         Assert.Empty(Ui.Messages)
     End Sub
 
+    <Fact>
+    Public Sub ChartListsTheYearsInOrderAndOpensOnTheEarliest()
+        'o factura dintr-un an dinaintea celorlalte, pusa ultima in baza de date
+        Dim nFactura = CInt(db.Scalar("INSERT INTO Facturi (Serie, Numar, Data, Cumparator, Total, Moneda, EchivalentaLEI, Status) " &
+                                      "VALUES ('SIV', 1, '2001-03-15 00:00:00', N'Client Vechi', 100, 'LEI', 1, 0); SELECT SCOPE_IDENTITY()"))
+        Try
+            Dim ani As String() = Nothing, sTitlu As String = Nothing
+            Deschide("GraficFacturiEmiseBimestrialToolStripMenuItem", "frmGraficValoareFacturiEmiseBimestrial",
+                     Sub(f)
+                         ani = Element(Of ToolStripComboBox)(f, "ToolStripComboBox2").Items.Cast(Of String)().ToArray()
+                         sTitlu = Control(Of ZedGraph.ZedGraphControl)(f, "ZedGraphControl1").GraphPane.Title.Text
+                     End Sub)
+            Assert.Equal(ani.OrderBy(Function(s) s).ToArray(), ani)
+            Assert.Equal("2001", ani(0))
+            Assert.EndsWith("- 2001", sTitlu)
+        Finally
+            db.Scalar("DELETE FROM Facturi WHERE FacturaID=" & nFactura)
+        End Try
+    End Sub
+
     'Textul PDF-ului nou scris de imprimanta PDF a CUPS (~/PDF) care contine toate textele date
     Private Shared Function Tiparit(inainte As String(), ParamArray texte() As String) As String
         Dim dosar = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
