@@ -91,8 +91,8 @@ Public Class frmSituatieIncasariPerCumparatorTip
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         ' The last page is nNrOfPages-1 because StartPage is zero-based.
-        Me.PrintPreviewControl1.StartPage = Me.nNrOfPages - 1
-        Me.DisplayPage = Me.nNrOfPages - 1
+        Me.PrintPreviewControl1.StartPage = Math.Max(Me.nNrOfPages - 1, 0)
+        Me.DisplayPage = Math.Max(Me.nNrOfPages - 1, 0)
         ToolStripStatusLabel1.Text = "Pagina curentă: " & Me.DisplayPage + 1
     End Sub
 
@@ -164,9 +164,10 @@ Public Class frmSituatieIncasariPerCumparatorTip
         If Me.pageTotal = 0 Then
             ' Runs only at the start of a pass, while pageTotal is 0. nNrOfPages keeps the count
             ' for the navigation buttons, because pageTotal is zeroed again at the end of each
-            ' pass. Example: 25 rows give Ceiling(2.5) = 3.
+            ' pass. A page holds linesPerPage + 1 = 11 slots and the totals take the slot after the
+            ' last row. Example: 25 rows give Ceiling(26 / 11) = 3.
             Me.linesPerPage = 10
-            Me.pageTotal = Math.Ceiling(Me.dbGridView.Rows.Count / Me.linesPerPage)
+            Me.pageTotal = Math.Ceiling((Me.dbGridView.Rows.Count + 1) / (Me.linesPerPage + 1))
             Me.nNrOfPages = Me.pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & Me.pageTotal
         End If
@@ -180,6 +181,7 @@ Public Class frmSituatieIncasariPerCumparatorTip
         ' header and cell string. HotkeyPrefix None prints "&" literally instead of treating it as
         ' an underline marker.
         Dim fmt1 As New StringFormat(StringFormatFlags.NoClip)
+        Try
         Dim oAppSettings As New AppSettings(AppSettings.Config.PrivateFile)
 
         fmt1.Alignment = StringAlignment.Center
@@ -584,6 +586,20 @@ Public Class frmSituatieIncasariPerCumparatorTip
             End If
         End If
 
+        Finally
+            rptFont1.Dispose()
+            rptFont2.Dispose()
+            rptFont3.Dispose()
+            rptFont4.Dispose()
+            rptFont5.Dispose()
+            rptFont6.Dispose()
+            fmt1.Dispose()
+        End Try
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
     End Sub
 
 End Class
