@@ -99,8 +99,8 @@ Public Class frmSituatieIncasariTip
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         ' Jumps to the last page counted by PrintPage.
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        PrintPreviewControl1.StartPage = Math.Max(nNrOfPages - 1, 0)
+        DisplayPage = Math.Max(nNrOfPages - 1, 0)
         ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
     End Sub
 
@@ -160,11 +160,12 @@ Public Class frmSituatieIncasariTip
         Dim FontText As New Font("Arial", 8, FontStyle.Regular, GraphicsUnit.Point)
         Dim FontTextBold As New Font("Arial", 8, FontStyle.Bold, GraphicsUnit.Point)
 
-        ' A pageTotal of 0 marks the start of a render pass, whether preview or print. Example: 25
-        ' rows give Ceiling(25 / 10) = 3.
+        ' A pageTotal of 0 marks the start of a render pass, whether preview or print. A page holds
+        ' linesPerPage + 1 = 11 slots and the totals take the slot after the last row. Example: 25
+        ' rows give Ceiling(26 / 11) = 3.
         If pageTotal = 0 Then
             linesPerPage = 10
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            pageTotal = Math.Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1))
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
         End If
@@ -174,6 +175,7 @@ Public Class frmSituatieIncasariTip
         ' NoClip lets long text run past its cell box. HotkeyPrefix.None prints an ampersand in a
         ' name as is, instead of treating it as a mnemonic marker.
         Dim fmt As New StringFormat(StringFormatFlags.NoClip)
+        Try
         Dim xmlSettings As New AppSettings(AppSettings.Config.PrivateFile)
 
         fmt.Alignment = StringAlignment.Center
@@ -578,7 +580,7 @@ Public Class frmSituatieIncasariTip
             'Reinitializarea datelor
             pageCount = pageCount + 1
             ' Reached only when all 11 slots were filled. More pages follow while pageCount is
-            ' below pageTotal. Example: 11 rows fill page 0 and pageTotal is Ceiling(11 / 10) = 2,
+            ' below pageTotal. Example: 11 rows fill page 0 and pageTotal is Ceiling(12 / 11) = 2,
             ' so page 1 is requested and gets the totals through the first check.
             If (pageCount < pageTotal) Then
                 e.HasMorePages = True
@@ -591,5 +593,19 @@ Public Class frmSituatieIncasariTip
                 e.HasMorePages = False
             End If
         End If
+        Finally
+            FontDefFD.Dispose()
+            FontRefFD.Dispose()
+            FontName.Dispose()
+            FontTextHead.Dispose()
+            FontText.Dispose()
+            FontTextBold.Dispose()
+            fmt.Dispose()
+        End Try
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
     End Sub
 End Class
