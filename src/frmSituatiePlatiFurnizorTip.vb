@@ -106,8 +106,8 @@ Public Class frmSituatiePlatiFurnizorTip
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
 
         ' Goes to the last page counted by the most recent render.
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        PrintPreviewControl1.StartPage = Math.Max(nNrOfPages - 1, 0)
+        DisplayPage = Math.Max(nNrOfPages - 1, 0)
         ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
 
     End Sub
@@ -196,14 +196,15 @@ Public Class frmSituatiePlatiFurnizorTip
         Dim FontText3 As New Font("Arial", 8, FontStyle.Regular, GraphicsUnit.Point)
         Dim FontText4 As New Font("Arial", 8, FontStyle.Bold, GraphicsUnit.Point)
 
-        ' Runs only on the first page of a run. Example: 25 rows / 10 -> Ceiling(2.5) = 3 pages.
+        ' Runs only on the first page of a run. A page holds linesPerPage + 1 = 11 slots and the
+        ' totals take the slot after the last row. Example: 25 rows -> Ceiling(26 / 11) = 3 pages.
         If pageTotal = 0 Then
 
             ' Nr linii afişate pe pagină
             linesPerPage = 10
 
             ' Nr pagini
-            pageTotal = CInt(Math.Ceiling(dbGridView.Rows.Count / linesPerPage))
+            pageTotal = CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1)))
             ' Copied because pageTotal is reset to 0 at the end of every run.
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
@@ -213,6 +214,7 @@ Public Class frmSituatiePlatiFurnizorTip
         Dim MyRectF As RectangleF
         ' NoClip lets long text spill past its cell instead of being cut off.
         Dim sf As New StringFormat(StringFormatFlags.NoClip)
+        Try
 
         ' Căsuţă denumire companie
         Dim objSetting As New AppSettings(AppSettings.Config.PrivateFile)
@@ -680,7 +682,7 @@ Public Class frmSituatiePlatiFurnizorTip
             ' The page filled without reaching the end of the list.
             pageCount += 1
 
-            ' Example: 11 rows fill page 0 exactly (rows 0-10). pageTotal = Ceiling(11 / 10) = 2,
+            ' Example: 11 rows fill page 0 exactly (rows 0-10). pageTotal = Ceiling(12 / 11) = 2,
             ' so page 1 is printed and holds only the totals row.
             If pageCount < pageTotal Then
                 e.HasMorePages = True
@@ -693,6 +695,20 @@ Public Class frmSituatiePlatiFurnizorTip
 
         End If
 
+        Finally
+            FontTitlu.Dispose()
+            FontSubtitlu.Dispose()
+            FontText1.Dispose()
+            FontText2.Dispose()
+            FontText3.Dispose()
+            FontText4.Dispose()
+            sf.Dispose()
+        End Try
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
     End Sub
 
 End Class
