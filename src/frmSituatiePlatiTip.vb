@@ -102,8 +102,8 @@ Public Class frmSituatiePlatiTip
     ''' Relies on nNrOfPages from the latest preview run.
     ''' </summary>
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        PrintPreviewControl1.StartPage = Math.Max(nNrOfPages - 1, 0)
+        DisplayPage = Math.Max(nNrOfPages - 1, 0)
         ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
     End Sub
 
@@ -182,10 +182,11 @@ Public Class frmSituatiePlatiTip
         ' Sort out the page size details that we need
         If pageTotal = 0 Then
             ' Runs only on the first page of a run, because pageTotal is 0 only between runs.
-            ' Example: 25 grid rows give Ceiling(25 / 10) = 3. The Double from Math.Ceiling is
+            ' A page holds linesPerPage + 1 = 11 slots and the totals take the slot after the last
+            ' row. Example: 25 grid rows give Ceiling(26 / 11) = 3. The Double from Math.Ceiling is
             ' narrowed to Integer on assignment.
             linesPerPage = 10
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            pageTotal = Math.Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1))
 
             ' Stays 0 until the preview has rendered at least one page.
             nNrOfPages = pageTotal
@@ -199,6 +200,7 @@ Public Class frmSituatiePlatiTip
         ' NoClip lets text run past its rectangle instead of being cut, so long values can overlap
         ' neighbouring cells.
         Dim strFormat As New StringFormat(StringFormatFlags.NoClip)
+        Try
         Dim cfg As New AppSettings(AppSettings.Config.PrivateFile)
 
         strFormat.Alignment = StringAlignment.Center
@@ -612,5 +614,19 @@ Public Class frmSituatiePlatiTip
             Count = 1
             e.HasMorePages = False
         End If
+        Finally
+            fontTitlu.Dispose()
+            fontHead.Dispose()
+            fontNormal.Dispose()
+            fontSmall.Dispose()
+            fontTiny.Dispose()
+            fontTinyB.Dispose()
+            strFormat.Dispose()
+        End Try
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
     End Sub
 End Class
