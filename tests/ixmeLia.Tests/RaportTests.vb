@@ -63,6 +63,12 @@ Public Class RaportTests
         invoice(1, #3/7/2023#, "EUR", "Gamma Ltd", 1000, 19, 10, 0)
         invoice(2, #3/12/2023#, "USD", "Gamma Ltd", 500, 0, 0, 0)
         invoice(3, #3/22/2023#, "EUR", "Delta GmbH", 100, 19, 0, 1)
+
+        '61 de chitante in mai, pentru previzualizarea pe mai multe pagini
+        For n = 1 To 61
+            db.Scalar("INSERT INTO Chitante (Serie, Numar, Data, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, Suma, Moneda, EchivalentaLEI, Reprezentand, Status) " &
+                      "VALUES ('RPG', @p0, '2023-05-10 00:00:00', N'Alfa SRL', '', '', '', N'Cluj', 10, 'LEI', 1, N'avans', 0)", n)
+        Next
     End Sub
 
     'Autentificare ca utilizatorul Rapoarte; intoarce fereastra principala
@@ -171,6 +177,71 @@ Public Class RaportTests
         Next
         Assert.NotNull(sText)
         Assert.Contains("1.080,00 LEI", sText)
+    End Sub
+
+    'Previzualizarea raportului de chitante emise din luna data, cu actiunea data cat e deschisa; intoarce ce intoarce actiunea
+    'sau, daca arunca, mesajul exceptiei
+    Private Function PrevizualizareChitante(luna As Date, act As Func(Of frmRaportChitanteEmiseTip, String)) As String
+        Dim main = Autentificare()
+        Dim rezultat As String = Nothing
+        Ui.WhenShown(Of frmRaportChitanteEmise)(
+            Sub(f)
+                Dim pickers = f.ToolStrip1.Items.OfType(Of ToolStripControlHost).Select(Function(h) h.Control).OfType(Of DateTimePicker).ToArray()
+                pickers(0).Value = luna
+                pickers(1).Value = luna.AddMonths(1).AddDays(-1)
+                Ui.WhenShown(Of frmRaportChitanteEmiseTip)(
+                    Sub(t)
+                        Try
+                            rezultat = act(t)
+                        Catch ex As Exception
+                            rezultat = ex.Message
+                        End Try
+                        t.Close()
+                    End Sub)
+                f.ToolStripButton3.PerformClick()
+                f.Close()
+            End Sub)
+        main.ChitanteEmiseToolStripMenuItem.PerformClick()
+        main.Close()
+        Assert.Empty(Ui.Messages)
+        Return rezultat
+    End Function
+
+    'Paginile desenate de o trecere prin document (ca a previzualizarii)
+    Private Shared Function Pagini(t As frmRaportChitanteEmiseTip) As Integer
+        Dim previzualizare As New Drawing.Printing.PreviewPrintController()
+        t.PrintDocument1.PrintController = previzualizare
+        t.PrintDocument1.Print()
+        Return previzualizare.GetPreviewPageInfo().Length
+    End Function
+
+    'O pagina are 31 de randuri si totalul ia locul de dupa ultimul rand: cele 61 de chitante din mai incap in 2 pagini, iar
+    'iunie, fara chitante, are o pagina cu totalul; bara de stare numara paginile desenate, iar butonul ultimei pagini duce
+    'la ultima pagina desenata
+    <Theory>
+    <InlineData(5, "2 pagini; Număr de pagini: 2; Pagina curentă: 2")>
+    <InlineData(6, "1 pagini; Număr de pagini: 1; Pagina curentă: 1")>
+    Public Sub ReceiptsPreviewCountsThePagesItDraws(nLuna As Integer, sAsteptat As String)
+        Assert.Equal(sAsteptat, PrevizualizareChitante(New Date(2023, nLuna, 1),
+                                                       Function(t)
+                                                           Dim n = Pagini(t)
+                                                           t.ToolStripButton5.PerformClick()
+                                                           Return n & " pagini; " & t.ToolStripStatusLabel2.Text & "; " & t.ToolStripStatusLabel1.Text
+                                                       End Function))
+    End Sub
+
+    'O tiparire oprita dupa prima pagina (Cancel, ca din dialogul de stare al tiparirii) nu lasa trecerea urmatoare sa
+    'inceapa de la a doua pagina
+    <Fact>
+    Public Sub ReceiptsPreviewStartsAgainAfterACancelledPrint()
+        Assert.Equal("1, 2", PrevizualizareChitante(#5/1/2023#,
+                                                    Function(t)
+                                                        Dim opreste As Drawing.Printing.PrintPageEventHandler = Sub(s, e) e.Cancel = True
+                                                        AddHandler t.PrintDocument1.PrintPage, opreste
+                                                        Dim nOprita = Pagini(t)
+                                                        RemoveHandler t.PrintDocument1.PrintPage, opreste
+                                                        Return nOprita & ", " & Pagini(t)
+                                                    End Function))
     End Sub
 
     Private Shared Function Butoane(c As Control) As IEnumerable(Of Button)
