@@ -94,9 +94,11 @@ Public Class frmUtilizatoriTip
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
-        ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
+        If nNrOfPages > 0 Then
+            PrintPreviewControl1.StartPage = nNrOfPages - 1
+            DisplayPage = nNrOfPages - 1
+            ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
+        End If
     End Sub
 
     Private Sub LătimeaPaginiiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LătimeaPaginiiToolStripMenuItem.Click
@@ -167,6 +169,7 @@ Public Class frmUtilizatoriTip
         Dim MyArea As New RectangleF(X, Y, 275, 60)
         Dim myStringFormat As New StringFormat(StringFormatFlags.NoClip)
         Dim mySetting As New AppSettings(AppSettings.Config.PrivateFile)
+        Try
 
         myStringFormat.Alignment = StringAlignment.Center
         myStringFormat.HotkeyPrefix = Drawing.Text.HotkeyPrefix.None
@@ -367,6 +370,13 @@ Public Class frmUtilizatoriTip
             s = 1
             e.HasMorePages = False
         End If
+        Finally
+            headerFont.Dispose()
+            headerFont2.Dispose()
+            headerFont3.Dispose()
+            headerFont4.Dispose()
+            myStringFormat.Dispose()
+        End Try
     End Sub
 
 End Class
