@@ -110,4 +110,20 @@ Public Class DelegatiTests
         Assert.Contains("IS-01-ABC", sText)
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub PrintCountsThirtyOneDelegatesToAPage()
+        Ui.Reset()
+        'o pagina tine 31 de delegati: cu un numar de delegati multiplu de 31 nu urmeaza nicio pagina goala
+        Dim n = CInt(db.Scalar("SELECT COUNT(*) FROM Delegati"))
+        For i = 1 To 31 - n Mod 31
+            Delegat("Delegat Pagina " & i, "31" & i.ToString("0000"))
+        Next
+        Dim nPagini = CInt(db.Scalar("SELECT COUNT(*) FROM Delegati")) \ 31
+        Dim f = Deschide(MyProject.Forms.frmDelegati)
+        Dim sText = Tipareste(Of frmDelegatiTip)(Sub() f.ToolStripButton11.PerformClick(), Sub(p) p.ToolStripButton1.PerformClick(), "Delegat Pagina")
+        f.Close()
+        Assert.Contains("Pagina " & nPagini & " din " & nPagini, sText)
+        Assert.Equal(nPagini, Text.RegularExpressions.Regex.Matches(sText, "Pagina \d+ din").Count)
+    End Sub
 End Class
