@@ -1,5 +1,7 @@
 Public Class frmConturiImp
 
+    Private bImportReusit As Boolean = False
+
     Private Sub frmConturiImp_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         MyBase.Dispose()
     End Sub
@@ -53,6 +55,7 @@ Public Class frmConturiImp
 
             Dim reader As System.Xml.XmlTextReader = New System.Xml.XmlTextReader(TextBox1.Text)
             reader.XmlResolver = Nothing
+            Try
             While reader.Read
                 Select Case reader.NodeType
                     Case Xml.XmlNodeType.Element
@@ -61,12 +64,13 @@ Public Class frmConturiImp
                         End If
                         If reader.Name = "Row" And Not fffRowStart Then
                             fffRowStart = True
+                            If Not fffIgnoreFirstRow Then fffStartRow = True
                         End If
 
                     Case Xml.XmlNodeType.Text
                         If fffStartCell Then
                             Call ImportConturi(fff1, fff2, fff3, fff4)
-                            fffNr = fffNr + 1
+                            If bImportReusit Then fffNr = fffNr + 1
                             fffStartCell = False
                             If fffEliminaCladire Then Exit While
                         End If
@@ -99,13 +103,22 @@ Public Class frmConturiImp
 
                 End Select
             End While
-            reader.Close()
+            Finally
+                reader.Close()
+            End Try
+
+            If fffStartCell Then
+                Call ImportConturi(fff1, fff2, fff3, fff4)
+                If bImportReusit Then fffNr = fffNr + 1
+                fffStartCell = False
+            End If
 
             Try
                 frmConturi.ConturiTableAdapter.Fill(frmConturi.DsConturi.Conturi)
             Catch ex As Exception
                 MsgBox("Eroare: " & ex.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
                 Me.Close()
+                Exit Sub
             End Try
 
             Application.DoEvents()
@@ -116,7 +129,7 @@ Public Class frmConturiImp
             Try
                 frmConturi.ConturiTableAdapter.Fill(frmConturi.DsConturi.Conturi)
             Catch ex2 As Exception
-                MsgBox("Eroare: " & ex.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
+                MsgBox("Eroare: " & ex2.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
                 Me.Close()
             End Try
             Application.DoEvents()
@@ -135,6 +148,7 @@ Public Class frmConturiImp
         Dim MyConnection As SqlClient.SqlConnection
         Dim MyCommand As New SqlClient.SqlCommand
 
+        bImportReusit = False
         MyConnection = New SqlClient.SqlConnection(sConnString)
         Try
             MyConnection.Open()
@@ -151,9 +165,10 @@ Public Class frmConturiImp
             MyCommand.Parameters.Add("@ModificatDe", SqlDbType.NVarChar, 150, "ModificatDe")
             MyCommand.Parameters.Item("@ModificatDe").Value = sUtilizatorCurent
             MyCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            MyCommand.Parameters.Item("@DataOraModificare").Value = CDate(Now.ToString("dd.MM.yyyy HH:mm:ss"))
+            MyCommand.Parameters.Item("@DataOraModificare").Value = Now
 
             MyCommand.ExecuteNonQuery()
+            bImportReusit = True
         Catch MyException As System.Exception
             MsgBox("Eroare (ImportConturi): " & vbCrLf & "Sursă: " & MyException.Source & vbCrLf & "Mesaj: " & MyException.Message, MsgBoxStyle.Exclamation, "Eroare la conexiune!")
         Finally
