@@ -53,6 +53,7 @@ Public Class frmPSImp
 
             Dim reader As System.Xml.XmlTextReader = New System.Xml.XmlTextReader(TextBox1.Text)
             reader.XmlResolver = Nothing
+            Try
             While reader.Read
                 Select Case reader.NodeType
                     Case Xml.XmlNodeType.Element
@@ -61,12 +62,12 @@ Public Class frmPSImp
                         End If
                         If reader.Name = "Row" And Not fffRowStart Then
                             fffRowStart = True
+                            If Not fffIgnoreFirstRow Then fffStartRow = True
                         End If
 
                     Case Xml.XmlNodeType.Text
                         If fffStartCell Then
-                            Call Import.ImportaProdusServiciu(fff1, fff2, fff3, CDbl(fff4), fff5)
-                            fffNr = fffNr + 1
+                            If Import.ImportaProdusServiciu(fff1, fff2, fff3, CDbl(fff4), fff5) Then fffNr = fffNr + 1
                             fffStartCell = False
                             If fffEliminaCladire Then Exit While
                         End If
@@ -100,13 +101,21 @@ Public Class frmPSImp
 
                 End Select
             End While
-            reader.Close()
+            Finally
+                reader.Close()
+            End Try
+
+            If fffStartCell Then
+                If Import.ImportaProdusServiciu(fff1, fff2, fff3, CDbl(fff4), fff5) Then fffNr = fffNr + 1
+                fffStartCell = False
+            End If
 
             Try
                 frmPS.ProduseServiciiTableAdapter.Fill(frmPS.DsProduseServicii.ProduseServicii)
             Catch ex As Exception
                 MsgBox("Eroare: " & ex.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
                 Me.Close()
+                Exit Sub
             End Try
 
             Application.DoEvents()
@@ -117,7 +126,7 @@ Public Class frmPSImp
             Try
                 frmPS.ProduseServiciiTableAdapter.Fill(frmPS.DsProduseServicii.ProduseServicii)
             Catch ex2 As Exception
-                MsgBox("Eroare: " & ex.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
+                MsgBox("Eroare: " & ex2.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
                 Me.Close()
             End Try
             Application.DoEvents()
