@@ -19,6 +19,7 @@ Public Class frmAngajati
         If (Control.ModifierKeys And Keys.Control) > 0 Then
             Select Case e.KeyCode
                 Case 65 '"a"
+                    If Not Me.ToolStripButton6.Enabled Then Exit Sub
                     Me.AngajatiBindingSource.AllowNew = True
                     Me.AngajatiBindingSource.CancelEdit()
                     Me.AngajatiBindingSource.AddNew()
@@ -53,7 +54,7 @@ Public Class frmAngajati
             Me.AngajatiTableAdapter.Fill(Me.DsAngajati.Angajati)
         Catch ex As Exception
             MsgBox("Eroare: " & ex.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
-            Me.Close()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
         End Try
         ' bSelectButt switches the form into picking mode: the Select button shows and the title
         ' changes. Double-click then returns the row instead of editing it.
@@ -240,6 +241,7 @@ Public Class frmAngajati
                 arr.Add(Me.DataGridView1.SelectedCells.Item(10).Value.ToString)
                 Me.Close()
             Else
+                If Not Me.ToolStripButton7.Enabled Then Exit Sub
                 Dim r As dsAngajati.AngajatiRow
                 r = CType(CType(Me.AngajatiBindingSource.Current(), System.Data.DataRowView).Row(), dsAngajati.AngajatiRow)
                 Dim f2 As New frmAngajatiAdd
@@ -263,6 +265,7 @@ Public Class frmAngajati
     Private Sub DataGridView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyDown
         Select Case e.KeyCode
             Case 46 'Delete button
+                If Not Me.ToolStripButton8.Enabled Then Exit Sub
                 If Me.DataGridView1.Rows.Count = 0 Then
                     MsgBox("Lista este goală!", MsgBoxStyle.Exclamation, "Atenţie!")
                 Else
@@ -313,13 +316,13 @@ Public Class frmAngajati
             Try
                 ' The exporter is chosen from the file name's ending, not from FilterIndex. A name
                 ' ending in none of these three writes nothing and shows no message.
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5) = ".html" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, "Nomenclator angajaţi")
                 End If
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".txt" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, "Nomenclator angajaţi")
                 End If
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".xml" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     ExportaAngajatiXML(SaveFileDialog1.FileName)
                 End If
 
@@ -346,7 +349,7 @@ Public Class frmAngajati
         myXML.Write(" <DocumentProperties xmlns=""urn:schemas-microsoft-com:office:office"">")
         myXML.Write("  <Author>pelvoDor PRO</Author>")
         myXML.Write("  <LastAuthor>pelvoDor PRO</LastAuthor>")
-        myXML.Write("  <Created>" & Format(Now, "yyyy-MM-dd") & "T" & Format(Now, "HH:mm:ss") & "Z</Created>")
+        myXML.Write("  <Created>" & Format(Now.ToUniversalTime(), "yyyy-MM-dd") & "T" & Format(Now.ToUniversalTime(), "HH:mm:ss") & "Z</Created>")
         myXML.Write("  <Version>12.00</Version>")
         myXML.Write(" </DocumentProperties>")
         myXML.Write(" <ExcelWorkbook xmlns=""urn:schemas-microsoft-com:office:excel"">")
@@ -411,66 +414,66 @@ Public Class frmAngajati
                 ' Cells are read by position in the SELECT * result. Positions 1 to 14 and 16 are
                 ' written and 15 is skipped, matching the 15 header cells. A change in the table's
                 ' column order shifts every cell.
-                myXML.Write("<Cell><Data ss:Type=""String"">" & r.Item(1).ToString & "</Data></Cell>")
-                myXML.Write("<Cell><Data ss:Type=""String"">" & r.Item(2).ToString & "</Data></Cell>")
-                myXML.Write("<Cell><Data ss:Type=""String"">" & r.Item(3).ToString & "</Data></Cell>")
+                myXML.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(r.Item(1).ToString) & "</Data></Cell>")
+                myXML.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(r.Item(2).ToString) & "</Data></Cell>")
+                myXML.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(r.Item(3).ToString) & "</Data></Cell>")
                 ' Empty values are written as "-". Positions 1, 2, 3 and 11 are written as they
                 ' are, even when empty.
                 If r.Item(4).ToString = "" Then
                     myXML.Write("<Cell><Data ss:Type=""String"">-</Data></Cell>")
                 Else
-                    myXML.Write("<Cell><Data ss:Type=""String"">" & r.Item(4).ToString & "</Data></Cell>")
+                    myXML.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(r.Item(4).ToString) & "</Data></Cell>")
                 End If
                 If r.Item(5).ToString = "" Then
                     myXML.Write("<Cell><Data ss:Type=""String"">-</Data></Cell>")
                 Else
-                    myXML.Write("<Cell><Data ss:Type=""String"">" & r.Item(5).ToString & "</Data></Cell>")
+                    myXML.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(r.Item(5).ToString) & "</Data></Cell>")
                 End If
                 If r.Item(6).ToString = "" Then
                     myXML.Write("<Cell><Data ss:Type=""String"">-</Data></Cell>")
                 Else
-                    myXML.Write("<Cell><Data ss:Type=""String"">" & r.Item(6).ToString & "</Data></Cell>")
+                    myXML.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(r.Item(6).ToString) & "</Data></Cell>")
                 End If
                 If r.Item(7).ToString = "" Then
                     myXML.Write("<Cell><Data ss:Type=""String"">-</Data></Cell>")
                 Else
-                    myXML.Write("<Cell><Data ss:Type=""String"">" & r.Item(7).ToString & "</Data></Cell>")
+                    myXML.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(r.Item(7).ToString) & "</Data></Cell>")
                 End If
                 If r.Item(8).ToString = "" Then
                     myXML.Write("<Cell><Data ss:Type=""String"">-</Data></Cell>")
                 Else
-                    myXML.Write("<Cell><Data ss:Type=""String"">" & r.Item(8).ToString & "</Data></Cell>")
+                    myXML.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(r.Item(8).ToString) & "</Data></Cell>")
                 End If
                 If r.Item(9).ToString = "" Then
                     myXML.Write("<Cell><Data ss:Type=""String"">-</Data></Cell>")
                 Else
-                    myXML.Write("<Cell><Data ss:Type=""String"">" & r.Item(9).ToString & "</Data></Cell>")
+                    myXML.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(r.Item(9).ToString) & "</Data></Cell>")
                 End If
                 If r.Item(10).ToString = "" Then
                     myXML.Write("<Cell><Data ss:Type=""String"">-</Data></Cell>")
                 Else
-                    myXML.Write("<Cell><Data ss:Type=""String"">" & r.Item(10).ToString & "</Data></Cell>")
+                    myXML.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(r.Item(10).ToString) & "</Data></Cell>")
                 End If
-                myXML.Write("<Cell><Data ss:Type=""String"">" & r.Item(11).ToString & "</Data></Cell>")
+                myXML.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(r.Item(11).ToString) & "</Data></Cell>")
                 If r.Item(12).ToString = "" Then
                     myXML.Write("<Cell><Data ss:Type=""String"">-</Data></Cell>")
                 Else
-                    myXML.Write("<Cell><Data ss:Type=""String"">" & r.Item(12).ToString & "</Data></Cell>")
+                    myXML.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(r.Item(12).ToString) & "</Data></Cell>")
                 End If
                 If r.Item(13).ToString = "" Then
                     myXML.Write("<Cell><Data ss:Type=""String"">-</Data></Cell>")
                 Else
-                    myXML.Write("<Cell><Data ss:Type=""String"">" & r.Item(13).ToString & "</Data></Cell>")
+                    myXML.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(r.Item(13).ToString) & "</Data></Cell>")
                 End If
                 If r.Item(14).ToString = "" Then
                     myXML.Write("<Cell><Data ss:Type=""String"">-</Data></Cell>")
                 Else
-                    myXML.Write("<Cell><Data ss:Type=""String"">" & r.Item(14).ToString & "</Data></Cell>")
+                    myXML.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(r.Item(14).ToString) & "</Data></Cell>")
                 End If
                 If r.Item(16).ToString = "" Then
                     myXML.Write("<Cell><Data ss:Type=""String"">-</Data></Cell>")
                 Else
-                    myXML.Write("<Cell><Data ss:Type=""String"">" & r.Item(16).ToString & "</Data></Cell>")
+                    myXML.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(r.Item(16).ToString) & "</Data></Cell>")
                 End If
                 myXML.Write("</Row>")
             End While
