@@ -11,7 +11,7 @@ Public Class frmConturi
         ' KeyPreview is on, so Ctrl+A is caught here even when the grid has focus. ModifierKeys
         ' reads the live key state, not e.Modifiers.
         If (Control.ModifierKeys And Keys.Control) > 0 Then
-            If e.KeyCode = Keys.A Then
+            If e.KeyCode = Keys.A AndAlso Me.ToolStripButton6.Enabled Then
                 ' Same steps as ToolStripButton6_Click; keep the two in step.
                 Me.ConturiBindingSource.AllowNew = True
                 Me.ConturiBindingSource.CancelEdit()
@@ -44,7 +44,7 @@ Public Class frmConturi
         Catch ex As System.Exception
             ' The form is closed when the first load fails, since there is no data to work with.
             MsgBox("Eroare: " & ex.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
-            Me.Close()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
         End Try
 
         ' bSelectButt switches the form into pick mode: the Select button shows, and a
@@ -209,6 +209,7 @@ Public Class frmConturi
             arr.Add(Me.DataGridView1.SelectedCells(4).Value.ToString)
             Me.Close()
         Else
+            If Not Me.ToolStripButton7.Enabled Then Exit Sub
             Dim view As DataRowView = Me.ConturiBindingSource.Current
             Dim row As dsConturi.ConturiRow = view.Row
             Dim frm As New frmConturiAdd
@@ -231,6 +232,7 @@ Public Class frmConturi
     Private Sub DataGridView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyDown
         Select Case e.KeyCode
             Case Keys.Delete
+                If Not Me.ToolStripButton8.Enabled Then Exit Sub
                 If (Me.DataGridView1.Rows.Count = 0) Then MsgBox("Lista este goală!", MsgBoxStyle.Exclamation, "Atenţie!") : Exit Sub
                 Dim resp As MsgBoxResult
                 resp = MsgBox("Doriţi să ştergeţi contul " & "'" & Trim(Me.DataGridView1.SelectedCells(1).Value.ToString) & "'?", MsgBoxStyle.YesNo, "Şterge")
@@ -280,15 +282,15 @@ Public Class frmConturi
 
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
-                ' The extension match is case-sensitive. A name ending in ".HTML" or in any other
-                ' extension writes no file.
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5) = ".html" Then
+                ' The extension match ignores case. A name ending in any other extension writes
+                ' no file.
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, "Nomenclator conturi")
                 End If
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".txt" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, "Nomenclator conturi")
                 End If
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".xml" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     ' The XML export reads every account from the database, not from the grid, so
                     ' it ignores any search filter. The HTML and TXT exports write what the grid
                     ' shows.
@@ -318,7 +320,7 @@ Public Class frmConturi
         fWriter.Write("  <Author>pelvoDor PRO</Author>")
         fWriter.Write("  <LastAuthor>pelvoDor PRO</LastAuthor>")
         ' The date and time come from two separate reads of Now, joined with "T".
-        fWriter.Write("  <Created>" & Format(Now, "yyyy-MM-dd") & "T" & Format(Now, "HH:mm:ss") & "Z</Created>")
+        fWriter.Write("  <Created>" & Format(Now.ToUniversalTime(), "yyyy-MM-dd") & "T" & Format(Now.ToUniversalTime(), "HH:mm:ss") & "Z</Created>")
         fWriter.Write("  <Version>12.00</Version>")
         fWriter.Write(" </DocumentProperties>")
         fWriter.Write(" <ExcelWorkbook xmlns=""urn:schemas-microsoft-com:office:excel"">")
@@ -377,22 +379,22 @@ Public Class frmConturi
                 If srd.Item(0).ToString = "" Then
                     fWriter.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
                 Else
-                    fWriter.Write("<Cell><Data ss:Type=""String"">" & srd.Item(0).ToString & "</Data></Cell>")
+                    fWriter.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(srd.Item(0).ToString) & "</Data></Cell>")
                 End If
                 If srd.Item(1).ToString = "" Then
                     fWriter.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
                 Else
-                    fWriter.Write("<Cell><Data ss:Type=""String"">" & srd.Item(1).ToString & "</Data></Cell>")
+                    fWriter.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(srd.Item(1).ToString) & "</Data></Cell>")
                 End If
                 If srd.Item(2).ToString = "" Then
                     fWriter.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
                 Else
-                    fWriter.Write("<Cell><Data ss:Type=""String"">" & srd.Item(2).ToString & "</Data></Cell>")
+                    fWriter.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(srd.Item(2).ToString) & "</Data></Cell>")
                 End If
                 If srd.Item(3).ToString = "" Then
                     fWriter.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
                 Else
-                    fWriter.Write("<Cell><Data ss:Type=""String"">" & srd.Item(3).ToString & "</Data></Cell>")
+                    fWriter.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(srd.Item(3).ToString) & "</Data></Cell>")
                 End If
                 fWriter.Write("</Row>")
             End While
