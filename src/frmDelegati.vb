@@ -12,7 +12,7 @@ Public Class frmDelegati
         ' KeyPreview is set on the form, so Ctrl+A reaches this handler even while the grid has
         ' focus.
         If CBool(Control.ModifierKeys And Keys.Control) Then
-            If e.KeyCode = Keys.A Then
+            If e.KeyCode = Keys.A AndAlso ToolStripButton6.Enabled Then
                 DelegatiBindingSource.AllowNew = True
                 ' CancelEdit drops any pending edit on the current row before a new one is added.
                 DelegatiBindingSource.CancelEdit()
@@ -53,7 +53,7 @@ Public Class frmDelegati
             Me.DelegatiTableAdapter.Fill(Me.DsDelegati.Delegati)
         Catch ex As Exception
             MsgBox("Eroare: " & ex.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
-            Me.Close()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
         End Try
         ' bSelectButt switches between picking a delegate for a document and plain list
         ' maintenance.
@@ -226,6 +226,7 @@ Public Class frmDelegati
             arr.Add(DataGridView1.SelectedCells(6).Value.ToString)
             Me.Close()
         Else
+            If Not ToolStripButton7.Enabled Then Exit Sub
             Dim newView As DataRowView = DelegatiBindingSource.Current
             Dim newRow As dsDelegati.DelegatiRow = newView.Row
             Dim d As New frmDelegatiAdd
@@ -249,6 +250,7 @@ Public Class frmDelegati
         ' Same delete sequence as ToolStripButton8_Click; keep the two in step.
         Select Case e.KeyCode
             Case Keys.Delete
+                If Not ToolStripButton8.Enabled Then Exit Sub
                 If DataGridView1.Rows.Count = 0 Then
                     MsgBox("Lista este goală!", MsgBoxStyle.Exclamation, "Atenţie!")
                     Exit Sub
@@ -299,12 +301,12 @@ Public Class frmDelegati
         SaveFileDialog1.RestoreDirectory = True
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             Try
-                ' The extension match is by suffix and is case-sensitive. HTML and TXT export the
+                ' The extension match is by suffix and ignores case. HTML and TXT export the
                 ' grid as displayed, including any search result, while XML reads the whole table
                 ' from the database.
-                If Strings.Right(SaveFileDialog1.FileName, 5) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, DataGridView1, "Nomenclator delegaţi")
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, DataGridView1, "Nomenclator delegaţi")
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".xml" Then ExportaDelegatiXML(SaveFileDialog1.FileName)
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, DataGridView1, "Nomenclator delegaţi")
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, DataGridView1, "Nomenclator delegaţi")
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then ExportaDelegatiXML(SaveFileDialog1.FileName)
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul." & vbCrLf & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, "") & vbCrLf & ex.Message.ToString, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
@@ -330,7 +332,7 @@ Public Class frmDelegati
         FileWriter.Write(" <DocumentProperties xmlns=""urn:schemas-microsoft-com:office:office"">")
         FileWriter.Write("  <Author>pelvoDor PRO</Author>")
         FileWriter.Write("  <LastAuthor>pelvoDor PRO</LastAuthor>")
-        FileWriter.Write("  <Created>" & Format(Now, "yyyy-MM-dd") & "T" & Format(Now, "HH:mm:ss") & "Z</Created>")
+        FileWriter.Write("  <Created>" & Format(Now.ToUniversalTime(), "yyyy-MM-dd") & "T" & Format(Now.ToUniversalTime(), "HH:mm:ss") & "Z</Created>")
         FileWriter.Write("  <Version>12.00</Version>")
         FileWriter.Write(" </DocumentProperties>")
 
@@ -391,32 +393,32 @@ Public Class frmDelegati
                 If SQLReader.Item(1).ToString = "" Then
                     FileWriter.Write("<Cell><Data ss:Type=""String"">-</Data></Cell>")
                 Else
-                    FileWriter.Write("<Cell><Data ss:Type=""String"">" & SQLReader.Item(1).ToString & "</Data></Cell>")
+                    FileWriter.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(SQLReader.Item(1).ToString) & "</Data></Cell>")
                 End If
                 If SQLReader.Item(2).ToString = "" Then
                     FileWriter.Write("<Cell><Data ss:Type=""String"">-</Data></Cell>")
                 Else
-                    FileWriter.Write("<Cell><Data ss:Type=""String"">" & SQLReader.Item(2).ToString & "</Data></Cell>")
+                    FileWriter.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(SQLReader.Item(2).ToString) & "</Data></Cell>")
                 End If
                 If SQLReader.Item(3).ToString = "" Then
                     FileWriter.Write("<Cell><Data ss:Type=""String"">-</Data></Cell>")
                 Else
-                    FileWriter.Write("<Cell><Data ss:Type=""String"">" & SQLReader.Item(3).ToString & "</Data></Cell>")
+                    FileWriter.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(SQLReader.Item(3).ToString) & "</Data></Cell>")
                 End If
                 If SQLReader.Item(4).ToString = "" Then
                     FileWriter.Write("<Cell><Data ss:Type=""String"">-</Data></Cell>")
                 Else
-                    FileWriter.Write("<Cell><Data ss:Type=""String"">" & SQLReader.Item(4).ToString & "</Data></Cell>")
+                    FileWriter.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(SQLReader.Item(4).ToString) & "</Data></Cell>")
                 End If
                 If SQLReader.Item(5).ToString = "" Then
                     FileWriter.Write("<Cell><Data ss:Type=""String"">-</Data></Cell>")
                 Else
-                    FileWriter.Write("<Cell><Data ss:Type=""String"">" & SQLReader.Item(5).ToString & "</Data></Cell>")
+                    FileWriter.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(SQLReader.Item(5).ToString) & "</Data></Cell>")
                 End If
                 If SQLReader.Item(6).ToString = "" Then
                     FileWriter.Write("<Cell><Data ss:Type=""String"">-</Data></Cell>")
                 Else
-                    FileWriter.Write("<Cell><Data ss:Type=""String"">" & SQLReader.Item(6).ToString & "</Data></Cell>")
+                    FileWriter.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(SQLReader.Item(6).ToString) & "</Data></Cell>")
                 End If
 
                 FileWriter.Write("</Row>")
