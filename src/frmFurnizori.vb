@@ -18,7 +18,7 @@ Public Class frmFurnizori
 
         If Control.ModifierKeys And Keys.Control Then
 
-            If e.KeyCode = Keys.A Then
+            If e.KeyCode = Keys.A AndAlso ToolStripButton6.Enabled Then
 
                 ToolStripButton6_Click(sender, e)
 
@@ -38,7 +38,7 @@ Public Class frmFurnizori
 
         Catch ex As Exception
             MsgBox("Eroare: " & ex.Message & vbCrLf & "Verificaţi setările serverului din opţiunile aplicaţiei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
-            Me.Close()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
 
         End Try
 
@@ -247,7 +247,7 @@ Public Class frmFurnizori
 
         Else
 
-            ToolStripButton7_Click(sender, e)
+            If ToolStripButton7.Enabled Then ToolStripButton7_Click(sender, e)
 
         End If
 
@@ -259,7 +259,7 @@ Public Class frmFurnizori
 
             Case Keys.Delete
 
-                ToolStripButton8_Click(sender, e)
+                If ToolStripButton8.Enabled Then ToolStripButton8_Click(sender, e)
 
         End Select
 
@@ -302,15 +302,15 @@ Public Class frmFurnizori
 
             Try
 
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5) = ".html" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     ExportaHTML(SaveFileDialog1.FileName, DataGridView1, "Nomenclator furnizori")
                 End If
 
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".txt" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     ExportaTXT(SaveFileDialog1.FileName, DataGridView1, "Nomenclator furnizori")
                 End If
 
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".xml" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     ExportaFurnizori(SaveFileDialog1.FileName)
                 End If
 
@@ -341,7 +341,7 @@ Public Class frmFurnizori
         objWrit.Write(" <DocumentProperties xmlns=""urn:schemas-microsoft-com:office:office"">")
         objWrit.Write("  <Author>pelvoDor PRO</Author>")
         objWrit.Write("  <LastAuthor>pelvoDor PRO</LastAuthor>")
-        objWrit.Write("  <Created>" & Format(Now, "yyyy-MM-dd") & "T" & Format(Now, "HH:mm:ss") & "Z</Created>")
+        objWrit.Write("  <Created>" & Format(Now.ToUniversalTime(), "yyyy-MM-dd") & "T" & Format(Now.ToUniversalTime(), "HH:mm:ss") & "Z</Created>")
         objWrit.Write("  <Version>12.00</Version>")
         objWrit.Write(" </DocumentProperties>")
         objWrit.Write(" <ExcelWorkbook xmlns=""urn:schemas-microsoft-com:office:excel"">")
@@ -406,7 +406,7 @@ Public Class frmFurnizori
                     If sqlRD.Item(nColoana).ToString = "" Then
                         objWrit.Write("<Cell><Data ss:Type=""String"">" & "-" & "</Data></Cell>")
                     Else
-                        objWrit.Write("<Cell><Data ss:Type=""String"">" & sqlRD.Item(nColoana).ToString & "</Data></Cell>")
+                        objWrit.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(sqlRD.Item(nColoana).ToString) & "</Data></Cell>")
                     End If
                 Next
 
