@@ -90,7 +90,7 @@ Public Class frmUtilizatori
 
         Catch ex As Exception
             MsgBox("Eroare: " & ex.Message + vbNewLine + "A apărut o eroare în timpul conectării la server!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
-            Me.Close()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
         End Try
     End Sub
     ''' <summary>
@@ -427,15 +427,15 @@ Public Class frmUtilizatori
         SaveFileDialog1.RestoreDirectory = True
         If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             Try
-                ' The extension test is case-sensitive. A file name that ends any other way
+                ' The extension test ignores case. A file name that ends any other way
                 ' matches no branch, and nothing is written.
-                If Strings.Right(SaveFileDialog1.FileName, 5) = ".html" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, "Utilizatori")
                 End If
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".txt" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, "Utilizatori")
                 End If
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".xml" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
                 End If
             Catch ex As Exception
