@@ -1,3 +1,4 @@
+Imports System.IO
 Imports ixmeLia.My
 
 'Nomenclatorul de clienti (frmClienti cu frmClientiAdd, frmClientiImp si frmClientiTip), prin butoanele ferestrelor
@@ -92,6 +93,72 @@ Public Class ClientiTests
         Assert.Equal("Alba|ci@x.ro", db.Scalar("SELECT Judetul + '|' + Email FROM Clienti WHERE CIF_CNP='RO2000005'"))
         Assert.Contains("Client Importat", Valori(f.DataGridView1, 1))
         f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ImportWithTheHeaderOptionOffKeepsTheFirstCell()
+        Ui.Reset()
+        Dim sFisier = FisierImport({"Client Fără Cap", "J05/3/2021", "RO2000009", "Str. Mare 4", "Bihor", "-", "-", "-", "0259", "-", "fc@x.ro", "-"})
+        Dim f = Deschide(MyProject.Forms.frmClienti)
+        Importa(Of frmClientiImp)(Sub() f.ToolStripButton9.PerformClick(), sFisier, False)
+        Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 1 înregistrări!"}, Ui.Messages)
+        Assert.Equal("Client Fără Cap|Bihor|fc@x.ro", db.Scalar("SELECT Denumire + '|' + Judetul + '|' + Email FROM Clienti WHERE CIF_CNP='RO2000009'"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ImportTakesTheLastRowWhenNoTextFollowsIt()
+        Ui.Reset()
+        Dim sFisier = FisierImport({"Denumire", "Nr. ordine Registrul Comertului", "CIF/CNP", "Sediul", "Judetul", "Contul", "Banca", "Persoana de contact", "Telefon", "Fax", "E-mail", "Observatii"},
+                                   {"Client Ultim", "J05/4/2021", "RO2000010", "Str. Mică 9", "Arad", "-", "-", "-", "0257", "-", "cu@x.ro", "-"})
+        'foaia fara text dupa tabel (optiunile foii fara valori)
+        File.WriteAllText(sFisier, File.ReadAllText(sFisier).Replace("<ProtectObjects>False</ProtectObjects>", "<Selected/>"))
+        Dim f = Deschide(MyProject.Forms.frmClienti)
+        Importa(Of frmClientiImp)(Sub() f.ToolStripButton9.PerformClick(), sFisier)
+        Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 1 înregistrări!"}, Ui.Messages)
+        Assert.Equal("Client Ultim|Arad", db.Scalar("SELECT Denumire + '|' + Judetul FROM Clienti WHERE CIF_CNP='RO2000010'"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ExportedSpreadsheetImportsBack()
+        Ui.Reset()
+        Client("Popescu & Fiul <Nord>", "RO2000011")
+        Dim f = Deschide(MyProject.Forms.frmClienti)
+        Dim sFisier = Path.Combine(Path.GetTempPath(), "ixmeLia-export-" & Guid.NewGuid().ToString("N") & ".xml")
+        Ui.WhenFileDialog(sFisier)
+        f.ToolStripButton2.PerformClick()
+        Dim nUltim = CInt(db.Scalar("SELECT MAX(ClientID) FROM Clienti"))
+        Dim nClienti = CInt(db.Scalar("SELECT COUNT(*) FROM Clienti"))
+        Try
+            Importa(Of frmClientiImp)(Sub() f.ToolStripButton9.PerformClick(), sFisier)
+            Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate " & nClienti & " înregistrări!"}, Ui.Messages)
+            Assert.Equal("RO2000011|Cluj", db.Scalar("SELECT CIF_CNP + '|' + Judetul FROM Clienti WHERE ClientID > @p0 AND Denumire = N'Popescu & Fiul <Nord>'", nUltim))
+        Finally
+            'clientii adaugati de import sunt copii ale celor exportati
+            db.Scalar("DELETE FROM Clienti WHERE ClientID > @p0", nUltim)
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DeleteKeyKeepsTheClientWithoutTheDeleteRight()
+        Ui.Reset()
+        Client("Client Păstrat", "RO2000012")
+        Dim f = Deschide(MyProject.Forms.frmClienti)
+        'ca la incarcare pentru un utilizator normal fara dreptul "Sterge"
+        f.ToolStripButton8.Enabled = False
+        Try
+            Selecteaza(f.DataGridView1, 3, "RO2000012")
+            Ui.MessageAnswer = DialogResult.Yes
+            'tasta Delete in grila
+            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.DataGridView1, {New KeyEventArgs(Keys.Delete)})
+            Application.DoEvents()
+            Assert.Empty(Ui.Messages)
+            Assert.Equal(1, db.Scalar("SELECT COUNT(*) FROM Clienti WHERE CIF_CNP='RO2000012'"))
+        Finally
+            f.Close()
+        End Try
     End Sub
 
     <Fact>

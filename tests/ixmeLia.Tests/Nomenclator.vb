@@ -46,10 +46,11 @@ Public Module Nomenclator
     End Function
 
     'Importa prin fereastra de import deschisa de clic: intai fara fisier (verificarea ferestrei), apoi cu fisierul ales
-    'in dialog (Button4 = "...", Button2 = Importă)
-    Public Sub Importa(Of T As Form)(clic As Action, sFisier As String)
+    'in dialog (Button4 = "...", Button2 = Importă); bCapDeTabel = False debifeaza "Ignoră primul rând" (CheckBox1)
+    Public Sub Importa(Of T As Form)(clic As Action, sFisier As String, Optional bCapDeTabel As Boolean = True)
         Ui.WhenShown(Of T)(Sub(i)
                                Dim b = Function(n As String) CType(i.Controls.Find(n, True)(0), Button)
+                               CType(i.Controls.Find("CheckBox1", True)(0), CheckBox).Checked = bCapDeTabel
                                b("Button2").PerformClick()
                                Ui.WhenFileDialog(sFisier)
                                b("Button4").PerformClick()
