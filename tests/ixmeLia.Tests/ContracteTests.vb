@@ -148,6 +148,25 @@ Public Class ContracteTests
     End Sub
 
     <Fact>
+    Public Sub ImportCountsOnlyTheContractsAdded()
+        Ui.Reset()
+        Dim cap = {"Numar", "Data", "Partener", "Termen de plata", "Descriere", "Data expirarii", "Notificare", "Locatie", "In derulare", "Derulat", "Observatii"}
+        Dim f = db.Autentificare("Contracte")
+        Try
+            f.TabControl1.SelectedTab = f.TabPage11
+            'al doilea rand are o data care nu exista, deci nu se adauga
+            Importa(Of frmContracteBeneficiariImp)(Sub() f.ToolStripButton58.PerformClick(),
+                FisierImport(cap, {"CB-NUM1", "01.05.2024", "Client Numărat", "15", "pază", "01.05.2025", "30", "dosar 4", "True", "False", "-"},
+                                  {"CB-NUM2", "31.02.2024", "Client Numărat", "15", "pază", "01.05.2025", "30", "dosar 4", "True", "False", "-"}))
+            Assert.StartsWith("Eroare (ImportContractBeneficiar)", Ui.Messages(1))
+            Assert.Equal("Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 1 înregistrări!", Ui.Messages.Last())
+            Assert.Equal(1, db.Scalar("SELECT COUNT(*) FROM ContracteBeneficiari WHERE Numar LIKE 'CB-NUM%'"))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub PrintSendsTheContractListsToThePrinter()
         Ui.Reset()
         Contract("ContracteBeneficiari", "Beneficiar", "CB-TIP", "Client Contract Tiparit")
