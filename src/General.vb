@@ -43,10 +43,11 @@ Module General
             Connection.Open()
             'SQL Select
             Command = Connection.CreateCommand
-            ' Data must match to the second: the string is parsed by CDate with the current
-            ' culture and rewritten month first with 24-hour time.
+            ' The date string is parsed by CDate with the current culture and sent as a
+            ' smalldatetime, the type of the column.
             Command.CommandText = "SELECT ChitantaID FROM Chitante WHERE Numar=" & nNumarChitanta.ToString & " AND " & _
-            "Serie=@Serie AND Data='" & Format(CDate(sDataChitanta), "MM/dd/yyyy HH:mm:ss") & "'"
+            "Serie=@Serie AND Data=@Data"
+            Command.Parameters.Add("@Data", SqlDbType.SmallDateTime).Value = CDate(sDataChitanta)
             ' A null series is sent as "" because a parameter whose value is Nothing is not sent
             ' at all. A row whose Serie is NULL never equals "".
             Command.Parameters.AddWithValue("@Serie", If(sSerieChitanta, ""))
@@ -83,7 +84,8 @@ Module General
             'SQL Select
             Command = Connection.CreateCommand
             Command.CommandText = "SELECT FacturaID FROM SituatieFacturi WHERE Numar=" & nNumarFactura.ToString & " AND " & _
-            "Serie=@Serie AND Data='" & Format(CDate(sDataFactura), "MM/dd/yyyy HH:mm:ss") & "'"
+            "Serie=@Serie AND Data=@Data"
+            Command.Parameters.Add("@Data", SqlDbType.SmallDateTime).Value = CDate(sDataFactura)
             Command.Parameters.AddWithValue("@Serie", If(sSerieFactura, ""))
             Dim oobj As Object
             oobj = Command.ExecuteScalar
@@ -148,7 +150,8 @@ Module General
             ' Same lookup as Get_FacturaIDFromSituatii. 0 means no SituatieFacturi row matched the
             ' number, series and exact date-time.
             Command.CommandText = "SELECT FacturaID FROM SituatieFacturi WHERE Numar=" & nNumarFactura & " AND " & _
-            "Serie=@Serie AND Data='" & Format(CDate(sDataFactura), "MM/dd/yyyy HH:mm:ss") & "'"
+            "Serie=@Serie AND Data=@Data"
+            Command.Parameters.Add("@Data", SqlDbType.SmallDateTime).Value = CDate(sDataFactura)
             Command.Parameters.AddWithValue("@Serie", If(sSerieFactura, ""))
             Dim oobj As Object
             oobj = Command.ExecuteScalar
@@ -180,7 +183,8 @@ Module General
             'SQL Select
             Command = Connection.CreateCommand
             Command.CommandText = "SELECT IncasareID FROM Incasari WHERE Numar=" & nNumarDocIncasare.ToString & " AND " & _
-            "Serie=@Serie AND Data='" & Format(CDate(sDataDocIncasare), "MM/dd/yyyy HH:mm:ss") & "'"
+            "Serie=@Serie AND Data=@Data"
+            Command.Parameters.Add("@Data", SqlDbType.SmallDateTime).Value = CDate(sDataDocIncasare)
             Command.Parameters.AddWithValue("@Serie", If(sSerieDocIncasare, ""))
             Dim oobj As Object
             oobj = Command.ExecuteScalar
@@ -602,7 +606,7 @@ Module General
         myWriter.Write(" <DocumentProperties xmlns=""urn:schemas-microsoft-com:office:office"">")
         myWriter.Write("  <Author>pelvoDor Pro</Author>")
         myWriter.Write("  <LastAuthor>pelvoDor Pro</LastAuthor>")
-        myWriter.Write("  <Created>" & Format(Now, "yyyy-MM-dd") & "T" & Format(Now, "hh:mm:ss") & "Z</Created>")
+        myWriter.Write("  <Created>" & Format(Now.ToUniversalTime(), "yyyy-MM-dd") & "T" & Format(Now.ToUniversalTime(), "hh:mm:ss") & "Z</Created>")
         myWriter.Write("  <Version>12.00</Version>")
         myWriter.Write(" </DocumentProperties>")
         myWriter.Write(" <ExcelWorkbook xmlns=""urn:schemas-microsoft-com:office:excel"">")
@@ -647,7 +651,7 @@ Module General
                 If theDGV.Columns.Item(i).Visible = True Then
                     ' Every cell is written as ss:Type String, so numbers open as text. Each
                     ' visible cell must be non-null for ToString.
-                    myWriter.Write("<Cell><Data ss:Type=""String"">" & theDGV.Rows.Item(j).Cells(i).Value.ToString & "</Data></Cell>")
+                    myWriter.Write("<Cell><Data ss:Type=""String"">" & System.Security.SecurityElement.Escape(theDGV.Rows.Item(j).Cells(i).Value.ToString) & "</Data></Cell>")
                 End If
             Next
             myWriter.Write("</Row>")
@@ -670,11 +674,9 @@ Module General
             'Prevents the pic from locking the picbox (or the file).
             picBox.Image = Nothing
             picBox.SizeMode = pSizeMode
-            ' The load is cast to Bitmap, so a file that loads as a metafile (EMF, WMF) throws
-            ' here. The Catch then shows the message with the box left empty.
             If IO.File.Exists(ImagePath) Then
                 'Loads the pic into as bitmap
-                Dim img As Bitmap = DirectCast(Image.FromFile(ImagePath), Bitmap)
+                Dim img As Image = Image.FromFile(ImagePath)
                 Dim fScale As Double, wScale As Double, hScale As Double
                 ' The image is divided by the larger of the two ratios, which keeps the aspect
                 ' ratio and makes both sides fit. Example: an 800x400 image in a 200x200 box gives
@@ -1252,7 +1254,8 @@ Module General
             ' False.
             Command.CommandText = "SELECT COUNT(*) FROM Facturi WHERE Numar_Chitanta=@Numar AND " & _
             "Serie_Chitanta=@Serie AND " & _
-            "Data_Chitanta='" & Format(CDate(sDataChitanta), "MM/dd/yyyy HH:mm:ss") & "'"
+            "Data_Chitanta=@Data"
+            Command.Parameters.Add("@Data", SqlDbType.SmallDateTime).Value = CDate(sDataChitanta)
             Command.Parameters.AddWithValue("@Numar", sNumarChitanta)
             Command.Parameters.AddWithValue("@Serie", If(sSerieChitanta, ""))
             Dim Rows As Integer = CInt(Command.ExecuteScalar) 'Rows will be 1 in this case
@@ -1287,7 +1290,8 @@ Module General
             Command.CommandText = "SELECT COUNT(*) FROM Incasari WHERE TipIncasare=N'Numerar cu chitanţă' AND " & _
             "Numar=@Numar AND " & _
             "Serie=@Serie AND " & _
-            "Data='" & Format(CDate(sDataChitanta), "MM/dd/yyyy HH:mm:ss") & "'"
+            "Data=@Data"
+            Command.Parameters.Add("@Data", SqlDbType.SmallDateTime).Value = CDate(sDataChitanta)
             Command.Parameters.AddWithValue("@Numar", sNumarChitanta)
             Command.Parameters.AddWithValue("@Serie", If(sSerieChitanta, ""))
             Dim Rows As Integer = CInt(Command.ExecuteScalar) 'Rows will be 1 in this case
@@ -1323,7 +1327,8 @@ Module General
             Command.CommandText = "SELECT FacturaID FROM Incasari WHERE TipIncasare=N'Numerar cu chitanţă' AND " & _
             "Numar=@Numar AND " & _
             "Serie=@Serie AND " & _
-            "Data='" & Format(CDate(sDataChitanta), "MM/dd/yyyy HH:mm:ss") & "'"
+            "Data=@Data"
+            Command.Parameters.Add("@Data", SqlDbType.SmallDateTime).Value = CDate(sDataChitanta)
             Command.Parameters.AddWithValue("@Numar", sNumarChitanta)
             Command.Parameters.AddWithValue("@Serie", If(sSerieChitanta, ""))
             Dim oobj As Object
@@ -1359,7 +1364,8 @@ Module General
             Command.CommandText = "SELECT COUNT(*) FROM Chitante WHERE " & _
             "Numar=@Numar AND " & _
             "Serie=@Serie AND " & _
-            "Data='" & Format(CDate(sDataChitanta), "MM/dd/yyyy HH:mm:ss") & "'"
+            "Data=@Data"
+            Command.Parameters.Add("@Data", SqlDbType.SmallDateTime).Value = CDate(sDataChitanta)
             Command.Parameters.AddWithValue("@Numar", sNumarChitanta)
             Command.Parameters.AddWithValue("@Serie", If(sSerieChitanta, ""))
             Dim Rows As Integer = CInt(Command.ExecuteScalar) 'Rows will be 1 in this case
@@ -1392,7 +1398,8 @@ Module General
             ' linked.
             Command.CommandText = "SELECT COUNT(*) FROM SituatieFacturi WHERE Numar=@Numar AND " & _
             "Serie=@Serie AND " & _
-            "Data = '" & Format(CDate(sDataFactura), "MM/dd/yyyy HH:mm:ss") & "'"
+            "Data = @Data"
+            Command.Parameters.Add("@Data", SqlDbType.SmallDateTime).Value = CDate(sDataFactura)
             Command.Parameters.AddWithValue("@Numar", sNumarFactura)
             Command.Parameters.AddWithValue("@Serie", If(sSerieFactura, ""))
             Dim Rows As Integer = CInt(Command.ExecuteScalar) 'Rows will be 1 in this case
@@ -1451,7 +1458,8 @@ Module General
             'SQL Select
             Command = Connection.CreateCommand
             Command.CommandText = "SELECT Judetul FROM Facturi WHERE Numar=@Numar AND " & _
-            "Serie=@Serie AND Data='" & Format(CDate(sDataFactura), "MM/dd/yyyy HH:mm:ss") & "'"
+            "Serie=@Serie AND Data=@Data"
+            Command.Parameters.Add("@Data", SqlDbType.SmallDateTime).Value = CDate(sDataFactura)
             Command.Parameters.AddWithValue("@Numar", sNumarFactura)
             Command.Parameters.AddWithValue("@Serie", If(sSerieFactura, ""))
             Dim oobj As Object
@@ -1486,7 +1494,8 @@ Module General
             'SQL Select
             Command = Connection.CreateCommand
             Command.CommandText = "SELECT Sediul FROM Facturi WHERE Numar=@Numar AND " & _
-            "Serie=@Serie AND Data='" & Format(CDate(sDataFactura), "MM/dd/yyyy HH:mm:ss") & "'"
+            "Serie=@Serie AND Data=@Data"
+            Command.Parameters.Add("@Data", SqlDbType.SmallDateTime).Value = CDate(sDataFactura)
             Command.Parameters.AddWithValue("@Numar", sNumarFactura)
             Command.Parameters.AddWithValue("@Serie", If(sSerieFactura, ""))
             Dim oobj As Object
@@ -2117,7 +2126,8 @@ Module General
             'SQL Select
             Command = Connection.CreateCommand
             Command.CommandText = "SELECT FacturaID FROM Facturi WHERE Numar_Chitanta=@Numar AND " & _
-            "Serie_Chitanta=@Serie AND Data_Chitanta='" & Format(CDate(sDataChitanta), "MM/dd/yyyy HH:mm:ss") & "'"
+            "Serie_Chitanta=@Serie AND Data_Chitanta=@Data"
+            Command.Parameters.Add("@Data", SqlDbType.SmallDateTime).Value = CDate(sDataChitanta)
             Command.Parameters.AddWithValue("@Numar", sNumarChitanta)
             Command.Parameters.AddWithValue("@Serie", If(sSerieChitanta, ""))
             Dim oobj As Object
@@ -2277,4 +2287,10 @@ Module General
         End If
     End Function
 
+    'Elibereaza fonturile si formatele create pentru o pagina tiparita
+    Public Sub DisposeAll(ByVal ParamArray items() As IDisposable)
+        For Each item As IDisposable In items
+            item.Dispose()
+        Next
+    End Sub
 End Module
