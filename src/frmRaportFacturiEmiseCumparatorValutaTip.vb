@@ -112,6 +112,11 @@ Public Class frmRaportFacturiEmiseCumparatorValutaTip
     Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
         Me.Close()
     End Sub
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
+    End Sub
+
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim nPosX As Single = 35
         Dim nPosY As Single = 35
@@ -130,9 +135,9 @@ Public Class frmRaportFacturiEmiseCumparatorValutaTip
         If pageTotal = 0 Then
             'calculul numărului de pagini
             linesPerPage = 19
-            ' With 45 rows this gives Ceiling(45 / 19) = 3. The assignment converts the Double to
-            ' Integer implicitly.
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            ' With 45 rows plus the totals row this gives Ceiling(46 / 20) = 3. The assignment
+            ' converts the Double to Integer implicitly.
+            pageTotal = Math.Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1))
             ' This copy survives the reset of pageTotal at the end of the run, and the page
             ' buttons use it.
             nNrOfPages = pageTotal
@@ -141,6 +146,7 @@ Public Class frmRaportFacturiEmiseCumparatorValutaTip
         'header
         rectF = New RectangleF(nPosX, nPosY, 275, 85)
         Dim strFormat As New StringFormat(StringFormatFlags.NoClip)
+        Try
         Dim objIniFile As New AppSettings(AppSettings.Config.PrivateFile)
         strFormat.Alignment = StringAlignment.Center
         strFormat.HotkeyPrefix = Drawing.Text.HotkeyPrefix.None
@@ -356,5 +362,13 @@ Public Class frmRaportFacturiEmiseCumparatorValutaTip
                 e.HasMorePages = False
             End If
         End If
+        Finally
+            fntHeader.Dispose()
+            fntTitle.Dispose()
+            fntColumn.Dispose()
+            fntText.Dispose()
+            fnt.Dispose()
+            strFormat.Dispose()
+        End Try
     End Sub
 End Class
