@@ -154,6 +154,11 @@ Public Class frmSituatieFacturiEmiseCumparatorStatusTip
         Me.Close()
     End Sub
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
+    End Sub
+
   Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, _
     ByVal e As System.Drawing.Printing.PrintPageEventArgs) _
     Handles PrintDocument1.PrintPage
@@ -174,7 +179,7 @@ Public Class frmSituatieFacturiEmiseCumparatorStatusTip
         ' status label. This relies on the resets to 0 when a pass ends.
         If pageTotal = 0 Then
             linesPerPage = 21
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            pageTotal = Math.Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1))
             ' nNrOfPages is set only here, so the page navigation buttons depend on the preview
             ' having rendered at least once.
             nNrOfPages = pageTotal
@@ -183,6 +188,7 @@ Public Class frmSituatieFacturiEmiseCumparatorStatusTip
 
         Dim rect As RectangleF = New RectangleF(xPos, yPos, 275, 40)
         Dim format As StringFormat = New StringFormat(StringFormatFlags.NoClip)
+        Try
 
         ' The company name box reads the "Denumire" setting again on every page.
         Dim oSettings As New AppSettings(AppSettings.Config.PrivateFile)
@@ -480,5 +486,13 @@ Public Class frmSituatieFacturiEmiseCumparatorStatusTip
                 e.HasMorePages = False
             End If
         End If
+        Finally
+            textFont.Dispose()
+            textFont1.Dispose()
+            textFont2.Dispose()
+            textFont3.Dispose()
+            textFont4.Dispose()
+            format.Dispose()
+        End Try
     End Sub
 End Class
