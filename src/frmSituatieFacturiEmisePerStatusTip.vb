@@ -147,6 +147,11 @@ Public Class frmSituatieFacturiEmisePerStatusTip
         Me.Close()
     End Sub
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
+    End Sub
+
     ''' <summary>
     ''' Draws one landscape page. Units are the printer's default hundredths of an inch. The header
     ''' is 40 + 45 high and each of the 22 rows is 30, so the table runs from y = 35 to 35 + 85 +
@@ -168,17 +173,18 @@ Public Class frmSituatieFacturiEmisePerStatusTip
         Dim myFont5 As New Font("Arial", 9, FontStyle.Bold, GraphicsUnit.Point)
         Dim myRectF As New RectangleF
 
-        ' This runs only on the first page of a pass. With 45 grid rows, pageTotal = Ceiling(45 /
-        ' 21) = 3.
+        ' This runs only on the first page of a pass. With 45 grid rows plus the totals row,
+        ' pageTotal = Ceiling(46 / 22) = 3.
         If pageTotal = 0 Then
             linesPerPage = 21
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            pageTotal = Math.Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1))
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
         End If
 
         myRectF = New RectangleF(x, y, 275, 40) '- Denumire firma
         Dim myStringFormat As New StringFormat(StringFormatFlags.NoClip)
+        Try
         ' The company name comes from the "Denumire" key of the private settings file.
         Dim DateSync As New AppSettings(AppSettings.Config.PrivateFile)
         myStringFormat.Alignment = StringAlignment.Center
@@ -443,5 +449,13 @@ Public Class frmSituatieFacturiEmisePerStatusTip
                 e.HasMorePages = False
             End If
         End If
+        Finally
+            myFont.Dispose()
+            myFont2.Dispose()
+            myFont3.Dispose()
+            myFont4.Dispose()
+            myFont5.Dispose()
+            myStringFormat.Dispose()
+        End Try
     End Sub
 End Class
