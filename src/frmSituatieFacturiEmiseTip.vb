@@ -138,6 +138,11 @@ Public Class frmSituatieFacturiEmiseTip
         Me.Close()
     End Sub
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
+    End Sub
+
     ''' <summary>
     ''' Draws one page per call. Page state lives in the fields pageCount and pageTotal, so
     ''' consecutive calls continue where the last page stopped. Coordinates are in hundredths of an
@@ -157,11 +162,11 @@ Public Class frmSituatieFacturiEmiseTip
         Dim polFontTextNew As New Font("Arial", 9, FontStyle.Bold, GraphicsUnit.Point)
         ' pageTotal is 0 at the start of each run, from the field default or the reset at the end
         ' of the previous run. So the page count is worked out once per run from the grid's
-        ' current row count, e.g. 45 rows / 21 gives 3.
+        ' current row count, e.g. 45 rows plus the totals row give Ceiling(46 / 22) = 3.
         If pageTotal = 0 Then
             linesPerPage = 21
             ' adica cate linii am pe o pagina  
-            pageTotal = CInt(Math.Ceiling(dbGridView.Rows.Count / linesPerPage))
+            pageTotal = CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1)))
             ' nNrOfPages keeps that count for the navigation buttons, because pageTotal is cleared
             ' when the run ends.
             nNrOfPages = pageTotal
@@ -170,6 +175,7 @@ Public Class frmSituatieFacturiEmiseTip
         Dim rRectan As RectangleF
         ' NoClip lets text longer than its cell run past the border instead of being cut off.
         Dim osSF As New StringFormat(StringFormatFlags.NoClip)
+        Try
 
         ' Configurez aplicatia
         Dim m_FormSettings As New AppSettings(AppSettings.Config.PrivateFile)
@@ -419,6 +425,14 @@ Public Class frmSituatieFacturiEmiseTip
             contorButoaie = 1
             e.HasMorePages = False
         End If
+        Finally
+            polFontHeader14.Dispose()
+            polFontTitle11.Dispose()
+            polFontText10.Dispose()
+            polFontText9.Dispose()
+            polFontTextNew.Dispose()
+            osSF.Dispose()
+        End Try
     End Sub
 
 End Class
