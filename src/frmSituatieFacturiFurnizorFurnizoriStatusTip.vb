@@ -153,6 +153,11 @@ Public Class frmSituatieFacturiFurnizorFurnizoriStatusTip
         Me.Close()
     End Sub
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
+    End Sub
+
     ' Print page
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' PrintPage coordinates are in hundredths of an inch by default, so the table spans 35 to
@@ -178,8 +183,9 @@ Public Class frmSituatieFacturiFurnizorFurnizoriStatusTip
             'daca nu ne e transmis nr de pagini,
             'il calculam pe baza nr de linii ce trebuiesc printate!
             linesPerPage = 10
-            ' For example, 25 rows give 2.5, rounded up to 3 pages. An empty grid gives 0.
-            pageTotal = CInt(Math.Ceiling(CDbl(dbGridView.Rows.Count) / CDbl(linesPerPage)))
+            ' A page holds linesPerPage + 1 rows and the totals row takes one more slot. For
+            ' example, 25 rows give 26 / 11 = 2.36, rounded up to 3 pages. An empty grid gives 1.
+            pageTotal = CInt(Math.Ceiling(CDbl(dbGridView.Rows.Count + 1) / CDbl(linesPerPage + 1)))
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = ("Număr de pagini: " & CStr(pageTotal))
         End If
@@ -190,6 +196,7 @@ Public Class frmSituatieFacturiFurnizorFurnizoriStatusTip
         Dim myTextRec As RectangleF = New RectangleF(leftMargin, topMargin, 275, 40)
         ' NoClip lets text that wraps past a 60-unit band be drawn beyond it rather than cut off.
         Dim myStringFormat As System.Drawing.StringFormat = New System.Drawing.StringFormat(StringFormatFlags.NoClip)
+        Try
 
         ' Datele Propietarului
         Dim tmpPropdelSet As New AppSettings(AppSettings.Config.PrivateFile)
@@ -593,6 +600,15 @@ Public Class frmSituatieFacturiFurnizorFurnizoriStatusTip
             z = 1
             e.HasMorePages = False
         End If
+        Finally
+            myFontTitle.Dispose()
+            myFontSubTitle.Dispose()
+            myFontHeader.Dispose()
+            myFontSmall.Dispose()
+            myFontTable.Dispose()
+            myFontBoldHeader.Dispose()
+            myStringFormat.Dispose()
+        End Try
     End Sub
     
 End Class
