@@ -146,6 +146,11 @@ Public Class frmSituatieFacturiFurnizoriPerFurnizorTip
         Me.Close()
     End Sub
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
+    End Sub
+
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim x As Single = 35
         Dim y As Single = 35
@@ -163,11 +168,11 @@ Public Class frmSituatieFacturiFurnizoriPerFurnizorTip
 
         Dim rect As RectangleF
         ' pageTotal is 0 only at the start of a pass, so the page count and its status label are
-        ' computed once per pass from the grid as it is then. For example, 25 rows give
-        ' Ceiling(2.5) = 3.
+        ' computed once per pass from the grid as it is then. For example, 25 rows and
+        ' the totals row give Ceiling(26 / 11) = 3.
         If pageTotal = 0 Then
             linesPerPage = 10
-            pageTotal = Ceiling(dbGridView.Rows.Count / linesPerPage) 'Calculating numbers of pages where is some text
+            pageTotal = Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1)) 'Calculating numbers of pages where is some text
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
         End If
@@ -176,6 +181,7 @@ Public Class frmSituatieFacturiFurnizoriPerFurnizorTip
         ' source form's caption.
         rect = New RectangleF(x, y, 275, 40)
         Dim mySF As StringFormat = New StringFormat(StringFormatFlags.NoClip)
+        Try
         Dim settings = New AppSettings(AppSettings.Config.PrivateFile)
         mySF.Alignment = StringAlignment.Center
         mySF.HotkeyPrefix = Drawing.Text.HotkeyPrefix.None
@@ -478,6 +484,15 @@ Public Class frmSituatieFacturiFurnizoriPerFurnizorTip
             nCount = 1
             e.HasMorePages = False
         End If
+        Finally
+            ArialBold12.Dispose()
+            ArialBold11.Dispose()
+            Arial10.Dispose()
+            Arial09.Dispose()
+            Arial08.Dispose()
+            ArialBold08.Dispose()
+            mySF.Dispose()
+        End Try
     End Sub
 
 
