@@ -145,6 +145,11 @@ Public Class frmSituatieFacturiFurnizoriStatusTip
     End Sub
 
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
+    End Sub
+
     ''' <summary>
     ''' Draws one page: the title boxes, column headers, the ruled grid, then that page's rows. The
     ''' totals go in the slot after the last row.
@@ -175,8 +180,9 @@ Public Class frmSituatieFacturiFurnizoriStatusTip
             linesPerPage = 10
 
             ' The page count is computed once per run, on the first page, because pageTotal is 0
-            ' only then. It divides by linesPerPage, so 23 rows give Math.Ceiling(2.3) = 3.
-            pageTotal = Math.Ceiling(dbGridView.Rows.Count / linesPerPage)
+            ' only then. A page holds linesPerPage + 1 rows and the totals row takes one more slot,
+            ' so 23 rows give Math.Ceiling(24 / 11) = 3.
+            pageTotal = Math.Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1))
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
 
@@ -185,6 +191,7 @@ Public Class frmSituatieFacturiFurnizoriStatusTip
         'Afişare header
         Dim rectF As New RectangleF(nLeft, nTop, 275, 40)
         Dim myFormat As New StringFormat(StringFormatFlags.NoClip)
+        Try
         Dim Setareprop As New AppSettings(AppSettings.Config.PrivateFile)
 
         myFormat.Alignment = StringAlignment.Center
@@ -577,6 +584,15 @@ Public Class frmSituatieFacturiFurnizoriStatusTip
             e.HasMorePages = False
 
         End If
+        Finally
+            printFont12B.Dispose()
+            printFont11B.Dispose()
+            printFont10N.Dispose()
+            printFont9.Dispose()
+            printFont8.Dispose()
+            printFont8N.Dispose()
+            myFormat.Dispose()
+        End Try
 
     End Sub
 
