@@ -137,6 +137,11 @@ Public Class frmSituatieFacturiEmisePerCumparatorTip
         Me.Close()
     End Sub
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
+    End Sub
+
     ''' <summary>
     ''' Called once per page by both the preview control and the print job, with pageCount and
     ''' pageTotal carried between calls. Each page draws the title band, the column headers and 22
@@ -172,6 +177,7 @@ Public Class frmSituatieFacturiEmisePerCumparatorTip
         ' landscape page.
         Dim DrawingRegion As New RectangleF(left, top, 275, 40)
         Dim StrForm As New StringFormat(StringFormatFlags.NoClip)
+        Try
         Dim xSetting As AppSettings = New AppSettings(AppSettings.Config.PrivateFile)
         StrForm.Alignment = StringAlignment.Center
         ' With no hotkey prefix, an ampersand in the company name or the cell text prints as
@@ -480,5 +486,13 @@ Public Class frmSituatieFacturiEmisePerCumparatorTip
                 e.HasMorePages = False
             End If
         End If
+        Finally
+            font1.Dispose()
+            font1b.Dispose()
+            font2.Dispose()
+            font3.Dispose()
+            font3b.Dispose()
+            StrForm.Dispose()
+        End Try
     End Sub
 End Class
