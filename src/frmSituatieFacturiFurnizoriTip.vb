@@ -155,6 +155,11 @@ Public Class frmSituatieFacturiFurnizoriTip
         Close()
     End Sub
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
+    End Sub
+
     ''' <summary>
     ''' Draws one landscape page: a header with company name, title and page number, column
     ''' headings, and a grid of linesPerPage + 1 rows. Paging state lives in pageCount and pageTotal
@@ -182,6 +187,7 @@ Public Class frmSituatieFacturiFurnizoriTip
         Dim r1 As RectangleF
         ' NoClip lets long text spill past its cell instead of being cut off.
         Dim drawFormat As New StringFormat(StringFormatFlags.NoClip)
+        Try
         '-------------------------------------------------------------------------------------------------------------------
         If pageTotal = 0 Then
             ' The loops run k = 0 To 14, so each page holds 15 rows.
@@ -442,6 +448,13 @@ Public Class frmSituatieFacturiFurnizoriTip
             End If
 
         End If
+        Finally
+            fntTitle.Dispose()
+            fnt10Bold.Dispose()
+            fntBold.Dispose()
+            fntRows.Dispose()
+            drawFormat.Dispose()
+        End Try
 
     End Sub
 End Class
