@@ -186,6 +186,11 @@ Public Class frmSituatieFacturiTip
 
     End Sub
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        pageCount = 0
+        pageTotal = 0
+    End Sub
+
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
         ' Coordinates are in the page graphics units, by default hundredths of an inch. The header
@@ -224,6 +229,7 @@ Public Class frmSituatieFacturiTip
         ' 1000: 4 x 90, then 200 + 100 + 100, then 3 x 80.
         Dim RectFirma As New RectangleF(linieX, linieY, 275, 40)
         Dim fm As New StringFormat(StringFormatFlags.NoClip)
+        Try
 
         Dim objSettings As AppSettings = New AppSettings(AppSettings.Config.PrivateFile)
 
@@ -543,6 +549,13 @@ Public Class frmSituatieFacturiTip
             k = 1
             e.HasMorePages = False
         End If
+        Finally
+            fBig.Dispose()
+            fMedium.Dispose()
+            fNormal.Dispose()
+            fSmall.Dispose()
+            fm.Dispose()
+        End Try
 
     End Sub
 
