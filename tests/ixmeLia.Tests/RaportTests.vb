@@ -244,6 +244,39 @@ Public Class RaportTests
                                                     End Function))
     End Sub
 
+    'Numarul de pagini al previzualizarii: 43 de facturi umplu o pagina de 22 de randuri, iar a doua ia 21 de randuri si
+    'randul totalurilor, deci 2 pagini (bara de stare si antetul "din N" aratau 3)
+    <Fact>
+    Public Sub ReportPreviewCountsThePagesItDraws()
+        Dim facturi As New dsFacturiTableAdapters.FacturiTableAdapter()
+        For n = 1 To 43
+            facturi.Insert("PG", n, #1/10/2011#, False, #2/9/2011#, "Pagini SRL", "", "", "", "Cluj", "", "", "", "", "", "", "", "", Nothing,
+                           10, 1.9D, 11.9D, "", False, Nothing, "", Nothing, "LEI", 1, "", "", "", "", "", 0, "admin", Now)
+        Next
+        Dim nPagini As Integer = -1, sPagini As String = Nothing
+        Dim main = Autentificare()
+        Ui.WhenShown(Of frmRaportFacturiEmise)(Sub(f)
+                                                   Dim pickers = f.ToolStrip1.Items.OfType(Of ToolStripControlHost).Select(Function(h) h.Control).OfType(Of DateTimePicker).ToArray()
+                                                   pickers(0).Value = #1/1/2011#
+                                                   pickers(1).Value = #1/31/2011#
+                                                   Ui.WhenShown(Of frmRaportFacturiEmiseTip)(Sub(t)
+                                                                                                 Dim c As New Drawing.Printing.PreviewPrintController()
+                                                                                                 t.PrintDocument1.PrintController = c
+                                                                                                 t.PrintDocument1.Print()
+                                                                                                 nPagini = c.GetPreviewPageInfo().Length
+                                                                                                 sPagini = t.ToolStripStatusLabel2.Text
+                                                                                                 t.Close()
+                                                                                             End Sub)
+                                                   f.ToolStripButton3.PerformClick()
+                                                   f.Close()
+                                               End Sub)
+        main.FacturiEmiseToolStripMenuItem.PerformClick()
+        main.Close()
+        Assert.Empty(Ui.Messages)
+        Assert.Equal(2, nPagini)
+        Assert.Equal("Număr de pagini: 2", sPagini)
+    End Sub
+
     Private Shared Function Butoane(c As Control) As IEnumerable(Of Button)
         Return c.Controls.OfType(Of Button).Concat(c.Controls.Cast(Of Control).SelectMany(Function(x) Butoane(x)))
     End Function
