@@ -380,13 +380,13 @@ Public Class frmCautareAvansata
             Try
                 ' Only the exact lowercase endings .html, .txt and .xml select a writer. A name
                 ' with any other ending passes all three tests and writes nothing.
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5) = ".html" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".txt" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".xml" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     ExportXML(SaveFileDialog1.FileName, DataGridView1)
                 End If
             Catch ex As Exception
