@@ -312,9 +312,9 @@ Public Class frmDispozitieDePlata
         SaveFileDialog1.RestoreDirectory = True
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             Try
-                ' The comparison is case-sensitive, so a name ending in ".PDF" leads to neither
-                ' export nor opening, and no message is shown.
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".pdf" Then
+                ' The comparison ignores case, so a name ending in ".PDF" is also exported and
+                ' opened.
+                If String.Equals(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4), ".pdf", StringComparison.OrdinalIgnoreCase) Then
                     sFileName = SaveFileDialog1.FileName
                     ExportaPDF_DP(sFileName)
                     ' Opens the saved file with the program registered for PDF. An error from this
