@@ -63,11 +63,11 @@ Public Class frmInvoicesReportBillingNameCurrency
         SaveFileDialog1.RestoreDirectory = True
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             Try
-                ' The extension test is case-sensitive. A name ending in any other form matches
+                ' The extension test ignores case. A name ending in any other form matches
                 ' none of the three checks, and nothing is written.
-                If Strings.Right(SaveFileDialog1.FileName, 5) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".xml" Then ExportXML(SaveFileDialog1.FileName, DataGridView1)
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then ExportXML(SaveFileDialog1.FileName, DataGridView1)
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
@@ -107,9 +107,9 @@ Public Class frmInvoicesReportBillingNameCurrency
             ' The start bound uses the picker's full value, including its time of day. Shown sets
             ' it to midnight.
             daExemplu.SelectCommand.Parameters.AddWithValue("@DeLa", dtpDeLa.Value)
-            ' BETWEEN includes both ends. The upper bound is the picked end day at 23:59:29, so
+            ' BETWEEN includes both ends. The upper bound is the picked end day at 23:59:59, so
             ' invoices timed on that day up to then still match.
-            daExemplu.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 29)))
+            daExemplu.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 59)))
             Dim cbExemplu As New SqlCommandBuilder(daExemplu)
             Dim dtExemplu As New DataTable
             dtExemplu.Locale = CultureInfo.InvariantCulture
