@@ -82,17 +82,17 @@ Public Class frmRaportComenziClientPerCumparator
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             Try
                 ' ...exporta datele HTML
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5) = ".html" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
 
                 ' ...exporta datele TXT
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".txt" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
 
                 ' ...exporta datele XML
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".xml" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     ExportXML(SaveFileDialog1.FileName, DataGridView1)
                 End If
             Catch ex As Exception
