@@ -42,9 +42,9 @@ Public Class frmRaportFacturiAnulate
             Try
                 ' Only names ending in one of these three extensions are written; any other name
                 ' writes nothing and shows no message.
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5) = ".html" Then General.ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".txt" Then General.ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".xml" Then General.ExportXML(SaveFileDialog1.FileName, DataGridView1)
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then General.ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then General.ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then General.ExportXML(SaveFileDialog1.FileName, DataGridView1)
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
