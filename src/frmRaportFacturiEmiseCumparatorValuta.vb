@@ -75,15 +75,15 @@ Public Class frmRaportFacturiEmiseCumparatorValuta
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             Try
-                ' The comparisons are case-sensitive. A name ending in ".HTML" or with another
+                ' The comparisons ignore case. A name ending with another
                 ' extension matches no branch, and nothing is written, with no message.
-                If Strings.Right(SaveFileDialog1.FileName, 5) = ".html" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".txt" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".xml" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     ExportXML(SaveFileDialog1.FileName, DataGridView1)
                 End If
             Catch ex As Exception
