@@ -53,13 +53,13 @@ Public Class frmRaportFacturiEmisePerCumparator
             Try
                 ' If the chosen name ends in none of these extensions, nothing is written and no
                 ' message appears.
-                If Strings.Right(SaveFileDialog1.FileName, 5) = ".html" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".txt" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".xml" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     ExportXML(SaveFileDialog1.FileName, DataGridView1)
                 End If
             Catch ex As Exception
@@ -96,8 +96,8 @@ Public Class frmRaportFacturiEmisePerCumparator
             adapter.SelectCommand.Parameters.AddWithValue("@Cumparator", ToolStripComboBox1.Text)
             adapter.SelectCommand.Parameters.AddWithValue("@DeLa", dtpDeLa.Value)
             ' BETWEEN is inclusive, and Data may carry a time of day, so the upper bound is moved
-            ' to 23:59:29 of the chosen day to take in that day's invoices.
-            adapter.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.AddHours(23).AddMinutes(59).AddSeconds(29))
+            ' to 23:59:59 of the chosen day to take in that day's invoices.
+            adapter.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.AddHours(23).AddMinutes(59).AddSeconds(59))
             Dim sqlCmdBuilder As SqlCommandBuilder = New SqlCommandBuilder(adapter)
             Dim table As New DataTable
             table.Locale = System.Globalization.CultureInfo.InvariantCulture
