@@ -51,13 +51,13 @@ Public Class frmSituatieFacturiEmise
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
                 ' The format follows the typed extension, not FilterIndex.
-                If Strings.Right(SaveFileDialog1.FileName, 5) = ".html" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     General.ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".txt" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     General.ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".xml" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     General.ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
                 End If
             Catch ex As Exception
@@ -100,7 +100,7 @@ Public Class frmSituatieFacturiEmise
             da.SelectCommand.Parameters.Add("@DeLa", SqlDbType.DateTime).Value = dtpDeLa.Value.Date.Add(New TimeSpan(dtpDeLa.Value.Hour, dtpDeLa.Value.Minute, dtpDeLa.Value.Second))
             ' BETWEEN includes both ends, so the bound is moved late into the chosen day to take
             ' in that day's invoices.
-            da.SelectCommand.Parameters.Add("@PanaLa", SqlDbType.DateTime).Value = dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 29))
+            da.SelectCommand.Parameters.Add("@PanaLa", SqlDbType.DateTime).Value = dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 59))
             cb = New SqlCommandBuilder(da)
 
             dt = New DataTable
