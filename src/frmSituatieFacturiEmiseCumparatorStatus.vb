@@ -63,9 +63,9 @@ Public Class frmSituatieFacturiEmiseCumparatorStatus
             Try
                 ' Only these three suffixes produce an export. Any other file name writes nothing
                 ' and shows no message.
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, Text)
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, Text)
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".xml" Then ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, Text)
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, Text)
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
             Catch ex As Exception
                 Windows.Forms.MessageBox.Show( _
                     "A apărut o eroare la exportul fişierului!", _
@@ -124,7 +124,7 @@ Public Class frmSituatieFacturiEmiseCumparatorStatus
                 "FROM SituatieFacturi " & _
                 "WHERE Status=" & valoare_incasata.ToString & " AND " & _
                 "Cumparator=@Cumparator AND " & _
-                "Data BETWEEN '" & Format(dtpDeLa.Value, "MM/dd/yyyy HH:mm:ss") & "' AND '" & Format(dtpPanaLa.Value, "MM/dd/yyyy") & " 23:59:29'"
+                "Data BETWEEN @DeLa AND @PanaLa"
 
             'Construiesc obiectele ce compun grid-ul
             DataGridView1.Columns.Clear()
@@ -132,6 +132,8 @@ Public Class frmSituatieFacturiEmiseCumparatorStatus
             ' The selected buyer text is passed as a parameter. If no buyer is selected, the text
             ' is empty.
             da.SelectCommand.Parameters.AddWithValue("@Cumparator", ToolStripComboBox1.Text)
+            da.SelectCommand.Parameters.AddWithValue("@DeLa", dtpDeLa.Value.AddTicks(-(dtpDeLa.Value.Ticks Mod TimeSpan.TicksPerSecond)))
+            da.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 59)))
             cb = New SqlCommandBuilder(da)
             dt = New DataTable()
             ' Invariant culture keeps the table's comparisons and sorting independent of the
