@@ -59,9 +59,9 @@ Public Class frmSituatieFacturiEmisePerCumparator
             Try
                 ' Only these three endings export. Any other file name writes nothing and shows no
                 ' message.
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".xml" Then ExportXML(SaveFileDialog1.FileName, DataGridView1)
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then ExportXML(SaveFileDialog1.FileName, DataGridView1)
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
@@ -117,7 +117,7 @@ Public Class frmSituatieFacturiEmisePerCumparator
             myDA.SelectCommand.Parameters.AddWithValue("@DeLa", dtpDeLa.Value)
             ' Moves the upper bound to late on the chosen day, so invoices stamped with a time on
             ' that day still fall inside the inclusive BETWEEN.
-            myDA.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 29)))
+            myDA.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 59)))
             myCB = New SqlClient.SqlCommandBuilder(myDA)
 
             myTable = New DataTable()
