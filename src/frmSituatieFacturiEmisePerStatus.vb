@@ -56,15 +56,15 @@ Public Class frmSituatieFacturiEmisePerStatus
         SaveFileDialog1.RestoreDirectory = True
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             Try
-                ' The extension match is case-sensitive; a name ending otherwise exports nothing
+                ' The extension match is case-insensitive; a name ending otherwise exports nothing
                 ' and shows no message.
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5) = ".html" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     General.ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".txt" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     General.ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
-                If Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".xml" Then
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     General.ExportXML(SaveFileDialog1.FileName, DataGridView1)
                 End If
             Catch ex As Exception
@@ -114,9 +114,9 @@ Public Class frmSituatieFacturiEmisePerStatus
             Dim da As New SqlDataAdapter(sql, con)
             da.SelectCommand.Parameters.AddWithValue("@Status", nStatus)
             da.SelectCommand.Parameters.AddWithValue("@DeLa", dtpDeLa.Value)
-            ' The upper bound is the chosen day at 23:59:29, e.g. 31.05 becomes 31.05 23:59:29, so
+            ' The upper bound is the chosen day at 23:59:59, e.g. 31.05 becomes 31.05 23:59:59, so
             ' BETWEEN takes that day's invoices up to that second.
-            da.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.AddHours(23).AddMinutes(59).AddSeconds(29))
+            da.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.AddHours(23).AddMinutes(59).AddSeconds(59))
             Dim cb As New SqlCommandBuilder(da)
             Dim dt As New DataTable
             With dt
