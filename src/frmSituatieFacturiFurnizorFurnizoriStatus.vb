@@ -62,15 +62,15 @@ Public Class frmSituatieFacturiFurnizorFurnizoriStatus
         SaveFileDialog1.RestoreDirectory = True
         If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             Try
-                ' The comparisons are case-sensitive. A name ending in none of the three
+                ' The comparisons ignore case. A name ending in none of the three
                 ' extensions writes no file and shows no message.
-                If Strings.Right(SaveFileDialog1.FileName, 5) = ".html" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     General.ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".txt" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     General.ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".xml" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     General.ExportXML(SaveFileDialog1.FileName, DataGridView1)
                 End If
             Catch ex As Exception
@@ -120,9 +120,7 @@ Public Class frmSituatieFacturiFurnizorFurnizoriStatus
                         ", Furnizor, NrORC AS [Nr. ordine Reg. Com.], CIF_CUI AS [CIF / CUI], ValoareFaraTVA AS [Valoare fără TVA]" & _
                         ", ValoareTVA AS [Valoare TVA], Total AS [Valoare factură], Moneda, EchivalentaLEI AS [Echivalenţă LEI]" & _
                         ", Valoare AS [Valoare (LEI)], Achitat AS [Achitat (LEI)], Rest AS [Rest de plată (LEI)] FROM FacturiFurnizori " & _
-                        "WHERE Status=" & sStat.ToString & " AND Furnizor=@Furnizor AND Data BETWEEN '" & _
-                        Format(dtpDeLa.Value, "MM/dd/yyyy HH:mm:ss") & "' AND '" & _
-                        Format(dtpPanaLa.Value, "MM/dd/yyyy") & " 23:59:59'"
+                        "WHERE Status=" & sStat.ToString & " AND Furnizor=@Furnizor AND Data BETWEEN @DeLa AND @PanaLa"
 
             Dim dTotal As Double = 0
             Dim dAchitat As Double = 0
@@ -134,9 +132,11 @@ Public Class frmSituatieFacturiFurnizorFurnizoriStatus
             Dim commandBuilder As SqlCommandBuilder
             Dim table As DataTable
             dataAdapter = New SqlDataAdapter(sqlSelect, connection)
-            ' The supplier name is the only value sent as a parameter. The status and dates are
-            ' written into the SQL text.
+            ' The supplier name and the dates are sent as parameters. The status is written into
+            ' the SQL text.
             dataAdapter.SelectCommand.Parameters.AddWithValue("@Furnizor", ToolStripComboBox1.Text)
+            dataAdapter.SelectCommand.Parameters.AddWithValue("@DeLa", dtpDeLa.Value.AddTicks(-(dtpDeLa.Value.Ticks Mod TimeSpan.TicksPerSecond)))
+            dataAdapter.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 59)))
             ' Create the commands to select and insert rows.
             commandBuilder = New SqlCommandBuilder(dataAdapter)
             table = New DataTable
