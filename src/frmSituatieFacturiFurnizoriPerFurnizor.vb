@@ -79,16 +79,16 @@ Public Class frmSituatieFacturiFurnizoriPerFurnizor
         If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             Try
                 ' The format comes from the file name's ending, not from FilterIndex. The
-                ' comparison is case-sensitive.
-                If (Strings.Right(SaveFileDialog1.FileName, 5) = ".html") Then
+                ' comparison ignores case.
+                If (LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html") Then
                     General.ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Text)
                 End If
 
-                If (Strings.Right(SaveFileDialog1.FileName, 4) = ".txt") Then
+                If (LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt") Then
                     General.ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Text)
                 End If
 
-                If (Strings.Right(SaveFileDialog1.FileName, 4) = ".xml") Then
+                If (LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml") Then
                     General.ExportXML(SaveFileDialog1.FileName, DataGridView1)
                 End If
 
