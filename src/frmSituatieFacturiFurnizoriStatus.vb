@@ -64,15 +64,15 @@ Public Class frmSituatieFacturiFurnizoriStatus
         SaveFileDialog1.RestoreDirectory = True
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
-                ' The extension check is case-sensitive. A name ending in ".HTML" or another
+                ' The extension check ignores case. A name ending in another
                 ' extension matches no branch, so nothing is written and no message appears.
-                If (Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5) = ".html") Then
+                If (LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html") Then
                     ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
-                If (Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".txt") Then
+                If (LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt") Then
                     ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
-                If (Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4) = ".xml") Then
+                If (LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml") Then
                     ExportXML(SaveFileDialog1.FileName, DataGridView1)
                 End If
             Catch ex As Exception
@@ -128,7 +128,7 @@ Public Class frmSituatieFacturiFurnizoriStatus
             db.SelectCommand.Parameters.AddWithValue("@DeLa", dtpDeLa.Value)
             ' BETWEEN compares full datetimes, so the end date gets a late time of day. Otherwise
             ' invoices timestamped on the last day after midnight would be left out.
-            db.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 29)))
+            db.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 59)))
             Dim cb As New SqlClient.SqlCommandBuilder(db)
             Dim dt As New DataTable
             dt.Locale = System.Globalization.CultureInfo.InvariantCulture
