@@ -75,9 +75,9 @@ Public Class frmSituatieIncasariPerCumparator
             Try
                 ' Only these exact lowercase endings are recognised. Any other ending writes
                 ' nothing and shows no message.
-                If Microsoft.VisualBasic.Right(Me.SaveFileDialog1.FileName, 5) = ".html" Then General.ExportaHTML(Me.SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
-                If Microsoft.VisualBasic.Right(Me.SaveFileDialog1.FileName, 4) = ".txt" Then General.ExportaTXT(Me.SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
-                If Microsoft.VisualBasic.Right(Me.SaveFileDialog1.FileName, 4) = ".xml" Then General.ExportXML(Me.SaveFileDialog1.FileName, Me.DataGridView1)
+                If LCase(Microsoft.VisualBasic.Right(Me.SaveFileDialog1.FileName, 5)) = ".html" Then General.ExportaHTML(Me.SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
+                If LCase(Microsoft.VisualBasic.Right(Me.SaveFileDialog1.FileName, 4)) = ".txt" Then General.ExportaTXT(Me.SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
+                If LCase(Microsoft.VisualBasic.Right(Me.SaveFileDialog1.FileName, 4)) = ".xml" Then General.ExportXML(Me.SaveFileDialog1.FileName, Me.DataGridView1)
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
@@ -127,9 +127,9 @@ Public Class frmSituatieIncasariPerCumparator
             ' The start bound keeps whatever time the picker holds. After Shown it is midnight of
             ' the first day.
             da.SelectCommand.Parameters.AddWithValue("@DeLa", dtpDeLa.Value)
-            ' BETWEEN includes both ends. Moving the end bound to 23:59:29 on the chosen day keeps
+            ' BETWEEN includes both ends. Moving the end bound to 23:59:59 on the chosen day keeps
             ' payments recorded up to that time on the last day.
-            da.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 29)))
+            da.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 59)))
             Dim cmd = New SqlCommandBuilder(da)
 
             Dim dt As DataTable = New DataTable
