@@ -78,17 +78,17 @@ Public Class frmSituatiePlatiFurnizor
 
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
-                ' The extension check is case-sensitive. A name ending in ".HTML" matches no
+                ' The extension check ignores case. A name with another ending matches no
                 ' branch and no file is written.
-                If Strings.Right(SaveFileDialog1.FileName, 5) = ".html" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
 
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".txt" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
                 End If
 
-                If Strings.Right(SaveFileDialog1.FileName, 4) = ".xml" Then
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     ExportXML(SaveFileDialog1.FileName, DataGridView1)
                 End If
             Catch ex As Exception
@@ -114,8 +114,7 @@ Public Class frmSituatiePlatiFurnizor
         Try
             YourSqlConnection.Open()
 
-            ' The dates are put into the SQL text as month-first literals. SQL Server reads them
-            ' by the session's date format. The range filters on the payment date, not the invoice
+            ' The dates are sent as parameters. The range filters on the payment date, not the invoice
             ' date. The INNER JOIN drops invoices with no payments and repeats an invoice row once
             ' per payment.
             Dim YourSelectSQLStatement As String = "SELECT " & _
@@ -137,9 +136,7 @@ Public Class frmSituatiePlatiFurnizor
                   "Plati.Observatii AS [Observații] " & _
                   "FROM FacturiFurnizori INNER JOIN " & _
                   "Plati ON FacturiFurnizori.FacturaID = Plati.FacturaID WHERE FacturiFurnizori.Furnizor=@Furnizor" & _
-                  " AND Plati.Data BETWEEN '" & _
-                  Format(dtpDeLa.Value, "MM/dd/yyyy HH:mm:ss") & "' AND '" & _
-                  Format(dtpPanaLa.Value, "MM/dd/yyyy") & " 23:59:29'"
+                  " AND Plati.Data BETWEEN @DeLa AND @PanaLa"
 
             ' Removing the old columns lets the grid build its columns again from the new
             ' DataTable.
@@ -147,6 +144,8 @@ Public Class frmSituatiePlatiFurnizor
 
             Dim YourDataAdapter As New SqlClient.SqlDataAdapter(YourSelectSQLStatement, YourSqlConnection)
             YourDataAdapter.SelectCommand.Parameters.AddWithValue("@Furnizor", Me.ToolStripComboBox1.Text)
+            YourDataAdapter.SelectCommand.Parameters.AddWithValue("@DeLa", dtpDeLa.Value.AddTicks(-(dtpDeLa.Value.Ticks Mod TimeSpan.TicksPerSecond)))
+            YourDataAdapter.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 59)))
             Dim YourSqlCommandBuilder As New SqlClient.SqlCommandBuilder(YourDataAdapter)
             Dim yourDataTable As New DataTable()
             yourDataTable.Locale = System.Globalization.CultureInfo.InvariantCulture
