@@ -277,6 +277,21 @@ Public Class RaportTests
         Assert.Equal("Număr de pagini: 2", sPagini)
     End Sub
 
+    'Extensia scrisa cu majuscule in dialog alege si ea formatul
+    <Fact>
+    Public Sub ReportIsExportedWhenTheExtensionIsInUpperCase()
+        Dim sFisier As String = IO.Path.Combine(IO.Path.GetTempPath(), "ixmeLia-raport-" & Guid.NewGuid().ToString("N") & ".TXT")
+        FacturiEmise(Sub(f)
+                         Ui.WhenFileDialog(sFisier)
+                         f.ToolStripButton1.PerformClick()
+                     End Sub)
+        Assert.Empty(Ui.Messages)
+        Assert.True(IO.File.Exists(sFisier))
+        Dim txt = IO.File.ReadAllText(sFisier)
+        IO.File.Delete(sFisier)
+        Assert.Contains("Cumpărător:Beta SA", txt)
+    End Sub
+
     Private Shared Function Butoane(c As Control) As IEnumerable(Of Button)
         Return c.Controls.OfType(Of Button).Concat(c.Controls.Cast(Of Control).SelectMany(Function(x) Butoane(x)))
     End Function
@@ -321,5 +336,24 @@ Public Class RaportTests
         Assert.Equal(sNumere, r(0))
         Assert.Equal(sTotaluri, r(1))
         Assert.EndsWith(" (01.03.2023 - 31.03.2023)", r(2))
+    End Sub
+    Private Shared bUltimaZi As Boolean
+
+    'Un document din ultimul minut al zilei de sfarsit (31.05.2021 23:59:45) intra in raportul perioadei
+    <Theory>
+    <InlineData("FacturiEmiseToolStripMenuItem", "frmRaportFacturiEmise", "")>
+    <InlineData("FacturiEmisePerJudetToolStripMenuItem", "frmRaportFacturiEmisePerJudet", "Vaslui")>
+    <InlineData("ChitanteEmisePerCumparatorToolStripMenuItem", "frmRaportChitanteEmisePerCumparator", "Zeta SRL")>
+    Public Sub ReportTakesInTheWholeLastDay(sMeniu As String, sForm As String, sAlegeri As String)
+        If Not bUltimaZi Then
+            Dim d = #5/31/2021 11:59:45 PM#
+            Dim facturi As New dsFacturiTableAdapters.FacturiTableAdapter()
+            facturi.Insert("RZ", 2101, d, False, d.AddDays(30), "Zeta SRL", "", "", "", "Vaslui", "", "", "", "", "", "", "", "", Nothing,
+                           10, 1.9D, 11.9D, "", False, Nothing, "", Nothing, "LEI", 1, "", "", "", "", "", 0, "admin", Now)
+            Import.InsertChitanta("CZ", 2101, "31.05.2021 23:59:45", "Zeta SRL", "", "", "", "Vaslui", 11.9, "LEI", 1, "factura 2101", 0)
+            bUltimaZi = True
+        End If
+        Dim r = Raport(sMeniu, sForm, #5/1/2021#, #5/31/2021#, If(sAlegeri = "", {}, sAlegeri.Split("|"c)))
+        Assert.Equal("2101", r(0))
     End Sub
 End Class
