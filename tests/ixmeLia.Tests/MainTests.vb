@@ -88,4 +88,27 @@ Public Class MainTests
             f.Close()
         End Try
     End Sub
+
+    'Jurnalul de activitate care nu ajunge la server arata mesajul si se inchide, fara eroare; se deschide apoi din nou
+    <Fact>
+    Public Sub ActivityLogThatCannotReachTheServerClosesAfterItsMessage()
+        Ui.Reset()
+        Dim sConexiune = CStr(MySettings.Default("pelvoDorConnectionString"))
+        MySettings.Default("pelvoDorConnectionString") = "Data Source=localhost,1;Initial Catalog=pelvoDor;User ID=a;Password=b;Connect Timeout=1"
+        Try
+            MyProject.Forms.frmJurnalActivitate.ShowDialog()
+        Finally
+            MySettings.Default("pelvoDorConnectionString") = sConexiune
+        End Try
+        Assert.Single(Ui.Messages)
+        Assert.Contains("A apărut o eroare în timpul conectării la server!", Ui.Messages(0))
+        Dim bAfisat As Boolean
+        Ui.WhenShown(Of frmJurnalActivitate)(Sub(f)
+                                                 bAfisat = True
+                                                 f.Close()
+                                             End Sub)
+        MyProject.Forms.frmJurnalActivitate.ShowDialog()
+        Assert.True(bAfisat)
+        Assert.Single(Ui.Messages)
+    End Sub
 End Class
