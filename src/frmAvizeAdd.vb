@@ -161,7 +161,7 @@ Public Class frmAvizeAdd
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         If DataGridView3.Rows.Count = 0 Then
             MsgBox("Lista cu produse/servicii este goală!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Atenţie!")
-        ElseIf MsgBox("Doriţi să ştergeţi produsul/serviciul '" & DataGridView3.SelectedCells(0).Value.ToString & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Şterge") = MsgBoxResult.Yes Then
+        ElseIf MsgBox("Doriţi să ştergeţi produsul/serviciul '" & DataGridView3.CurrentRow.Cells(0).Value.ToString & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Şterge") = MsgBoxResult.Yes Then
             DataGridView3.Rows.Remove(DataGridView3.CurrentRow)
             CalculeazaTotaluriAviz(DataGridView3, Label26)
         End If
@@ -231,7 +231,7 @@ Public Class frmAvizeAdd
         End If
 
         Me.Cursor = Cursors.WaitCursor
-        Label55.Text = Now.ToString("dd.MM.yyyy HH:mm:ss")
+        Label55.Text = Now.ToString("dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
         Label51.Text = sUtilizatorCurent
 
         Me.Validate()
@@ -243,7 +243,7 @@ Public Class frmAvizeAdd
                                      ComboBox4.Text, TextBox6.Text, TextBox7.Text, TextBox8.Text, ComboBox3.Text, TextBox10.Text, TextBox11.Text, _
                                      ComboBox6.Text, TextBox13.Text, TextBox14.Text, TextBox15.Text, TextBox16.Text, TextBox17.Text, DateTimePicker2.Value, _
                                      CDbl(Label26.Text), TextBox18.Text, ComboBox5.Text, ComboBox2.Text, TextBox3.Text, TextBox4.Text, TextBox9.Text, 0, _
-                                     Label51.Text, CDate(Label55.Text))
+                                     Label51.Text, DateTime.ParseExact(Label55.Text, "dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture))
             nAvizID = GetLastAddedID("Avize")
             SQL.InsertOperatiune("Adăugare aviz", "aviz", NumericUpDown1.Value.ToString & "/" & DateTimePicker1.Text & " - " & TextBox1.Text)
         Else
@@ -252,7 +252,7 @@ Public Class frmAvizeAdd
                                      ComboBox4.Text, TextBox6.Text, TextBox7.Text, TextBox8.Text, ComboBox3.Text, TextBox10.Text, TextBox11.Text, _
                                      ComboBox6.Text, TextBox13.Text, TextBox14.Text, TextBox15.Text, TextBox16.Text, TextBox17.Text, DateTimePicker2.Value, _
                                      CDbl(Label26.Text), TextBox18.Text, ComboBox5.Text, ComboBox2.Text, TextBox3.Text, TextBox4.Text, TextBox9.Text, _
-                                     If(DsAvize.Avize(0).IsStatusNull, 0, DsAvize.Avize(0).Status), Label51.Text, CDate(Label55.Text), DataID)
+                                     If(DsAvize.Avize(0).IsStatusNull, 0, DsAvize.Avize(0).Status), Label51.Text, DateTime.ParseExact(Label55.Text, "dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture), DataID)
             nAvizID = DataID
             'produsele/serviciile vechi se inlocuiesc cu cele din lista
             SQL.StergeDetaliiTabela("ProduseServiciiAviz", "AvizID", nAvizID)
