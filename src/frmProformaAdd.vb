@@ -165,7 +165,7 @@ Public Class frmProformaAdd
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         If DataGridView3.Rows.Count = 0 Then
             MsgBox("Lista cu produse/servicii este goală!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Atenţie!")
-        ElseIf MsgBox("Doriţi să ştergeţi produsul/serviciul '" & DataGridView3.SelectedCells(0).Value.ToString & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Şterge") = MsgBoxResult.Yes Then
+        ElseIf MsgBox("Doriţi să ştergeţi produsul/serviciul '" & DataGridView3.CurrentRow.Cells(0).Value.ToString & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Şterge") = MsgBoxResult.Yes Then
             DataGridView3.Rows.Remove(DataGridView3.CurrentRow)
             CalculeazaTotaluri(ComboBox1, DataGridView3, Label24, Label21, Label26)
         End If
@@ -233,7 +233,7 @@ Public Class frmProformaAdd
         End If
 
         Me.Cursor = Cursors.WaitCursor
-        Label55.Text = Now.ToString("dd.MM.yyyy HH:mm:ss")
+        Label55.Text = Now.ToString("dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
         Label51.Text = sUtilizatorCurent
 
         Dim DataScadenta = Nothing
@@ -248,7 +248,7 @@ Public Class frmProformaAdd
                                         ComboBox4.Text, TextBox6.Text, TextBox7.Text, TextBox8.Text, ComboBox3.Text, TextBox10.Text, TextBox11.Text, _
                                         ComboBox6.Text, TextBox13.Text, TextBox14.Text, TextBox15.Text, TextBox16.Text, TextBox17.Text, DateTimePicker2.Value, _
                                         CDbl(Label24.Text), CDbl(Label21.Text), CDbl(Label26.Text), TextBox18.Text, ComboBox1.Text, NumericUpDown5.Value, _
-                                        ComboBox5.Text, ComboBox2.Text, TextBox3.Text, TextBox4.Text, TextBox9.Text, Label51.Text, CDate(Label55.Text))
+                                        ComboBox5.Text, ComboBox2.Text, TextBox3.Text, TextBox4.Text, TextBox9.Text, Label51.Text, DateTime.ParseExact(Label55.Text, "dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture))
             nProformaID = GetLastAddedID("Proforme")
             SQL.InsertOperatiune("Adăugare proformă", "proformă", NumericUpDown1.Value.ToString & "/" & DateTimePicker1.Text)
         Else
@@ -256,7 +256,7 @@ Public Class frmProformaAdd
                                         ComboBox4.Text, TextBox6.Text, TextBox7.Text, TextBox8.Text, ComboBox3.Text, TextBox10.Text, TextBox11.Text, _
                                         ComboBox6.Text, TextBox13.Text, TextBox14.Text, TextBox15.Text, TextBox16.Text, TextBox17.Text, DateTimePicker2.Value, _
                                         CDbl(Label24.Text), CDbl(Label21.Text), CDbl(Label26.Text), TextBox18.Text, ComboBox1.Text, NumericUpDown5.Value, _
-                                        ComboBox5.Text, ComboBox2.Text, TextBox3.Text, TextBox4.Text, TextBox9.Text, Label51.Text, CDate(Label55.Text), DataID)
+                                        ComboBox5.Text, ComboBox2.Text, TextBox3.Text, TextBox4.Text, TextBox9.Text, Label51.Text, DateTime.ParseExact(Label55.Text, "dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture), DataID)
             nProformaID = DataID
             'produsele/serviciile vechi se inlocuiesc cu cele din lista
             SQL.StergeDetaliiTabela("ProduseServiciiProforma", "ProformaID", nProformaID)
