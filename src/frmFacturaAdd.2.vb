@@ -187,9 +187,9 @@ Partial Public Class frmFacturaAdd
 
         Me.Cursor = Cursors.WaitCursor
 
-        ' The timestamp is written in "dd.MM.yyyy HH:mm:ss" and read back with CDate at the insert
-        ' and update. That text has to be parseable under the current culture.
-        Label55.Text = Now.ToString("dd.MM.yyyy HH:mm:ss")
+        ' The timestamp is written in "dd.MM.yyyy HH:mm:ss" and read back with the same exact format
+        ' at the insert and update, both with the invariant culture.
+        Label55.Text = Now.ToString("dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
         Label51.Text = General.sUtilizatorCurent
 
         General.arr.Clear()
@@ -266,7 +266,7 @@ Partial Public Class frmFacturaAdd
                                            TextBox4.Text, _
                                            TextBox9.Text, 0, _
                                            Label51.Text, _
-                                           CDate(Label55.Text))
+                                           DateTime.ParseExact(Label55.Text, "dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture))
 
                 ' The log text has the form "number/date - series" and is written only after the
                 ' insert.
@@ -400,7 +400,7 @@ Partial Public Class frmFacturaAdd
                                            TextBox4.Text, _
                                            TextBox9.Text, 0, _
                                            Label51.Text, _
-                                           CDate(Label55.Text), _
+                                           DateTime.ParseExact(Label55.Text, "dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture), _
                                            frmMain.DataGridView3.SelectedCells(37).Value)
 
                 SQL.InsertOperatiune("Modificare factură", "factură", NumericUpDown1.Value.ToString & "/" & DateTimePicker1.Text & " - " & TextBox1.Text)
