@@ -80,7 +80,7 @@ Public Class frmFurnizoriAdd
             Exit Sub
         End If
 
-        Label55.Text = Now.ToString("dd.MM.yyyy HH:mm:ss")
+        Label55.Text = Now.ToString("dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
         Label51.Text = sUtilizatorCurent
 
         'se executa insert sau update in baza de date ptr a reflecta modificarile facute in formular
@@ -90,7 +90,7 @@ Public Class frmFurnizoriAdd
         Me.FurnizoriBindingSource.EndEdit()
         If FormType = 0 Then
             Me.FurnizoriTableAdapter.Insert(TextBox1.Text, TextBox2.Text, TextBox3.Text, TextBox4.Text, TextBox9.Text, TextBox6.Text, TextBox7.Text, _
-                                            TextBox8.Text, TextBox5.Text, TextBox10.Text, TextBox11.Text, Label51.Text, CDate(Label55.Text))
+                                            TextBox8.Text, TextBox5.Text, TextBox10.Text, TextBox11.Text, Label51.Text, DateTime.ParseExact(Label55.Text, "dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture))
         ElseIf FormType = 1 Then
             Me.FurnizoriTableAdapter.Update(Me.DsFurnizori.Furnizori)
         End If
