@@ -5,6 +5,7 @@ Public Class frmPSAdd
     ''' the form in add-style captions, and Button2 closes without saving.
     ''' </summary>
     Public FormType As Integer
+    Dim bNotOK As Boolean
 
     '0 = Adauga produs/serviciu
     '1 = Modifica produs/serviciu
@@ -140,6 +141,7 @@ Public Class frmPSAdd
 
         Else
 
+            bNotOK = False
             If FormType = 0 Then
 
                 Call InsertProdusServiciu(TextBox1.Text, TextBox3.Text, ComboBox1.Text, NumericUpDown2.Value, TextBox2.Text)
@@ -150,8 +152,9 @@ Public Class frmPSAdd
 
             End If
 
-            ' Runs even after a failed insert or update, whose error has already been shown. The
+            ' A failed insert or update has shown its error and keeps the form open. The
             ' OK result lets frmPS refill the list and select the new item.
+            If bNotOK = True Then Exit Sub
             Me.DialogResult = Windows.Forms.DialogResult.OK
 
         End If
@@ -202,10 +205,10 @@ Public Class frmPSAdd
                 .Parameters("@ModificatDe").Value = sUtilizatorCurent
 
                 .Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-                ' CDate parses this text with the current culture, so the round trip needs a
-                ' culture that reads dd.MM.yyyy. SmallDateTime then rounds to the minute: 14:30:29
+                ' The text is formatted and parsed with the invariant culture, so the round trip does
+                ' not depend on the current culture. SmallDateTime then rounds to the minute: 14:30:29
                 ' becomes 14:30 and 14:30:30 becomes 14:31.
-                .Parameters("@DataOraModificare").Value = CDate(Now.ToString("dd.MM.yyyy HH:mm:ss"))
+                .Parameters("@DataOraModificare").Value = Date.ParseExact(Now.ToString("dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture), "dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
 
                 .ExecuteNonQuery()
 
@@ -216,6 +219,7 @@ Public Class frmPSAdd
         Catch ex As Exception
 
             Me.Cursor = Cursors.Arrow
+            bNotOK = True
 
             MsgBox("Eroare (InsertProdusServiciu): " & vbCrLf & "Sursă: " & ex.Source & vbCrLf & "Mesaj: " & ex.Message, MsgBoxStyle.Exclamation, "pelvoDor PRO")
 
@@ -278,7 +282,7 @@ Public Class frmPSAdd
 
                 .Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
                 ' Same culture rule and minute rounding as the insert.
-                .Parameters("@DataOraModificare").Value = CDate(Now.ToString("dd.MM.yyyy HH:mm:ss"))
+                .Parameters("@DataOraModificare").Value = Date.ParseExact(Now.ToString("dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture), "dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
 
                 .ExecuteNonQuery()
 
@@ -289,6 +293,7 @@ Public Class frmPSAdd
         Catch ex As Exception
 
             Me.Cursor = Cursors.Arrow
+            bNotOK = True
 
             MsgBox("Eroare (UpdateProdusServiciu): " & vbCrLf & "Sursă: " & ex.Source & vbCrLf & "Mesaj: " & ex.Message, MsgBoxStyle.Exclamation, "pelvoDor PRO")
 
