@@ -12,6 +12,7 @@ Public Class frmContracteFurnizoriAdd
     ''' Scan. UpdateContractFurnizor never touches those two columns.
     ''' </summary>
     Dim bAdaugaNewScan = False
+    Dim bNotOK As Boolean
     ''' <summary>
     ''' 0 = add, 1 = edit. Any other value leaves the designer texts and loads no record.
     ''' </summary>
@@ -145,12 +146,14 @@ Public Class frmContracteFurnizoriAdd
             Exit Sub
         End If
 
+        bNotOK = False
         If FormType = 0 Then
             ' TextBox6 carries the full path of the picked file, and the file is read at this
             ' point. It must still exist when the user saves, not only when it was picked.
             ' NumericUpDown values narrow from Decimal to Integer here, so a value beyond Integer
             ' range raises OverflowException.
             InsertContractFurnizor(TextBox7.Text, DateTimePicker2.Value, ComboBox4.Text, NumericUpDown2.Value, TextBox4.Text, DateTimePicker1.Value, NumericUpDown3.Value, TextBox5.Text, TextBox6.Text, TextBox1.Text, RadioButton2.Checked, RadioButton1.Checked, TextBox3.Text)
+            If bNotOK = True Then Exit Sub
             ' The log detail is the contract number, a slash, and the contract date as the picker
             ' displays it.
             InsertOperatiune("Adăugare contract furnizor", "contract", TextBox7.Text & "/" & DateTimePicker2.Text)
@@ -158,6 +161,7 @@ Public Class frmContracteFurnizoriAdd
             ' The main fields are written first. The attachment columns are rewritten only if they
             ' changed, so an unchanged scan is never reloaded from disk.
             UpdateContractFurnizor(TextBox7.Text, DateTimePicker2.Value, ComboBox4.Text, NumericUpDown2.Value, TextBox4.Text, DateTimePicker1.Value, NumericUpDown3.Value, TextBox1.Text, RadioButton2.Checked, RadioButton1.Checked, TextBox3.Text)
+            If bNotOK = True Then Exit Sub
             If bAdaugaNewScan = True Then
                 UpdateScan()
             End If
@@ -200,12 +204,12 @@ Public Class frmContracteFurnizoriAdd
                 If TextBox6.Text <> "" Then
                     System.Diagnostics.Process.Start(TextBox6.Text)
                 Else
+                    Dim mySQLConn As SqlConnection = Nothing
                     Try
-                        ' The ".PDF" suffix gives a path different from the temp file just
-                        ' created, and the extension decides which program Process.Start opens.
-                        Dim FilePath As String = System.IO.Path.GetTempFileName() & ".PDF"
+                        ' The stored file name's extension gives a path different from the temp file
+                        ' just created, and the extension decides which program Process.Start opens.
+                        Dim FilePath As String = System.IO.Path.GetTempFileName() & Path.GetExtension(TextBox5.Text)
                         Dim myConnString As String = My.Settings.pelvoDorConnectionString
-                        Dim mySQLConn As SqlConnection
                         Dim mySQLComm As New SqlCommand
 
                         mySQLConn = New SqlConnection(myConnString)
@@ -231,6 +235,8 @@ Public Class frmContracteFurnizoriAdd
 
                     Catch ex As Exception
                         MsgBox(ex.Message)
+                    Finally
+                        If mySQLConn IsNot Nothing Then mySQLConn.Dispose()
                     End Try
                 End If
             End If
@@ -387,16 +393,17 @@ Public Class frmContracteFurnizoriAdd
             mySQLComm.Parameters.Item("@ModificatDe").Value = sUtilizatorCurent
 
             mySQLComm.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            ' The formatted string is parsed back by CDate with the current culture, so this round
-            ' trip relies on that culture reading day.month.year. Seconds are rounded away by
+            ' The formatted string is parsed back with the same format and the invariant culture,
+            ' so the round trip does not depend on the current culture. Seconds are rounded away by
             ' SmallDateTime.
-            mySQLComm.Parameters.Item("@DataOraModificare").Value = CDate(Now.ToString("dd.MM.yyyy HH:mm:ss"))
+            mySQLComm.Parameters.Item("@DataOraModificare").Value = Date.ParseExact(Now.ToString("dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture), "dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
 
             mySQLComm.ExecuteNonQuery()
 
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             Me.Cursor = Cursors.Arrow
+            bNotOK = True
             MsgBox("Eroare (ImportContractFurnizor): " & vbCrLf & "Sursă: " & ex.Source & vbCrLf & "Mesaj: " & ex.Message, MsgBoxStyle.Exclamation, "Eroare la conexiune!")
         Finally
             mySQLConn.Close()
@@ -459,13 +466,14 @@ Public Class frmContracteFurnizoriAdd
             mySQLComm.Parameters.Item("@ModificatDe").Value = sUtilizatorCurent
 
             mySQLComm.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            mySQLComm.Parameters.Item("@DataOraModificare").Value = CDate(Now.ToString("dd.MM.yyyy HH:mm:ss"))
+            mySQLComm.Parameters.Item("@DataOraModificare").Value = Date.ParseExact(Now.ToString("dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture), "dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
 
             mySQLComm.ExecuteNonQuery()
 
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             Me.Cursor = Cursors.Arrow
+            bNotOK = True
             MsgBox("Eroare (ImportContractFurnizor): " & vbCrLf & "Sursă: " & ex.Source & vbCrLf & "Mesaj: " & ex.Message, MsgBoxStyle.Exclamation, "Eroare la conexiune!")
         Finally
             mySQLConn.Close()
