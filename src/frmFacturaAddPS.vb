@@ -180,6 +180,7 @@ a:
             ComboBox1.Text = array(1)
             NumericUpDown2.Value = CDbl(array(2))
         End If
+        General.arr.Clear()
         General.bSelectButt = False
     End Sub
 
@@ -198,9 +199,9 @@ a:
         Label10.Text = NumericUpDown2.Text
 
         If General.bPlatitorTVA = False Then
-            ' Index 10 is "T.V.A. inclus" in the designer's item list. The indexes here and in the
+            ' Index 11 is "Neplătitor T.V.A." in the designer's item list. The indexes here and in the
             ' Select below depend on that item order.
-            ComboBox2.SelectedIndex = 10
+            ComboBox2.SelectedIndex = 11
             ComboBox2.Enabled = False
             Button4.Enabled = False
         Else
@@ -217,7 +218,7 @@ a:
             ComboBox1.Text = array(1)
 
             If General.bPlatitorTVA = False Then
-                ComboBox2.SelectedIndex = 10
+                ComboBox2.SelectedIndex = 11
                 ComboBox2.Enabled = False
             Else
                 Select Case array(5)
