@@ -202,6 +202,7 @@ Public Class frmFMAddPS
             ' separator.
             NumericUpDown2.Value = CDbl(arr1(2))
         End If
+        arr.Clear()
         bSelectButt = False
 
     End Sub
@@ -269,10 +270,10 @@ Public Class frmFMAddPS
         Label10.Text = NumericUpDown2.Text
 
         If bPlatitorTVA = False Then
-            ' Indexes follow the designer item list: 10 is "T.V.A. inclus" and 4 is "20%".
+            ' Indexes follow the designer item list: 11 is "Neplătitor T.V.A." and 4 is "20%".
             ' Reordering ComboBox2 items changes these defaults. Setting SelectedIndex raises
             ' SelectedIndexChanged, which recalculates the labels.
-            ComboBox2.SelectedIndex = 10
+            ComboBox2.SelectedIndex = 11
             ComboBox2.Enabled = False
             Button4.Enabled = False
         Else
@@ -286,7 +287,7 @@ Public Class frmFMAddPS
             ComboBox3.Text = arr1(0)
             ComboBox1.Text = arr1(1)
             If bPlatitorTVA = False Then
-                ComboBox2.SelectedIndex = 10
+                ComboBox2.SelectedIndex = 11
                 ComboBox2.Enabled = False
             Else
                 ' A rate text not listed here leaves the index set earlier, which is 20%.
