@@ -189,8 +189,8 @@ Partial Public Class frmFacturaAdd
             TextBox16.Text = sAviz(11)
             TextBox17.Text = sAviz(12)
             'produsele avizului sau ale comenzii, cu cota T.V.A. pe care o propune si dialogul de produse
-            If nOperatie = 2 Then PopuleazaListaDetaliiAviz(sAviz(13), If(bPlatitorTVA, "19%", "T.V.A. inclus"))
-            If nOperatie = 3 Then PopuleazaListaDetaliiComandaClient(sAviz(13), If(bPlatitorTVA, "19%", "T.V.A. inclus"))
+            If nOperatie = 2 Then PopuleazaListaDetaliiAviz(sAviz(13), If(bPlatitorTVA, "19%", "Neplătitor T.V.A."))
+            If nOperatie = 3 Then PopuleazaListaDetaliiComandaClient(sAviz(13), If(bPlatitorTVA, "19%", "Neplătitor T.V.A."))
         End If
         bLoaded = True
     End Sub
