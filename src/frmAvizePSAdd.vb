@@ -90,6 +90,7 @@ Public Class frmAvizePSAdd
             ComboBox1.Text = s(1)
             NumericUpDown2.Value = CDbl(s(2))
         End If
+        arr.Clear()
         bSelectButt = False
     End Sub
 
