@@ -20,6 +20,7 @@ Public Class frmCCAddProdus
             ComboBox1.Text = sSplit(1)
             NumericUpDown2.Value = CDbl(sSplit(2))
         End If
+        arr.Clear()
         bSelectButt = False
     End Sub
 
