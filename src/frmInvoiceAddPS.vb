@@ -127,6 +127,7 @@ Public Class frmInvoiceAddPS
 		Me.ComboBox3.Text = M(0)
 		' The price is set after the text, so the value from the selection dialog is the one kept.
 		Me.NumericUpDown2.Value = CDbl(M(2))
+		arr.Clear()
 
 		'reset bSelectButt
 		bSelectButt = False
