@@ -102,6 +102,7 @@ Public Class frmFMAddCumparator
             TextBox10.Text = arrSelector(5)
             TextBox11.Text = arrSelector(6)
         End If
+        arr.Clear()
         bSelectButt = False
     End Sub
 
