@@ -75,6 +75,32 @@ Public Class ContracteTests
     End Sub
 
     <Fact>
+    Public Sub FailedInsertKeepsTheContractOpenAndLogsNothing()
+        Ui.Reset()
+        Dim f = db.Autentificare("Contracte")
+        Try
+            f.TabControl1.SelectedTab = f.TabPage11
+            Dim rezultat As DialogResult
+            Ui.WhenShown(Of frmContracteBeneficiariAdd)(Sub(c)
+                                                           c.TextBox7.Text = "CB-ESEC"
+                                                           c.ComboBox4.Text = "Client Contract"
+                                                           'atasamentul ales nu mai exista la salvare, asa ca inserarea da eroare
+                                                           c.TextBox5.Text = "lipsa.pdf"
+                                                           c.TextBox6.Text = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"), "lipsa.pdf")
+                                                           c.Button2.PerformClick()
+                                                           rezultat = c.DialogResult
+                                                           c.Button3.PerformClick()
+                                                       End Sub)
+            f.ToolStripButton55.PerformClick()
+            Assert.StartsWith("Eroare (ImportContractBeneficiar)", Assert.Single(Ui.Messages))
+            Assert.Equal(DialogResult.None, rezultat)
+            Assert.Equal(0, CInt(db.Scalar("SELECT COUNT(*) FROM JurnalActivitate WHERE IdentificareDocument LIKE 'CB-ESEC/%'")))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub EditSavesTheChangedDescription()
         Ui.Reset()
         Contract("ContracteBeneficiari", "Beneficiar", "CB-EDIT", "Client Contract")
