@@ -36,6 +36,22 @@ Public Class ContacteTests
     End Sub
 
     <Fact>
+    Public Sub AddStoresThePhotoWithoutTrailingBytes()
+        Ui.Reset()
+        Dim f = Deschide(MyProject.Forms.frmContacte)
+        Ui.WhenShown(Of frmContacteAdd)(Sub(a)
+                                              a.TextBox1.Text = "Pop Dan"
+                                              a.TextBox3.Text = "Firma cu Poza"
+                                              a.Button2.PerformClick()
+                                          End Sub)
+        f.ToolStripButton6.PerformClick()
+        f.Close()
+        'poza e un BMP: lungimea salvata e cea scrisa in antetul lui (octetii 2-5)
+        Dim poza = CType(db.Scalar("SELECT Poza FROM Contacte WHERE Firma=N'Firma cu Poza'"), Byte())
+        Assert.Equal(BitConverter.ToInt32(poza, 2), poza.Length)
+    End Sub
+
+    <Fact>
     Public Sub EditSavesTheChangedFunction()
         Ui.Reset()
         Contact("Popescu Ion", "Firma de Modificat")
