@@ -101,6 +101,30 @@ Public Class DocumenteTests
     End Sub
 
     <Fact>
+    Public Sub ProformaLineOfANonVatPayerCarriesTheNonPayerRate()
+        Ui.Reset()
+        Dim f = Autentificare()
+        Try
+            'firma nu e platitoare de T.V.A.: dialogul de linie propune cota ei, fara alegere
+            General.bPlatitorTVA = False
+            Linie(Of frmProformaAddProdus)("Produs Neplatitor", 2, 10)
+            Ui.WhenShown(Of frmProformaAdd)(Sub(d)
+                                                d.NumericUpDown1.Value = 9111
+                                                d.Button1.PerformClick()
+                                                Cumparator(d, "Client Neplatitor SRL")
+                                                d.Button22.PerformClick()
+                                            End Sub)
+            f.ToolStripButton7.PerformClick()
+            Assert.Empty(Ui.Messages)
+            Dim id = CInt(db.Scalar("SELECT ProformaID FROM Proforme WHERE Numar=9111"))
+            Assert.Equal("Neplătitor T.V.A.", db.Scalar("SELECT CotaTVA FROM ProduseServiciiProforma WHERE ProformaID=" & id))
+        Finally
+            General.bPlatitorTVA = True
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DeliveryNoteIsAddedEditedAndCancelledFromItsTab()
         Ui.Reset()
         db.Scalar("INSERT INTO Avize (Serie, Numar, Data, Status) VALUES ('TA', 802, '" & sAzi & "', 0)")
