@@ -123,6 +123,39 @@ Public Class InvoiceTests
         End Try
     End Sub
 
+    'Ctrl+clic pe linia selectata o deselecteaza: stergerea intreaba de linia curenta si pe ea o scoate
+    <Fact>
+    Public Sub DeletingALineWithNoRowSelectedNamesAndRemovesTheCurrentLine()
+        Ui.Reset()
+        Dim f = Autentificare("Stergator")
+        Try
+            Linie("Hartie 9801", 2, 50)
+            Linie("Transport 9801", 1, 200)
+            Dim eroare As Exception = Nothing
+            Ui.WhenShown(Of frmFacturaAdd)(Sub(d)
+                                               d.TextBox1.Text = "TI" : d.NumericUpDown1.Value = 9801
+                                               Cumparator(d, 9801)
+                                               d.Button1.PerformClick() : d.Button1.PerformClick()
+                                               d.DataGridView3.CurrentCell = d.DataGridView3.Rows(1).Cells(2)
+                                               d.DataGridView3.ClearSelection()
+                                               Ui.MessageAnswer = DialogResult.Yes
+                                               Try
+                                                   d.Button3.PerformClick()
+                                               Catch ex As Exception
+                                                   eroare = ex
+                                               End Try
+                                               Ui.MessageAnswer = DialogResult.OK
+                                               d.Button22.PerformClick()
+                                           End Sub)
+            f.ToolStripButton1.PerformClick()
+            Assert.Null(eroare)
+            Assert.Equal({"Doriţi să ştergeţi produsul/serviciul 'Transport 9801'?"}, Ui.Messages)
+            Assert.Equal({"1", "Hartie 9801"}, Rand("SELECT COUNT(*), MIN(Denumire) FROM ProduseServiciiFactura WHERE FacturaID=(SELECT FacturaID FROM Facturi WHERE Serie='TI' AND Numar=9801)"))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
     'O cantitate si un pret tastate dintr-o singura tasta peste valoarea afisata in dialogul liniei ajung in linia facturii
     <Fact>
     Public Sub OneKeystrokeQuantityAndPriceAreKeptByTheLineDialog()
