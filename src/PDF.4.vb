@@ -971,7 +971,7 @@ Partial Module PDF
                 gfx.DrawRectangle(Element_XPen, MarginHor, MarginVer + 260, 40, 16)
                 gfx.DrawString("0", Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor, MarginVer + 260, 40, 16), XStringFormats.Center)
                 gfx.DrawRectangle(Element_XPen, MarginHor + 40, MarginVer + 260, 254, 16)
-                gfx.DrawString("1", Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 40, MarginVer + 260, 142, 16), XStringFormats.Center)
+                gfx.DrawString("1", Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 40, MarginVer + 260, 254, 16), XStringFormats.Center)
                 gfx.DrawRectangle(Element_XPen, MarginHor + 294, MarginVer + 260, 40, 16)
                 gfx.DrawString("2", Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 294, MarginVer + 260, 40, 16), XStringFormats.Center)
                 gfx.DrawRectangle(Element_XPen, MarginHor + 334, MarginVer + 260, 80, 16)
