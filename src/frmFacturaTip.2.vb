@@ -149,6 +149,8 @@ Partial Public Class frmFacturaTip
             Dim Font As New Font("Arial", 72, FontStyle.Bold, GraphicsUnit.Point)
             Dim Brush As New SolidBrush(System.Drawing.Color.LightPink)
             e.Graphics.DrawString("ANULAT", Font, Brush, rectf, StrFormat)
+            Font.Dispose()
+            Brush.Dispose()
         End If 'If frmMain.DataGridView3.SelectedCells(34).Value = 1
 
         StrFormat.Alignment = StringAlignment.Center
@@ -385,6 +387,7 @@ Partial Public Class frmFacturaTip
                     ' throws IndexOutOfRangeException before any test is made.
                     Do
                         'Scriu numarul de ordine
+                        StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         ' A new StringFormat is created for each cell in the row. Each keeps
                         ' NoClip, and the last one created stays in StrFormat after the loop.
@@ -400,11 +403,13 @@ Partial Public Class frmFacturaTip
                         e.Graphics.DrawString(i.ToString, fMediu, CloareTextFactura, rectf, StrFormat)
 
                         'Scriu denumirea produsului/serviciului
+                        StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         StrFormat.Alignment = StringAlignment.Near
                         rectf = New RectangleF(nMarginX + 40, nMarginY + 276 + (i - 1) * nNumarLiniiText, 142, nNumarLiniiText)
                         e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                         Line = Line + 1 'Printez U.M.
+                        StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         StrFormat.Alignment = StringAlignment.Center
                         rectf = New RectangleF(nMarginX + 182, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
@@ -783,17 +788,20 @@ Partial Public Class frmFacturaTip
                     i = 1
                     Do
                         'Scriu numarul de ordine
+                        StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         StrFormat.Alignment = StringAlignment.Center
                         rectf = New RectangleF(nMarginX, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
                         e.Graphics.DrawString(i.ToString, fMediu, CloareTextFactura, rectf, StrFormat)
 
                         'Scriu denumirea produsului/serviciului
+                        StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         StrFormat.Alignment = StringAlignment.Near
                         rectf = New RectangleF(nMarginX + 40, nMarginY + 276 + (i - 1) * nNumarLiniiText, 254, nNumarLiniiText)
                         e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                         Line = Line + 1 'Printez U.M.
+                        StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         StrFormat.Alignment = StringAlignment.Center
                         rectf = New RectangleF(nMarginX + 294, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
@@ -1130,17 +1138,20 @@ Partial Public Class frmFacturaTip
                     i = 1
                     Do
                         'Scriu numarul de ordine
+                        StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         StrFormat.Alignment = StringAlignment.Center
                         rectf = New RectangleF(nMarginX, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
                         e.Graphics.DrawString(i.ToString, fMediu, CloareTextFactura, rectf, StrFormat)
 
                         'Scriu denumirea produsului/serviciului
+                        StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         StrFormat.Alignment = StringAlignment.Near
                         rectf = New RectangleF(nMarginX + 40, nMarginY + 276 + (i - 1) * nNumarLiniiText, 142, nNumarLiniiText)
                         e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                         Line = Line + 1 'Printez U.M.
+                        StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         StrFormat.Alignment = StringAlignment.Center
                         rectf = New RectangleF(nMarginX + 182, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
@@ -1458,17 +1469,20 @@ Partial Public Class frmFacturaTip
                     i = 1
                     Do
                         'Scriu numarul de ordine
+                        StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         StrFormat.Alignment = StringAlignment.Center
                         rectf = New RectangleF(nMarginX, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
                         e.Graphics.DrawString(i.ToString, fMediu, CloareTextFactura, rectf, StrFormat)
 
                         'Scriu denumirea produsului/serviciului
+                        StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         StrFormat.Alignment = StringAlignment.Near
                         rectf = New RectangleF(nMarginX + 40, nMarginY + 276 + (i - 1) * nNumarLiniiText, 254, nNumarLiniiText)
                         e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                         Line = Line + 1 'Printez U.M.
+                        StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         StrFormat.Alignment = StringAlignment.Center
                         rectf = New RectangleF(nMarginX + 294, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
@@ -1780,17 +1794,20 @@ Partial Public Class frmFacturaTip
                 i = 1
                 Do
                     'Scriu numarul de ordine
+                    StrFormat.Dispose()
                     StrFormat = New StringFormat(StringFormatFlags.NoClip)
                     StrFormat.Alignment = StringAlignment.Center
                     rectf = New RectangleF(nMarginX, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
                     e.Graphics.DrawString(i.ToString, fMediu, CloareTextFactura, rectf, StrFormat)
 
                     'Scriu denumirea produsului/serviciului
+                    StrFormat.Dispose()
                     StrFormat = New StringFormat(StringFormatFlags.NoClip)
                     StrFormat.Alignment = StringAlignment.Near
                     rectf = New RectangleF(nMarginX + 40, nMarginY + 276 + (i - 1) * nNumarLiniiText, 362, nNumarLiniiText)
                     e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                     Line = Line + 1 'Printez U.M.
+                    StrFormat.Dispose()
                     StrFormat = New StringFormat(StringFormatFlags.NoClip)
                     StrFormat.Alignment = StringAlignment.Center
                     rectf = New RectangleF(nMarginX + 402, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
@@ -2010,17 +2027,20 @@ Partial Public Class frmFacturaTip
                 i = 1
                 Do
                     'Scriu numarul de ordine
+                    StrFormat.Dispose()
                     StrFormat = New StringFormat(StringFormatFlags.NoClip)
                     StrFormat.Alignment = StringAlignment.Center
                     rectf = New RectangleF(nMarginX, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
                     e.Graphics.DrawString(i.ToString, fMediu, CloareTextFactura, rectf, StrFormat)
 
                     'Scriu denumirea produsului/serviciului
+                    StrFormat.Dispose()
                     StrFormat = New StringFormat(StringFormatFlags.NoClip)
                     StrFormat.Alignment = StringAlignment.Near
                     rectf = New RectangleF(nMarginX + 40, nMarginY + 276 + (i - 1) * nNumarLiniiText, 362, nNumarLiniiText)
                     e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                     Line = Line + 1 'Printez U.M.
+                    StrFormat.Dispose()
                     StrFormat = New StringFormat(StringFormatFlags.NoClip)
                     StrFormat.Alignment = StringAlignment.Center
                     rectf = New RectangleF(nMarginX + 402, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
@@ -2168,12 +2188,13 @@ Partial Public Class frmFacturaTip
                 Dim Font As New Font("Arial", 72, FontStyle.Bold, GraphicsUnit.Point)
                 Dim Brush As New SolidBrush(System.Drawing.Color.LightPink)
                 e.Graphics.DrawString("ANULAT", Font, Brush, rectf, StrFormat)
+                Font.Dispose()
+                Brush.Dispose()
             End If 'If frmMain.DataGridView3.SelectedCells(34).Value = 1
 
-            ' Each receipt line is added only when its field is not empty. If Denumire is empty,
-            ' sStrFurnizor still holds the invoice header text built above, and the lines below
-            ' are appended to that text. The receipt leaves out the bank accounts and the work
-            ' point.
+            ' Each receipt line is added only when its field is not empty. The receipt leaves out
+            ' the bank accounts and the work point.
+            sStrFurnizor = ""
             If InfoFirma.Get_InfoFirma("Denumire") <> "" Then '04.09.2011
                 If bDemoVersion Then
                     sStrFurnizor = "Furnizor: " + InfoFirma.Get_InfoFirma("Denumire") + " DEMO"
@@ -2322,6 +2343,11 @@ Partial Public Class frmFacturaTip
         ' released before returning.
         CloareTextFactura.Dispose()
         CuloareLiniiFactura.Dispose()
+        fBig.Dispose()
+        fTotal.Dispose()
+        fMediu.Dispose()
+        fMic.Dispose()
+        StrFormat.Dispose()
         ' The invoice and receipt are laid out to fit one page, so the print job always ends after
         ' this call.
         e.HasMorePages = False
