@@ -126,6 +126,29 @@ Public Class PdfTests
         Assert.Equal(5, Imagini())   'sigla, fundal, stampila; stampila si sigla chitantei
     End Sub
 
+    'Factura unui neplatitor de TVA in EUR, tiparita doar in lei, cu chitanta: fiecare linie si suma chitantei in lei
+    <Fact>
+    Public Sub NonVatInvoicePdfPrintedInLeiHoldsEveryLineAndTheReceiptSum()
+        db.Scalar("INSERT INTO Facturi (Serie, Numar, Data, Chk_DataScadenta, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, DataOraExpeditie, ValoareFaraTVA, ValoareTVA, Total, Mentiuni, " &
+               "Chk_Chitanta, Numar_Chitanta, Serie_Chitanta, Data_Chitanta, Moneda, EchivalentaLEI, IntocmitDeNumele, Status) VALUES ('PDFN', 710, '2024-05-18 00:00:00', 0, N'Client Neplatitor SRL', " &
+               "'J4/4/4', 'RO666', N'Str. D 4', N'Dolj', '2024-05-18 10:00:00', 300, 0, 300, N'', 1, 711, 'PDFC', '2024-05-18 00:00:00', 'EUR', 5, N'Maria Emitent', 0)")
+        Dim id = db.Scalar("SELECT MAX(FacturaID) FROM Facturi WHERE Serie='PDFN'")
+        db.Scalar("INSERT INTO ProduseServiciiFactura (FacturaID, Denumire, UM, Cantitate, PretUnitarFaraTVA, Valoare, CotaTVA, ValoareTVA) VALUES " &
+               "(@p0, N'Masă', 'buc', 2, 100, 200, N'Neplătitor T.V.A.', 0), (@p0, N'Raft', 'buc', 1, 100, 100, N'Neplătitor T.V.A.', 0)", id)
+        Dim config As New AppSettings(AppSettings.Config.PrivateFile)
+        Dim sDoarInLei = config.GetSetting("bTiparesteDoarInLEI")
+        config.SaveSetting("bTiparesteDoarInLEI", "True")
+        Dim s As String
+        Try
+            s = Exporta(Function(f) f.DataGridView3, 1, "710", Function(f) f.ToolStripButton4)
+        Finally
+            config.SaveSetting("bTiparesteDoarInLEI", sDoarInLei)
+        End Try
+        Assert.Matches("Masă\s+1\s+buc\s+2,000\s+500,00\s+1.000,00", s)
+        Assert.Matches("Raft\s+2\s+buc\s+1,000\s+500,00\s+500,00", s)
+        Assert.Contains("Suma de: 1.500,00 adică ", s)
+    End Sub
+
     <Fact>
     Public Sub ProformaPdfNamesItsOwnNumberAndHoldsItsLines()
         db.Scalar("INSERT INTO Proforme (Numar, Data, Chk_DataScadenta, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, Contul, Banca, NumeDelegat, SeriaBI_CI, NumarBI_CI, Eliberat, MijlocDeTranport, " &
