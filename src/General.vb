@@ -2293,4 +2293,10 @@ Module General
             item.Dispose()
         Next
     End Sub
+
+    'Ora curenta fara fractiunile de secunda, pentru coloanele DataOraModificare si DataOraOperatiune
+    Public Function AcumLaSecunda() As Date
+        Dim dAcum As Date = Now
+        Return dAcum.AddTicks(-(dAcum.Ticks Mod TimeSpan.TicksPerSecond))
+    End Function
 End Module

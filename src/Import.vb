@@ -68,9 +68,9 @@ Module Import
             ' ModificatDe takes whatever sUtilizatorCurent holds at the moment of the call.
             MyCommand.Parameters.Item("@ModificatDe").Value = sUtilizatorCurent
             MyCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            ' The smalldatetime column rounds Now to the minute: 14:30:29 is stored as 14:30, and
+            ' The smalldatetime column rounds the time to the minute: 14:30:29 is stored as 14:30, and
             ' 14:30:30 as 14:31.
-            MyCommand.Parameters.Item("@DataOraModificare").Value = Now
+            MyCommand.Parameters.Item("@DataOraModificare").Value = AcumLaSecunda()
 
             MyCommand.ExecuteNonQuery()
 
@@ -431,7 +431,7 @@ Module Import
             MyCommand.Parameters.Add("@ModificatDe", SqlDbType.NVarChar, 150, "ModificatDe")
             MyCommand.Parameters.Item("@ModificatDe").Value = sUtilizatorCurent
             MyCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            MyCommand.Parameters.Item("@DataOraModificare").Value = Now
+            MyCommand.Parameters.Item("@DataOraModificare").Value = AcumLaSecunda()
 
             MyCommand.ExecuteNonQuery()
             frmMain.Cursor = Cursors.Arrow
@@ -493,7 +493,7 @@ Module Import
             ' the last change, not the creation.
             MyCommand.Parameters.Item("@ModificatDe").Value = sUtilizatorCurent
             MyCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            MyCommand.Parameters.Item("@DataOraModificare").Value = Now
+            MyCommand.Parameters.Item("@DataOraModificare").Value = AcumLaSecunda()
 
             MyCommand.ExecuteNonQuery()
             frmMain.Cursor = Cursors.Arrow
@@ -998,7 +998,7 @@ Module Import
             MyCommand.Parameters.Add("@ModificatDe", SqlDbType.VarChar, 10, "ModificatDe")
             MyCommand.Parameters.Item("@ModificatDe").Value = sUtilizatorCurent
             MyCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            MyCommand.Parameters.Item("@DataOraModificare").Value = Now
+            MyCommand.Parameters.Item("@DataOraModificare").Value = AcumLaSecunda()
 
             MyCommand.ExecuteNonQuery()
             ImportaClienti = True
@@ -1058,7 +1058,7 @@ Module Import
             MyCommand.Parameters.Add("@ModificatDe", SqlDbType.VarChar, 10, "ModificatDe")
             MyCommand.Parameters.Item("@ModificatDe").Value = sUtilizatorCurent
             MyCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            MyCommand.Parameters.Item("@DataOraModificare").Value = Now
+            MyCommand.Parameters.Item("@DataOraModificare").Value = AcumLaSecunda()
 
             MyCommand.ExecuteNonQuery()
             ImportFurnizori = True
@@ -1110,7 +1110,7 @@ Module Import
             MyCommand.Parameters.Add("@ModificatDe", SqlDbType.VarChar, 150, "ModificatDe")
             MyCommand.Parameters.Item("@ModificatDe").Value = sUtilizatorCurent
             MyCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            MyCommand.Parameters.Item("@DataOraModificare").Value = Now
+            MyCommand.Parameters.Item("@DataOraModificare").Value = AcumLaSecunda()
 
             MyCommand.ExecuteNonQuery()
             ImportDelegat = True
@@ -1158,7 +1158,7 @@ Module Import
             MyCommand.Parameters.Add("@ModificatDe", SqlDbType.VarChar, 10, "ModificatDe")
             MyCommand.Parameters.Item("@ModificatDe").Value = sUtilizatorCurent
             MyCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            MyCommand.Parameters.Item("@DataOraModificare").Value = Now
+            MyCommand.Parameters.Item("@DataOraModificare").Value = AcumLaSecunda()
 
             MyCommand.ExecuteNonQuery()
             ImportaProdusServiciu = True

@@ -91,9 +91,8 @@ Module Invoices
             dbCommand.Parameters("@ModificatDe").Value = sUtilizatorCurent
             dbCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
             ' SmallDateTime keeps only minute precision, so the seconds in this timestamp are
-            ' rounded away when stored. The dd.MM.yyyy text is formatted and parsed with the
-            ' invariant culture, so the stored value does not depend on the current culture.
-            dbCommand.Parameters("@DataOraModificare").Value = Date.ParseExact(Now.ToString("dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture), "dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
+            ' rounded away when stored.
+            dbCommand.Parameters("@DataOraModificare").Value = AcumLaSecunda()
 
             dbCommand.ExecuteNonQuery()
             frmMain.Cursor = Cursors.Arrow
@@ -196,8 +195,8 @@ Module Invoices
             dbCommand.Parameters.Add("@ModificatDe", SqlDbType.NVarChar, 150, "ModificatDe")
             dbCommand.Parameters("@ModificatDe").Value = sUtilizatorCurent
             dbCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            ' Same minute-precision, culture-independent timestamp as in InsertInvoice.
-            dbCommand.Parameters("@DataOraModificare").Value = Date.ParseExact(Now.ToString("dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture), "dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
+            ' Same minute-precision timestamp as in InsertInvoice.
+            dbCommand.Parameters("@DataOraModificare").Value = AcumLaSecunda()
             dbCommand.Parameters.Add("@InvoiceID", SqlDbType.Int, 4, "InvoiceID")
             dbCommand.Parameters("@InvoiceID").Value = nInvoiceID
 

@@ -616,7 +616,7 @@ Module SQL
             sqlINSERT.Parameters.Add("@Utilizator", SqlDbType.NVarChar, 150, "Utilizator")
             sqlINSERT.Parameters("@Utilizator").Value = General.sUtilizatorCurent
             sqlINSERT.Parameters.Add("@DataOraOperatiune", SqlDbType.SmallDateTime)
-            sqlINSERT.Parameters("@DataOraOperatiune").Value = Now
+            sqlINSERT.Parameters("@DataOraOperatiune").Value = AcumLaSecunda()
 
             sqlINSERT.ExecuteNonQuery() : sqlConn.Close()
 

@@ -2,7 +2,6 @@ Imports System.Xml
 Imports System.Data.SqlTypes
 Imports System.Data.SqlClient
 Imports System.IO
-Imports System.Globalization
 
 ''' <summary>
 ''' Imports employees from an XML spreadsheet, one database insert per row of 15 cells.
@@ -280,10 +279,10 @@ Public Class frmAngajatiImp
             sqlCmd.Parameters.Add("@ModificatDe", SqlDbType.VarChar, 150, "ModificatDe")
             sqlCmd.Parameters("@ModificatDe").Value = sUtilizatorCurent
             sqlCmd.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            ' The time goes through text and back with the invariant culture, dropping fractions of a second.
+            ' The time drops fractions of a second.
             ' SmallDateTime keeps minutes only. For example, 14:30:29 becomes 14:30 and 14:30:30
             ' becomes 14:31.
-            sqlCmd.Parameters("@DataOraModificare").Value = Date.ParseExact(Now.ToString("dd.MM.yyyy HH:mm:ss", CultureInfo.InvariantCulture), "dd.MM.yyyy HH:mm:ss", CultureInfo.InvariantCulture)
+            sqlCmd.Parameters("@DataOraModificare").Value = AcumLaSecunda()
 
             sqlCmd.ExecuteNonQuery()
             bImportReusit = True

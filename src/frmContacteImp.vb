@@ -237,7 +237,7 @@ Public Class frmContacteImp
 
             MyCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
             ' SmallDateTime keeps only whole minutes.
-            MyCommand.Parameters("@DataOraModificare").Value = Now
+            MyCommand.Parameters("@DataOraModificare").Value = AcumLaSecunda()
 
             MyCommand.ExecuteNonQuery()
             bImportReusit = True

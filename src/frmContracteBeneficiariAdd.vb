@@ -372,9 +372,8 @@ Public Class frmContracteBeneficiariAdd
             mySqlCommand.Parameters("@ModificatDe").Value = sUtilizatorCurent
 
             mySqlCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime) 'DataOraModificare
-            ' The smalldatetime type keeps minutes only, so the server rounds away the seconds in
-            ' this string.
-            mySqlCommand.Parameters("@DataOraModificare").Value = Date.ParseExact(Now.ToString("dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture), "dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
+            ' The smalldatetime type keeps minutes only, so the server rounds away the seconds.
+            mySqlCommand.Parameters("@DataOraModificare").Value = AcumLaSecunda()
 
             mySqlCommand.ExecuteNonQuery()
 
@@ -444,7 +443,7 @@ Public Class frmContracteBeneficiariAdd
             mySqlCommand.Parameters("@ModificatDe").Value = sUtilizatorCurent
 
             mySqlCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime) 'DataOraModificare
-            mySqlCommand.Parameters("@DataOraModificare").Value = Date.ParseExact(Now.ToString("dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture), "dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
+            mySqlCommand.Parameters("@DataOraModificare").Value = AcumLaSecunda()
 
             mySqlCommand.ExecuteNonQuery()
 

@@ -393,10 +393,8 @@ Public Class frmContracteFurnizoriAdd
             mySQLComm.Parameters.Item("@ModificatDe").Value = sUtilizatorCurent
 
             mySQLComm.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            ' The formatted string is parsed back with the same format and the invariant culture,
-            ' so the round trip does not depend on the current culture. Seconds are rounded away by
-            ' SmallDateTime.
-            mySQLComm.Parameters.Item("@DataOraModificare").Value = Date.ParseExact(Now.ToString("dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture), "dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
+            ' Seconds are rounded away by SmallDateTime.
+            mySQLComm.Parameters.Item("@DataOraModificare").Value = AcumLaSecunda()
 
             mySQLComm.ExecuteNonQuery()
 
@@ -466,7 +464,7 @@ Public Class frmContracteFurnizoriAdd
             mySQLComm.Parameters.Item("@ModificatDe").Value = sUtilizatorCurent
 
             mySQLComm.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            mySQLComm.Parameters.Item("@DataOraModificare").Value = Date.ParseExact(Now.ToString("dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture), "dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
+            mySQLComm.Parameters.Item("@DataOraModificare").Value = AcumLaSecunda()
 
             mySQLComm.ExecuteNonQuery()
 

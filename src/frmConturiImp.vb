@@ -165,7 +165,7 @@ Public Class frmConturiImp
             MyCommand.Parameters.Add("@ModificatDe", SqlDbType.NVarChar, 150, "ModificatDe")
             MyCommand.Parameters.Item("@ModificatDe").Value = sUtilizatorCurent
             MyCommand.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-            MyCommand.Parameters.Item("@DataOraModificare").Value = Now
+            MyCommand.Parameters.Item("@DataOraModificare").Value = AcumLaSecunda()
 
             MyCommand.ExecuteNonQuery()
             bImportReusit = True

@@ -205,10 +205,9 @@ Public Class frmPSAdd
                 .Parameters("@ModificatDe").Value = sUtilizatorCurent
 
                 .Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-                ' The text is formatted and parsed with the invariant culture, so the round trip does
-                ' not depend on the current culture. SmallDateTime then rounds to the minute: 14:30:29
-                ' becomes 14:30 and 14:30:30 becomes 14:31.
-                .Parameters("@DataOraModificare").Value = Date.ParseExact(Now.ToString("dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture), "dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
+                ' SmallDateTime rounds to the minute: 14:30:29 becomes 14:30 and 14:30:30 becomes
+                ' 14:31.
+                .Parameters("@DataOraModificare").Value = AcumLaSecunda()
 
                 .ExecuteNonQuery()
 
@@ -281,8 +280,8 @@ Public Class frmPSAdd
                 .Parameters("@ModificatDe").Value = sUtilizatorCurent
 
                 .Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
-                ' Same culture rule and minute rounding as the insert.
-                .Parameters("@DataOraModificare").Value = Date.ParseExact(Now.ToString("dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture), "dd.MM.yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
+                ' Same minute rounding as the insert.
+                .Parameters("@DataOraModificare").Value = AcumLaSecunda()
 
                 .ExecuteNonQuery()
 
