@@ -27,8 +27,8 @@ Public Class frmSituatieFacturiEmiseTip
         ' Landscape is set here, before the preview first renders the document, so the 1000-wide
         ' table fits across the page.
         PrintDocument1.DefaultPageSettings.Landscape = True
-        ' The document name becomes the page count as text, e.g. 45 rows gives "3".
-        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 21)))
+        ' The document name becomes the page count as text, e.g. 45 rows and the totals give "3".
+        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 22)))
 
     End Sub
 
@@ -91,8 +91,8 @@ Public Class frmSituatieFacturiEmiseTip
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         'ToolStripButton5 ESTE "Ultima pagina"
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        PrintPreviewControl1.StartPage = Math.Max(nNrOfPages - 1, 0)
+        DisplayPage = Math.Max(nNrOfPages - 1, 0)
         ToolStripStatusLabel1.Text = "Pagina curentă: " & CStr(DisplayPage + 1)
     End Sub
 
