@@ -35,7 +35,7 @@ Public Class frmSituatieFacturiEmiseCumparatorStatusTip
         ' Landscape is needed because the 1000-unit table plus the 35-unit margin does not fit
         ' across a portrait page.
         PrintDocument1.DefaultPageSettings.Landscape = True
-        PrintDocument1.DocumentName = CInt(Math.Ceiling((dbGridView.Rows.Count) / 21))
+        PrintDocument1.DocumentName = CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 22))
 
     End Sub
 
@@ -103,8 +103,8 @@ Public Class frmSituatieFacturiEmiseCumparatorStatusTip
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, _
     ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         ' Jumps to the last page counted by the most recent render pass.
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        PrintPreviewControl1.StartPage = Math.Max(nNrOfPages - 1, 0)
+        DisplayPage = Math.Max(nNrOfPages - 1, 0)
         ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
     End Sub
 
