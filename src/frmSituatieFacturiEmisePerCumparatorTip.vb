@@ -35,9 +35,8 @@ Public Class frmSituatieFacturiEmisePerCumparatorTip
 
         ' Landscape is needed for the 1035-wide table.
         PrintDocument1.DefaultPageSettings.Landscape = True
-        ' The page count is computed here from 21 rows per page, which differs from the 22 per
-        ' page used by PrintPage.
-        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 21))
+        ' The page count is computed here as in PrintPage: 22 rows per page, plus the totals row.
+        PrintDocument1.DocumentName = CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 22))
 
     End Sub
 
@@ -94,8 +93,8 @@ Public Class frmSituatieFacturiEmisePerCumparatorTip
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         ' The last page index is nNrOfPages - 1, since StartPage is zero-based.
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        PrintPreviewControl1.StartPage = Math.Max(nNrOfPages - 1, 0)
+        DisplayPage = Math.Max(nNrOfPages - 1, 0)
         ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
     End Sub
 
