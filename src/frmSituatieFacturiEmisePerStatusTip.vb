@@ -40,8 +40,8 @@ Public Class frmSituatieFacturiEmisePerStatusTip
         Me.ToolStripStatusLabel3.Text = "Zoom: 100%"
         Me.ToolStripStatusLabel1.Text = "Pagina curentă: 1"
         Me.PrintDocument1.DefaultPageSettings.Landscape = True
-        ' The document name is set to the page count Ceiling(Rows.Count / 21) converted to text.
-        Me.PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 21))
+        ' The document name is the page count Ceiling((Rows.Count + 1) / 22) as text.
+        Me.PrintDocument1.DocumentName = CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 22))
     End Sub
 
     Private Sub frmSituatieFacturiEmisePerStatusTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
@@ -101,9 +101,9 @@ Public Class frmSituatieFacturiEmisePerStatusTip
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        ' Before the first pass this gives -1.
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        ' Before the first pass this stays on the first page.
+        PrintPreviewControl1.StartPage = Math.Max(nNrOfPages - 1, 0)
+        DisplayPage = Math.Max(nNrOfPages - 1, 0)
         ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
     End Sub
 
