@@ -101,6 +101,26 @@ Public Class SituatiiTests
         Assert.Empty(Ui.Messages)
     End Sub
 
+    'O factura din ultimul minut al zilei de sfarsit (30.06.2020 23:59:45) intra in situatie
+    <Theory>
+    <InlineData("SituatieFacturiEmisePePerioadaToolStripMenuItem", "frmSituatieFacturiEmise", "", "")>
+    <InlineData("SituatieFacturiEmisePeStatusToolStripMenuItem", "frmSituatieFacturiEmisePerStatus", "Neîncasate", "")>
+    <InlineData("SituatieFacturiEmisePerCumparatorToolStripMenuItem", "frmSituatieFacturiEmisePerCumparator", "Alfa SRL", "")>
+    <InlineData("SituatieFacturiEmisePerCumparatorSiStatusToolStripMenuItem", "frmSituatieFacturiEmiseCumparatorStatus", "Alfa SRL", "Neîncasate")>
+    Public Sub StatementTakesInTheWholeLastDay(sMeniu As String, sForma As String, sFiltru1 As String, sFiltru2 As String)
+        If CInt(db.Scalar("SELECT COUNT(*) FROM SituatieFacturi WHERE Serie='SUZ'")) = 0 Then
+            Import.InsertSituatieFacturi("SUZ", 2001, "30.06.2020 23:59:45", "30.07.2020", "Alfa SRL", "J22/1/2010", "RO1", 119, 0, 119, 0)
+        End If
+        Dim numere As String() = Nothing
+        Deschide(sMeniu, sForma, Sub(f)
+                                     If sFiltru1 <> "" Then Element(Of ToolStripComboBox)(f, "ToolStripComboBox1").SelectedItem = sFiltru1
+                                     If sFiltru2 <> "" Then Element(Of ToolStripComboBox)(f, "ToolStripComboBox2").SelectedItem = sFiltru2
+                                     Perioada(f, #6/1/2020#, #6/30/2020#)
+                                     numere = Control(Of DataGridView)(f, "DataGridView1").Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray()
+                                 End Sub)
+        Assert.Contains("2001", numere)
+    End Sub
+
     <Fact>
     Public Sub StatementOfAnEmptyPeriodIsEmptyAndItsExportHasNoRows()
         Dim sFisier = Path.Combine(Path.GetTempPath(), "ixmeLia-" & Guid.NewGuid().ToString("N") & ".txt")
