@@ -46,8 +46,8 @@ Public Class frmSituatieFacturiFurnizorFurnizoriStatusTip
         ' This is set on load, before the preview control renders, so the first preview already
         ' uses landscape pages.
         PrintDocument1.DefaultPageSettings.Landscape = True
-        ' DocumentName carries the same ceil(rows / 10) count that PrintPage computes, for example
-        ' "3" for 25 rows. It is the name the print job shows.
+        ' DocumentName carries a ceil(rows / 10) count, for example "3" for 25 rows. It is the
+        ' name the print job shows.
         PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 10)))
     End Sub
 
@@ -107,8 +107,8 @@ Public Class frmSituatieFacturiFurnizorFurnizoriStatusTip
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         ' This goes to the last page counted by PrintPage. StartPage and DisplayPage take the same
         ' 0-based index.
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        PrintPreviewControl1.StartPage = Math.Max(nNrOfPages - 1, 0)
+        DisplayPage = Math.Max(nNrOfPages - 1, 0)
         ToolStripStatusLabel1.Text = ("Pagina curentă: " & CStr(DisplayPage + 1))
     End Sub
 
