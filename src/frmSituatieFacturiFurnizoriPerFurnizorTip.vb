@@ -102,8 +102,8 @@ Public Class frmSituatieFacturiFurnizoriPerFurnizorTip
     ''' This jumps to the last page counted by the most recent PrintPage pass.
     ''' </summary>
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        PrintPreviewControl1.StartPage = Math.Max(nNrOfPages - 1, 0)
+        DisplayPage = Math.Max(nNrOfPages - 1, 0)
         ToolStripStatusLabel1.Text = "Pagina curentă: " & (DisplayPage + 1)
     End Sub
 
