@@ -256,6 +256,57 @@ Public Class SituatiiTests
         Assert.NotNull(Tiparit(inainte, "Sigma SRL", "475,00 LEI", "(01.01.2019 - 31.12.2019)"))
     End Sub
 
+    'Butonul ultimei pagini apasat cand previzualizarea sTip se deschide, inainte sa-si deseneze paginile (0 pagini numarate);
+    'da eticheta paginii curente sau mesajul exceptiei
+    Private Shared Sub LaUltimaPagina(sTip As String, rezultat As Action(Of String))
+        Dim tip = GetType(frmMain).Assembly.GetType("ixmeLia." & sTip, True)
+        GetType(SituatiiTests).GetMethod("CandApare", BindingFlags.NonPublic Or BindingFlags.Static).MakeGenericMethod(tip).Invoke(Nothing, {
+            New Action(Of Form)(Sub(t)
+                                    Try
+                                        Element(Of ToolStripButton)(t, "ToolStripButton5").PerformClick()
+                                        rezultat(Control(Of StatusStrip)(t, "StatusStrip1").Items("ToolStripStatusLabel1").Text)
+                                    Catch ex As Exception
+                                        rezultat(ex.Message)
+                                    End Try
+                                    t.Close()
+                                End Sub)})
+    End Sub
+
+    'Ramane pe prima pagina, fara StartPage -1
+    <Theory>
+    <InlineData("SituatieFacturiFurnizoriPeStatusToolStripMenuItem", "frmSituatieFacturiFurnizoriStatus")>
+    <InlineData("SituatieFacturiFurnizoriPerFurnizorToolStripMenuItem", "frmSituatieFacturiFurnizoriPerFurnizor")>
+    <InlineData("SituatieFacturiFurnizoriPerFurnizorSiStatusToolStripMenuItem", "frmSituatieFacturiFurnizorFurnizoriStatus")>
+    <InlineData("SituatieFacturiEmisePePerioadaToolStripMenuItem", "frmSituatieFacturiEmise")>
+    <InlineData("SituatieFacturiEmisePeStatusToolStripMenuItem", "frmSituatieFacturiEmisePerStatus")>
+    <InlineData("SituatieFacturiEmisePerCumparatorToolStripMenuItem", "frmSituatieFacturiEmisePerCumparator")>
+    <InlineData("SituatieFacturiEmisePerCumparatorSiStatusToolStripMenuItem", "frmSituatieFacturiEmiseCumparatorStatus")>
+    Public Sub StatementPreviewsLastPageButtonBeforeThePagesAreDrawnStaysOnTheFirstPage(sMeniu As String, sForma As String)
+        Dim sPagina As String = Nothing
+        Deschide(sMeniu, sForma, Sub(f)
+                                     LaUltimaPagina(sForma & "Tip", Sub(s) sPagina = s)
+                                     Element(Of ToolStripButton)(f, "ToolStripButton3").PerformClick()
+                                 End Sub)
+        Assert.Equal("Pagina curentă: 1", sPagina)
+    End Sub
+
+    'La fel pentru previzualizarile listelor de facturi emise si de facturi de la furnizori din fereastra principala
+    <Theory>
+    <InlineData("ToolStripButton44", "frmSituatieFacturiTip")>
+    <InlineData("ToolStripButton51", "frmSituatieFacturiFurnizoriTip")>
+    Public Sub InvoiceListPreviewsLastPageButtonBeforeThePagesAreDrawnStaysOnTheFirstPage(sButon As String, sTip As String)
+        Dim sPagina As String = Nothing
+        Ui.Reset()
+        Dim main = db.Autentificare("Situatii")
+        Try
+            LaUltimaPagina(sTip, Sub(s) sPagina = s)
+            CType(GetType(frmMain).GetProperty(sButon, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(main), ToolStripButton).PerformClick()
+        Finally
+            main.Close()
+        End Try
+        Assert.Equal("Pagina curentă: 1", sPagina)
+    End Sub
+
     <Fact>
     Public Sub ChartIsPrintedFromItsPreview()
         Dim inainte = PdfuriTiparite()
