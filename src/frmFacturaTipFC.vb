@@ -162,8 +162,8 @@ Public Class frmFacturaTipFC
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
 
         'Go to last page
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        PrintPreviewControl1.StartPage = Math.Max(nNrOfPages - 1, 0)
+        DisplayPage = Math.Max(nNrOfPages - 1, 0)
 
         'Set text for Current page
         ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
