@@ -71,8 +71,8 @@ Public Class frmRaportChitanteAnulatePerCumparatorTip
 
         ' StartPage and the status text are 0-based and 1-based respectively. The last page index
         ' is nNrOfPages - 1.
-        PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        PrintPreviewControl1.StartPage = Math.Max(nNrOfPages - 1, 0)
+        DisplayPage = Math.Max(nNrOfPages - 1, 0)
         ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
 
     End Sub
