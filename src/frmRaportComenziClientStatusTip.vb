@@ -62,10 +62,10 @@ Public Class frmRaportComenziClientStatusTip
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        ' With nNrOfPages still 0 this sets -1, so it relies on the preview having rendered at
-        ' least once.
-        Me.PrintPreviewControl1.StartPage = nNrOfPages - 1
-        DisplayPage = nNrOfPages - 1
+        ' With nNrOfPages still 0, before the preview has rendered once, this stays on the first
+        ' page.
+        Me.PrintPreviewControl1.StartPage = Math.Max(nNrOfPages - 1, 0)
+        DisplayPage = Math.Max(nNrOfPages - 1, 0)
         Me.ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
     End Sub
 
