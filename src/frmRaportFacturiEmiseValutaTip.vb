@@ -124,8 +124,8 @@ Public Class frmRaportFacturiEmiseValutaTip
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, _
                                        ByVal e As System.EventArgs) Handles ToolStripButton5.Click
 
-        Me.PrintPreviewControl1.StartPage = Me.nNrOfPages - 1
-        Me.DisplayPage = Me.nNrOfPages - 1
+        Me.PrintPreviewControl1.StartPage = Math.Max(Me.nNrOfPages - 1, 0)
+        Me.DisplayPage = Math.Max(Me.nNrOfPages - 1, 0)
         Me.ToolStripStatusLabel1.Text = "Pagina curentă: " & CStr(Me.DisplayPage + 1)
 
     End Sub
