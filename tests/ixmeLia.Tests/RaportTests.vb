@@ -230,6 +230,17 @@ Public Class RaportTests
                                                        End Function))
     End Sub
 
+    'Butonul ultimei pagini apasat inainte ca previzualizarea sa-si deseneze paginile (0 pagini numarate) ramane pe prima
+    'pagina, fara StartPage -1
+    <Fact>
+    Public Sub ReceiptsPreviewsLastPageButtonBeforeThePagesAreDrawnStaysOnTheFirstPage()
+        Assert.Equal("Pagina curentă: 1", PrevizualizareChitante(#5/1/2023#,
+                                                                 Function(t)
+                                                                     t.ToolStripButton5.PerformClick()
+                                                                     Return t.ToolStripStatusLabel1.Text
+                                                                 End Function))
+    End Sub
+
     'O tiparire oprita dupa prima pagina (Cancel, ca din dialogul de stare al tiparirii) nu lasa trecerea urmatoare sa
     'inceapa de la a doua pagina
     <Fact>
