@@ -144,6 +144,9 @@ Public Class frmSituatieIncasari
 
             ' declar variabilele:
             Dim x, y As Integer, TotalFacturi, TotalIncasari As Double
+            ' The join gives one row per receipt, so an invoice (series, number, date, customer) is
+            ' kept here to add its value only once.
+            Dim facturi As New HashSet(Of String)
             'adunam valorile coloanei 
             y = DataGridView1.Rows.Count - 1
 
@@ -153,7 +156,9 @@ Public Class frmSituatieIncasari
                 ' Cells 6 and 14 are [Valoare factură (LEI)] and [Total (LEI)] by their position
                 ' in the SELECT list. Reordering the query changes which columns are summed. A
                 ' NULL value makes CDbl throw, and the catch below reports it.
-                TotalFacturi = TotalFacturi + System.Math.Round(CDbl(DataGridView1.Rows(x).Cells(6).Value), 2)
+                If facturi.Add(String.Join("|", DataGridView1.Rows(x).Cells(0).Value, DataGridView1.Rows(x).Cells(1).Value, DataGridView1.Rows(x).Cells(2).Value, DataGridView1.Rows(x).Cells(3).Value)) Then
+                    TotalFacturi = TotalFacturi + System.Math.Round(CDbl(DataGridView1.Rows(x).Cells(6).Value), 2)
+                End If
                 TotalIncasari = TotalIncasari + System.Math.Round(CDbl(DataGridView1.Rows(x).Cells(14).Value), 2)
             Next
             ToolStripStatusLabel6.Text = (TotalFacturi).ToString(sZecimale) & " LEI"
