@@ -145,6 +145,9 @@ Public Class frmSituatieIncasariPerCumparator
             ' calculeaza totalul
             Dim ValoareFacturi As Double = Nothing
             Dim ValoareIncasari As Double = Nothing
+            ' The join gives one row per receipt, so an invoice (series, number, date, customer) is
+            ' kept here to add its value only once.
+            Dim facturi As New HashSet(Of String)
 
             ' Cells 6 and 14 are the positions of [Valoare factură (LEI)] and [Total (LEI)] in the
             ' SELECT list. Reordering those columns changes what gets summed.
@@ -152,7 +155,9 @@ Public Class frmSituatieIncasariPerCumparator
                 ' Each value is rounded to 2 decimals before it is added. A NULL in either column
                 ' makes CDbl throw, so the error message shows and the labels keep their previous
                 ' totals.
-                ValoareFacturi += Math.Round(CDbl(Me.DataGridView1.Rows(i).Cells(6).Value), 2)
+                If facturi.Add(String.Join("|", Me.DataGridView1.Rows(i).Cells(0).Value, Me.DataGridView1.Rows(i).Cells(1).Value, Me.DataGridView1.Rows(i).Cells(2).Value, Me.DataGridView1.Rows(i).Cells(3).Value)) Then
+                    ValoareFacturi += Math.Round(CDbl(Me.DataGridView1.Rows(i).Cells(6).Value), 2)
+                End If
                 ValoareIncasari += Math.Round(CDbl(Me.DataGridView1.Rows(i).Cells(14).Value), 2)
             Next i
 
