@@ -121,6 +121,7 @@ Public Class frmSituatiePlati
             Dim DataTable As New DataTable
             DataTable.Locale = System.Globalization.CultureInfo.InvariantCulture
             Dim i As Integer, TV As Double, TP As Double
+            Dim facturi As New HashSet(Of String)
             SQLda.Fill(DataTable)
             DataGridView1.DataSource = DataTable
 
@@ -129,9 +130,12 @@ Public Class frmSituatiePlati
             For i = 0 To DataGridView1.Rows.Count - 1
                 ' Cells 6 and 14 are picked by position in the SELECT list: "Valoare factură
                 ' (LEI)" and "Total (LEI)". Reordering the columns changes these totals. The join
-                ' gives one row per payment, so an invoice with two payments adds its value twice.
+                ' gives one row per payment, so an invoice (series, number, date, supplier) adds its
+                ' value only on its first row.
                 ' A NULL cell makes CDbl throw, and the error message below is shown.
-                TV += Math.Round(CDbl(DataGridView1.Rows.Item(i).Cells.Item(6).Value), 2)
+                If facturi.Add(String.Join("|", DataGridView1.Rows.Item(i).Cells.Item(0).Value, DataGridView1.Rows.Item(i).Cells.Item(1).Value, DataGridView1.Rows.Item(i).Cells.Item(2).Value, DataGridView1.Rows.Item(i).Cells.Item(3).Value)) Then
+                    TV += Math.Round(CDbl(DataGridView1.Rows.Item(i).Cells.Item(6).Value), 2)
+                End If
                 TP += Math.Round(CDbl(DataGridView1.Rows.Item(i).Cells.Item(14).Value), 2)
             Next
 
