@@ -163,13 +163,18 @@ Public Class frmSituatiePlatiFurnizor
             Dim nContorR As Integer
             Dim nTotalValoare As Double
             Dim nTotalPlati As Double
+            ' The join gives one row per payment, so an invoice (series, number, date, supplier) is
+            ' kept here to add its value only once.
+            Dim facturi As New HashSet(Of String)
 
             ' Cells(6) and Cells(14) are the invoice value and the payment total only by their
             ' position in the SELECT list. Reordering the columns changes what is summed. Each
             ' value is rounded before it is added: 12.344 + 3.337 gives 12.34 + 3.34 = 15.68. A
             ' NULL value makes CDbl throw, and the Catch below shows the error.
             For nContorR = 0 To DataGridView1.Rows.Count - 1
-                nTotalValoare = nTotalValoare + Math.Round(CDbl(DataGridView1.Rows(nContorR).Cells(6).Value), 2)
+                If facturi.Add(String.Join("|", DataGridView1.Rows(nContorR).Cells(0).Value, DataGridView1.Rows(nContorR).Cells(1).Value, DataGridView1.Rows(nContorR).Cells(2).Value, DataGridView1.Rows(nContorR).Cells(3).Value)) Then
+                    nTotalValoare = nTotalValoare + Math.Round(CDbl(DataGridView1.Rows(nContorR).Cells(6).Value), 2)
+                End If
                 nTotalPlati = nTotalPlati + Math.Round(CDbl(DataGridView1.Rows(nContorR).Cells(14).Value), 2)
             Next
             ToolStripStatusLabel6.Text = nTotalValoare.ToString(sZecimale) & " LEI"
