@@ -43,9 +43,9 @@ Public Class frmSituatieIncasariTip
         ' Set during Load, before the preview first renders. The 1035-wide table needs the
         ' landscape width.
         PrintDocument1.DefaultPageSettings.Landscape = True
-        ' The page estimate Ceiling(rows / 10) becomes the document name as text. Example: 25 rows
-        ' give "3".
-        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 10))
+        ' The page count of PrintPage, Ceiling((rows + 1) / 11), becomes the document name as text.
+        ' Example: 25 rows give "3".
+        PrintDocument1.DocumentName = CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 11))
     End Sub
 
     Private Sub frmSituatieIncasariTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
