@@ -34,8 +34,9 @@ Public Class frmSituatieIncasariPerCumparatorTip
         ' Must be set before the preview renders. The layout spans 35+1000 = 1035 units across,
         ' which is wider than a portrait page in the default hundredths-of-an-inch units.
         Me.PrintDocument1.DefaultPageSettings.Landscape = True
-        ' DocumentName is set to the expected page count as text, e.g. 25 rows give "3".
-        Me.PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(CDbl(dbGridView.Rows.Count / 10))))
+        ' DocumentName is set to the expected page count as text, 11 rows and the totals slot per
+        ' page as in PrintPage, e.g. 25 rows give "3".
+        Me.PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(CDbl((dbGridView.Rows.Count + 1) / 11))))
     End Sub
 
     Private Sub frmSituatieIncasariPerCumparatorTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
