@@ -32,9 +32,9 @@ Public Class frmSituatiePlatiFurnizorTip
         ' of an inch by default), wider than a portrait sheet. Its bottom edge is at 35 + 105 + 10
         ' * 60 + 60 = 800.
         PrintDocument1.DefaultPageSettings.Landscape = True
-        ' The page count uses the same 10 rows per page as PrintPage, e.g. 23 rows -> Ceiling(2.3)
-        ' = 3.
-        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 10))
+        ' The page count uses the same 11 slots per page as PrintPage (rows plus the totals row),
+        ' e.g. 23 rows -> Ceiling(24 / 11) = 3.
+        PrintDocument1.DocumentName = CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 11))
 
     End Sub
 
