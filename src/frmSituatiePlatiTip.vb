@@ -36,7 +36,7 @@ Public Class frmSituatiePlatiTip
         PrintDocument1.DefaultPageSettings.Landscape = True
         ' The document name is the page count as text, e.g. "3" for 25 rows, computed the same way
         ' as pageTotal in PrintPage.
-        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 10)))
+        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 11)))
     End Sub
 
     Private Sub frmSituatiePlatiTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
