@@ -121,6 +121,25 @@ Public Class SituatiiTests
         Assert.Contains("2001", numere)
     End Sub
 
+    'a doua rata pe factura 2 si pe factura furnizorului 12: randul facturii apare de doua ori, valoarea ei se aduna o data
+    <Theory>
+    <InlineData("SituatieIncasariPePerioadaToolStripMenuItem", "frmSituatieIncasari", "", "1 2 2 5", "1.808,80 LEI / 1.278,30 LEI")>
+    <InlineData("SituatieIncasariPerCumparatorToolStripMenuItem", "frmSituatieIncasariPerCumparator", "Beta SRL", "2 2 5", "1.689,80 LEI / 1.159,30 LEI")>
+    <InlineData("SituatiePlatiPePerioadaToolStripMenuItem", "frmSituatiePlati", "", "11 12 12", "975,00 LEI / 800,00 LEI")>
+    <InlineData("SituatiePlatiPerFurnizorToolStripMenuItem", "frmSituatiePlatiFurnizor", "Sigma SRL", "12 12", "475,00 LEI / 300,00 LEI")>
+    Public Sub StatementCountsTheValueOfAnInvoicePaidInInstalmentsOnce(sMeniu As String, sForma As String, sFiltru As String, sNumere As String, sTotaluri As String)
+        db.Scalar("INSERT INTO Incasari (FacturaID, TipIncasare, Numar, Serie, Data, Valoare, Moneda, EchivalentaLei, Total, Observatii) " &
+                  "SELECT FacturaID, TipIncasare, '9', Serie, '2019-03-01 10:00:00', 100, 'LEI', 1, 100, N'rata 2' FROM Incasari WHERE Observatii=N'factura 2'")
+        db.Scalar("INSERT INTO Plati (FacturaID, ModalitateDePlata, Data, Numar, Serie, Reprezentand, Valoare, Moneda, EchivalentaLei, Total, Observatii) " &
+                  "SELECT FacturaID, ModalitateDePlata, '2019-04-01 10:00:00', '121', Serie, Reprezentand, 100, 'LEI', 1, 100, N'rata 2' FROM Plati WHERE Observatii=N'plata 12'")
+        Try
+            StatementListsThePeriodsDocumentsWithTheirTotals(sMeniu, sForma, sFiltru, "", sNumere, sTotaluri)
+        Finally
+            db.Scalar("DELETE FROM Incasari WHERE Observatii=N'rata 2'")
+            db.Scalar("DELETE FROM Plati WHERE Observatii=N'rata 2'")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub StatementOfAnEmptyPeriodIsEmptyAndItsExportHasNoRows()
         Dim sFisier = Path.Combine(Path.GetTempPath(), "ixmeLia-" & Guid.NewGuid().ToString("N") & ".txt")
