@@ -15,6 +15,8 @@ Public Class frmUtilizatori
         If (Control.ModifierKeys And Keys.Shift) > 0 Then
             Select Case e.KeyCode
                 Case Keys.A 'Adauga
+                    ' Not without the add right (a disabled Add button) nor while a capital A is typed in the filter bar.
+                    If Not ToolStripButton6.Enabled OrElse Me.ToolStrip2.ContainsFocus Then Exit Sub
                     Me.UtilizatoriBindingSource.AllowNew = True
                     ' Discards any pending edit before a new row is added, so Current points to
                     ' the new row and not to a half-edited one.
@@ -189,6 +191,9 @@ Public Class frmUtilizatori
         Catch ex As Exception
             Cursor = Cursors.Arrow
             MsgBox("Eroare (InsertDrepturi): " & vbNewLine & "Sursă: " & ex.Source + vbNewLine + "Mesaj: " & ex.Message, MsgBoxStyle.Exclamation, "Eroare la conexiune!")
+        Finally
+            selectCmd.Dispose()
+            connection.Close()
         End Try
     End Sub
     ''' <summary>
@@ -241,6 +246,9 @@ Public Class frmUtilizatori
         Catch ex As Exception
             Cursor = Cursors.Arrow
             MsgBox("Eroare (InsertDrepturiNomenclator): " & vbNewLine & "Sursă: " & ex.Source + vbNewLine + "Mesaj: " & ex.Message, MsgBoxStyle.Exclamation, "Eroare la conexiune!")
+        Finally
+            selectCmd.Dispose()
+            connection.Close()
         End Try
     End Sub
     ''' <summary>
@@ -275,6 +283,9 @@ Public Class frmUtilizatori
         Catch ex As Exception
             Cursor = Cursors.Arrow
             MsgBox("Eroare (InsertAlteDrepturi): " & vbNewLine & "Sursă: " & ex.Source + vbNewLine + "Mesaj: " & ex.Message, MsgBoxStyle.Exclamation, "Eroare la conexiune!")
+        Finally
+            selectCmd.Dispose()
+            connection.Close()
         End Try
     End Sub
     Private Sub ToolStripButton7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
@@ -499,7 +510,7 @@ Public Class frmUtilizatori
         Me.ToolStripTextBox6.Text = ""
         Me.ToolStripComboBox1.Text = ""
         DsUtilizatori.Clear()
-        DataGridView1.DataSource = DsUtilizatori.Utilizatori.DefaultView
+        DataGridView1.DataSource = Me.UtilizatoriBindingSource
         Me.UtilizatoriTableAdapter.Fill(Me.DsUtilizatori.Utilizatori)
     End Sub
     Private Sub ToolStripButton5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
