@@ -169,6 +169,21 @@ Public Class LoginTests
     End Sub
 
     <Fact>
+    Public Sub DeleteAfterClearingTheSearchBarRemovesThePickedUser()
+        db.Scalar("DELETE FROM Utilizatori")
+        For Each u In {"dan", "eva"}
+            db.Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator) VALUES (@p0, @p1, 'Administrator')", u, RC4.Encrypt("secret", Cheie))
+        Next
+        Dim f = Deschide(MyProject.Forms.frmUtilizatori)
+        f.ToolStripButton72.PerformClick()
+        Selecteaza(f.DataGridView1, 1, "eva")
+        Ui.MessageAnswer = DialogResult.Yes
+        f.ToolStripButton8.PerformClick()
+        Assert.Equal({"dan"}, Valori(f.DataGridView1, 1))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub PasswordChangeRefusesAWrongOldPasswordAndAMismatch()
         db.Scalar("DELETE FROM Utilizatori")
         db.Scalar("INSERT INTO Utilizatori (Utilizator, Parola, TipUtilizator, SchimbaParola) VALUES ('vasile', @p0, 'Administrator', 1)", RC4.Encrypt("unu", Cheie))
