@@ -22,9 +22,8 @@ Public Class frmAngajatiTip
         ' This must be set before the preview first renders. The layout is 35 + 1000 = 1035
         ' hundredths of an inch wide, which fits a landscape sheet but not a portrait one.
         PrintDocument1.DefaultPageSettings.Landscape = True 'set landscape print mode
-        ' The document name becomes a page count at 10 rows a page, so 25 rows gives "3".
-        ' PrintPage divides by 11 instead.
-        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 10)) 'calculates print pages
+        ' The document name becomes a page count at 11 rows a page, so 25 rows gives "3".
+        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 11)) 'calculates print pages
 
     End Sub
 
