@@ -36,9 +36,9 @@ Public Class frmCautareAvansataAvizeTip
 
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
         PrintDocument1.DefaultPageSettings.Landscape = True
-        ' DocumentName holds the page count as text, counted at 10 rows per page. For example, 25
+        ' DocumentName holds the page count as text, counted at 11 rows per page. For example, 25
         ' rows gives "3".
-        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 10)))
+        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 11)))
     End Sub
 
     Private Sub frmCautareAvansataAvizeTip_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
