@@ -35,8 +35,8 @@ Public Class frmCautareAvansataCCTip
         ' + 105 + 11 * 60) in hundredths of an inch, which fits a landscape Letter page of 1100 by
         ' 850.
         PrintDocument1.DefaultPageSettings.Landscape = True
-        ' The document name gets the page count as text, at 10 rows per page: 25 rows give "3".
-        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 10))
+        ' The document name gets the page count as text, at 11 rows per page: 25 rows give "3".
+        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 11))
     End Sub
 
     Private Sub frmCautareAvansataCCTip_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
