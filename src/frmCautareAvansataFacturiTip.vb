@@ -37,7 +37,7 @@ Public Class frmCautareAvansataFacturiTip
         ' The table is 1000 units wide with 35 on each side, so it only fits the page in
         ' landscape.
         PrintDocument1.DefaultPageSettings.Landscape = True
-        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 10))
+        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 11))
     End Sub
 
 
