@@ -25,7 +25,7 @@ Public Class frmCautareAvansataInvoiceTip
         ToolStripStatusLabel3.Text = "Zoom: 100%"
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
         PrintDocument1.DefaultPageSettings.Landscape = True
-        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 10)))
+        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 11)))
     End Sub
     Private Sub frmCautareAvansataInvoiceTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Each of the three status labels keeps the 205/640 share of the form width it has in the
