@@ -22,7 +22,7 @@ Public Class frmCautareAvansataProformeTip
         ' This is set before the form is shown so that the first preview render is already
         ' landscape. The 1035-wide table does not fit a portrait page.
         PrintDocument1.DefaultPageSettings.Landscape = True
-        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 10))
+        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 11))
     End Sub
 
     Private Sub frmCautareAvansataProformeTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
