@@ -36,7 +36,7 @@ Public Class frmClientiTip
         ' for a landscape page.
         PrintDocument1.DefaultPageSettings.Landscape = True
         'pentru numarul corect de pagini
-        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 30)))
+        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 11)))
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
