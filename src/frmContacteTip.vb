@@ -25,7 +25,7 @@ Public Class frmContacteTip
         ' The table spans 35 + 1000 = 1035 hundredths of an inch across. That fits a landscape
         ' page but not a portrait one.
         PrintDocument1.DefaultPageSettings.Landscape = True
-        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 30))
+        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 11))
     End Sub
 
     Private Sub frmContacteTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
