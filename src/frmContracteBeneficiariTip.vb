@@ -41,8 +41,8 @@ Public Class frmContracteBeneficiariTip
         ToolStripStatusLabel3.Text = "Zoom: 100%"
         'Set the text for Status to be the current page number
         ToolStripStatusLabel1.Text = "Pagina curentă: " & "1"
-        ' Names the document after its page count at 30 rows per page; 61 rows give "3".
-        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 30)))
+        ' Names the document after its page count at 31 rows per page; 63 rows give "3".
+        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 31)))
 
     End Sub
     '#################################################################
