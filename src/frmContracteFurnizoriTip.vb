@@ -35,7 +35,7 @@ Public Class frmContracteFurnizoriTip
         PrintPreviewControl1.Zoom = 1
         ToolStripStatusLabel3.Text = "Zoom: 100%"
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
-        PrintDocument1.DocumentName = (Math.Ceiling(dbGridView.Rows.Count / 30)).ToString
+        PrintDocument1.DocumentName = (Math.Ceiling(dbGridView.Rows.Count / 31)).ToString
     End Sub
 
     Private Sub frmContracteFurnizoriTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
