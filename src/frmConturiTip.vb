@@ -37,8 +37,8 @@ Public Class frmConturiTip
         ToolStripStatusLabel3.Text = "Zoom: 100%"
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
 
-        ' Holds the page count at 30 rows per page, e.g. 45 rows gives "2".
-        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 30)))
+        ' Holds the page count at 31 rows per page, e.g. 45 rows gives "2".
+        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 31)))
     End Sub
 
     Private Sub frmConturiTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
