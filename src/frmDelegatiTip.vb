@@ -20,9 +20,9 @@ Public Class frmDelegatiTip
         PrintPreviewControl1.Zoom = 1
         ToolStripStatusLabel3.Text = "Zoom: 100%"
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
-        ' The document name is set to the page count as text, at 30 rows per page. Example: 65
+        ' The document name is set to the page count as text, at 31 rows per page. Example: 65
         ' rows gives "3".
-        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 30))
+        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 31))
 
     End Sub
 
