@@ -21,7 +21,7 @@ Public Class frmFurnizoriTip
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
         ' The table spans x 35 to 1035, which needs the landscape width.
         PrintDocument1.DefaultPageSettings.Landscape = True
-        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 30)))
+        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 11)))
     End Sub
 
     Private Sub frmFurnizoriTip_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
