@@ -24,9 +24,9 @@ Public Class frmIncasariTip
 
         PrintDocument1.DefaultPageSettings.Landscape = True
 
-        ' The document name is the row count divided by 10, rounded up. For example, 25 rows give
-        ' "3".
-        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 10)))
+        ' The document name is the row count divided by 15, rounded up. For example, 25 rows give
+        ' "2".
+        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 15)))
     End Sub
 
     Private Sub frmcumpTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
