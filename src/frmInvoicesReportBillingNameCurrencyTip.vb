@@ -23,8 +23,8 @@ Public Class frmInvoicesReportBillingNameCurrencyTip
         ' The table spans x 35..1035, so it is laid out for landscape. This must be set before the
         ' preview renders its pages.
         PrintDocument1.DefaultPageSettings.Landscape = True
-        ' The document name is set to a page count as text, computed with a 21-row divisor.
-        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 21))
+        ' The document name is set to a page count as text, at 22 rows a page and the totals slot.
+        PrintDocument1.DocumentName = CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 22))
     End Sub
 
     Private Sub frmInvoicesReportBillingNameCurrencyTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
