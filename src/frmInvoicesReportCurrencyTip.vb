@@ -21,9 +21,9 @@ Public Class frmInvoicesReportCurrencyTip
 
         ' Landscape is set before the first render, so the 1000-wide table fits across the page.
         PrintDocument1.DefaultPageSettings.Landscape = True
-        ' Ceiling of rows / 21, so for example 50 rows gives 3. The number is stored as the
+        ' Ceiling of (rows + 1) / 22, so for example 50 rows gives 3. The number is stored as the
         ' document name text.
-        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 21))
+        PrintDocument1.DocumentName = CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 22))
     End Sub
 
     Private Sub frmInvoicesReportCurrencyTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
