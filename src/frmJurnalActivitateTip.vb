@@ -42,7 +42,7 @@ Public Class frmJurnalActivitateTip
         PrintPreviewControl1.Zoom = 1
         ToolStripStatusLabel3.Text = "Zoom: 100%"
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
-        PrintDocument1.DocumentName = CInt(Ceiling(dbGridView.Rows.Count / 30))
+        PrintDocument1.DocumentName = CInt(Ceiling(dbGridView.Rows.Count / 31))
 
 
     End Sub
