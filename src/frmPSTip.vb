@@ -351,7 +351,7 @@ Public Class frmPSTip
         ToolStripStatusLabel3.Text = "Zoom: 100%"
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
 
-        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 30))
+        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 31))
 
     End Sub
 
