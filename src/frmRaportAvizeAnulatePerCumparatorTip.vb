@@ -23,9 +23,9 @@ Public Class frmRaportAvizeAnulatePerCumparatorTip
         PrintPreviewControl1.Zoom = 1
         ToolStripStatusLabel3.Text = "Zoom: 100%"
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
-        ' This uses the same 29-per-page formula as PrintPage: 29 rows gives 1, 30 gives 2. The
-        ' Integer is converted implicitly to the DocumentName string.
-        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 29))
+        ' This uses the same (rows + 1) / 30 formula as PrintPage: 29 rows gives 1, 30 gives 2.
+        ' The Integer is converted implicitly to the DocumentName string.
+        PrintDocument1.DocumentName = CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 30))
     End Sub
 
     Private Sub frmRaportAvizeAnulatePerCumparatorTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
