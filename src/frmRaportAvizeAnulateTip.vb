@@ -19,7 +19,7 @@ Public Class frmRaportAvizeAnulateTip
 
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
         ' The print job name becomes the page count, so 65 rows gives "3".
-        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 30)))
+        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 31)))
 
     End Sub
 
