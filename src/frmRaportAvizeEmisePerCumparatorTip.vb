@@ -29,7 +29,7 @@ Public Class frmRaportAvizeEmisePerCumparatorTip
         ToolStripStatusLabel3.Text = "Zoom: " & "100%"
         ToolStripStatusLabel1.Text = "Pagina curentă: " & "1"
         '
-        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 29)))
+        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 30)))
     End Sub
 
     Private Sub frmRaportAvizeEmisePerCumparatorTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
