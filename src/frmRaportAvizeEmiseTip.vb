@@ -20,8 +20,8 @@ Public Class frmRaportAvizeEmiseTip
         Me.PrintPreviewControl1.Zoom = 1        ' startup zoom is 100 in percentage
         ToolStripStatusLabel3.Text = "Zoom: 100%"
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
-        ' Same page count formula as PrintPage (rows / 30, rounded up). 45 rows gives "2".
-        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 30)))
+        ' Same page count formula as PrintPage ((rows + 1) / 31, rounded up). 45 rows gives "2".
+        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 31)))
     End Sub
 
     Private Sub frmRaportAvizeEmiseTip_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Resize
