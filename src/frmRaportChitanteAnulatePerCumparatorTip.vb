@@ -25,7 +25,7 @@ Public Class frmRaportChitanteAnulatePerCumparatorTip
         ToolStripStatusLabel3.Text = "Zoom: 100%"
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
 
-        PrintDocument1.DocumentName = CInt(Ceiling(dbGridView.Rows.Count / 29))
+        PrintDocument1.DocumentName = CInt(Ceiling((dbGridView.Rows.Count + 1) / 30))
 
     End Sub
     ''' <summary>
