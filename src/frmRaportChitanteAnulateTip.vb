@@ -32,9 +32,9 @@ Public Class frmRaportChitanteAnulateTip
         PrintPreviewControl1.Zoom = 1
         ToolStripStatusLabel3.Text = "Zoom: 100%"
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
-        ' The division with / yields a Double, so Ceiling rounds up. Example: 61 rows / 30 = 2.03,
-        ' which gives 3.
-        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 30))
+        ' The division with / yields a Double, so Ceiling rounds up. Example: (62 + 1) / 31 = 2.03,
+        ' for 62 rows and the totals, which gives 3.
+        PrintDocument1.DocumentName = CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 31))
     End Sub
 
     Private Sub frmRaportChitanteAnulateTip_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
