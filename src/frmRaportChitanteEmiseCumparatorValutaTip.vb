@@ -30,7 +30,7 @@ Public Class frmRaportChitanteEmiseCumparatorValutaTip
         ToolStripStatusLabel3.Text = "Zoom: 100%"
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
         Me.PrintDocument1.DefaultPageSettings.Landscape = True
-        Me.PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 21))
+        Me.PrintDocument1.DocumentName = CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 20))
     End Sub
 
     Private Sub frmRaportChitanteEmiseCumparatorValutaTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
