@@ -27,9 +27,9 @@ Public Class frmRaportChitanteEmisePerCumparatorTip
         PrintPreviewControl1.Zoom = 1
         ToolStripStatusLabel3.Text = "Zoom: 100%"
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
-        ' The document name becomes the page count at 29 rows per page. For example, 58 rows give
-        ' "2".
-        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 29)))
+        ' The document name becomes the page count at 30 rows per page, the totals taking a slot.
+        ' For example, 58 rows give "2".
+        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 30)))
     End Sub
 
     Private Sub frmRaportChitanteEmisePerCumparatorTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
