@@ -23,8 +23,8 @@ Public Class frmRaportChitanteEmiseTip
         ToolStripStatusLabel3.Text = "Zoom: " & 100 & "%"
 
         ToolStripStatusLabel1.Text = "Pagina curentă: " & "1"
-        ' DocumentName gets the page count computed with 30 rows per page, so 61 rows give "3".
-        PrintDocument1.DocumentName = CStr(CInt(System.Math.Ceiling(dbGridView.Rows.Count / 30)))
+        ' DocumentName gets the page count at 31 rows a page plus the totals, so 62 rows give "3".
+        PrintDocument1.DocumentName = CStr(CInt(System.Math.Ceiling((dbGridView.Rows.Count + 1) / 31)))
     End Sub
 
     Private Sub frmRaportChitanteEmiseTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
