@@ -32,7 +32,7 @@ Public Class frmRaportChitanteEmiseValutaTip
         PrintDocument1.DefaultPageSettings.Landscape = True
 
         ' calculeaza numarul de pagini pentru tiparire
-        panelPages = Math.Ceiling(dbGridView.Rows.Count / 21)
+        panelPages = Math.Ceiling((dbGridView.Rows.Count + 1) / 20)
         PrintDocument1.DocumentName = panelPages
     End Sub
 
