@@ -36,7 +36,7 @@ Public Class frmRaportComenziClientCumparatorStatusTip
         ToolStripStatusLabel3.Text = "Zoom: 100%"
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
         ' The document name becomes the page count as text. For example, 65 rows give "3".
-        PrintDocument1.DocumentName = CInt(Math.Ceiling((dbGridView.Rows.Count / 30)))
+        PrintDocument1.DocumentName = CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 31))
     End Sub
     Private Sub frmRaportComenziClientCumparatorStatusTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
 
