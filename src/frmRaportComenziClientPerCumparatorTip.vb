@@ -17,9 +17,9 @@ Public Class frmRaportComenziClientPerCumparatorTip
         PrintPreviewControl1.Zoom = 1
         ToolStripStatusLabel3.Text = "Zoom: 100%"
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
-        ' The page count, Ceiling(rows / 30), is converted to text for the document name. For 65
-        ' rows the name is "3".
-        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 30))
+        ' The page count, Ceiling((rows + 1) / 31), is converted to text for the document name.
+        ' For 65 rows the name is "3".
+        PrintDocument1.DocumentName = CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 31))
     End Sub
     Private Sub frmRaportComenziClientPerCumparatorTip_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Each label gets 205/640 of the form width. At 640 that is the designer size of 205, and
