@@ -21,9 +21,9 @@ Public Class frmRaportComenziClientStatusTip
         Me.PrintPreviewControl1.Zoom = 1
         Me.ToolStripStatusLabel3.Text = "Zoom: 100%"
         Me.ToolStripStatusLabel1.Text = "Pagina curentă: 1"
-        ' DocumentName receives the page count at 30 rows per page, converted to text, for example
-        ' 61 rows give "3".
-        Me.PrintDocument1.DocumentName = CInt(Ceiling(Me.dbGridView.Rows.Count / 30))
+        ' DocumentName receives the page count at 31 rows per page and the totals slot, converted
+        ' to text, for example 62 rows give "3".
+        Me.PrintDocument1.DocumentName = CInt(Ceiling((Me.dbGridView.Rows.Count + 1) / 31))
     End Sub
 
     Private Sub frmRaportComenziClientStatusTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
