@@ -23,8 +23,8 @@ Public Class frmRaportComenziClientTip
         ToolStripStatusLabel3.Text = "Zoom: 100%"
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
         ' The document name shows in the print queue and is the page count as text, using the same
-        ' 30 lines per page.
-        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 30)))
+        ' 31 lines per page and the totals slot.
+        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 31)))
     End Sub
 
     Private Sub frmRaportComenziClientTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
