@@ -30,8 +30,9 @@ Public Class frmRaportFacturiAnulatePerCumparatorTip
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
         ' The table is 1000 units wide plus a 35 margin, so it fits only on a landscape page.
         PrintDocument1.DefaultPageSettings.Landscape = True
-        ' The document name is the row count divided by 21, rounded up, as text: 45 rows give "3".
-        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling((dbGridView.Rows.Count / 21))))
+        ' The document name is the row count plus the totals slot divided by 20, rounded up, as
+        ' text: 45 rows give "3".
+        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 20)))
 
     End Sub
 
