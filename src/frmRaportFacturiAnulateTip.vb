@@ -20,9 +20,9 @@ Public Class frmRaportFacturiAnulateTip
         ToolStripStatusLabel1.Text = "Pagina curentă: " + "1"
         ' Landscape is needed because the table is 1000 units wide plus the 35 margin.
         PrintDocument1.DefaultPageSettings.Landscape = True
-        ' The document name receives the page count, Ceiling(rows / 21), as text; 43 rows give
-        ' "3".
-        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count() / 21))
+        ' The document name receives the page count, Ceiling((rows + 1) / 22), as text; 44 rows
+        ' give "3".
+        PrintDocument1.DocumentName = CInt(Math.Ceiling((dbGridView.Rows.Count() + 1) / 22))
     End Sub
 
     Private Sub frmRaportFacturiAnulateTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
