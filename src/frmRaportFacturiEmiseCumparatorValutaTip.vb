@@ -31,7 +31,7 @@ Public Class frmRaportFacturiEmiseCumparatorValutaTip
         ' Printed coordinates are in hundredths of an inch. The layout reaches 1035 across and 765
         ' down, so it fits Letter or A4 only in landscape.
         PrintDocument1.DefaultPageSettings.Landscape = True
-        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 21))
+        PrintDocument1.DocumentName = CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 20))
     End Sub
     Private Sub frmRaportFacturiEmiseCumparatorValutaTip_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Each label gets 205/640 of the form width, which matches the designer size at 640 wide.
