@@ -34,9 +34,9 @@ Public Class frmRaportFacturiEmisePerCumparatorTip
         ' The table spans 35 + 1000 = 1035 hundredths of an inch, which fits only across the long
         ' side of the sheet.
         PrintDocument1.DefaultPageSettings.Landscape = True
-        ' The name is set to the row count divided by 21 and rounded up, e.g. 43 rows give "3". It
-        ' plays no part in pageTotal.
-        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 21)))
+        ' The name is set to the row count plus the totals slot divided by 20 and rounded up, e.g.
+        ' 43 rows give "3". It plays no part in pageTotal.
+        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 20)))
     End Sub
 
     Private Sub frmRaportFacturiEmisePerCumparatorTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
