@@ -40,7 +40,7 @@ Public Class frmRaportFacturiEmisePerJudetTip
         ToolStripStatusLabel3.Text = "Zoom: 100%"
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
         PrintDocument1.DefaultPageSettings.Landscape = True
-        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 21))
+        PrintDocument1.DocumentName = CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 20))
     End Sub
     Private Sub frmRaportFacturiEmisePerJudetTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Keeps each of the three status labels at 205/640 of the form width. For example, a 1000
