@@ -21,7 +21,7 @@ Public Class frmRaportFacturiEmiseTip
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
         ' The layout below reaches x = 1035, drawn for the landscape width.
         PrintDocument1.DefaultPageSettings.Landscape = True
-        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 21))
+        PrintDocument1.DocumentName = CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 22))
     End Sub
     Private Sub frmRaportFacturiEmiseTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
 
