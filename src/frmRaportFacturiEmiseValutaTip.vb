@@ -27,9 +27,9 @@ Public Class frmRaportFacturiEmiseValutaTip
         ' This is set in Load so that the first preview rendering already lays pages out in
         ' landscape.
         Me.PrintDocument1.DefaultPageSettings.Landscape = True
-        ' The document name becomes a page count at 21 rows per page, so 45 rows gives "3". It is
-        ' the name shown for the print job and is not used by the layout.
-        Me.PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 21)))
+        ' The document name becomes a page count at 20 rows per page and the totals slot, so 45
+        ' rows gives "3". It is the name shown for the print job and is not used by the layout.
+        Me.PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 20)))
 
     End Sub
 
