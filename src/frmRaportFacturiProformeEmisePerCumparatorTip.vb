@@ -33,7 +33,7 @@ Public Class frmRaportFacturiProformeEmisePerCumparatorTip
         ' The table is 1000 units wide plus a 35 margin, in hundredths of an inch by default, so
         ' it needs a landscape page.
         PrintDocument1.DefaultPageSettings.Landscape = True
-        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count() / 21)))
+        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling((dbGridView.Rows.Count() + 1) / 20)))
     End Sub
 
     Private Sub frmRaportFacturiProformeEmisePerCumparatorTip_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
