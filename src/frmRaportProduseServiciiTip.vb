@@ -35,8 +35,8 @@ Public Class frmRaportProduseServiciiTip
 
         PrintDocument1.DefaultPageSettings.Landscape = True
         ' The document name, which the print queue shows, becomes the page count as text, so 25
-        ' rows give "3". The divisor 10 repeats linesPerPage.
-        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 10))
+        ' rows give "3". The divisor 11 is linesPerPage + 1, and the totals take a slot.
+        PrintDocument1.DocumentName = CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 11))
 
     End Sub
 
