@@ -47,7 +47,7 @@ Public Class frmRaportProformeEmiseTip
         ' This is set in Load so that the preview, which renders after this, lays out the pages in
         ' landscape.
         PrintDocument1.DefaultPageSettings.Landscape = True
-        PrintDocument1.DocumentName = CInt(Math.Ceiling(dbGridView.Rows.Count / 21))
+        PrintDocument1.DocumentName = CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 22))
     End Sub
 
     Private Sub frmRaportProformeEmiseTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
