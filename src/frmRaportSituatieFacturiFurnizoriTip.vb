@@ -48,7 +48,7 @@ Public Class frmRaportSituatieFacturiFurnizoriTip
 
         ' The print job name is the page count as text, worked out from the grid's row count at
         ' load. Example: 25 rows gives "3".
-        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 10)))
+        PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 11)))
 
     End Sub
 
