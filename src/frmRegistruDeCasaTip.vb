@@ -168,12 +168,16 @@ Public Class frmRegistruDeCasaTip
         Dim fnt_LineItems As New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point)
         Dim fnt_header As New Font("Arial", 9, FontStyle.Regular, GraphicsUnit.Point)
         Dim fnt_zi As New Font("Arial", 8, FontStyle.Regular, GraphicsUnit.Point)
-        ' pageTotal is 0 at the start of every preview or print run, because the end of each page
-        ' resets it. Each run therefore starts here with one page of 24 lines.
+        ' pageTotal is 0 at the start of every preview or print run, because the last page resets
+        ' it. Each run therefore starts here: the day's rows are read again, so the preview always
+        ' shows the date currently in the picker, and every page holds linesPerPage + 1 = 25 rows,
+        ' TOTAL and SOLD FINAL included. For example, 30 records give 32 rows, so 2 pages.
         If (pageTotal = 0) Then
             linesPerPage = 24
-            pageTotal = 1
-            nNrOfPages = 1
+            GetCasa()
+            nArrayVal = 0
+            pageTotal = (arr.Count \ 6 - 1) \ (linesPerPage + 1) + 1
+            nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
         End If
 
@@ -366,23 +370,18 @@ Public Class frmRegistruDeCasaTip
         Rect = New RectangleF(x, y + 740, 1000, 10)
         e.Graphics.DrawString("14-4-7A", fnt_zi, Brushes.Black, Rect, sf)
 
-        ' The day's rows are read again on every page render, so the preview always shows the date
-        ' currently in the picker.
-        GetCasa()
-
         'header coloane
         'Afisare date in array
         Dim ArrayHeader() As String
 
-        ' Resetting the index makes every render start at the first record.
-        nArrayVal = 0
         ArrayHeader = DirectCast(arr.ToArray(GetType(String)), String())
         ' GetCasa stores six strings per record: number, act type, act number, explanation,
         ' receipts and payments. It then adds two more six-string rows for TOTAL and SOLD FINAL.
         ' For example, 3 records give 30 strings, so 30 / 6 = 5 printed rows.
         Dim nArrayValHeader As Integer = CType(ArrayHeader.Length / 6, Integer)
 
-        For j = 1 To nArrayValHeader
+        ' nArrayVal keeps its place between pages, so each page goes on from the next record.
+        For j = 1 To Math.Min(linesPerPage + 1, nArrayValHeader - nArrayVal \ 6)
             ' Text rows start at j = 1, so the first text line sits at y + 172, 2 points below the
             ' top of the first grid row at y + 170.
             i = CType(y + j * 20 + 152, Integer)
@@ -427,7 +426,7 @@ Public Class frmRegistruDeCasaTip
         sf.Dispose()
 
         pageCount += 1
-        ' pageTotal is 1, so the first page always ends the document. Resetting the counters lets
+        ' The last page ends the document. Resetting the counters lets
         ' the next preview refresh or print start from the top.
         If (pageCount < pageTotal) Then
             e.HasMorePages = True
@@ -446,6 +445,8 @@ Public Class frmRegistruDeCasaTip
         ' Invalidating the preview makes the control run PrintDocument1 again, which re-queries
         ' the data for the new date.
         PrintPreviewControl1.InvalidatePreview()
+        ' The new date may have fewer pages, so the preview goes back to its first page.
+        ToolStripButton2_Click(sender, e)
     End Sub
 #End Region
 
@@ -639,6 +640,8 @@ Public Class frmRegistruDeCasaTip
 
             frmMain.Cursor = Cursors.Arrow
         Catch exp As Exception
+            ' No rows of an earlier date are left to print under the new one.
+            arr.Clear()
             frmMain.Cursor = Cursors.Arrow
             MsgBox("Eroare (Get_PS_Factura): " & exp.Source & ": " & exp.Message, MsgBoxStyle.Exclamation, "Eroare SQL")
         Finally
