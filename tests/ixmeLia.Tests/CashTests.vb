@@ -336,6 +336,29 @@ Public Class CashTests
     End Sub
 
     <Fact>
+    Public Sub CashRegisterOfABusyDayIsPrintedOnTwoPages()
+        Ui.Reset()
+        'treizeci de incasari de 1..30 lei: 32 de randuri cu TOTAL si SOLD FINAL, 25 pe pagina
+        db.Scalar("INSERT INTO Casa (TipAct, NrAct, Data, Explicatii, Incasari, Plati) VALUES " &
+               String.Join(", ", Enumerable.Range(1, 30).Select(Function(i) "(N'Numerar cu chitanţă', 'TRL " & i & "', '2001-05-15 00:00:00', N'zi lunga " & i & "', " & i & ", 0)")))
+        Dim f = db.Autentificare("Casa")
+        Try
+            Dim s = Tipareste(Of frmRegistruDeCasaTip)(Sub() f.ToolStripButton43.PerformClick(),
+                                                       Sub(p)
+                                                           p.ToolStrip1.Items.OfType(Of ToolStripControlHost).Select(Function(h) h.Control).OfType(Of DateTimePicker).Single().Value = #5/15/2001#
+                                                           p.ToolStripButton1.PerformClick()
+                                                       End Sub, "zi lunga 30")
+            Assert.Equal(2, s.Split(ChrW(12)).Count(Function(x) x.Contains("REGISTRU DE CASA")))
+            Assert.Matches("26\.\s+CH\s+TRL 26\s+zi lunga 26\s+26,00", s)
+            Assert.Matches("TOTAL\s+465", s)
+            Assert.Contains("SOLD FINAL", s)
+            Assert.Empty(Ui.Messages)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub CashInOrderIsPrintedAndExportedToPdf()
         Ui.Reset()
         db.Scalar("INSERT INTO Casa (TipAct, NrAct, Data, Explicatii, Incasari, Plati) VALUES (N'Numerar cu chitanţă', 'TDI 1', '2001-04-02 00:00:00', N'incasare dispozitie', 123.45, 0)")
