@@ -315,15 +315,15 @@ Public Class frmAngajati
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
                 ' The exporter is chosen from the file name's ending, not from FilterIndex. A name
-                ' ending in none of these three writes nothing and shows no message.
+                ' ending in none of these three writes nothing and shows the error message.
                 If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, "Nomenclator angajaţi")
-                End If
-                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
+                ElseIf LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, "Nomenclator angajaţi")
-                End If
-                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
+                ElseIf LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     ExportaAngajatiXML(SaveFileDialog1.FileName)
+                Else
+                    MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul.", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                 End If
 
             Catch ex As Exception
