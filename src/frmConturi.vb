@@ -286,15 +286,15 @@ Public Class frmConturi
                 ' no file.
                 If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, "Nomenclator conturi")
-                End If
-                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
+                ElseIf LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, "Nomenclator conturi")
-                End If
-                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
+                ElseIf LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     ' The XML export reads every account from the database, not from the grid, so
                     ' it ignores any search filter. The HTML and TXT exports write what the grid
                     ' shows.
                     ExportaConturiXML(SaveFileDialog1.FileName)
+                Else
+                    MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul.", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                 End If
             Catch exc As Exception
                 Dim sInner As String = ""
