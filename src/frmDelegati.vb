@@ -304,9 +304,15 @@ Public Class frmDelegati
                 ' The extension match is by suffix and ignores case. HTML and TXT export the
                 ' grid as displayed, including any search result, while XML reads the whole table
                 ' from the database.
-                If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, DataGridView1, "Nomenclator delegaţi")
-                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, DataGridView1, "Nomenclator delegaţi")
-                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then ExportaDelegatiXML(SaveFileDialog1.FileName)
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
+                    ExportaHTML(SaveFileDialog1.FileName, DataGridView1, "Nomenclator delegaţi")
+                ElseIf LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
+                    ExportaTXT(SaveFileDialog1.FileName, DataGridView1, "Nomenclator delegaţi")
+                ElseIf LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
+                    ExportaDelegatiXML(SaveFileDialog1.FileName)
+                Else
+                    MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul.", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                End If
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul." & vbCrLf & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, "") & vbCrLf & ex.Message.ToString, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
