@@ -181,6 +181,8 @@ Public Class frmDispozitieDeIncasare
                     ' This opens the file with its associated viewer. A failure here is reported
                     ' by the same handler as a failed export.
                     Process.Start(SaveFileDialog1.FileName)
+                Else
+                    MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul.", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                 End If
             Catch exp As Exception
                 MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul." & vbCrLf & If(exp.InnerException IsNot Nothing, exp.InnerException.ToString, "") & vbCrLf & exp.Message.ToString, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
