@@ -62,14 +62,16 @@ Public Class frmInvoicesReportCurrency
             Try
                 If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     General.ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
-                End If
 
-                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
+                ElseIf LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     General.ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
-                End If
 
-                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
+                ElseIf LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     General.ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
+                Else
+                    MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", _
+                                        MessageBoxButtons.OK, MessageBoxIcon.Error, _
+                                        MessageBoxDefaultButton.Button1)
                 End If
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", _
