@@ -84,12 +84,12 @@ Public Class frmJurnalActivitate
                 ' The extension test ignores case, so "raport.HTML" is exported as HTML.
                 If Strings.Right(SaveFileDialog1.FileName, 5).ToLowerInvariant() = ".html" Then
                     General.ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, "Jurnal activitate")
-                End If
-                If Strings.Right(SaveFileDialog1.FileName, 4).ToLowerInvariant() = ".txt" Then
+                ElseIf Strings.Right(SaveFileDialog1.FileName, 4).ToLowerInvariant() = ".txt" Then
                     General.ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, "Jurnal activitate")
-                End If
-                If Strings.Right(SaveFileDialog1.FileName, 4).ToLowerInvariant() = ".xml" Then
+                ElseIf Strings.Right(SaveFileDialog1.FileName, 4).ToLowerInvariant() = ".xml" Then
                     General.ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
+                Else
+                    MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                 End If
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
