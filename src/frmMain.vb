@@ -109,6 +109,8 @@ Public Class frmMain
                 If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".pdf" Then
                     ExportaDocument(SaveFileDialog1.FileName)
                     Process.Start(SaveFileDialog1.FileName)
+                Else
+                    MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul.", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                 End If
             Catch exp As Exception
                 MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul." + vbCrLf + If(exp.InnerException IsNot Nothing, exp.InnerException.ToString(), "") + vbCrLf + exp.Message.ToString(), "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
