@@ -354,12 +354,12 @@ Public Class frmPS
                     ' HTML and text exports take the rows shown in the grid. The XML export below
                     ' queries the whole table, ignoring any search filter.
                     ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, "Nomenclator produse/servicii")
-                End If
-                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
+                ElseIf LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, "Nomenclator produse/servicii")
-                End If
-                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
+                ElseIf LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     ExportaProduseServicii(SaveFileDialog1.FileName)
+                Else
+                    MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul.", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                 End If
 
             Catch ex As Exception
