@@ -72,9 +72,15 @@ Public Class frmRaportChitanteEmiseCumparatorValuta
             Try
                 ' The format is chosen from the file name's ending. A name ending in none of these
                 ' three writes nothing.
-                If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then ExportXML(SaveFileDialog1.FileName, DataGridView1)
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
+                    ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
+                ElseIf LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
+                    ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
+                ElseIf LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
+                    ExportXML(SaveFileDialog1.FileName, DataGridView1)
+                Else
+                    MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                End If
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
