@@ -56,10 +56,15 @@ Public Class frmRaportFacturiAnulatePerCumparator
         Then
             Try
                 ' The extension check ignores case and picks exactly one exporter.
-                If Strings.Right(Me.SaveFileDialog1.FileName, 5).ToLowerInvariant() = ".html" Then _
-                ExportaHTML(Me.SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
-                If Strings.Right(Me.SaveFileDialog1.FileName, 4).ToLowerInvariant() = ".txt" Then ExportaTXT(Me.SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
-                If Strings.Right(Me.SaveFileDialog1.FileName, 4).ToLowerInvariant() = ".xml" Then ExportXML(Me.SaveFileDialog1.FileName, Me.DataGridView1)
+                If Strings.Right(Me.SaveFileDialog1.FileName, 5).ToLowerInvariant() = ".html" Then
+                    ExportaHTML(Me.SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
+                ElseIf Strings.Right(Me.SaveFileDialog1.FileName, 4).ToLowerInvariant() = ".txt" Then
+                    ExportaTXT(Me.SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
+                ElseIf Strings.Right(Me.SaveFileDialog1.FileName, 4).ToLowerInvariant() = ".xml" Then
+                    ExportXML(Me.SaveFileDialog1.FileName, Me.DataGridView1)
+                Else
+                    MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                End If
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
