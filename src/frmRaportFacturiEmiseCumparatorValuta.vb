@@ -76,15 +76,15 @@ Public Class frmRaportFacturiEmiseCumparatorValuta
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             Try
                 ' The comparisons ignore case. A name ending with another
-                ' extension matches no branch, and nothing is written, with no message.
+                ' extension matches no branch, and nothing is written; the error message appears.
                 If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                End If
-                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
+                ElseIf LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                End If
-                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
+                ElseIf LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     ExportXML(SaveFileDialog1.FileName, DataGridView1)
+                Else
+                    MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                 End If
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
