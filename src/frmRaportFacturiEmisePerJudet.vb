@@ -53,9 +53,15 @@ Public Class frmRaportFacturiEmisePerJudet
             Try
                 ' The comparison ignores case. A name ending otherwise matches none of the
                 ' three checks and no file is written.
-                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
-                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
-                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
+                    ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
+                ElseIf LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
+                    ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
+                ElseIf LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
+                    ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
+                Else
+                    MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                End If
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
