@@ -55,9 +55,15 @@ Public Class frmRaportFacturiProformeEmisePerCumparator
             Try
                 ' The extension check ignores case. A name with another ending matches none of
                 ' these tests, and no file is written.
-                If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
-                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
-                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
+                If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
+                    ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
+                ElseIf LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
+                    ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
+                ElseIf LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
+                    ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
+                Else
+                    MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                End If
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
