@@ -46,9 +46,15 @@ Public Class frmRaportProformeEmise
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
                 'Apelam functia corespunzatoare exportului
-                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then ExportXML(SaveFileDialog1.FileName, DataGridView1)
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
+                    ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
+                ElseIf LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
+                    ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
+                ElseIf LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
+                    ExportXML(SaveFileDialog1.FileName, DataGridView1)
+                Else
+                    MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                End If
             Catch ex As Exception
                 'Afisam un mesaj de eroare
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
