@@ -53,12 +53,12 @@ Public Class frmSituatieFacturiEmise
                 ' The format follows the typed extension, not FilterIndex.
                 If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     General.ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                End If
-                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
+                ElseIf LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     General.ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                End If
-                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
+                ElseIf LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     General.ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
+                Else
+                    MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                 End If
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
