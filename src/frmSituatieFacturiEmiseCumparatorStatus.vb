@@ -62,10 +62,21 @@ Public Class frmSituatieFacturiEmiseCumparatorStatus
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             Try
                 ' Only these three suffixes produce an export. Any other file name writes nothing
-                ' and shows no message.
-                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, Text)
-                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, Text)
-                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
+                ' and shows the error message.
+                If LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
+                    ExportaHTML(SaveFileDialog1.FileName, Me.DataGridView1, Text)
+                ElseIf LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
+                    ExportaTXT(SaveFileDialog1.FileName, Me.DataGridView1, Text)
+                ElseIf LCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
+                    ExportXML(SaveFileDialog1.FileName, Me.DataGridView1)
+                Else
+                    Windows.Forms.MessageBox.Show( _
+                        "A apărut o eroare la exportul fişierului!", _
+                        "Eroare la export", _
+                        Windows.Forms.MessageBoxButtons.OK, _
+                        Windows.Forms.MessageBoxIcon.Error, _
+                        Windows.Forms.MessageBoxDefaultButton.Button1)
+                End If
             Catch ex As Exception
                 Windows.Forms.MessageBox.Show( _
                     "A apărut o eroare la exportul fişierului!", _
