@@ -63,15 +63,15 @@ Public Class frmSituatieFacturiFurnizorFurnizoriStatus
         If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             Try
                 ' The comparisons ignore case. A name ending in none of the three
-                ' extensions writes no file and shows no message.
+                ' extensions writes no file and shows the error message.
                 If LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html" Then
                     General.ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                End If
-                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
+                ElseIf LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt" Then
                     General.ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Me.Text)
-                End If
-                If LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
+                ElseIf LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml" Then
                     General.ExportXML(SaveFileDialog1.FileName, DataGridView1)
+                Else
+                    MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                 End If
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
