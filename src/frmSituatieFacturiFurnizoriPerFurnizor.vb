@@ -82,14 +82,14 @@ Public Class frmSituatieFacturiFurnizoriPerFurnizor
                 ' comparison ignores case.
                 If (LCase(Strings.Right(SaveFileDialog1.FileName, 5)) = ".html") Then
                     General.ExportaHTML(SaveFileDialog1.FileName, DataGridView1, Text)
-                End If
 
-                If (LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt") Then
+                ElseIf (LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".txt") Then
                     General.ExportaTXT(SaveFileDialog1.FileName, DataGridView1, Text)
-                End If
 
-                If (LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml") Then
+                ElseIf (LCase(Strings.Right(SaveFileDialog1.FileName, 4)) = ".xml") Then
                     General.ExportXML(SaveFileDialog1.FileName, DataGridView1)
+                Else
+                    MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                 End If
 
             Catch Ex As Exception
