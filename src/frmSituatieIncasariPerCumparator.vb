@@ -74,10 +74,16 @@ Public Class frmSituatieIncasariPerCumparator
         If Me.SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             Try
                 ' Only these exact lowercase endings are recognised. Any other ending writes
-                ' nothing and shows no message.
-                If LCase(Microsoft.VisualBasic.Right(Me.SaveFileDialog1.FileName, 5)) = ".html" Then General.ExportaHTML(Me.SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
-                If LCase(Microsoft.VisualBasic.Right(Me.SaveFileDialog1.FileName, 4)) = ".txt" Then General.ExportaTXT(Me.SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
-                If LCase(Microsoft.VisualBasic.Right(Me.SaveFileDialog1.FileName, 4)) = ".xml" Then General.ExportXML(Me.SaveFileDialog1.FileName, Me.DataGridView1)
+                ' nothing and shows the error message.
+                If LCase(Microsoft.VisualBasic.Right(Me.SaveFileDialog1.FileName, 5)) = ".html" Then
+                    General.ExportaHTML(Me.SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
+                ElseIf LCase(Microsoft.VisualBasic.Right(Me.SaveFileDialog1.FileName, 4)) = ".txt" Then
+                    General.ExportaTXT(Me.SaveFileDialog1.FileName, Me.DataGridView1, Me.Text)
+                ElseIf LCase(Microsoft.VisualBasic.Right(Me.SaveFileDialog1.FileName, 4)) = ".xml" Then
+                    General.ExportXML(Me.SaveFileDialog1.FileName, Me.DataGridView1)
+                Else
+                    MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                End If
             Catch ex As Exception
                 MessageBox.Show("A apărut o eroare la exportul fişierului!", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
