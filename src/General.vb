@@ -2294,6 +2294,12 @@ Module General
         Next
     End Sub
 
+    'Situatiile de incasari si plati dau cate un rand pe plata: True cand factura randului (primele patru
+    'celule: serie, numar, data, partener) apare prima oara, ca valoarea ei sa se adune o singura data
+    Public Function FacturaNoua(ByVal facturi As HashSet(Of String), ByVal rand As DataGridViewRow) As Boolean
+        Return facturi.Add(String.Join("|", rand.Cells(0).Value, rand.Cells(1).Value, rand.Cells(2).Value, rand.Cells(3).Value))
+    End Function
+
     'Ora curenta fara fractiunile de secunda, pentru coloanele DataOraModificare si DataOraOperatiune
     Public Function AcumLaSecunda() As Date
         Dim dAcum As Date = Now

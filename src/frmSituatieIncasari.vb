@@ -162,7 +162,7 @@ Public Class frmSituatieIncasari
                 ' Cells 6 and 14 are [Valoare factură (LEI)] and [Total (LEI)] by their position
                 ' in the SELECT list. Reordering the query changes which columns are summed. A
                 ' NULL value makes CDbl throw, and the catch below reports it.
-                If facturi.Add(String.Join("|", DataGridView1.Rows(x).Cells(0).Value, DataGridView1.Rows(x).Cells(1).Value, DataGridView1.Rows(x).Cells(2).Value, DataGridView1.Rows(x).Cells(3).Value)) Then
+                If FacturaNoua(facturi, DataGridView1.Rows(x)) Then
                     TotalFacturi = TotalFacturi + System.Math.Round(CDbl(DataGridView1.Rows(x).Cells(6).Value), 2)
                 End If
                 TotalIncasari = TotalIncasari + System.Math.Round(CDbl(DataGridView1.Rows(x).Cells(14).Value), 2)

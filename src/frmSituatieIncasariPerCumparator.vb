@@ -161,7 +161,7 @@ Public Class frmSituatieIncasariPerCumparator
                 ' Each value is rounded to 2 decimals before it is added. A NULL in either column
                 ' makes CDbl throw, so the error message shows and the labels keep their previous
                 ' totals.
-                If facturi.Add(String.Join("|", Me.DataGridView1.Rows(i).Cells(0).Value, Me.DataGridView1.Rows(i).Cells(1).Value, Me.DataGridView1.Rows(i).Cells(2).Value, Me.DataGridView1.Rows(i).Cells(3).Value)) Then
+                If FacturaNoua(facturi, Me.DataGridView1.Rows(i)) Then
                     ValoareFacturi += Math.Round(CDbl(Me.DataGridView1.Rows(i).Cells(6).Value), 2)
                 End If
                 ValoareIncasari += Math.Round(CDbl(Me.DataGridView1.Rows(i).Cells(14).Value), 2)

@@ -139,7 +139,7 @@ Public Class frmSituatiePlati
                 ' gives one row per payment, so an invoice (series, number, date, supplier) adds its
                 ' value only on its first row.
                 ' A NULL cell makes CDbl throw, and the error message below is shown.
-                If facturi.Add(String.Join("|", DataGridView1.Rows.Item(i).Cells.Item(0).Value, DataGridView1.Rows.Item(i).Cells.Item(1).Value, DataGridView1.Rows.Item(i).Cells.Item(2).Value, DataGridView1.Rows.Item(i).Cells.Item(3).Value)) Then
+                If FacturaNoua(facturi, DataGridView1.Rows.Item(i)) Then
                     TV += Math.Round(CDbl(DataGridView1.Rows.Item(i).Cells.Item(6).Value), 2)
                 End If
                 TP += Math.Round(CDbl(DataGridView1.Rows.Item(i).Cells.Item(14).Value), 2)

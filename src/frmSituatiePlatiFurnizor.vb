@@ -172,7 +172,7 @@ Public Class frmSituatiePlatiFurnizor
             ' value is rounded before it is added: 12.344 + 3.337 gives 12.34 + 3.34 = 15.68. A
             ' NULL value makes CDbl throw, and the Catch below shows the error.
             For nContorR = 0 To DataGridView1.Rows.Count - 1
-                If facturi.Add(String.Join("|", DataGridView1.Rows(nContorR).Cells(0).Value, DataGridView1.Rows(nContorR).Cells(1).Value, DataGridView1.Rows(nContorR).Cells(2).Value, DataGridView1.Rows(nContorR).Cells(3).Value)) Then
+                If FacturaNoua(facturi, DataGridView1.Rows(nContorR)) Then
                     nTotalValoare = nTotalValoare + Math.Round(CDbl(DataGridView1.Rows(nContorR).Cells(6).Value), 2)
                 End If
                 nTotalPlati = nTotalPlati + Math.Round(CDbl(DataGridView1.Rows(nContorR).Cells(14).Value), 2)
