@@ -14,7 +14,7 @@ Partial Module PDF
 
         Dim mydoc As New PdfSharp.Pdf.PdfDocument
         Dim mypage As PdfSharp.Pdf.PdfPage
-        Dim myдокумент As PdfSharp.Drawing.XGraphics
+        Dim gfx As PdfSharp.Drawing.XGraphics
         Dim renderer As PdfSharp.Drawing.Layout.XTextFormatter
         Dim PenSubtire As New PdfSharp.Drawing.XPen(PdfSharp.Drawing.XColors.Black, 1)
         Dim options As New PdfSharp.Drawing.XPdfFontOptions(PdfSharp.Pdf.PdfFontEncoding.Unicode, PdfSharp.Pdf.PdfFontEmbedding.Always) 'ptr diacritice ==> font Arial - încorporat în PDF (încarcă fontul din sistem)
@@ -78,15 +78,15 @@ Partial Module PDF
         mypage.Height = 1070
 
         ' Get an XGraphics object for drawing
-        myдокумент = PdfSharp.Drawing.XGraphics.FromPdfPage(mypage)
+        gfx = PdfSharp.Drawing.XGraphics.FromPdfPage(mypage)
 
         ' Create a string formatting object
-        renderer = New PdfSharp.Drawing.Layout.XTextFormatter(myдокумент)
+        renderer = New PdfSharp.Drawing.Layout.XTextFormatter(gfx)
 
         ''''''''''''''''''''''''''''''''''''''''''''
         ' Dreptunghi exterior - cadru factura fiscala (fara antet - partea 1 din pagina)
         ''''''''''''''''''''''''''''''''''''''''''''
-        myдокумент.DrawRectangle(PenSubtire, x, y, 750, 220)
+        gfx.DrawRectangle(PenSubtire, x, y, 750, 220)
 
         ''''''''''''''''''''''''''''''''''''''''''''
         ' Antet factura fiscala - stanga 
@@ -141,16 +141,16 @@ Partial Module PDF
         ' Antet factura fiscala - dreapta
         ''''''''''''''''''''''''''''''''''''''''''''       
         ' Desenare sigla firmei
-        myдокумент.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Sigla")), x + 270, y + 5, 210, 80)
+        gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Sigla")), x + 270, y + 5, 210, 80)
 
         ' Desenare fundal firmei
         If CBool(dgv.SelectedCells(24).Value) Then 'chitanta înseamna că se tipareste fundalul deasupra factura
             ' With a receipt page (cell 24 non-zero) the background image sits at y + 359,
             ' otherwise at y + 470. It is drawn before the product table, so rows, lines and
             ' text paint over it.
-            myдокумент.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Fundal")), x + 158, y + 359, 435, 130)
+            gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Fundal")), x + 158, y + 359, 435, 130)
         Else 'factura neînsoțita de chitanta înseamna că se tipareste fundalul deasupra chitanta
-            myдокумент.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Fundal")), x + 158, y + 470, 435, 130)
+            gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Fundal")), x + 158, y + 470, 435, 130)
         End If
 
         '''''''''''''''''''''''''''''
@@ -166,19 +166,19 @@ Partial Module PDF
             Dim fontStornat As New PdfSharp.Drawing.XFont("Arial", 72, PdfSharp.Drawing.XFontStyleEx.Bold, options)
             ' Only the value 1 in cell 34 prints this mark. It is drawn before the product
             ' table, so the table paints on top of the pink text.
-            myдокумент.DrawString("ANULAT", fontStornat, PdfSharp.Drawing.XBrushes.Pink, New PdfSharp.Drawing.XRect(x + 270, y + 300, 210, 60), PdfSharp.Drawing.XStringFormats.Center)
+            gfx.DrawString("ANULAT", fontStornat, PdfSharp.Drawing.XBrushes.Pink, New PdfSharp.Drawing.XRect(x + 270, y + 300, 210, 60), PdfSharp.Drawing.XStringFormats.Center)
         End If
 
         If bDemoVersion Then
-            myдокумент.DrawString("FACTURĂ DEMO", fontTitlu, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 270, y + 90, 210, 55), PdfSharp.Drawing.XStringFormats.Center)
+            gfx.DrawString("FACTURĂ DEMO", fontTitlu, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 270, y + 90, 210, 55), PdfSharp.Drawing.XStringFormats.Center)
         Else
-            myдокумент.DrawString("FACTURĂ", fontTitlu, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 270, y + 110, 210, 55), PdfSharp.Drawing.XStringFormats.Center)
+            gfx.DrawString("FACTURĂ", fontTitlu, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 270, y + 110, 210, 55), PdfSharp.Drawing.XStringFormats.Center)
         End If
 
         ''''''''''''''''''''''''''''''
         ' Datele facturii
         ''''''''''''''''''''''''''''''
-        myдокумент.DrawRectangle(PenSubtire, x + 270, y + 155, 210, 45)
+        gfx.DrawRectangle(PenSubtire, x + 270, y + 155, 210, 45)
         rect = New PdfSharp.Drawing.XRect(x + 273, y + 158, 210, 45)
         Dim sDateFactura As String = "Seria: " & dgv.SelectedCells(0).Value.ToString & vbCrLf & "Nr. facturii: " & dgv.SelectedCells(1).Value.ToString & vbCrLf & "Data (ziua, luna, anul): " & Format(dgv.SelectedCells(2).Value, "dd.MM.yyyy")
         renderer.DrawString(sDateFactura, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
@@ -202,7 +202,7 @@ Partial Module PDF
         ''''''''''''''''''''''''''''''''''''
         Dim sCursValutar As String
         If bTiparesteDoarInLEI Then
-            myдокумент.DrawString("Monedă: LEI", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 585, y + 200, 240, 20), PdfSharp.Drawing.XStringFormats.Center)
+            gfx.DrawString("Monedă: LEI", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 585, y + 200, 240, 20), PdfSharp.Drawing.XStringFormats.Center)
         Else 'straniera
             sCursValutar = ""
             ' The rate text is compared with 1 as a number, so any text whose numeric value is
@@ -214,16 +214,16 @@ Partial Module PDF
                     sCursValutar = "Monedă: " & dgv.SelectedCells(27).Value.ToString & " (1 " & dgv.SelectedCells(27).Value.ToString & " = " & dgv.SelectedCells(28).Value.ToString & " LEI)"
                     ' The longer text that includes the rate is centred from x + 530 instead
                     ' of x + 585, which moves its centre 55 points left.
-                    myдокумент.DrawString(sCursValutar, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 530, y + 200, 240, 20), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(sCursValutar, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 530, y + 200, 240, 20), PdfSharp.Drawing.XStringFormats.Center)
                 Else 'doar valuta, fara echivalenta in LEI
                     sCursValutar = "Monedă: " & dgv.SelectedCells(27).Value.ToString
-                    myдокумент.DrawString(sCursValutar, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 585, y + 200, 240, 20), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(sCursValutar, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 585, y + 200, 240, 20), PdfSharp.Drawing.XStringFormats.Center)
                 End If
             Else 'curs identic cu 1
                 ' With rate 1 only the currency code is shown, even when
                 ' bTiparesteEchivalentaLEI is set.
                 sCursValutar = "Monedă: " & dgv.SelectedCells(27).Value.ToString
-                myдокумент.DrawString(sCursValutar, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 585, y + 200, 240, 20), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawString(sCursValutar, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 585, y + 200, 240, 20), PdfSharp.Drawing.XStringFormats.Center)
             End If
         End If
         ''''''''''''''''''''
@@ -264,54 +264,54 @@ Partial Module PDF
                 '''''''''''
                 ' ANTET TVA
                 '''''''''''
-                myдокумент.DrawRectangle(PenSubtire, x, y + 220, 40, 40)
+                gfx.DrawRectangle(PenSubtire, x, y + 220, 40, 40)
                 ' The column widths 40 + 142 + 40 + 80 + 4 × 112 add up to the 750-point
                 ' frame. The header, the body rectangles and every row cell repeat the same x
                 ' offsets, so a width change must be made in all three.
-                myдокумент.DrawString("Nr. crt.", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 220, 40, 40), PdfSharp.Drawing.XStringFormats.Center)
-                myдокумент.DrawRectangle(PenSubtire, x + 40, y + 220, 142, 40)
-                myдокумент.DrawString("Denumirea produselor", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 40, y + 220, 142, 20), PdfSharp.Drawing.XStringFormats.Center)
-                myдокумент.DrawString("sau a serviciilor", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 40, y + 240, 142, 20), PdfSharp.Drawing.XStringFormats.Center)
-                myдокумент.DrawRectangle(PenSubtire, x + 182, y + 220, 40, 40)
-                myдокумент.DrawString("U.M.", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 182, y + 220, 40, 40), PdfSharp.Drawing.XStringFormats.Center)
-                myдокумент.DrawRectangle(PenSubtire, x + 222, y + 220, 80, 40)
-                myдокумент.DrawString("Cantitatea", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 222, y + 220, 80, 40), PdfSharp.Drawing.XStringFormats.Center)
-                myдокумент.DrawRectangle(PenSubtire, x + 302, y + 220, 112, 40)
-                myдокумент.DrawString("Preţ unitar", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 220, 112, 20), PdfSharp.Drawing.XStringFormats.Center)
-                myдокумент.DrawString("(fără T.V.A.)", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 240, 112, 20), PdfSharp.Drawing.XStringFormats.Center)
-                myдокумент.DrawRectangle(PenSubtire, x + 414, y + 220, 112, 40)
-                myдокумент.DrawString("Cota T.V.A.", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 220, 112, 40), PdfSharp.Drawing.XStringFormats.Center)
-                myдокумент.DrawRectangle(PenSubtire, x + 526, y + 220, 112, 40)
-                myдокумент.DrawString("Valoarea", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 220, 112, 40), PdfSharp.Drawing.XStringFormats.Center)
-                myдокумент.DrawRectangle(PenSubtire, x + 638, y + 220, 112, 40)
-                myдокумент.DrawString("Valoarea T.V.A.", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 220, 112, 40), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawString("Nr. crt.", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 220, 40, 40), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 40, y + 220, 142, 40)
+                gfx.DrawString("Denumirea produselor", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 40, y + 220, 142, 20), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawString("sau a serviciilor", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 40, y + 240, 142, 20), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 182, y + 220, 40, 40)
+                gfx.DrawString("U.M.", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 182, y + 220, 40, 40), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 222, y + 220, 80, 40)
+                gfx.DrawString("Cantitatea", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 222, y + 220, 80, 40), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 302, y + 220, 112, 40)
+                gfx.DrawString("Preţ unitar", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 220, 112, 20), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawString("(fără T.V.A.)", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 240, 112, 20), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 414, y + 220, 112, 40)
+                gfx.DrawString("Cota T.V.A.", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 220, 112, 40), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 526, y + 220, 112, 40)
+                gfx.DrawString("Valoarea", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 220, 112, 40), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 638, y + 220, 112, 40)
+                gfx.DrawString("Valoarea T.V.A.", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 220, 112, 40), PdfSharp.Drawing.XStringFormats.Center)
 
                 '''''''''''''''''''''
                 ' ANTET - numerotare
                 '''''''''''''''''''''
-                myдокумент.DrawRectangle(PenSubtire, x, y + 260, 40, 16)
-                myдокумент.DrawString("0", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 260, 40, 16), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x, y + 260, 40, 16)
+                gfx.DrawString("0", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 260, 40, 16), PdfSharp.Drawing.XStringFormats.Center)
 
-                myдокумент.DrawRectangle(PenSubtire, x + 40, y + 260, 142, 16)
-                myдокумент.DrawString("1", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 40, y + 260, 142, 16), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 40, y + 260, 142, 16)
+                gfx.DrawString("1", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 40, y + 260, 142, 16), PdfSharp.Drawing.XStringFormats.Center)
 
-                myдокумент.DrawRectangle(PenSubtire, x + 182, y + 260, 40, 16)
-                myдокумент.DrawString("2", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 182, y + 260, 40, 16), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 182, y + 260, 40, 16)
+                gfx.DrawString("2", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 182, y + 260, 40, 16), PdfSharp.Drawing.XStringFormats.Center)
 
-                myдокумент.DrawRectangle(PenSubtire, x + 222, y + 260, 80, 16)
-                myдокумент.DrawString("3", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 222, y + 260, 80, 16), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 222, y + 260, 80, 16)
+                gfx.DrawString("3", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 222, y + 260, 80, 16), PdfSharp.Drawing.XStringFormats.Center)
 
-                myдокумент.DrawRectangle(PenSubtire, x + 302, y + 260, 112, 16)
-                myдокумент.DrawString("4", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 260, 112, 16), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 302, y + 260, 112, 16)
+                gfx.DrawString("4", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 260, 112, 16), PdfSharp.Drawing.XStringFormats.Center)
 
-                myдокумент.DrawRectangle(PenSubtire, x + 414, y + 260, 112, 16)
-                myдокумент.DrawString("5", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 260, 112, 16), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 414, y + 260, 112, 16)
+                gfx.DrawString("5", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 260, 112, 16), PdfSharp.Drawing.XStringFormats.Center)
 
-                myдокумент.DrawRectangle(PenSubtire, x + 526, y + 260, 112, 16)
-                myдокумент.DrawString("6 (3x4)", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 260, 112, 16), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 526, y + 260, 112, 16)
+                gfx.DrawString("6 (3x4)", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 260, 112, 16), PdfSharp.Drawing.XStringFormats.Center)
 
-                myдокумент.DrawRectangle(PenSubtire, x + 638, y + 260, 112, 16)
-                myдокумент.DrawString("7", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 260, 112, 16), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 638, y + 260, 112, 16)
+                gfx.DrawString("7", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 260, 112, 16), PdfSharp.Drawing.XStringFormats.Center)
 
                 '''''''''''''
                 ' BODY TVA
@@ -337,14 +337,14 @@ Partial Module PDF
                 Else
                     nPozitieLinieInceput = 573
                 End If
-                myдокумент.DrawRectangle(PenSubtire, x, y + 276, 40, nPozitieLinieInceput)
-                myдокумент.DrawRectangle(PenSubtire, x + 40, y + 276, 142, nPozitieLinieInceput)
-                myдокумент.DrawRectangle(PenSubtire, x + 182, y + 276, 40, nPozitieLinieInceput)
-                myдокумент.DrawRectangle(PenSubtire, x + 222, y + 276, 80, nPozitieLinieInceput)
-                myдокумент.DrawRectangle(PenSubtire, x + 302, y + 276, 112, nPozitieLinieInceput)
-                myдокумент.DrawRectangle(PenSubtire, x + 414, y + 276, 112, nPozitieLinieInceput)
-                myдокумент.DrawRectangle(PenSubtire, x + 526, y + 276, 112, nPozitieLinieInceput)
-                myдокумент.DrawRectangle(PenSubtire, x + 638, y + 276, 112, nPozitieLinieInceput)
+                gfx.DrawRectangle(PenSubtire, x, y + 276, 40, nPozitieLinieInceput)
+                gfx.DrawRectangle(PenSubtire, x + 40, y + 276, 142, nPozitieLinieInceput)
+                gfx.DrawRectangle(PenSubtire, x + 182, y + 276, 40, nPozitieLinieInceput)
+                gfx.DrawRectangle(PenSubtire, x + 222, y + 276, 80, nPozitieLinieInceput)
+                gfx.DrawRectangle(PenSubtire, x + 302, y + 276, 112, nPozitieLinieInceput)
+                gfx.DrawRectangle(PenSubtire, x + 414, y + 276, 112, nPozitieLinieInceput)
+                gfx.DrawRectangle(PenSubtire, x + 526, y + 276, 112, nPozitieLinieInceput)
+                gfx.DrawRectangle(PenSubtire, x + 638, y + 276, 112, nPozitieLinieInceput)
 
                 Get_PS_Factura(dgv.SelectedCells(37).Value.ToString)
                 nIndexCol = 0
@@ -363,17 +363,17 @@ Partial Module PDF
                     ' Row k starts at y + 276 + (k - 1) * nNumarLinii, so with 30-point rows
                     ' row 3 starts at y + 336. There is no page break. With 30-point rows, 19
                     ' rows fit the 573-point body, 17 fit 528 and 16 fit 483.
-                    myдокумент.DrawString(k.ToString, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 276 + (k - 1) * nNumarLinii, 40, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(k.ToString, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 276 + (k - 1) * nNumarLinii, 40, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                     rect = New PdfSharp.Drawing.XRect(x + 40, y + 276 + (k - 1) * nNumarLinii, 142, nNumarLinii)
                     renderer.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                     nIndexCol = nIndexCol + 1
 
                     'UM
-                    myдокумент.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 182, y + 276 + (k - 1) * nNumarLinii, 40, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 182, y + 276 + (k - 1) * nNumarLinii, 40, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                     nIndexCol = nIndexCol + 1
 
                     'cantitate
-                    myдокумент.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 222, y + 276 + (k - 1) * nNumarLinii, 80, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 222, y + 276 + (k - 1) * nNumarLinii, 80, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                     nIndexCol = nIndexCol + 1
 
                     'pret unitar
@@ -381,7 +381,7 @@ Partial Module PDF
                         If bTiparesteDoarInLEI Then
                             ' The unit price in LEI is price × rate; for example, 10.00 ×
                             ' 4.9750 = 49.75, formatted with sZecimale.
-                            myдокумент.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                         Else 'in LEI daca mai si in valuta
                             If bTiparesteEchivalentaLEI Then
                                 rect = New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
@@ -390,16 +390,16 @@ Partial Module PDF
                                 ' these cells are top-aligned while single values are centred.
                                 renderer.DrawString((CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]"), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                             Else
-                                myдокумент.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                             End If
                         End If
                     Else
-                        myдокумент.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                     End If
 
                     'cota TVA
                     nIndexCol = nIndexCol + 2
-                    myдокумент.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                     nIndexCol = nIndexCol - 1
 
                     'valoarea fara TVA
@@ -410,7 +410,7 @@ Partial Module PDF
                             ' format, 10.005 at rate 4.97 gives 49.72485, shown as "49.72",
                             ' and × 3 gives 149.16. The rounded text is turned back into a
                             ' number implicitly before the multiplication.
-                            myдокумент.DrawString(((CDbl(v(nIndexCol - 1)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) * CDbl(v(nIndexCol - 2))).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString(((CDbl(v(nIndexCol - 1)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) * CDbl(v(nIndexCol - 2))).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                         Else 'in LEI daca mai si in valuta
                             If bTiparesteEchivalentaLEI Then
                                 rect = New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
@@ -418,11 +418,11 @@ Partial Module PDF
                                 ' currency and, in brackets, the same value × rate in LEI.
                                 renderer.DrawString((CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]"), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                             Else
-                                myдокумент.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                             End If
                         End If
                     Else
-                        myдокумент.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
 
                     End If
 
@@ -446,23 +446,23 @@ Partial Module PDF
                             ' Calcul valoare TVA pe baza cotei aplicate
                             Select Case v(nIndexCol - 1) 'In pozitia nIndexCol - 1 este cota TVA aplicata in fapt pe factura
                                 Case "5%"
-                                    myдокумент.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05)
                                 Case "9%"
-                                    myдокумент.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09)
                                 Case "19%"
-                                    myдокумент.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19)
                                 Case "20%"
-                                    myдокумент.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2)
                                 Case "24%"
-                                    myдокумент.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24)
 
                                 Case Else
-                                    myдокумент.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString))
 
                             End Select
@@ -509,11 +509,11 @@ Partial Module PDF
                                 ' With neither LEI option, nTotalCol6 is not added to, so
                                 ' nTotalCol3 equals nTotalCol4. The footer then prints only
                                 ' nTotalCol2, nTotalCol5 and nTotalCol7.
-                                myдокумент.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                             End If
                         End If
                     Else 'curs identic cu 1
-                        myдокумент.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                     End If
                     ' nTotalCol5 sums the stored VAT values in the invoice currency in every
                     ' print mode.
@@ -527,7 +527,7 @@ Partial Module PDF
                         If CBool(mySettingsXML.GetSetting("bLinieDespartitoare")) Then
                             ' The line goes on the top edge of each row. The first one lies on
                             ' the header's lower border, and none is drawn under the last row.
-                            myдокумент.DrawLine(PenSubtire, x, y + 276 + (k - 1) * nNumarLinii, x + 750, y + 276 + (k - 1) * nNumarLinii)
+                            gfx.DrawLine(PenSubtire, x, y + 276 + (k - 1) * nNumarLinii, x + 750, y + 276 + (k - 1) * nNumarLinii)
                         End If
                     End If
                 Next
@@ -552,17 +552,17 @@ Partial Module PDF
                         End If
                     End If
 
-                    myдокумент.DrawRectangle(PenSubtire, x, y + nInaltimeCadru - nDimensiuneImprimaDenClient, 750, nDimensiuneImprimaDenClient)
+                    gfx.DrawRectangle(PenSubtire, x, y + nInaltimeCadru - nDimensiuneImprimaDenClient, 750, nDimensiuneImprimaDenClient)
                     rect = New PdfSharp.Drawing.XRect(x, y + nInaltimeCadru - nDimensiuneImprimaDenClient, 750, nDimensiuneImprimaDenClient)
                     renderer.DrawString(sDenClient, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                 End If
 
                 '#MARK Semnături factura
-                myдокумент.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), x, y + nInaltimeCadru, 140, 136)
+                gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), x, y + nInaltimeCadru, 140, 136)
                 ' The stamp image is drawn first, so the frame and caption appear on top of
                 ' it. The lower 53 points of the box (83 + 53 = 136) hold the preparer lines
                 ' from cells 29 to 33.
-                myдокумент.DrawRectangle(PenSubtire, x, y + nInaltimeCadru, 140, 136)
+                gfx.DrawRectangle(PenSubtire, x, y + nInaltimeCadru, 140, 136)
                 rect = New PdfSharp.Drawing.XRect(x, y + nInaltimeCadru, 140, 136)
                 renderer.DrawString("Semnătura şi ştampila furnizorului", fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                 Dim sIntocmitDe As String
@@ -573,7 +573,7 @@ Partial Module PDF
                 renderer.DrawString(sIntocmitDe, fontMediuScrisoare, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
 
                 '#MARK Date expediție
-                myдокумент.DrawRectangle(PenSubtire, x + 140, y + nInaltimeCadru, 274, 136)
+                gfx.DrawRectangle(PenSubtire, x + 140, y + nInaltimeCadru, 274, 136)
                 rect = New PdfSharp.Drawing.XRect(x + 140, y + nInaltimeCadru, 274, 136)
                 ' The delegate and transport block (cells 12 to 18) prints only when
                 ' bTiparesteInfoExpeditieValue is set; otherwise the box stays empty.
@@ -584,20 +584,20 @@ Partial Module PDF
                 End If
 
                 '#MARK Semnătura de primire
-                myдокумент.DrawRectangle(PenSubtire, x + 414, y + nInaltimeCadru, 112, 68)
+                gfx.DrawRectangle(PenSubtire, x + 414, y + nInaltimeCadru, 112, 68)
                 rect = New PdfSharp.Drawing.XRect(x + 414, y + nInaltimeCadru, 112, 68)
                 renderer.DrawString("Total", fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
-                myдокумент.DrawRectangle(PenSubtire, x + 414, y + nInaltimeCadru + 68, 112, 68)
+                gfx.DrawRectangle(PenSubtire, x + 414, y + nInaltimeCadru + 68, 112, 68)
                 rect = New PdfSharp.Drawing.XRect(x + 414, y + nInaltimeCadru + 68, 112, 68)
                 renderer.DrawString("Semnătura de primire", fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
 
                 ' Total col. 5
-                myдокумент.DrawRectangle(PenSubtire, x + 526, y + nInaltimeCadru, 112, 68)
+                gfx.DrawRectangle(PenSubtire, x + 526, y + nInaltimeCadru, 112, 68)
                 ' The footer box under column 6 shows nTotalCol4 for LEI-only printing, both
                 ' nTotalCol2 and nTotalCol4 in dual mode, and otherwise nTotalCol2.
                 If dgv.SelectedCells(28).Value.ToString <> 1 Then 'curs diferit de 1
                     If bTiparesteDoarInLEI Then 'se tipareste doar in LEI
-                        myдокумент.DrawString(nTotalCol4.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(nTotalCol4.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
                     Else 'in LEI daca mai si in valuta
                         If bTiparesteEchivalentaLEI Then
                             rect = New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru, 112, 68)
@@ -606,51 +606,51 @@ Partial Module PDF
                             ' centring.
                             renderer.DrawString(vbCrLf & vbCrLf & nTotalCol2.ToString("#,##0.00") & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalCol4.ToString("#,##0.00") & " LEI" & "]", fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                         Else
-                            myдокумент.DrawString(nTotalCol2.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString(nTotalCol2.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
                         End If
                     End If
                 Else 'curs identic cu 1
-                    myдокумент.DrawString(nTotalCol2.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(nTotalCol2.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
                 End If
 
                 ' Total col. 6
-                myдокумент.DrawRectangle(PenSubtire, x + 638, y + nInaltimeCadru, 112, 68)
+                gfx.DrawRectangle(PenSubtire, x + 638, y + nInaltimeCadru, 112, 68)
                 ' The footer box under column 7 follows the same rule with the VAT totals:
                 ' nTotalCol6 in LEI, nTotalCol5 in the invoice currency.
                 If dgv.SelectedCells(28).Value.ToString <> 1 Then 'curs diferit de 1
                     If bTiparesteDoarInLEI Then 'se tipareste doar in LEI
-                        myдокумент.DrawString(nTotalCol6.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(nTotalCol6.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
                     Else 'in LEI daca mai si in valuta
                         If bTiparesteEchivalentaLEI Then
                             rect = New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 68)
                             renderer.DrawString(vbCrLf & vbCrLf & nTotalCol5.ToString("#,##0.00") & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalCol6.ToString("#,##0.00") & " LEI" & "]", fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                         Else
-                            myдокумент.DrawString(nTotalCol5.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString(nTotalCol5.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
                         End If
                     End If
                 Else 'curs identic cu 1
-                    myдокумент.DrawString(nTotalCol5.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(nTotalCol5.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
                 End If
 
-                myдокумент.DrawRectangle(PenSubtire, x + 526, y + nInaltimeCadru + 68, 224, 68)
-                myдокумент.DrawString("Total de plată (col. 6 + col. 7)", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru + 68, 224, 20), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 526, y + nInaltimeCadru + 68, 224, 68)
+                gfx.DrawString("Total de plată (col. 6 + col. 7)", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru + 68, 224, 20), PdfSharp.Drawing.XStringFormats.Center)
                 rect = New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru + 88, 224, 48)
                 ' The grand total shows nTotalCol3 for LEI-only printing, otherwise
                 ' nTotalCol7, with nTotalCol3 in brackets in dual mode. It uses the larger
                 ' 14-point font.
                 If dgv.SelectedCells(28).Value.ToString <> 1 Then 'curs diferit de 1
                     If bTiparesteDoarInLEI Then 'se tipareste doar in LEI
-                        myдокумент.DrawString(nTotalCol3.ToString("#,##0.00"), fontTitluMic, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru + 88, 224, 48), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(nTotalCol3.ToString("#,##0.00"), fontTitluMic, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru + 88, 224, 48), PdfSharp.Drawing.XStringFormats.Center)
                     Else 'in LEI daca mai si in valuta
                         If bTiparesteEchivalentaLEI Then
                             rect = New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru + 88, 224, 48)
                             renderer.DrawString((nTotalCol7.ToString("#,##0.00") & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalCol3.ToString("#,##0.00") & " LEI" & "]"), fontTitluMic, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                         Else
-                            myдокумент.DrawString(nTotalCol7.ToString("#,##0.00"), fontTitluMic, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru + 88, 224, 48), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString(nTotalCol7.ToString("#,##0.00"), fontTitluMic, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru + 88, 224, 48), PdfSharp.Drawing.XStringFormats.Center)
                         End If
                     End If
                 Else 'curs identic cu 1
-                    myдокумент.DrawString(nTotalCol7.ToString("#,##0.00"), fontTitluMic, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru + 88, 224, 48), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(nTotalCol7.ToString("#,##0.00"), fontTitluMic, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru + 88, 224, 48), PdfSharp.Drawing.XStringFormats.Center)
                 End If
 
             Else 'are cota unica TVA
@@ -662,47 +662,47 @@ Partial Module PDF
                 sTmp = "Cotă TVA: " & GetCotaTVAUnica_Factura(dgv.SelectedCells(37).Value.ToString)
                 ' The single rate is printed once, under the invoice data box, instead of in a
                 ' rate column.
-                myдокумент.DrawString(sTmp, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 270, y + 200, 210, 20), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawString(sTmp, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 270, y + 200, 210, 20), PdfSharp.Drawing.XStringFormats.Center)
 
                 '''''''''''
                 ' ANTET cota unica TVA
                 '''''''''''
-                myдокумент.DrawRectangle(PenSubtire, x, y + 220, 40, 40)
-                myдокумент.DrawString("Nr. crt.", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 220, 40, 40), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x, y + 220, 40, 40)
+                gfx.DrawString("Nr. crt.", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 220, 40, 40), PdfSharp.Drawing.XStringFormats.Center)
                 ' The name column is 254 points wide (142 + 112), taking the space of the rate
                 ' column so the table stays 750 points wide.
-                myдокумент.DrawRectangle(PenSubtire, x + 40, y + 220, 254, 40)
-                myдокумент.DrawString("Denumirea produselor", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 40, y + 220, 254, 20), PdfSharp.Drawing.XStringFormats.Center)
-                myдокумент.DrawString("sau a serviciilor", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 40, y + 240, 254, 20), PdfSharp.Drawing.XStringFormats.Center)
-                myдокумент.DrawRectangle(PenSubtire, x + 294, y + 220, 40, 40)
-                myдокумент.DrawString("U.M.", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 294, y + 220, 40, 40), PdfSharp.Drawing.XStringFormats.Center)
-                myдокумент.DrawRectangle(PenSubtire, x + 334, y + 220, 80, 40)
-                myдокумент.DrawString("Cantitatea", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 334, y + 220, 80, 40), PdfSharp.Drawing.XStringFormats.Center)
-                myдокумент.DrawRectangle(PenSubtire, x + 414, y + 220, 112, 40)
-                myдокумент.DrawString("Preţ unitar", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 220, 112, 20), PdfSharp.Drawing.XStringFormats.Center)
-                myдокумент.DrawString("(fără T.V.A.)", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 240, 112, 20), PdfSharp.Drawing.XStringFormats.Center)
-                myдокумент.DrawRectangle(PenSubtire, x + 526, y + 220, 112, 40)
-                myдокумент.DrawString("Valoarea", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 220, 112, 40), PdfSharp.Drawing.XStringFormats.Center)
-                myдокумент.DrawRectangle(PenSubtire, x + 638, y + 220, 112, 40)
-                myдокумент.DrawString("Valoarea T.V.A.", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 220, 112, 40), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 40, y + 220, 254, 40)
+                gfx.DrawString("Denumirea produselor", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 40, y + 220, 254, 20), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawString("sau a serviciilor", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 40, y + 240, 254, 20), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 294, y + 220, 40, 40)
+                gfx.DrawString("U.M.", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 294, y + 220, 40, 40), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 334, y + 220, 80, 40)
+                gfx.DrawString("Cantitatea", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 334, y + 220, 80, 40), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 414, y + 220, 112, 40)
+                gfx.DrawString("Preţ unitar", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 220, 112, 20), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawString("(fără T.V.A.)", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 240, 112, 20), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 526, y + 220, 112, 40)
+                gfx.DrawString("Valoarea", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 220, 112, 40), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 638, y + 220, 112, 40)
+                gfx.DrawString("Valoarea T.V.A.", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 220, 112, 40), PdfSharp.Drawing.XStringFormats.Center)
 
                 '''''''''''
                 ' ANTET cota unica TVA - numerotare
                 '''''''''''
-                myдокумент.DrawRectangle(PenSubtire, x, y + 260, 40, 16)
-                myдокумент.DrawString("0", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 260, 40, 16), PdfSharp.Drawing.XStringFormats.Center)
-                myдокумент.DrawRectangle(PenSubtire, x + 40, y + 260, 254, 16)
-                myдокумент.DrawString("1", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 40, y + 260, 254, 16), PdfSharp.Drawing.XStringFormats.Center)
-                myдокумент.DrawRectangle(PenSubtire, x + 294, y + 260, 40, 16)
-                myдокумент.DrawString("2", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 294, y + 260, 40, 16), PdfSharp.Drawing.XStringFormats.Center)
-                myдокумент.DrawRectangle(PenSubtire, x + 334, y + 260, 80, 16)
-                myдокумент.DrawString("3", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 334, y + 260, 80, 16), PdfSharp.Drawing.XStringFormats.Center)
-                myдокумент.DrawRectangle(PenSubtire, x + 414, y + 260, 112, 16)
-                myдокумент.DrawString("4", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 260, 112, 16), PdfSharp.Drawing.XStringFormats.Center)
-                myдокумент.DrawRectangle(PenSubtire, x + 526, y + 260, 112, 16)
-                myдокумент.DrawString("5 (3x4)", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 260, 112, 16), PdfSharp.Drawing.XStringFormats.Center)
-                myдокумент.DrawRectangle(PenSubtire, x + 638, y + 260, 112, 16)
-                myдокумент.DrawString("6", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 260, 112, 16), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x, y + 260, 40, 16)
+                gfx.DrawString("0", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 260, 40, 16), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 40, y + 260, 254, 16)
+                gfx.DrawString("1", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 40, y + 260, 254, 16), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 294, y + 260, 40, 16)
+                gfx.DrawString("2", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 294, y + 260, 40, 16), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 334, y + 260, 80, 16)
+                gfx.DrawString("3", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 334, y + 260, 80, 16), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 414, y + 260, 112, 16)
+                gfx.DrawString("4", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 260, 112, 16), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 526, y + 260, 112, 16)
+                gfx.DrawString("5 (3x4)", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 260, 112, 16), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawRectangle(PenSubtire, x + 638, y + 260, 112, 16)
+                gfx.DrawString("6", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 260, 112, 16), PdfSharp.Drawing.XStringFormats.Center)
 
                 '''''''''''''
                 ' BODY cota unica TVA
@@ -724,13 +724,13 @@ Partial Module PDF
                     nPozitieLinieInceput = 573
                 End If
 
-                myдокумент.DrawRectangle(PenSubtire, x, y + 276, 40, nPozitieLinieInceput)
-                myдокумент.DrawRectangle(PenSubtire, x + 40, y + 276, 254, nPozitieLinieInceput)
-                myдокумент.DrawRectangle(PenSubtire, x + 294, y + 276, 40, nPozitieLinieInceput)
-                myдокумент.DrawRectangle(PenSubtire, x + 334, y + 276, 80, nPozitieLinieInceput)
-                myдокумент.DrawRectangle(PenSubtire, x + 414, y + 276, 112, nPozitieLinieInceput)
-                myдокумент.DrawRectangle(PenSubtire, x + 526, y + 276, 112, nPozitieLinieInceput)
-                myдокумент.DrawRectangle(PenSubtire, x + 638, y + 276, 112, nPozitieLinieInceput)
+                gfx.DrawRectangle(PenSubtire, x, y + 276, 40, nPozitieLinieInceput)
+                gfx.DrawRectangle(PenSubtire, x + 40, y + 276, 254, nPozitieLinieInceput)
+                gfx.DrawRectangle(PenSubtire, x + 294, y + 276, 40, nPozitieLinieInceput)
+                gfx.DrawRectangle(PenSubtire, x + 334, y + 276, 80, nPozitieLinieInceput)
+                gfx.DrawRectangle(PenSubtire, x + 414, y + 276, 112, nPozitieLinieInceput)
+                gfx.DrawRectangle(PenSubtire, x + 526, y + 276, 112, nPozitieLinieInceput)
+                gfx.DrawRectangle(PenSubtire, x + 638, y + 276, 112, nPozitieLinieInceput)
 
                 Get_PS_Factura(dgv.SelectedCells(37).Value.ToString)
                 nIndexCol = 0
@@ -743,33 +743,33 @@ Partial Module PDF
                 ' Same seven-string layout per product as the multi-rate table. The rate text
                 ' at offset 5 is not drawn, but it is still read for the LEI VAT.
                 For k = 1 To v.Length / 7
-                    myдокумент.DrawString(k.ToString, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 276 + (k - 1) * nNumarLinii, 40, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(k.ToString, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 276 + (k - 1) * nNumarLinii, 40, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                     rect = New PdfSharp.Drawing.XRect(x + 40, y + 276 + (k - 1) * nNumarLinii, 254, nNumarLinii)
                     renderer.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                     nIndexCol = nIndexCol + 1
 
                     'UM
-                    myдокумент.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 294, y + 276 + (k - 1) * nNumarLinii, 40, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 294, y + 276 + (k - 1) * nNumarLinii, 40, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                     nIndexCol = nIndexCol + 1
 
                     'cantitate
-                    myдокумент.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 334, y + 276 + (k - 1) * nNumarLinii, 80, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 334, y + 276 + (k - 1) * nNumarLinii, 80, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                     nIndexCol = nIndexCol + 1
 
                     'pret unitar
                     If dgv.SelectedCells(28).Value.ToString <> 1 Then 'curs diferit de 1
                         If bTiparesteDoarInLEI Then
-                            myдокумент.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                         Else 'in LEI daca mai si in valuta
                             If bTiparesteEchivalentaLEI Then
                                 rect = New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
                                 renderer.DrawString((CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]"), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                             Else
-                                myдокумент.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                             End If
                         End If
                     Else
-                        myдокумент.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                     End If
 
                     'cota TVA
@@ -783,17 +783,17 @@ Partial Module PDF
                         If bTiparesteDoarInLEI Then
                             ' Same LEI rounding as the multi-rate table: the rounded LEI unit
                             ' price × quantity.
-                            myдокумент.DrawString(((CDbl(v(nIndexCol - 1)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) * CDbl(v(nIndexCol - 2))).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString(((CDbl(v(nIndexCol - 1)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) * CDbl(v(nIndexCol - 2))).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                         Else 'in LEI daca mai si in valuta
                             If bTiparesteEchivalentaLEI Then
                                 rect = New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
                                 renderer.DrawString((CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]"), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                             Else
-                                myдокумент.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                             End If
                         End If
                     Else
-                        myдокумент.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
 
                     End If
 
@@ -816,23 +816,23 @@ Partial Module PDF
                             ' recomputation.
                             Select Case v(nIndexCol - 1) 'In pozitia nIndexCol - 1 este cota TVA aplicata in fapt pe factura
                                 Case "5%"
-                                    myдокумент.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05)
                                 Case "9%"
-                                    myдокумент.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09)
                                 Case "19%"
-                                    myдокумент.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19)
                                 Case "20%"
-                                    myдокумент.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2)
                                 Case "24%"
-                                    myдокумент.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24)
 
                                 Case Else
-                                    myдокумент.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString))
 
                             End Select
@@ -872,11 +872,11 @@ Partial Module PDF
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString))
                                 End Select
                             Else
-                                myдокумент.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                             End If
                         End If
                     Else 'curs identic cu 1
-                        myдокумент.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                     End If
                     nTotalCol5 = nTotalCol5 + CDbl(v(nIndexCol))
                     'end calcul totale
@@ -886,7 +886,7 @@ Partial Module PDF
                     'tiparește linia de delimitare
                     If mySettingsXML.GetSetting("bLinieDespartitoare") <> "" Then
                         If CBool(mySettingsXML.GetSetting("bLinieDespartitoare")) Then
-                            myдокумент.DrawLine(PenSubtire, x, y + 276 + (k - 1) * nNumarLinii, x + 750, y + 276 + (k - 1) * nNumarLinii)
+                            gfx.DrawLine(PenSubtire, x, y + 276 + (k - 1) * nNumarLinii, x + 750, y + 276 + (k - 1) * nNumarLinii)
                         End If
                     End If
                 Next
@@ -907,13 +907,13 @@ Partial Module PDF
                         End If
                     End If
 
-                    myдокумент.DrawRectangle(PenSubtire, x, y + nInaltimeCadru - nDimensiuneImprimaDenClient, 750, nDimensiuneImprimaDenClient)
+                    gfx.DrawRectangle(PenSubtire, x, y + nInaltimeCadru - nDimensiuneImprimaDenClient, 750, nDimensiuneImprimaDenClient)
                     rect = New PdfSharp.Drawing.XRect(x, y + nInaltimeCadru - nDimensiuneImprimaDenClient, 750, nDimensiuneImprimaDenClient)
                     renderer.DrawString(sDenClient, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                 End If
 
-                myдокумент.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), x, y + nInaltimeCadru, 140, 136)
-                myдокумент.DrawRectangle(PenSubtire, x, y + nInaltimeCadru, 140, 136)
+                gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), x, y + nInaltimeCadru, 140, 136)
+                gfx.DrawRectangle(PenSubtire, x, y + nInaltimeCadru, 140, 136)
                 rect = New PdfSharp.Drawing.XRect(x, y + nInaltimeCadru, 140, 136)
                 renderer.DrawString("Semnătura şi ştampila furnizorului", fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                 Dim sIntocmitDe As String
@@ -923,7 +923,7 @@ Partial Module PDF
                 sIntocmitDe = "Întocmit de:" & vbCrLf & dgv.SelectedCells(29).Value.ToString & vbCrLf & dgv.SelectedCells(30).Value.ToString & " seria " & dgv.SelectedCells(31).Value.ToString & " nr. " & dgv.SelectedCells(32).Value.ToString & " CNP: " & dgv.SelectedCells(33).Value.ToString
                 renderer.DrawString(sIntocmitDe, fontMediuScrisoare, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
 
-                myдокумент.DrawRectangle(PenSubtire, x + 140, y + nInaltimeCadru, 274, 136)
+                gfx.DrawRectangle(PenSubtire, x + 140, y + nInaltimeCadru, 274, 136)
                 rect = New PdfSharp.Drawing.XRect(x + 140, y + nInaltimeCadru, 274, 136)
                 If bTiparesteInfoExpeditieValue Then
                     Dim sInfoExpeditie As String
@@ -932,65 +932,65 @@ Partial Module PDF
                 End If
 
                 '#MARK Semnătura de primire
-                myдокумент.DrawRectangle(PenSubtire, x + 414, y + nInaltimeCadru, 112, 68)
+                gfx.DrawRectangle(PenSubtire, x + 414, y + nInaltimeCadru, 112, 68)
                 rect = New PdfSharp.Drawing.XRect(x + 414, y + nInaltimeCadru, 112, 68)
                 renderer.DrawString("Total", fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
-                myдокумент.DrawRectangle(PenSubtire, x + 414, y + nInaltimeCadru + 68, 112, 68)
+                gfx.DrawRectangle(PenSubtire, x + 414, y + nInaltimeCadru + 68, 112, 68)
                 rect = New PdfSharp.Drawing.XRect(x + 414, y + nInaltimeCadru + 68, 112, 68)
                 renderer.DrawString("Semnătura de primire", fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
 
                 ' Total col. 5
-                myдокумент.DrawRectangle(PenSubtire, x + 526, y + nInaltimeCadru, 112, 68)
+                gfx.DrawRectangle(PenSubtire, x + 526, y + nInaltimeCadru, 112, 68)
                 If dgv.SelectedCells(28).Value.ToString <> 1 Then 'curs diferit de 1
                     If bTiparesteDoarInLEI Then 'se tipareste doar in LEI
-                        myдокумент.DrawString(nTotalCol4.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(nTotalCol4.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
                     Else 'in LEI daca mai si in valuta
                         If bTiparesteEchivalentaLEI Then
                             rect = New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru, 112, 68)
                             renderer.DrawString(vbCrLf & vbCrLf & nTotalCol2.ToString("#,##0.00") & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalCol4.ToString("#,##0.00") & " LEI" & "]", fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                         Else
-                            myдокумент.DrawString(nTotalCol2.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString(nTotalCol2.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
                         End If
                     End If
                 Else 'curs identic cu 1
-                    myдокумент.DrawString(nTotalCol2.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(nTotalCol2.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
                 End If
 
                 ' Total col. 6
-                myдокумент.DrawRectangle(PenSubtire, x + 638, y + nInaltimeCadru, 112, 68)
+                gfx.DrawRectangle(PenSubtire, x + 638, y + nInaltimeCadru, 112, 68)
                 If dgv.SelectedCells(28).Value.ToString <> 1 Then 'curs diferit de 1
                     If bTiparesteDoarInLEI Then 'se tipareste doar in LEI
-                        myдокумент.DrawString(nTotalCol6.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(nTotalCol6.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
                     Else 'in LEI daca mai si in valuta
                         If bTiparesteEchivalentaLEI Then
                             rect = New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 68)
                             renderer.DrawString(vbCrLf & vbCrLf & nTotalCol5.ToString("#,##0.00") & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalCol6.ToString("#,##0.00") & " LEI" & "]", fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                         Else
-                            myдокумент.DrawString(nTotalCol5.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString(nTotalCol5.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
                         End If
                     End If
                 Else 'curs identic cu 1
-                    myдокумент.DrawString(nTotalCol5.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(nTotalCol5.ToString("#,##0.00"), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 68), PdfSharp.Drawing.XStringFormats.Center)
                 End If
 
-                myдокумент.DrawRectangle(PenSubtire, x + 526, y + nInaltimeCadru + 68, 224, 68)
+                gfx.DrawRectangle(PenSubtire, x + 526, y + nInaltimeCadru + 68, 224, 68)
                 ' Here the columns are numbered one lower, so the grand total is col. 5 + col.
                 ' 6.
-                myдокумент.DrawString("Total de plată (col. 5 + col. 6)", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru + 68, 224, 20), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawString("Total de plată (col. 5 + col. 6)", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru + 68, 224, 20), PdfSharp.Drawing.XStringFormats.Center)
                 rect = New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru + 88, 224, 48)
                 If dgv.SelectedCells(28).Value.ToString <> 1 Then 'curs diferit de 1
                     If bTiparesteDoarInLEI Then 'se tipareste doar in LEI
-                        myдокумент.DrawString(nTotalCol3.ToString("#,##0.00"), fontTitluMic, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru + 88, 224, 48), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(nTotalCol3.ToString("#,##0.00"), fontTitluMic, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru + 88, 224, 48), PdfSharp.Drawing.XStringFormats.Center)
                     Else 'in LEI daca mai si in valuta
                         If bTiparesteEchivalentaLEI Then
                             rect = New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru + 88, 224, 48)
                             renderer.DrawString((nTotalCol7.ToString("#,##0.00") & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalCol3.ToString("#,##0.00") & " LEI" & "]"), fontTitluMic, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                         Else
-                            myдокумент.DrawString(nTotalCol7.ToString("#,##0.00"), fontTitluMic, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru + 88, 224, 48), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString(nTotalCol7.ToString("#,##0.00"), fontTitluMic, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru + 88, 224, 48), PdfSharp.Drawing.XStringFormats.Center)
                         End If
                     End If
                 Else 'curs identic cu 1
-                    myдокумент.DrawString(nTotalCol7.ToString("#,##0.00"), fontTitluMic, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru + 88, 224, 48), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(nTotalCol7.ToString("#,##0.00"), fontTitluMic, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + nInaltimeCadru + 88, 224, 48), PdfSharp.Drawing.XStringFormats.Center)
                 End If
                 '''''END - cota unica
             End If
@@ -1002,42 +1002,42 @@ Partial Module PDF
             nInaltimeCadru = 849
 
             'cap de tabel
-            myдокумент.DrawRectangle(PenSubtire, x, y + 220, 40, 40)
-            myдокумент.DrawString("Nr. crt.", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 220, 40, 40), PdfSharp.Drawing.XStringFormats.Center)
+            gfx.DrawRectangle(PenSubtire, x, y + 220, 40, 40)
+            gfx.DrawString("Nr. crt.", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 220, 40, 40), PdfSharp.Drawing.XStringFormats.Center)
             ' The widths 40 + 362 + 40 + 84 + 112 + 112 = 750. The name column takes the space
             ' of both VAT columns.
-            myдокумент.DrawRectangle(PenSubtire, x + 40, y + 220, 362, 40)
-            myдокумент.DrawString("Denumirea produselor", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 40, y + 220, 362, 20), PdfSharp.Drawing.XStringFormats.Center)
-            myдокумент.DrawString("sau a serviciilor", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 40, y + 240, 362, 20), PdfSharp.Drawing.XStringFormats.Center)
-            myдокумент.DrawRectangle(PenSubtire, x + 402, y + 220, 40, 40)
-            myдокумент.DrawString("U.M.", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 402, y + 220, 40, 40), PdfSharp.Drawing.XStringFormats.Center)
-            myдокумент.DrawRectangle(PenSubtire, x + 442, y + 220, 84, 40)
-            myдокумент.DrawString("Cantitatea", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 442, y + 220, 84, 40), PdfSharp.Drawing.XStringFormats.Center)
-            myдокумент.DrawRectangle(PenSubtire, x + 526, y + 220, 112, 40)
-            myдокумент.DrawString("Preţ unitar", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 220, 112, 40), PdfSharp.Drawing.XStringFormats.Center)
-            myдокумент.DrawRectangle(PenSubtire, x + 638, y + 220, 112, 40)
-            myдокумент.DrawString("Valoarea", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 220, 112, 40), PdfSharp.Drawing.XStringFormats.Center)
+            gfx.DrawRectangle(PenSubtire, x + 40, y + 220, 362, 40)
+            gfx.DrawString("Denumirea produselor", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 40, y + 220, 362, 20), PdfSharp.Drawing.XStringFormats.Center)
+            gfx.DrawString("sau a serviciilor", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 40, y + 240, 362, 20), PdfSharp.Drawing.XStringFormats.Center)
+            gfx.DrawRectangle(PenSubtire, x + 402, y + 220, 40, 40)
+            gfx.DrawString("U.M.", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 402, y + 220, 40, 40), PdfSharp.Drawing.XStringFormats.Center)
+            gfx.DrawRectangle(PenSubtire, x + 442, y + 220, 84, 40)
+            gfx.DrawString("Cantitatea", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 442, y + 220, 84, 40), PdfSharp.Drawing.XStringFormats.Center)
+            gfx.DrawRectangle(PenSubtire, x + 526, y + 220, 112, 40)
+            gfx.DrawString("Preţ unitar", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 220, 112, 40), PdfSharp.Drawing.XStringFormats.Center)
+            gfx.DrawRectangle(PenSubtire, x + 638, y + 220, 112, 40)
+            gfx.DrawString("Valoarea", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 220, 112, 40), PdfSharp.Drawing.XStringFormats.Center)
 
             '''''''''''''''''''''
             ' ANTET neplatitori TVA - numerotare
             '''''''''''''''''''''
-            myдокумент.DrawRectangle(PenSubtire, x, y + 260, 40, 16)
-            myдокумент.DrawString("0", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 260, 40, 16), PdfSharp.Drawing.XStringFormats.Center)
+            gfx.DrawRectangle(PenSubtire, x, y + 260, 40, 16)
+            gfx.DrawString("0", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 260, 40, 16), PdfSharp.Drawing.XStringFormats.Center)
 
-            myдокумент.DrawRectangle(PenSubtire, x + 40, y + 260, 362, 16)
-            myдокумент.DrawString("1", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 40, y + 260, 362, 16), PdfSharp.Drawing.XStringFormats.Center)
+            gfx.DrawRectangle(PenSubtire, x + 40, y + 260, 362, 16)
+            gfx.DrawString("1", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 40, y + 260, 362, 16), PdfSharp.Drawing.XStringFormats.Center)
 
-            myдокумент.DrawRectangle(PenSubtire, x + 402, y + 260, 40, 16)
-            myдокумент.DrawString("2", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 402, y + 260, 40, 16), PdfSharp.Drawing.XStringFormats.Center)
+            gfx.DrawRectangle(PenSubtire, x + 402, y + 260, 40, 16)
+            gfx.DrawString("2", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 402, y + 260, 40, 16), PdfSharp.Drawing.XStringFormats.Center)
 
-            myдокумент.DrawRectangle(PenSubtire, x + 442, y + 260, 84, 16)
-            myдокумент.DrawString("3", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 442, y + 260, 84, 16), PdfSharp.Drawing.XStringFormats.Center)
+            gfx.DrawRectangle(PenSubtire, x + 442, y + 260, 84, 16)
+            gfx.DrawString("3", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 442, y + 260, 84, 16), PdfSharp.Drawing.XStringFormats.Center)
 
-            myдокумент.DrawRectangle(PenSubtire, x + 526, y + 260, 112, 16)
-            myдокумент.DrawString("4", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 260, 112, 16), PdfSharp.Drawing.XStringFormats.Center)
+            gfx.DrawRectangle(PenSubtire, x + 526, y + 260, 112, 16)
+            gfx.DrawString("4", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 260, 112, 16), PdfSharp.Drawing.XStringFormats.Center)
 
-            myдокумент.DrawRectangle(PenSubtire, x + 638, y + 260, 112, 16)
-            myдокумент.DrawString("5 (3x4)", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 260, 112, 16), PdfSharp.Drawing.XStringFormats.Center)
+            gfx.DrawRectangle(PenSubtire, x + 638, y + 260, 112, 16)
+            gfx.DrawString("5 (3x4)", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 260, 112, 16), PdfSharp.Drawing.XStringFormats.Center)
 
             '''''''''''''''''''''
             ' BODY neplatitor TVA
@@ -1056,12 +1056,12 @@ Partial Module PDF
             Else
                 nPozitieLinieInceput = 573
             End If
-            myдокумент.DrawRectangle(PenSubtire, x, y + 276, 40, nPozitieLinieInceput)
-            myдокумент.DrawRectangle(PenSubtire, x + 40, y + 276, 362, nPozitieLinieInceput)
-            myдокумент.DrawRectangle(PenSubtire, x + 402, y + 276, 40, nPozitieLinieInceput)
-            myдокумент.DrawRectangle(PenSubtire, x + 442, y + 276, 84, nPozitieLinieInceput)
-            myдокумент.DrawRectangle(PenSubtire, x + 526, y + 276, 112, nPozitieLinieInceput)
-            myдокумент.DrawRectangle(PenSubtire, x + 638, y + 276, 112, nPozitieLinieInceput)
+            gfx.DrawRectangle(PenSubtire, x, y + 276, 40, nPozitieLinieInceput)
+            gfx.DrawRectangle(PenSubtire, x + 40, y + 276, 362, nPozitieLinieInceput)
+            gfx.DrawRectangle(PenSubtire, x + 402, y + 276, 40, nPozitieLinieInceput)
+            gfx.DrawRectangle(PenSubtire, x + 442, y + 276, 84, nPozitieLinieInceput)
+            gfx.DrawRectangle(PenSubtire, x + 526, y + 276, 112, nPozitieLinieInceput)
+            gfx.DrawRectangle(PenSubtire, x + 638, y + 276, 112, nPozitieLinieInceput)
 
             Get_PS_Factura(dgv.SelectedCells(37).Value.ToString)
             nIndexCol = 0
@@ -1074,33 +1074,33 @@ Partial Module PDF
             ' Each row draws name, U.M., quantity, unit price and value from consecutive
             ' strings starting at nIndexCol.
             For k = 1 To v.Length / 7
-                myдокумент.DrawString(k.ToString, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 276 + (k - 1) * nNumarLinii, 40, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawString(k.ToString, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 276 + (k - 1) * nNumarLinii, 40, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                 rect = New PdfSharp.Drawing.XRect(x + 40, y + 276 + (k - 1) * nNumarLinii, 362, nNumarLinii)
                 renderer.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                 nIndexCol = nIndexCol + 1
 
                 'UM
-                myдокумент.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 402, y + 276 + (k - 1) * nNumarLinii, 40, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 402, y + 276 + (k - 1) * nNumarLinii, 40, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                 nIndexCol = nIndexCol + 1
 
                 'cantitate
-                myдокумент.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 442, y + 276 + (k - 1) * nNumarLinii, 84, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 442, y + 276 + (k - 1) * nNumarLinii, 84, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                 nIndexCol = nIndexCol + 1
 
                 'pret unitar
                 If dgv.SelectedCells(28).Value.ToString <> 1 Then 'curs diferit de 1
                     If bTiparesteDoarInLEI Then
-                        myдокумент.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                     Else 'in LEI daca mai si in valuta
                         If bTiparesteEchivalentaLEI Then
                             rect = New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
                             renderer.DrawString((CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]"), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                         Else
-                            myдокумент.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                         End If
                     End If
                 Else
-                    myдокумент.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                 End If
 
                 'valoarea 
@@ -1109,17 +1109,17 @@ Partial Module PDF
                     If bTiparesteDoarInLEI Then
                         ' Same LEI rounding as the VAT tables: the rounded LEI unit price ×
                         ' quantity.
-                        myдокумент.DrawString(((CDbl(v(nIndexCol - 1)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) * CDbl(v(nIndexCol - 2))).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(((CDbl(v(nIndexCol - 1)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) * CDbl(v(nIndexCol - 2))).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                     Else 'in LEI daca mai si in valuta
                         If bTiparesteEchivalentaLEI Then
                             rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
                             renderer.DrawString((CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]"), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                         Else
-                            myдокумент.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                         End If
                     End If
                 Else
-                    myдокумент.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
                 End If
                 ''''''''''''''
                 ' Calcul total valoare neplatitor TVA
@@ -1140,7 +1140,7 @@ Partial Module PDF
                 'tiparește linia de delimitare
                 If mySettingsXML.GetSetting("bLinieDespartitoare") <> "" Then
                     If CBool(mySettingsXML.GetSetting("bLinieDespartitoare")) Then
-                        myдокумент.DrawLine(PenSubtire, x, y + 276 + (k - 1) * nNumarLinii, x + 750, y + 276 + (k - 1) * nNumarLinii)
+                        gfx.DrawLine(PenSubtire, x, y + 276 + (k - 1) * nNumarLinii, x + 750, y + 276 + (k - 1) * nNumarLinii)
                     End If
                 End If
             Next
@@ -1160,13 +1160,13 @@ Partial Module PDF
                     End If
                 End If
 
-                myдокумент.DrawRectangle(PenSubtire, x, y + nInaltimeCadru - nDimensiuneImprimaDenClient, 750, nDimensiuneImprimaDenClient)
+                gfx.DrawRectangle(PenSubtire, x, y + nInaltimeCadru - nDimensiuneImprimaDenClient, 750, nDimensiuneImprimaDenClient)
                 rect = New PdfSharp.Drawing.XRect(x, y + nInaltimeCadru - nDimensiuneImprimaDenClient, 750, nDimensiuneImprimaDenClient)
                 renderer.DrawString(sDenClient, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
             End If
 
-            myдокумент.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), x, y + nInaltimeCadru, 140, 136)
-            myдокумент.DrawRectangle(PenSubtire, x, y + nInaltimeCadru, 140, 136)
+            gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), x, y + nInaltimeCadru, 140, 136)
+            gfx.DrawRectangle(PenSubtire, x, y + nInaltimeCadru, 140, 136)
             rect = New PdfSharp.Drawing.XRect(x, y + nInaltimeCadru, 140, 136)
             renderer.DrawString("Semnătura şi ştampila furnizorului", fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
             Dim sIntocmitDe As String
@@ -1176,7 +1176,7 @@ Partial Module PDF
             sIntocmitDe = "Întocmit de:" & vbCrLf & dgv.SelectedCells(29).Value.ToString & vbCrLf & dgv.SelectedCells(30).Value.ToString & " seria " & dgv.SelectedCells(31).Value.ToString & " nr. " & dgv.SelectedCells(32).Value.ToString & " CNP: " & dgv.SelectedCells(33).Value.ToString
             renderer.DrawString(sIntocmitDe, fontMediuScrisoare, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
 
-            myдокумент.DrawRectangle(PenSubtire, x + 140, y + nInaltimeCadru, 274, 136)
+            gfx.DrawRectangle(PenSubtire, x + 140, y + nInaltimeCadru, 274, 136)
             rect = New PdfSharp.Drawing.XRect(x + 140, y + nInaltimeCadru, 274, 136)
 
             If bTiparesteInfoExpeditieValue Then
@@ -1188,16 +1188,16 @@ Partial Module PDF
 
             ' Without VAT columns, the receipt-signature box spans two columns (224 points),
             ' and the single total box uses the full 136-point height.
-            myдокумент.DrawRectangle(PenSubtire, x + 414, y + nInaltimeCadru, 224, 136)
+            gfx.DrawRectangle(PenSubtire, x + 414, y + nInaltimeCadru, 224, 136)
             rect = New PdfSharp.Drawing.XRect(x + 414, y + nInaltimeCadru, 224, 136)
             renderer.DrawString("Semnătura de primire", fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
 
             'Total col. 5
-            myдокумент.DrawString("Total de plată", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 12), PdfSharp.Drawing.XStringFormats.Center)
-            myдокумент.DrawRectangle(PenSubtire, x + 638, y + nInaltimeCadru, 112, 136)
+            gfx.DrawString("Total de plată", fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 12), PdfSharp.Drawing.XStringFormats.Center)
+            gfx.DrawRectangle(PenSubtire, x + 638, y + nInaltimeCadru, 112, 136)
             If dgv.SelectedCells(28).Value.ToString <> 1 Then 'curs diferit de 1
                 If bTiparesteDoarInLEI Then 'se tipareste doar in LEI
-                    myдокумент.DrawString(nTotalCol4.ToString("#,##0.00"), fontTitluMic, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 136), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(nTotalCol4.ToString("#,##0.00"), fontTitluMic, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 136), PdfSharp.Drawing.XStringFormats.Center)
                 Else 'in LEI daca mai si in valuta
                     If bTiparesteEchivalentaLEI Then
                         rect = New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 136)
@@ -1205,11 +1205,11 @@ Partial Module PDF
                         ' VAT footers.
                         renderer.DrawString(vbCrLf & vbCrLf & nTotalCol2.ToString("#,##0.00") & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalCol4.ToString("#,##0.00") & " LEI" & "]", fontTitluMic, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                     Else
-                        myдокумент.DrawString(nTotalCol2.ToString("#,##0.00"), fontTitluMic, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 136), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(nTotalCol2.ToString("#,##0.00"), fontTitluMic, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 136), PdfSharp.Drawing.XStringFormats.Center)
                     End If
                 End If
             Else 'curs identic cu 1
-                myдокумент.DrawString(nTotalCol2.ToString("#,##0.00"), fontTitluMic, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 136), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawString(nTotalCol2.ToString("#,##0.00"), fontTitluMic, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + nInaltimeCadru, 112, 136), PdfSharp.Drawing.XStringFormats.Center)
             End If
 
 
@@ -1218,7 +1218,7 @@ Partial Module PDF
         '''''''''''''''''''
         ' Explicație
         '''''''''''''''''''
-        myдокумент.DrawString("Tipărit cu pelvoDor PRO", fontMediuScrisoare, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 625, y + nInaltimeCadru + 136, 100, 20), PdfSharp.Drawing.XStringFormats.TopLeft)
+        gfx.DrawString("Tipărit cu pelvoDor PRO", fontMediuScrisoare, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 625, y + nInaltimeCadru + 136, 100, 20), PdfSharp.Drawing.XStringFormats.TopLeft)
 
         ' Cell 24 is both the receipt number printed on the second page and the switch for
         ' that page. CBool makes any non-zero number add the receipt and zero leave it out.
@@ -1228,7 +1228,7 @@ Partial Module PDF
             ' CHITANTA
             '''''''''''''''''''''''''''''''
             Dim mypageChitanta As PdfSharp.Pdf.PdfPage
-            Dim myдокументChitanta As PdfSharp.Drawing.XGraphics
+            Dim gfxChitanta As PdfSharp.Drawing.XGraphics
             Dim rendererChitanta As PdfSharp.Drawing.Layout.XTextFormatter
 
             ' The receipt is the second page of the same document and is drawn with its own
@@ -1237,26 +1237,26 @@ Partial Module PDF
             ' Format
             mypageChitanta.Width = 820
             mypageChitanta.Height = 1070
-            myдокументChitanta = PdfSharp.Drawing.XGraphics.FromPdfPage(mypageChitanta)
+            gfxChitanta = PdfSharp.Drawing.XGraphics.FromPdfPage(mypageChitanta)
             ' Create a string formatting object
-            rendererChitanta = New PdfSharp.Drawing.Layout.XTextFormatter(myдокументChitanta)
+            rendererChitanta = New PdfSharp.Drawing.Layout.XTextFormatter(gfxChitanta)
 
             ' Every receipt element except the stamp image and the cancelled mark adds this
             ' offset, so changing it moves the form but not those two.
             Dim nDropFormularChitanta As Integer = 0 ' ajustare pozitie formular chitanta
             'cadru chitanta
-            myдокументChitanta.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), x + 610, y + 120, 140, 136)
+            gfxChitanta.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), x + 610, y + 120, 140, 136)
             ' The receipt frame is 750 × 256 points. The stamp fills its lower right corner: x
             ' + 610 to x + 750 and y + 120 to y + 256.
-            myдокументChitanta.DrawRectangle(PenSubtire, x, y + nDropFormularChitanta, 750, 256)
+            gfxChitanta.DrawRectangle(PenSubtire, x, y + nDropFormularChitanta, 750, 256)
             'logo
-            myдокументChitanta.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Sigla")), x + 530, y + nDropFormularChitanta + 10, 210, 80)
+            gfxChitanta.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Sigla")), x + 530, y + nDropFormularChitanta + 10, 210, 80)
 
             If frmMain.DataGridView3.SelectedCells(34).Value = 1 Then
                 Dim fontStornatChitanta As New PdfSharp.Drawing.XFont("Arial", 72, PdfSharp.Drawing.XFontStyleEx.Bold, options)
                 ' On the receipt, the cancelled mark goes low on the page at y + 850, well
                 ' below the 256-point frame.
-                myдокументChitanta.DrawString("ANULAT", fontStornatChitanta, PdfSharp.Drawing.XBrushes.Pink, New PdfSharp.Drawing.XRect(x, y + 850, 750, 60), PdfSharp.Drawing.XStringFormats.Center)
+                gfxChitanta.DrawString("ANULAT", fontStornatChitanta, PdfSharp.Drawing.XBrushes.Pink, New PdfSharp.Drawing.XRect(x, y + 850, 750, 60), PdfSharp.Drawing.XStringFormats.Center)
             End If
 
             ''''''''''''''''''''
@@ -1302,15 +1302,15 @@ Partial Module PDF
             If bDemoVersion Then
                 ' The demo title gets a 230-point box starting 10 points further left, to fit
                 ' the longer text.
-                myдокументChitanta.DrawString("CHITANŢĂ DEMO", fontTitlu, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 260, y + nDropFormularChitanta + 20, 230, 40), PdfSharp.Drawing.XStringFormats.Center)
+                gfxChitanta.DrawString("CHITANŢĂ DEMO", fontTitlu, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 260, y + nDropFormularChitanta + 20, 230, 40), PdfSharp.Drawing.XStringFormats.Center)
             Else
-                myдокументChitanta.DrawString("CHITANŢĂ", fontTitlu, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 270, y + nDropFormularChitanta + 20, 210, 40), PdfSharp.Drawing.XStringFormats.Center)
+                gfxChitanta.DrawString("CHITANŢĂ", fontTitlu, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 270, y + nDropFormularChitanta + 20, 210, 40), PdfSharp.Drawing.XStringFormats.Center)
             End If
 
             ''''''''''''''''''''
             ' Header chitanta Nr / din
             ''''''''''''''''''''
-            myдокументChitanta.DrawRectangle(PenSubtire, x + 270, y + nDropFormularChitanta + 60, 210, 45)
+            gfxChitanta.DrawRectangle(PenSubtire, x + 270, y + nDropFormularChitanta + 60, 210, 45)
             rect = New PdfSharp.Drawing.XRect(x + 273, y + nDropFormularChitanta + 63, 210, 45)
             ' Receipt number, series and date come from cells 24, 25 and 26. Cell 24 is the
             ' same value that switched this page on.
