@@ -28,7 +28,7 @@ Partial Module PDF
     ''' </summary>
     Public Sub ExportaPDF_Aviz(ByVal sFileName As String)
         Dim IniFile As New AppSettings(AppSettings.Config.PrivateFile)
-        Dim LINII_PE_PAGINA As Byte
+        Dim nInaltimeLinie As Byte
         Dim dgvInvoice As DataGridView = frmMain.DataGridView10
 
         Dim strProdus As String = ""
@@ -70,12 +70,12 @@ Partial Module PDF
         '--- verifica cati pixeli redau 1 linie de text pe suprafata
         '--- selectata
         If IniFile.GetSetting("nNumarLiniiText") = "" Then
-            LINII_PE_PAGINA = 30
+            nInaltimeLinie = 30
         Else
             ' Row height in points is the setting times 15, so "2" gives 30, the same as the
-            ' default. LINII_PE_PAGINA is a Byte, so a setting above 17 (18 x 15 = 270) overflows
+            ' default. nInaltimeLinie is a Byte, so a setting above 17 (18 x 15 = 270) overflows
             ' and throws.
-            LINII_PE_PAGINA = Val(IniFile.GetSetting("nNumarLiniiText")) * 15
+            nInaltimeLinie = Val(IniFile.GetSetting("nNumarLiniiText")) * 15
         End If
 
         ' The header box is 220 high, and the product table starts directly below it at +220.
@@ -269,26 +269,26 @@ Partial Module PDF
         Dim arr() As String = CType(General.arr.ToArray(GetType(String)), String())
         Dim MaxLinii As Integer = arr.Length / 5
 
-        ' Rows are stacked at 276 + (i - 1) * LINII_PE_PAGINA with no page break, so every product
+        ' Rows are stacked at 276 + (i - 1) * nInaltimeLinie with no page break, so every product
         ' lands on this single page.
         For i As Integer = 1 To MaxLinii
             ' Row numbers start at 1 and follow the order of arr.
-            gfx.DrawString(i.ToString, arial12, XBrushes.Black, New XRect(nLeftMargin, nTopMargin + 276 + (i - 1) * LINII_PE_PAGINA, 40, LINII_PE_PAGINA), XStringFormats.Center)
-            r = New XRect(nLeftMargin + 40, nTopMargin + 276 + (i - 1) * LINII_PE_PAGINA, 362, LINII_PE_PAGINA)
+            gfx.DrawString(i.ToString, arial12, XBrushes.Black, New XRect(nLeftMargin, nTopMargin + 276 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie), XStringFormats.Center)
+            r = New XRect(nLeftMargin + 40, nTopMargin + 276 + (i - 1) * nInaltimeLinie, 362, nInaltimeLinie)
             tf.DrawString(arr(nIndice), arial12, XBrushes.Black, r, XStringFormats.TopLeft)
             nIndice += 1
 
-            gfx.DrawString(arr(nIndice), arial12, XBrushes.Black, New XRect(nLeftMargin + 402, nTopMargin + 276 + (i - 1) * LINII_PE_PAGINA, 40, LINII_PE_PAGINA), XStringFormats.Center)
+            gfx.DrawString(arr(nIndice), arial12, XBrushes.Black, New XRect(nLeftMargin + 402, nTopMargin + 276 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie), XStringFormats.Center)
             nIndice += 1
 
-            gfx.DrawString(arr(nIndice), arial12, XBrushes.Black, New XRect(nLeftMargin + 442, nTopMargin + 276 + (i - 1) * LINII_PE_PAGINA, 84, LINII_PE_PAGINA), XStringFormats.Center)
+            gfx.DrawString(arr(nIndice), arial12, XBrushes.Black, New XRect(nLeftMargin + 442, nTopMargin + 276 + (i - 1) * nInaltimeLinie, 84, nInaltimeLinie), XStringFormats.Center)
             nIndice += 1
 
             ' Price and value must parse as numbers, or CDbl throws InvalidCastException.
-            gfx.DrawString(CDbl(arr(nIndice)).ToString(General.sZecimale), arial12, XBrushes.Black, New XRect(nLeftMargin + 526, nTopMargin + 276 + (i - 1) * LINII_PE_PAGINA, 112, LINII_PE_PAGINA), XStringFormats.Center)
+            gfx.DrawString(CDbl(arr(nIndice)).ToString(General.sZecimale), arial12, XBrushes.Black, New XRect(nLeftMargin + 526, nTopMargin + 276 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie), XStringFormats.Center)
             nIndice += 1
 
-            gfx.DrawString(CDbl(arr(nIndice)).ToString(General.sZecimale), arial12, XBrushes.Black, New XRect(nLeftMargin + 638, nTopMargin + 276 + (i - 1) * LINII_PE_PAGINA, 112, LINII_PE_PAGINA), XStringFormats.Center)
+            gfx.DrawString(CDbl(arr(nIndice)).ToString(General.sZecimale), arial12, XBrushes.Black, New XRect(nLeftMargin + 638, nTopMargin + 276 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie), XStringFormats.Center)
             ' The payable total is the plain sum of the value column.
             TotalValoareInclusivTVA += CDbl(arr(nIndice))
             ' Each product takes five consecutive entries in arr: name, unit, quantity, unit price
@@ -299,7 +299,7 @@ Partial Module PDF
             ' the top edge of each row.
             If IniFile.GetSetting("bLinieDespartitoare") <> "" Then
                 If CBool(IniFile.GetSetting("bLinieDespartitoare")) = True Then
-                    gfx.DrawLine(penContur, nLeftMargin, nTopMargin + 276 + (i - 1) * LINII_PE_PAGINA, nLeftMargin + 750, nTopMargin + 276 + (i - 1) * LINII_PE_PAGINA)
+                    gfx.DrawLine(penContur, nLeftMargin, nTopMargin + 276 + (i - 1) * nInaltimeLinie, nLeftMargin + 750, nTopMargin + 276 + (i - 1) * nInaltimeLinie)
                 End If
             End If
         Next
