@@ -157,7 +157,7 @@ Partial Module PDF
         'Imprimare factura in format A4 (prima jumatate) - facturi normale
         '''''''''''''''''''''''''''''
         Dim nPozitieLinieGreutate As Integer
-        Dim sDenClient, sCodExtra As String
+        Dim sMentiuni, sCodExtra As String
         Dim nInaltimeCadru As Integer
         Dim nTotalCol2, nTotalCol3, nTotalCol4, nTotalCol5, nTotalCol6, nTotalCol7 As Double
 
@@ -229,15 +229,15 @@ Partial Module PDF
         ''''''''''''''''''''
         ' Precizari suplimentare - text liber
         ''''''''''''''''''''
-        sDenClient = ""
+        sMentiuni = ""
         ' Cell 3 decides whether the due date from cell 4 is printed; cell 22 is free text.
-        ' sDenClient collects these remarks. An empty result drops the remarks box and gives
+        ' sMentiuni collects these remarks. An empty result drops the remarks box and gives
         ' the product table its full height.
         If dgv.SelectedCells(3).Value Then
-            sDenClient = "Data scadentă: " & Format(dgv.SelectedCells(4).Value, "dd.MM.yyyy") & vbCrLf
+            sMentiuni = "Data scadentă: " & Format(dgv.SelectedCells(4).Value, "dd.MM.yyyy") & vbCrLf
         End If
         If dgv.SelectedCells(22).Value.ToString <> "" Then
-            sDenClient = sDenClient & dgv.SelectedCells(22).Value.ToString
+            sMentiuni = sMentiuni & dgv.SelectedCells(22).Value.ToString
         End If
 
         'tipareste factura / factura tert
@@ -321,8 +321,8 @@ Partial Module PDF
                 ' With no remarks, 276 + 573 = 849 = nInaltimeCadru. 528 leaves 45 points and
                 ' 483 leaves 90 for the remarks box drawn at y + 849 - 45 or y + 849 - 90.
                 ' These numbers must change together with nInaltimeCadru and
-                ' nDimensiuneImprimaDenClient.
-                If sDenClient <> "" Then
+                ' nInaltimeMentiuni.
+                If sMentiuni <> "" Then
                     If mySettingsXML.GetSetting("bSpatiuDubluMentiuni") <> "" Then
                         ' The setting text is converted to Boolean implicitly. "True", "False"
                         ' or a number work; other text throws InvalidCastException.
@@ -541,20 +541,20 @@ Partial Module PDF
                 '''''''''''
                 ' FOOTER factura
                 '''''''''''
-                If sDenClient <> "" Then
+                If sMentiuni <> "" Then
                     ' The remarks box is 45 points high, or 90 when bSpatiuDubluMentiuni is
                     ' true. It ends at the footer top and fills the gap left by the body
                     ' height chosen above.
-                    Dim nDimensiuneImprimaDenClient As Integer = 45
+                    Dim nInaltimeMentiuni As Integer = 45
                     If mySettingsXML.GetSetting("bSpatiuDubluMentiuni") <> "" Then
                         If CBool(mySettingsXML.GetSetting("bSpatiuDubluMentiuni")) Then
-                            nDimensiuneImprimaDenClient = 90
+                            nInaltimeMentiuni = 90
                         End If
                     End If
 
-                    gfx.DrawRectangle(PenSubtire, x, y + nInaltimeCadru - nDimensiuneImprimaDenClient, 750, nDimensiuneImprimaDenClient)
-                    rect = New PdfSharp.Drawing.XRect(x, y + nInaltimeCadru - nDimensiuneImprimaDenClient, 750, nDimensiuneImprimaDenClient)
-                    renderer.DrawString(sDenClient, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
+                    gfx.DrawRectangle(PenSubtire, x, y + nInaltimeCadru - nInaltimeMentiuni, 750, nInaltimeMentiuni)
+                    rect = New PdfSharp.Drawing.XRect(x, y + nInaltimeCadru - nInaltimeMentiuni, 750, nInaltimeMentiuni)
+                    renderer.DrawString(sMentiuni, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                 End If
 
                 '#MARK Semnături factura
@@ -710,7 +710,7 @@ Partial Module PDF
                 Dim nPozitieLinieInceput As Integer
                 ' Same body heights as the multi-rate table: 573, 528 or 483, all ending at y
                 ' + 849.
-                If sDenClient <> "" Then
+                If sMentiuni <> "" Then
                     If mySettingsXML.GetSetting("bSpatiuDubluMentiuni") <> "" Then
                         If mySettingsXML.GetSetting("bSpatiuDubluMentiuni") Then
                             nPozitieLinieInceput = 483
@@ -899,17 +899,17 @@ Partial Module PDF
                 '''''''''''
                 ' FOOTER factura
                 '''''''''''
-                If sDenClient <> "" Then
-                    Dim nDimensiuneImprimaDenClient As Integer = 45
+                If sMentiuni <> "" Then
+                    Dim nInaltimeMentiuni As Integer = 45
                     If mySettingsXML.GetSetting("bSpatiuDubluMentiuni") <> "" Then
                         If CBool(mySettingsXML.GetSetting("bSpatiuDubluMentiuni")) Then
-                            nDimensiuneImprimaDenClient = 90
+                            nInaltimeMentiuni = 90
                         End If
                     End If
 
-                    gfx.DrawRectangle(PenSubtire, x, y + nInaltimeCadru - nDimensiuneImprimaDenClient, 750, nDimensiuneImprimaDenClient)
-                    rect = New PdfSharp.Drawing.XRect(x, y + nInaltimeCadru - nDimensiuneImprimaDenClient, 750, nDimensiuneImprimaDenClient)
-                    renderer.DrawString(sDenClient, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
+                    gfx.DrawRectangle(PenSubtire, x, y + nInaltimeCadru - nInaltimeMentiuni, 750, nInaltimeMentiuni)
+                    rect = New PdfSharp.Drawing.XRect(x, y + nInaltimeCadru - nInaltimeMentiuni, 750, nInaltimeMentiuni)
+                    renderer.DrawString(sMentiuni, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                 End If
 
                 gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), x, y + nInaltimeCadru, 140, 136)
@@ -1043,7 +1043,7 @@ Partial Module PDF
             ' BODY neplatitor TVA
             '''''''''''''''''''''
             Dim nPozitieLinieInceput As Integer
-            If sDenClient <> "" Then
+            If sMentiuni <> "" Then
                 If mySettingsXML.GetSetting("bSpatiuDubluMentiuni") <> "" Then
                     If mySettingsXML.GetSetting("bSpatiuDubluMentiuni") Then
                         nPozitieLinieInceput = 483
@@ -1152,17 +1152,17 @@ Partial Module PDF
             '''''''''''
             ' FOOTER factura
             '''''''''''
-            If sDenClient <> "" Then
-                Dim nDimensiuneImprimaDenClient As Integer = 45
+            If sMentiuni <> "" Then
+                Dim nInaltimeMentiuni As Integer = 45
                 If mySettingsXML.GetSetting("bSpatiuDubluMentiuni") <> "" Then
                     If CBool(mySettingsXML.GetSetting("bSpatiuDubluMentiuni")) Then
-                        nDimensiuneImprimaDenClient = 90
+                        nInaltimeMentiuni = 90
                     End If
                 End If
 
-                gfx.DrawRectangle(PenSubtire, x, y + nInaltimeCadru - nDimensiuneImprimaDenClient, 750, nDimensiuneImprimaDenClient)
-                rect = New PdfSharp.Drawing.XRect(x, y + nInaltimeCadru - nDimensiuneImprimaDenClient, 750, nDimensiuneImprimaDenClient)
-                renderer.DrawString(sDenClient, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
+                gfx.DrawRectangle(PenSubtire, x, y + nInaltimeCadru - nInaltimeMentiuni, 750, nInaltimeMentiuni)
+                rect = New PdfSharp.Drawing.XRect(x, y + nInaltimeCadru - nInaltimeMentiuni, 750, nInaltimeMentiuni)
+                renderer.DrawString(sMentiuni, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
             End If
 
             gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), x, y + nInaltimeCadru, 140, 136)
