@@ -468,41 +468,41 @@ Partial Module PDF
                             End Select
                         Else 'in LEI daca mai si in valuta  
                             If bTiparesteEchivalentaLEI Then
-                                Dim sValoareLitera As String = ""
+                                Dim sValoareTVA As String = ""
                                 ' Same rate rule as the LEI-only branch. The currency figure
                                 ' is the stored VAT value (offset 6). The bracketed LEI figure
                                 ' is recomputed from the value without VAT for the listed
                                 ' rates.
                                 Select Case v(nIndexCol - 1) 'In pozitia nIndexCol - 1 este cota TVA aplicata in fapt pe factura
                                     Case "5%"
-                                        sValoareLitera = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05).ToString(sZecimale) & " LEI" & "]")
+                                        sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05).ToString(sZecimale) & " LEI" & "]")
                                         rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
-                                        renderer.DrawString(sValoareLitera, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
+                                        renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05)
                                     Case "9%"
-                                        sValoareLitera = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09).ToString(sZecimale) & " LEI" & "]")
+                                        sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09).ToString(sZecimale) & " LEI" & "]")
                                         rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
-                                        renderer.DrawString(sValoareLitera, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
+                                        renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09)
                                     Case "19%"
-                                        sValoareLitera = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19).ToString(sZecimale) & " LEI" & "]")
+                                        sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19).ToString(sZecimale) & " LEI" & "]")
                                         rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
-                                        renderer.DrawString(sValoareLitera, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
+                                        renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19)
                                     Case "20%"
-                                        sValoareLitera = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2).ToString(sZecimale) & " LEI" & "]")
+                                        sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2).ToString(sZecimale) & " LEI" & "]")
                                         rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
-                                        renderer.DrawString(sValoareLitera, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
+                                        renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2)
                                     Case "24%"
-                                        sValoareLitera = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24).ToString(sZecimale) & " LEI" & "]")
+                                        sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24).ToString(sZecimale) & " LEI" & "]")
                                         rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
-                                        renderer.DrawString(sValoareLitera, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
+                                        renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24)
                                     Case Else
-                                        sValoareLitera = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]")
+                                        sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]")
                                         rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
-                                        renderer.DrawString(sValoareLitera, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
+                                        renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString))
                                 End Select
                             Else
@@ -838,37 +838,37 @@ Partial Module PDF
                             End Select
                         Else 'in LEI daca mai si in valuta  
                             If bTiparesteEchivalentaLEI Then
-                                Dim sValoareLitera As String = ""
+                                Dim sValoareTVA As String = ""
                                 Select Case v(nIndexCol - 1) 'In pozitia nIndexCol - 1 este cota TVA aplicata in fapt pe factura
                                     Case "5%"
-                                        sValoareLitera = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05).ToString(sZecimale) & " LEI" & "]")
+                                        sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05).ToString(sZecimale) & " LEI" & "]")
                                         rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
-                                        renderer.DrawString(sValoareLitera, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
+                                        renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05)
                                     Case "9%"
-                                        sValoareLitera = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09).ToString(sZecimale) & " LEI" & "]")
+                                        sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09).ToString(sZecimale) & " LEI" & "]")
                                         rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
-                                        renderer.DrawString(sValoareLitera, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
+                                        renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09)
                                     Case "19%"
-                                        sValoareLitera = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19).ToString(sZecimale) & " LEI" & "]")
+                                        sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19).ToString(sZecimale) & " LEI" & "]")
                                         rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
-                                        renderer.DrawString(sValoareLitera, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
+                                        renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19)
                                     Case "20%"
-                                        sValoareLitera = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2).ToString(sZecimale) & " LEI" & "]")
+                                        sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2).ToString(sZecimale) & " LEI" & "]")
                                         rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
-                                        renderer.DrawString(sValoareLitera, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
+                                        renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2)
                                     Case "24%"
-                                        sValoareLitera = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24).ToString(sZecimale) & " LEI" & "]")
+                                        sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24).ToString(sZecimale) & " LEI" & "]")
                                         rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
-                                        renderer.DrawString(sValoareLitera, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
+                                        renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24)
                                     Case Else
-                                        sValoareLitera = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]")
+                                        sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]")
                                         rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
-                                        renderer.DrawString(sValoareLitera, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
+                                        renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString))
                                 End Select
                             Else
