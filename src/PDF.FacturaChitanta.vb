@@ -316,7 +316,7 @@ Partial Module PDF
                 '''''''''''''
                 ' BODY TVA
                 '''''''''''''
-                Dim nPozitieLinieInceput As Integer
+                Dim nInaltimeChenare As Integer
                 ' The body columns end exactly where the remarks box or the footer begins.
                 ' With no remarks, 276 + 573 = 849 = nInaltimeCadru. 528 leaves 45 points and
                 ' 483 leaves 90 for the remarks box drawn at y + 849 - 45 or y + 849 - 90.
@@ -327,24 +327,24 @@ Partial Module PDF
                         ' The setting text is converted to Boolean implicitly. "True", "False"
                         ' or a number work; other text throws InvalidCastException.
                         If mySettingsXML.GetSetting("bSpatiuDubluMentiuni") Then
-                            nPozitieLinieInceput = 483
+                            nInaltimeChenare = 483
                         Else
-                            nPozitieLinieInceput = 528
+                            nInaltimeChenare = 528
                         End If
                     Else
-                        nPozitieLinieInceput = 528
+                        nInaltimeChenare = 528
                     End If
                 Else
-                    nPozitieLinieInceput = 573
+                    nInaltimeChenare = 573
                 End If
-                gfx.DrawRectangle(PenSubtire, x, y + 276, 40, nPozitieLinieInceput)
-                gfx.DrawRectangle(PenSubtire, x + 40, y + 276, 142, nPozitieLinieInceput)
-                gfx.DrawRectangle(PenSubtire, x + 182, y + 276, 40, nPozitieLinieInceput)
-                gfx.DrawRectangle(PenSubtire, x + 222, y + 276, 80, nPozitieLinieInceput)
-                gfx.DrawRectangle(PenSubtire, x + 302, y + 276, 112, nPozitieLinieInceput)
-                gfx.DrawRectangle(PenSubtire, x + 414, y + 276, 112, nPozitieLinieInceput)
-                gfx.DrawRectangle(PenSubtire, x + 526, y + 276, 112, nPozitieLinieInceput)
-                gfx.DrawRectangle(PenSubtire, x + 638, y + 276, 112, nPozitieLinieInceput)
+                gfx.DrawRectangle(PenSubtire, x, y + 276, 40, nInaltimeChenare)
+                gfx.DrawRectangle(PenSubtire, x + 40, y + 276, 142, nInaltimeChenare)
+                gfx.DrawRectangle(PenSubtire, x + 182, y + 276, 40, nInaltimeChenare)
+                gfx.DrawRectangle(PenSubtire, x + 222, y + 276, 80, nInaltimeChenare)
+                gfx.DrawRectangle(PenSubtire, x + 302, y + 276, 112, nInaltimeChenare)
+                gfx.DrawRectangle(PenSubtire, x + 414, y + 276, 112, nInaltimeChenare)
+                gfx.DrawRectangle(PenSubtire, x + 526, y + 276, 112, nInaltimeChenare)
+                gfx.DrawRectangle(PenSubtire, x + 638, y + 276, 112, nInaltimeChenare)
 
                 Get_PS_Factura(dgv.SelectedCells(37).Value.ToString)
                 nIndexCol = 0
@@ -707,30 +707,30 @@ Partial Module PDF
                 '''''''''''''
                 ' BODY cota unica TVA
                 '''''''''''''
-                Dim nPozitieLinieInceput As Integer
+                Dim nInaltimeChenare As Integer
                 ' Same body heights as the multi-rate table: 573, 528 or 483, all ending at y
                 ' + 849.
                 If sMentiuni <> "" Then
                     If mySettingsXML.GetSetting("bSpatiuDubluMentiuni") <> "" Then
                         If mySettingsXML.GetSetting("bSpatiuDubluMentiuni") Then
-                            nPozitieLinieInceput = 483
+                            nInaltimeChenare = 483
                         Else
-                            nPozitieLinieInceput = 528
+                            nInaltimeChenare = 528
                         End If
                     Else
-                        nPozitieLinieInceput = 528
+                        nInaltimeChenare = 528
                     End If
                 Else
-                    nPozitieLinieInceput = 573
+                    nInaltimeChenare = 573
                 End If
 
-                gfx.DrawRectangle(PenSubtire, x, y + 276, 40, nPozitieLinieInceput)
-                gfx.DrawRectangle(PenSubtire, x + 40, y + 276, 254, nPozitieLinieInceput)
-                gfx.DrawRectangle(PenSubtire, x + 294, y + 276, 40, nPozitieLinieInceput)
-                gfx.DrawRectangle(PenSubtire, x + 334, y + 276, 80, nPozitieLinieInceput)
-                gfx.DrawRectangle(PenSubtire, x + 414, y + 276, 112, nPozitieLinieInceput)
-                gfx.DrawRectangle(PenSubtire, x + 526, y + 276, 112, nPozitieLinieInceput)
-                gfx.DrawRectangle(PenSubtire, x + 638, y + 276, 112, nPozitieLinieInceput)
+                gfx.DrawRectangle(PenSubtire, x, y + 276, 40, nInaltimeChenare)
+                gfx.DrawRectangle(PenSubtire, x + 40, y + 276, 254, nInaltimeChenare)
+                gfx.DrawRectangle(PenSubtire, x + 294, y + 276, 40, nInaltimeChenare)
+                gfx.DrawRectangle(PenSubtire, x + 334, y + 276, 80, nInaltimeChenare)
+                gfx.DrawRectangle(PenSubtire, x + 414, y + 276, 112, nInaltimeChenare)
+                gfx.DrawRectangle(PenSubtire, x + 526, y + 276, 112, nInaltimeChenare)
+                gfx.DrawRectangle(PenSubtire, x + 638, y + 276, 112, nInaltimeChenare)
 
                 Get_PS_Factura(dgv.SelectedCells(37).Value.ToString)
                 nIndexCol = 0
@@ -1042,26 +1042,26 @@ Partial Module PDF
             '''''''''''''''''''''
             ' BODY neplatitor TVA
             '''''''''''''''''''''
-            Dim nPozitieLinieInceput As Integer
+            Dim nInaltimeChenare As Integer
             If sMentiuni <> "" Then
                 If mySettingsXML.GetSetting("bSpatiuDubluMentiuni") <> "" Then
                     If mySettingsXML.GetSetting("bSpatiuDubluMentiuni") Then
-                        nPozitieLinieInceput = 483
+                        nInaltimeChenare = 483
                     Else
-                        nPozitieLinieInceput = 528
+                        nInaltimeChenare = 528
                     End If
                 Else
-                    nPozitieLinieInceput = 528
+                    nInaltimeChenare = 528
                 End If
             Else
-                nPozitieLinieInceput = 573
+                nInaltimeChenare = 573
             End If
-            gfx.DrawRectangle(PenSubtire, x, y + 276, 40, nPozitieLinieInceput)
-            gfx.DrawRectangle(PenSubtire, x + 40, y + 276, 362, nPozitieLinieInceput)
-            gfx.DrawRectangle(PenSubtire, x + 402, y + 276, 40, nPozitieLinieInceput)
-            gfx.DrawRectangle(PenSubtire, x + 442, y + 276, 84, nPozitieLinieInceput)
-            gfx.DrawRectangle(PenSubtire, x + 526, y + 276, 112, nPozitieLinieInceput)
-            gfx.DrawRectangle(PenSubtire, x + 638, y + 276, 112, nPozitieLinieInceput)
+            gfx.DrawRectangle(PenSubtire, x, y + 276, 40, nInaltimeChenare)
+            gfx.DrawRectangle(PenSubtire, x + 40, y + 276, 362, nInaltimeChenare)
+            gfx.DrawRectangle(PenSubtire, x + 402, y + 276, 40, nInaltimeChenare)
+            gfx.DrawRectangle(PenSubtire, x + 442, y + 276, 84, nInaltimeChenare)
+            gfx.DrawRectangle(PenSubtire, x + 526, y + 276, 112, nInaltimeChenare)
+            gfx.DrawRectangle(PenSubtire, x + 638, y + 276, 112, nInaltimeChenare)
 
             Get_PS_Factura(dgv.SelectedCells(37).Value.ToString)
             nIndexCol = 0
