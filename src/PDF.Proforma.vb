@@ -93,7 +93,7 @@ Partial Module PDF
         ' Variabile valori setări program
 
         Dim nNumarLiniiText As Byte
-        Dim sTiparesteDoarInLEI, sTiparesteEchivalentaLEI As Boolean
+        Dim bTiparesteDoarInLEI, bTiparesteEchivalentaLEI As Boolean
 
         ' Row height per item, in points. The setting is a line count times 15, and the default is
         ' 30, that is two lines. Val reads only a leading number with "." as the decimal point, so
@@ -103,8 +103,8 @@ Partial Module PDF
         ' An empty setting means off. Any other text goes through CBool, so "True", "False" or a
         ' number work, and other text throws InvalidCastException. The same rule applies to
         ' bSpatiuDubluMentiuni and bLinieDespartitoare below.
-        If SettingsXP.GetSetting("bTiparesteDoarInLEI") = "" Then sTiparesteDoarInLEI = False Else sTiparesteDoarInLEI = CBool(SettingsXP.GetSetting("bTiparesteDoarInLEI"))
-        If SettingsXP.GetSetting("bTiparesteEchivalentaLEI") = "" Then sTiparesteEchivalentaLEI = False Else sTiparesteEchivalentaLEI = CBool(SettingsXP.GetSetting("bTiparesteEchivalentaLEI"))
+        If SettingsXP.GetSetting("bTiparesteDoarInLEI") = "" Then bTiparesteDoarInLEI = False Else bTiparesteDoarInLEI = CBool(SettingsXP.GetSetting("bTiparesteDoarInLEI"))
+        If SettingsXP.GetSetting("bTiparesteEchivalentaLEI") = "" Then bTiparesteEchivalentaLEI = False Else bTiparesteEchivalentaLEI = CBool(SettingsXP.GetSetting("bTiparesteEchivalentaLEI"))
 
         ' Colţurile - factura
 
@@ -215,7 +215,7 @@ Partial Module PDF
 
         ' Moneda - dacă factura este emisă în lei
 
-        If sTiparesteDoarInLEI = True Then
+        If bTiparesteDoarInLEI = True Then
 
             ' The only-lei setting is always tested before the equivalence one, so it wins
             ' everywhere in this method. Here "LEI" is shown whatever the invoice currency is.
@@ -231,7 +231,7 @@ Partial Module PDF
 
                 ' Dacă moneda nu este lei
 
-                If sTiparesteEchivalentaLEI = True Then
+                If bTiparesteEchivalentaLEI = True Then
 
                     ' Dacă este bifat si curs de schimb
 
@@ -473,7 +473,7 @@ Partial Module PDF
                     Else
 
                         ' Lei-Valuta
-                        If sTiparesteDoarInLEI = True Then
+                        If bTiparesteDoarInLEI = True Then
 
                             ' Only-lei mode: unit price times the rate. Example: 12.5 at 4.9
                             ' prints 61.25.
@@ -481,7 +481,7 @@ Partial Module PDF
 
                         Else
 
-                            If sTiparesteEchivalentaLEI = True Then
+                            If bTiparesteEchivalentaLEI = True Then
 
                                 Dim Story As String
 
@@ -523,14 +523,14 @@ Partial Module PDF
                     Else
 
                         ' Lei-Valuta
-                        If sTiparesteDoarInLEI = True Then
+                        If bTiparesteDoarInLEI = True Then
 
                             ' total - suma de pe linie
                             gfx.DrawString((CDbl((CDbl(q(index - 1)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale)) * CDbl(q(index - 2))).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
 
                         Else
 
-                            If sTiparesteEchivalentaLEI = True Then
+                            If bTiparesteEchivalentaLEI = True Then
 
                                 Dim Story As String
 
@@ -573,7 +573,7 @@ Partial Module PDF
 
                         ' Valoare TVA
 
-                        If sTiparesteDoarInLEI = True Then
+                        If bTiparesteDoarInLEI = True Then
 
                             sCota = q(index - 1)
 
@@ -620,7 +620,7 @@ Partial Module PDF
 
                             ' Aici este incluzînd sub-comentariul cu Valuta -->
 
-                            If sTiparesteEchivalentaLEI = True Then
+                            If bTiparesteEchivalentaLEI = True Then
 
                                 Dim Story, sCota_TEXT As String
 
@@ -821,13 +821,13 @@ Partial Module PDF
                 Else
 
                     ' Lei-Valuta
-                    If sTiparesteDoarInLEI = True Then
+                    If bTiparesteDoarInLEI = True Then
 
                         gfx.DrawString(dStoryValoareFaraTVA.ToString("#,##0.00"), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, MarginVer + nYTabel, 112, 68), XStringFormats.Center)
 
                     Else
 
-                        If sTiparesteEchivalentaLEI = True Then
+                        If bTiparesteEchivalentaLEI = True Then
 
                             Dim Story As String
 
@@ -858,13 +858,13 @@ Partial Module PDF
                 Else
                     ' Lei-Valuta
 
-                    If sTiparesteDoarInLEI = True Then
+                    If bTiparesteDoarInLEI = True Then
 
                         gfx.DrawString(dStoryValoareaTVA.ToString("#,##0.00"), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, MarginVer + nYTabel, 112, 68), XStringFormats.Center)
 
                     Else
 
-                        If sTiparesteEchivalentaLEI = True Then
+                        If bTiparesteEchivalentaLEI = True Then
 
                             Dim Story As String
 
@@ -900,13 +900,13 @@ Partial Module PDF
 
                     ' Lei-Valuta
 
-                    If sTiparesteDoarInLEI = True Then
+                    If bTiparesteDoarInLEI = True Then
 
                         gfx.DrawString(dStoryValoareTotala.ToString("#,##0.00"), Format_XFont_SubTitlu_Mare, XBrushes.Black, New XRect(MarginHor + 526, MarginVer + nYTabel + 88, 224, 48), XStringFormats.Center)
 
                     Else
 
-                        If sTiparesteEchivalentaLEI = True Then
+                        If bTiparesteEchivalentaLEI = True Then
 
                             Dim Story As String
 
@@ -1077,13 +1077,13 @@ Partial Module PDF
                     Else
 
                         ' Lei-Valuta
-                        If sTiparesteDoarInLEI = True Then
+                        If bTiparesteDoarInLEI = True Then
 
                             gfx.DrawString((CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 414, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
 
                         Else
 
-                            If sTiparesteEchivalentaLEI = True Then
+                            If bTiparesteEchivalentaLEI = True Then
 
                                 Dim Story As String
 
@@ -1116,14 +1116,14 @@ Partial Module PDF
                     Else
 
                         ' Lei-Valuta
-                        If sTiparesteDoarInLEI = True Then
+                        If bTiparesteDoarInLEI = True Then
 
                             ' total - suma de pe linie
                             gfx.DrawString((CDbl((CDbl(q(index - 1)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale)) * CDbl(q(index - 2))).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
 
                         Else
 
-                            If sTiparesteEchivalentaLEI = True Then
+                            If bTiparesteEchivalentaLEI = True Then
 
                                 Dim Story As String
 
@@ -1163,7 +1163,7 @@ Partial Module PDF
 
                         ' Valoare TVA
 
-                        If sTiparesteDoarInLEI = True Then
+                        If bTiparesteDoarInLEI = True Then
 
                             sCota = q(index - 1)
 
@@ -1207,7 +1207,7 @@ Partial Module PDF
 
                             ' Aici este incluzînd sub-comentariul cu Valuta -->
 
-                            If sTiparesteEchivalentaLEI = True Then
+                            If bTiparesteEchivalentaLEI = True Then
 
                                 Dim Story, sCota_TEXT As String
 
@@ -1386,13 +1386,13 @@ Partial Module PDF
                 Else
 
                     ' Lei-Valuta
-                    If sTiparesteDoarInLEI = True Then
+                    If bTiparesteDoarInLEI = True Then
 
                         gfx.DrawString(dStoryValoareFaraTVA.ToString("#,##0.00"), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, MarginVer + nYTabel, 112, 68), XStringFormats.Center)
 
                     Else
 
-                        If sTiparesteEchivalentaLEI = True Then
+                        If bTiparesteEchivalentaLEI = True Then
 
                             Dim Story As String
 
@@ -1422,13 +1422,13 @@ Partial Module PDF
                 Else
                     ' Lei-Valuta
 
-                    If sTiparesteDoarInLEI = True Then
+                    If bTiparesteDoarInLEI = True Then
 
                         gfx.DrawString(dStoryValoareaTVA.ToString("#,##0.00"), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, MarginVer + nYTabel, 112, 68), XStringFormats.Center)
 
                     Else
 
-                        If sTiparesteEchivalentaLEI = True Then
+                        If bTiparesteEchivalentaLEI = True Then
 
                             Dim Story As String
 
@@ -1465,7 +1465,7 @@ Partial Module PDF
 
                     ' Lei-Valuta
 
-                    If sTiparesteDoarInLEI = True Then
+                    If bTiparesteDoarInLEI = True Then
 
                         '--> Moneda lei
 
@@ -1473,7 +1473,7 @@ Partial Module PDF
 
                     Else
 
-                        If sTiparesteEchivalentaLEI = True Then
+                        If bTiparesteEchivalentaLEI = True Then
 
                             Dim Story As String
 
@@ -1645,13 +1645,13 @@ Partial Module PDF
                 Else
                     ' Lei-Valuta
 
-                    If sTiparesteDoarInLEI = True Then
+                    If bTiparesteDoarInLEI = True Then
 
                         gfx.DrawString((CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
 
                     Else
 
-                        If sTiparesteEchivalentaLEI = True Then
+                        If bTiparesteEchivalentaLEI = True Then
 
                             Dim Story As String
 
@@ -1684,14 +1684,14 @@ Partial Module PDF
                 Else
                     ' Lei-Valuta
 
-                    If sTiparesteDoarInLEI = True Then
+                    If bTiparesteDoarInLEI = True Then
 
                         ' total - suma de pe linie
                         gfx.DrawString((CDbl((CDbl(q(index - 1)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale)) * CDbl(q(index - 2))).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
 
                     Else
 
-                        If sTiparesteEchivalentaLEI = True Then
+                        If bTiparesteEchivalentaLEI = True Then
 
                             Dim Story As String
 
@@ -1822,13 +1822,13 @@ Partial Module PDF
 
                 ' Lei-Valuta
 
-                If sTiparesteDoarInLEI = True Then
+                If bTiparesteDoarInLEI = True Then
 
                     gfx.DrawString(dStoryValoareFaraTVA.ToString("#,##0.00"), Format_XFont_SubTitlu_Mare, XBrushes.Black, New XRect(MarginHor + 638, MarginVer + nYTabel, 112, 136), XStringFormats.Center)
 
                 Else
 
-                    If sTiparesteEchivalentaLEI = True Then
+                    If bTiparesteEchivalentaLEI = True Then
 
                         Dim Story As String
 
