@@ -39,8 +39,8 @@ Partial Module PDF
 
         Dim font As XFont = New XFont("Arial", 24, XFontStyleEx.Bold, fontOptions)
         Dim fontHeader As XFont = New XFont("Arial", 14, XFontStyleEx.Bold, fontOptions)
-        Dim font18 As XFont = New XFont("Arial", 12, XFontStyleEx.Regular, fontOptions)
-        Dim font16 As XFont = New XFont("Arial", 11, XFontStyleEx.Regular, fontOptions)
+        Dim font12 As XFont = New XFont("Arial", 12, XFontStyleEx.Regular, fontOptions)
+        Dim font11 As XFont = New XFont("Arial", 11, XFontStyleEx.Regular, fontOptions)
         Dim bTiparesteDoarInLEI, bTiparesteEchivalentaLEI As Boolean
 
         'tiparesc in LEI prima coloana din facturi
@@ -87,12 +87,12 @@ Partial Module PDF
         ' 170-point height.
         Dim rect As New XRect(iLeftMargin + 2, iTopMargin + 2, 270, 170)   '170 max....
         Dim tf As New PdfSharp.Drawing.Layout.XTextFormatter(PdfGFX)
-        tf.DrawString(NagStr, font18, XBrushes.Black, rect, XStringFormats.TopLeft)
+        tf.DrawString(NagStr, font12, XBrushes.Black, rect, XStringFormats.TopLeft)
 
         PdfGFX.DrawRectangle(GraphicPen, iLeftMargin + 270, iTopMargin + 60, 210, 45) 'chenar nr factura si data
         rect = New XRect(iLeftMargin + 273, iTopMargin + 63, 210, 45)
         Dim s As String = "Nr.: " & DGV.SelectedCells(1).Value.ToString & vbCrLf & "Serie: " & DGV.SelectedCells(0).Value.ToString & vbCrLf & "Data: " & Format(DGV.SelectedCells(2).Value, "dd.MM.yyyy")
-        tf.DrawString(s, font18, XBrushes.Black, rect, XStringFormats.TopLeft)
+        tf.DrawString(s, font12, XBrushes.Black, rect, XStringFormats.TopLeft)
 
         'print linie suma
         Dim sSuma, sSumaLitera, sLit1, sLit2 As String
@@ -160,15 +160,15 @@ Partial Module PDF
         ' This 60-point block holds four lines: payer, address, amount and purpose.
         rect = New XRect(iLeftMargin + 2, iTopMargin + 170, 748, 60)
         If bDemoVersion Then
-            tf.DrawString("Am primit de la: " & DGV.SelectedCells(3).Value.ToString & " DEMO, CIF/CUI/CNP: " & DGV.SelectedCells(5).Value.ToString & ", Nr. ORC: " & DGV.SelectedCells(4).Value.ToString & vbCrLf & "Adresa: " & DGV.SelectedCells(6).Value.ToString & ", Județ: " & DGV.SelectedCells(7).Value.ToString & vbCrLf & "Suma de: " & sSuma & " adică " & sSumaLitera & vbCrLf & "Reprezentând " & DGV.SelectedCells(11).Value.ToString, font18, XBrushes.Black, rect, XStringFormats.TopLeft)
+            tf.DrawString("Am primit de la: " & DGV.SelectedCells(3).Value.ToString & " DEMO, CIF/CUI/CNP: " & DGV.SelectedCells(5).Value.ToString & ", Nr. ORC: " & DGV.SelectedCells(4).Value.ToString & vbCrLf & "Adresa: " & DGV.SelectedCells(6).Value.ToString & ", Județ: " & DGV.SelectedCells(7).Value.ToString & vbCrLf & "Suma de: " & sSuma & " adică " & sSumaLitera & vbCrLf & "Reprezentând " & DGV.SelectedCells(11).Value.ToString, font12, XBrushes.Black, rect, XStringFormats.TopLeft)
         Else
-            tf.DrawString("Am primit de la: " & DGV.SelectedCells(3).Value.ToString & ", CIF/CUI/CNP: " & DGV.SelectedCells(5).Value.ToString & ", Nr. ORC: " & DGV.SelectedCells(4).Value.ToString & vbCrLf & "Adresa: " & DGV.SelectedCells(6).Value.ToString & ", Județ: " & DGV.SelectedCells(7).Value.ToString & vbCrLf & "Suma de: " & sSuma & " adică " & sSumaLitera & vbCrLf & "Reprezentând " & DGV.SelectedCells(11).Value.ToString, font18, XBrushes.Black, rect, XStringFormats.TopLeft)
+            tf.DrawString("Am primit de la: " & DGV.SelectedCells(3).Value.ToString & ", CIF/CUI/CNP: " & DGV.SelectedCells(5).Value.ToString & ", Nr. ORC: " & DGV.SelectedCells(4).Value.ToString & vbCrLf & "Adresa: " & DGV.SelectedCells(6).Value.ToString & ", Județ: " & DGV.SelectedCells(7).Value.ToString & vbCrLf & "Suma de: " & sSuma & " adică " & sSumaLitera & vbCrLf & "Reprezentând " & DGV.SelectedCells(11).Value.ToString, font12, XBrushes.Black, rect, XStringFormats.TopLeft)
         End If
         rect = New XRect(iLeftMargin + 560, iTopMargin + 230, 190, 20)
-        tf.DrawString("Casier,", font18, XBrushes.Black, rect, XStringFormats.TopLeft)
+        tf.DrawString("Casier,", font12, XBrushes.Black, rect, XStringFormats.TopLeft)
 
         ' The footer sits just below the 256-point frame.
-        PdfGFX.DrawString("Tipărit cu pelvoDor PRO", font16, XBrushes.Black, New XRect(iLeftMargin + 312, iTopMargin + 257, 750, 10), XStringFormats.Center)
+        PdfGFX.DrawString("Tipărit cu pelvoDor PRO", font11, XBrushes.Black, New XRect(iLeftMargin + 312, iTopMargin + 257, 750, 10), XStringFormats.Center)
         PdfGFX.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Sigla")), iLeftMargin + 530, iTopMargin + 10, 210, 80)
         PdfDoc.Save(sFileName)
     End Sub
