@@ -544,7 +544,7 @@ Module General
             ' aligned.
             For i = 0 To dgvDataGridView.Columns.Count - 1
                 If dgvDataGridView.Columns.Item(i).Visible = True Then
-                    MyFile.WriteLine("    <th scope=""col"">" & dgvDataGridView.Columns.Item(i).HeaderText.ToString & "</th>")
+                    MyFile.WriteLine("    <th scope=""col"">" & dgvDataGridView.Columns.Item(i).HeaderText & "</th>")
                 End If
             Next
             MyFile.WriteLine("  </tr>")
@@ -579,7 +579,7 @@ Module General
                         ' Writes one "Header:Value" line per visible cell, with a blank line after
                         ' each row. A header that contains a colon makes the line ambiguous to
                         ' split.
-                        MyFile.WriteLine(dgvDataGridView.Columns.Item(i).HeaderText.ToString & ":" & dgvDataGridView.Rows.Item(j).Cells(i).Value.ToString)
+                        MyFile.WriteLine(dgvDataGridView.Columns.Item(i).HeaderText & ":" & dgvDataGridView.Rows.Item(j).Cells(i).Value.ToString)
                     End If
                 Next
                 MyFile.WriteLine("")
