@@ -252,12 +252,12 @@ Partial Module PDF
     Public Sub ExportaPDF_Monetar(ByVal sFileName As String)
         Dim sAdresaEmitent As String = ""
         Dim setdiag As New AppSettings(AppSettings.Config.PrivateFile)
-        Dim invoicedgrid As DataGridView = frmMain.DataGridView1
+        Dim dgvMonetar As DataGridView = frmMain.DataGridView1
 
         ' Create new PDF document
         Dim document As PdfDocument = New PdfDocument
         document.Info.Title = "Monetar"
-        ' This reads the same grid as invoicedgrid. Cell 1 is the number, cell 2 the date and cell
+        ' This reads the same grid as dgvMonetar. Cell 1 is the number, cell 2 the date and cell
         ' 0 the series.
         document.Info.Subject = "Monetar nr. " & frmMain.DataGridView1.SelectedCells(1).Value.ToString & "/" & Format(frmMain.DataGridView1.SelectedCells(2).Value, "dd.MM.yyyy") & " seria " & frmMain.DataGridView1.SelectedCells(0).Value.ToString
         document.Info.Creator = "pelvoDor PRO"
@@ -325,7 +325,7 @@ Partial Module PDF
         ' Create layout rectangle...
         gfx.DrawRectangle(xpen, nLeft_Margin + 270, nTop_Margin + 60, 210, 75)
         xlayout = New XRect(nLeft_Margin + 270 + 3, nTop_Margin + 60 + 3, 210, 72)
-        Dim sInfoMon As String = "Nr.: " & invoicedgrid.SelectedCells(1).Value.ToString & vbNewLine & "Serie: " & invoicedgrid.SelectedCells(0).Value.ToString & vbNewLine & "Data: " & Format(invoicedgrid.SelectedCells(2).Value, "dd.MM.yyyy") & vbNewLine & "Magazin: " & invoicedgrid.SelectedCells(3).Value.ToString & vbNewLine & "Casa: " & invoicedgrid.SelectedCells(4).Value.ToString
+        Dim sInfoMon As String = "Nr.: " & dgvMonetar.SelectedCells(1).Value.ToString & vbNewLine & "Serie: " & dgvMonetar.SelectedCells(0).Value.ToString & vbNewLine & "Data: " & Format(dgvMonetar.SelectedCells(2).Value, "dd.MM.yyyy") & vbNewLine & "Magazin: " & dgvMonetar.SelectedCells(3).Value.ToString & vbNewLine & "Casa: " & dgvMonetar.SelectedCells(4).Value.ToString
         tf.DrawString(sInfoMon, font_norm, XBrushes.Black, xlayout, XStringFormats.TopLeft)
 
         xlayout = New XRect(nLeft_Margin + 270, nTop_Margin + 150, 100, 350)
@@ -338,17 +338,17 @@ Partial Module PDF
 
         xlayout = New XRect(nLeft_Margin + 240, nTop_Margin + 150, 30, 350)
         ' The counts column is only 30 points wide and sits just left of the labels at x 275.
-        Dim sNumarBani As String = invoicedgrid.SelectedCells(5).Value.ToString & vbNewLine & invoicedgrid.SelectedCells(7).Value.ToString & vbNewLine & invoicedgrid.SelectedCells(9).Value.ToString & vbNewLine & invoicedgrid.SelectedCells(11).Value.ToString & vbNewLine & invoicedgrid.SelectedCells(13).Value.ToString & vbNewLine & invoicedgrid.SelectedCells(15).Value.ToString & vbNewLine & invoicedgrid.SelectedCells(17).Value.ToString & vbNewLine & invoicedgrid.SelectedCells(19).Value.ToString & vbNewLine & invoicedgrid.SelectedCells(21).Value.ToString & vbNewLine & invoicedgrid.SelectedCells(23).Value.ToString & vbNewLine & invoicedgrid.SelectedCells(25).Value.ToString
+        Dim sNumarBani As String = dgvMonetar.SelectedCells(5).Value.ToString & vbNewLine & dgvMonetar.SelectedCells(7).Value.ToString & vbNewLine & dgvMonetar.SelectedCells(9).Value.ToString & vbNewLine & dgvMonetar.SelectedCells(11).Value.ToString & vbNewLine & dgvMonetar.SelectedCells(13).Value.ToString & vbNewLine & dgvMonetar.SelectedCells(15).Value.ToString & vbNewLine & dgvMonetar.SelectedCells(17).Value.ToString & vbNewLine & dgvMonetar.SelectedCells(19).Value.ToString & vbNewLine & dgvMonetar.SelectedCells(21).Value.ToString & vbNewLine & dgvMonetar.SelectedCells(23).Value.ToString & vbNewLine & dgvMonetar.SelectedCells(25).Value.ToString
 
         tf.DrawString(sNumarBani, font_norm, XBrushes.Black, xlayout, XStringFormats.TopLeft)
 
         xlayout = New XRect(nLeft_Margin + 370, nTop_Margin + 150, 260, 350)
-        Dim sNumarEchivalent As String = invoicedgrid.SelectedCells(6).Value.ToString & vbNewLine & invoicedgrid.SelectedCells(8).Value.ToString & vbNewLine & invoicedgrid.SelectedCells(10).Value.ToString & vbNewLine & invoicedgrid.SelectedCells(12).Value.ToString & vbNewLine & invoicedgrid.SelectedCells(14).Value.ToString & vbNewLine & invoicedgrid.SelectedCells(16).Value.ToString & vbNewLine & invoicedgrid.SelectedCells(18).Value.ToString & vbNewLine & invoicedgrid.SelectedCells(20).Value.ToString & vbNewLine & invoicedgrid.SelectedCells(22).Value.ToString & vbNewLine & invoicedgrid.SelectedCells(24).Value.ToString & vbNewLine & invoicedgrid.SelectedCells(26).Value.ToString
+        Dim sNumarEchivalent As String = dgvMonetar.SelectedCells(6).Value.ToString & vbNewLine & dgvMonetar.SelectedCells(8).Value.ToString & vbNewLine & dgvMonetar.SelectedCells(10).Value.ToString & vbNewLine & dgvMonetar.SelectedCells(12).Value.ToString & vbNewLine & dgvMonetar.SelectedCells(14).Value.ToString & vbNewLine & dgvMonetar.SelectedCells(16).Value.ToString & vbNewLine & dgvMonetar.SelectedCells(18).Value.ToString & vbNewLine & dgvMonetar.SelectedCells(20).Value.ToString & vbNewLine & dgvMonetar.SelectedCells(22).Value.ToString & vbNewLine & dgvMonetar.SelectedCells(24).Value.ToString & vbNewLine & dgvMonetar.SelectedCells(26).Value.ToString
         tf.DrawString(sNumarEchivalent, font_norm, XBrushes.Black, xlayout, XStringFormats.TopLeft)
 
         xlayout = New XRect(nLeft_Margin + 300, nTop_Margin + 320, 450, 20)
         ' Cell 27 is printed as the total. It is not summed from the lines above.
-        Dim sTotal As String = "TOTAL: " & invoicedgrid.SelectedCells(27).Value.ToString & " LEI"
+        Dim sTotal As String = "TOTAL: " & dgvMonetar.SelectedCells(27).Value.ToString & " LEI"
         tf.DrawString(sTotal, font_header, XBrushes.Black, xlayout, XStringFormats.TopLeft)
 
         ' The signature image covers x 643 to 783 and y 347 to 483. The caption is drawn after it
