@@ -355,8 +355,7 @@ Partial Module PDF
         ' so it stays on top.
         gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila")), nLeft_Margin + 608, nTop_Margin + 312, 140, 150 - 14)
         xlayout = New XRect(nLeft_Margin + 560, nTop_Margin + 350, 190, 20)
-        Dim sTextValoare As String = "Semnătura,"
-        tf.DrawString(sTextValoare, font_norm, XBrushes.Black, xlayout, XStringFormats.TopLeft)
+        tf.DrawString("Semnătura,", font_norm, XBrushes.Black, xlayout, XStringFormats.TopLeft)
 
         gfx.DrawString("Tipărit cu pelvoDor PRO", font_small, XBrushes.Black, New XRect(nLeft_Margin + 625, nTop_Margin + 452, 100, 20), XStringFormats.TopLeft)
         ' Draw logo
