@@ -29,7 +29,7 @@ Partial Module PDF
     Public Sub ExportaPDF_Aviz(ByVal sFileName As String)
         Dim IniFile As New AppSettings(AppSettings.Config.PrivateFile)
         Dim nInaltimeLinie As Byte
-        Dim dgvInvoice As DataGridView = frmMain.DataGridView10
+        Dim dgvAviz As DataGridView = frmMain.DataGridView10
 
         Dim strProdus As String = ""
         Dim ind As Integer
@@ -139,7 +139,7 @@ Partial Module PDF
         '------------ incarc sigla
         gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Sigla")), nLeftMargin + 270, nTopMargin + 5, 210, 80)
         '------------ adaug fundalul
-        If CBool(dgvInvoice.SelectedCells(24).Value) Then
+        If CBool(dgvAviz.SelectedCells(24).Value) Then
             gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Fundal")), nLeftMargin + 158, nTopMargin + 359, 435, 130)
         Else
             gfx.DrawImage(FromGdiPlusImage(InfoFirma.GetImageFromDatabase("Fundal")), nLeftMargin + 158, nTopMargin + 470, 435, 130)
@@ -165,36 +165,36 @@ Partial Module PDF
         gfx.DrawRectangle(penContur, nLeftMargin + 270, nTopMargin + 155, 210, 45)
         r = New XRect(nLeftMargin + 273, nTopMargin + 158, 210, 45)
 
-        Dim strInfoDocument As String = "Seria: " + dgvInvoice.SelectedCells(0).Value.ToString
-        strInfoDocument += vbCrLf + "Număr: " + dgvInvoice.SelectedCells(1).Value.ToString
-        strInfoDocument += vbCrLf + "Data (ziua, luna, anul): " + Format(dgvInvoice.SelectedCells(2).Value, "dd.MM.yyyy")
+        Dim strInfoDocument As String = "Seria: " + dgvAviz.SelectedCells(0).Value.ToString
+        strInfoDocument += vbCrLf + "Număr: " + dgvAviz.SelectedCells(1).Value.ToString
+        strInfoDocument += vbCrLf + "Data (ziua, luna, anul): " + Format(dgvAviz.SelectedCells(2).Value, "dd.MM.yyyy")
         tf.DrawString(strInfoDocument, arial12, XBrushes.Black, r, XStringFormats.TopLeft)
         '--------------------- informatii privind cumparatorul
         r = New XRect(nLeftMargin + 480, nTopMargin, 250, 200)
         Dim strCumparator As String = ""
         If bDemoVersion Then
-            strCumparator = "Cumpărător: " + dgvInvoice.SelectedCells(3).Value.ToString + " DEMO" _
-             + vbCrLf + "Nr. Reg. Com.: " + dgvInvoice.SelectedCells(4).Value.ToString _
-             + vbCrLf + "C.I.F./C.N.P.: " + dgvInvoice.SelectedCells(5).Value.ToString _
-             + vbCrLf + "Sediul: " + dgvInvoice.SelectedCells(6).Value.ToString _
-             + vbCrLf + "Judeţul: " + dgvInvoice.SelectedCells(7).Value.ToString _
-             + vbCrLf + "IBAN: " + dgvInvoice.SelectedCells(8).Value.ToString _
-             + vbCrLf + "Banca: " + dgvInvoice.SelectedCells(9).Value.ToString
+            strCumparator = "Cumpărător: " + dgvAviz.SelectedCells(3).Value.ToString + " DEMO" _
+             + vbCrLf + "Nr. Reg. Com.: " + dgvAviz.SelectedCells(4).Value.ToString _
+             + vbCrLf + "C.I.F./C.N.P.: " + dgvAviz.SelectedCells(5).Value.ToString _
+             + vbCrLf + "Sediul: " + dgvAviz.SelectedCells(6).Value.ToString _
+             + vbCrLf + "Judeţul: " + dgvAviz.SelectedCells(7).Value.ToString _
+             + vbCrLf + "IBAN: " + dgvAviz.SelectedCells(8).Value.ToString _
+             + vbCrLf + "Banca: " + dgvAviz.SelectedCells(9).Value.ToString
         Else
-            strCumparator = "Cumpărător: " + dgvInvoice.SelectedCells(3).Value.ToString _
-             + vbCrLf + "Nr. Reg. Com.: " + dgvInvoice.SelectedCells(4).Value.ToString _
-             + vbCrLf + "C.I.F./C.N.P.: " + dgvInvoice.SelectedCells(5).Value.ToString _
-             + vbCrLf + "Sediul: " + dgvInvoice.SelectedCells(6).Value.ToString _
-             + vbCrLf + "Judeţul: " + dgvInvoice.SelectedCells(7).Value.ToString _
-             + vbCrLf + "IBAN: " + dgvInvoice.SelectedCells(8).Value.ToString _
-             + vbCrLf + "Banca: " + dgvInvoice.SelectedCells(9).Value.ToString
+            strCumparator = "Cumpărător: " + dgvAviz.SelectedCells(3).Value.ToString _
+             + vbCrLf + "Nr. Reg. Com.: " + dgvAviz.SelectedCells(4).Value.ToString _
+             + vbCrLf + "C.I.F./C.N.P.: " + dgvAviz.SelectedCells(5).Value.ToString _
+             + vbCrLf + "Sediul: " + dgvAviz.SelectedCells(6).Value.ToString _
+             + vbCrLf + "Judeţul: " + dgvAviz.SelectedCells(7).Value.ToString _
+             + vbCrLf + "IBAN: " + dgvAviz.SelectedCells(8).Value.ToString _
+             + vbCrLf + "Banca: " + dgvAviz.SelectedCells(9).Value.ToString
         End If
         tf.DrawString(strCumparator, arial12, XBrushes.Black, r, XStringFormats.TopLeft)
         ' The currency label is fixed and does not come from the row.
         gfx.DrawString("Monedă: LEI", arial12, XBrushes.Black, New XRect(nLeftMargin + 585, nTopMargin + 200, 240, 20), XStringFormats.Center)
 
         '------------- incepe tabelul cu produsele
-        Dim sObservatiiDocument As String = dgvInvoice.SelectedCells(18).Value.ToString
+        Dim sObservatiiDocument As String = dgvAviz.SelectedCells(18).Value.ToString
         Dim TotalValoareFaraTVA As Double = 0
         Dim TotalTVA As Double = 0
         Dim TotalValoareInclusivTVA As Double = 0
@@ -261,7 +261,7 @@ Partial Module PDF
         gfx.DrawRectangle(penContur, nLeftMargin + 638, nTopMargin + 276, 112, nInaltimeMaximaChenare)
 
         'citesc produsele facturii 
-        Get_PS_Aviz(dgvInvoice.SelectedCells(27).Value.ToString)
+        Get_PS_Aviz(dgvAviz.SelectedCells(27).Value.ToString)
 
         Dim nIndice As Integer = 0
         ' Reads General.arr as it stands after the Get_PS_Aviz call above, so that call must come
@@ -334,9 +334,9 @@ Partial Module PDF
         ' The issuer details fill the lower 53 points of the 136-high box (83 + 53 = 136), under
         ' the caption.
         r = New XRect(nLeftMargin, nTopMargin + ind + 83, 140, 53)
-        Dim sIntocmitDe As String = "Întocmit de:" + vbCrLf + dgvInvoice.SelectedCells(19).Value.ToString + vbCrLf _
-                                  + dgvInvoice.SelectedCells(20).Value.ToString + " seria " + dgvInvoice.SelectedCells(21).Value.ToString + " nr. " _
-                                  + dgvInvoice.SelectedCells(22).Value.ToString + " CNP: " + dgvInvoice.SelectedCells(23).Value.ToString
+        Dim sIntocmitDe As String = "Întocmit de:" + vbCrLf + dgvAviz.SelectedCells(19).Value.ToString + vbCrLf _
+                                  + dgvAviz.SelectedCells(20).Value.ToString + " seria " + dgvAviz.SelectedCells(21).Value.ToString + " nr. " _
+                                  + dgvAviz.SelectedCells(22).Value.ToString + " CNP: " + dgvAviz.SelectedCells(23).Value.ToString
         tf.DrawString(sIntocmitDe, arial11, XBrushes.Black, r, XStringFormats.TopLeft)
 
         gfx.DrawRectangle(penContur, nLeftMargin + 140, nTopMargin + ind, 274, 136)
@@ -344,13 +344,13 @@ Partial Module PDF
         ' When the flag is off, the middle box is left as an empty frame.
         If bTiparesteInfoExpeditieValue Then
             Dim sDateExpeditie As String = "Date privind expediţia" + vbCrLf _
-                                  + "Numele delegatului " + dgvInvoice.SelectedCells(10).Value.ToString + vbCrLf _
-                                  + "B.I./C.I. seria " + dgvInvoice.SelectedCells(11).Value.ToString + " nr. " _
-                                  + dgvInvoice.SelectedCells(12).Value.ToString + vbCrLf _
-                                  + "eliberat(ă) de " + dgvInvoice.SelectedCells(13).Value.ToString + vbCrLf _
-                                  + "Mijlocul de transport " + dgvInvoice.SelectedCells(14).Value.ToString + " nr. " + dgvInvoice.SelectedCells(15).Value.ToString + vbCrLf _
+                                  + "Numele delegatului " + dgvAviz.SelectedCells(10).Value.ToString + vbCrLf _
+                                  + "B.I./C.I. seria " + dgvAviz.SelectedCells(11).Value.ToString + " nr. " _
+                                  + dgvAviz.SelectedCells(12).Value.ToString + vbCrLf _
+                                  + "eliberat(ă) de " + dgvAviz.SelectedCells(13).Value.ToString + vbCrLf _
+                                  + "Mijlocul de transport " + dgvAviz.SelectedCells(14).Value.ToString + " nr. " + dgvAviz.SelectedCells(15).Value.ToString + vbCrLf _
                                   + "Expedierea s-a făcut în prezenţa noastră la" + vbCrLf _
-                                  + "data de " + Format(dgvInvoice.SelectedCells(16).Value, "dd.MM.yyyy HH:mm")
+                                  + "data de " + Format(dgvAviz.SelectedCells(16).Value, "dd.MM.yyyy HH:mm")
             tf.DrawString(sDateExpeditie, arial12, XBrushes.Black, r, XStringFormats.TopLeft)
         End If
 
