@@ -255,13 +255,13 @@ Public Class frmAddFirma
     Private Sub PopuleazaComboBoxCuIBANuri(ByVal cbComboBox As ComboBox)
 
         ' Each call runs its own query, so the three combo boxes get the same IBANs from Conturi.
-        Dim chain As String = My.Settings.pelvoDorConnectionString
+        Dim sConnString As String = My.Settings.pelvoDorConnectionString
         Dim cm As New SqlCommand
         Dim sqlConn As SqlConnection
 
         Cursor = Cursors.WaitCursor
 
-        sqlConn = New SqlConnection(chain)
+        sqlConn = New SqlConnection(sConnString)
 
         Try
 
@@ -361,13 +361,13 @@ Public Class frmAddFirma
     ''' </summary>
     Private Sub ComboBox5_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox5.SelectedIndexChanged
 
-        Dim chain As String = My.Settings.pelvoDorConnectionString
+        Dim sConnString As String = My.Settings.pelvoDorConnectionString
         Dim cm As New SqlCommand
         Dim sqlConn As SqlConnection
 
         Cursor = Cursors.WaitCursor
 
-        sqlConn = New SqlConnection(chain)
+        sqlConn = New SqlConnection(sConnString)
 
         Try
 
@@ -406,13 +406,13 @@ Public Class frmAddFirma
     ''' </summary>
     Private Sub ComboBox6_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox6.SelectedIndexChanged
 
-        Dim chain As String = My.Settings.pelvoDorConnectionString
+        Dim sConnString As String = My.Settings.pelvoDorConnectionString
         Dim cm As New SqlCommand
         Dim sqlConn As SqlConnection
 
         Cursor = Cursors.WaitCursor
 
-        sqlConn = New SqlConnection(chain)
+        sqlConn = New SqlConnection(sConnString)
 
         Try
 
@@ -451,13 +451,13 @@ Public Class frmAddFirma
     ''' </summary>
     Private Sub ComboBox7_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox7.SelectedIndexChanged
 
-        Dim chain As String = My.Settings.pelvoDorConnectionString
+        Dim sConnString As String = My.Settings.pelvoDorConnectionString
         Dim cm As New SqlCommand
         Dim sqlConn As SqlConnection
 
         Cursor = Cursors.WaitCursor
 
-        sqlConn = New SqlConnection(chain)
+        sqlConn = New SqlConnection(sConnString)
 
         Try
 
@@ -723,13 +723,13 @@ Public Class frmAddFirma
 
     Private Function GetImageLength(ByVal sTableName As String, ByVal sColumnName As String, ByVal sImageIDName As String, ByVal nImageID As Integer) As Integer
 
-        Dim chain As String = My.Settings.pelvoDorConnectionString
+        Dim sConnString As String = My.Settings.pelvoDorConnectionString
         Dim cm As New SqlCommand
         Dim sqlConn As SqlConnection
 
         Cursor = Cursors.WaitCursor
 
-        sqlConn = New SqlConnection(chain)
+        sqlConn = New SqlConnection(sConnString)
 
         Try
 
@@ -779,13 +779,13 @@ Public Class frmAddFirma
     ''' </summary>
     Private Function ExistaFirma(ByVal sDenumireFirma As String) As Boolean
 
-        Dim chain As String = My.Settings.pelvoDorConnectionString
+        Dim sConnString As String = My.Settings.pelvoDorConnectionString
         Dim cm As New SqlCommand
         Dim sqlConn As SqlConnection
 
         Cursor = Cursors.WaitCursor
 
-        sqlConn = New SqlConnection(chain)
+        sqlConn = New SqlConnection(sConnString)
 
 
         Try
@@ -824,13 +824,13 @@ Public Class frmAddFirma
     ''' </summary>
     Private Function ExistaFirma_Mod(ByVal sDenumireFirma As String) As Boolean
 
-        Dim chain As String = My.Settings.pelvoDorConnectionString
+        Dim sConnString As String = My.Settings.pelvoDorConnectionString
         Dim cm As New SqlCommand
         Dim sqlConn As SqlConnection
 
         Cursor = Cursors.WaitCursor
 
-        sqlConn = New SqlConnection(chain)
+        sqlConn = New SqlConnection(sConnString)
 
 
         Try
