@@ -329,7 +329,7 @@ Public Class frmAngajati
             Catch ex As Exception
                 Dim sInner As String = ""
                 If ex.InnerException IsNot Nothing Then sInner = ex.InnerException.ToString
-                MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul." & vbCrLf & sInner & vbCrLf & ex.Message.ToString, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul." & vbCrLf & sInner & vbCrLf & ex.Message, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
         End If
     End Sub
