@@ -14,11 +14,10 @@ Public Class frmAngajati
     End Sub
 
     Private Sub frmAngajati_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        ' KeyPreview is True, so the form sees Ctrl+A before the grid does. Keys.A has the value
-        ' 65.
+        ' KeyPreview is True, so the form sees Ctrl+A before the grid does.
         If (Control.ModifierKeys And Keys.Control) > 0 Then
             Select Case e.KeyCode
-                Case 65 '"a"
+                Case Keys.A
                     If Not Me.ToolStripButton6.Enabled Then Exit Sub
                     Me.AngajatiBindingSource.AllowNew = True
                     Me.AngajatiBindingSource.CancelEdit()
@@ -264,7 +263,7 @@ Public Class frmAngajati
 
     Private Sub DataGridView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyDown
         Select Case e.KeyCode
-            Case 46 'Delete button
+            Case Keys.Delete
                 If Not Me.ToolStripButton8.Enabled Then Exit Sub
                 If Me.DataGridView1.Rows.Count = 0 Then
                     MsgBox("Lista este goală!", MsgBoxStyle.Exclamation, "Atenţie!")
