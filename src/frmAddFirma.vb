@@ -77,7 +77,7 @@ Public Class frmAddFirma
         ' Checks run in tab order and stop at the first empty field; the form stays open.
         If TextBox1.Text = "" Then
             TabControl1.SelectTab(0)
-            MsgBox("Introduceţi denumirea firmei!", 48 + 0, "pelvoDor PRO")
+            MsgBox("Introduceţi denumirea firmei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             TextBox1.Focus()
             General.FlashTextBox(TextBox1)
             Exit Sub
@@ -85,7 +85,7 @@ Public Class frmAddFirma
 
         If TextBox2.Text = "" Then
             TabControl1.SelectTab(0)
-            MsgBox("Introduceţi numărul de ordine de la Registrul Comerţului!", 48 + 0, "pelvoDor PRO")
+            MsgBox("Introduceţi numărul de ordine de la Registrul Comerţului!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             TextBox2.Focus()
             General.FlashTextBox(TextBox2)
             Exit Sub
@@ -93,7 +93,7 @@ Public Class frmAddFirma
 
         If TextBox3.Text = "" Then
             TabControl1.SelectTab(0)
-            MsgBox("Introduceţi C.I.F.!", 48 + 0, "pelvoDor PRO")
+            MsgBox("Introduceţi C.I.F.!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             TextBox3.Focus()
             General.FlashTextBox(TextBox3)
             Exit Sub
@@ -101,7 +101,7 @@ Public Class frmAddFirma
 
         If TextBox4.Text = "" Then
             TabControl1.SelectTab(0)
-            MsgBox("Introduceţi sediul firmei!", 48 + 0, "pelvoDor PRO")
+            MsgBox("Introduceţi sediul firmei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             TextBox4.Focus()
             General.FlashTextBox(TextBox4)
             Exit Sub
@@ -109,7 +109,7 @@ Public Class frmAddFirma
 
         If ComboBox1.Text = "" Then
             TabControl1.SelectTab(0)
-            MsgBox("Introduceţi judeţul!", 48 + 0, "pelvoDor PRO")
+            MsgBox("Introduceţi judeţul!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             ComboBox1.Focus()
             General.FlashComboBox(ComboBox1)
             Exit Sub
@@ -117,7 +117,7 @@ Public Class frmAddFirma
 
         If ComboBox5.Text = "" Then
             TabControl1.SelectTab(0)
-            MsgBox("Introduceţi contul IBAN!", 48 + 0, "pelvoDor PRO")
+            MsgBox("Introduceţi contul IBAN!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             ComboBox5.Focus()
             General.FlashComboBox(ComboBox5)
             Exit Sub
@@ -125,14 +125,14 @@ Public Class frmAddFirma
 
         If TextBox7.Text = "" Then
             TabControl1.SelectTab(0)
-            MsgBox("Introduceţi banca!", 48 + 0, "pelvoDor PRO")
+            MsgBox("Introduceţi banca!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             TextBox7.Focus()
             General.FlashTextBox(TextBox7)
             Exit Sub
         End If
         If TextBox8.Text = "" Then
             TabControl1.SelectTab(0)
-            MsgBox("Introduceţi capitalul social al firmei!", 48 + 0, "pelvoDor PRO")
+            MsgBox("Introduceţi capitalul social al firmei!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             TextBox8.Focus()
             General.FlashTextBox(TextBox8)
             Exit Sub
@@ -142,28 +142,28 @@ Public Class frmAddFirma
         ' box is visible when focused, and it stays selected if all of them pass.
         TabControl1.SelectTab(2)
         If TextBox6.Text = "" Then
-            MsgBox("Introduceţi seria facturilor!", 48 + 0, "pelvoDor PRO")
+            MsgBox("Introduceţi seria facturilor!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             TextBox6.Focus()
             General.FlashTextBox(TextBox6)
             Exit Sub
         End If
 
         If TextBox11.Text = "" Then
-            MsgBox("Introduceţi seria chitanţelor!", 48 + 0, "pelvoDor PRO")
+            MsgBox("Introduceţi seria chitanţelor!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             TextBox11.Focus()
             General.FlashTextBox(TextBox11)
             Exit Sub
         End If
 
         If TextBox5.Text = "" Then
-            MsgBox("Introduceţi seria avizelor de însoţire a mărfii!", 48 + 0, "pelvoDor PRO")
+            MsgBox("Introduceţi seria avizelor de însoţire a mărfii!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             TextBox5.Focus()
             General.FlashTextBox(TextBox5)
             Exit Sub
         End If
 
         If TextBox10.Text = "" Then
-            MsgBox("Introduceţi seria monetarelor!", 48 + 0, "pelvoDor PRO")
+            MsgBox("Introduceţi seria monetarelor!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
             TextBox10.Focus()
             General.FlashTextBox(TextBox10)
             Exit Sub
@@ -177,7 +177,7 @@ Public Class frmAddFirma
         If FormType = 0 Then
             'Check if the company already exists
             If (ExistaFirma(TextBox1.Text)) Then
-                MsgBox("Firma '" & TextBox1.Text & "' se află deja în listă!", 48 + 0, "pelvoDor PRO")
+                MsgBox("Firma '" & TextBox1.Text & "' se află deja în listă!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
                 Exit Sub
             End If
 
@@ -216,7 +216,7 @@ Public Class frmAddFirma
 
             'Check if another company already has this name
             If (ExistaFirma_Mod(TextBox1.Text)) Then
-                MsgBox("Firma '" & TextBox1.Text & "' se află deja în listă!", 48 + 0, "pelvoDor PRO")
+                MsgBox("Firma '" & TextBox1.Text & "' se află deja în listă!", MsgBoxStyle.Exclamation, "pelvoDor PRO")
                 Exit Sub
             End If
 
@@ -285,7 +285,7 @@ Public Class frmAddFirma
             Cursor = Cursors.Arrow
             MsgBox("Eroare (PopuleazaComboBoxCuIBANuri): " & vbCrLf & _
             "Sursă: " & ex.Source & vbCrLf & _
-            "Mesaj: " & ex.Message, 48 + 0, "pelvoDor PRO")
+            "Mesaj: " & ex.Message, MsgBoxStyle.Exclamation, "pelvoDor PRO")
         Finally
             sqlConn.Close()
             sqlConn.Dispose()
@@ -392,7 +392,7 @@ Public Class frmAddFirma
             Cursor = Cursors.Arrow
             MsgBox("Eroare (GetDetaliiByContIBAN): " & vbCrLf & _
             "Sursă: " & ex.Source & vbCrLf & _
-            "Mesaj: " & ex.Message, 48 + 0, "pelvoDor PRO")
+            "Mesaj: " & ex.Message, MsgBoxStyle.Exclamation, "pelvoDor PRO")
         Finally
             sqlConn.Close()
             sqlConn.Dispose()
@@ -437,7 +437,7 @@ Public Class frmAddFirma
             Cursor = Cursors.Arrow
             MsgBox("Eroare (GetDetaliiByContIBAN): " & vbCrLf & _
             "Sursă: " & ex.Source & vbCrLf & _
-            "Mesaj: " & ex.Message, 48 + 0, "pelvoDor PRO")
+            "Mesaj: " & ex.Message, MsgBoxStyle.Exclamation, "pelvoDor PRO")
         Finally
             sqlConn.Close()
             sqlConn.Dispose()
@@ -482,7 +482,7 @@ Public Class frmAddFirma
             Cursor = Cursors.Arrow
             MsgBox("Eroare (GetDetaliiByContIBAN): " & vbCrLf & _
             "Sursă: " & ex.Source & vbCrLf & _
-            "Mesaj: " & ex.Message, 48 + 0, "pelvoDor PRO")
+            "Mesaj: " & ex.Message, MsgBoxStyle.Exclamation, "pelvoDor PRO")
         Finally
             sqlConn.Close()
             sqlConn.Dispose()
@@ -756,7 +756,7 @@ Public Class frmAddFirma
             Cursor = Cursors.Arrow
             MsgBox("Eroare (GetImageLength): " & vbCrLf & _
             "Sursă: " & ex.Source & vbCrLf & _
-            "Mesaj: " & ex.Message, 48 + 0, "autoMinder")
+            "Mesaj: " & ex.Message, MsgBoxStyle.Exclamation, "autoMinder")
 
             ' An error also counts as length 0, so LoadData then shows the initial image for that
             ' column.
@@ -807,7 +807,7 @@ Public Class frmAddFirma
         Catch ex As Exception
 
             Cursor = Cursors.Arrow
-            MsgBox("Eroare(ExistaFirma): " & ex.Source & ": " & ex.Message, 48 + 0, "Eroare")
+            MsgBox("Eroare(ExistaFirma): " & ex.Source & ": " & ex.Message, MsgBoxStyle.Exclamation, "Eroare")
 
         Finally
 
@@ -852,7 +852,7 @@ Public Class frmAddFirma
         Catch ex As Exception
 
             Cursor = Cursors.Arrow
-            MsgBox("Eroare(ExistaFirma_Mod): " & ex.Source & ": " & ex.Message, 48 + 0, "Eroare")
+            MsgBox("Eroare(ExistaFirma_Mod): " & ex.Source & ": " & ex.Message, MsgBoxStyle.Exclamation, "Eroare")
 
         Finally
 
