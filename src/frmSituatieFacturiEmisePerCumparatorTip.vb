@@ -149,7 +149,7 @@ Public Class frmSituatieFacturiEmisePerCumparatorTip
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim top As Single = 35
         Dim left As Single = 35
-        Dim interLet As String = ""
+        Dim cellText As String = ""
         Dim height As Integer
         Dim j As Integer
         Dim k As Integer = 1
@@ -345,53 +345,53 @@ Public Class frmSituatieFacturiEmisePerCumparatorTip
             DrawingRegion = New RectangleF(left, height, 100, 30)
             ' The first row of a page is drawn before the loop because the loop starts at k = 1.
             ' Its index is pageCount * 22, for example 44 on the third page.
-            interLet = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells.Item(0).Value.ToString
-            e.Graphics.DrawString(interLet, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
+            cellText = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells.Item(0).Value.ToString
+            e.Graphics.DrawString(cellText, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
 
             'Numar factura
             DrawingRegion = New RectangleF(left + 100, height, 100, 30)
-            interLet = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells.Item(1).Value.ToString
-            e.Graphics.DrawString(interLet, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
+            cellText = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells.Item(1).Value.ToString
+            e.Graphics.DrawString(cellText, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
 
             'Data
             DrawingRegion = New RectangleF(left + 200, height, 80, 30)
-            interLet = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells.Item(2).Value.ToString
-            e.Graphics.DrawString(interLet, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
+            cellText = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells.Item(2).Value.ToString
+            e.Graphics.DrawString(cellText, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
 
             'Data scadentă
             DrawingRegion = New RectangleF(left + 280, height, 80, 30)
-            interLet = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells.Item(3).Value.ToString
-            e.Graphics.DrawString(interLet, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
+            cellText = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells.Item(3).Value.ToString
+            e.Graphics.DrawString(cellText, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
 
             'Cumparator
             DrawingRegion = New RectangleF(left + 360, height, 140, 30)
-            interLet = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells.Item(4).Value.ToString
-            e.Graphics.DrawString(interLet, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
+            cellText = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells.Item(4).Value.ToString
+            e.Graphics.DrawString(cellText, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
 
             'Nr. ordine Reg. Com
             DrawingRegion = New RectangleF(left + 500, height, 100, 30)
-            interLet = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells.Item(5).Value.ToString
-            e.Graphics.DrawString(interLet, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
+            cellText = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells.Item(5).Value.ToString
+            e.Graphics.DrawString(cellText, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
 
             'CIF / CUI
             DrawingRegion = New RectangleF(left + 600, height, 100, 30)
-            interLet = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells.Item(6).Value.ToString
-            e.Graphics.DrawString(interLet, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
+            cellText = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells.Item(6).Value.ToString
+            e.Graphics.DrawString(cellText, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
 
             'Valoare factura
             DrawingRegion = New RectangleF(left + 700, height, 100, 30)
-            interLet = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells.Item(7).Value.ToString
-            e.Graphics.DrawString(interLet, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
+            cellText = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells.Item(7).Value.ToString
+            e.Graphics.DrawString(cellText, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
 
             'achitat
             DrawingRegion = New RectangleF(left + 800, height, 100, 30)
-            interLet = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells.Item(8).Value.ToString
-            e.Graphics.DrawString(interLet, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
+            cellText = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells.Item(8).Value.ToString
+            e.Graphics.DrawString(cellText, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
 
             'rest de incasat
             DrawingRegion = New RectangleF(left + 900, height, 100, 30)
-            interLet = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells.Item(9).Value.ToString
-            e.Graphics.DrawString(interLet, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
+            cellText = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells.Item(9).Value.ToString
+            e.Graphics.DrawString(cellText, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
 
             While Not k > linesPerPage
                 ' An index equal to Rows.Count is one past the last row, so the totals go in this
@@ -419,54 +419,54 @@ Public Class frmSituatieFacturiEmisePerCumparatorTip
                 height = top + k * 30 + 85
                 'Serie factura
                 DrawingRegion = New RectangleF(left, height, 100, 30)
-                interLet = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells.Item(0).Value.ToString
-                e.Graphics.DrawString(interLet, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
+                cellText = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells.Item(0).Value.ToString
+                e.Graphics.DrawString(cellText, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
 
                 'numar factura
                 DrawingRegion = New RectangleF(left + 100, height, 100, 30)
-                interLet = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells.Item(1).Value.ToString
-                e.Graphics.DrawString(interLet, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
+                cellText = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells.Item(1).Value.ToString
+                e.Graphics.DrawString(cellText, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
 
                 'data
                 DrawingRegion = New RectangleF(left + 200, height, 80, 30)
-                interLet = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells.Item(2).Value.ToString
-                e.Graphics.DrawString(interLet, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
+                cellText = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells.Item(2).Value.ToString
+                e.Graphics.DrawString(cellText, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
 
                 'data scadentă
                 DrawingRegion = New RectangleF(left + 280, height, 80, 30)
-                interLet = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells.Item(3).Value.ToString
-                e.Graphics.DrawString(interLet, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
+                cellText = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells.Item(3).Value.ToString
+                e.Graphics.DrawString(cellText, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
 
                 'cumparator
                 DrawingRegion = New RectangleF(left + 360, height, 140, 30)
-                interLet = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells.Item(4).Value.ToString
-                e.Graphics.DrawString(interLet, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
+                cellText = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells.Item(4).Value.ToString
+                e.Graphics.DrawString(cellText, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
 
                 'Nr. ordine Reg. Com
                 DrawingRegion = New RectangleF(left + 500, height, 100, 30)
-                interLet = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells.Item(5).Value.ToString
-                e.Graphics.DrawString(interLet, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
+                cellText = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells.Item(5).Value.ToString
+                e.Graphics.DrawString(cellText, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
 
 
                 'CIF / CUI
                 DrawingRegion = New RectangleF(left + 600, height, 100, 30)
-                interLet = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells.Item(6).Value.ToString
-                e.Graphics.DrawString(interLet, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
+                cellText = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells.Item(6).Value.ToString
+                e.Graphics.DrawString(cellText, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
 
                 'valoarea facturii
                 DrawingRegion = New RectangleF(left + 700, height, 100, 30)
-                interLet = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells.Item(7).Value.ToString
-                e.Graphics.DrawString(interLet, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
+                cellText = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells.Item(7).Value.ToString
+                e.Graphics.DrawString(cellText, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
 
                 'achitat
                 DrawingRegion = New RectangleF(left + 800, height, 100, 30)
-                interLet = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells.Item(8).Value.ToString
-                e.Graphics.DrawString(interLet, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
+                cellText = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells.Item(8).Value.ToString
+                e.Graphics.DrawString(cellText, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
 
                 'rest de incasat
                 DrawingRegion = New RectangleF(left + 900, height, 100, 30)
-                interLet = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells.Item(9).Value.ToString
-                e.Graphics.DrawString(interLet, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
+                cellText = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells.Item(9).Value.ToString
+                e.Graphics.DrawString(cellText, font3, System.Drawing.Brushes.Black, DrawingRegion, StrForm)
 
                 k = k + 1
             End While
