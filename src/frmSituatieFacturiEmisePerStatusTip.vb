@@ -186,10 +186,10 @@ Public Class frmSituatieFacturiEmisePerStatusTip
         Dim myStringFormat As New StringFormat(StringFormatFlags.NoClip)
         Try
         ' The company name comes from the "Denumire" key of the private settings file.
-        Dim DateSync As New AppSettings(AppSettings.Config.PrivateFile)
+        Dim mySettings As New AppSettings(AppSettings.Config.PrivateFile)
         myStringFormat.Alignment = StringAlignment.Center
         myStringFormat.HotkeyPrefix = Drawing.Text.HotkeyPrefix.None
-        e.Graphics.DrawString(DateSync.GetSetting("Denumire"), myFont2, Brushes.Black, myRectF, myStringFormat)
+        e.Graphics.DrawString(mySettings.GetSetting("Denumire"), myFont2, Brushes.Black, myRectF, myStringFormat)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(myRectF))
 
         myRectF = New RectangleF(x + 275, y, 525, 40) '- Titlu raport
