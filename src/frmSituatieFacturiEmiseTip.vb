@@ -154,7 +154,7 @@ Public Class frmSituatieFacturiEmiseTip
         Dim sString As String = ""
         Dim nCurrentY As Integer = 0
         Dim iLineCount As Integer
-        Dim contorButoaie As Integer = 1
+        Dim contorLinii As Integer = 1
         Dim polFontHeader14 As New Font("Arial", 14, FontStyle.Bold, GraphicsUnit.Point)
         Dim polFontTitle11 As New Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point)
         Dim polFontText10 As New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point)
@@ -296,7 +296,7 @@ Public Class frmSituatieFacturiEmiseTip
         ' so no data row is left for this page. With 22 rows, page 0 prints rows 0 to 21 and page
         ' 1 gets only the totals row in its first slot. An empty grid also lands here on page 0,
         ' so no row is read.
-        If pageCount * (linesPerPage + 1) + contorButoaie = (dbGridView.Rows.Count + 1) Then
+        If pageCount * (linesPerPage + 1) + contorLinii = (dbGridView.Rows.Count + 1) Then
             nCurrentY = CInt(nTopY + 85)
             rRectan = New RectangleF(nLeftX + 600, nCurrentY, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rRectan))
@@ -313,14 +313,14 @@ Public Class frmSituatieFacturiEmiseTip
             ' rendered, starts again at page 0 and recomputes pageTotal.
             pageCount = 0
             pageTotal = 0
-            contorButoaie = 1
+            contorLinii = 1
             e.HasMorePages = False
             Exit Sub
         End If
 
         nCurrentY = CInt(nTopY + 85)
         rRectan = New RectangleF(nLeftX, nCurrentY, 100, 30)
-        ' The first slot is filled outside the loop because contorButoaie starts at 1. Its row
+        ' The first slot is filled outside the loop because contorLinii starts at 1. Its row
         ' index is pageCount * 22, e.g. 44 on the third page. Cells 0 to 9 of every printed row
         ' must hold a value, since ToString on Nothing throws.
         sString = dbGridView.Rows.Item(pageCount * (linesPerPage + 1)).Cells(0).Value.ToString
@@ -355,12 +355,12 @@ Public Class frmSituatieFacturiEmiseTip
 
         ' Deseneaza liniile de detaliu 
         ' Este posibil sa am mai putine linii decat ar tipari pagina. Daca este cazul, le ignor
-        While contorButoaie <= linesPerPage
+        While contorLinii <= linesPerPage
             ' Ultima linie din tabel
-            If pageCount * (linesPerPage + 1) + contorButoaie = dbGridView.Rows.Count Then
+            If pageCount * (linesPerPage + 1) + contorLinii = dbGridView.Rows.Count Then
                 ' The row index reached Rows.Count, so the data is used up. This slot takes the
                 ' totals row instead of a data row, and this page is the last.
-                nCurrentY = CInt(nTopY + (contorButoaie * 30) + 85)
+                nCurrentY = CInt(nTopY + (contorLinii * 30) + 85)
                 rRectan = New RectangleF(nLeftX + 600, nCurrentY, 100, 30)
                 e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rRectan))
                 e.Graphics.DrawString("Total:", polFontTextNew, Brushes.Black, rRectan, osSF)
@@ -372,45 +372,45 @@ Public Class frmSituatieFacturiEmiseTip
                 e.Graphics.DrawString(frmSituatieFacturiEmise.ToolStripStatusLabel2.Text, polFontTextNew, Brushes.Black, rRectan, osSF)
                 pageCount = 0
                 pageTotal = 0
-                contorButoaie = 1
+                contorLinii = 1
                 e.HasMorePages = False
                 Exit Sub
             End If
             ' iau o linie din tabel
-            nCurrentY = CInt(nTopY + (contorButoaie * 30) + 85)
+            nCurrentY = CInt(nTopY + (contorLinii * 30) + 85)
             rRectan = New RectangleF(nLeftX, nCurrentY, 100, 30)
-            ' The row index is pageCount * 22 + contorButoaie, so on page 1 slots 1 to 21 read
+            ' The row index is pageCount * 22 + contorLinii, so on page 1 slots 1 to 21 read
             ' rows 23 to 43.
-            sString = dbGridView.Rows.Item((pageCount * (linesPerPage + 1)) + contorButoaie).Cells(0).Value.ToString
+            sString = dbGridView.Rows.Item((pageCount * (linesPerPage + 1)) + contorLinii).Cells(0).Value.ToString
             e.Graphics.DrawString(sString, polFontText9, Brushes.Black, rRectan, osSF)
             rRectan = New RectangleF(nLeftX + 100, nCurrentY, 100, 30)
-            sString = dbGridView.Rows.Item((pageCount * (linesPerPage + 1)) + contorButoaie).Cells(1).Value.ToString
+            sString = dbGridView.Rows.Item((pageCount * (linesPerPage + 1)) + contorLinii).Cells(1).Value.ToString
             e.Graphics.DrawString(sString, polFontText9, Brushes.Black, rRectan, osSF)
             rRectan = New RectangleF(nLeftX + 200, nCurrentY, 80, 30)
-            sString = dbGridView.Rows.Item((pageCount * (linesPerPage + 1)) + contorButoaie).Cells(2).Value.ToString
+            sString = dbGridView.Rows.Item((pageCount * (linesPerPage + 1)) + contorLinii).Cells(2).Value.ToString
             e.Graphics.DrawString(sString, polFontText9, Brushes.Black, rRectan, osSF)
             rRectan = New RectangleF(nLeftX + 280, nCurrentY, 80, 30)
-            sString = dbGridView.Rows.Item((pageCount * (linesPerPage + 1)) + contorButoaie).Cells(3).Value.ToString
+            sString = dbGridView.Rows.Item((pageCount * (linesPerPage + 1)) + contorLinii).Cells(3).Value.ToString
             e.Graphics.DrawString(sString, polFontText9, Brushes.Black, rRectan, osSF)
             rRectan = New RectangleF(nLeftX + 360, nCurrentY, 140, 30)
-            sString = dbGridView.Rows.Item((pageCount * (linesPerPage + 1)) + contorButoaie).Cells(4).Value.ToString
+            sString = dbGridView.Rows.Item((pageCount * (linesPerPage + 1)) + contorLinii).Cells(4).Value.ToString
             e.Graphics.DrawString(sString, polFontText9, Brushes.Black, rRectan, osSF)
             rRectan = New RectangleF(nLeftX + 500, nCurrentY, 100, 30)
-            sString = dbGridView.Rows.Item((pageCount * (linesPerPage + 1)) + contorButoaie).Cells(5).Value.ToString
+            sString = dbGridView.Rows.Item((pageCount * (linesPerPage + 1)) + contorLinii).Cells(5).Value.ToString
             e.Graphics.DrawString(sString, polFontText9, Brushes.Black, rRectan, osSF)
             rRectan = New RectangleF(nLeftX + 600, nCurrentY, 100, 30)
-            sString = dbGridView.Rows.Item((pageCount * (linesPerPage + 1)) + contorButoaie).Cells(6).Value.ToString
+            sString = dbGridView.Rows.Item((pageCount * (linesPerPage + 1)) + contorLinii).Cells(6).Value.ToString
             e.Graphics.DrawString(sString, polFontText9, Brushes.Black, rRectan, osSF)
             rRectan = New RectangleF(nLeftX + 700, nCurrentY, 100, 30)
-            sString = dbGridView.Rows.Item((pageCount * (linesPerPage + 1)) + contorButoaie).Cells(7).Value.ToString
+            sString = dbGridView.Rows.Item((pageCount * (linesPerPage + 1)) + contorLinii).Cells(7).Value.ToString
             e.Graphics.DrawString(sString, polFontText9, Brushes.Black, rRectan, osSF)
             rRectan = New RectangleF(nLeftX + 800, nCurrentY, 100, 30)
-            sString = dbGridView.Rows.Item((pageCount * (linesPerPage + 1)) + contorButoaie).Cells(8).Value.ToString
+            sString = dbGridView.Rows.Item((pageCount * (linesPerPage + 1)) + contorLinii).Cells(8).Value.ToString
             e.Graphics.DrawString(sString, polFontText9, Brushes.Black, rRectan, osSF)
             rRectan = New RectangleF(nLeftX + 900, nCurrentY, 100, 30)
-            sString = dbGridView.Rows.Item((pageCount * (linesPerPage + 1)) + contorButoaie).Cells(9).Value.ToString
+            sString = dbGridView.Rows.Item((pageCount * (linesPerPage + 1)) + contorLinii).Cells(9).Value.ToString
             e.Graphics.DrawString(sString, polFontText9, Brushes.Black, rRectan, osSF)
-            contorButoaie = contorButoaie + 1
+            contorLinii = contorLinii + 1
         End While
 
         ' Every slot on this page was filled. Another page follows only while pageCount stays
@@ -422,7 +422,7 @@ Public Class frmSituatieFacturiEmiseTip
         Else
             pageCount = 0
             pageTotal = 0
-            contorButoaie = 1
+            contorLinii = 1
             e.HasMorePages = False
         End If
         Finally
