@@ -102,15 +102,15 @@ Public Class frmSituatieFacturiFurnizorFurnizoriStatus
             'Pregateste comanda pentru afisarea datelor in tabel
             Dim sqlSelect As String
             'Definirea formularului SQL in functie de statusul selectat in combobox
-            Dim sStat As Integer = 0
-            ' Any text not listed leaves sStat at 0, which is the same filter as "Neachitate".
+            Dim nStatus As Integer = 0
+            ' Any text not listed leaves nStatus at 0, which is the same filter as "Neachitate".
             Select Case ToolStripComboBox2.Text
                 Case "Achitate"
-                    sStat = 2
+                    nStatus = 2
                 Case "Parțial achitate"
-                    sStat = 1
+                    nStatus = 1
                 Case "Neachitate"
-                    sStat = 0
+                    nStatus = 0
             End Select
             ' The lower bound keeps the picker's time of day. The upper bound is forced to
             ' 23:59:59 so that invoices from the whole last day are included. Style 104 renders
@@ -120,7 +120,7 @@ Public Class frmSituatieFacturiFurnizorFurnizoriStatus
                         ", Furnizor, NrORC AS [Nr. ordine Reg. Com.], CIF_CUI AS [CIF / CUI], ValoareFaraTVA AS [Valoare fără TVA]" & _
                         ", ValoareTVA AS [Valoare TVA], Total AS [Valoare factură], Moneda, EchivalentaLEI AS [Echivalenţă LEI]" & _
                         ", Valoare AS [Valoare (LEI)], Achitat AS [Achitat (LEI)], Rest AS [Rest de plată (LEI)] FROM FacturiFurnizori " & _
-                        "WHERE Status=" & sStat.ToString & " AND Furnizor=@Furnizor AND Data BETWEEN @DeLa AND @PanaLa"
+                        "WHERE Status=" & nStatus.ToString & " AND Furnizor=@Furnizor AND Data BETWEEN @DeLa AND @PanaLa"
 
             Dim dTotal As Double = 0
             Dim dAchitat As Double = 0
