@@ -193,15 +193,15 @@ Public Class frmSituatieFacturiFurnizorFurnizoriStatus
         ' Declararea unei connection
         Me.Cursor = Cursors.WaitCursor
         Dim connection As New SqlConnection(connectionString)
-        Dim commandReadXML As New SqlCommand
+        Dim command As New SqlCommand
         Try
             ' Conectarea la baza de date
             connection.Open()
             'Preia valoarea
-            commandReadXML = connection.CreateCommand
-            commandReadXML.CommandText = "SELECT DISTINCT Furnizor FROM FacturiFurnizori"
+            command = connection.CreateCommand
+            command.CommandText = "SELECT DISTINCT Furnizor FROM FacturiFurnizori"
 
-            Dim reader As SqlDataReader = commandReadXML.ExecuteReader()
+            Dim reader As SqlDataReader = command.ExecuteReader()
             cbComboBox.Items.Clear()
             Do While reader.Read()
                 cbComboBox.Items.Add(reader(0).ToString)
@@ -218,7 +218,7 @@ Public Class frmSituatieFacturiFurnizorFurnizoriStatus
             ' Inchidem conexiunea la baza de date
             connection.Close()
             connection.Dispose()
-            commandReadXML.Dispose()
+            command.Dispose()
         End Try
     End Sub
 
