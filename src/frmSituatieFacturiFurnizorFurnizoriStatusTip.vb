@@ -199,14 +199,14 @@ Public Class frmSituatieFacturiFurnizorFurnizoriStatusTip
         Try
 
         ' Datele Propietarului
-        Dim tmpPropdelSet As New AppSettings(AppSettings.Config.PrivateFile)
+        Dim mySettings As New AppSettings(AppSettings.Config.PrivateFile)
 
         ' Center the string.
         myStringFormat.Alignment = StringAlignment.Center
         ' With no hotkey prefix, an ampersand in names or cells prints as itself.
         myStringFormat.HotkeyPrefix = System.Drawing.Text.HotkeyPrefix.None
         ' The company name comes from the Denumire key of the private settings file.
-        e.Graphics.DrawString(tmpPropdelSet.GetSetting("Denumire"), myFontSubTitle, Brushes.Black, myTextRec, myStringFormat)
+        e.Graphics.DrawString(mySettings.GetSetting("Denumire"), myFontSubTitle, Brushes.Black, myTextRec, myStringFormat)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(myTextRec))
 
         'casuta antet lista
