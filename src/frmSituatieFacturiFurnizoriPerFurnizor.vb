@@ -139,21 +139,21 @@ Public Class frmSituatieFacturiFurnizoriPerFurnizor
 
             'Implementarea executiei SQL in cadrul unui DataGridView
             DataGridView1.Columns.Clear()
-            Dim myCommand As New SqlDataAdapter(selectSql, cnSql30)
+            Dim myAdapter As New SqlDataAdapter(selectSql, cnSql30)
             ' The filter is an exact match on the text loaded from the same Furnizor column.
-            myCommand.SelectCommand.Parameters.AddWithValue("@Furnizor", ToolStripComboBox1.Text)
+            myAdapter.SelectCommand.Parameters.AddWithValue("@Furnizor", ToolStripComboBox1.Text)
             ' The start bound is passed with whatever time part the picker holds; Shown sets it to
             ' midnight.
-            myCommand.SelectCommand.Parameters.AddWithValue("@DeLa", dtpDeLa.Value)
+            myAdapter.SelectCommand.Parameters.AddWithValue("@DeLa", dtpDeLa.Value)
             ' BETWEEN is inclusive and Data may carry a time, so the end day is stretched to
             ' 23:59:59. For an end date of the 31st, invoices dated the 31st at 17:30 are still
             ' included.
-            myCommand.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 59)))
-            Dim ccb As New SqlCommandBuilder(myCommand)
+            myAdapter.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 59)))
+            Dim ccb As New SqlCommandBuilder(myAdapter)
             Dim nwDataS As New DataTable
             nwDataS.Locale = CultureInfo.InvariantCulture
 
-            myCommand.Fill(nwDataS)
+            myAdapter.Fill(nwDataS)
             DataGridView1.DataSource = nwDataS
             'Setarea numelui titlului raportului, pentru a fi afisat in fereastra raportului
             ' Under Mono a picker left in the toolbar's overflow has no handle and so no Text; its
