@@ -174,7 +174,7 @@ Public Class frmSituatieFacturiFurnizoriTip
         ' spans x 35..1035 and y 35..815, which fits only because Load sets landscape.
         Dim ySpace As Single = 35
 
-        Dim RowOfDbGrid As String = ""                'coloana curenta care se imprima
+        Dim cellText As String = ""                'coloana curenta care se imprima
         Dim k, i As Integer
         Dim iColumnNb As Integer = 1                                        'numarul coloanei aflate in curs de tiparire
 
@@ -347,42 +347,42 @@ Public Class frmSituatieFacturiFurnizoriTip
             r1 = New RectangleF(xSpace, i, 90, 45)                                                    '--Serie factura--
             ' The first row of page p is at index p * 15. For example, page index 2 starts at row
             ' 30.
-            RowOfDbGrid = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(0).Value.ToString
-            e.Graphics.DrawString(RowOfDbGrid, fntRows, Brushes.Black, r1, drawFormat)
+            cellText = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(0).Value.ToString
+            e.Graphics.DrawString(cellText, fntRows, Brushes.Black, r1, drawFormat)
             r1 = New RectangleF(xSpace + 90, i, 90, 45)                                               '--Numar factura--
-            RowOfDbGrid = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(1).Value.ToString
-            e.Graphics.DrawString(RowOfDbGrid, fntRows, Brushes.Black, r1, drawFormat)
+            cellText = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(1).Value.ToString
+            e.Graphics.DrawString(cellText, fntRows, Brushes.Black, r1, drawFormat)
             r1 = New RectangleF(xSpace + 180, i, 90, 45)                                              '--Data factura--
             ' Dates print as day.month.four-digit year.
-            RowOfDbGrid = Format(dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(2).Value, "dd.MM.yyyy")
-            e.Graphics.DrawString(RowOfDbGrid, fntRows, Brushes.Black, r1, drawFormat)
+            cellText = Format(dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(2).Value, "dd.MM.yyyy")
+            e.Graphics.DrawString(cellText, fntRows, Brushes.Black, r1, drawFormat)
             r1 = New RectangleF(xSpace + 270, i, 90, 45)                                              '--Data scadenta factura--
             ' An empty due date leaves the cell blank instead of being passed to Format.
             If dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(4).Value.ToString <> "" Then
-                RowOfDbGrid = Format(dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(4).Value, "dd.MM.yyyy")
+                cellText = Format(dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(4).Value, "dd.MM.yyyy")
             Else
-                RowOfDbGrid = ""                ' in caz ca nu are scadenta
+                cellText = ""                ' in caz ca nu are scadenta
             End If
-            e.Graphics.DrawString(RowOfDbGrid, fntRows, Brushes.Black, r1, drawFormat)
+            e.Graphics.DrawString(cellText, fntRows, Brushes.Black, r1, drawFormat)
             r1 = New RectangleF(xSpace + 360, i, 200, 45)                                             '--Furnizor--
-            RowOfDbGrid = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(5).Value.ToString
-            e.Graphics.DrawString(RowOfDbGrid, fntRows, Brushes.Black, r1, drawFormat)
+            cellText = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(5).Value.ToString
+            e.Graphics.DrawString(cellText, fntRows, Brushes.Black, r1, drawFormat)
             r1 = New RectangleF(xSpace + 560, i, 100, 45)                                             '--Registru comert--
-            RowOfDbGrid = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(6).Value.ToString
-            e.Graphics.DrawString(RowOfDbGrid, fntRows, Brushes.Black, r1, drawFormat)
+            cellText = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(6).Value.ToString
+            e.Graphics.DrawString(cellText, fntRows, Brushes.Black, r1, drawFormat)
             r1 = New RectangleF(xSpace + 660, i, 100, 45)                                             '--CIF--
-            RowOfDbGrid = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(7).Value.ToString
-            e.Graphics.DrawString(RowOfDbGrid, fntRows, Brushes.Black, r1, drawFormat)
+            cellText = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(7).Value.ToString
+            e.Graphics.DrawString(cellText, fntRows, Brushes.Black, r1, drawFormat)
             r1 = New RectangleF(xSpace + 760, i, 80, 45)                                              '--Valoare factura--
             ' Amounts print as the cell value's plain ToString, without number formatting.
-            RowOfDbGrid = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(14).Value.ToString
-            e.Graphics.DrawString(RowOfDbGrid, fntRows, Brushes.Black, r1, drawFormat)
+            cellText = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(14).Value.ToString
+            e.Graphics.DrawString(cellText, fntRows, Brushes.Black, r1, drawFormat)
             r1 = New RectangleF(xSpace + 840, i, 80, 45)                                              '--Achitat--
-            RowOfDbGrid = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(15).Value.ToString
-            e.Graphics.DrawString(RowOfDbGrid, fntRows, Brushes.Black, r1, drawFormat)
+            cellText = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(15).Value.ToString
+            e.Graphics.DrawString(cellText, fntRows, Brushes.Black, r1, drawFormat)
             r1 = New RectangleF(xSpace + 920, i, 80, 45)                                              '--Rest--
-            RowOfDbGrid = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(16).Value.ToString
-            e.Graphics.DrawString(RowOfDbGrid, fntRows, Brushes.Black, r1, drawFormat)
+            cellText = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(16).Value.ToString
+            e.Graphics.DrawString(cellText, fntRows, Brushes.Black, r1, drawFormat)
             '----------------------------------------------------------------------------------------------------
 
             For k = 1 To linesPerPage
@@ -398,39 +398,39 @@ Public Class frmSituatieFacturiFurnizoriTip
                 Else
                     i = CInt(ySpace + (k * 45) + 105)                                                           ' trece mai jos pentru urmatoarea inregistrare
                     r1 = New RectangleF(xSpace, i, 90, 45)                                                    '--Serie factura--
-                    RowOfDbGrid = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(0).Value.ToString
-                    e.Graphics.DrawString(RowOfDbGrid, fntRows, Brushes.Black, r1, drawFormat)
+                    cellText = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(0).Value.ToString
+                    e.Graphics.DrawString(cellText, fntRows, Brushes.Black, r1, drawFormat)
                     r1 = New RectangleF(xSpace + 90, i, 90, 45)                                               '--Numar factura--
-                    RowOfDbGrid = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(1).Value.ToString
-                    e.Graphics.DrawString(RowOfDbGrid, fntRows, Brushes.Black, r1, drawFormat)
+                    cellText = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(1).Value.ToString
+                    e.Graphics.DrawString(cellText, fntRows, Brushes.Black, r1, drawFormat)
                     r1 = New RectangleF(xSpace + 180, i, 90, 45)                                              '--Data factura--
-                    RowOfDbGrid = Format(dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(2).Value, "dd.MM.yyyy")
-                    e.Graphics.DrawString(RowOfDbGrid, fntRows, Brushes.Black, r1, drawFormat)
+                    cellText = Format(dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(2).Value, "dd.MM.yyyy")
+                    e.Graphics.DrawString(cellText, fntRows, Brushes.Black, r1, drawFormat)
                     r1 = New RectangleF(xSpace + 270, i, 90, 45)                                              '--Data scdagenta factura--
                     If dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(4).Value.ToString <> "" Then
-                        RowOfDbGrid = Format(dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(4).Value, "dd.MM.yyyy")
+                        cellText = Format(dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(4).Value, "dd.MM.yyyy")
                     Else
-                        RowOfDbGrid = ""                ' in caz ca nu are scadenta
+                        cellText = ""                ' in caz ca nu are scadenta
                     End If
-                    e.Graphics.DrawString(RowOfDbGrid, fntRows, Brushes.Black, r1, drawFormat)
+                    e.Graphics.DrawString(cellText, fntRows, Brushes.Black, r1, drawFormat)
                     r1 = New RectangleF(xSpace + 360, i, 200, 45)                                             '--Furnizor--
-                    RowOfDbGrid = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(5).Value.ToString
-                    e.Graphics.DrawString(RowOfDbGrid, fntRows, Brushes.Black, r1, drawFormat)
+                    cellText = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(5).Value.ToString
+                    e.Graphics.DrawString(cellText, fntRows, Brushes.Black, r1, drawFormat)
                     r1 = New RectangleF(xSpace + 560, i, 100, 45)                                             '--Registru comert--
-                    RowOfDbGrid = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(6).Value.ToString
-                    e.Graphics.DrawString(RowOfDbGrid, fntRows, Brushes.Black, r1, drawFormat)
+                    cellText = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(6).Value.ToString
+                    e.Graphics.DrawString(cellText, fntRows, Brushes.Black, r1, drawFormat)
                     r1 = New RectangleF(xSpace + 660, i, 100, 45)                                             '--CIF--
-                    RowOfDbGrid = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(7).Value.ToString
-                    e.Graphics.DrawString(RowOfDbGrid, fntRows, Brushes.Black, r1, drawFormat)
+                    cellText = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(7).Value.ToString
+                    e.Graphics.DrawString(cellText, fntRows, Brushes.Black, r1, drawFormat)
                     r1 = New RectangleF(xSpace + 760, i, 80, 45)                                              '--Valoare factura--
-                    RowOfDbGrid = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(14).Value.ToString
-                    e.Graphics.DrawString(RowOfDbGrid, fntRows, Brushes.Black, r1, drawFormat)
+                    cellText = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(14).Value.ToString
+                    e.Graphics.DrawString(cellText, fntRows, Brushes.Black, r1, drawFormat)
                     r1 = New RectangleF(xSpace + 840, i, 80, 45)                                              '--Achitat--
-                    RowOfDbGrid = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(15).Value.ToString
-                    e.Graphics.DrawString(RowOfDbGrid, fntRows, Brushes.Black, r1, drawFormat)
+                    cellText = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(15).Value.ToString
+                    e.Graphics.DrawString(cellText, fntRows, Brushes.Black, r1, drawFormat)
                     r1 = New RectangleF(xSpace + 920, i, 80, 45)                                              '--Rest--
-                    RowOfDbGrid = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(16).Value.ToString
-                    e.Graphics.DrawString(RowOfDbGrid, fntRows, Brushes.Black, r1, drawFormat)
+                    cellText = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(16).Value.ToString
+                    e.Graphics.DrawString(cellText, fntRows, Brushes.Black, r1, drawFormat)
                 End If
             Next k
 
