@@ -180,8 +180,8 @@ Public Class frmSituatieFacturiFurnizoriTip
 
         'font-urile utilizate
         Dim fntTitle As New Font("Arial", 14, FontStyle.Bold, GraphicsUnit.Point)
-        Dim fnt10Bold As New Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point)
-        Dim fntBold As New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point)
+        Dim fnt11Bold As New Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point)
+        Dim fnt10 As New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point)
         Dim fntRows As New Font("Arial", 9, FontStyle.Regular, GraphicsUnit.Point)
 
         Dim r1 As RectangleF
@@ -206,7 +206,7 @@ Public Class frmSituatieFacturiFurnizoriTip
         drawFormat.Alignment = StringAlignment.Center
         ' Keeps an "&" in names printing literally instead of being treated as a mnemonic marker.
         drawFormat.HotkeyPrefix = Drawing.Text.HotkeyPrefix.None
-        e.Graphics.DrawString(InfoFirma.Get_InfoFirma("Denumire"), fnt10Bold, Brushes.Black, r1, drawFormat)
+        e.Graphics.DrawString(InfoFirma.Get_InfoFirma("Denumire"), fnt11Bold, Brushes.Black, r1, drawFormat)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(r1))
 
         r1 = New RectangleF(xSpace + 275, ySpace, 525, 40)          ' spatiu asezat intre casete
@@ -220,7 +220,7 @@ Public Class frmSituatieFacturiFurnizoriTip
         r1 = New RectangleF(xSpace + 800, ySpace, 200, 40)                          ' caseta cu nr. pagina 
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(r1))
         r1 = New RectangleF(xSpace + 800, ySpace + 10, 200, 20)
-        e.Graphics.DrawString("Pagina " & CStr(pageCount + 1) & " din " & pageTotal, fntBold, Brushes.Black, r1, drawFormat)
+        e.Graphics.DrawString("Pagina " & CStr(pageCount + 1) & " din " & pageTotal, fnt10, Brushes.Black, r1, drawFormat)
 
         ' The group headings are 360, 400 and 240 wide. They must stay aligned with the column
         ' groups below: 4 x 90, 200 + 100 + 100, and 3 x 80.
@@ -230,15 +230,15 @@ Public Class frmSituatieFacturiFurnizoriTip
         r1 = New RectangleF(xSpace, ySpace + 40, 360, 20)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(r1))
         r1 = New RectangleF(xSpace, ySpace + 42, 360, 15)
-        e.Graphics.DrawString("Identificare factură", fntBold, Brushes.Black, r1, drawFormat)
+        e.Graphics.DrawString("Identificare factură", fnt10, Brushes.Black, r1, drawFormat)
         r1 = New RectangleF(xSpace + 360, ySpace + 40, 400, 20)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(r1))
         r1 = New RectangleF(xSpace + 360, ySpace + 42, 400, 15)
-        e.Graphics.DrawString("Detalii furnizor", fntBold, Brushes.Black, r1, drawFormat)
+        e.Graphics.DrawString("Detalii furnizor", fnt10, Brushes.Black, r1, drawFormat)
         r1 = New RectangleF(xSpace + 760, ySpace + 40, 240, 20)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(r1))
         r1 = New RectangleF(xSpace + 760, ySpace + 42, 240, 15)
-        e.Graphics.DrawString("Situaţie factură", fntBold, Brushes.Black, r1, drawFormat)
+        e.Graphics.DrawString("Situaţie factură", fnt10, Brushes.Black, r1, drawFormat)
 
         '------------------------------------------------------------------------------------------------------------------
         r1 = New RectangleF(xSpace, ySpace + 60, 1000, 45)                          ' zona de titlu colele dbGrid
@@ -248,50 +248,50 @@ Public Class frmSituatieFacturiFurnizoriTip
         r1 = New RectangleF(xSpace, ySpace + 60, 90, 45)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(r1))
         r1 = New RectangleF(xSpace, ySpace + 65, 90, 30)
-        e.Graphics.DrawString("Serie factură", fntBold, Brushes.Black, r1, drawFormat)
+        e.Graphics.DrawString("Serie factură", fnt10, Brushes.Black, r1, drawFormat)
         r1 = New RectangleF(xSpace + 90, ySpace + 60, 90, 45)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(r1))
         r1 = New RectangleF(xSpace + 90, ySpace + 65, 90, 30)
-        e.Graphics.DrawString("Număr factură", fntBold, Brushes.Black, r1, drawFormat)
+        e.Graphics.DrawString("Număr factură", fnt10, Brushes.Black, r1, drawFormat)
         r1 = New RectangleF(xSpace + 180, ySpace + 60, 90, 45)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(r1))
         r1 = New RectangleF(xSpace + 180, ySpace + 65, 90, 30)
-        e.Graphics.DrawString("Dată factură", fntBold, Brushes.Black, r1, drawFormat)
+        e.Graphics.DrawString("Dată factură", fnt10, Brushes.Black, r1, drawFormat)
         r1 = New RectangleF(xSpace + 270, ySpace + 60, 90, 45)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(r1))
         r1 = New RectangleF(xSpace + 270, ySpace + 65, 90, 30)
-        e.Graphics.DrawString("Dată scad. factură", fntBold, Brushes.Black, r1, drawFormat)
+        e.Graphics.DrawString("Dată scad. factură", fnt10, Brushes.Black, r1, drawFormat)
         ''--denumire furnizor---
         r1 = New RectangleF(xSpace + 360, ySpace + 60, 200, 45)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(r1))
         r1 = New RectangleF(xSpace + 360, ySpace + 65, 200, 30)
-        e.Graphics.DrawString("Furnizor", fntBold, Brushes.Black, r1, drawFormat)
+        e.Graphics.DrawString("Furnizor", fnt10, Brushes.Black, r1, drawFormat)
         ''--registrul comertului---
         r1 = New RectangleF(xSpace + 560, ySpace + 60, 100, 45)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(r1))
         r1 = New RectangleF(xSpace + 560, ySpace + 65, 100, 30)
-        e.Graphics.DrawString("Nr. ordine Reg. Com.", fntBold, Brushes.Black, r1, drawFormat)
+        e.Graphics.DrawString("Nr. ordine Reg. Com.", fnt10, Brushes.Black, r1, drawFormat)
         ''--CIF---
         r1 = New RectangleF(xSpace + 660, ySpace + 60, 100, 45)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(r1))
         r1 = New RectangleF(xSpace + 660, ySpace + 65, 100, 30)
-        e.Graphics.DrawString("C.I.F. / C.N.P.", fntBold, Brushes.Black, r1, drawFormat)
+        e.Graphics.DrawString("C.I.F. / C.N.P.", fnt10, Brushes.Black, r1, drawFormat)
 
         ''--Valoare factura---
         r1 = New RectangleF(xSpace + 760, ySpace + 60, 80, 45)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(r1))
         r1 = New RectangleF(xSpace + 760, ySpace + 65, 80, 30)
-        e.Graphics.DrawString("Valoare (LEI)", fntBold, Brushes.Black, r1, drawFormat)
+        e.Graphics.DrawString("Valoare (LEI)", fnt10, Brushes.Black, r1, drawFormat)
         ''--Achitat---
         r1 = New RectangleF(xSpace + 840, ySpace + 60, 80, 45)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(r1))
         r1 = New RectangleF(xSpace + 840, ySpace + 65, 80, 30)
-        e.Graphics.DrawString("Achitat (LEI)", fntBold, Brushes.Black, r1, drawFormat)
+        e.Graphics.DrawString("Achitat (LEI)", fnt10, Brushes.Black, r1, drawFormat)
         ''--Rest---
         r1 = New RectangleF(xSpace + 920, ySpace + 60, 80, 45)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(r1))
         r1 = New RectangleF(xSpace + 920, ySpace + 65, 80, 30)
-        e.Graphics.DrawString("Rest(LEI)", fntBold, Brushes.Black, r1, drawFormat)
+        e.Graphics.DrawString("Rest(LEI)", fnt10, Brushes.Black, r1, drawFormat)
 
 
         '------------------------------------------------------------------------------------------------------------------
@@ -450,8 +450,8 @@ Public Class frmSituatieFacturiFurnizoriTip
         End If
         Finally
             fntTitle.Dispose()
-            fnt10Bold.Dispose()
-            fntBold.Dispose()
+            fnt11Bold.Dispose()
+            fnt10.Dispose()
             fntRows.Dispose()
             drawFormat.Dispose()
         End Try
