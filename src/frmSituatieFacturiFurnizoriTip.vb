@@ -176,7 +176,7 @@ Public Class frmSituatieFacturiFurnizoriTip
 
         Dim cellText As String = ""                'coloana curenta care se imprima
         Dim k, i As Integer
-        Dim iColumnNb As Integer = 1                                        'numarul coloanei aflate in curs de tiparire
+        Dim iRowNb As Integer = 1                                           'numarul randului aflat in curs de tiparire
 
         'font-urile utilizate
         Dim fntTitle As New Font("Arial", 14, FontStyle.Bold, GraphicsUnit.Point)
@@ -333,13 +333,13 @@ Public Class frmSituatieFacturiFurnizoriTip
 
         Next k
 
-        ' iColumnNb is always 1 here, so this is true when this page's first row index equals
+        ' iRowNb is always 1 here, so this is true when this page's first row index equals
         ' Rows.Count, meaning no rows remain. With an empty grid, one page of empty boxes prints
         ' and the run ends.
-        If pageCount * (linesPerPage + 1) + iColumnNb = dbGridView.Rows.Count + 1 Then
+        If pageCount * (linesPerPage + 1) + iRowNb = dbGridView.Rows.Count + 1 Then
             pageCount = 0
             pageTotal = 0
-            iColumnNb = 1
+            iRowNb = 1
             e.HasMorePages = False
         Else
             '----------------------------------------------------------------------------------------------------
@@ -392,7 +392,7 @@ Public Class frmSituatieFacturiFurnizoriTip
                 If pageCount * (linesPerPage + 1) + k = dbGridView.Rows.Count Then
                     pageCount = 0
                     pageTotal = 0
-                    iColumnNb = 1
+                    iRowNb = 1
                     e.HasMorePages = False
                     Exit Sub
                 Else
@@ -443,7 +443,7 @@ Public Class frmSituatieFacturiFurnizoriTip
             Else
                 pageCount = 0
                 pageTotal = 0
-                iColumnNb = 1
+                iRowNb = 1
                 e.HasMorePages = False
             End If
 
