@@ -96,8 +96,8 @@ Public Class frmSituatieIncasari
 
         Me.Cursor = Cursors.WaitCursor
         Me.DataGridView1.DataSource = Nothing
-        Dim myConnection As String = My.Settings.pelvoDorConnectionString
-        Dim oCon As SqlConnection = New SqlConnection(myConnection)
+        Dim myConnectionString As String = My.Settings.pelvoDorConnectionString
+        Dim oCon As SqlConnection = New SqlConnection(myConnectionString)
 
         Try
 
