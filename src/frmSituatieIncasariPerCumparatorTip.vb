@@ -36,7 +36,7 @@ Public Class frmSituatieIncasariPerCumparatorTip
         Me.PrintDocument1.DefaultPageSettings.Landscape = True
         ' DocumentName is set to the expected page count as text, 11 rows and the totals slot per
         ' page as in PrintPage, e.g. 25 rows give "3".
-        Me.PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(CDbl((dbGridView.Rows.Count + 1) / 11))))
+        Me.PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / 11)))
     End Sub
 
     Private Sub frmSituatieIncasariPerCumparatorTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
