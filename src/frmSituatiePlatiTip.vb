@@ -78,23 +78,19 @@ Public Class frmSituatiePlatiTip
     End Sub
 
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
-        Dim DP As Integer
         If DisplayPage <> 0 Then
             DisplayPage -= 1
-            DP = DisplayPage
-            PrintPreviewControl1.StartPage = DP
-            ToolStripStatusLabel1.Text = "Pagina curentă: " & DP + 1
+            PrintPreviewControl1.StartPage = DisplayPage
+            ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
         End If
     End Sub
 
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
-        Dim DP As Integer
         ' nNrOfPages is 0 until PrintPage has run, so this does nothing before the first render.
         If DisplayPage < nNrOfPages - 1 Then
             DisplayPage += 1
-            DP = DisplayPage
-            PrintPreviewControl1.StartPage = DP
-            ToolStripStatusLabel1.Text = "Pagina curentă: " & DP + 1
+            PrintPreviewControl1.StartPage = DisplayPage
+            ToolStripStatusLabel1.Text = "Pagina curentă: " & DisplayPage + 1
         End If
     End Sub
 
