@@ -18,7 +18,7 @@ Public Class frmStatTip
         ToolStripStatusLabel3.Text = "Zoom: 100%"
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
         ToolStripStatusLabel2.Text = "Număr de pagini: 1"
-        PrintDocument1.DocumentName = CInt(1)
+        PrintDocument1.DocumentName = 1
     End Sub
 
     Private Sub frmStatTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
