@@ -51,7 +51,7 @@ Public Class frmUtilizatori
                         ' The rights rows use the ID from GetLastAddedID, so this must run only
                         ' after the user row exists.
                         For iTmp = 0 To valori.Length - 1 Step 8
-                            InsertDrepturi(nUtilizatorID, valori(iTmp).ToString, CBool(valori(iTmp + 1)), CBool(valori(iTmp + 2)), CBool(valori(iTmp + 3)), CBool(valori(iTmp + 4)), CBool(valori(iTmp + 5)), CBool(valori(iTmp + 6)), CBool(valori(iTmp + 7)))
+                            InsertDrepturi(nUtilizatorID, valori(iTmp), CBool(valori(iTmp + 1)), CBool(valori(iTmp + 2)), CBool(valori(iTmp + 3)), CBool(valori(iTmp + 4)), CBool(valori(iTmp + 5)), CBool(valori(iTmp + 6)), CBool(valori(iTmp + 7)))
                         Next
                         'Introducere drepturi Nomenclator
                         Dim valMeniuNom() As String = CType(arr2.ToArray(GetType(String)), String())
@@ -60,7 +60,7 @@ Public Class frmUtilizatori
                         ' InsertDrepturiNomenclator's order: Importa, Exporta, Adauga, Modifica,
                         ' Sterge, Expediaza, Tipareste.
                         For iTmp = 0 To valMeniuNom.Length - 1 Step 8
-                            InsertDrepturiNomenclator(nUtilizatorID, valMeniuNom(iTmp).ToString, CBool(valMeniuNom(iTmp + 1)), CBool(valMeniuNom(iTmp + 2)), CBool(valMeniuNom(iTmp + 3)), CBool(valMeniuNom(iTmp + 4)), CBool(valMeniuNom(iTmp + 5)), CBool(valMeniuNom(iTmp + 6)), CBool(valMeniuNom(iTmp + 7)))
+                            InsertDrepturiNomenclator(nUtilizatorID, valMeniuNom(iTmp), CBool(valMeniuNom(iTmp + 1)), CBool(valMeniuNom(iTmp + 2)), CBool(valMeniuNom(iTmp + 3)), CBool(valMeniuNom(iTmp + 4)), CBool(valMeniuNom(iTmp + 5)), CBool(valMeniuNom(iTmp + 6)), CBool(valMeniuNom(iTmp + 7)))
                         Next
                         'Introducere alte drepturi
                         Dim valori1() As String = CType(arr1.ToArray(GetType(String)), String())
@@ -68,7 +68,7 @@ Public Class frmUtilizatori
                         ' arr1 holds pairs of a menu name and one Boolean string, so an odd length
                         ' runs past the end of the array.
                         For iTmp = 0 To valori1.Length - 1 Step 2
-                            InsertAlteDrepturi(nUtilizatorID, valori1(iTmp).ToString, CBool(valori1(iTmp + 1)))
+                            InsertAlteDrepturi(nUtilizatorID, valori1(iTmp), CBool(valori1(iTmp + 1)))
                         Next
                         dlgUtilizatoriAdd.Dispose()
                     Else
@@ -118,19 +118,19 @@ Public Class frmUtilizatori
             Dim valori() As String = CType(arr.ToArray(GetType(String)), String())
             iTmp = 0
             For iTmp = 0 To valori.Length - 1 Step 8
-                InsertDrepturi(nUtilizatorID, valori(iTmp).ToString, CBool(valori(iTmp + 1)), CBool(valori(iTmp + 2)), CBool(valori(iTmp + 3)), CBool(valori(iTmp + 4)), CBool(valori(iTmp + 5)), CBool(valori(iTmp + 6)), CBool(valori(iTmp + 7)))
+                InsertDrepturi(nUtilizatorID, valori(iTmp), CBool(valori(iTmp + 1)), CBool(valori(iTmp + 2)), CBool(valori(iTmp + 3)), CBool(valori(iTmp + 4)), CBool(valori(iTmp + 5)), CBool(valori(iTmp + 6)), CBool(valori(iTmp + 7)))
             Next
             'Introducere drepturi Nomenclator
             Dim valMeniuNom() As String = CType(arr2.ToArray(GetType(String)), String())
             iTmp = 0
             For iTmp = 0 To valMeniuNom.Length - 1 Step 8
-                InsertDrepturiNomenclator(nUtilizatorID, valMeniuNom(iTmp).ToString, CBool(valMeniuNom(iTmp + 1)), CBool(valMeniuNom(iTmp + 2)), CBool(valMeniuNom(iTmp + 3)), CBool(valMeniuNom(iTmp + 4)), CBool(valMeniuNom(iTmp + 5)), CBool(valMeniuNom(iTmp + 6)), CBool(valMeniuNom(iTmp + 7)))
+                InsertDrepturiNomenclator(nUtilizatorID, valMeniuNom(iTmp), CBool(valMeniuNom(iTmp + 1)), CBool(valMeniuNom(iTmp + 2)), CBool(valMeniuNom(iTmp + 3)), CBool(valMeniuNom(iTmp + 4)), CBool(valMeniuNom(iTmp + 5)), CBool(valMeniuNom(iTmp + 6)), CBool(valMeniuNom(iTmp + 7)))
             Next
             'Introducere alte drepturi
             Dim valori1() As String = CType(arr1.ToArray(GetType(String)), String())
             iTmp = 0
             For iTmp = 0 To valori1.Length - 1 Step 2
-                InsertAlteDrepturi(nUtilizatorID, valori1(iTmp).ToString, CBool(valori1(iTmp + 1)))
+                InsertAlteDrepturi(nUtilizatorID, valori1(iTmp), CBool(valori1(iTmp + 1)))
             Next
             dlgUtilizatoriAdd.Dispose()
         Else
