@@ -146,53 +146,53 @@ Public Class frmUtilizatori
     Private Sub InsertDrepturi(ByVal nUtilizatorID As Integer, ByVal sMeniu As String, ByVal bAdauga As Boolean, ByVal bModifica As Boolean, ByVal bSterge As Boolean, ByVal bAnuleaza As Boolean, ByVal bTipareste As Boolean, ByVal bExporta As Boolean, ByVal bExpediaza As Boolean)
         Dim cn As String = My.Settings.pelvoDorConnectionString
         Dim connection As System.Data.SqlClient.SqlConnection
-        Dim selectCmd As System.Data.SqlClient.SqlCommand
-        Dim strSelect As String
-        selectCmd = New System.Data.SqlClient.SqlCommand
+        Dim insertCmd As System.Data.SqlClient.SqlCommand
+        Dim strInsert As String
+        insertCmd = New System.Data.SqlClient.SqlCommand
         Cursor = Cursors.WaitCursor
         connection = New System.Data.SqlClient.SqlConnection(cn)
         Try
             connection.Open()
-            selectCmd.Connection = connection
-            strSelect = "INSERT INTO Drepturi (UtilizatorID, Meniu, Adauga, Modifica, Sterge, Anuleaza, Tipareste, Exporta, Expediaza) VALUES (@UtilizatorID, @Meniu, @Adauga, @Modifica, @Sterge, @Anuleaza, @Tipareste, @Exporta, @Expediaza)"
-            selectCmd.CommandText = strSelect
-            selectCmd.Parameters.Add("@UtilizatorID", SqlDbType.Int, 4, "UtilizatorID")
-            selectCmd.Parameters("@UtilizatorID").Value = nUtilizatorID
+            insertCmd.Connection = connection
+            strInsert = "INSERT INTO Drepturi (UtilizatorID, Meniu, Adauga, Modifica, Sterge, Anuleaza, Tipareste, Exporta, Expediaza) VALUES (@UtilizatorID, @Meniu, @Adauga, @Modifica, @Sterge, @Anuleaza, @Tipareste, @Exporta, @Expediaza)"
+            insertCmd.CommandText = strInsert
+            insertCmd.Parameters.Add("@UtilizatorID", SqlDbType.Int, 4, "UtilizatorID")
+            insertCmd.Parameters("@UtilizatorID").Value = nUtilizatorID
 
             ' The parameter size is 50, so a menu name longer than 50 characters is cut to 50
             ' before it is sent.
-            selectCmd.Parameters.Add("@Meniu", SqlDbType.NVarChar, 50, "Meniu")
-            selectCmd.Parameters("@Meniu").Value = sMeniu
+            insertCmd.Parameters.Add("@Meniu", SqlDbType.NVarChar, 50, "Meniu")
+            insertCmd.Parameters("@Meniu").Value = sMeniu
 
-            selectCmd.Parameters.Add("@Adauga", SqlDbType.Bit, 1, "Adauga")
-            selectCmd.Parameters("@Adauga").Value = bAdauga
+            insertCmd.Parameters.Add("@Adauga", SqlDbType.Bit, 1, "Adauga")
+            insertCmd.Parameters("@Adauga").Value = bAdauga
 
-            selectCmd.Parameters.Add("@Modifica", SqlDbType.Bit, 1, "Modifica")
-            selectCmd.Parameters("@Modifica").Value = bModifica
+            insertCmd.Parameters.Add("@Modifica", SqlDbType.Bit, 1, "Modifica")
+            insertCmd.Parameters("@Modifica").Value = bModifica
 
-            selectCmd.Parameters.Add("@Sterge", SqlDbType.Bit, 1, "Sterge")
-            selectCmd.Parameters("@Sterge").Value = bSterge
+            insertCmd.Parameters.Add("@Sterge", SqlDbType.Bit, 1, "Sterge")
+            insertCmd.Parameters("@Sterge").Value = bSterge
 
-            selectCmd.Parameters.Add("@Anuleaza", SqlDbType.Bit, 1, "Anuleaza")
-            selectCmd.Parameters("@Anuleaza").Value = bAnuleaza
+            insertCmd.Parameters.Add("@Anuleaza", SqlDbType.Bit, 1, "Anuleaza")
+            insertCmd.Parameters("@Anuleaza").Value = bAnuleaza
 
-            selectCmd.Parameters.Add("@Tipareste", SqlDbType.Bit, 1, "Tipareste")
-            selectCmd.Parameters("@Tipareste").Value = bTipareste
+            insertCmd.Parameters.Add("@Tipareste", SqlDbType.Bit, 1, "Tipareste")
+            insertCmd.Parameters("@Tipareste").Value = bTipareste
 
-            selectCmd.Parameters.Add("@Exporta", SqlDbType.Bit, 1, "Exporta")
-            selectCmd.Parameters("@Exporta").Value = bExporta
+            insertCmd.Parameters.Add("@Exporta", SqlDbType.Bit, 1, "Exporta")
+            insertCmd.Parameters("@Exporta").Value = bExporta
 
-            selectCmd.Parameters.Add("@Expediaza", SqlDbType.Bit, 1, "Expediaza")
-            selectCmd.Parameters("@Expediaza").Value = bExpediaza
+            insertCmd.Parameters.Add("@Expediaza", SqlDbType.Bit, 1, "Expediaza")
+            insertCmd.Parameters("@Expediaza").Value = bExpediaza
 
-            selectCmd.ExecuteNonQuery()
+            insertCmd.ExecuteNonQuery()
             connection.Close()
             Cursor = Cursors.Arrow
         Catch ex As Exception
             Cursor = Cursors.Arrow
             MsgBox("Eroare (InsertDrepturi): " & vbNewLine & "Sursă: " & ex.Source + vbNewLine + "Mesaj: " & ex.Message, MsgBoxStyle.Exclamation, "Eroare la conexiune!")
         Finally
-            selectCmd.Dispose()
+            insertCmd.Dispose()
             connection.Close()
         End Try
     End Sub
@@ -203,51 +203,51 @@ Public Class frmUtilizatori
     Private Sub InsertDrepturiNomenclator(ByVal nUtilizatorID As Integer, ByVal sMeniu As String, ByVal bImporta As Boolean, ByVal bExporta As Boolean, ByVal bAdauga As Boolean, ByVal bModifica As Boolean, ByVal bSterge As Boolean, ByVal bExpediaza As Boolean, ByVal bTipareste As Boolean)
         Dim cn As String = My.Settings.pelvoDorConnectionString
         Dim connection As System.Data.SqlClient.SqlConnection
-        Dim selectCmd As System.Data.SqlClient.SqlCommand
-        Dim strSelect As String
-        selectCmd = New System.Data.SqlClient.SqlCommand
+        Dim insertCmd As System.Data.SqlClient.SqlCommand
+        Dim strInsert As String
+        insertCmd = New System.Data.SqlClient.SqlCommand
         Cursor = Cursors.WaitCursor
         connection = New System.Data.SqlClient.SqlConnection(cn)
         Try
             connection.Open()
-            selectCmd.Connection = connection
-            strSelect = "INSERT INTO DrepturiNomenclator (UtilizatorID, Meniu, Importa, Exporta, Adauga, Modifica, Sterge, Expediaza, Tipareste) VALUES (@UtilizatorID, @Meniu, @Importa, @Exporta, @Adauga, @Modifica, @Sterge, @Expediaza, @Tipareste)"
-            selectCmd.CommandText = strSelect
-            selectCmd.Parameters.Add("@UtilizatorID", SqlDbType.Int, 4, "UtilizatorID")
-            selectCmd.Parameters("@UtilizatorID").Value = nUtilizatorID
+            insertCmd.Connection = connection
+            strInsert = "INSERT INTO DrepturiNomenclator (UtilizatorID, Meniu, Importa, Exporta, Adauga, Modifica, Sterge, Expediaza, Tipareste) VALUES (@UtilizatorID, @Meniu, @Importa, @Exporta, @Adauga, @Modifica, @Sterge, @Expediaza, @Tipareste)"
+            insertCmd.CommandText = strInsert
+            insertCmd.Parameters.Add("@UtilizatorID", SqlDbType.Int, 4, "UtilizatorID")
+            insertCmd.Parameters("@UtilizatorID").Value = nUtilizatorID
 
-            selectCmd.Parameters.Add("@Meniu", SqlDbType.NVarChar, 50, "Meniu")
-            selectCmd.Parameters("@Meniu").Value = sMeniu
+            insertCmd.Parameters.Add("@Meniu", SqlDbType.NVarChar, 50, "Meniu")
+            insertCmd.Parameters("@Meniu").Value = sMeniu
 
-            selectCmd.Parameters.Add("@Importa", SqlDbType.Bit, 1, "Importa")
-            selectCmd.Parameters("@Importa").Value = bImporta
+            insertCmd.Parameters.Add("@Importa", SqlDbType.Bit, 1, "Importa")
+            insertCmd.Parameters("@Importa").Value = bImporta
 
-            selectCmd.Parameters.Add("@Exporta", SqlDbType.Bit, 1, "Exporta")
-            selectCmd.Parameters("@Exporta").Value = bExporta
+            insertCmd.Parameters.Add("@Exporta", SqlDbType.Bit, 1, "Exporta")
+            insertCmd.Parameters("@Exporta").Value = bExporta
 
-            selectCmd.Parameters.Add("@Adauga", SqlDbType.Bit, 1, "Adauga")
-            selectCmd.Parameters("@Adauga").Value = bAdauga
+            insertCmd.Parameters.Add("@Adauga", SqlDbType.Bit, 1, "Adauga")
+            insertCmd.Parameters("@Adauga").Value = bAdauga
 
-            selectCmd.Parameters.Add("@Modifica", SqlDbType.Bit, 1, "Modifica")
-            selectCmd.Parameters("@Modifica").Value = bModifica
+            insertCmd.Parameters.Add("@Modifica", SqlDbType.Bit, 1, "Modifica")
+            insertCmd.Parameters("@Modifica").Value = bModifica
 
-            selectCmd.Parameters.Add("@Sterge", SqlDbType.Bit, 1, "Sterge")
-            selectCmd.Parameters("@Sterge").Value = bSterge
+            insertCmd.Parameters.Add("@Sterge", SqlDbType.Bit, 1, "Sterge")
+            insertCmd.Parameters("@Sterge").Value = bSterge
 
-            selectCmd.Parameters.Add("@Expediaza", SqlDbType.Bit, 1, "Expediaza")
-            selectCmd.Parameters("@Expediaza").Value = bExpediaza
+            insertCmd.Parameters.Add("@Expediaza", SqlDbType.Bit, 1, "Expediaza")
+            insertCmd.Parameters("@Expediaza").Value = bExpediaza
 
-            selectCmd.Parameters.Add("@Tipareste", SqlDbType.Bit, 1, "Tipareste")
-            selectCmd.Parameters("@Tipareste").Value = bTipareste
+            insertCmd.Parameters.Add("@Tipareste", SqlDbType.Bit, 1, "Tipareste")
+            insertCmd.Parameters("@Tipareste").Value = bTipareste
 
-            selectCmd.ExecuteNonQuery()
+            insertCmd.ExecuteNonQuery()
             connection.Close()
             Cursor = Cursors.Arrow
         Catch ex As Exception
             Cursor = Cursors.Arrow
             MsgBox("Eroare (InsertDrepturiNomenclator): " & vbNewLine & "Sursă: " & ex.Source + vbNewLine + "Mesaj: " & ex.Message, MsgBoxStyle.Exclamation, "Eroare la conexiune!")
         Finally
-            selectCmd.Dispose()
+            insertCmd.Dispose()
             connection.Close()
         End Try
     End Sub
@@ -258,33 +258,33 @@ Public Class frmUtilizatori
     Private Sub InsertAlteDrepturi(ByVal nUtilizatorID As Integer, ByVal sMeniu As String, ByVal bDrept As Boolean)
         Dim cn As String = My.Settings.pelvoDorConnectionString
         Dim connection As System.Data.SqlClient.SqlConnection
-        Dim selectCmd As System.Data.SqlClient.SqlCommand
-        Dim strSelect As String
-        selectCmd = New System.Data.SqlClient.SqlCommand
+        Dim insertCmd As System.Data.SqlClient.SqlCommand
+        Dim strInsert As String
+        insertCmd = New System.Data.SqlClient.SqlCommand
         Cursor = Cursors.WaitCursor
         connection = New System.Data.SqlClient.SqlConnection(cn)
         Try
             connection.Open()
-            selectCmd.Connection = connection
-            strSelect = "INSERT INTO AlteDrepturi (UtilizatorID, Meniu, Drept) VALUES (@UtilizatorID, @Meniu, @Drept)"
-            selectCmd.CommandText = strSelect
-            selectCmd.Parameters.Add("@UtilizatorID", SqlDbType.Int, 4, "UtilizatorID")
-            selectCmd.Parameters("@UtilizatorID").Value = nUtilizatorID
+            insertCmd.Connection = connection
+            strInsert = "INSERT INTO AlteDrepturi (UtilizatorID, Meniu, Drept) VALUES (@UtilizatorID, @Meniu, @Drept)"
+            insertCmd.CommandText = strInsert
+            insertCmd.Parameters.Add("@UtilizatorID", SqlDbType.Int, 4, "UtilizatorID")
+            insertCmd.Parameters("@UtilizatorID").Value = nUtilizatorID
 
-            selectCmd.Parameters.Add("@Meniu", SqlDbType.NVarChar, 50, "Meniu")
-            selectCmd.Parameters("@Meniu").Value = sMeniu
+            insertCmd.Parameters.Add("@Meniu", SqlDbType.NVarChar, 50, "Meniu")
+            insertCmd.Parameters("@Meniu").Value = sMeniu
 
-            selectCmd.Parameters.Add("@Drept", SqlDbType.Bit, 1, "Drept")
-            selectCmd.Parameters("@Drept").Value = bDrept
+            insertCmd.Parameters.Add("@Drept", SqlDbType.Bit, 1, "Drept")
+            insertCmd.Parameters("@Drept").Value = bDrept
 
-            selectCmd.ExecuteNonQuery()
+            insertCmd.ExecuteNonQuery()
             connection.Close()
             Cursor = Cursors.Arrow
         Catch ex As Exception
             Cursor = Cursors.Arrow
             MsgBox("Eroare (InsertAlteDrepturi): " & vbNewLine & "Sursă: " & ex.Source + vbNewLine + "Mesaj: " & ex.Message, MsgBoxStyle.Exclamation, "Eroare la conexiune!")
         Finally
-            selectCmd.Dispose()
+            insertCmd.Dispose()
             connection.Close()
         End Try
     End Sub
