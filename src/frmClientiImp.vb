@@ -35,32 +35,32 @@ Public Class frmClientiImp
             Exit Sub
         End If
 
-        Dim fffNr As Integer = 0
-        Dim fffStartRow, fffStartCell As Boolean
+        Dim iContorImp As Integer = 0
+        Dim bRowOK, bValueOK As Boolean
 
-        Dim fffIgnoreFirstRow As Boolean = False
-        Dim fffEliminaCladire As Boolean = False
+        Dim bSkip1Row As Boolean = False
+        Dim bWorksheetOptions As Boolean = False
 
-        Dim fffRowStart As Boolean = False
+        Dim bTable As Boolean = False
 
         ' Byte is enough because the count is reset at 12.
-        Dim fffRowCount As Byte = 0
-        Dim fff1, fff2, fff3, fff4, fff5, fff6, fff7, fff8, fff9, fff10, fff11, fff12 As String
-        fff1 = "" : fff2 = "" : fff3 = "" : fff4 = "" : fff5 = "" : fff6 = "" : fff7 = "" : fff8 = "" : fff9 = "" : fff10 = "" : fff11 = "" : fff12 = ""
+        Dim iColoana As Byte = 0
+        Dim sDenumire, sNrRegCom, sCIF_CNP, sSediul, sJudetul, sContul, sBanca, sPersoanaDeContact, sTelefon, sFax, sEmail, sObservatii As String
+        sDenumire = "" : sNrRegCom = "" : sCIF_CNP = "" : sSediul = "" : sJudetul = "" : sContul = "" : sBanca = "" : sPersoanaDeContact = "" : sTelefon = "" : sFax = "" : sEmail = "" : sObservatii = ""
 
 
         If CheckBox1.Checked = True Then
-            fffIgnoreFirstRow = True
+            bSkip1Row = True
         Else
-            fffIgnoreFirstRow = False
+            bSkip1Row = False
         End If
 
         Try
             
             Me.Cursor = Cursors.WaitCursor
-            fffStartRow = False
-            fffStartCell = False
-            fffRowCount = 0
+            bRowOK = False
+            bValueOK = False
+            iColoana = 0
 
             ' The reader is opened on the path chosen in the dialog, since the text box is
             ' read-only and only the dialog fills it.
@@ -74,61 +74,61 @@ Public Class frmClientiImp
                 Select Case reader.NodeType
                     Case Xml.XmlNodeType.Element
                         If reader.Name = "WorksheetOptions" Then
-                            fffEliminaCladire = True
+                            bWorksheetOptions = True
                         End If
 
                         ' Text before the first Row, such as document properties and styles, is
                         ' never collected.
-                        If reader.Name = "Row" And Not fffRowStart Then
-                            fffRowStart = True
-                            If Not fffIgnoreFirstRow Then fffStartRow = True
+                        If reader.Name = "Row" And Not bTable Then
+                            bTable = True
+                            If Not bSkip1Row Then bRowOK = True
                         End If
 
                     Case Xml.XmlNodeType.Text
                         ' A finished record is sent when the next text node arrives, or after the loop. That
                         ' node is then also stored as field 1 of the following record.
-                        If fffStartCell Then
-                            If Import.ImportaClienti(fff1, fff2, fff3, fff4, fff5, fff6, fff7, fff8, fff9, fff10, fff11, fff12) Then fffNr = fffNr + 1
-                            fffStartCell = False
+                        If bValueOK Then
+                            If Import.ImportaClienti(sDenumire, sNrRegCom, sCIF_CNP, sSediul, sJudetul, sContul, sBanca, sPersoanaDeContact, sTelefon, sFax, sEmail, sObservatii) Then iContorImp = iContorImp + 1
+                            bValueOK = False
                             ' WorksheetOptions follows the table. Its first text node flushes the
                             ' last row, and the loop stops so option values are not read as data.
-                            If fffEliminaCladire Then Exit While
+                            If bWorksheetOptions Then Exit While
                         End If
 
-                        If fffStartRow Then
-                            fffRowCount = fffRowCount + 1
-                            Select Case fffRowCount
-                                Case 1 : fff1 = reader.Value.ToString
-                                Case 2 : fff2 = reader.Value.ToString
-                                Case 3 : fff3 = reader.Value.ToString
-                                Case 4 : fff4 = reader.Value.ToString
-                                Case 5 : fff5 = reader.Value.ToString
-                                Case 6 : fff6 = reader.Value.ToString
-                                Case 7 : fff7 = reader.Value.ToString
-                                Case 8 : fff8 = reader.Value.ToString
-                                Case 9 : fff9 = reader.Value.ToString
-                                Case 10 : fff10 = reader.Value.ToString
-                                Case 11 : fff11 = reader.Value.ToString
+                        If bRowOK Then
+                            iColoana = iColoana + 1
+                            Select Case iColoana
+                                Case 1 : sDenumire = reader.Value.ToString
+                                Case 2 : sNrRegCom = reader.Value.ToString
+                                Case 3 : sCIF_CNP = reader.Value.ToString
+                                Case 4 : sSediul = reader.Value.ToString
+                                Case 5 : sJudetul = reader.Value.ToString
+                                Case 6 : sContul = reader.Value.ToString
+                                Case 7 : sBanca = reader.Value.ToString
+                                Case 8 : sPersoanaDeContact = reader.Value.ToString
+                                Case 9 : sTelefon = reader.Value.ToString
+                                Case 10 : sFax = reader.Value.ToString
+                                Case 11 : sEmail = reader.Value.ToString
                                 Case 12
-                                    fff12 = reader.Value.ToString
-                                    fffStartCell = True
-                                    fffRowCount = 0
+                                    sObservatii = reader.Value.ToString
+                                    bValueOK = True
+                                    iColoana = 0
                             End Select
                         End If
 
 
-                        If fffRowStart Then
+                        If bTable Then
                             ' With the header option on, the first twelve text nodes after the
                             ' first Row are discarded before capture starts.
-                            If fffIgnoreFirstRow Then
-                                fffRowCount = fffRowCount + 1
-                                If fffRowCount = 12 Then
-                                    fffRowCount = 0
-                                    fffIgnoreFirstRow = False
-                                    fffStartRow = True
+                            If bSkip1Row Then
+                                iColoana = iColoana + 1
+                                If iColoana = 12 Then
+                                    iColoana = 0
+                                    bSkip1Row = False
+                                    bRowOK = True
                                 End If
                             Else
-                                fffStartRow = True
+                                bRowOK = True
                             End If
                         End If
 
@@ -138,9 +138,9 @@ Public Class frmClientiImp
                 reader.Close()
             End Try
 
-            If fffStartCell Then
-                If Import.ImportaClienti(fff1, fff2, fff3, fff4, fff5, fff6, fff7, fff8, fff9, fff10, fff11, fff12) Then fffNr = fffNr + 1
-                fffStartCell = False
+            If bValueOK Then
+                If Import.ImportaClienti(sDenumire, sNrRegCom, sCIF_CNP, sSediul, sJudetul, sContul, sBanca, sPersoanaDeContact, sTelefon, sFax, sEmail, sObservatii) Then iContorImp = iContorImp + 1
+                bValueOK = False
             End If
 
             Try
@@ -154,7 +154,7 @@ Public Class frmClientiImp
 
             Application.DoEvents()
             Me.Cursor = Cursors.Arrow
-            MsgBox("Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate " & fffNr & " înregistrări!", MsgBoxStyle.Information, "pelvoDor PRO")
+            MsgBox("Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate " & iContorImp & " înregistrări!", MsgBoxStyle.Information, "pelvoDor PRO")
         
             Me.Close()
         Catch ex As Exception
