@@ -247,8 +247,8 @@ Public Class frmAvizeTipA4
             ' emptiness later decides both the body height and whether the note box is drawn.
             sTextAntet = sTextAntet & .SelectedCells(18).Value.ToString
             '*** END WaterMark
-            Dim nChibzuit, nTva, nTotal As Double
-            nChibzuit = 0
+            Dim nTotalFaraTva, nTva, nTotal As Double
+            nTotalFaraTva = 0
             nTva = 0
             nTotal = 0
 
@@ -365,7 +365,7 @@ Public Class frmAvizeTipA4
                 rtAntet = New RectangleF(x + 638, y + 276 + (nLinie - 1) * nInaltime, 112, nInaltime)
                 e.Graphics.DrawString(CDbl(CType(m(nLen), String)).ToString(sZecimale), fontNormal, brush, rtAntet, stringFormat)
                 ' The total adds up the value column as printed, not quantity times unit price.
-                nChibzuit = nChibzuit + CDbl(CType(m(nLen), String))
+                nTotalFaraTva = nTotalFaraTva + CDbl(CType(m(nLen), String))
                 nLen = nLen + 1
                 'Linie despartitoare intre produse
                 If aSettings.GetSetting("bLinieDespartitoare") <> "" Then
@@ -381,7 +381,7 @@ Public Class frmAvizeTipA4
             Loop
 
             ' nTva is never changed from 0, so the total equals the sum of the line values.
-            nTotal = nChibzuit + nTva
+            nTotal = nTotalFaraTva + nTva
 
             stringFormat.Alignment = StringAlignment.Near
 
