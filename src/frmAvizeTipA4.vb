@@ -105,7 +105,7 @@ Public Class frmAvizeTipA4
         Dim nInaltime As Byte
         ' Index into m. It starts at 0 and advances by exactly 5 per printed line, so the five
         ' fields of a line must stay in this order.
-        Dim nLen As Integer
+        Dim nIndex As Integer
         Dim sTextAntet As String = ""
 
         With frmMain.DataGridView10
@@ -297,26 +297,26 @@ Public Class frmAvizeTipA4
             e.Graphics.DrawRectangle(pen, Rectangle.Truncate(rtAntet))
             e.Graphics.DrawString("5 (3x4)", fontMica, brush, rtAntet, stringFormat)
 
-            Dim nlenWC As Integer
+            Dim nInaltimeColoane As Integer
             If sTextAntet <> "" Then
                 ' This is the height of the column bodies. Without a note, 276 + 573 = 849 =
                 ' nPozitieY, so the columns end on the signature boxes. With a note, 276 + 528 =
                 ' 804 leaves 45 for the note box drawn above nPozitieY.
-                nlenWC = 528
+                nInaltimeColoane = 528
             Else
-                nlenWC = 573
+                nInaltimeColoane = 573
             End If
-            rtAntet = New RectangleF(x + 0, y + 276, 40, nlenWC)
+            rtAntet = New RectangleF(x + 0, y + 276, 40, nInaltimeColoane)
             e.Graphics.DrawRectangle(pen, Rectangle.Truncate(rtAntet))
-            rtAntet = New RectangleF(x + 40, y + 276, 362, nlenWC)
+            rtAntet = New RectangleF(x + 40, y + 276, 362, nInaltimeColoane)
             e.Graphics.DrawRectangle(pen, Rectangle.Truncate(rtAntet))
-            rtAntet = New RectangleF(x + 402, y + 276, 40, nlenWC)
+            rtAntet = New RectangleF(x + 402, y + 276, 40, nInaltimeColoane)
             e.Graphics.DrawRectangle(pen, Rectangle.Truncate(rtAntet))
-            rtAntet = New RectangleF(x + 442, y + 276, 84, nlenWC)
+            rtAntet = New RectangleF(x + 442, y + 276, 84, nInaltimeColoane)
             e.Graphics.DrawRectangle(pen, Rectangle.Truncate(rtAntet))
-            rtAntet = New RectangleF(x + 526, y + 276, 112, nlenWC)
+            rtAntet = New RectangleF(x + 526, y + 276, 112, nInaltimeColoane)
             e.Graphics.DrawRectangle(pen, Rectangle.Truncate(rtAntet))
-            rtAntet = New RectangleF(x + 638, y + 276, 112, nlenWC)
+            rtAntet = New RectangleF(x + 638, y + 276, 112, nInaltimeColoane)
             e.Graphics.DrawRectangle(pen, Rectangle.Truncate(rtAntet))
 
             ' m is taken from arr right after this call, with cell 27 as the argument.
@@ -344,29 +344,29 @@ Public Class frmAvizeTipA4
                 stringFormat = New StringFormat(StringFormatFlags.NoClip)
                 stringFormat.Alignment = StringAlignment.Near
                 rtAntet = New RectangleF(x + 40, y + 276 + (nLinie - 1) * nInaltime, 362, nInaltime)
-                e.Graphics.DrawString(CStr(m(nLen)), fontNormal, brush, rtAntet, stringFormat)
-                nLen = nLen + 1
+                e.Graphics.DrawString(CStr(m(nIndex)), fontNormal, brush, rtAntet, stringFormat)
+                nIndex = nIndex + 1
                 'U.M.
                 stringFormat.Dispose()
                 stringFormat = New StringFormat(StringFormatFlags.NoClip)
                 stringFormat.Alignment = StringAlignment.Center
                 rtAntet = New RectangleF(x + 402, y + 276 + (nLinie - 1) * nInaltime, 40, nInaltime)
-                e.Graphics.DrawString(CStr(m(nLen)), fontNormal, brush, rtAntet, stringFormat)
-                nLen = nLen + 1
+                e.Graphics.DrawString(CStr(m(nIndex)), fontNormal, brush, rtAntet, stringFormat)
+                nIndex = nIndex + 1
                 'Cantitate
                 rtAntet = New RectangleF(x + 442, y + 276 + (nLinie - 1) * nInaltime, 84, nInaltime)
-                e.Graphics.DrawString(CStr(m(nLen)), fontNormal, brush, rtAntet, stringFormat)
-                nLen = nLen + 1
+                e.Graphics.DrawString(CStr(m(nIndex)), fontNormal, brush, rtAntet, stringFormat)
+                nIndex = nIndex + 1
                 'Pret Unitar
                 rtAntet = New RectangleF(x + 526, y + 276 + (nLinie - 1) * nInaltime, 112, nInaltime)
-                e.Graphics.DrawString(CDbl(CType(m(nLen), String)).ToString(sZecimale), fontNormal, brush, rtAntet, stringFormat)
-                nLen = nLen + 1
+                e.Graphics.DrawString(CDbl(CType(m(nIndex), String)).ToString(sZecimale), fontNormal, brush, rtAntet, stringFormat)
+                nIndex = nIndex + 1
                 'Valoare
                 rtAntet = New RectangleF(x + 638, y + 276 + (nLinie - 1) * nInaltime, 112, nInaltime)
-                e.Graphics.DrawString(CDbl(CType(m(nLen), String)).ToString(sZecimale), fontNormal, brush, rtAntet, stringFormat)
+                e.Graphics.DrawString(CDbl(CType(m(nIndex), String)).ToString(sZecimale), fontNormal, brush, rtAntet, stringFormat)
                 ' The total adds up the value column as printed, not quantity times unit price.
-                nTotalFaraTva = nTotalFaraTva + CDbl(CType(m(nLen), String))
-                nLen = nLen + 1
+                nTotalFaraTva = nTotalFaraTva + CDbl(CType(m(nIndex), String))
+                nIndex = nIndex + 1
                 'Linie despartitoare intre produse
                 If aSettings.GetSetting("bLinieDespartitoare") <> "" Then
                     ' The non-empty check above comes first because converting an empty string to
@@ -388,7 +388,7 @@ Public Class frmAvizeTipA4
             'WM, daca exista
             If sTextAntet <> "" Then
                 ' The note box spans nPozitieY - 45 to nPozitieY, which is exactly the gap left
-                ' when nlenWC is 528.
+                ' when nInaltimeColoane is 528.
                 rtAntet = New RectangleF(x, y + nPozitieY - 45, 750, 45)
                 e.Graphics.DrawRectangle(pen, Rectangle.Truncate(rtAntet))
                 e.Graphics.DrawString(sTextAntet, fontNormal, brush, rtAntet, stringFormat)
