@@ -344,28 +344,28 @@ Public Class frmAvizeTipA4
                 stringFormat = New StringFormat(StringFormatFlags.NoClip)
                 stringFormat.Alignment = StringAlignment.Near
                 rtAntet = New RectangleF(x + 40, y + 276 + (nLinie - 1) * nInaltime, 362, nInaltime)
-                e.Graphics.DrawString(CStr(m(nIndex)), fontNormal, brush, rtAntet, stringFormat)
+                e.Graphics.DrawString(m(nIndex), fontNormal, brush, rtAntet, stringFormat)
                 nIndex = nIndex + 1
                 'U.M.
                 stringFormat.Dispose()
                 stringFormat = New StringFormat(StringFormatFlags.NoClip)
                 stringFormat.Alignment = StringAlignment.Center
                 rtAntet = New RectangleF(x + 402, y + 276 + (nLinie - 1) * nInaltime, 40, nInaltime)
-                e.Graphics.DrawString(CStr(m(nIndex)), fontNormal, brush, rtAntet, stringFormat)
+                e.Graphics.DrawString(m(nIndex), fontNormal, brush, rtAntet, stringFormat)
                 nIndex = nIndex + 1
                 'Cantitate
                 rtAntet = New RectangleF(x + 442, y + 276 + (nLinie - 1) * nInaltime, 84, nInaltime)
-                e.Graphics.DrawString(CStr(m(nIndex)), fontNormal, brush, rtAntet, stringFormat)
+                e.Graphics.DrawString(m(nIndex), fontNormal, brush, rtAntet, stringFormat)
                 nIndex = nIndex + 1
                 'Pret Unitar
                 rtAntet = New RectangleF(x + 526, y + 276 + (nLinie - 1) * nInaltime, 112, nInaltime)
-                e.Graphics.DrawString(CDbl(CType(m(nIndex), String)).ToString(sZecimale), fontNormal, brush, rtAntet, stringFormat)
+                e.Graphics.DrawString(CDbl(m(nIndex)).ToString(sZecimale), fontNormal, brush, rtAntet, stringFormat)
                 nIndex = nIndex + 1
                 'Valoare
                 rtAntet = New RectangleF(x + 638, y + 276 + (nLinie - 1) * nInaltime, 112, nInaltime)
-                e.Graphics.DrawString(CDbl(CType(m(nIndex), String)).ToString(sZecimale), fontNormal, brush, rtAntet, stringFormat)
+                e.Graphics.DrawString(CDbl(m(nIndex)).ToString(sZecimale), fontNormal, brush, rtAntet, stringFormat)
                 ' The total adds up the value column as printed, not quantity times unit price.
-                nTotalFaraTva = nTotalFaraTva + CDbl(CType(m(nIndex), String))
+                nTotalFaraTva = nTotalFaraTva + CDbl(m(nIndex))
                 nIndex = nIndex + 1
                 'Linie despartitoare intre produse
                 If aSettings.GetSetting("bLinieDespartitoare") <> "" Then
