@@ -87,8 +87,8 @@ Public Class frmAvizeTipA5
         Dim sText As String = ""
         Dim i As Integer
         Dim nNrCrt As Integer = 1
-        Dim x As Integer
-        Dim y As Integer
+        Dim nPozitieY As Integer
+        Dim nIndex As Integer
         Dim nNumarLinii As Byte
         Dim Sel As String = ""
         Dim sInfoFirma As String = ""
@@ -237,10 +237,10 @@ Public Class frmAvizeTipA5
         txtFormat.Alignment = StringAlignment.Center
 
         'Header-ul 210 de mm
-        x = 340 + 5
-        ' x = 345 is the top of the signature row, measured from nTop. The stamp image starts 36
+        nPozitieY = 340 + 5
+        ' nPozitieY = 345 is the top of the signature row, measured from nTop. The stamp image starts 36
         ' above it, at 309, so it overlaps the bottom of the item area.
-        e.Graphics.DrawImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila"), New RectangleF(nLeft, nTop + x - 36, 140, 136))
+        e.Graphics.DrawImage(InfoFirma.GetImageFromDatabase("SemnaturaStampila"), New RectangleF(nLeft, nTop + nPozitieY - 36, 140, 136))
 
         r = New RectangleF(nLeft, nTop + 170, 40, 25) 'rectangle
         e.Graphics.DrawRectangle(culLiniiFactura, Rectangle.Truncate(r))
@@ -281,7 +281,7 @@ Public Class frmAvizeTipA5
         e.Graphics.DrawString("5 (3x4)", myFontD, culTextFactura, r, txtFormat)
 
         ' A non-empty note from cell 18 shrinks the item area from 140 to 115. The area then ends
-        ' at 205 + 115 = 320, which is x - 25, leaving room for the 25-high note band drawn above
+        ' at 205 + 115 = 320, which is nPozitieY - 25, leaving room for the 25-high note band drawn above
         ' the signature row.
         If Sel <> "" Then
             nNrDeLinii = 115
@@ -326,23 +326,23 @@ Public Class frmAvizeTipA5
             txtFormat = New StringFormat(StringFormatFlags.NoClip)
             txtFormat.Alignment = StringAlignment.Near
             r = New RectangleF(nLeft + 40, nTop + 205 + (i - 1) * nNumarLinii, 362, nNumarLinii) 'rectangle
-            ' y is never reset inside the loop and advances five times per item, keeping it
+            ' nIndex is never reset inside the loop and advances five times per item, keeping it
             ' aligned with the five-string groups in arr.
-            e.Graphics.DrawString(arr(y), myFontC, culTextFactura, r, txtFormat) : y = y + 1
+            e.Graphics.DrawString(arr(nIndex), myFontC, culTextFactura, r, txtFormat) : nIndex = nIndex + 1
             txtFormat.Dispose()
             txtFormat = New StringFormat(StringFormatFlags.NoClip)
             txtFormat.Alignment = StringAlignment.Center
             r = New RectangleF(nLeft + 402, nTop + 205 + (i - 1) * nNumarLinii, 40, nNumarLinii) 'rectangle
-            e.Graphics.DrawString(arr(y), myFontC, culTextFactura, r, txtFormat) : y = y + 1
+            e.Graphics.DrawString(arr(nIndex), myFontC, culTextFactura, r, txtFormat) : nIndex = nIndex + 1
             r = New RectangleF(nLeft + 442, nTop + 205 + (i - 1) * nNumarLinii, 84, nNumarLinii) 'rectangle
-            e.Graphics.DrawString(arr(y), myFontC, culTextFactura, r, txtFormat) : y = y + 1
+            e.Graphics.DrawString(arr(nIndex), myFontC, culTextFactura, r, txtFormat) : nIndex = nIndex + 1
             r = New RectangleF(nLeft + 526, nTop + 205 + (i - 1) * nNumarLinii, 112, nNumarLinii) 'rectangle
-            e.Graphics.DrawString(CDbl(arr(y)).ToString(General.sZecimale), myFontC, culTextFactura, r, txtFormat) : y = y + 1
+            e.Graphics.DrawString(CDbl(arr(nIndex)).ToString(General.sZecimale), myFontC, culTextFactura, r, txtFormat) : nIndex = nIndex + 1
             r = New RectangleF(nLeft + 638, nTop + 205 + (i - 1) * nNumarLinii, 112, nNumarLinii) 'rectangle
-            e.Graphics.DrawString(CDbl(arr(y)).ToString(General.sZecimale), myFontC, culTextFactura, r, txtFormat)
+            e.Graphics.DrawString(CDbl(arr(nIndex)).ToString(General.sZecimale), myFontC, culTextFactura, r, txtFormat)
             ' The value column is converted from text and summed. nTotalTVA is never changed from
             ' 0, so the printed "Total de plată" is the sum of the line values.
-            nTotalFaraTVA = nTotalFaraTVA + arr(y) : y = y + 1
+            nTotalFaraTVA = nTotalFaraTVA + arr(nIndex) : nIndex = nIndex + 1
 
 
             'Linia despartitoare
@@ -363,21 +363,21 @@ Public Class frmAvizeTipA5
         txtFormat.Alignment = StringAlignment.Near
 
         If Sel <> "" Then  'selectie
-            r = New RectangleF(nLeft, nTop + x - 25, 750, 25) 'rectangle
+            r = New RectangleF(nLeft, nTop + nPozitieY - 25, 750, 25) 'rectangle
             e.Graphics.DrawRectangle(culLiniiFactura, Rectangle.Truncate(r))
             e.Graphics.DrawString(Sel, myFontC, culTextFactura, r, txtFormat)
         End If
-        r = New RectangleF(nLeft, nTop + x, 140, 100) 'rectangle
+        r = New RectangleF(nLeft, nTop + nPozitieY, 140, 100) 'rectangle
         e.Graphics.DrawRectangle(culLiniiFactura, Rectangle.Truncate(r))
         e.Graphics.DrawString("Semnătura şi ştampila furnizorului", myFontC, culTextFactura, r, txtFormat)
 
-        r = New RectangleF(nLeft, nTop + x + 60, 100, 40)
+        r = New RectangleF(nLeft, nTop + nPozitieY + 60, 100, 40)
         e.Graphics.DrawString("Întocmit de:" & vbNewLine & dgv.SelectedCells(19).Value.ToString & vbNewLine & dgv.SelectedCells(20).Value.ToString _
                               & " seria " & dgv.SelectedCells(21).Value.ToString & " nr. " _
                               & dgv.SelectedCells(22).Value.ToString & " CNP: " & dgv.SelectedCells(23).Value.ToString, _
                               myFontD, culTextFactura, r, txtFormat)
 
-        r = New RectangleF(nLeft + 140, nTop + x, 274, 100) 'rectangle
+        r = New RectangleF(nLeft + 140, nTop + nPozitieY, 274, 100) 'rectangle
         e.Graphics.DrawRectangle(culLiniiFactura, Rectangle.Truncate(r))
         ' An empty setting counts as on, so the shipping details print by default.
         If appSettings.GetSetting("bTiparesteInfoExpeditie") = "" OrElse appSettings.GetSetting("bTiparesteInfoExpeditie") = True Then
@@ -391,16 +391,16 @@ Public Class frmAvizeTipA5
                                   , myFontC, culTextFactura, r, txtFormat)
 
         End If
-        r = New RectangleF(nLeft + 414, nTop + x, 224, 100) 'rectangle
+        r = New RectangleF(nLeft + 414, nTop + nPozitieY, 224, 100) 'rectangle
         e.Graphics.DrawRectangle(culLiniiFactura, Rectangle.Truncate(r))
         e.Graphics.DrawString("Semnătura de primire", myFontC, culTextFactura, r, txtFormat)
 
         txtFormat.Alignment = StringAlignment.Center
-        r = New RectangleF(nLeft + 638, nTop + x, 112, 100) 'rectangle
+        r = New RectangleF(nLeft + 638, nTop + nPozitieY, 112, 100) 'rectangle
         e.Graphics.DrawRectangle(culLiniiFactura, Rectangle.Truncate(r))
         e.Graphics.DrawString("Total de plată", myFontC, culTextFactura, r, txtFormat)
 
-        r = New RectangleF(nLeft + 638, nTop + x + 20, 112, 48) 'rectangle
+        r = New RectangleF(nLeft + 638, nTop + nPozitieY + 20, 112, 48) 'rectangle
         ' The total is formatted with the current culture's separators, so 1234.5 prints as
         ' "1,234.50" in an English culture.
         e.Graphics.DrawString(nTotalDePlata.ToString("#,##0.00"), myFontB, culTextFactura, r, txtFormat)
@@ -408,7 +408,7 @@ Public Class frmAvizeTipA5
         txtFormat.Alignment = StringAlignment.Near
 
         txtFormat.Alignment = StringAlignment.Far
-        r = New RectangleF(nLeft + 580, nTop + x + 100, 170, 10)
+        r = New RectangleF(nLeft + 580, nTop + nPozitieY + 100, 170, 10)
         e.Graphics.DrawString("Tipărit cu pelvoDor PRO", myFontD, culTextFactura, r, txtFormat)
 
         culTextFactura.Dispose()
