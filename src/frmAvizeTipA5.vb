@@ -89,7 +89,7 @@ Public Class frmAvizeTipA5
         Dim nNrCrt As Integer = 1
         Dim nPozitieY As Integer
         Dim nIndex As Integer
-        Dim nNumarLinii As Byte
+        Dim nInaltimeLinie As Byte
         Dim Sel As String = ""
         Dim sInfoFirma As String = ""
 
@@ -103,12 +103,12 @@ Public Class frmAvizeTipA5
         Dim myFontD As System.Drawing.Font = New Font("Arial", 6, FontStyle.Regular, GraphicsUnit.Point)
 
         If appSettings.GetSetting("nNumarLiniiText") = "" Then
-            nNumarLinii = 24
+            nInaltimeLinie = 24
         Else
             ' The setting is a count of text lines per item row, at 12 units each, so "3" gives
-            ' 36. nNumarLinii is a Byte, so any value above 21 (21 x 12 = 252) throws an
+            ' 36. nInaltimeLinie is a Byte, so any value above 21 (21 x 12 = 252) throws an
             ' OverflowException.
-            nNumarLinii = Val(appSettings.GetSetting("nNumarLiniiText")) * 12
+            nInaltimeLinie = Val(appSettings.GetSetting("nNumarLiniiText")) * 12
         End If
         ToolStripStatusLabel2.Text = "Număr de pagini: 1"
 
@@ -217,7 +217,7 @@ Public Class frmAvizeTipA5
         Sel = Sel & dgv.SelectedCells(18).Value.ToString
 
         Dim nTotalFaraTVA, nTotalTVA, nTotalDePlata As Double
-        Dim nNrDeLinii As Integer
+        Dim nInaltimeColoane As Integer
 
         ' A value of 1 in cell 24 marks the note as cancelled. The large pink ANULAT is drawn
         ' before the grid lines and text, so those are drawn over it.
@@ -284,22 +284,22 @@ Public Class frmAvizeTipA5
         ' at 205 + 115 = 320, which is nPozitieY - 25, leaving room for the 25-high note band drawn above
         ' the signature row.
         If Sel <> "" Then
-            nNrDeLinii = 115
+            nInaltimeColoane = 115
         Else
-            nNrDeLinii = 140
+            nInaltimeColoane = 140
         End If
 
-        r = New RectangleF(nLeft, nTop + 205, 40, nNrDeLinii) 'rectangle
+        r = New RectangleF(nLeft, nTop + 205, 40, nInaltimeColoane) 'rectangle
         e.Graphics.DrawRectangle(culLiniiFactura, Rectangle.Truncate(r))
-        r = New RectangleF(nLeft + 40, nTop + 205, 362, nNrDeLinii) 'rectangle
+        r = New RectangleF(nLeft + 40, nTop + 205, 362, nInaltimeColoane) 'rectangle
         e.Graphics.DrawRectangle(culLiniiFactura, Rectangle.Truncate(r))
-        r = New RectangleF(nLeft + 402, nTop + 205, 40, nNrDeLinii) 'rectangle
+        r = New RectangleF(nLeft + 402, nTop + 205, 40, nInaltimeColoane) 'rectangle
         e.Graphics.DrawRectangle(culLiniiFactura, Rectangle.Truncate(r))
-        r = New RectangleF(nLeft + 442, nTop + 205, 84, nNrDeLinii) 'rectangle
+        r = New RectangleF(nLeft + 442, nTop + 205, 84, nInaltimeColoane) 'rectangle
         e.Graphics.DrawRectangle(culLiniiFactura, Rectangle.Truncate(r))
-        r = New RectangleF(nLeft + 526, nTop + 205, 112, nNrDeLinii) 'rectangle
+        r = New RectangleF(nLeft + 526, nTop + 205, 112, nInaltimeColoane) 'rectangle
         e.Graphics.DrawRectangle(culLiniiFactura, Rectangle.Truncate(r))
-        r = New RectangleF(nLeft + 638, nTop + 205, 112, nNrDeLinii) 'rectangle
+        r = New RectangleF(nLeft + 638, nTop + 205, 112, nInaltimeColoane) 'rectangle
         e.Graphics.DrawRectangle(culLiniiFactura, Rectangle.Truncate(r))
 
         General.Get_PS_Aviz(dgv.SelectedCells(27).Value.ToString)
@@ -316,29 +316,29 @@ Public Class frmAvizeTipA5
             txtFormat.Dispose()
             txtFormat = New StringFormat(StringFormatFlags.NoClip)
             txtFormat.Alignment = StringAlignment.Center
-            ' Row i starts at 205 + (i - 1) * nNumarLinii. Nothing checks the row count against
-            ' nNrDeLinii, so with the default 24 per row only five rows fit in the 140 box (5 x 24
+            ' Row i starts at 205 + (i - 1) * nInaltimeLinie. Nothing checks the row count against
+            ' nInaltimeColoane, so with the default 24 per row only five rows fit in the 140 box (5 x 24
             ' = 120).
-            r = New RectangleF(nLeft, nTop + 205 + (i - 1) * nNumarLinii, 40, nNumarLinii) 'rectangle
+            r = New RectangleF(nLeft, nTop + 205 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie) 'rectangle
             e.Graphics.DrawString(i.ToString, myFontC, culTextFactura, r, txtFormat)
 
             txtFormat.Dispose()
             txtFormat = New StringFormat(StringFormatFlags.NoClip)
             txtFormat.Alignment = StringAlignment.Near
-            r = New RectangleF(nLeft + 40, nTop + 205 + (i - 1) * nNumarLinii, 362, nNumarLinii) 'rectangle
+            r = New RectangleF(nLeft + 40, nTop + 205 + (i - 1) * nInaltimeLinie, 362, nInaltimeLinie) 'rectangle
             ' nIndex is never reset inside the loop and advances five times per item, keeping it
             ' aligned with the five-string groups in arr.
             e.Graphics.DrawString(arr(nIndex), myFontC, culTextFactura, r, txtFormat) : nIndex = nIndex + 1
             txtFormat.Dispose()
             txtFormat = New StringFormat(StringFormatFlags.NoClip)
             txtFormat.Alignment = StringAlignment.Center
-            r = New RectangleF(nLeft + 402, nTop + 205 + (i - 1) * nNumarLinii, 40, nNumarLinii) 'rectangle
+            r = New RectangleF(nLeft + 402, nTop + 205 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie) 'rectangle
             e.Graphics.DrawString(arr(nIndex), myFontC, culTextFactura, r, txtFormat) : nIndex = nIndex + 1
-            r = New RectangleF(nLeft + 442, nTop + 205 + (i - 1) * nNumarLinii, 84, nNumarLinii) 'rectangle
+            r = New RectangleF(nLeft + 442, nTop + 205 + (i - 1) * nInaltimeLinie, 84, nInaltimeLinie) 'rectangle
             e.Graphics.DrawString(arr(nIndex), myFontC, culTextFactura, r, txtFormat) : nIndex = nIndex + 1
-            r = New RectangleF(nLeft + 526, nTop + 205 + (i - 1) * nNumarLinii, 112, nNumarLinii) 'rectangle
+            r = New RectangleF(nLeft + 526, nTop + 205 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie) 'rectangle
             e.Graphics.DrawString(CDbl(arr(nIndex)).ToString(General.sZecimale), myFontC, culTextFactura, r, txtFormat) : nIndex = nIndex + 1
-            r = New RectangleF(nLeft + 638, nTop + 205 + (i - 1) * nNumarLinii, 112, nNumarLinii) 'rectangle
+            r = New RectangleF(nLeft + 638, nTop + 205 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie) 'rectangle
             e.Graphics.DrawString(CDbl(arr(nIndex)).ToString(General.sZecimale), myFontC, culTextFactura, r, txtFormat)
             ' The value column is converted from text and summed. nTotalTVA is never changed from
             ' 0, so the printed "Total de plată" is the sum of the line values.
@@ -353,7 +353,7 @@ Public Class frmAvizeTipA5
                 If appSettings.GetSetting("bLinieDespartitoare") = True Then
                     ' The line sits at the top edge of each row, so the first one coincides with
                     ' the top of the item box.
-                    e.Graphics.DrawLine(culLiniiFactura, nLeft, nTop + 205 + (i - 1) * nNumarLinii, nLeft + 750, nTop + 205 + (i - 1) * nNumarLinii)
+                    e.Graphics.DrawLine(culLiniiFactura, nLeft, nTop + 205 + (i - 1) * nInaltimeLinie, nLeft + 750, nTop + 205 + (i - 1) * nInaltimeLinie)
                 End If
             End If
 
