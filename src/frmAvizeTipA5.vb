@@ -90,7 +90,7 @@ Public Class frmAvizeTipA5
         Dim nPozitieY As Integer
         Dim nIndex As Integer
         Dim nInaltimeLinie As Byte
-        Dim Sel As String = ""
+        Dim sMentiuni As String = ""
         Dim sInfoFirma As String = ""
 
         Dim dgv As DataGridView = frmMain.DataGridView10
@@ -214,7 +214,7 @@ Public Class frmAvizeTipA5
         ' those are painted over it.
         e.Graphics.DrawImage(InfoFirma.GetImageFromDatabase("Fundal"), New RectangleF(nLeft + 158, nTop + 210, 435, 130))
 
-        Sel = Sel & dgv.SelectedCells(18).Value.ToString
+        sMentiuni = sMentiuni & dgv.SelectedCells(18).Value.ToString
 
         Dim nTotalFaraTVA, nTotalTVA, nTotalDePlata As Double
         Dim nInaltimeColoane As Integer
@@ -283,7 +283,7 @@ Public Class frmAvizeTipA5
         ' A non-empty note from cell 18 shrinks the item area from 140 to 115. The area then ends
         ' at 205 + 115 = 320, which is nPozitieY - 25, leaving room for the 25-high note band drawn above
         ' the signature row.
-        If Sel <> "" Then
+        If sMentiuni <> "" Then
             nInaltimeColoane = 115
         Else
             nInaltimeColoane = 140
@@ -362,10 +362,10 @@ Public Class frmAvizeTipA5
 
         txtFormat.Alignment = StringAlignment.Near
 
-        If Sel <> "" Then  'selectie
+        If sMentiuni <> "" Then  'mentiuni
             r = New RectangleF(nLeft, nTop + nPozitieY - 25, 750, 25) 'rectangle
             e.Graphics.DrawRectangle(culLiniiFactura, Rectangle.Truncate(r))
-            e.Graphics.DrawString(Sel, myFontC, culTextFactura, r, txtFormat)
+            e.Graphics.DrawString(sMentiuni, myFontC, culTextFactura, r, txtFormat)
         End If
         r = New RectangleF(nLeft, nTop + nPozitieY, 140, 100) 'rectangle
         e.Graphics.DrawRectangle(culLiniiFactura, Rectangle.Truncate(r))
