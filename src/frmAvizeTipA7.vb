@@ -243,12 +243,12 @@ Public Class frmAvizeTipA7
         If ixmeLia.frmMain.DataGridView10.SelectedCells.Item(24).Value = 1 Then
             sf.Alignment = StringAlignment.Center
             rect = New RectangleF(ix, iy + 100, 750, 60)
-            Dim SamllO As New Font("Arial", 72, FontStyle.Bold, GraphicsUnit.Point)
-            Dim SmallW As New SolidBrush(Color.LightPink)
+            Dim oFontAnulat As New Font("Arial", 72, FontStyle.Bold, GraphicsUnit.Point)
+            Dim oAnulatBrush As New SolidBrush(Color.LightPink)
 
-            e.Graphics.DrawString("ANULAT", SamllO, SmallW, rect, sf)
-            SamllO.Dispose()
-            SmallW.Dispose()
+            e.Graphics.DrawString("ANULAT", oFontAnulat, oAnulatBrush, rect, sf)
+            oFontAnulat.Dispose()
+            oAnulatBrush.Dispose()
         End If
 
         ' nTotal_TVA_1 is never added to, so the total to pay equals the sum of the item values.
