@@ -313,25 +313,25 @@ Public Class frmAvizeTipA7
         ' The body height makes the table end exactly where the footer begins. With remarks, 125 +
         ' 70 = 195 = j - 25, the top of the remarks box. Without remarks, 125 + 95 = 220 = j, the
         ' top of the signature boxes.
-        Dim kStep As Int32
+        Dim nInaltimeColoane As Int32
         If sObservatii <> "" Then
-            kStep = 70
+            nInaltimeColoane = 70
         Else
-            kStep = 95
+            nInaltimeColoane = 95
         End If
         ' The six columns sit at offsets 0, 40, 402, 442, 526 and 638. Their widths sum to 750,
         ' the width of the frame.
-        rect = New RectangleF(ix, iy + 125, 40, kStep)
+        rect = New RectangleF(ix, iy + 125, 40, nInaltimeColoane)
         e.Graphics.DrawRectangle(oLinePen, Rectangle.Truncate(rect))
-        rect = New RectangleF(ix + 40, iy + 125, 362, kStep)
+        rect = New RectangleF(ix + 40, iy + 125, 362, nInaltimeColoane)
         e.Graphics.DrawRectangle(oLinePen, Rectangle.Truncate(rect))
-        rect = New RectangleF(ix + 402, iy + 125, 40, kStep)
+        rect = New RectangleF(ix + 402, iy + 125, 40, nInaltimeColoane)
         e.Graphics.DrawRectangle(oLinePen, Rectangle.Truncate(rect))
-        rect = New RectangleF(ix + 442, iy + 125, 84, kStep)
+        rect = New RectangleF(ix + 442, iy + 125, 84, nInaltimeColoane)
         e.Graphics.DrawRectangle(oLinePen, Rectangle.Truncate(rect))
-        rect = New RectangleF(ix + 526, iy + 125, 112, kStep)
+        rect = New RectangleF(ix + 526, iy + 125, 112, nInaltimeColoane)
         e.Graphics.DrawRectangle(oLinePen, Rectangle.Truncate(rect))
-        rect = New RectangleF(ix + 638, iy + 125, 112, kStep)
+        rect = New RectangleF(ix + 638, iy + 125, 112, nInaltimeColoane)
         e.Graphics.DrawRectangle(oLinePen, Rectangle.Truncate(rect))
 
         Dim sGetDetailsAvize() As String
