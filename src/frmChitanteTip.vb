@@ -116,13 +116,13 @@ Public Class frmChitanteTip
 
         ToolStripStatusLabel2.Text = "Număr de pagini: 1"
 
-        Dim Pen As SolidBrush
+        Dim TextBrush As SolidBrush
         ' Colours are stored as ARGB integers, and an empty setting means black. A non-numeric
         ' value makes CInt throw.
         If MyIni.GetSetting("nCuloareTextFactura") = "" Then
-            Pen = New SolidBrush(Color.Black)
+            TextBrush = New SolidBrush(Color.Black)
         Else
-            Pen = New SolidBrush(Color.FromArgb(CInt(MyIni.GetSetting("nCuloareTextFactura"))))
+            TextBrush = New SolidBrush(Color.FromArgb(CInt(MyIni.GetSetting("nCuloareTextFactura"))))
         End If
 
         Dim line As System.Drawing.Pen
@@ -187,16 +187,16 @@ Public Class frmChitanteTip
         End If
 
         TextArea = New RectangleF(iLeft, iTop, 270, 170)
-        e.Graphics.DrawString(vInfoFirma, SerieSmall, Pen, TextArea, sFormat)
+        e.Graphics.DrawString(vInfoFirma, SerieSmall, TextBrush, TextArea, sFormat)
 
         sFormat.Alignment = StringAlignment.Center
         ' The demo title box is wider but keeps the same centre: 260 + 230/2 = 270 + 210/2 = 375.
         If General.bDemoVersion = True Then
             TextArea = New RectangleF(iLeft + 260, iTop + 20, 230, 40)
-            e.Graphics.DrawString("CHITANŢĂ DEMO", SerieMedium, Pen, TextArea, sFormat)
+            e.Graphics.DrawString("CHITANŢĂ DEMO", SerieMedium, TextBrush, TextArea, sFormat)
         Else
             TextArea = New RectangleF(iLeft + 270, iTop + 20, 210, 40)
-            e.Graphics.DrawString("CHITANŢĂ", SerieMedium, Pen, TextArea, sFormat)
+            e.Graphics.DrawString("CHITANŢĂ", SerieMedium, TextBrush, TextArea, sFormat)
         End If
 
         sFormat.Alignment = StringAlignment.Near
@@ -207,7 +207,7 @@ Public Class frmChitanteTip
         ' 13 cells in that order.
         e.Graphics.DrawString("Nr.: " & DGV4.SelectedCells(1).Value.ToString _
                               & vbNewLine & "Serie: " & DGV4.SelectedCells(0).Value.ToString _
-                              & vbNewLine & "Data: " & Format(DGV4.SelectedCells(2).Value, "dd.MM.yyyy"), SerieSmall, Pen, TextArea, sFormat)
+                              & vbNewLine & "Data: " & Format(DGV4.SelectedCells(2).Value, "dd.MM.yyyy"), SerieSmall, TextBrush, TextArea, sFormat)
 
         Dim vString As String
         Dim vValoareIncasata As Double
@@ -280,26 +280,26 @@ Public Class frmChitanteTip
             e.Graphics.DrawString("Am primit de la: " & DGV4.SelectedCells(3).Value.ToString & " DEMO" & ", CIF/CUI/CNP: " & DGV4.SelectedCells(5).Value.ToString & ", Nr. ORC: " & DGV4.SelectedCells(4).Value.ToString _
                               & vbNewLine & "Adresa: " & DGV4.SelectedCells(6).Value.ToString & ", Județ: " & DGV4.SelectedCells(7).Value.ToString _
                                   & vbNewLine & "Suma de: " & vStringZecimale & " adică " & vString _
-                              & vbNewLine & "Reprezentând " & DGV4.SelectedCells(11).Value.ToString, SerieSmall, Pen, TextArea, sFormat)
+                              & vbNewLine & "Reprezentând " & DGV4.SelectedCells(11).Value.ToString, SerieSmall, TextBrush, TextArea, sFormat)
         Else
             e.Graphics.DrawString("Am primit de la: " & DGV4.SelectedCells(3).Value.ToString & ", CIF/CUI/CNP: " & DGV4.SelectedCells(5).Value.ToString & ", Nr. ORC: " & DGV4.SelectedCells(4).Value.ToString _
                               & vbNewLine & "Adresa: " & DGV4.SelectedCells(6).Value.ToString & ", Județ: " & DGV4.SelectedCells(7).Value.ToString _
                                   & vbNewLine & "Suma de: " & vStringZecimale & " adică " & vString _
-                              & vbNewLine & "Reprezentând " & DGV4.SelectedCells(11).Value.ToString, SerieSmall, Pen, TextArea, sFormat)
+                              & vbNewLine & "Reprezentând " & DGV4.SelectedCells(11).Value.ToString, SerieSmall, TextBrush, TextArea, sFormat)
         End If
 
         TextArea = New RectangleF(iLeft + 560, iTop + 230, 190, 20)
-        e.Graphics.DrawString("Casier,", SerieSmall, Pen, TextArea, sFormat)
+        e.Graphics.DrawString("Casier,", SerieSmall, TextBrush, TextArea, sFormat)
 
         sFormat.Alignment = StringAlignment.Far
 
         ' The footer starts at iTop + 257, just below the 256-high frame.
         TextArea = New RectangleF(iLeft, iTop + 257, 750, 10)
-        e.Graphics.DrawString("Tipărit cu pelvoDor PRO", SerieSmallMini, Pen, TextArea, sFormat)
+        e.Graphics.DrawString("Tipărit cu pelvoDor PRO", SerieSmallMini, TextBrush, TextArea, sFormat)
 
         e.Graphics.DrawImage(InfoFirma.GetImageFromDatabase("Sigla"), New RectangleF(iLeft + 530.0F, iTop + 10.0F, 210.0F, 80.0F))
 
-        Pen.Dispose()
+        TextBrush.Dispose()
         line.Dispose()
         SerieMedium.Dispose()
         SerieBoldMedium.Dispose()
