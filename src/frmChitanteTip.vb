@@ -269,11 +269,11 @@ Public Class frmChitanteTip
         ' The ANULAT mark is drawn before the payer text, so that text prints on top of it.
         If frmMain.DataGridView4.SelectedCells(12).Value = 1 Then
             TextArea = New RectangleF(iLeft + 225, iTop + 100, 750, 60)
-            Dim SliganCifre As Font = New System.Drawing.Font("Arial", 48, FontStyle.Bold, GraphicsUnit.Point)
-            Dim AlbPal As SolidBrush = New SolidBrush(Color.LightPink)
-            e.Graphics.DrawString("ANULAT", SliganCifre, AlbPal, TextArea, sFormat)
-            SliganCifre.Dispose()
-            AlbPal.Dispose()
+            Dim FontAnulat As Font = New System.Drawing.Font("Arial", 48, FontStyle.Bold, GraphicsUnit.Point)
+            Dim BrushAnulat As SolidBrush = New SolidBrush(Color.LightPink)
+            e.Graphics.DrawString("ANULAT", FontAnulat, BrushAnulat, TextArea, sFormat)
+            FontAnulat.Dispose()
+            BrushAnulat.Dispose()
         End If
         TextArea = New RectangleF(iLeft, iTop + 170, 750, 60)
         If General.bDemoVersion = True Then
