@@ -19,7 +19,7 @@ Public Class frmChitanteTip
         PrintPreviewControl1.Zoom = 1
         ToolStripStatusLabel3.Text = "Zoom: 100%"
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
-        PrintDocument1.DocumentName = CInt(1)
+        PrintDocument1.DocumentName = 1
     End Sub
 
     Private Sub frmChitanteTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
