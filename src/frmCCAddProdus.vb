@@ -111,14 +111,14 @@ Public Class frmCCAddProdus
         Dim d As Double
 
         ' The line value is quantity times price, for example 3 × 12.50 = 37.50.
-        d = CDec(NumericUpDown1.Value * NumericUpDown2.Value)
+        d = NumericUpDown1.Value * NumericUpDown2.Value
         Label5.Text = d.ToString(sZecimale)
     End Sub
 
     Private Sub NumericUpDown2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown2.ValueChanged
         Dim d As Double
 
-        d = CDec(NumericUpDown1.Value) * CDec(NumericUpDown2.Value)
+        d = NumericUpDown1.Value * NumericUpDown2.Value
         Label5.Text = d.ToString(sZecimale)
     End Sub
 
