@@ -158,7 +158,7 @@ Public Class frmAngajatiTip
             linesPerPage = 10
             ' Each page holds linesPerPage + 1 = 11 rows. For example, 25 rows gives Ceiling(25 /
             ' 11) = 3 pages: rows 0-10, 11-21 and 22-24.
-            pageTotal = CInt(Math.Ceiling(CDbl(CDbl(dbGridView.Rows.Count) / CDbl(linesPerPage + 1))))
+            pageTotal = CInt(Math.Ceiling(CDbl(dbGridView.Rows.Count) / CDbl(linesPerPage + 1)))
             nNrOfPages = pageTotal
             ' The label is updated once per run, not for every page.
             ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
