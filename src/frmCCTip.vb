@@ -104,10 +104,10 @@ Public Class frmCCTip
         ' The row height is the "nNumarLiniiText" setting times 15; a setting of 2 gives 30, the
         ' same as the default. The result goes into a Byte, so the setting must stay between 0 and
         ' 17 (17 * 15 = 255).
-        Dim nNumarLiniiTabel As Byte
+        Dim nInaltimeLinie As Byte
         If f.GetSetting("nNumarLiniiText") = "" Then
-            nNumarLiniiTabel = 30
-        Else : nNumarLiniiTabel = Val(f.GetSetting("nNumarLiniiText")) * 15
+            nInaltimeLinie = 30
+        Else : nInaltimeLinie = Val(f.GetSetting("nNumarLiniiText")) * 15
         End If
 
         'Culoarea textului, Culoarea liniei
@@ -283,13 +283,13 @@ Public Class frmCCTip
             ' Rows start 40 below the header top, at currentY + 260. With the default height of
             ' 30, only 19 rows fit in the 570 units before the Total row. There is always a single
             ' page, so extra rows are drawn over the total and the notes.
-            oRectangle = New RectangleF(currentX, currentY + 260 + (i - 1) * nNumarLiniiTabel, 40, CType(nNumarLiniiTabel, Single))
+            oRectangle = New RectangleF(currentX, currentY + 260 + (i - 1) * nInaltimeLinie, 40, CType(nInaltimeLinie, Single))
             e.Graphics.DrawString(oString, fx3, nCuloareText, oRectangle, oFormat)
             ' x is never reset inside the loop. It walks the flat array across all rows, so row i
             ' reads nProdse(6*(i-1)) to nProdse(6*(i-1)+5). It starts at 0 on every PrintPage call
             ' because it is a local.
             oString = nProdse(x)
-            oRectangle = New RectangleF(currentX + 40, currentY + 260 + (i - 1) * nNumarLiniiTabel, 70, CType(nNumarLiniiTabel, Single))
+            oRectangle = New RectangleF(currentX + 40, currentY + 260 + (i - 1) * nInaltimeLinie, 70, CType(nInaltimeLinie, Single))
             e.Graphics.DrawString(oString, fx3, nCuloareText, oRectangle, oFormat)
             x = x + 1
             'oformat pt alinierea la stanga
@@ -297,7 +297,7 @@ Public Class frmCCTip
             oFormat = New StringFormat(StringFormatFlags.NoClip)
             oFormat.Alignment = StringAlignment.Near
             oString = nProdse(x)
-            oRectangle = New RectangleF(currentX + 110, currentY + 260 + (i - 1) * nNumarLiniiTabel, 310, CType(nNumarLiniiTabel, Single))
+            oRectangle = New RectangleF(currentX + 110, currentY + 260 + (i - 1) * nInaltimeLinie, 310, CType(nInaltimeLinie, Single))
             e.Graphics.DrawString(oString, fx3, nCuloareText, oRectangle, oFormat)
             x = x + 1
             'oformat pt alinierea la centru
@@ -305,28 +305,28 @@ Public Class frmCCTip
             oFormat = New StringFormat(StringFormatFlags.NoClip)
             oFormat.Alignment = StringAlignment.Center
             oString = nProdse(x)
-            oRectangle = New RectangleF(currentX + 420, currentY + 260 + (i - 1) * nNumarLiniiTabel, 60, CType(nNumarLiniiTabel, Single))
+            oRectangle = New RectangleF(currentX + 420, currentY + 260 + (i - 1) * nInaltimeLinie, 60, CType(nInaltimeLinie, Single))
             e.Graphics.DrawString(oString, fx3, nCuloareText, oRectangle, oFormat)
             x = x + 1
             oString = nProdse(x)
-            oRectangle = New RectangleF(currentX + 480, currentY + 260 + (i - 1) * nNumarLiniiTabel, 90, CType(nNumarLiniiTabel, Single))
+            oRectangle = New RectangleF(currentX + 480, currentY + 260 + (i - 1) * nInaltimeLinie, 90, CType(nInaltimeLinie, Single))
             e.Graphics.DrawString(oString, fx3, nCuloareText, oRectangle, oFormat)
             x = x + 1
             ' Price and value must parse as Double in the current culture, or CType throws. They
             ' are then formatted with sZecimale.
             oString = CType(nProdse(x), Double).ToString(sZecimale)
-            oRectangle = New RectangleF(currentX + 570, currentY + 260 + (i - 1) * nNumarLiniiTabel, 90, CType(nNumarLiniiTabel, Single))
+            oRectangle = New RectangleF(currentX + 570, currentY + 260 + (i - 1) * nInaltimeLinie, 90, CType(nInaltimeLinie, Single))
             e.Graphics.DrawString(oString, fx3, nCuloareText, oRectangle, oFormat)
             x = x + 1
             oString = CType(nProdse(x), Double).ToString(sZecimale)
-            oRectangle = New RectangleF(currentX + 660, currentY + 260 + (i - 1) * nNumarLiniiTabel, 90, CType(nNumarLiniiTabel, Single))
+            oRectangle = New RectangleF(currentX + 660, currentY + 260 + (i - 1) * nInaltimeLinie, 90, CType(nInaltimeLinie, Single))
             e.Graphics.DrawString(oString, fx3, nCuloareText, oRectangle, oFormat)
             x = x + 1
             'linii despartitoare
             If f.GetSetting("bLinieDespartitoare") <> "" Then
                 ' The separator is drawn along the top edge of each row. It needs the setting to
                 ' be present and to parse as True; text that is not a Boolean throws.
-                If CType(f.GetSetting("bLinieDespartitoare"), Boolean) = True Then e.Graphics.DrawLine(nCuloareLinie, currentX, currentY + 260 + (i - 1) * nNumarLiniiTabel, currentX + 750, currentY + 260 + (i - 1) * nNumarLiniiTabel)
+                If CType(f.GetSetting("bLinieDespartitoare"), Boolean) = True Then e.Graphics.DrawLine(nCuloareLinie, currentX, currentY + 260 + (i - 1) * nInaltimeLinie, currentX + 750, currentY + 260 + (i - 1) * nInaltimeLinie)
             End If
         Next
 
