@@ -147,8 +147,8 @@ Public Class frmClientiTip
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
-        Dim xIncrement As Single
-        Dim yIncrement As Single
+        Dim xMargin As Single
+        Dim yMargin As Single
         Dim line As String = ""
         Dim i, j As Integer
         Dim k As Integer = 1
@@ -157,8 +157,8 @@ Public Class frmClientiTip
         Dim f3 As New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point)
         Dim f4 As New Font("Arial", 9, FontStyle.Regular, GraphicsUnit.Point)
 
-        xIncrement = 35
-        yIncrement = 35
+        xMargin = 35
+        yMargin = 35
 
         ' pageTotal is 0 only at the start of a run, so the count is taken once per run from the
         ' rows the grid holds then. Example: 25 rows / 11 per page, rounded up, gives 3 pages.
@@ -173,7 +173,7 @@ Public Class frmClientiTip
         End If
         'obs. ca litera "y" (ord./med) creste in jos, iar eu sunt obisnuit ca y (ord) sa creasca in sus
         'initiaza variabila de tip RectangleF (nici Rectangle, nici CRectangle nu e OK)
-        Dim layoutRectangle As New RectangleF(xIncrement, yIncrement, 275, 40)
+        Dim layoutRectangle As New RectangleF(xMargin, yMargin, 275, 40)
         ' NoClip lets long text spill past its cell instead of being cut off.
         Dim Format As New StringFormat(StringFormatFlags.NoClip)
         Dim REGISTRY_settings As New AppSettings(AppSettings.Config.PrivateFile)
@@ -194,105 +194,105 @@ Public Class frmClientiTip
 
         ' The three header boxes (275 + 525 + 200) span the same 1000 units as the table, from x =
         ' 35 to 1035.
-        layoutRectangle = New RectangleF(xIncrement + 275, yIncrement, 525, 40)
+        layoutRectangle = New RectangleF(xMargin + 275, yMargin, 525, 40)
         e.Graphics.FillRectangle(Brushes.LightGray, Rectangle.Truncate(layoutRectangle))
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
         ' The 20-high text box is moved down 5 inside the 40-high band so the title sits near its
         ' middle.
-        layoutRectangle = New RectangleF(xIncrement + 275, yIncrement + 5, 525, 20)
+        layoutRectangle = New RectangleF(xMargin + 275, yMargin + 5, 525, 20)
 
         'Centrare titlu
         e.Graphics.DrawString("Nomenclator clienţi", f1, Brushes.Black, layoutRectangle, Format)
 
-        layoutRectangle = New RectangleF(xIncrement + 800, yIncrement, 200, 40)
+        layoutRectangle = New RectangleF(xMargin + 800, yMargin, 200, 40)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
-        layoutRectangle = New RectangleF(xIncrement + 800, yIncrement + 10, 200, 20)
+        layoutRectangle = New RectangleF(xMargin + 800, yMargin + 10, 200, 20)
         e.Graphics.DrawString("Pagina " & pageCount + 1 & " din " & pageTotal, f3, Brushes.Black, layoutRectangle, Format)
 
         'capul de tabel
-        layoutRectangle = New RectangleF(xIncrement, yIncrement + 40, 1000, 45)
+        layoutRectangle = New RectangleF(xMargin, yMargin + 40, 1000, 45)
         e.Graphics.FillRectangle(Brushes.LightGray, Rectangle.Truncate(layoutRectangle))
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
 
         ' Header cell offsets (0, 50, 200, 285, 370, 500, 585, 670, 770, 870) must match the row
         ' cells in the loop below, or the columns will not line up. The widths sum to 1000.
-        layoutRectangle = New RectangleF(xIncrement, yIncrement + 40, 50, 45)
+        layoutRectangle = New RectangleF(xMargin, yMargin + 40, 50, 45)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
 
 
-        layoutRectangle = New RectangleF(xIncrement, yIncrement + 45, 50, 40)
+        layoutRectangle = New RectangleF(xMargin, yMargin + 45, 50, 40)
         e.Graphics.DrawString("Nr. Crt.", f3, Brushes.Black, layoutRectangle, Format)
 
 
-        layoutRectangle = New RectangleF(xIncrement + 50, yIncrement + 40, 150, 45)
+        layoutRectangle = New RectangleF(xMargin + 50, yMargin + 40, 150, 45)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
 
 
-        layoutRectangle = New RectangleF(xIncrement + 50, yIncrement + 45, 150, 40)
+        layoutRectangle = New RectangleF(xMargin + 50, yMargin + 45, 150, 40)
         e.Graphics.DrawString("Denumire", f3, Brushes.Black, layoutRectangle, Format)
 
 
-        layoutRectangle = New RectangleF(xIncrement + 200, yIncrement + 40, 85, 45)
+        layoutRectangle = New RectangleF(xMargin + 200, yMargin + 40, 85, 45)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
 
 
-        layoutRectangle = New RectangleF(xIncrement + 200, yIncrement + 45, 85, 40)
+        layoutRectangle = New RectangleF(xMargin + 200, yMargin + 45, 85, 40)
         e.Graphics.DrawString("Nr. ordine R.C.", f3, Brushes.Black, layoutRectangle, Format)
 
 
-        layoutRectangle = New RectangleF(xIncrement + 285, yIncrement + 40, 85, 45)
+        layoutRectangle = New RectangleF(xMargin + 285, yMargin + 40, 85, 45)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
 
 
-        layoutRectangle = New RectangleF(xIncrement + 285, yIncrement + 45, 85, 40)
+        layoutRectangle = New RectangleF(xMargin + 285, yMargin + 45, 85, 40)
         e.Graphics.DrawString("C.I.F./C.N.P.", f3, Brushes.Black, layoutRectangle, Format)
 
 
-        layoutRectangle = New RectangleF(xIncrement + 370, yIncrement + 40, 130, 45)
+        layoutRectangle = New RectangleF(xMargin + 370, yMargin + 40, 130, 45)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
 
 
-        layoutRectangle = New RectangleF(xIncrement + 370, yIncrement + 45, 130, 45)
+        layoutRectangle = New RectangleF(xMargin + 370, yMargin + 45, 130, 45)
         e.Graphics.DrawString("Sediul", f3, Brushes.Black, layoutRectangle, Format)
 
 
-        layoutRectangle = New RectangleF(xIncrement + 500, yIncrement + 40, 85, 45)
+        layoutRectangle = New RectangleF(xMargin + 500, yMargin + 40, 85, 45)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
 
 
-        layoutRectangle = New RectangleF(xIncrement + 500, yIncrement + 45, 85, 40)
+        layoutRectangle = New RectangleF(xMargin + 500, yMargin + 45, 85, 40)
         e.Graphics.DrawString("Telefon", f3, Brushes.Black, layoutRectangle, Format)
 
 
-        layoutRectangle = New RectangleF(xIncrement + 585, yIncrement + 40, 85, 45)
+        layoutRectangle = New RectangleF(xMargin + 585, yMargin + 40, 85, 45)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
 
 
-        layoutRectangle = New RectangleF(xIncrement + 585, yIncrement + 45, 85, 40)
+        layoutRectangle = New RectangleF(xMargin + 585, yMargin + 45, 85, 40)
         e.Graphics.DrawString("Fax", f3, Brushes.Black, layoutRectangle, Format)
 
 
-        layoutRectangle = New RectangleF(xIncrement + 670, yIncrement + 40, 100, 45)
+        layoutRectangle = New RectangleF(xMargin + 670, yMargin + 40, 100, 45)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
 
 
-        layoutRectangle = New RectangleF(xIncrement + 670, yIncrement + 45, 100, 40)
+        layoutRectangle = New RectangleF(xMargin + 670, yMargin + 45, 100, 40)
         e.Graphics.DrawString("E-mail", f3, Brushes.Black, layoutRectangle, Format)
 
 
-        layoutRectangle = New RectangleF(xIncrement + 770, yIncrement + 40, 100, 45)
+        layoutRectangle = New RectangleF(xMargin + 770, yMargin + 40, 100, 45)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
 
 
-        layoutRectangle = New RectangleF(xIncrement + 770, yIncrement + 45, 100, 40)
+        layoutRectangle = New RectangleF(xMargin + 770, yMargin + 45, 100, 40)
         e.Graphics.DrawString("Persoană de contact", f3, Brushes.Black, layoutRectangle, Format)
 
 
-        layoutRectangle = New RectangleF(xIncrement + 870, yIncrement + 40, 130, 45)
+        layoutRectangle = New RectangleF(xMargin + 870, yMargin + 40, 130, 45)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
 
 
-        layoutRectangle = New RectangleF(xIncrement + 870, yIncrement + 45, 130, 40)
+        layoutRectangle = New RectangleF(xMargin + 870, yMargin + 45, 130, 40)
         e.Graphics.DrawString("Observaţii", f3, Brushes.Black, layoutRectangle, Format)
 
 
@@ -302,51 +302,51 @@ Public Class frmClientiTip
         For j = 0 To linesPerPage
             ' Row j starts at 35 + 85 + 60j. j = 10 gives 720, so the last box ends at 780, in the
             ' same units as the 1000-wide table, which needs the landscape page set in Load.
-            i = yIncrement + j * 60 + 85
+            i = yMargin + j * 60 + 85
 
             '1000 lat.
-            layoutRectangle = New RectangleF(xIncrement, i, 1000, 60)
+            layoutRectangle = New RectangleF(xMargin, i, 1000, 60)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
 
 
             '50 = nr. crt. ... 
-            layoutRectangle = New RectangleF(xIncrement, i, 50, 60)
+            layoutRectangle = New RectangleF(xMargin, i, 50, 60)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
 
 
-            layoutRectangle = New RectangleF(xIncrement + 50, i, 150, 60)
+            layoutRectangle = New RectangleF(xMargin + 50, i, 150, 60)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
 
 
-            layoutRectangle = New RectangleF(xIncrement + 200, i, 85, 60)
+            layoutRectangle = New RectangleF(xMargin + 200, i, 85, 60)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
 
 
-            layoutRectangle = New RectangleF(xIncrement + 285, i, 85, 60)
+            layoutRectangle = New RectangleF(xMargin + 285, i, 85, 60)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
 
 
-            layoutRectangle = New RectangleF(xIncrement + 370, i, 130, 60)
+            layoutRectangle = New RectangleF(xMargin + 370, i, 130, 60)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
 
 
-            layoutRectangle = New RectangleF(xIncrement + 500, i, 85, 60)
+            layoutRectangle = New RectangleF(xMargin + 500, i, 85, 60)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
 
 
-            layoutRectangle = New RectangleF(xIncrement + 585, i, 85, 60)
+            layoutRectangle = New RectangleF(xMargin + 585, i, 85, 60)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
 
 
-            layoutRectangle = New RectangleF(xIncrement + 670, i, 100, 60)
+            layoutRectangle = New RectangleF(xMargin + 670, i, 100, 60)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
 
 
-            layoutRectangle = New RectangleF(xIncrement + 770, i, 100, 60)
+            layoutRectangle = New RectangleF(xMargin + 770, i, 100, 60)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
 
 
-            layoutRectangle = New RectangleF(xIncrement + 870, i, 130, 60)
+            layoutRectangle = New RectangleF(xMargin + 870, i, 130, 60)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(layoutRectangle))
 
 
@@ -367,20 +367,20 @@ Public Class frmClientiTip
             Exit Sub
         End If
 
-        i = yIncrement + 85
+        i = yMargin + 85
 
         'row 1
 
         'prints data from the grid
 
         '50 = nr. crt. ... 
-        layoutRectangle = New RectangleF(xIncrement, i, 50, 60)
+        layoutRectangle = New RectangleF(xMargin, i, 50, 60)
         ' The first data row (k = 0 slot) is drawn apart from the loop, which starts at k = 1. Its
         ' number is pageCount * 11 + 1, so page 2 starts at 12.
         e.Graphics.DrawString(CStr(pageCount * (linesPerPage + 1) + k), f4, Brushes.Black, layoutRectangle, Format)
 
 
-        layoutRectangle = New RectangleF(xIncrement + 50, i, 150, 60)
+        layoutRectangle = New RectangleF(xMargin + 50, i, 150, 60)
         ' Grid columns are read out of order: 1, 2, 3, 4, then 9, 10, 11 for phone, fax and
         ' e-mail, 8 for contact and 12 for notes. Any change to the grid's column order must be
         ' matched here and in the loop below.
@@ -388,42 +388,42 @@ Public Class frmClientiTip
         e.Graphics.DrawString(line, f4, Brushes.Black, layoutRectangle, Format)
 
 
-        layoutRectangle = New RectangleF(xIncrement + 200, i, 85, 60)
+        layoutRectangle = New RectangleF(xMargin + 200, i, 85, 60)
         line = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(2).Value.ToString
         e.Graphics.DrawString(line, f4, Brushes.Black, layoutRectangle, Format)
 
 
-        layoutRectangle = New RectangleF(xIncrement + 285, i, 85, 60)
+        layoutRectangle = New RectangleF(xMargin + 285, i, 85, 60)
         line = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(3).Value.ToString
         e.Graphics.DrawString(line, f4, Brushes.Black, layoutRectangle, Format)
 
 
-        layoutRectangle = New RectangleF(xIncrement + 370, i, 130, 60)
+        layoutRectangle = New RectangleF(xMargin + 370, i, 130, 60)
         line = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(4).Value.ToString
         e.Graphics.DrawString(line, f4, Brushes.Black, layoutRectangle, Format)
 
 
-        layoutRectangle = New RectangleF(xIncrement + 500, i, 85, 60)
+        layoutRectangle = New RectangleF(xMargin + 500, i, 85, 60)
         line = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(9).Value.ToString
         e.Graphics.DrawString(line, f4, Brushes.Black, layoutRectangle, Format)
 
 
-        layoutRectangle = New RectangleF(xIncrement + 585, i, 85, 60)
+        layoutRectangle = New RectangleF(xMargin + 585, i, 85, 60)
         line = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(10).Value.ToString
         e.Graphics.DrawString(line, f4, Brushes.Black, layoutRectangle, Format)
 
 
-        layoutRectangle = New RectangleF(xIncrement + 670, i, 100, 60)
+        layoutRectangle = New RectangleF(xMargin + 670, i, 100, 60)
         line = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(11).Value.ToString
         e.Graphics.DrawString(line, f4, Brushes.Black, layoutRectangle, Format)
 
 
-        layoutRectangle = New RectangleF(xIncrement + 770, i, 100, 60)
+        layoutRectangle = New RectangleF(xMargin + 770, i, 100, 60)
         line = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(8).Value.ToString
         e.Graphics.DrawString(line, f4, Brushes.Black, layoutRectangle, Format)
 
 
-        layoutRectangle = New RectangleF(xIncrement + 870, i, 130, 60)
+        layoutRectangle = New RectangleF(xMargin + 870, i, 130, 60)
         line = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(12).Value.ToString
         e.Graphics.DrawString(line, f4, Brushes.Black, layoutRectangle, Format)
 
@@ -438,55 +438,55 @@ Public Class frmClientiTip
                 e.HasMorePages = False
                 Exit Sub
             End If
-            i = yIncrement + k * 60 + 85
+            i = yMargin + k * 60 + 85
             'rows 
-            layoutRectangle = New RectangleF(xIncrement, i, 50, 60)
+            layoutRectangle = New RectangleF(xMargin, i, 50, 60)
             ' Printed numbers are one-based while k is a zero-based offset within the page, hence
             ' the extra + 1.
             e.Graphics.DrawString(CStr(pageCount * (linesPerPage + 1) + k + 1), f4, Brushes.Black, layoutRectangle, Format)
 
 
-            layoutRectangle = New RectangleF(xIncrement + 50, i, 150, 60)
+            layoutRectangle = New RectangleF(xMargin + 50, i, 150, 60)
             line = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(1).Value.ToString
             e.Graphics.DrawString(line, f4, Brushes.Black, layoutRectangle, Format)
 
 
-            layoutRectangle = New RectangleF(xIncrement + 200, i, 85, 60)
+            layoutRectangle = New RectangleF(xMargin + 200, i, 85, 60)
             line = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(2).Value.ToString
             e.Graphics.DrawString(line, f4, Brushes.Black, layoutRectangle, Format)
 
 
-            layoutRectangle = New RectangleF(xIncrement + 285, i, 85, 60)
+            layoutRectangle = New RectangleF(xMargin + 285, i, 85, 60)
             line = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(3).Value.ToString
             e.Graphics.DrawString(line, f4, Brushes.Black, layoutRectangle, Format)
 
 
-            layoutRectangle = New RectangleF(xIncrement + 370, i, 130, 60)
+            layoutRectangle = New RectangleF(xMargin + 370, i, 130, 60)
             line = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(4).Value.ToString
             e.Graphics.DrawString(line, f4, Brushes.Black, layoutRectangle, Format)
 
 
-            layoutRectangle = New RectangleF(xIncrement + 500, i, 85, 60)
+            layoutRectangle = New RectangleF(xMargin + 500, i, 85, 60)
             line = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(9).Value.ToString
             e.Graphics.DrawString(line, f4, Brushes.Black, layoutRectangle, Format)
 
 
-            layoutRectangle = New RectangleF(xIncrement + 585, i, 85, 60)
+            layoutRectangle = New RectangleF(xMargin + 585, i, 85, 60)
             line = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(10).Value.ToString
             e.Graphics.DrawString(line, f4, Brushes.Black, layoutRectangle, Format)
 
 
-            layoutRectangle = New RectangleF(xIncrement + 670, i, 100, 60)
+            layoutRectangle = New RectangleF(xMargin + 670, i, 100, 60)
             line = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(11).Value.ToString
             e.Graphics.DrawString(line, f4, Brushes.Black, layoutRectangle, Format)
 
 
-            layoutRectangle = New RectangleF(xIncrement + 770, i, 100, 60)
+            layoutRectangle = New RectangleF(xMargin + 770, i, 100, 60)
             line = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(8).Value.ToString
             e.Graphics.DrawString(line, f4, Brushes.Black, layoutRectangle, Format)
 
 
-            layoutRectangle = New RectangleF(xIncrement + 870, i, 130, 60)
+            layoutRectangle = New RectangleF(xMargin + 870, i, 130, 60)
             line = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(12).Value.ToString
             e.Graphics.DrawString(line, f4, Brushes.Black, layoutRectangle, Format)
 
