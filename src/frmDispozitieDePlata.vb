@@ -23,7 +23,7 @@ Public Class frmDispozitieDePlata
         SQL.PopuleazaComboBoxCuAngajati(ComboBox1)
         SQL.PopuleazaComboBoxCuAngajati(ComboBox2)
         Dim s As String    'partea intreaga (lei)
-        Dim sSuntem As String    'partea zecimala (bani)
+        Dim sBani As String    'partea zecimala (bani)
 
         Dim J As Integer
         Dim S7 As String
@@ -50,16 +50,16 @@ Public Class frmDispozitieDePlata
         If J = 1 Then
             S8 = Num2Words.GetAllLitera(S7) + " lei"
         Else
-            ' s is the text up to and including that comma, and sSuntem is everything after it.
-            ' For "1.234,50", J is 6, s is "1.234," and sSuntem is "50".
+            ' s is the text up to and including that comma, and sBani is everything after it.
+            ' For "1.234,50", J is 6, s is "1.234," and sBani is "50".
             s = Mid(S7, 1, J)
-            sSuntem = Mid(S7, J + 1, Len(S7) - J)
+            sBani = Mid(S7, J + 1, Len(S7) - J)
             ' A zero fraction, as in "1.234,00", words the whole formatted text as lei with no
             ' bani part.
-            If Val(sSuntem) = 0 Then
+            If Val(sBani) = 0 Then
                 S8 = Num2Words.GetAllLitera(S7) + " lei"
             Else
-                S8 = Num2Words.GetAllLitera(s) + " lei si " + Num2Words.GetAllLitera(sSuntem) + " bani"
+                S8 = Num2Words.GetAllLitera(s) + " lei si " + Num2Words.GetAllLitera(sBani) + " bani"
             End If
         End If
 
