@@ -73,16 +73,16 @@ Public Class frmDispozitieDePlata
     ''' series and number.
     ''' </summary>
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
-        Dim _arrPatient2 As String()
+        Dim arrData As String()
         bSelectButt = True
         arr.Clear()
         frmAngajati.ShowDialog()
-        _arrPatient2 = CType(arr.ToArray(GetType(String)), String())
-        If _arrPatient2.Length = 0 Then
+        arrData = CType(arr.ToArray(GetType(String)), String())
+        If arrData.Length = 0 Then
         Else
-            ComboBox1.Text = _arrPatient2(0)
-            TextBox1.Text = _arrPatient2(1)
-            TextBox2.Text = _arrPatient2(2)
+            ComboBox1.Text = arrData(0)
+            TextBox1.Text = arrData(1)
+            TextBox2.Text = arrData(2)
         End If
         bSelectButt = False
     End Sub
@@ -229,17 +229,17 @@ Public Class frmDispozitieDePlata
     ''' since index 4 fills the function box and index 3 is not used.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim _arrPatient2 As String()
+        Dim arrData As String()
         bSelectButt = True
         arr.Clear()
         frmAngajati.ShowDialog()
-        _arrPatient2 = CType(arr.ToArray(GetType(String)), String())
-        If _arrPatient2.Length = 0 Then
+        arrData = CType(arr.ToArray(GetType(String)), String())
+        If arrData.Length = 0 Then
         Else
-            ComboBox2.Text = _arrPatient2(0)
-            TextBox6.Text = _arrPatient2(1)
-            TextBox4.Text = _arrPatient2(2)
-            TextBox3.Text = _arrPatient2(4)
+            ComboBox2.Text = arrData(0)
+            TextBox6.Text = arrData(1)
+            TextBox4.Text = arrData(2)
+            TextBox3.Text = arrData(4)
         End If
         bSelectButt = False
     End Sub
