@@ -334,7 +334,7 @@ Public Class frmDispozitieDePlata
     ''' Cell index 2 of the grid selection is read as the order date.
     ''' </summary>
     Private Sub ExportaPDF_DP(ByVal sFileName As String)
-        Dim sProdus As String = ""
+        Dim sText As String = ""
         Dim oAppSettings As New AppSettings(AppSettings.Config.PrivateFile)
         Dim oDoc As PdfDocument = New PdfDocument
         oDoc.Info.Title = "Dispozitie de plata"
@@ -376,14 +376,14 @@ Public Class frmDispozitieDePlata
         If InfoFirma.Get_InfoFirma("Denumire") = "" Then
         Else
             If bDemoVersion Then
-                sProdus = "Unitatea: " + InfoFirma.Get_InfoFirma("Denumire") + " DEMO"
+                sText = "Unitatea: " + InfoFirma.Get_InfoFirma("Denumire") + " DEMO"
             Else
-                sProdus = "Unitatea: " + InfoFirma.Get_InfoFirma("Denumire")
+                sText = "Unitatea: " + InfoFirma.Get_InfoFirma("Denumire")
             End If
         End If
 
-        ' When the company name is empty, sProdus stays "" and the unit line is blank.
-        gfx.DrawString(sProdus, font3, XBrushes.Black, New XRect(offsetX, offsetY, 270, 170), XStringFormats.TopLeft)
+        ' When the company name is empty, sText stays "" and the unit line is blank.
+        gfx.DrawString(sText, font3, XBrushes.Black, New XRect(offsetX, offsetY, 270, 170), XStringFormats.TopLeft)
         'ANTET MARE TEXT
         If bDemoVersion Then
             gfx.DrawString("DISPOZIȚIE DE PLATĂ CĂTRE CASIERIE DEMO", font1, XBrushes.Black, New XRect(offsetX, offsetY + 30, 750, 30), XStringFormats.Center)
@@ -394,17 +394,17 @@ Public Class frmDispozitieDePlata
 
         'BENEFICIAR
         Dim myRectangle As XRect
-        sProdus = "Numele și prenumele: " + ComboBox2.Text + vbCrLf
-        sProdus = sProdus + "Funcția (calitatea): " + TextBox3.Text + vbCrLf
-        sProdus = sProdus + "Suma (în cifre): " + Label7.Text + " LEI" + vbCrLf
-        sProdus = sProdus + "Suma (în litere): " + Label2.Text + vbCrLf
-        sProdus = sProdus + "Scopul plăţii: " + Label8.Text + vbCrLf
+        sText = "Numele și prenumele: " + ComboBox2.Text + vbCrLf
+        sText = sText + "Funcția (calitatea): " + TextBox3.Text + vbCrLf
+        sText = sText + "Suma (în cifre): " + Label7.Text + " LEI" + vbCrLf
+        sText = sText + "Suma (în litere): " + Label2.Text + vbCrLf
+        sText = sText + "Scopul plăţii: " + Label8.Text + vbCrLf
         myRectangle = New XRect(offsetX + 2, offsetY + 85, 750, 100)
 
         ' XTextFormatter breaks lines at vbCrLf; gfx.DrawString would put the whole text on one
         ' line.
         Dim tf As XTextFormatter = New XTextFormatter(gfx)
-        tf.DrawString(sProdus, font3, XBrushes.Black, myRectangle, XStringFormats.TopLeft)
+        tf.DrawString(sText, font3, XBrushes.Black, myRectangle, XStringFormats.TopLeft)
         myRectangle = New XRect(offsetX + 45, offsetY + 170, 90, 20)
         tf.DrawString("Semnături", font3, XBrushes.Black, myRectangle, XStringFormats.TopLeft)
         ' There are three signature boxes, each 220 wide, at +45, +265 and +485, so they sit edge
@@ -432,21 +432,21 @@ Public Class frmDispozitieDePlata
         gfx.DrawString("plăţi", font3, XBrushes.Black, New XRect(offsetX, offsetY + 334, 100, 150), XStringFormats.Center)
         gfx.DrawRectangle(myPenBMS_Header, offsetX + 100, offsetY + 320, 650, 150)
         gfx.DrawString("DATE SUPLIMENTARE PRIVIND BENEFICIARUL SUMEI", font2, XBrushes.Black, New XRect(offsetX + 100, offsetY + 330, 650, 20), XStringFormats.Center)
-        sProdus = "Numele: " + ComboBox2.Text + " actul de identitate: " + ComboBox3.Text + " seria: " + TextBox6.Text + " nr. " + TextBox4.Text + vbCrLf + vbCrLf
-        sProdus = sProdus + "Am primit suma de (în cifre): " + Label7.Text + " LEI" + vbCrLf + vbCrLf
-        sProdus = sProdus + "Data: " + Format(frmMain.DataGridView13.SelectedCells.Item(2).Value, "dd.MM.yyyy") + vbCrLf + vbCrLf
-        sProdus = sProdus + "Semnătura,"
+        sText = "Numele: " + ComboBox2.Text + " actul de identitate: " + ComboBox3.Text + " seria: " + TextBox6.Text + " nr. " + TextBox4.Text + vbCrLf + vbCrLf
+        sText = sText + "Am primit suma de (în cifre): " + Label7.Text + " LEI" + vbCrLf + vbCrLf
+        sText = sText + "Data: " + Format(frmMain.DataGridView13.SelectedCells.Item(2).Value, "dd.MM.yyyy") + vbCrLf + vbCrLf
+        sText = sText + "Semnătura,"
 
         myRectangle = New XRect(offsetX + 110, offsetY + 355, 640, 100)
-        tf.DrawString(sProdus, font3, XBrushes.Black, myRectangle, XStringFormats.TopLeft)
+        tf.DrawString(sText, font3, XBrushes.Black, myRectangle, XStringFormats.TopLeft)
 
         'Casier
-        sProdus = "CASIER: " + ComboBox1.Text + " (" + TextBox1.Text + " " + TextBox2.Text + ")" + vbCrLf + vbCrLf
-        sProdus = sProdus + "Plătit suma de: " + Label7.Text + " LEI" + vbCrLf + vbCrLf
-        sProdus = sProdus + "Data: " + Format(frmMain.DataGridView13.SelectedCells.Item(2).Value, "dd.MM.yyyy") + vbCrLf + vbCrLf
-        sProdus = sProdus + "Semnătura,"
+        sText = "CASIER: " + ComboBox1.Text + " (" + TextBox1.Text + " " + TextBox2.Text + ")" + vbCrLf + vbCrLf
+        sText = sText + "Plătit suma de: " + Label7.Text + " LEI" + vbCrLf + vbCrLf
+        sText = sText + "Data: " + Format(frmMain.DataGridView13.SelectedCells.Item(2).Value, "dd.MM.yyyy") + vbCrLf + vbCrLf
+        sText = sText + "Semnătura,"
         myRectangle = New XRect(offsetX + 50, offsetY + 480, 220, 100)
-        tf.DrawString(sProdus, font3, XBrushes.Black, myRectangle, XStringFormats.TopLeft)
+        tf.DrawString(sText, font3, XBrushes.Black, myRectangle, XStringFormats.TopLeft)
 
         'tiparit din pelvoDor
         gfx.DrawString("Tipărit cu pelvoDor PRO", font4, XBrushes.Black, New XRect(offsetX + 312, offsetY + 607, 750, 10), XStringFormats.Center)
