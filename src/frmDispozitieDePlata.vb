@@ -369,8 +369,8 @@ Public Class frmDispozitieDePlata
         font4 = New XFont("Arial", 11, XFontStyleEx.Regular, options)
 
         'Chenarul de sus
-        Dim myPenBMS_Header As XPen = New XPen(XColors.Black, 1)
-        gfx.DrawRectangle(myPenBMS_Header, offsetX, offsetY + 20, 750, 270)
+        Dim myPen As XPen = New XPen(XColors.Black, 1)
+        gfx.DrawRectangle(myPen, offsetX, offsetY + 20, 750, 270)
 
         'Unitatea
         If InfoFirma.Get_InfoFirma("Denumire") = "" Then
@@ -409,28 +409,28 @@ Public Class frmDispozitieDePlata
         tf.DrawString("Semnături", font3, XBrushes.Black, myRectangle, XStringFormats.TopLeft)
         ' There are three signature boxes, each 220 wide, at +45, +265 and +485, so they sit edge
         ' to edge. Each has a 25-high title strip drawn over its top.
-        gfx.DrawRectangle(myPenBMS_Header, offsetX + 45, offsetY + 190, 220, 76)
+        gfx.DrawRectangle(myPen, offsetX + 45, offsetY + 190, 220, 76)
         gfx.DrawString("Conducătorul unității", font3, XBrushes.Black, New XRect(offsetX + 45, offsetY + 190, 220, 25), XStringFormats.Center)
-        gfx.DrawRectangle(myPenBMS_Header, offsetX + 45, offsetY + 190, 220, 25)
+        gfx.DrawRectangle(myPen, offsetX + 45, offsetY + 190, 220, 25)
         'linia 2
-        gfx.DrawRectangle(myPenBMS_Header, offsetX + 265, offsetY + 190, 220, 76)
+        gfx.DrawRectangle(myPen, offsetX + 265, offsetY + 190, 220, 76)
         gfx.DrawString("Viza de control financiar preventiv", font3, XBrushes.Black, New XRect(offsetX + 265, offsetY + 190, 220, 25), XStringFormats.Center)
-        gfx.DrawRectangle(myPenBMS_Header, offsetX + 265, offsetY + 190, 220, 25)
+        gfx.DrawRectangle(myPen, offsetX + 265, offsetY + 190, 220, 25)
         'linia 3
-        gfx.DrawRectangle(myPenBMS_Header, offsetX + 485, offsetY + 190, 220, 76)
+        gfx.DrawRectangle(myPen, offsetX + 485, offsetY + 190, 220, 76)
         gfx.DrawString("Compartiment financiar-contabil", font3, XBrushes.Black, New XRect(offsetX + 485, offsetY + 190, 220, 25), XStringFormats.Center)
-        gfx.DrawRectangle(myPenBMS_Header, offsetX + 485, offsetY + 190, 220, 25)
+        gfx.DrawRectangle(myPen, offsetX + 485, offsetY + 190, 220, 25)
 
 
         'Chenarul de jos
-        gfx.DrawRectangle(myPenBMS_Header, offsetX, offsetY + 320, 750, 285)
-        gfx.DrawRectangle(myPenBMS_Header, offsetX, offsetY + 320, 100, 150)
+        gfx.DrawRectangle(myPen, offsetX, offsetY + 320, 750, 285)
+        gfx.DrawRectangle(myPen, offsetX, offsetY + 320, 100, 150)
         ' The three lines share one 100 by 150 box and are centred in it. Shifting the box by 14
         ' each time stacks them 14 points apart around the middle.
         gfx.DrawString("Se completează", font3, XBrushes.Black, New XRect(offsetX, offsetY + 306, 100, 150), XStringFormats.Center)
         gfx.DrawString("numai pentru", font3, XBrushes.Black, New XRect(offsetX, offsetY + 320, 100, 150), XStringFormats.Center)
         gfx.DrawString("plăţi", font3, XBrushes.Black, New XRect(offsetX, offsetY + 334, 100, 150), XStringFormats.Center)
-        gfx.DrawRectangle(myPenBMS_Header, offsetX + 100, offsetY + 320, 650, 150)
+        gfx.DrawRectangle(myPen, offsetX + 100, offsetY + 320, 650, 150)
         gfx.DrawString("DATE SUPLIMENTARE PRIVIND BENEFICIARUL SUMEI", font2, XBrushes.Black, New XRect(offsetX + 100, offsetY + 330, 650, 20), XStringFormats.Center)
         sText = "Numele: " + ComboBox2.Text + " actul de identitate: " + ComboBox3.Text + " seria: " + TextBox6.Text + " nr. " + TextBox4.Text + vbCrLf + vbCrLf
         sText = sText + "Am primit suma de (în cifre): " + Label7.Text + " LEI" + vbCrLf + vbCrLf
