@@ -14,7 +14,7 @@ Public Class frmDispozitieDeIncasare
     Private Sub frmDispozitieDeIncasare_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim Sumaincasata As String
         Dim Sumalita, Lei, Bani As String
-        Dim Home As Integer
+        Dim PozitieVirgula As Integer
         Dim i As Integer
 
         Call SQL.PopuleazaComboBoxCuAngajati(ComboBox1)
@@ -26,19 +26,19 @@ Public Class frmDispozitieDeIncasare
         Sumaincasata = CDbl(frmMain.DataGridView13.SelectedCells.Item(4).Value).ToString("#,##0.00")
 
         'Suma în litere
-        Home = 1
-        ' Home ends at the position of the last comma, or stays 1 when the string has no comma at
+        PozitieVirgula = 1
+        ' PozitieVirgula ends at the position of the last comma, or stays 1 when the string has no comma at
         ' all.
         For i = 1 To Len(Sumaincasata)
-            If Mid(Sumaincasata, i, 1) = "," Then Home = i
+            If Mid(Sumaincasata, i, 1) = "," Then PozitieVirgula = i
         Next i
-        If Home = 1 Then
+        If PozitieVirgula = 1 Then
             Sumalita = Num2Words.GetAllLitera(Sumaincasata) & " lei"
         Else
-            ' With "1.234,50", Home is 6, so Lei is "1.234," (it keeps the comma) and Bani is
+            ' With "1.234,50", PozitieVirgula is 6, so Lei is "1.234," (it keeps the comma) and Bani is
             ' "50".
-            Lei = Mid(Sumaincasata, 1, Home)
-            Bani = Mid(Sumaincasata, Home + 1, Len(Sumaincasata) - Home)
+            Lei = Mid(Sumaincasata, 1, PozitieVirgula)
+            Bani = Mid(Sumaincasata, PozitieVirgula + 1, Len(Sumaincasata) - PozitieVirgula)
             ' A zero fraction such as "00" falls back to converting the whole string, with only "
             ' lei" appended.
             If Val(Bani) = 0 Then
