@@ -43,11 +43,11 @@ Partial Public Class frmFacturaTip
         ' start with a number, which puts every row on the same Y. The Byte holds at most 255, so
         ' settings up to 17 work (17 × 15 = 255). A setting of 18 or more, or a negative one,
         ' throws OverflowException on this assignment.
-        Dim nNumarLiniiText As Byte
+        Dim nInaltimeLinie As Byte
         If aSettings.GetSetting("nNumarLiniiText") = "" Then
-            nNumarLiniiText = 30
+            nInaltimeLinie = 30
         Else
-            nNumarLiniiText = Val(aSettings.GetSetting("nNumarLiniiText")) * 15
+            nInaltimeLinie = Val(aSettings.GetSetting("nNumarLiniiText")) * 15
         End If
 
         ' The status bar always reports one page, which matches HasMorePages = False at the end.
@@ -392,12 +392,12 @@ Partial Public Class frmFacturaTip
                         ' A new StringFormat is created for each cell in the row. Each keeps
                         ' NoClip, and the last one created stays in StrFormat after the loop.
                         StrFormat.Alignment = StringAlignment.Center
-                        ' Rows are stacked nNumarLiniiText apart from Y 276, with no upper bound
+                        ' Rows are stacked nInaltimeLinie apart from Y 276, with no upper bound
                         ' and no page break. With the default height of 30, the space above the
                         ' signature holds 11 full rows when a receipt is printed (352 / 30) and 19
                         ' without one (573 / 30). Rows beyond that are drawn across the notes box
                         ' and the signature block below.
-                        rectf = New RectangleF(nMarginX, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX, nMarginY + 276 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         ' The row number comes from i, not from the data, so rows are numbered 1,
                         ' 2, 3 whatever order Get_PS_Factura returns.
                         e.Graphics.DrawString(i.ToString, fMediu, CloareTextFactura, rectf, StrFormat)
@@ -406,19 +406,19 @@ Partial Public Class frmFacturaTip
                         StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         StrFormat.Alignment = StringAlignment.Near
-                        rectf = New RectangleF(nMarginX + 40, nMarginY + 276 + (i - 1) * nNumarLiniiText, 142, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 40, nMarginY + 276 + (i - 1) * nInaltimeLinie, 142, nInaltimeLinie)
                         e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                         Line = Line + 1 'Printez U.M.
                         StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         StrFormat.Alignment = StringAlignment.Center
-                        rectf = New RectangleF(nMarginX + 182, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 182, nMarginY + 276 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                         Line = Line + 1 'Printez Cantitatea
-                        rectf = New RectangleF(nMarginX + 222, nMarginY + 276 + (i - 1) * nNumarLiniiText, 80, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 222, nMarginY + 276 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                         Line = Line + 1 'Printez Pretul unitar (fara TVA)
-                        rectf = New RectangleF(nMarginX + 302, nMarginY + 276 + (i - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 302, nMarginY + 276 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         ' LEI-only mode prints only the converted price. Equivalence mode prints
                         ' the original price with the code from cell 27 and the LEI figure in
                         ' brackets on the next line. Otherwise, and always at rate 1, the stored
@@ -438,14 +438,14 @@ Partial Public Class frmFacturaTip
                         End If
 
                         Line = Line + 2 'Printez Cota TVA-ului
-                        rectf = New RectangleF(nMarginX + 414, nMarginY + 276 + (i - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 414, nMarginY + 276 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
 
                         ' After this step Line is back on the value (index 4). Line − 1 is the
                         ' unit price (index 3) and Line − 2 the quantity (index 2); the LEI-only
                         ' branch below depends on that.
                         Line = Line - 1 'Printez Valoarea (col. 3 x col. 4)
-                        rectf = New RectangleF(nMarginX + 526, nMarginY + 276 + (i - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 526, nMarginY + 276 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If CDbl(DG.SelectedCells(28).Value.ToString) <> 1 Then
                             If bTiparesteDoarInLEI = True Then
                                 ' In LEI-only mode this layout rebuilds the value. It converts the
@@ -478,7 +478,7 @@ Partial Public Class frmFacturaTip
                         ' Line now points at the stored VAT value (index 6). Line − 1 is the rate
                         ' label, and Line − 2 the value.
                         Line = Line + 2 'Printez Valoarea T.V.A.
-                        rectf = New RectangleF(nMarginX + 638, nMarginY + 276 + (i - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 638, nMarginY + 276 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If CDbl(DG.SelectedCells(28).Value.ToString) <> 1 Then
                             If bTiparesteDoarInLEI = True Then
                                 ' For the listed labels, the LEI VAT is recomputed as the stored
@@ -553,7 +553,7 @@ Partial Public Class frmFacturaTip
                         ' boxes at 276.
                         If aSettings.GetSetting("bLinieDespartitoare") <> "" Then
                             If CBool(aSettings.GetSetting("bLinieDespartitoare")) = True Then
-                                e.Graphics.DrawLine(CuloareLiniiFactura, nMarginX, nMarginY + 276 + ((i - 1) * nNumarLiniiText), nMarginX + 750, nMarginY + 276 + ((i - 1) * nNumarLiniiText))
+                                e.Graphics.DrawLine(CuloareLiniiFactura, nMarginX, nMarginY + 276 + ((i - 1) * nInaltimeLinie), nMarginX + 750, nMarginY + 276 + ((i - 1) * nInaltimeLinie))
                             End If
                         End If
 
@@ -791,26 +791,26 @@ Partial Public Class frmFacturaTip
                         StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         StrFormat.Alignment = StringAlignment.Center
-                        rectf = New RectangleF(nMarginX, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX, nMarginY + 276 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(i.ToString, fMediu, CloareTextFactura, rectf, StrFormat)
 
                         'Scriu denumirea produsului/serviciului
                         StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         StrFormat.Alignment = StringAlignment.Near
-                        rectf = New RectangleF(nMarginX + 40, nMarginY + 276 + (i - 1) * nNumarLiniiText, 254, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 40, nMarginY + 276 + (i - 1) * nInaltimeLinie, 254, nInaltimeLinie)
                         e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                         Line = Line + 1 'Printez U.M.
                         StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         StrFormat.Alignment = StringAlignment.Center
-                        rectf = New RectangleF(nMarginX + 294, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 294, nMarginY + 276 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                         Line = Line + 1 'Printez Cantitatea
-                        rectf = New RectangleF(nMarginX + 334, nMarginY + 276 + (i - 1) * nNumarLiniiText, 80, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 334, nMarginY + 276 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                         Line = Line + 1 'Printez Pretul unitar (fara TVA)
-                        rectf = New RectangleF(nMarginX + 414, nMarginY + 276 + (i - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 414, nMarginY + 276 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If CDbl(DG.SelectedCells(28).Value.ToString) <> 1 Then
                             If bTiparesteDoarInLEI = True Then
                                 e.Graphics.DrawString((CDbl(arrArray(Line)) * CDbl(DG.SelectedCells(28).Value.ToString)).ToString(sZecimale), fMediu, CloareTextFactura, rectf, StrFormat)
@@ -830,7 +830,7 @@ Partial Public Class frmFacturaTip
                         ' rate column is drawn in between.
                         Line = Line + 2
                         Line = Line - 1 'Printez Valoarea (col. 3 x col. 4)
-                        rectf = New RectangleF(nMarginX + 526, nMarginY + 276 + (i - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 526, nMarginY + 276 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If CDbl(DG.SelectedCells(28).Value.ToString) <> 1 Then
                             If bTiparesteDoarInLEI = True Then
                                 ' As at the per-rate layout with a receipt, Line − 1 is the unit
@@ -854,7 +854,7 @@ Partial Public Class frmFacturaTip
                         nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(arrArray(Line))
 
                         Line = Line + 2 'Printez Valoarea T.V.A.
-                        rectf = New RectangleF(nMarginX + 638, nMarginY + 276 + (i - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 638, nMarginY + 276 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If CDbl(DG.SelectedCells(28).Value.ToString) <> 1 Then
                             If bTiparesteDoarInLEI = True Then
                                 ' The single-rate layout still selects on each line's own label at
@@ -916,7 +916,7 @@ Partial Public Class frmFacturaTip
 
                         If aSettings.GetSetting("bLinieDespartitoare") <> "" Then
                             If CBool(aSettings.GetSetting("bLinieDespartitoare")) = True Then
-                                e.Graphics.DrawLine(CuloareLiniiFactura, nMarginX, nMarginY + 276 + ((i - 1) * nNumarLiniiText), nMarginX + 750, nMarginY + 276 + ((i - 1) * nNumarLiniiText))
+                                e.Graphics.DrawLine(CuloareLiniiFactura, nMarginX, nMarginY + 276 + ((i - 1) * nInaltimeLinie), nMarginX + 750, nMarginY + 276 + ((i - 1) * nInaltimeLinie))
                             End If
                         End If
 
@@ -1141,26 +1141,26 @@ Partial Public Class frmFacturaTip
                         StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         StrFormat.Alignment = StringAlignment.Center
-                        rectf = New RectangleF(nMarginX, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX, nMarginY + 276 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(i.ToString, fMediu, CloareTextFactura, rectf, StrFormat)
 
                         'Scriu denumirea produsului/serviciului
                         StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         StrFormat.Alignment = StringAlignment.Near
-                        rectf = New RectangleF(nMarginX + 40, nMarginY + 276 + (i - 1) * nNumarLiniiText, 142, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 40, nMarginY + 276 + (i - 1) * nInaltimeLinie, 142, nInaltimeLinie)
                         e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                         Line = Line + 1 'Printez U.M.
                         StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         StrFormat.Alignment = StringAlignment.Center
-                        rectf = New RectangleF(nMarginX + 182, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 182, nMarginY + 276 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                         Line = Line + 1 'Printez Cantitatea
-                        rectf = New RectangleF(nMarginX + 222, nMarginY + 276 + (i - 1) * nNumarLiniiText, 80, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 222, nMarginY + 276 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                         Line = Line + 1 'Printez Pretul unitar (fara TVA)
-                        rectf = New RectangleF(nMarginX + 302, nMarginY + 276 + (i - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 302, nMarginY + 276 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If CDbl(DG.SelectedCells(28).Value.ToString) <> 1 Then
                             If bTiparesteDoarInLEI = True Then
                                 e.Graphics.DrawString((CDbl(arrArray(Line)) * CDbl(DG.SelectedCells(28).Value.ToString)).ToString(sZecimale), fMediu, CloareTextFactura, rectf, StrFormat)
@@ -1176,11 +1176,11 @@ Partial Public Class frmFacturaTip
                         End If
 
                         Line = Line + 2 'Printez Cota TVA-ului
-                        rectf = New RectangleF(nMarginX + 414, nMarginY + 276 + (i - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 414, nMarginY + 276 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
 
                         Line = Line - 1 'Printez Valoarea (col. 3 x col. 4)
-                        rectf = New RectangleF(nMarginX + 526, nMarginY + 276 + (i - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 526, nMarginY + 276 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If CDbl(DG.SelectedCells(28).Value.ToString) <> 1 Then
                             If bTiparesteDoarInLEI = True Then
                                 ' This layout converts the stored line value directly (value ×
@@ -1205,7 +1205,7 @@ Partial Public Class frmFacturaTip
                         nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(arrArray(Line))
 
                         Line = Line + 2 'Printez Valoarea T.V.A.
-                        rectf = New RectangleF(nMarginX + 638, nMarginY + 276 + (i - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 638, nMarginY + 276 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If CDbl(DG.SelectedCells(28).Value.ToString) <> 1 Then
                             If bTiparesteDoarInLEI = True Then
                                 Select Case arrArray(Line - 1) 'Verific Cota TVA-ului
@@ -1264,7 +1264,7 @@ Partial Public Class frmFacturaTip
 
                         If aSettings.GetSetting("bLinieDespartitoare") <> "" Then
                             If CBool(aSettings.GetSetting("bLinieDespartitoare")) = True Then
-                                e.Graphics.DrawLine(CuloareLiniiFactura, nMarginX, nMarginY + 276 + ((i - 1) * nNumarLiniiText), nMarginX + 750, nMarginY + 276 + ((i - 1) * nNumarLiniiText))
+                                e.Graphics.DrawLine(CuloareLiniiFactura, nMarginX, nMarginY + 276 + ((i - 1) * nInaltimeLinie), nMarginX + 750, nMarginY + 276 + ((i - 1) * nInaltimeLinie))
                             End If
                         End If
 
@@ -1472,26 +1472,26 @@ Partial Public Class frmFacturaTip
                         StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         StrFormat.Alignment = StringAlignment.Center
-                        rectf = New RectangleF(nMarginX, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX, nMarginY + 276 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(i.ToString, fMediu, CloareTextFactura, rectf, StrFormat)
 
                         'Scriu denumirea produsului/serviciului
                         StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         StrFormat.Alignment = StringAlignment.Near
-                        rectf = New RectangleF(nMarginX + 40, nMarginY + 276 + (i - 1) * nNumarLiniiText, 254, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 40, nMarginY + 276 + (i - 1) * nInaltimeLinie, 254, nInaltimeLinie)
                         e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                         Line = Line + 1 'Printez U.M.
                         StrFormat.Dispose()
                         StrFormat = New StringFormat(StringFormatFlags.NoClip)
                         StrFormat.Alignment = StringAlignment.Center
-                        rectf = New RectangleF(nMarginX + 294, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 294, nMarginY + 276 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                         Line = Line + 1 'Printez Cantitatea
-                        rectf = New RectangleF(nMarginX + 334, nMarginY + 276 + (i - 1) * nNumarLiniiText, 80, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 334, nMarginY + 276 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                         Line = Line + 1 'Printez Pretul unitar (fara TVA)
-                        rectf = New RectangleF(nMarginX + 414, nMarginY + 276 + (i - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 414, nMarginY + 276 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If CDbl(DG.SelectedCells(28).Value.ToString) <> 1 Then
                             If bTiparesteDoarInLEI = True Then
                                 e.Graphics.DrawString((CDbl(arrArray(Line)) * CDbl(DG.SelectedCells(28).Value.ToString)).ToString(sZecimale), fMediu, CloareTextFactura, rectf, StrFormat)
@@ -1508,7 +1508,7 @@ Partial Public Class frmFacturaTip
 
                         Line = Line + 2
                         Line = Line - 1 'Printez Valoarea (col. 3 x col. 4)
-                        rectf = New RectangleF(nMarginX + 526, nMarginY + 276 + (i - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 526, nMarginY + 276 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If CDbl(DG.SelectedCells(28).Value.ToString) <> 1 Then
                             If bTiparesteDoarInLEI = True Then
                                 ' Like the per-rate layout without a receipt, this one converts
@@ -1532,7 +1532,7 @@ Partial Public Class frmFacturaTip
                         nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(arrArray(Line))
 
                         Line = Line + 2 'Printez Valoarea T.V.A.
-                        rectf = New RectangleF(nMarginX + 638, nMarginY + 276 + (i - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                        rectf = New RectangleF(nMarginX + 638, nMarginY + 276 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If CDbl(DG.SelectedCells(28).Value.ToString) <> 1 Then
                             If bTiparesteDoarInLEI = True Then
                                 Select Case arrArray(Line - 1) 'Verific Cota TVA-ului
@@ -1591,7 +1591,7 @@ Partial Public Class frmFacturaTip
 
                         If aSettings.GetSetting("bLinieDespartitoare") <> "" Then
                             If CBool(aSettings.GetSetting("bLinieDespartitoare")) = True Then
-                                e.Graphics.DrawLine(CuloareLiniiFactura, nMarginX, nMarginY + 276 + ((i - 1) * nNumarLiniiText), nMarginX + 750, nMarginY + 276 + ((i - 1) * nNumarLiniiText))
+                                e.Graphics.DrawLine(CuloareLiniiFactura, nMarginX, nMarginY + 276 + ((i - 1) * nInaltimeLinie), nMarginX + 750, nMarginY + 276 + ((i - 1) * nInaltimeLinie))
                             End If
                         End If
 
@@ -1797,26 +1797,26 @@ Partial Public Class frmFacturaTip
                     StrFormat.Dispose()
                     StrFormat = New StringFormat(StringFormatFlags.NoClip)
                     StrFormat.Alignment = StringAlignment.Center
-                    rectf = New RectangleF(nMarginX, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
+                    rectf = New RectangleF(nMarginX, nMarginY + 276 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                     e.Graphics.DrawString(i.ToString, fMediu, CloareTextFactura, rectf, StrFormat)
 
                     'Scriu denumirea produsului/serviciului
                     StrFormat.Dispose()
                     StrFormat = New StringFormat(StringFormatFlags.NoClip)
                     StrFormat.Alignment = StringAlignment.Near
-                    rectf = New RectangleF(nMarginX + 40, nMarginY + 276 + (i - 1) * nNumarLiniiText, 362, nNumarLiniiText)
+                    rectf = New RectangleF(nMarginX + 40, nMarginY + 276 + (i - 1) * nInaltimeLinie, 362, nInaltimeLinie)
                     e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                     Line = Line + 1 'Printez U.M.
                     StrFormat.Dispose()
                     StrFormat = New StringFormat(StringFormatFlags.NoClip)
                     StrFormat.Alignment = StringAlignment.Center
-                    rectf = New RectangleF(nMarginX + 402, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
+                    rectf = New RectangleF(nMarginX + 402, nMarginY + 276 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                     e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                     Line = Line + 1 'Printez Cantitatea
-                    rectf = New RectangleF(nMarginX + 442, nMarginY + 276 + (i - 1) * nNumarLiniiText, 84, nNumarLiniiText)
+                    rectf = New RectangleF(nMarginX + 442, nMarginY + 276 + (i - 1) * nInaltimeLinie, 84, nInaltimeLinie)
                     e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                     Line = Line + 1 'Printez Pretul unitar
-                    rectf = New RectangleF(nMarginX + 526, nMarginY + 276 + (i - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                    rectf = New RectangleF(nMarginX + 526, nMarginY + 276 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                     If CDbl(DG.SelectedCells(28).Value.ToString) <> 1 Then
                         If bTiparesteDoarInLEI = True Then
                             e.Graphics.DrawString((CDbl(arrArray(Line)) * CDbl(DG.SelectedCells(28).Value.ToString)).ToString(sZecimale), fMediu, CloareTextFactura, rectf, StrFormat)
@@ -1832,7 +1832,7 @@ Partial Public Class frmFacturaTip
                     End If
 
                     Line = Line + 1 'Printez Valoarea
-                    rectf = New RectangleF(nMarginX + 638, nMarginY + 276 + (i - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                    rectf = New RectangleF(nMarginX + 638, nMarginY + 276 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                     If CDbl(DG.SelectedCells(28).Value.ToString) <> 1 Then
                         If bTiparesteDoarInLEI = True Then
                             e.Graphics.DrawString((CDbl(arrArray(Line)) * CDbl(DG.SelectedCells(28).Value.ToString)).ToString(sZecimale), fMediu, CloareTextFactura, rectf, StrFormat)
@@ -1863,7 +1863,7 @@ Partial Public Class frmFacturaTip
 
                     If aSettings.GetSetting("bLinieDespartitoare") <> "" Then
                         If CBool(aSettings.GetSetting("bLinieDespartitoare")) = True Then
-                            e.Graphics.DrawLine(CuloareLiniiFactura, nMarginX, nMarginY + 276 + ((i - 1) * nNumarLiniiText), nMarginX + 750, nMarginY + 276 + ((i - 1) * nNumarLiniiText))
+                            e.Graphics.DrawLine(CuloareLiniiFactura, nMarginX, nMarginY + 276 + ((i - 1) * nInaltimeLinie), nMarginX + 750, nMarginY + 276 + ((i - 1) * nInaltimeLinie))
                         End If
                     End If
 
@@ -2030,26 +2030,26 @@ Partial Public Class frmFacturaTip
                     StrFormat.Dispose()
                     StrFormat = New StringFormat(StringFormatFlags.NoClip)
                     StrFormat.Alignment = StringAlignment.Center
-                    rectf = New RectangleF(nMarginX, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
+                    rectf = New RectangleF(nMarginX, nMarginY + 276 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                     e.Graphics.DrawString(i.ToString, fMediu, CloareTextFactura, rectf, StrFormat)
 
                     'Scriu denumirea produsului/serviciului
                     StrFormat.Dispose()
                     StrFormat = New StringFormat(StringFormatFlags.NoClip)
                     StrFormat.Alignment = StringAlignment.Near
-                    rectf = New RectangleF(nMarginX + 40, nMarginY + 276 + (i - 1) * nNumarLiniiText, 362, nNumarLiniiText)
+                    rectf = New RectangleF(nMarginX + 40, nMarginY + 276 + (i - 1) * nInaltimeLinie, 362, nInaltimeLinie)
                     e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                     Line = Line + 1 'Printez U.M.
                     StrFormat.Dispose()
                     StrFormat = New StringFormat(StringFormatFlags.NoClip)
                     StrFormat.Alignment = StringAlignment.Center
-                    rectf = New RectangleF(nMarginX + 402, nMarginY + 276 + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText)
+                    rectf = New RectangleF(nMarginX + 402, nMarginY + 276 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                     e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                     Line = Line + 1 'Printez Cantitatea
-                    rectf = New RectangleF(nMarginX + 442, nMarginY + 276 + (i - 1) * nNumarLiniiText, 84, nNumarLiniiText)
+                    rectf = New RectangleF(nMarginX + 442, nMarginY + 276 + (i - 1) * nInaltimeLinie, 84, nInaltimeLinie)
                     e.Graphics.DrawString(arrArray(Line), fMediu, CloareTextFactura, rectf, StrFormat)
                     Line = Line + 1 'Printez Pretul unitar
-                    rectf = New RectangleF(nMarginX + 526, nMarginY + 276 + (i - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                    rectf = New RectangleF(nMarginX + 526, nMarginY + 276 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                     If CDbl(DG.SelectedCells(28).Value.ToString) <> 1 Then
                         If bTiparesteDoarInLEI = True Then
                             e.Graphics.DrawString((CDbl(arrArray(Line)) * CDbl(DG.SelectedCells(28).Value.ToString)).ToString(sZecimale), fMediu, CloareTextFactura, rectf, StrFormat)
@@ -2065,7 +2065,7 @@ Partial Public Class frmFacturaTip
                     End If
 
                     Line = Line + 1 'Printez Valoarea
-                    rectf = New RectangleF(nMarginX + 638, nMarginY + 276 + (i - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                    rectf = New RectangleF(nMarginX + 638, nMarginY + 276 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                     If CDbl(DG.SelectedCells(28).Value.ToString) <> 1 Then
                         If bTiparesteDoarInLEI = True Then
                             e.Graphics.DrawString((CDbl(arrArray(Line)) * CDbl(DG.SelectedCells(28).Value.ToString)).ToString(sZecimale), fMediu, CloareTextFactura, rectf, StrFormat)
@@ -2093,7 +2093,7 @@ Partial Public Class frmFacturaTip
 
                     If aSettings.GetSetting("bLinieDespartitoare") <> "" Then
                         If CBool(aSettings.GetSetting("bLinieDespartitoare")) = True Then
-                            e.Graphics.DrawLine(CuloareLiniiFactura, nMarginX, nMarginY + 276 + ((i - 1) * nNumarLiniiText), nMarginX + 750, nMarginY + 276 + ((i - 1) * nNumarLiniiText))
+                            e.Graphics.DrawLine(CuloareLiniiFactura, nMarginX, nMarginY + 276 + ((i - 1) * nInaltimeLinie), nMarginX + 750, nMarginY + 276 + ((i - 1) * nInaltimeLinie))
                         End If
                     End If
 
