@@ -19,7 +19,7 @@ Partial Public Class frmFacturaTipA7
         ' the step between rows. A Byte holds at most 255, so the line-count setting may go up
         ' to 21 (21 × 12 = 252). A setting of 22 gives 264, and the assignment throws
         ' OverflowException.
-        Dim nMarime_Nume_Buc As Byte
+        Dim nInaltimeLinie As Byte
         Dim sVencimentoPlata As String = ""
         Dim sInfoFirma As String = ""
         ' All cells are read through this reference. It is the same grid that the void check
@@ -38,9 +38,9 @@ Partial Public Class frmFacturaTipA7
         ' units; a setting of 3 gives 36. Val reads the leading number of the text and returns
         ' 0 for anything else. A zero height draws every row at the same vertical position.
         If settings.GetSetting("nNumarLiniiText") = "" Then
-            nMarime_Nume_Buc = 24
+            nInaltimeLinie = 24
         Else
-            nMarime_Nume_Buc = Val(settings.GetSetting("nNumarLiniiText")) * 12
+            nInaltimeLinie = Val(settings.GetSetting("nNumarLiniiText")) * 12
         End If
 
         ' This handler always sets HasMorePages to False at the end, so the document is one
@@ -537,13 +537,13 @@ Partial Public Class frmFacturaTipA7
                         ' top. Nothing limits the number of rows and the page is never
                         ' continued, so at that height row 5 starts at nTop + 221, already
                         ' inside the footer.
-                        rectF1 = New RectangleF(nLeft, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 30, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 30, nInaltimeLinie)
                         e.Graphics.DrawString(nBuc.ToString, fontNormalNoBold, sbrush, rectF1, strFormat)
 
                         strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
                         strFormat.Alignment = StringAlignment.Near
-                        rectF1 = New RectangleF(nLeft + 30, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 140, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 30, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 140, nInaltimeLinie)
                         ' Field 0, the product name, left-aligned and wrapping inside the 140
                         ' width.
                         e.Graphics.DrawString(sArr(nPs), fontNormalNoBold, sbrush, rectF1, strFormat)
@@ -555,17 +555,17 @@ Partial Public Class frmFacturaTipA7
                         ' Center stays in effect for every remaining cell of the row: unit,
                         ' quantity, prices, rate and amounts.
                         strFormat.Alignment = StringAlignment.Center
-                        rectF1 = New RectangleF(nLeft + 170, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 40, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 170, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(sArr(nPs), fontNormalNoBold, sbrush, rectF1, strFormat)
                         nPs = nPs + 1
 
                         'Cantitate
-                        rectF1 = New RectangleF(nLeft + 210, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 50, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 210, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 50, nInaltimeLinie)
                         e.Graphics.DrawString(sArr(nPs), fontNormalNoBold, sbrush, rectF1, strFormat)
                         nPs = nPs + 1
 
                         'Pret unitar
-                        rectF1 = New RectangleF(nLeft + 260, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 80, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 260, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         ' Unit price, field 3. Only-LEI prints price × rate. Equivalence
                         ' prints the currency price with price × rate in brackets. Any other
                         ' case, including rate 1, prints the stored price. For example, a
@@ -589,14 +589,14 @@ Partial Public Class frmFacturaTipA7
                         nPs = nPs + 2
 
                         'Cota TVA
-                        rectF1 = New RectangleF(nLeft + 340, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 80, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 340, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         e.Graphics.DrawString(sArr(nPs), fontNormalNoBold, sbrush, rectF1, strFormat)
                         ' Back to field 4, the line value. From here nPs − 1 is the unit price
                         ' and nPs − 2 the quantity.
                         nPs = nPs - 1
 
                         'Valoarea
-                        rectF1 = New RectangleF(nLeft + 420, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 80, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 420, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         ' In only-LEI mode the value is rebuilt as (unit price × rate, rounded
                         ' through sZecimale) × quantity instead of converting the stored
                         ' value. For example, price 12.50, rate 4.9 and quantity 2 give 61.25
@@ -630,7 +630,7 @@ Partial Public Class frmFacturaTipA7
                         nPs = nPs + 2
 
                         'Valoarea T.V.A
-                        rectF1 = New RectangleF(nLeft + 500, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 80, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 500, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         ' Only-LEI VAT is recomputed as value × rate × percentage, but only
                         ' for the five rate texts matched exactly: "5%", "9%", "19%", "20%"
                         ' and "24%". Any other text falls to Case Else, including another rate
@@ -709,7 +709,7 @@ Partial Public Class frmFacturaTipA7
                         ' top of the product box and no line is drawn under the last row.
                         If settings.GetSetting("bLinieDespartitoare") <> "" Then
                             If CBool(settings.GetSetting("bLinieDespartitoare")) = True Then
-                                e.Graphics.DrawLine(nPen, nLeft, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, nLeft + 580, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc)
+                                e.Graphics.DrawLine(nPen, nLeft, nTop + 125 + (nBuc - 1) * nInaltimeLinie, nLeft + 580, nTop + 125 + (nBuc - 1) * nInaltimeLinie)
                             End If
                         End If
                         nBuc = nBuc + 1
@@ -939,7 +939,7 @@ Partial Public Class frmFacturaTipA7
                         strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
                         strFormat.Alignment = StringAlignment.Center
-                        rectF1 = New RectangleF(nLeft, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 30, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 30, nInaltimeLinie)
                         e.Graphics.DrawString(nBuc.ToString, fontNormalNoBold, sbrush, rectF1, strFormat)
 
                         strFormat.Dispose()
@@ -947,7 +947,7 @@ Partial Public Class frmFacturaTipA7
                         strFormat.Alignment = StringAlignment.Near
                         ' The name column is 220 wide here, so long names wrap later than in
                         ' the rate layout.
-                        rectF1 = New RectangleF(nLeft + 30, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 220, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 30, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 220, nInaltimeLinie)
                         e.Graphics.DrawString(sArr(nPs), fontNormalNoBold, sbrush, rectF1, strFormat)
                         nPs = nPs + 1
 
@@ -955,17 +955,17 @@ Partial Public Class frmFacturaTipA7
                         strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
                         strFormat.Alignment = StringAlignment.Center
-                        rectF1 = New RectangleF(nLeft + 250, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 40, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 250, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(sArr(nPs), fontNormalNoBold, sbrush, rectF1, strFormat)
                         nPs = nPs + 1
 
                         'Cantitate
-                        rectF1 = New RectangleF(nLeft + 290, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 50, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 290, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 50, nInaltimeLinie)
                         e.Graphics.DrawString(sArr(nPs), fontNormalNoBold, sbrush, rectF1, strFormat)
                         nPs = nPs + 1
 
                         'Pret unitar
-                        rectF1 = New RectangleF(nLeft + 340, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 80, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 340, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                             If bTiparesteDoarLEI = True Then 'Doar LEI
                                 e.Graphics.DrawString((CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
@@ -988,7 +988,7 @@ Partial Public Class frmFacturaTipA7
                         nPs = nPs - 1
 
                         'Valoarea
-                        rectF1 = New RectangleF(nLeft + 420, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 80, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 420, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                             If bTiparesteDoarLEI = True Then 'Doar LEI
                                 ' Same only-LEI rebuild as the rate layout: (unit price ×
@@ -1014,7 +1014,7 @@ Partial Public Class frmFacturaTipA7
                         nPs = nPs + 2
 
                         'Valoarea T.V.A
-                        rectF1 = New RectangleF(nLeft + 500, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 80, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 500, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                             If bTiparesteDoarLEI = True Then 'Doar LEI
                                 ' The five exact rate texts select the percentage; any other
@@ -1076,7 +1076,7 @@ Partial Public Class frmFacturaTipA7
 
                         If settings.GetSetting("bLinieDespartitoare") <> "" Then
                             If CBool(settings.GetSetting("bLinieDespartitoare")) = True Then
-                                e.Graphics.DrawLine(nPen, nLeft, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, nLeft + 580, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc)
+                                e.Graphics.DrawLine(nPen, nLeft, nTop + 125 + (nBuc - 1) * nInaltimeLinie, nLeft + 580, nTop + 125 + (nBuc - 1) * nInaltimeLinie)
                             End If
                         End If
                         nBuc = nBuc + 1
@@ -1299,13 +1299,13 @@ Partial Public Class frmFacturaTipA7
                         strFormat.Alignment = StringAlignment.Center
                         ' Rows use the same vertical spacing; only the column offsets and
                         ' widths differ.
-                        rectF1 = New RectangleF(nLeft, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 40, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(nBuc.ToString, fontNormalNoBold, sbrush, rectF1, strFormat)
 
                         strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
                         strFormat.Alignment = StringAlignment.Near
-                        rectF1 = New RectangleF(nLeft + 40, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 142, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 40, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 142, nInaltimeLinie)
                         e.Graphics.DrawString(sArr(nPs), fontNormalNoBold, sbrush, rectF1, strFormat)
                         nPs = nPs + 1
 
@@ -1313,17 +1313,17 @@ Partial Public Class frmFacturaTipA7
                         strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
                         strFormat.Alignment = StringAlignment.Center
-                        rectF1 = New RectangleF(nLeft + 182, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 40, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 182, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(sArr(nPs), fontNormalNoBold, sbrush, rectF1, strFormat)
                         nPs = nPs + 1
 
                         'Cantitate
-                        rectF1 = New RectangleF(nLeft + 222, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 80, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 222, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         e.Graphics.DrawString(sArr(nPs), fontNormalNoBold, sbrush, rectF1, strFormat)
                         nPs = nPs + 1
 
                         'Pret unitar
-                        rectF1 = New RectangleF(nLeft + 302, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 112, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 302, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         ' The unit price column, 302–414, uses the same three print modes as
                         ' elsewhere.
                         If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
@@ -1345,12 +1345,12 @@ Partial Public Class frmFacturaTipA7
                         nPs = nPs + 2
 
                         'Cota TVA
-                        rectF1 = New RectangleF(nLeft + 414, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 112, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 414, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         e.Graphics.DrawString(sArr(nPs), fontNormalNoBold, sbrush, rectF1, strFormat)
                         nPs = nPs - 1
 
                         'Valoarea
-                        rectF1 = New RectangleF(nLeft + 526, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 112, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 526, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                             If bTiparesteDoarLEI = True Then 'Doar LEI
                                 ' The only-LEI value is rebuilt from the rounded LEI unit
@@ -1376,7 +1376,7 @@ Partial Public Class frmFacturaTipA7
                         nPs = nPs + 2
 
                         'Valoarea T.V.A
-                        rectF1 = New RectangleF(nLeft + 638, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 112, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 638, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                             If bTiparesteDoarLEI = True Then 'Doar LEI
                                 ' Exact rate texts pick the percentage; Case Else converts the
@@ -1440,7 +1440,7 @@ Partial Public Class frmFacturaTipA7
                         If settings.GetSetting("bLinieDespartitoare") <> "" Then
                             If CBool(settings.GetSetting("bLinieDespartitoare")) = True Then
                                 ' In the wide layouts the separator spans the full 750.
-                                e.Graphics.DrawLine(nPen, nLeft, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, nLeft + 750, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc)
+                                e.Graphics.DrawLine(nPen, nLeft, nTop + 125 + (nBuc - 1) * nInaltimeLinie, nLeft + 750, nTop + 125 + (nBuc - 1) * nInaltimeLinie)
                             End If
                         End If
                         nBuc = nBuc + 1
@@ -1646,14 +1646,14 @@ Partial Public Class frmFacturaTipA7
                         strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
                         strFormat.Alignment = StringAlignment.Center
-                        rectF1 = New RectangleF(nLeft, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 40, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(nBuc.ToString, fontNormalNoBold, sbrush, rectF1, strFormat)
 
                         strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
                         strFormat.Alignment = StringAlignment.Near
                         ' The name column is 254 wide here.
-                        rectF1 = New RectangleF(nLeft + 40, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 254, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 40, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 254, nInaltimeLinie)
                         e.Graphics.DrawString(sArr(nPs), fontNormalNoBold, sbrush, rectF1, strFormat)
                         nPs = nPs + 1
 
@@ -1661,17 +1661,17 @@ Partial Public Class frmFacturaTipA7
                         strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
                         strFormat.Alignment = StringAlignment.Center
-                        rectF1 = New RectangleF(nLeft + 294, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 40, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 294, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(sArr(nPs), fontNormalNoBold, sbrush, rectF1, strFormat)
                         nPs = nPs + 1
 
                         'Cantitate
-                        rectF1 = New RectangleF(nLeft + 334, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 80, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 334, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         e.Graphics.DrawString(sArr(nPs), fontNormalNoBold, sbrush, rectF1, strFormat)
                         nPs = nPs + 1
 
                         'Pret unitar
-                        rectF1 = New RectangleF(nLeft + 414, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 112, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 414, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                             If bTiparesteDoarLEI = True Then 'Doar LEI
                                 e.Graphics.DrawString((CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
@@ -1692,7 +1692,7 @@ Partial Public Class frmFacturaTipA7
                         nPs = nPs - 1
 
                         'Valoarea
-                        rectF1 = New RectangleF(nLeft + 526, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 112, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 526, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                             If bTiparesteDoarLEI = True Then 'Doar LEI
                                 ' The only-LEI value is rebuilt from the rounded LEI unit
@@ -1717,7 +1717,7 @@ Partial Public Class frmFacturaTipA7
                         nPs = nPs + 2
 
                         'Valoarea T.V.A
-                        rectF1 = New RectangleF(nLeft + 638, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 112, nMarime_Nume_Buc)
+                        rectF1 = New RectangleF(nLeft + 638, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                             If bTiparesteDoarLEI = True Then 'Doar LEI
                                 ' Exact rate texts pick the percentage; any other text
@@ -1780,7 +1780,7 @@ Partial Public Class frmFacturaTipA7
                         If settings.GetSetting("bLinieDespartitoare") <> "" Then
                             If CBool(settings.GetSetting("bLinieDespartitoare")) = True Then
                                 ' Full-width separator, 750 across.
-                                e.Graphics.DrawLine(nPen, nLeft, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, nLeft + 750, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc)
+                                e.Graphics.DrawLine(nPen, nLeft, nTop + 125 + (nBuc - 1) * nInaltimeLinie, nLeft + 750, nTop + 125 + (nBuc - 1) * nInaltimeLinie)
                             End If
                         End If
                         nBuc = nBuc + 1
@@ -1980,13 +1980,13 @@ Partial Public Class frmFacturaTipA7
                     strFormat.Dispose()
                     strFormat = New StringFormat(StringFormatFlags.NoClip)
                     strFormat.Alignment = StringAlignment.Center
-                    rectF1 = New RectangleF(nLeft, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 30, nMarime_Nume_Buc)
+                    rectF1 = New RectangleF(nLeft, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 30, nInaltimeLinie)
                     e.Graphics.DrawString(nBuc.ToString, fontNormalNoBold, sbrush, rectF1, strFormat)
 
                     strFormat.Dispose()
                     strFormat = New StringFormat(StringFormatFlags.NoClip)
                     strFormat.Alignment = StringAlignment.Near
-                    rectF1 = New RectangleF(nLeft + 30, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 300, nMarime_Nume_Buc)
+                    rectF1 = New RectangleF(nLeft + 30, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 300, nInaltimeLinie)
                     e.Graphics.DrawString(sArr(nPs), fontNormalNoBold, sbrush, rectF1, strFormat)
                     nPs = nPs + 1
 
@@ -1994,17 +1994,17 @@ Partial Public Class frmFacturaTipA7
                     strFormat.Dispose()
                     strFormat = New StringFormat(StringFormatFlags.NoClip)
                     strFormat.Alignment = StringAlignment.Center
-                    rectF1 = New RectangleF(nLeft + 330, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 40, nMarime_Nume_Buc)
+                    rectF1 = New RectangleF(nLeft + 330, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                     e.Graphics.DrawString(sArr(nPs), fontNormalNoBold, sbrush, rectF1, strFormat)
                     nPs = nPs + 1
 
                     'Cantitate
-                    rectF1 = New RectangleF(nLeft + 370, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 50, nMarime_Nume_Buc)
+                    rectF1 = New RectangleF(nLeft + 370, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 50, nInaltimeLinie)
                     e.Graphics.DrawString(sArr(nPs), fontNormalNoBold, sbrush, rectF1, strFormat)
                     nPs = nPs + 1
 
                     'Pret unitar
-                    rectF1 = New RectangleF(nLeft + 420, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 80, nMarime_Nume_Buc)
+                    rectF1 = New RectangleF(nLeft + 420, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                     ' Unit price, field 3, in the same three modes.
                     If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                         If bTiparesteDoarLEI = True Then 'Doar LEI
@@ -2024,7 +2024,7 @@ Partial Public Class frmFacturaTipA7
                     nPs = nPs + 1
 
                     'Valoarea
-                    rectF1 = New RectangleF(nLeft + 500, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 80, nMarime_Nume_Buc)
+                    rectF1 = New RectangleF(nLeft + 500, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                     ' In only-LEI mode the value here is the stored value × rate, not rebuilt
                     ' from the unit price as in the VAT layouts.
                     If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
@@ -2059,7 +2059,7 @@ Partial Public Class frmFacturaTipA7
 
                     If settings.GetSetting("bLinieDespartitoare") <> "" Then
                         If CBool(settings.GetSetting("bLinieDespartitoare")) = True Then
-                            e.Graphics.DrawLine(nPen, nLeft, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, nLeft + 580, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc)
+                            e.Graphics.DrawLine(nPen, nLeft, nTop + 125 + (nBuc - 1) * nInaltimeLinie, nLeft + 580, nTop + 125 + (nBuc - 1) * nInaltimeLinie)
                         End If
                     End If
                     nBuc = nBuc + 1
@@ -2221,13 +2221,13 @@ Partial Public Class frmFacturaTipA7
                     strFormat.Dispose()
                     strFormat = New StringFormat(StringFormatFlags.NoClip)
                     strFormat.Alignment = StringAlignment.Center
-                    rectF1 = New RectangleF(nLeft, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 40, nMarime_Nume_Buc)
+                    rectF1 = New RectangleF(nLeft, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                     e.Graphics.DrawString(nBuc.ToString, fontNormalNoBold, sbrush, rectF1, strFormat)
 
                     strFormat.Dispose()
                     strFormat = New StringFormat(StringFormatFlags.NoClip)
                     strFormat.Alignment = StringAlignment.Near
-                    rectF1 = New RectangleF(nLeft + 40, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 362, nMarime_Nume_Buc)
+                    rectF1 = New RectangleF(nLeft + 40, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 362, nInaltimeLinie)
                     e.Graphics.DrawString(sArr(nPs), fontNormalNoBold, sbrush, rectF1, strFormat)
                     nPs = nPs + 1
 
@@ -2235,17 +2235,17 @@ Partial Public Class frmFacturaTipA7
                     strFormat.Dispose()
                     strFormat = New StringFormat(StringFormatFlags.NoClip)
                     strFormat.Alignment = StringAlignment.Center
-                    rectF1 = New RectangleF(nLeft + 402, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 40, nMarime_Nume_Buc)
+                    rectF1 = New RectangleF(nLeft + 402, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                     e.Graphics.DrawString(sArr(nPs), fontNormalNoBold, sbrush, rectF1, strFormat)
                     nPs = nPs + 1
 
                     'Cantitate
-                    rectF1 = New RectangleF(nLeft + 442, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 84, nMarime_Nume_Buc)
+                    rectF1 = New RectangleF(nLeft + 442, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 84, nInaltimeLinie)
                     e.Graphics.DrawString(sArr(nPs), fontNormalNoBold, sbrush, rectF1, strFormat)
                     nPs = nPs + 1
 
                     'Pret unitar
-                    rectF1 = New RectangleF(nLeft + 526, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 112, nMarime_Nume_Buc)
+                    rectF1 = New RectangleF(nLeft + 526, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                     ' The unit price column, 526–638, uses the same three modes.
                     If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                         If bTiparesteDoarLEI = True Then 'Doar LEI
@@ -2265,7 +2265,7 @@ Partial Public Class frmFacturaTipA7
                     nPs = nPs + 1
 
                     'Valoarea
-                    rectF1 = New RectangleF(nLeft + 638, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, 112, nMarime_Nume_Buc)
+                    rectF1 = New RectangleF(nLeft + 638, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                     If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                         If bTiparesteDoarLEI = True Then 'Doar LEI
                             e.Graphics.DrawString((CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
@@ -2293,7 +2293,7 @@ Partial Public Class frmFacturaTipA7
 
                     If settings.GetSetting("bLinieDespartitoare") <> "" Then
                         If CBool(settings.GetSetting("bLinieDespartitoare")) = True Then
-                            e.Graphics.DrawLine(nPen, nLeft, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc, nLeft + 750, nTop + 125 + (nBuc - 1) * nMarime_Nume_Buc)
+                            e.Graphics.DrawLine(nPen, nLeft, nTop + 125 + (nBuc - 1) * nInaltimeLinie, nLeft + 750, nTop + 125 + (nBuc - 1) * nInaltimeLinie)
                         End If
                     End If
                     nBuc = nBuc + 1
