@@ -387,16 +387,16 @@ Partial Public Class frmFacturaTipA5
         ' 345. When a due box is shown, the body ends at 205 + 115 = 320 and the 25-high due box
         ' fills the gap.
         Dim nLiniaDespartitoare As Integer
-        Dim nTotalW, nTotalTVAW As Double
-        Dim nTotalF, nTotalTVAF As Double
+        Dim nTotalFaraTVA_Cota, nTotalTVAW As Double
+        Dim nTotalFaraTVA_LEI, nTotalTVAF As Double
         Dim nTotalFT, nTotalTVAFT As Double
 
-        ' nTotalW sums line values in the invoice currency. nTotalF sums the same values converted
+        ' nTotalFaraTVA_Cota sums line values in the invoice currency. nTotalFaraTVA_LEI sums the same values converted
         ' to lei, each rounded by sZecimale first. nTotalFT sums VAT in the invoice currency, and
-        ' nTotalTVAF sums VAT in lei, unrounded. After the loop, nTotalTVAFT = nTotalW + nTotalFT
-        ' and nTotalTVAW = nTotalF + nTotalTVAF.
-        nTotalW = 0 : nTotalTVAW = 0
-        nTotalF = 0 : nTotalTVAF = 0
+        ' nTotalTVAF sums VAT in lei, unrounded. After the loop, nTotalTVAFT = nTotalFaraTVA_Cota + nTotalFT
+        ' and nTotalTVAW = nTotalFaraTVA_LEI + nTotalTVAF.
+        nTotalFaraTVA_Cota = 0 : nTotalTVAW = 0
+        nTotalFaraTVA_LEI = 0 : nTotalTVAF = 0
         nTotalFT = 0 : nTotalTVAFT = 0
         ' Centre alignment set here is what the table headers in the branches below rely on; only
         ' the single-rate branches set it again.
@@ -604,15 +604,15 @@ Partial Public Class frmFacturaTipA5
 
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             ' Each lei value is rounded through sZecimale before it is added, so
-                            ' nTotalF is the sum of the rounded conversions: a value of 30 at 4.95
+                            ' nTotalFaraTVA_LEI is the sum of the rounded conversions: a value of 30 at 4.95
                             ' adds 148.50. The round trip relies on CDbl reading back, in the same
                             ' culture, the text that ToString wrote.
-                            nTotalF = nTotalF + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
+                            nTotalFaraTVA_LEI = nTotalFaraTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
                         End If
 
-                        ' nTotalW is accumulated in every mode, including a rate of 1. It is the
+                        ' nTotalFaraTVA_Cota is accumulated in every mode, including a rate of 1. It is the
                         ' invoice-currency total printed whenever lei are not forced.
-                        nTotalW = nTotalW + CDbl(a(nSetareTVA))
+                        nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nSetareTVA))
                         ' Moves from the value (4), past the rate (5), to the VAT value (6). The
                         ' rate is read from then on as a(nSetareTVA - 1) and the value as
                         ' a(nSetareTVA - 2).
@@ -628,7 +628,7 @@ Partial Public Class frmFacturaTipA5
                                 Select Case a(nSetareTVA - 1)
                                     Case "5%"
                                         e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        ' Unlike nTotalF, the lei VAT is added unrounded. Rounding
+                                        ' Unlike nTotalFaraTVA_LEI, the lei VAT is added unrounded. Rounding
                                         ' happens only when the total is printed.
                                         nTotalTVAF = nTotalTVAF + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05)
                                     Case "9%"
@@ -687,7 +687,7 @@ Partial Public Class frmFacturaTipA5
                         End If
 
                         ' Stored VAT values in the invoice currency, added in every mode. Together
-                        ' with nTotalW this gives columns 6 + 7.
+                        ' with nTotalFaraTVA_Cota this gives columns 6 + 7.
                         nTotalFT = nTotalFT + CDbl((a(nSetareTVA)))
                         ' Ends on index 7, the name of the next line.
                         nSetareTVA = nSetareTVA + 1
@@ -707,8 +707,8 @@ Partial Public Class frmFacturaTipA5
                     ' nTotalTVAFT is columns 6 + 7 in the invoice currency, e.g. 30 + 5.70 =
                     ' 35.70. nTotalTVAW is the lei figure: 148.50 + 28.215 = 176.715, printed as
                     ' 176.72.
-                    nTotalTVAFT = nTotalW + nTotalFT
-                    nTotalTVAW = nTotalF + nTotalTVAF
+                    nTotalTVAFT = nTotalFaraTVA_Cota + nTotalFT
+                    nTotalTVAW = nTotalFaraTVA_LEI + nTotalTVAF
 
                     format.Alignment = StringAlignment.Near
 
@@ -762,16 +762,16 @@ Partial Public Class frmFacturaTipA5
                     ' total is printed.
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI Then
-                            e.Graphics.DrawString(nTotalF.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(nTotalFaraTVA_LEI.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         Else
                             If bTiparesteEchivalentaLEI Then
-                                e.Graphics.DrawString(nTotalW.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & nTotalF.ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & nTotalFaraTVA_LEI.ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
                             Else
-                                e.Graphics.DrawString(nTotalW.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(nTotalW.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                        e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                     End If
 
                     rectF1 = New System.Drawing.RectangleF(PozitieX + 500, PozitieY + nLiniaDespartitoare, 80, 50)
@@ -968,11 +968,11 @@ Partial Public Class frmFacturaTipA5
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             ' Per-line rounded lei value, the same rule as in the multi-rate
                             ' table.
-                            nTotalF = nTotalF + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
+                            nTotalFaraTVA_LEI = nTotalFaraTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
                         End If
 
 
-                        nTotalW = nTotalW + CDbl(a(nSetareTVA))
+                        nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nSetareTVA))
                         nSetareTVA = nSetareTVA + 2
 
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 500, PozitieY + 205 + (i - 1) * nLinieText, 80, nLinieText)
@@ -1042,8 +1042,8 @@ Partial Public Class frmFacturaTipA5
                         i = i + 1
                     Loop Until i > nTotalLinii
 
-                    nTotalTVAFT = nTotalW + nTotalFT
-                    nTotalTVAW = nTotalF + nTotalTVAF
+                    nTotalTVAFT = nTotalFaraTVA_Cota + nTotalFT
+                    nTotalTVAW = nTotalFaraTVA_LEI + nTotalTVAF
 
                     format.Alignment = StringAlignment.Near
 
@@ -1087,16 +1087,16 @@ Partial Public Class frmFacturaTipA5
                     e.Graphics.DrawRectangle(myPen, Rectangle.Truncate(rectF1))
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI Then
-                            e.Graphics.DrawString(nTotalF.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(nTotalFaraTVA_LEI.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         Else
                             If bTiparesteEchivalentaLEI Then
-                                e.Graphics.DrawString(nTotalW.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & nTotalF.ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & nTotalFaraTVA_LEI.ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
                             Else
-                                e.Graphics.DrawString(nTotalW.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(nTotalW.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                        e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                     End If
 
                     rectF1 = New System.Drawing.RectangleF(PozitieX + 500, PozitieY + nLiniaDespartitoare, 80, 50)
@@ -1290,10 +1290,10 @@ Partial Public Class frmFacturaTipA5
                         ' Total - fara TVA in valuta
 
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
-                            nTotalF = nTotalF + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
+                            nTotalFaraTVA_LEI = nTotalFaraTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
                         End If
 
-                        nTotalW = nTotalW + CDbl(a(nSetareTVA))
+                        nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nSetareTVA))
                         nSetareTVA = nSetareTVA + 2
 
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 638, PozitieY + 205 + (i - 1) * nLinieText, 112, nLinieText)
@@ -1361,8 +1361,8 @@ Partial Public Class frmFacturaTipA5
                         i = i + 1
                     Loop Until i > nTotalLinii
 
-                    nTotalTVAFT = nTotalW + nTotalFT
-                    nTotalTVAW = nTotalF + nTotalTVAF
+                    nTotalTVAFT = nTotalFaraTVA_Cota + nTotalFT
+                    nTotalTVAW = nTotalFaraTVA_LEI + nTotalTVAF
 
                     format.Alignment = StringAlignment.Near
 
@@ -1409,16 +1409,16 @@ Partial Public Class frmFacturaTipA5
                     e.Graphics.DrawRectangle(myPen, Rectangle.Truncate(rectF1))
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI Then
-                            e.Graphics.DrawString(nTotalF.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(nTotalFaraTVA_LEI.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         Else
                             If bTiparesteEchivalentaLEI Then
-                                e.Graphics.DrawString(nTotalW.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & nTotalF.ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & nTotalFaraTVA_LEI.ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
                             Else
-                                e.Graphics.DrawString(nTotalW.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(nTotalW.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                        e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                     End If
 
                     rectF1 = New System.Drawing.RectangleF(PozitieX + 638, PozitieY + nLiniaDespartitoare, 112, 50)
@@ -1610,10 +1610,10 @@ Partial Public Class frmFacturaTipA5
                         ' Total - fara TVA in valuta
 
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
-                            nTotalF = nTotalF + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
+                            nTotalFaraTVA_LEI = nTotalFaraTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
                         End If
 
-                        nTotalW = nTotalW + CDbl(a(nSetareTVA))
+                        nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nSetareTVA))
                         nSetareTVA = nSetareTVA + 2
 
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 638, PozitieY + 205 + (i - 1) * nLinieText, 112, nLinieText)
@@ -1683,8 +1683,8 @@ Partial Public Class frmFacturaTipA5
                         i = i + 1
                     Loop Until i > nTotalLinii
 
-                    nTotalTVAFT = nTotalW + nTotalFT
-                    nTotalTVAW = nTotalF + nTotalTVAF
+                    nTotalTVAFT = nTotalFaraTVA_Cota + nTotalFT
+                    nTotalTVAW = nTotalFaraTVA_LEI + nTotalTVAF
 
                     format.Alignment = StringAlignment.Near
 
@@ -1728,16 +1728,16 @@ Partial Public Class frmFacturaTipA5
                     e.Graphics.DrawRectangle(myPen, Rectangle.Truncate(rectF1))
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI Then
-                            e.Graphics.DrawString(nTotalF.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(nTotalFaraTVA_LEI.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         Else
                             If bTiparesteEchivalentaLEI Then
-                                e.Graphics.DrawString(nTotalW.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & nTotalF.ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & nTotalFaraTVA_LEI.ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
                             Else
-                                e.Graphics.DrawString(nTotalW.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(nTotalW.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                        e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                     End If
 
                     rectF1 = New System.Drawing.RectangleF(PozitieX + 638, PozitieY + nLiniaDespartitoare, 112, 50)
@@ -1922,10 +1922,10 @@ Partial Public Class frmFacturaTipA5
                         nTotalTVAW = nTotalTVAW + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
                     End If
 
-                    nTotalW = nTotalW + CDbl(a(nSetareTVA))
+                    nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nSetareTVA))
                     nSetareTVA = nSetareTVA + 1
                     ' Keeps nTotalFT at zero, so the invoice-currency payable below equals
-                    ' nTotalW.
+                    ' nTotalFaraTVA_Cota.
                     nTotalFT = nTotalFT + 0
                     ' Skips the rate and VAT fields (5 and 6) to land on 7, the next line's name.
                     ' Non-payer lines are still read in groups of seven.
@@ -1939,7 +1939,7 @@ Partial Public Class frmFacturaTipA5
                     i = i + 1
                 Loop Until i > nTotalLinii
 
-                nTotalTVAFT = nTotalW + nTotalFT
+                nTotalTVAFT = nTotalFaraTVA_Cota + nTotalFT
 
                 format.Alignment = StringAlignment.Near
 
@@ -2133,7 +2133,7 @@ Partial Public Class frmFacturaTipA5
                         nTotalTVAW = nTotalTVAW + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
                     End If
 
-                    nTotalW = nTotalW + CDbl(a(nSetareTVA))
+                    nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nSetareTVA))
                     nSetareTVA = nSetareTVA + 1
                     nTotalFT = nTotalFT + 0
                     nSetareTVA = nSetareTVA + 2
@@ -2146,7 +2146,7 @@ Partial Public Class frmFacturaTipA5
                     i = i + 1
                 Loop Until i > nTotalLinii
 
-                nTotalTVAFT = nTotalW + nTotalFT
+                nTotalTVAFT = nTotalFaraTVA_Cota + nTotalFT
 
                 format.Alignment = StringAlignment.Near
 
