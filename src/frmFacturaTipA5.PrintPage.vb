@@ -388,16 +388,16 @@ Partial Public Class frmFacturaTipA5
         ' fills the gap.
         Dim nLiniaDespartitoare As Integer
         Dim nTotalFaraTVA_Cota, nTotalTVAW As Double
-        Dim nTotalFaraTVA_LEI, nTotalTVAF As Double
-        Dim nTotalFT, nTotalTVAFT As Double
+        Dim nTotalFaraTVA_LEI, nTotalTVA_LEI As Double
+        Dim nTotalTVA_Cota, nTotalTVAFT As Double
 
         ' nTotalFaraTVA_Cota sums line values in the invoice currency. nTotalFaraTVA_LEI sums the same values converted
-        ' to lei, each rounded by sZecimale first. nTotalFT sums VAT in the invoice currency, and
-        ' nTotalTVAF sums VAT in lei, unrounded. After the loop, nTotalTVAFT = nTotalFaraTVA_Cota + nTotalFT
-        ' and nTotalTVAW = nTotalFaraTVA_LEI + nTotalTVAF.
+        ' to lei, each rounded by sZecimale first. nTotalTVA_Cota sums VAT in the invoice currency, and
+        ' nTotalTVA_LEI sums VAT in lei, unrounded. After the loop, nTotalTVAFT = nTotalFaraTVA_Cota + nTotalTVA_Cota
+        ' and nTotalTVAW = nTotalFaraTVA_LEI + nTotalTVA_LEI.
         nTotalFaraTVA_Cota = 0 : nTotalTVAW = 0
-        nTotalFaraTVA_LEI = 0 : nTotalTVAF = 0
-        nTotalFT = 0 : nTotalTVAFT = 0
+        nTotalFaraTVA_LEI = 0 : nTotalTVA_LEI = 0
+        nTotalTVA_Cota = 0 : nTotalTVAFT = 0
         ' Centre alignment set here is what the table headers in the branches below rely on; only
         ' the single-rate branches set it again.
         format.Alignment = StringAlignment.Center
@@ -630,53 +630,53 @@ Partial Public Class frmFacturaTipA5
                                         e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                                         ' Unlike nTotalFaraTVA_LEI, the lei VAT is added unrounded. Rounding
                                         ' happens only when the total is printed.
-                                        nTotalTVAF = nTotalTVAF + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05)
                                     Case "9%"
                                         e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09)
                                     Case "19%"
                                         e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19)
                                     Case "20%"
                                         e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2)
                                     Case "24%"
                                         e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24)
                                     Case Else
                                         ' Any other rate text converts the stored VAT value (index
                                         ' 6) at the rate instead of recomputing it from the value.
                                         e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
                                 End Select
                             Else
                                 If bTiparesteEchivalentaLEI Then
                                     ' Equivalence mode prints the stored VAT in the invoice
                                     ' currency, with the recomputed lei VAT in brackets on a
-                                    ' second line. nTotalTVAF follows the same value × rate ×
+                                    ' second line. nTotalTVA_LEI follows the same value × rate ×
                                     ' percentage rule as the LEI-only mode.
                                     Select Case a(nSetareTVA - 1)
                                         Case "5%"
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05))
                                         Case "9%"
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09))
                                         Case "19%"
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19))
                                         Case "20%"
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2))
                                         Case "24%"
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24))
                                         Case Else
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
                                     End Select
                                 Else
-                                    ' With neither lei mode on, nTotalTVAF is not accumulated. It
+                                    ' With neither lei mode on, nTotalTVA_LEI is not accumulated. It
                                     ' is printed only in the two lei modes, so it is not needed
                                     ' here.
                                     e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
@@ -688,7 +688,7 @@ Partial Public Class frmFacturaTipA5
 
                         ' Stored VAT values in the invoice currency, added in every mode. Together
                         ' with nTotalFaraTVA_Cota this gives columns 6 + 7.
-                        nTotalFT = nTotalFT + CDbl((a(nSetareTVA)))
+                        nTotalTVA_Cota = nTotalTVA_Cota + CDbl((a(nSetareTVA)))
                         ' Ends on index 7, the name of the next line.
                         nSetareTVA = nSetareTVA + 1
 
@@ -707,8 +707,8 @@ Partial Public Class frmFacturaTipA5
                     ' nTotalTVAFT is columns 6 + 7 in the invoice currency, e.g. 30 + 5.70 =
                     ' 35.70. nTotalTVAW is the lei figure: 148.50 + 28.215 = 176.715, printed as
                     ' 176.72.
-                    nTotalTVAFT = nTotalFaraTVA_Cota + nTotalFT
-                    nTotalTVAW = nTotalFaraTVA_LEI + nTotalTVAF
+                    nTotalTVAFT = nTotalFaraTVA_Cota + nTotalTVA_Cota
+                    nTotalTVAW = nTotalFaraTVA_LEI + nTotalTVA_LEI
 
                     format.Alignment = StringAlignment.Near
 
@@ -779,16 +779,16 @@ Partial Public Class frmFacturaTipA5
                     ' Column 7 total, chosen by the same three modes as column 6.
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI Then
-                            e.Graphics.DrawString(nTotalTVAF.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(nTotalTVA_LEI.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         Else
                             If bTiparesteEchivalentaLEI Then
-                                e.Graphics.DrawString(nTotalFT.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & nTotalTVAF.ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(nTotalTVA_Cota.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & nTotalTVA_LEI.ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
                             Else
-                                e.Graphics.DrawString(nTotalFT.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(nTotalTVA_Cota.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(nTotalFT.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                        e.Graphics.DrawString(nTotalTVA_Cota.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                     End If
 
                     ' Total de plata
@@ -983,44 +983,44 @@ Partial Public Class frmFacturaTipA5
                                 Select Case a(nSetareTVA - 1)
                                     Case "5%"
                                         e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05)
                                     Case "9%"
                                         e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09)
                                     Case "19%"
                                         e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19)
                                     Case "20%"
                                         e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2)
                                     Case "24%"
                                         e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24)
                                     Case Else
                                         e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
                                 End Select
                             Else
                                 If bTiparesteEchivalentaLEI Then
                                     Select Case a(nSetareTVA - 1)
                                         Case "5%"
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05))
                                         Case "9%"
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09))
                                         Case "19%"
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19))
                                         Case "20%"
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2))
                                         Case "24%"
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24))
                                         Case Else
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
                                     End Select
                                 Else
                                     e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
@@ -1030,7 +1030,7 @@ Partial Public Class frmFacturaTipA5
                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         End If
 
-                        nTotalFT = nTotalFT + CDbl((a(nSetareTVA)))
+                        nTotalTVA_Cota = nTotalTVA_Cota + CDbl((a(nSetareTVA)))
                         nSetareTVA = nSetareTVA + 1
 
                         If Not (mySettings.GetSetting("bLinieDespartitoare") = "") Then
@@ -1042,8 +1042,8 @@ Partial Public Class frmFacturaTipA5
                         i = i + 1
                     Loop Until i > nTotalLinii
 
-                    nTotalTVAFT = nTotalFaraTVA_Cota + nTotalFT
-                    nTotalTVAW = nTotalFaraTVA_LEI + nTotalTVAF
+                    nTotalTVAFT = nTotalFaraTVA_Cota + nTotalTVA_Cota
+                    nTotalTVAW = nTotalFaraTVA_LEI + nTotalTVA_LEI
 
                     format.Alignment = StringAlignment.Near
 
@@ -1103,16 +1103,16 @@ Partial Public Class frmFacturaTipA5
                     e.Graphics.DrawRectangle(myPen, Rectangle.Truncate(rectF1))
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI Then
-                            e.Graphics.DrawString(nTotalTVAF.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(nTotalTVA_LEI.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         Else
                             If bTiparesteEchivalentaLEI Then
-                                e.Graphics.DrawString(nTotalFT.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & nTotalTVAF.ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(nTotalTVA_Cota.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & nTotalTVA_LEI.ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
                             Else
-                                e.Graphics.DrawString(nTotalFT.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(nTotalTVA_Cota.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(nTotalFT.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                        e.Graphics.DrawString(nTotalTVA_Cota.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                     End If
 
                     ' Total de plata
@@ -1302,44 +1302,44 @@ Partial Public Class frmFacturaTipA5
                                 Select Case a(nSetareTVA - 1)
                                     Case "5%"
                                         e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05)
                                     Case "9%"
                                         e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09)
                                     Case "19%"
                                         e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19)
                                     Case "20%"
                                         e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2)
                                     Case "24%"
                                         e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24)
                                     Case Else
                                         e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
                                 End Select
                             Else
                                 If bTiparesteEchivalentaLEI Then
                                     Select Case a(nSetareTVA - 1)
                                         Case "5%"
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05))
                                         Case "9%"
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09))
                                         Case "19%"
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19))
                                         Case "20%"
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2))
                                         Case "24%"
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24))
                                         Case Else
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
                                     End Select
                                 Else
                                     e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
@@ -1349,7 +1349,7 @@ Partial Public Class frmFacturaTipA5
                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         End If
 
-                        nTotalFT = nTotalFT + CDbl((a(nSetareTVA)))
+                        nTotalTVA_Cota = nTotalTVA_Cota + CDbl((a(nSetareTVA)))
                         nSetareTVA = nSetareTVA + 1
 
                         If Not (mySettings.GetSetting("bLinieDespartitoare") = "") Then
@@ -1361,8 +1361,8 @@ Partial Public Class frmFacturaTipA5
                         i = i + 1
                     Loop Until i > nTotalLinii
 
-                    nTotalTVAFT = nTotalFaraTVA_Cota + nTotalFT
-                    nTotalTVAW = nTotalFaraTVA_LEI + nTotalTVAF
+                    nTotalTVAFT = nTotalFaraTVA_Cota + nTotalTVA_Cota
+                    nTotalTVAW = nTotalFaraTVA_LEI + nTotalTVA_LEI
 
                     format.Alignment = StringAlignment.Near
 
@@ -1425,16 +1425,16 @@ Partial Public Class frmFacturaTipA5
                     e.Graphics.DrawRectangle(myPen, Rectangle.Truncate(rectF1))
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI Then
-                            e.Graphics.DrawString(nTotalTVAF.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(nTotalTVA_LEI.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         Else
                             If bTiparesteEchivalentaLEI Then
-                                e.Graphics.DrawString(nTotalFT.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & nTotalTVAF.ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(nTotalTVA_Cota.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & nTotalTVA_LEI.ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
                             Else
-                                e.Graphics.DrawString(nTotalFT.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(nTotalTVA_Cota.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(nTotalFT.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                        e.Graphics.DrawString(nTotalTVA_Cota.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                     End If
 
                     ' Total de plata
@@ -1624,44 +1624,44 @@ Partial Public Class frmFacturaTipA5
                                 Select Case a(nSetareTVA - 1)
                                     Case "5%"
                                         e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05)
                                     Case "9%"
                                         e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09)
                                     Case "19%"
                                         e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19)
                                     Case "20%"
                                         e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2)
                                     Case "24%"
                                         e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24)
                                     Case Else
                                         e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
                                 End Select
                             Else
                                 If bTiparesteEchivalentaLEI Then
                                     Select Case a(nSetareTVA - 1)
                                         Case "5%"
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05))
                                         Case "9%"
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09))
                                         Case "19%"
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19))
                                         Case "20%"
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2))
                                         Case "24%"
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24))
                                         Case Else
                                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVAF = nTotalTVAF + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
                                     End Select
                                 Else
                                     e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
@@ -1671,7 +1671,7 @@ Partial Public Class frmFacturaTipA5
                             e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         End If
 
-                        nTotalFT = nTotalFT + CDbl((a(nSetareTVA)))
+                        nTotalTVA_Cota = nTotalTVA_Cota + CDbl((a(nSetareTVA)))
                         nSetareTVA = nSetareTVA + 1
 
                         If Not (mySettings.GetSetting("bLinieDespartitoare") = "") Then
@@ -1683,8 +1683,8 @@ Partial Public Class frmFacturaTipA5
                         i = i + 1
                     Loop Until i > nTotalLinii
 
-                    nTotalTVAFT = nTotalFaraTVA_Cota + nTotalFT
-                    nTotalTVAW = nTotalFaraTVA_LEI + nTotalTVAF
+                    nTotalTVAFT = nTotalFaraTVA_Cota + nTotalTVA_Cota
+                    nTotalTVAW = nTotalFaraTVA_LEI + nTotalTVA_LEI
 
                     format.Alignment = StringAlignment.Near
 
@@ -1744,16 +1744,16 @@ Partial Public Class frmFacturaTipA5
                     e.Graphics.DrawRectangle(myPen, Rectangle.Truncate(rectF1))
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI Then
-                            e.Graphics.DrawString(nTotalTVAF.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(nTotalTVA_LEI.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         Else
                             If bTiparesteEchivalentaLEI Then
-                                e.Graphics.DrawString(nTotalFT.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & nTotalTVAF.ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(nTotalTVA_Cota.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & nTotalTVA_LEI.ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
                             Else
-                                e.Graphics.DrawString(nTotalFT.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(nTotalTVA_Cota.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(nTotalFT.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                        e.Graphics.DrawString(nTotalTVA_Cota.ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                     End If
 
                     ' Total de plata
@@ -1924,9 +1924,9 @@ Partial Public Class frmFacturaTipA5
 
                     nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nSetareTVA))
                     nSetareTVA = nSetareTVA + 1
-                    ' Keeps nTotalFT at zero, so the invoice-currency payable below equals
+                    ' Keeps nTotalTVA_Cota at zero, so the invoice-currency payable below equals
                     ' nTotalFaraTVA_Cota.
-                    nTotalFT = nTotalFT + 0
+                    nTotalTVA_Cota = nTotalTVA_Cota + 0
                     ' Skips the rate and VAT fields (5 and 6) to land on 7, the next line's name.
                     ' Non-payer lines are still read in groups of seven.
                     nSetareTVA = nSetareTVA + 2
@@ -1939,7 +1939,7 @@ Partial Public Class frmFacturaTipA5
                     i = i + 1
                 Loop Until i > nTotalLinii
 
-                nTotalTVAFT = nTotalFaraTVA_Cota + nTotalFT
+                nTotalTVAFT = nTotalFaraTVA_Cota + nTotalTVA_Cota
 
                 format.Alignment = StringAlignment.Near
 
@@ -2135,7 +2135,7 @@ Partial Public Class frmFacturaTipA5
 
                     nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nSetareTVA))
                     nSetareTVA = nSetareTVA + 1
-                    nTotalFT = nTotalFT + 0
+                    nTotalTVA_Cota = nTotalTVA_Cota + 0
                     nSetareTVA = nSetareTVA + 2
 
                     If Not (mySettings.GetSetting("bLinieDespartitoare") = "") Then
@@ -2146,7 +2146,7 @@ Partial Public Class frmFacturaTipA5
                     i = i + 1
                 Loop Until i > nTotalLinii
 
-                nTotalTVAFT = nTotalFaraTVA_Cota + nTotalFT
+                nTotalTVAFT = nTotalFaraTVA_Cota + nTotalTVA_Cota
 
                 format.Alignment = StringAlignment.Near
 
