@@ -387,17 +387,17 @@ Partial Public Class frmFacturaTipA5
         ' 345. When a due box is shown, the body ends at 205 + 115 = 320 and the 25-high due box
         ' fills the gap.
         Dim nLiniaDespartitoare As Integer
-        Dim nTotalFaraTVA_Cota, nTotalTVAW As Double
+        Dim nTotalFaraTVA_Cota, GeneralTotalLEI As Double
         Dim nTotalFaraTVA_LEI, nTotalTVA_LEI As Double
-        Dim nTotalTVA_Cota, nTotalTVAFT As Double
+        Dim nTotalTVA_Cota, GeneralTotal As Double
 
         ' nTotalFaraTVA_Cota sums line values in the invoice currency. nTotalFaraTVA_LEI sums the same values converted
         ' to lei, each rounded by sZecimale first. nTotalTVA_Cota sums VAT in the invoice currency, and
-        ' nTotalTVA_LEI sums VAT in lei, unrounded. After the loop, nTotalTVAFT = nTotalFaraTVA_Cota + nTotalTVA_Cota
-        ' and nTotalTVAW = nTotalFaraTVA_LEI + nTotalTVA_LEI.
-        nTotalFaraTVA_Cota = 0 : nTotalTVAW = 0
+        ' nTotalTVA_LEI sums VAT in lei, unrounded. After the loop, GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
+        ' and GeneralTotalLEI = nTotalFaraTVA_LEI + nTotalTVA_LEI.
+        nTotalFaraTVA_Cota = 0 : GeneralTotalLEI = 0
         nTotalFaraTVA_LEI = 0 : nTotalTVA_LEI = 0
-        nTotalTVA_Cota = 0 : nTotalTVAFT = 0
+        nTotalTVA_Cota = 0 : GeneralTotal = 0
         ' Centre alignment set here is what the table headers in the branches below rely on; only
         ' the single-rate branches set it again.
         format.Alignment = StringAlignment.Center
@@ -704,11 +704,11 @@ Partial Public Class frmFacturaTipA5
                         i = i + 1
                     Loop Until i > nTotalLinii
 
-                    ' nTotalTVAFT is columns 6 + 7 in the invoice currency, e.g. 30 + 5.70 =
-                    ' 35.70. nTotalTVAW is the lei figure: 148.50 + 28.215 = 176.715, printed as
+                    ' GeneralTotal is columns 6 + 7 in the invoice currency, e.g. 30 + 5.70 =
+                    ' 35.70. GeneralTotalLEI is the lei figure: 148.50 + 28.215 = 176.715, printed as
                     ' 176.72.
-                    nTotalTVAFT = nTotalFaraTVA_Cota + nTotalTVA_Cota
-                    nTotalTVAW = nTotalFaraTVA_LEI + nTotalTVA_LEI
+                    GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
+                    GeneralTotalLEI = nTotalFaraTVA_LEI + nTotalTVA_LEI
 
                     format.Alignment = StringAlignment.Near
 
@@ -797,20 +797,20 @@ Partial Public Class frmFacturaTipA5
                     e.Graphics.DrawString("Total de plată (col. 6 + col. 7)", NormalFont, myBrush, rectF1, format)
 
                     rectF1 = New System.Drawing.RectangleF(PozitieX + 420, PozitieY + nLiniaDespartitoare + 68, 160, 30)
-                    ' LEI-only mode shows nTotalTVAW. Equivalence mode shows nTotalTVAFT with
-                    ' nTotalTVAW in brackets. A rate of 1 shows nTotalTVAFT.
+                    ' LEI-only mode shows GeneralTotalLEI. Equivalence mode shows GeneralTotal with
+                    ' GeneralTotalLEI in brackets. A rate of 1 shows GeneralTotal.
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI Then
-                            e.Graphics.DrawString(nTotalTVAW.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
+                            e.Graphics.DrawString(GeneralTotalLEI.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
                         Else
                             If bTiparesteEchivalentaLEI Then
-                                e.Graphics.DrawString(nTotalTVAFT.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & nTotalTVAW.ToString(sZecimale) & " LEI]", NormalFontBold, myBrush, rectF1, format)
+                                e.Graphics.DrawString(GeneralTotal.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & GeneralTotalLEI.ToString(sZecimale) & " LEI]", NormalFontBold, myBrush, rectF1, format)
                             Else
-                                e.Graphics.DrawString(nTotalTVAFT.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
+                                e.Graphics.DrawString(GeneralTotal.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(nTotalTVAFT.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
+                        e.Graphics.DrawString(GeneralTotal.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
                     End If
 
                     format.Alignment = StringAlignment.Near
@@ -1042,8 +1042,8 @@ Partial Public Class frmFacturaTipA5
                         i = i + 1
                     Loop Until i > nTotalLinii
 
-                    nTotalTVAFT = nTotalFaraTVA_Cota + nTotalTVA_Cota
-                    nTotalTVAW = nTotalFaraTVA_LEI + nTotalTVA_LEI
+                    GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
+                    GeneralTotalLEI = nTotalFaraTVA_LEI + nTotalTVA_LEI
 
                     format.Alignment = StringAlignment.Near
 
@@ -1123,16 +1123,16 @@ Partial Public Class frmFacturaTipA5
                     rectF1 = New System.Drawing.RectangleF(PozitieX + 420, PozitieY + nLiniaDespartitoare + 68, 160, 30)
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI Then
-                            e.Graphics.DrawString(nTotalTVAW.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
+                            e.Graphics.DrawString(GeneralTotalLEI.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
                         Else
                             If bTiparesteEchivalentaLEI Then
-                                e.Graphics.DrawString(nTotalTVAFT.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & nTotalTVAW.ToString(sZecimale) & " LEI]", NormalFontBold, myBrush, rectF1, format)
+                                e.Graphics.DrawString(GeneralTotal.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & GeneralTotalLEI.ToString(sZecimale) & " LEI]", NormalFontBold, myBrush, rectF1, format)
                             Else
-                                e.Graphics.DrawString(nTotalTVAFT.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
+                                e.Graphics.DrawString(GeneralTotal.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(nTotalTVAFT.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
+                        e.Graphics.DrawString(GeneralTotal.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
                     End If
 
                     format.Alignment = StringAlignment.Near
@@ -1361,8 +1361,8 @@ Partial Public Class frmFacturaTipA5
                         i = i + 1
                     Loop Until i > nTotalLinii
 
-                    nTotalTVAFT = nTotalFaraTVA_Cota + nTotalTVA_Cota
-                    nTotalTVAW = nTotalFaraTVA_LEI + nTotalTVA_LEI
+                    GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
+                    GeneralTotalLEI = nTotalFaraTVA_LEI + nTotalTVA_LEI
 
                     format.Alignment = StringAlignment.Near
 
@@ -1445,16 +1445,16 @@ Partial Public Class frmFacturaTipA5
                     rectF1 = New System.Drawing.RectangleF(PozitieX + 526, PozitieY + nLiniaDespartitoare + 68, 224, 30)
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI Then
-                            e.Graphics.DrawString(nTotalTVAW.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
+                            e.Graphics.DrawString(GeneralTotalLEI.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
                         Else
                             If bTiparesteEchivalentaLEI Then
-                                e.Graphics.DrawString(nTotalTVAFT.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & nTotalTVAW.ToString(sZecimale) & " LEI]", NormalFontBold, myBrush, rectF1, format)
+                                e.Graphics.DrawString(GeneralTotal.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & GeneralTotalLEI.ToString(sZecimale) & " LEI]", NormalFontBold, myBrush, rectF1, format)
                             Else
-                                e.Graphics.DrawString(nTotalTVAFT.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
+                                e.Graphics.DrawString(GeneralTotal.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(nTotalTVAFT.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
+                        e.Graphics.DrawString(GeneralTotal.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
                     End If
 
                     format.Alignment = StringAlignment.Near
@@ -1683,8 +1683,8 @@ Partial Public Class frmFacturaTipA5
                         i = i + 1
                     Loop Until i > nTotalLinii
 
-                    nTotalTVAFT = nTotalFaraTVA_Cota + nTotalTVA_Cota
-                    nTotalTVAW = nTotalFaraTVA_LEI + nTotalTVA_LEI
+                    GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
+                    GeneralTotalLEI = nTotalFaraTVA_LEI + nTotalTVA_LEI
 
                     format.Alignment = StringAlignment.Near
 
@@ -1764,16 +1764,16 @@ Partial Public Class frmFacturaTipA5
                     rectF1 = New System.Drawing.RectangleF(PozitieX + 526, PozitieY + nLiniaDespartitoare + 68, 224, 30)
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI Then
-                            e.Graphics.DrawString(nTotalTVAW.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
+                            e.Graphics.DrawString(GeneralTotalLEI.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
                         Else
                             If bTiparesteEchivalentaLEI Then
-                                e.Graphics.DrawString(nTotalTVAFT.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & nTotalTVAW.ToString(sZecimale) & " LEI]", NormalFontBold, myBrush, rectF1, format)
+                                e.Graphics.DrawString(GeneralTotal.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & GeneralTotalLEI.ToString(sZecimale) & " LEI]", NormalFontBold, myBrush, rectF1, format)
                             Else
-                                e.Graphics.DrawString(nTotalTVAFT.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
+                                e.Graphics.DrawString(GeneralTotal.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(nTotalTVAFT.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
+                        e.Graphics.DrawString(GeneralTotal.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
                     End If
 
                     format.Alignment = StringAlignment.Near
@@ -1917,9 +1917,9 @@ Partial Public Class frmFacturaTipA5
 
                     'Total - fara TVA
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
-                        ' For non-payers the lei total goes straight into nTotalTVAW, with each
+                        ' For non-payers the lei total goes straight into GeneralTotalLEI, with each
                         ' value rounded through sZecimale first; there is no VAT to add.
-                        nTotalTVAW = nTotalTVAW + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
+                        GeneralTotalLEI = GeneralTotalLEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
                     End If
 
                     nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nSetareTVA))
@@ -1939,7 +1939,7 @@ Partial Public Class frmFacturaTipA5
                     i = i + 1
                 Loop Until i > nTotalLinii
 
-                nTotalTVAFT = nTotalFaraTVA_Cota + nTotalTVA_Cota
+                GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
 
                 format.Alignment = StringAlignment.Near
 
@@ -1986,16 +1986,16 @@ Partial Public Class frmFacturaTipA5
                 rectF1 = New System.Drawing.RectangleF(PozitieX + 500, PozitieY + nLiniaDespartitoare + 20, 80, 100)
                 If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                     If bTiparesteDoarInLEI Then
-                        e.Graphics.DrawString(nTotalTVAW.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
+                        e.Graphics.DrawString(GeneralTotalLEI.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
                     Else
                         If bTiparesteEchivalentaLEI Then
-                            e.Graphics.DrawString(nTotalTVAFT.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & nTotalTVAW.ToString(sZecimale) & " LEI]", NormalFontBold, myBrush, rectF1, format)
+                            e.Graphics.DrawString(GeneralTotal.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & GeneralTotalLEI.ToString(sZecimale) & " LEI]", NormalFontBold, myBrush, rectF1, format)
                         Else
-                            e.Graphics.DrawString(nTotalTVAFT.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
+                            e.Graphics.DrawString(GeneralTotal.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
                         End If
                     End If
                 Else
-                    e.Graphics.DrawString(nTotalTVAFT.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
+                    e.Graphics.DrawString(GeneralTotal.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
                 End If
 
                 format.Alignment = StringAlignment.Near
@@ -2130,7 +2130,7 @@ Partial Public Class frmFacturaTipA5
                     ' Total - fara TVA in valuta
 
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
-                        nTotalTVAW = nTotalTVAW + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
+                        GeneralTotalLEI = GeneralTotalLEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
                     End If
 
                     nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nSetareTVA))
@@ -2146,7 +2146,7 @@ Partial Public Class frmFacturaTipA5
                     i = i + 1
                 Loop Until i > nTotalLinii
 
-                nTotalTVAFT = nTotalFaraTVA_Cota + nTotalTVA_Cota
+                GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
 
                 format.Alignment = StringAlignment.Near
 
@@ -2190,16 +2190,16 @@ Partial Public Class frmFacturaTipA5
                 rectF1 = New System.Drawing.RectangleF(PozitieX + 638, PozitieY + nLiniaDespartitoare + 20, 112, 48)
                 If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                     If bTiparesteDoarInLEI Then
-                        e.Graphics.DrawString(nTotalTVAW.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
+                        e.Graphics.DrawString(GeneralTotalLEI.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
                     Else
                         If bTiparesteEchivalentaLEI Then
-                            e.Graphics.DrawString(nTotalTVAFT.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & nTotalTVAW.ToString(sZecimale) & " LEI]", NormalFontBold, myBrush, rectF1, format)
+                            e.Graphics.DrawString(GeneralTotal.ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & GeneralTotalLEI.ToString(sZecimale) & " LEI]", NormalFontBold, myBrush, rectF1, format)
                         Else
-                            e.Graphics.DrawString(nTotalTVAFT.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
+                            e.Graphics.DrawString(GeneralTotal.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
                         End If
                     End If
                 Else
-                    e.Graphics.DrawString(nTotalTVAFT.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
+                    e.Graphics.DrawString(GeneralTotal.ToString(sZecimale), NormalFontBold, myBrush, rectF1, format)
                 End If
 
 
@@ -2301,12 +2301,12 @@ Partial Public Class frmFacturaTipA5
             ' otherwise.
             If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                 If bTiparesteDoarInLEI Then
-                    sStringDeLucru = nTotalTVAW.ToString(sZecimale)
+                    sStringDeLucru = GeneralTotalLEI.ToString(sZecimale)
                 Else
-                    sStringDeLucru = nTotalTVAFT.ToString(sZecimale)
+                    sStringDeLucru = GeneralTotal.ToString(sZecimale)
                 End If
             Else
-                sStringDeLucru = nTotalTVAFT.ToString(sZecimale)
+                sStringDeLucru = GeneralTotal.ToString(sZecimale)
             End If
 
             ' Takes the last comma in the formatted total as the decimal separator, so the amount
