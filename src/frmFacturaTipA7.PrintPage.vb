@@ -324,16 +324,16 @@ Partial Public Class frmFacturaTipA7
             e.Graphics.DrawImage(InfoFirma.GetImageFromDatabase("Fundal"), New RectangleF(nLeft + 158, nTop + 90, 435, 130))
         End If
 
-        ' Running totals, reset below. In the invoice currency, nTotalNeta sums line values,
+        ' Running totals, reset below. In the invoice currency, nTotalFaraTVA_Cota sums line values,
         ' nTotal sums line VAT and ntotalPlataNeta is their sum. The LEI totals are filled
-        ' only when the rate is not 1. nTotalPlata sums line values, each rounded through
+        ' only when the rate is not 1. nTotalFaraTVA_LEI sums line values, each rounded through
         ' sZecimale first; nTotalTVA sums line VAT unrounded. nTotalPlataTVA is their sum, or
         ' in the non-VAT layouts the direct sum of the rounded line values.
         Dim nBottom As Integer
         Dim nPs As Integer
-        Dim nTotalNeta As Double
+        Dim nTotalFaraTVA_Cota As Double
         Dim nTotalPlataTVA As Double
-        Dim nTotalPlata As Double
+        Dim nTotalFaraTVA_LEI As Double
         Dim nTotalTVA As Double
         Dim nTotal As Double
         Dim ntotalPlataNeta As Double
@@ -366,9 +366,9 @@ Partial Public Class frmFacturaTipA7
         End If
         ' Totals start at zero on every call because the handler runs again for each preview
         ' or print.
-        nTotalNeta = 0.0
+        nTotalFaraTVA_Cota = 0.0
         nTotalPlataTVA = 0.0
-        nTotalPlata = 0.0
+        nTotalFaraTVA_LEI = 0.0
         nTotalTVA = 0.0
         nTotal = 0.0
         ntotalPlataNeta = 0.0
@@ -620,11 +620,11 @@ Partial Public Class frmFacturaTipA7
                         ' sZecimale and parsed back before it is added, so the sum is of
                         ' amounts already rounded per line. It stays 0 when the rate is 1.
                         If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
-                            nTotalPlata = nTotalPlata + CDbl((CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale))
+                            nTotalFaraTVA_LEI = nTotalFaraTVA_LEI + CDbl((CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale))
                         End If
                         ' The currency value total always adds the stored value, in every
                         ' print mode.
-                        nTotalNeta = nTotalNeta + CDbl(sArr(nPs))
+                        nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(sArr(nPs))
                         ' Moves to field 6, the VAT amount; nPs − 1 is now the rate text and
                         ' nPs − 2 the value.
                         nPs = nPs + 2
@@ -716,8 +716,8 @@ Partial Public Class frmFacturaTipA7
                     Loop Until nBuc > nMax
                     ' Currency grand total = values + VAT; LEI grand total = rounded LEI
                     ' values + LEI VAT. The receipt below reads these two results.
-                    ntotalPlataNeta = nTotalNeta + nTotal
-                    nTotalPlataTVA = nTotalPlata + nTotalTVA
+                    ntotalPlataNeta = nTotalFaraTVA_Cota + nTotal
+                    nTotalPlataTVA = nTotalFaraTVA_LEI + nTotalTVA
 
                     'Chenar semnaturi
                     strFormat.Alignment = StringAlignment.Near
@@ -772,16 +772,16 @@ Partial Public Class frmFacturaTipA7
                     ' currency sum.
                     If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                         If bTiparesteDoarLEI = True Then 'Doar LEI
-                            e.Graphics.DrawString(nTotalPlata.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                            e.Graphics.DrawString(nTotalFaraTVA_LEI.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                         Else
                             If bTiparesteLaCota = True Then 'Echivalenta in LEI
-                                e.Graphics.DrawString(nTotalNeta.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalPlata.ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalFaraTVA_LEI.ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
                             Else
-                                e.Graphics.DrawString(nTotalNeta.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(nTotalNeta.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                        e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                     End If
 
                     rectF1 = New RectangleF(nLeft + 500, nTop + nBottom, 80, 50)
@@ -1008,9 +1008,9 @@ Partial Public Class frmFacturaTipA7
                         If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                             ' LEI value total, rounded per line as in the rate layout; it
                             ' stays 0 when the rate is 1.
-                            nTotalPlata = nTotalPlata + CDbl((CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale))
+                            nTotalFaraTVA_LEI = nTotalFaraTVA_LEI + CDbl((CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale))
                         End If
-                        nTotalNeta = nTotalNeta + CDbl(sArr(nPs))
+                        nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(sArr(nPs))
                         nPs = nPs + 2
 
                         'Valoarea T.V.A
@@ -1083,8 +1083,8 @@ Partial Public Class frmFacturaTipA7
                     Loop Until nBuc > nMax
                     ' Totals are formed exactly as in the rate layout, so the receipt reads
                     ' the same values.
-                    ntotalPlataNeta = nTotalNeta + nTotal
-                    nTotalPlataTVA = nTotalPlata + nTotalTVA
+                    ntotalPlataNeta = nTotalFaraTVA_Cota + nTotal
+                    nTotalPlataTVA = nTotalFaraTVA_LEI + nTotalTVA
 
                     'Chenar semnaturi
                     strFormat.Alignment = StringAlignment.Near
@@ -1123,16 +1123,16 @@ Partial Public Class frmFacturaTipA7
                     e.Graphics.DrawRectangle(nPen, System.Drawing.Rectangle.Truncate(rectF1))
                     If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                         If bTiparesteDoarLEI = True Then 'Doar LEI
-                            e.Graphics.DrawString(nTotalPlata.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                            e.Graphics.DrawString(nTotalFaraTVA_LEI.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                         Else
                             If bTiparesteLaCota = True Then 'Echivalenta in LEI
-                                e.Graphics.DrawString(nTotalNeta.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalPlata.ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalFaraTVA_LEI.ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
                             Else
-                                e.Graphics.DrawString(nTotalNeta.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(nTotalNeta.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                        e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                     End If
 
                     rectF1 = New RectangleF(nLeft + 500, nTop + nBottom, 80, 50)
@@ -1370,9 +1370,9 @@ Partial Public Class frmFacturaTipA7
                         If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                             ' LEI value total, rounded line by line; unchanged when the rate
                             ' is 1.
-                            nTotalPlata = nTotalPlata + CDbl((CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale))
+                            nTotalFaraTVA_LEI = nTotalFaraTVA_LEI + CDbl((CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale))
                         End If
-                        nTotalNeta = nTotalNeta + CDbl(sArr(nPs))
+                        nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(sArr(nPs))
                         nPs = nPs + 2
 
                         'Valoarea T.V.A
@@ -1446,8 +1446,8 @@ Partial Public Class frmFacturaTipA7
                         nBuc = nBuc + 1
                     Loop Until nBuc > nMax
                     ' Grand totals are formed as in the narrow layouts.
-                    ntotalPlataNeta = nTotalNeta + nTotal
-                    nTotalPlataTVA = nTotalPlata + nTotalTVA
+                    ntotalPlataNeta = nTotalFaraTVA_Cota + nTotal
+                    nTotalPlataTVA = nTotalFaraTVA_LEI + nTotalTVA
 
                     'Chenar semnaturi
                     strFormat.Alignment = StringAlignment.Near
@@ -1488,16 +1488,16 @@ Partial Public Class frmFacturaTipA7
                     e.Graphics.DrawRectangle(nPen, System.Drawing.Rectangle.Truncate(rectF1))
                     If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                         If bTiparesteDoarLEI = True Then 'Doar LEI
-                            e.Graphics.DrawString(nTotalPlata.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                            e.Graphics.DrawString(nTotalFaraTVA_LEI.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                         Else
                             If bTiparesteLaCota = True Then 'Echivalenta in LEI
-                                e.Graphics.DrawString(nTotalNeta.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalPlata.ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalFaraTVA_LEI.ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
                             Else
-                                e.Graphics.DrawString(nTotalNeta.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(nTotalNeta.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                        e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                     End If
 
                     rectF1 = New RectangleF(nLeft + 638, nTop + nBottom, 112, 50)
@@ -1711,9 +1711,9 @@ Partial Public Class frmFacturaTipA7
 
                         If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                             ' LEI value total, rounded per line; it stays 0 at rate 1.
-                            nTotalPlata = nTotalPlata + CDbl((CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale))
+                            nTotalFaraTVA_LEI = nTotalFaraTVA_LEI + CDbl((CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale))
                         End If
-                        nTotalNeta = nTotalNeta + CDbl(sArr(nPs))
+                        nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(sArr(nPs))
                         nPs = nPs + 2
 
                         'Valoarea T.V.A
@@ -1786,8 +1786,8 @@ Partial Public Class frmFacturaTipA7
                         nBuc = nBuc + 1
                     Loop Until nBuc > nMax
                     ' Grand totals for the footer and the receipt.
-                    ntotalPlataNeta = nTotalNeta + nTotal
-                    nTotalPlataTVA = nTotalPlata + nTotalTVA
+                    ntotalPlataNeta = nTotalFaraTVA_Cota + nTotal
+                    nTotalPlataTVA = nTotalFaraTVA_LEI + nTotalTVA
 
                     'Chenar semnaturi
                     strFormat.Alignment = StringAlignment.Near
@@ -1824,16 +1824,16 @@ Partial Public Class frmFacturaTipA7
                     e.Graphics.DrawRectangle(nPen, System.Drawing.Rectangle.Truncate(rectF1))
                     If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                         If bTiparesteDoarLEI = True Then 'Doar LEI
-                            e.Graphics.DrawString(nTotalPlata.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                            e.Graphics.DrawString(nTotalFaraTVA_LEI.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                         Else
                             If bTiparesteLaCota = True Then 'Echivalenta in LEI
-                                e.Graphics.DrawString(nTotalNeta.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalPlata.ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalFaraTVA_LEI.ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
                             Else
-                                e.Graphics.DrawString(nTotalNeta.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(nTotalNeta.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                        e.Graphics.DrawString(nTotalFaraTVA_Cota.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                     End If
 
                     rectF1 = New RectangleF(nLeft + 638, nTop + nBottom, 112, 50)
@@ -2042,13 +2042,13 @@ Partial Public Class frmFacturaTipA7
                     End If
 
                     ' Without VAT, the LEI grand total is built directly from each line's
-                    ' value × rate, rounded through sZecimale. nTotalPlata and nTotalTVA stay
+                    ' value × rate, rounded through sZecimale. nTotalFaraTVA_LEI and nTotalTVA stay
                     ' 0 in this layout.
                     If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                         nTotalPlataTVA = nTotalPlataTVA + CDbl((CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale))
                     End If
                     ' The currency total adds the stored value whatever the mode.
-                    nTotalNeta = nTotalNeta + CDbl(sArr(nPs))
+                    nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(sArr(nPs))
                     nPs = nPs + 1
                     nTotal = nTotal + 0.0
 
@@ -2066,7 +2066,7 @@ Partial Public Class frmFacturaTipA7
                 Loop Until nBuc > nMax
                 ' nTotal is still 0, so the currency grand total is just the sum of line
                 ' values.
-                ntotalPlataNeta = nTotalNeta + nTotal
+                ntotalPlataNeta = nTotalFaraTVA_Cota + nTotal
 
                 'Chenar semnaturi
                 strFormat.Alignment = StringAlignment.Near
@@ -2284,7 +2284,7 @@ Partial Public Class frmFacturaTipA7
                     If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                         nTotalPlataTVA = nTotalPlataTVA + CDbl((CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale))
                     End If
-                    nTotalNeta = nTotalNeta + CDbl(sArr(nPs))
+                    nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(sArr(nPs))
                     nPs = nPs + 1
                     nTotal = nTotal + 0.0
 
@@ -2300,7 +2300,7 @@ Partial Public Class frmFacturaTipA7
                 Loop Until nBuc > nMax
                 ' The currency grand total equals the sum of line values, since nTotal stays
                 ' 0.
-                ntotalPlataNeta = nTotalNeta + nTotal
+                ntotalPlataNeta = nTotalFaraTVA_Cota + nTotal
 
                 'Chenar semnaturi
                 strFormat.Alignment = StringAlignment.Near
