@@ -325,17 +325,17 @@ Partial Public Class frmFacturaTipA7
         End If
 
         ' Running totals, reset below. In the invoice currency, nTotalFaraTVA_Cota sums line values,
-        ' nTotal sums line VAT and ntotalPlataNeta is their sum. The LEI totals are filled
+        ' nTotalTVA_Cota sums line VAT and ntotalPlataNeta is their sum. The LEI totals are filled
         ' only when the rate is not 1. nTotalFaraTVA_LEI sums line values, each rounded through
-        ' sZecimale first; nTotalTVA sums line VAT unrounded. nTotalPlataTVA is their sum, or
+        ' sZecimale first; nTotalTVA_LEI sums line VAT unrounded. nTotalPlataTVA is their sum, or
         ' in the non-VAT layouts the direct sum of the rounded line values.
         Dim nBottom As Integer
         Dim nPs As Integer
         Dim nTotalFaraTVA_Cota As Double
         Dim nTotalPlataTVA As Double
         Dim nTotalFaraTVA_LEI As Double
-        Dim nTotalTVA As Double
-        Dim nTotal As Double
+        Dim nTotalTVA_LEI As Double
+        Dim nTotalTVA_Cota As Double
         Dim ntotalPlataNeta As Double
 
         ' Cell 34 equal to 1 marks the invoice as cancelled. The pink mark runs across the
@@ -369,8 +369,8 @@ Partial Public Class frmFacturaTipA7
         nTotalFaraTVA_Cota = 0.0
         nTotalPlataTVA = 0.0
         nTotalFaraTVA_LEI = 0.0
-        nTotalTVA = 0.0
-        nTotal = 0.0
+        nTotalTVA_LEI = 0.0
+        nTotalTVA_Cota = 0.0
         ntotalPlataNeta = 0.0
 
         strFormat.Alignment = StringAlignment.Center
@@ -642,51 +642,51 @@ Partial Public Class frmFacturaTipA7
                                 Select Case sArr(nPs - 1)
                                     Case "5%"
                                         e.Graphics.DrawString((CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05
                                     Case "9%"
                                         e.Graphics.DrawString((CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09
                                     Case "19%"
                                         e.Graphics.DrawString((CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19
                                     Case "20%"
                                         e.Graphics.DrawString((CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2
                                     Case "24%"
                                         e.Graphics.DrawString((CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24
                                     Case Else
                                         e.Graphics.DrawString((CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)
                                 End Select
                             Else
                                 ' Equivalence VAT shows the stored currency amount first and,
                                 ' in brackets, the same LEI figure that only-LEI mode
-                                ' computes. nTotalTVA gets that LEI figure unrounded.
+                                ' computes. nTotalTVA_LEI gets that LEI figure unrounded.
                                 If bTiparesteLaCota = True Then 'Echivalenta in LEI
                                     Select Case sArr(nPs - 1)
                                         Case "5%"
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05
                                         Case "9%"
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09
                                         Case "19%"
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19
                                         Case "20%"
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2
                                         Case "24%"
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24
                                         Case Else
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)
                                     End Select
                                 Else
                                     ' With a rate other than 1 but neither LEI flag, the
-                                    ' stored amount prints and nTotalTVA is not touched, just
+                                    ' stored amount prints and nTotalTVA_LEI is not touched, just
                                     ' as when the rate is 1.
                                     e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                                 End If
@@ -697,7 +697,7 @@ Partial Public Class frmFacturaTipA7
 
                         ' The currency VAT total always adds the stored VAT amount of field 6,
                         ' never a recomputed one.
-                        nTotal = nTotal + CDbl(sArr(nPs))
+                        nTotalTVA_Cota = nTotalTVA_Cota + CDbl(sArr(nPs))
 
                         ' Ends on field 0 of the next line. Over one row nPs must move by
                         ' exactly 7 (+1 +1 +1 +2 −1 +2 +1 here), or every later row reads
@@ -716,8 +716,8 @@ Partial Public Class frmFacturaTipA7
                     Loop Until nBuc > nMax
                     ' Currency grand total = values + VAT; LEI grand total = rounded LEI
                     ' values + LEI VAT. The receipt below reads these two results.
-                    ntotalPlataNeta = nTotalFaraTVA_Cota + nTotal
-                    nTotalPlataTVA = nTotalFaraTVA_LEI + nTotalTVA
+                    ntotalPlataNeta = nTotalFaraTVA_Cota + nTotalTVA_Cota
+                    nTotalPlataTVA = nTotalFaraTVA_LEI + nTotalTVA_LEI
 
                     'Chenar semnaturi
                     strFormat.Alignment = StringAlignment.Near
@@ -786,19 +786,19 @@ Partial Public Class frmFacturaTipA7
 
                     rectF1 = New RectangleF(nLeft + 500, nTop + nBottom, 80, 50)
                     e.Graphics.DrawRectangle(nPen, System.Drawing.Rectangle.Truncate(rectF1))
-                    ' The VAT total follows the same three cases, using nTotal and nTotalTVA.
+                    ' The VAT total follows the same three cases, using nTotalTVA_Cota and nTotalTVA_LEI.
                     If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                         If bTiparesteDoarLEI = True Then 'Doar LEI
-                            e.Graphics.DrawString(nTotalTVA.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                            e.Graphics.DrawString(nTotalTVA_LEI.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                         Else
                             If bTiparesteLaCota = True Then 'Echivalenta in LEI
-                                e.Graphics.DrawString(nTotal.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalTVA.ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(nTotalTVA_Cota.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalTVA_LEI.ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
                             Else
-                                e.Graphics.DrawString(nTotal.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(nTotalTVA_Cota.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(nTotal.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                        e.Graphics.DrawString(nTotalTVA_Cota.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                     End If
 
                     ' The payable caption spans both total columns, 420–580, in the lower half
@@ -1022,44 +1022,44 @@ Partial Public Class frmFacturaTipA7
                                 Select Case sArr(nPs - 1)
                                     Case "5%"
                                         e.Graphics.DrawString((CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05
                                     Case "9%"
                                         e.Graphics.DrawString((CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09
                                     Case "19%"
                                         e.Graphics.DrawString((CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19
                                     Case "20%"
                                         e.Graphics.DrawString((CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2
                                     Case "24%"
                                         e.Graphics.DrawString((CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24
                                     Case Else
                                         e.Graphics.DrawString((CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)
                                 End Select
                             Else
                                 If bTiparesteLaCota = True Then 'Echivalenta in LEI
                                     Select Case sArr(nPs - 1)
                                         Case "5%"
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05
                                         Case "9%"
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09
                                         Case "19%"
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19
                                         Case "20%"
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2
                                         Case "24%"
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24
                                         Case Else
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)
                                     End Select
                                 Else
                                     e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
@@ -1069,7 +1069,7 @@ Partial Public Class frmFacturaTipA7
                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                         End If
 
-                        nTotal = nTotal + CDbl(sArr(nPs))
+                        nTotalTVA_Cota = nTotalTVA_Cota + CDbl(sArr(nPs))
 
                         ' Leaves nPs on field 0 of the next line; the row total is again +7.
                         nPs = nPs + 1
@@ -1083,8 +1083,8 @@ Partial Public Class frmFacturaTipA7
                     Loop Until nBuc > nMax
                     ' Totals are formed exactly as in the rate layout, so the receipt reads
                     ' the same values.
-                    ntotalPlataNeta = nTotalFaraTVA_Cota + nTotal
-                    nTotalPlataTVA = nTotalFaraTVA_LEI + nTotalTVA
+                    ntotalPlataNeta = nTotalFaraTVA_Cota + nTotalTVA_Cota
+                    nTotalPlataTVA = nTotalFaraTVA_LEI + nTotalTVA_LEI
 
                     'Chenar semnaturi
                     strFormat.Alignment = StringAlignment.Near
@@ -1139,16 +1139,16 @@ Partial Public Class frmFacturaTipA7
                     e.Graphics.DrawRectangle(nPen, System.Drawing.Rectangle.Truncate(rectF1))
                     If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                         If bTiparesteDoarLEI = True Then 'Doar LEI
-                            e.Graphics.DrawString(nTotalTVA.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                            e.Graphics.DrawString(nTotalTVA_LEI.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                         Else
                             If bTiparesteLaCota = True Then 'Echivalenta in LEI
-                                e.Graphics.DrawString(nTotal.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalTVA.ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(nTotalTVA_Cota.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalTVA_LEI.ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
                             Else
-                                e.Graphics.DrawString(nTotal.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(nTotalTVA_Cota.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(nTotal.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                        e.Graphics.DrawString(nTotalTVA_Cota.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                     End If
 
                     rectF1 = New RectangleF(nLeft + 420, nTop + nBottom + 50, 160, 50)
@@ -1384,44 +1384,44 @@ Partial Public Class frmFacturaTipA7
                                 Select Case sArr(nPs - 1)
                                     Case "5%"
                                         e.Graphics.DrawString((CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05
                                     Case "9%"
                                         e.Graphics.DrawString((CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09
                                     Case "19%"
                                         e.Graphics.DrawString((CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19
                                     Case "20%"
                                         e.Graphics.DrawString((CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2
                                     Case "24%"
                                         e.Graphics.DrawString((CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24
                                     Case Else
                                         e.Graphics.DrawString((CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)
                                 End Select
                             Else
                                 If bTiparesteLaCota = True Then 'Echivalenta in LEI
                                     Select Case sArr(nPs - 1)
                                         Case "5%"
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05
                                         Case "9%"
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09
                                         Case "19%"
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19
                                         Case "20%"
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2
                                         Case "24%"
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24
                                         Case Else
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)
                                     End Select
                                 Else
                                     e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
@@ -1432,7 +1432,7 @@ Partial Public Class frmFacturaTipA7
                         End If
 
                         ' The currency VAT total comes from field 6, whatever the mode.
-                        nTotal = nTotal + CDbl(sArr(nPs))
+                        nTotalTVA_Cota = nTotalTVA_Cota + CDbl(sArr(nPs))
 
                         ' nPs ends on the next line's field 0 after a net +7.
                         nPs = nPs + 1
@@ -1446,8 +1446,8 @@ Partial Public Class frmFacturaTipA7
                         nBuc = nBuc + 1
                     Loop Until nBuc > nMax
                     ' Grand totals are formed as in the narrow layouts.
-                    ntotalPlataNeta = nTotalFaraTVA_Cota + nTotal
-                    nTotalPlataTVA = nTotalFaraTVA_LEI + nTotalTVA
+                    ntotalPlataNeta = nTotalFaraTVA_Cota + nTotalTVA_Cota
+                    nTotalPlataTVA = nTotalFaraTVA_LEI + nTotalTVA_LEI
 
                     'Chenar semnaturi
                     strFormat.Alignment = StringAlignment.Near
@@ -1504,16 +1504,16 @@ Partial Public Class frmFacturaTipA7
                     e.Graphics.DrawRectangle(nPen, System.Drawing.Rectangle.Truncate(rectF1))
                     If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                         If bTiparesteDoarLEI = True Then 'Doar LEI
-                            e.Graphics.DrawString(nTotalTVA.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                            e.Graphics.DrawString(nTotalTVA_LEI.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                         Else
                             If bTiparesteLaCota = True Then 'Echivalenta in LEI
-                                e.Graphics.DrawString(nTotal.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalTVA.ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(nTotalTVA_Cota.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalTVA_LEI.ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
                             Else
-                                e.Graphics.DrawString(nTotal.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(nTotalTVA_Cota.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(nTotal.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                        e.Graphics.DrawString(nTotalTVA_Cota.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                     End If
 
                     ' The payable caption spans 526–750, across both total columns.
@@ -1725,44 +1725,44 @@ Partial Public Class frmFacturaTipA7
                                 Select Case sArr(nPs - 1)
                                     Case "5%"
                                         e.Graphics.DrawString((CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05
                                     Case "9%"
                                         e.Graphics.DrawString((CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09
                                     Case "19%"
                                         e.Graphics.DrawString((CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19
                                     Case "20%"
                                         e.Graphics.DrawString((CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2
                                     Case "24%"
                                         e.Graphics.DrawString((CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24
                                     Case Else
                                         e.Graphics.DrawString((CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
-                                        nTotalTVA = nTotalTVA + CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)
                                 End Select
                             Else
                                 If bTiparesteLaCota = True Then 'Echivalenta in LEI
                                     Select Case sArr(nPs - 1)
                                         Case "5%"
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.05
                                         Case "9%"
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.09
                                         Case "19%"
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.19
                                         Case "20%"
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.2
                                         Case "24%"
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs - 2)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString) * 0.24
                                         Case Else
                                             e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
-                                            nTotalTVA = nTotalTVA + CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)
                                     End Select
                                 Else
                                     e.Graphics.DrawString(CDbl(sArr(nPs)).ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
@@ -1773,7 +1773,7 @@ Partial Public Class frmFacturaTipA7
                         End If
 
                         ' The currency VAT total comes from field 6.
-                        nTotal = nTotal + CDbl(sArr(nPs))
+                        nTotalTVA_Cota = nTotalTVA_Cota + CDbl(sArr(nPs))
 
                         nPs = nPs + 1
 
@@ -1786,8 +1786,8 @@ Partial Public Class frmFacturaTipA7
                         nBuc = nBuc + 1
                     Loop Until nBuc > nMax
                     ' Grand totals for the footer and the receipt.
-                    ntotalPlataNeta = nTotalFaraTVA_Cota + nTotal
-                    nTotalPlataTVA = nTotalFaraTVA_LEI + nTotalTVA
+                    ntotalPlataNeta = nTotalFaraTVA_Cota + nTotalTVA_Cota
+                    nTotalPlataTVA = nTotalFaraTVA_LEI + nTotalTVA_LEI
 
                     'Chenar semnaturi
                     strFormat.Alignment = StringAlignment.Near
@@ -1840,16 +1840,16 @@ Partial Public Class frmFacturaTipA7
                     e.Graphics.DrawRectangle(nPen, System.Drawing.Rectangle.Truncate(rectF1))
                     If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                         If bTiparesteDoarLEI = True Then 'Doar LEI
-                            e.Graphics.DrawString(nTotalTVA.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                            e.Graphics.DrawString(nTotalTVA_LEI.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                         Else
                             If bTiparesteLaCota = True Then 'Echivalenta in LEI
-                                e.Graphics.DrawString(nTotal.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalTVA.ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(nTotalTVA_Cota.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalTVA_LEI.ToString(General.sZecimale) & " LEI]", fontNormalNoBold, sbrush, rectF1, strFormat)
                             Else
-                                e.Graphics.DrawString(nTotal.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(nTotalTVA_Cota.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(nTotal.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
+                        e.Graphics.DrawString(nTotalTVA_Cota.ToString(General.sZecimale), fontNormalNoBold, sbrush, rectF1, strFormat)
                     End If
 
                     ' The payable caption spans 526–750.
@@ -2042,7 +2042,7 @@ Partial Public Class frmFacturaTipA7
                     End If
 
                     ' Without VAT, the LEI grand total is built directly from each line's
-                    ' value × rate, rounded through sZecimale. nTotalFaraTVA_LEI and nTotalTVA stay
+                    ' value × rate, rounded through sZecimale. nTotalFaraTVA_LEI and nTotalTVA_LEI stay
                     ' 0 in this layout.
                     If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                         nTotalPlataTVA = nTotalPlataTVA + CDbl((CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale))
@@ -2050,7 +2050,7 @@ Partial Public Class frmFacturaTipA7
                     ' The currency total adds the stored value whatever the mode.
                     nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(sArr(nPs))
                     nPs = nPs + 1
-                    nTotal = nTotal + 0.0
+                    nTotalTVA_Cota = nTotalTVA_Cota + 0.0
 
                     ' Skips fields 5 and 6, the rate text and the VAT amount. The +1 and then
                     ' +2 from field 4 land on field 0 of the next line, a total of 7 for the
@@ -2064,9 +2064,9 @@ Partial Public Class frmFacturaTipA7
                     End If
                     nBuc = nBuc + 1
                 Loop Until nBuc > nMax
-                ' nTotal is still 0, so the currency grand total is just the sum of line
+                ' nTotalTVA_Cota is still 0, so the currency grand total is just the sum of line
                 ' values.
-                ntotalPlataNeta = nTotalFaraTVA_Cota + nTotal
+                ntotalPlataNeta = nTotalFaraTVA_Cota + nTotalTVA_Cota
 
                 'Chenar semnaturi
                 strFormat.Alignment = StringAlignment.Near
@@ -2286,7 +2286,7 @@ Partial Public Class frmFacturaTipA7
                     End If
                     nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(sArr(nPs))
                     nPs = nPs + 1
-                    nTotal = nTotal + 0.0
+                    nTotalTVA_Cota = nTotalTVA_Cota + 0.0
 
                     ' Skips the rate text and the VAT amount to reach the next line's field 0.
                     nPs = nPs + 2
@@ -2298,9 +2298,9 @@ Partial Public Class frmFacturaTipA7
                     End If
                     nBuc = nBuc + 1
                 Loop Until nBuc > nMax
-                ' The currency grand total equals the sum of line values, since nTotal stays
+                ' The currency grand total equals the sum of line values, since nTotalTVA_Cota stays
                 ' 0.
-                ntotalPlataNeta = nTotalFaraTVA_Cota + nTotal
+                ntotalPlataNeta = nTotalFaraTVA_Cota + nTotalTVA_Cota
 
                 'Chenar semnaturi
                 strFormat.Alignment = StringAlignment.Near
