@@ -325,18 +325,18 @@ Partial Public Class frmFacturaTipA7
         End If
 
         ' Running totals, reset below. In the invoice currency, nTotalFaraTVA_Cota sums line values,
-        ' nTotalTVA_Cota sums line VAT and ntotalPlataNeta is their sum. The LEI totals are filled
+        ' nTotalTVA_Cota sums line VAT and GeneralTotal is their sum. The LEI totals are filled
         ' only when the rate is not 1. nTotalFaraTVA_LEI sums line values, each rounded through
-        ' sZecimale first; nTotalTVA_LEI sums line VAT unrounded. nTotalPlataTVA is their sum, or
+        ' sZecimale first; nTotalTVA_LEI sums line VAT unrounded. GeneralTotalLEI is their sum, or
         ' in the non-VAT layouts the direct sum of the rounded line values.
         Dim nBottom As Integer
         Dim nPs As Integer
         Dim nTotalFaraTVA_Cota As Double
-        Dim nTotalPlataTVA As Double
+        Dim GeneralTotalLEI As Double
         Dim nTotalFaraTVA_LEI As Double
         Dim nTotalTVA_LEI As Double
         Dim nTotalTVA_Cota As Double
-        Dim ntotalPlataNeta As Double
+        Dim GeneralTotal As Double
 
         ' Cell 34 equal to 1 marks the invoice as cancelled. The pink mark runs across the
         ' table area at nTop + 100. It is drawn before the grid and product lines so they
@@ -367,11 +367,11 @@ Partial Public Class frmFacturaTipA7
         ' Totals start at zero on every call because the handler runs again for each preview
         ' or print.
         nTotalFaraTVA_Cota = 0.0
-        nTotalPlataTVA = 0.0
+        GeneralTotalLEI = 0.0
         nTotalFaraTVA_LEI = 0.0
         nTotalTVA_LEI = 0.0
         nTotalTVA_Cota = 0.0
-        ntotalPlataNeta = 0.0
+        GeneralTotal = 0.0
 
         strFormat.Alignment = StringAlignment.Center
 
@@ -716,8 +716,8 @@ Partial Public Class frmFacturaTipA7
                     Loop Until nBuc > nMax
                     ' Currency grand total = values + VAT; LEI grand total = rounded LEI
                     ' values + LEI VAT. The receipt below reads these two results.
-                    ntotalPlataNeta = nTotalFaraTVA_Cota + nTotalTVA_Cota
-                    nTotalPlataTVA = nTotalFaraTVA_LEI + nTotalTVA_LEI
+                    GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
+                    GeneralTotalLEI = nTotalFaraTVA_LEI + nTotalTVA_LEI
 
                     'Chenar semnaturi
                     strFormat.Alignment = StringAlignment.Near
@@ -811,16 +811,16 @@ Partial Public Class frmFacturaTipA7
                     rectF1 = New RectangleF(nLeft + 420, nTop + nBottom + 68, 160, 30)
                     If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                         If bTiparesteDoarLEI = True Then 'Doar LEI
-                            e.Graphics.DrawString(nTotalPlataTVA.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
+                            e.Graphics.DrawString(GeneralTotalLEI.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
                         Else
                             If bTiparesteLaCota = True Then 'Echivalenta in LEI
-                                e.Graphics.DrawString(ntotalPlataNeta.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalPlataTVA.ToString(General.sZecimale) & " LEI]", fontAntet1, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(GeneralTotal.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & GeneralTotalLEI.ToString(General.sZecimale) & " LEI]", fontAntet1, sbrush, rectF1, strFormat)
                             Else
-                                e.Graphics.DrawString(ntotalPlataNeta.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(GeneralTotal.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(ntotalPlataNeta.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
+                        e.Graphics.DrawString(GeneralTotal.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
                     End If
 
                     strFormat.Alignment = StringAlignment.Near
@@ -1083,8 +1083,8 @@ Partial Public Class frmFacturaTipA7
                     Loop Until nBuc > nMax
                     ' Totals are formed exactly as in the rate layout, so the receipt reads
                     ' the same values.
-                    ntotalPlataNeta = nTotalFaraTVA_Cota + nTotalTVA_Cota
-                    nTotalPlataTVA = nTotalFaraTVA_LEI + nTotalTVA_LEI
+                    GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
+                    GeneralTotalLEI = nTotalFaraTVA_LEI + nTotalTVA_LEI
 
                     'Chenar semnaturi
                     strFormat.Alignment = StringAlignment.Near
@@ -1157,16 +1157,16 @@ Partial Public Class frmFacturaTipA7
                     rectF1 = New RectangleF(nLeft + 420, nTop + nBottom + 68, 160, 30)
                     If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                         If bTiparesteDoarLEI = True Then 'Doar LEI
-                            e.Graphics.DrawString(nTotalPlataTVA.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
+                            e.Graphics.DrawString(GeneralTotalLEI.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
                         Else
                             If bTiparesteLaCota = True Then 'Echivalenta in LEI
-                                e.Graphics.DrawString(ntotalPlataNeta.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalPlataTVA.ToString(General.sZecimale) & " LEI]", fontAntet1, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(GeneralTotal.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & GeneralTotalLEI.ToString(General.sZecimale) & " LEI]", fontAntet1, sbrush, rectF1, strFormat)
                             Else
-                                e.Graphics.DrawString(ntotalPlataNeta.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(GeneralTotal.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(ntotalPlataNeta.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
+                        e.Graphics.DrawString(GeneralTotal.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
                     End If
 
                     strFormat.Alignment = StringAlignment.Near
@@ -1446,8 +1446,8 @@ Partial Public Class frmFacturaTipA7
                         nBuc = nBuc + 1
                     Loop Until nBuc > nMax
                     ' Grand totals are formed as in the narrow layouts.
-                    ntotalPlataNeta = nTotalFaraTVA_Cota + nTotalTVA_Cota
-                    nTotalPlataTVA = nTotalFaraTVA_LEI + nTotalTVA_LEI
+                    GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
+                    GeneralTotalLEI = nTotalFaraTVA_LEI + nTotalTVA_LEI
 
                     'Chenar semnaturi
                     strFormat.Alignment = StringAlignment.Near
@@ -1523,16 +1523,16 @@ Partial Public Class frmFacturaTipA7
                     rectF1 = New RectangleF(nLeft + 526, nTop + nBottom + 68, 224, 30)
                     If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                         If bTiparesteDoarLEI = True Then 'Doar LEI
-                            e.Graphics.DrawString(nTotalPlataTVA.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
+                            e.Graphics.DrawString(GeneralTotalLEI.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
                         Else
                             If bTiparesteLaCota = True Then 'Echivalenta in LEI
-                                e.Graphics.DrawString(ntotalPlataNeta.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalPlataTVA.ToString(General.sZecimale) & " LEI]", fontAntet1, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(GeneralTotal.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & GeneralTotalLEI.ToString(General.sZecimale) & " LEI]", fontAntet1, sbrush, rectF1, strFormat)
                             Else
-                                e.Graphics.DrawString(ntotalPlataNeta.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(GeneralTotal.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(ntotalPlataNeta.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
+                        e.Graphics.DrawString(GeneralTotal.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
                     End If
 
                     strFormat.Alignment = StringAlignment.Near
@@ -1786,8 +1786,8 @@ Partial Public Class frmFacturaTipA7
                         nBuc = nBuc + 1
                     Loop Until nBuc > nMax
                     ' Grand totals for the footer and the receipt.
-                    ntotalPlataNeta = nTotalFaraTVA_Cota + nTotalTVA_Cota
-                    nTotalPlataTVA = nTotalFaraTVA_LEI + nTotalTVA_LEI
+                    GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
+                    GeneralTotalLEI = nTotalFaraTVA_LEI + nTotalTVA_LEI
 
                     'Chenar semnaturi
                     strFormat.Alignment = StringAlignment.Near
@@ -1859,16 +1859,16 @@ Partial Public Class frmFacturaTipA7
                     rectF1 = New RectangleF(nLeft + 526, nTop + nBottom + 68, 224, 30)
                     If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                         If bTiparesteDoarLEI = True Then 'Doar LEI
-                            e.Graphics.DrawString(nTotalPlataTVA.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
+                            e.Graphics.DrawString(GeneralTotalLEI.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
                         Else
                             If bTiparesteLaCota = True Then 'Echivalenta in LEI
-                                e.Graphics.DrawString(ntotalPlataNeta.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalPlataTVA.ToString(General.sZecimale) & " LEI]", fontAntet1, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(GeneralTotal.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & GeneralTotalLEI.ToString(General.sZecimale) & " LEI]", fontAntet1, sbrush, rectF1, strFormat)
                             Else
-                                e.Graphics.DrawString(ntotalPlataNeta.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
+                                e.Graphics.DrawString(GeneralTotal.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(ntotalPlataNeta.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
+                        e.Graphics.DrawString(GeneralTotal.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
                     End If
 
                     strFormat.Alignment = StringAlignment.Near
@@ -2045,7 +2045,7 @@ Partial Public Class frmFacturaTipA7
                     ' value × rate, rounded through sZecimale. nTotalFaraTVA_LEI and nTotalTVA_LEI stay
                     ' 0 in this layout.
                     If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
-                        nTotalPlataTVA = nTotalPlataTVA + CDbl((CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale))
+                        GeneralTotalLEI = GeneralTotalLEI + CDbl((CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale))
                     End If
                     ' The currency total adds the stored value whatever the mode.
                     nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(sArr(nPs))
@@ -2066,7 +2066,7 @@ Partial Public Class frmFacturaTipA7
                 Loop Until nBuc > nMax
                 ' nTotalTVA_Cota is still 0, so the currency grand total is just the sum of line
                 ' values.
-                ntotalPlataNeta = nTotalFaraTVA_Cota + nTotalTVA_Cota
+                GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
 
                 'Chenar semnaturi
                 strFormat.Alignment = StringAlignment.Near
@@ -2108,16 +2108,16 @@ Partial Public Class frmFacturaTipA7
                 ' the LEI total in brackets. Other cases print the currency total.
                 If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                     If bTiparesteDoarLEI = True Then 'Doar LEI
-                        e.Graphics.DrawString(nTotalPlataTVA.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
+                        e.Graphics.DrawString(GeneralTotalLEI.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
                     Else
                         If bTiparesteLaCota = True Then 'Echivalenta in LEI
-                            e.Graphics.DrawString(ntotalPlataNeta.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalPlataTVA.ToString(General.sZecimale) & " LEI]", fontAntet1, sbrush, rectF1, strFormat)
+                            e.Graphics.DrawString(GeneralTotal.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & GeneralTotalLEI.ToString(General.sZecimale) & " LEI]", fontAntet1, sbrush, rectF1, strFormat)
                         Else
-                            e.Graphics.DrawString(ntotalPlataNeta.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
+                            e.Graphics.DrawString(GeneralTotal.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
                         End If
                     End If
                 Else
-                    e.Graphics.DrawString(ntotalPlataNeta.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
+                    e.Graphics.DrawString(GeneralTotal.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
                 End If
                 strFormat.Alignment = StringAlignment.Near
             Else
@@ -2282,7 +2282,7 @@ Partial Public Class frmFacturaTipA7
 
                     ' The LEI grand total is summed directly from the rounded line values.
                     If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
-                        nTotalPlataTVA = nTotalPlataTVA + CDbl((CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale))
+                        GeneralTotalLEI = GeneralTotalLEI + CDbl((CDbl(sArr(nPs)) * CDbl(dgvInvoices.SelectedCells(28).Value.ToString)).ToString(General.sZecimale))
                     End If
                     nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(sArr(nPs))
                     nPs = nPs + 1
@@ -2300,7 +2300,7 @@ Partial Public Class frmFacturaTipA7
                 Loop Until nBuc > nMax
                 ' The currency grand total equals the sum of line values, since nTotalTVA_Cota stays
                 ' 0.
-                ntotalPlataNeta = nTotalFaraTVA_Cota + nTotalTVA_Cota
+                GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
 
                 'Chenar semnaturi
                 strFormat.Alignment = StringAlignment.Near
@@ -2337,16 +2337,16 @@ Partial Public Class frmFacturaTipA7
                 rectF1 = New RectangleF(nLeft + 638, nTop + nBottom + 20, 112, 48)
                 If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                     If bTiparesteDoarLEI = True Then 'Doar LEI
-                        e.Graphics.DrawString(nTotalPlataTVA.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
+                        e.Graphics.DrawString(GeneralTotalLEI.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
                     Else
                         If bTiparesteLaCota = True Then 'Echivalenta in LEI
-                            e.Graphics.DrawString(ntotalPlataNeta.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & nTotalPlataTVA.ToString(General.sZecimale) & " LEI]", fontAntet1, sbrush, rectF1, strFormat)
+                            e.Graphics.DrawString(GeneralTotal.ToString(General.sZecimale) & " " & dgvInvoices.SelectedCells(27).Value.ToString & vbCrLf & "[" & GeneralTotalLEI.ToString(General.sZecimale) & " LEI]", fontAntet1, sbrush, rectF1, strFormat)
                         Else
-                            e.Graphics.DrawString(ntotalPlataNeta.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
+                            e.Graphics.DrawString(GeneralTotal.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
                         End If
                     End If
                 Else
-                    e.Graphics.DrawString(ntotalPlataNeta.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
+                    e.Graphics.DrawString(GeneralTotal.ToString(General.sZecimale), fontAntet1, sbrush, rectF1, strFormat)
                 End If
                 strFormat.Alignment = StringAlignment.Near
             End If
@@ -2463,12 +2463,12 @@ Partial Public Class frmFacturaTipA7
             ' grand total.
             If Not (dgvInvoices.SelectedCells(28).Value.ToString = 1) Then
                 If bTiparesteDoarLEI = True Then 'Doar LEI
-                    sValue = nTotalPlataTVA.ToString(General.sZecimale)
+                    sValue = GeneralTotalLEI.ToString(General.sZecimale)
                 Else
-                    sValue = ntotalPlataNeta.ToString(General.sZecimale)
+                    sValue = GeneralTotal.ToString(General.sZecimale)
                 End If
             Else
-                sValue = ntotalPlataNeta.ToString(General.sZecimale)
+                sValue = GeneralTotal.ToString(General.sZecimale)
             End If
 
             ' Keeps the position of the last comma in the formatted amount. Only a comma is
