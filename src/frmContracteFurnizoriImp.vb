@@ -120,19 +120,19 @@ Public Class frmContracteFurnizoriImp
                             ' notes. CInt and CBool throw on text they cannot convert, and that
                             ' ends the whole import in the Catch below.
                             Select Case nCountColoane
-                                Case 1 : sNumar = CStr(xmlReader.Value.ToString())
-                                Case 2 : sData = CStr(xmlReader.Value.ToString())
-                                Case 3 : sFurnizor = CStr(xmlReader.Value.ToString())
-                                Case 4 : nTermenDePlata = CInt(xmlReader.Value.ToString())
-                                Case 5 : sDescriere = CStr(xmlReader.Value.ToString())
-                                Case 6 : sDataExpirarii = CStr(xmlReader.Value.ToString())
-                                Case 7 : nNotificareInAvans = CInt(xmlReader.Value.ToString())
-                                Case 8 : sLocatie = CStr(xmlReader.Value.ToString())
-                                Case 9 : bContractInDerulare = CBool(xmlReader.Value.ToString())
-                                Case 10 : bContractDerulat = CBool(xmlReader.Value.ToString())
+                                Case 1 : sNumar = xmlReader.Value
+                                Case 2 : sData = xmlReader.Value
+                                Case 3 : sFurnizor = xmlReader.Value
+                                Case 4 : nTermenDePlata = CInt(xmlReader.Value)
+                                Case 5 : sDescriere = xmlReader.Value
+                                Case 6 : sDataExpirarii = xmlReader.Value
+                                Case 7 : nNotificareInAvans = CInt(xmlReader.Value)
+                                Case 8 : sLocatie = xmlReader.Value
+                                Case 9 : bContractInDerulare = CBool(xmlReader.Value)
+                                Case 10 : bContractDerulat = CBool(xmlReader.Value)
                                 ' The counter restarts here, so a row with more than 11 text cells
                                 ' carries the extra values into the next record.
-                                Case 11 : sObservatii = CStr(xmlReader.Value.ToString()) : bNextRecord = True : nCountColoane = 0
+                                Case 11 : sObservatii = xmlReader.Value : bNextRecord = True : nCountColoane = 0
                                 Case Else
                             End Select
                         End If
@@ -206,41 +206,41 @@ Public Class frmContracteFurnizoriImp
                     "(Numar, Data, Furnizor, TermenDePlata, Descriere, DataExpirarii, NotificareInAvans, NumeScan, Scan, Locatie, ContractInDerulare, ContractDerulat, Observatii, ModificatDe, DataOraModificare) " & _
                     "VALUES (@Numar, @Data, @Furnizor, @TermenDePlata, @Descriere, @DataExpirarii, @NotificareInAvans, @NumeScan, @Scan, @Locatie, @ContractInDerulare, @ContractDerulat, @Observatii, @ModificatDe, @DataOraModificare)"
             cmdInsertCmd.Parameters.Add("@Numar", SqlDbType.VarChar, 50, "Numar")
-            cmdInsertCmd.Parameters("@Numar").Value = CType(sNumar, String)
+            cmdInsertCmd.Parameters("@Numar").Value = sNumar
             cmdInsertCmd.Parameters.Add("@Data", SqlDbType.SmallDateTime)
             ' Date text is converted using the current culture. Text it cannot read throws
             ' InvalidCastException, which is handled below. Dates outside the SmallDateTime range
             ' fail when the command runs.
             cmdInsertCmd.Parameters("@Data").Value = CType(sData, Date)
             cmdInsertCmd.Parameters.Add("@Furnizor", SqlDbType.NVarChar, 150, "Furnizor")
-            cmdInsertCmd.Parameters("@Furnizor").Value = CType(sFurnizor, String)
+            cmdInsertCmd.Parameters("@Furnizor").Value = sFurnizor
             cmdInsertCmd.Parameters.Add("@TermenDePlata", SqlDbType.Int, 4, "TermenDePlata")
-            cmdInsertCmd.Parameters("@TermenDePlata").Value = CType(nTermenDePlata, Integer)
+            cmdInsertCmd.Parameters("@TermenDePlata").Value = nTermenDePlata
             cmdInsertCmd.Parameters.Add("@Descriere", SqlDbType.NVarChar, -1, "Descriere")
-            cmdInsertCmd.Parameters("@Descriere").Value = CType(sDescriere, String)
+            cmdInsertCmd.Parameters("@Descriere").Value = sDescriere
             cmdInsertCmd.Parameters.Add("@DataExpirarii", SqlDbType.SmallDateTime)
             cmdInsertCmd.Parameters("@DataExpirarii").Value = CType(sDataExpirarii, Date)
             cmdInsertCmd.Parameters.Add("@NotificareInAvans", SqlDbType.Int, 4, "NotificareInAvans")
-            cmdInsertCmd.Parameters("@NotificareInAvans").Value = CType(nNotificareInAvans, Integer)
+            cmdInsertCmd.Parameters("@NotificareInAvans").Value = nNotificareInAvans
             cmdInsertCmd.Parameters.Add("@NumeScan", SqlDbType.NVarChar, 150, "NumeScan")
-            cmdInsertCmd.Parameters("@NumeScan").Value = CType("", String)
+            cmdInsertCmd.Parameters("@NumeScan").Value = ""
             cmdInsertCmd.Parameters.Add("@Scan", SqlDbType.Image, 0, "Scan")
             ' A new MemoryStream's buffer is a zero-length array, so Scan is stored as empty
             ' binary, with NumeScan empty, rather than NULL.
             Dim FS As New MemoryStream
             Dim contents As Byte() = FS.GetBuffer
-            cmdInsertCmd.Parameters("@Scan").Value = CType(contents, Byte())
+            cmdInsertCmd.Parameters("@Scan").Value = contents
             FS.Close()
             cmdInsertCmd.Parameters.Add("@Locatie", SqlDbType.NVarChar, 100, "Locatie")
-            cmdInsertCmd.Parameters("@Locatie").Value = CType(sLocatie, String)
+            cmdInsertCmd.Parameters("@Locatie").Value = sLocatie
             cmdInsertCmd.Parameters.Add("@ContractInDerulare", SqlDbType.Bit, 1, "ContractInDerulare")
-            cmdInsertCmd.Parameters("@ContractInDerulare").Value = CType(bContractInDerulare, Boolean)
+            cmdInsertCmd.Parameters("@ContractInDerulare").Value = bContractInDerulare
             cmdInsertCmd.Parameters.Add("@ContractDerulat", SqlDbType.Bit, 1, "ContractDerulat")
-            cmdInsertCmd.Parameters("@ContractDerulat").Value = CType(bContractDerulat, Boolean)
+            cmdInsertCmd.Parameters("@ContractDerulat").Value = bContractDerulat
             cmdInsertCmd.Parameters.Add("@Observatii", SqlDbType.NVarChar, -1, "Observatii")
-            cmdInsertCmd.Parameters("@Observatii").Value = CType(sObservatii, String)
+            cmdInsertCmd.Parameters("@Observatii").Value = sObservatii
             cmdInsertCmd.Parameters.Add("@ModificatDe", SqlDbType.NVarChar, 150, "ModificatDe")
-            cmdInsertCmd.Parameters("@ModificatDe").Value = CType(General.sUtilizatorCurent, String)
+            cmdInsertCmd.Parameters("@ModificatDe").Value = General.sUtilizatorCurent
             cmdInsertCmd.Parameters.Add("@DataOraModificare", SqlDbType.SmallDateTime)
             ' SmallDateTime keeps the local time only to the minute.
             cmdInsertCmd.Parameters("@DataOraModificare").Value = Now
