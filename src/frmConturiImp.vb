@@ -78,11 +78,11 @@ Public Class frmConturiImp
                         If bRowData Then
                             nCountColoane = nCountColoane + 1
                             Select Case nCountColoane
-                                Case 1 : sContIBAN = reader.Value.ToString
-                                Case 2 : sBanca = reader.Value.ToString
-                                Case 3 : sValuta = reader.Value.ToString
+                                Case 1 : sContIBAN = reader.Value
+                                Case 2 : sBanca = reader.Value
+                                Case 3 : sValuta = reader.Value
                                 Case 4
-                                    sObservatii = reader.Value.ToString
+                                    sObservatii = reader.Value
                                     bNextRecord = True
                                     nCountColoane = 0
                             End Select
