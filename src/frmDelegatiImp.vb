@@ -75,13 +75,13 @@ Public Class frmDelegatiImp
                         If bRowData Then
                             nCountColoane = nCountColoane + 1
                             Select Case nCountColoane
-                                Case 1 : sNumele = reader.Value.ToString
-                                Case 2 : sSeriaBI_CI = reader.Value.ToString
-                                Case 3 : sNumarBI_CI = reader.Value.ToString
-                                Case 4 : sEliberat = reader.Value.ToString
-                                Case 5 : sMijlocDeTransport = reader.Value.ToString
+                                Case 1 : sNumele = reader.Value
+                                Case 2 : sSeriaBI_CI = reader.Value
+                                Case 3 : sNumarBI_CI = reader.Value
+                                Case 4 : sEliberat = reader.Value
+                                Case 5 : sMijlocDeTransport = reader.Value
                                 Case 6
-                                    sNumarMijlocDeTransport = reader.Value.ToString
+                                    sNumarMijlocDeTransport = reader.Value
                                     bNextRecord = True
                                     nCountColoane = 0
                             End Select
