@@ -300,7 +300,7 @@ Public Class frmConturi
                 Dim sInner As String = ""
                 If exc.InnerException IsNot Nothing Then sInner = exc.InnerException.ToString
                 MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul." & vbCrLf & _
-                                sInner & vbCrLf & exc.Message.ToString, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                                sInner & vbCrLf & exc.Message, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
         End If
     End Sub
