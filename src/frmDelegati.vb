@@ -314,7 +314,7 @@ Public Class frmDelegati
                     MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul.", "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                 End If
             Catch ex As Exception
-                MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul." & vbCrLf & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, "") & vbCrLf & ex.Message.ToString, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul." & vbCrLf & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, "") & vbCrLf & ex.Message, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
         End If
     End Sub
