@@ -42,7 +42,7 @@ Partial Public Class frmFacturaTip
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         Dim set1 As New ixmeLia.AppSettings(ixmeLia.AppSettings.Config.PrivateFile)
         ' An empty setting falls back to 2 copies.
-        If CStr(set1.GetSetting("nNumarImplicitCopiiDocumente")) = "" Then
+        If set1.GetSetting("nNumarImplicitCopiiDocumente") = "" Then
             PrintDialog1.PrinterSettings.Copies = 2
         Else
             ' Val reads only the leading number, so "3 copii" gives 3 and non-numeric text gives
