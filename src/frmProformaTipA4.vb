@@ -293,10 +293,10 @@ Public Class frmProformaTipA4
         If DataGridView1.SelectedCells.Item(21).Value.ToString <> "" Then sNoteFooterPag1 = sNoteFooterPag1 & DataGridView1.SelectedCells.Item(21).Value.ToString
 
         Dim iNextPS, iControlText As Integer
-        Dim Total_Valoare_1 As Double = 0
-        Dim Total_TVA_1 As Double = 0
-        Dim Total_TVA_2 As Double = 0
-        Dim Total_Valoare_2 As Double = 0
+        Dim Total_Valoare As Double = 0
+        Dim Total_Plata_LEI As Double = 0
+        Dim Total_Valoare_LEI As Double = 0
+        Dim Total_TVA As Double = 0
         Dim Total_Plata As Double = 0
 
         DrawFormat.Alignment = StringAlignment.Center
@@ -489,10 +489,10 @@ Public Class frmProformaTipA4
                     ' Runs only for a rate other than 1. It sums the per-row lei values computed
                     ' as above, giving the lei sum for column 6 and the base of the lei grand
                     ' total.
-                    If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then Total_TVA_2 = Total_TVA_2 + (CDbl(PattsArray(iControlText - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PattsArray(iControlText - 2)
+                    If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then Total_Valoare_LEI = Total_Valoare_LEI + (CDbl(PattsArray(iControlText - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PattsArray(iControlText - 2)
                     ' Sums stored field 4 in the document currency, not the recomputed price times
                     ' quantity.
-                    Total_Valoare_1 = Total_Valoare_1 + CDbl(PattsArray(iControlText))
+                    Total_Valoare = Total_Valoare + CDbl(PattsArray(iControlText))
 
                     iControlText = iControlText + 2
                     rect = New RectangleF(x + 638, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 112, nNumarLiniiText)
@@ -511,7 +511,7 @@ Public Class frmProformaTipA4
                         e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                     End If
                     ' Sums stored field 6 in the document currency.
-                    Total_Valoare_2 = Total_Valoare_2 + CDbl(PattsArray(iControlText))
+                    Total_TVA = Total_TVA + CDbl(PattsArray(iControlText))
 
                     ' This steps past field 6, leaving the index on field 0 of the next item.
                     iControlText = iControlText + 1
@@ -524,12 +524,12 @@ Public Class frmProformaTipA4
                     End If
                 Next
 
-                Total_Plata = Total_Valoare_1 + Total_Valoare_2
+                Total_Plata = Total_Valoare + Total_TVA
                 ' Lei grand total: the lei column 6 sum plus the VAT sum, converted once and
                 ' rounded. A VAT sum of 5.70 at 4.9753 is 28.35921, which rounds to 28.36; added
-                ' to 149.25 this gives 177.61. It also runs for rate 1, where Total_TVA_2 stays 0,
+                ' to 149.25 this gives 177.61. It also runs for rate 1, where Total_Valoare_LEI stays 0,
                 ' but it is printed only when the rate differs from 1.
-                Total_TVA_1 = Total_TVA_2 + CDbl((Total_Valoare_2 * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale))
+                Total_Plata_LEI = Total_Valoare_LEI + CDbl((Total_TVA * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale))
 
                 ' Reset because the loop left DrawFormat with the last per-cell alignment.
                 DrawFormat.Alignment = StringAlignment.Near
@@ -585,17 +585,17 @@ Public Class frmProformaTipA4
                 If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                     If bTiparesteleInLEI Then
                         ' In lei mode the column 6 total is the lei row sum from the loop.
-                        e.Graphics.DrawString(Total_TVA_2, Font9, udtBrushText, rect, DrawFormat)
+                        e.Graphics.DrawString(Total_Valoare_LEI, Font9, udtBrushText, rect, DrawFormat)
                     Else
                         If bTipaEchivalentLEI Then
-                            e.Graphics.DrawString(Total_Valoare_1.ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
-                                                    "[" & Total_TVA_2 & " LEI]", Font9, udtBrushText, rect, DrawFormat)
+                            e.Graphics.DrawString(Total_Valoare.ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
+                                                    "[" & Total_Valoare_LEI & " LEI]", Font9, udtBrushText, rect, DrawFormat)
                         Else
-                            e.Graphics.DrawString(Total_Valoare_1.ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                            e.Graphics.DrawString(Total_Valoare.ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                         End If
                     End If
                 Else
-                    e.Graphics.DrawString(Total_Valoare_1.ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                    e.Graphics.DrawString(Total_Valoare.ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                 End If
 
                 rect = New RectangleF(x + 638, y + iNextPS, 112, 68)
@@ -604,17 +604,17 @@ Public Class frmProformaTipA4
                     If bTiparesteleInLEI Then
                         ' The VAT total is converted once and rounded, matching the amount added
                         ' in the lei grand total.
-                        e.Graphics.DrawString((Total_Valoare_2 * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                        e.Graphics.DrawString((Total_TVA * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                     Else
                         If bTipaEchivalentLEI Then
-                            e.Graphics.DrawString(Total_Valoare_2.ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
-                                                    "[" & (Total_Valoare_2 * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) & " LEI]", Font9, udtBrushText, rect, DrawFormat)
+                            e.Graphics.DrawString(Total_TVA.ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
+                                                    "[" & (Total_TVA * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) & " LEI]", Font9, udtBrushText, rect, DrawFormat)
                         Else
-                            e.Graphics.DrawString(Total_Valoare_2.ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                            e.Graphics.DrawString(Total_TVA.ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                         End If
                     End If
                 Else
-                    e.Graphics.DrawString(Total_Valoare_2.ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                    e.Graphics.DrawString(Total_TVA.ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                 End If
 
                 ' The label fills the cell, and the amount is drawn over its lower part at +88,
@@ -627,11 +627,11 @@ Public Class frmProformaTipA4
                     If bTiparesteleInLEI Then
                         ' Totals payable always use two decimals ("#,##0.00"), independent of
                         ' sZecimale.
-                        e.Graphics.DrawString(Total_TVA_1.ToString("#,##0.00"), Font10, udtBrushText, rect, DrawFormat)
+                        e.Graphics.DrawString(Total_Plata_LEI.ToString("#,##0.00"), Font10, udtBrushText, rect, DrawFormat)
                     Else
                         If bTipaEchivalentLEI Then
                             e.Graphics.DrawString(Total_Plata.ToString("#,##0.00") & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
-                                                    "[" & Total_TVA_1.ToString("#,##0.00") & " LEI]", Font10, udtBrushText, rect, DrawFormat)
+                                                    "[" & Total_Plata_LEI.ToString("#,##0.00") & " LEI]", Font10, udtBrushText, rect, DrawFormat)
                         Else
                             e.Graphics.DrawString(Total_Plata.ToString("#,##0.00"), Font10, udtBrushText, rect, DrawFormat)
                         End If
@@ -792,8 +792,8 @@ Public Class frmProformaTipA4
 
                     ' Same lei accumulation as the standard layout: the rounded lei price times
                     ' quantity.
-                    If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then Total_TVA_2 = Total_TVA_2 + (CDbl(PattsArray(iControlText - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PattsArray(iControlText - 2)
-                    Total_Valoare_1 = Total_Valoare_1 + CDbl(PattsArray(iControlText))
+                    If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then Total_Valoare_LEI = Total_Valoare_LEI + (CDbl(PattsArray(iControlText - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PattsArray(iControlText - 2)
+                    Total_Valoare = Total_Valoare + CDbl(PattsArray(iControlText))
 
                     iControlText = iControlText + 2
                     rect = New RectangleF(x + 638, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 112, nNumarLiniiText)
@@ -811,7 +811,7 @@ Public Class frmProformaTipA4
                     Else
                         e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                     End If
-                    Total_Valoare_2 = Total_Valoare_2 + CDbl(PattsArray(iControlText))
+                    Total_TVA = Total_TVA + CDbl(PattsArray(iControlText))
 
                     iControlText = iControlText + 1
                     If cAppSettings.GetSetting("bLinieDespartitoare") <> "" Then
@@ -821,8 +821,8 @@ Public Class frmProformaTipA4
                     End If
                 Next
 
-                Total_Plata = Total_Valoare_1 + Total_Valoare_2
-                Total_TVA_1 = Total_TVA_2 + CDbl((Total_Valoare_2 * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale))
+                Total_Plata = Total_Valoare + Total_TVA
+                Total_Plata_LEI = Total_Valoare_LEI + CDbl((Total_TVA * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale))
 
                 DrawFormat.Alignment = StringAlignment.Near
                 If sNoteFooterPag1 <> "" Then
@@ -871,34 +871,34 @@ Public Class frmProformaTipA4
                 e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
                 If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                     If bTiparesteleInLEI Then
-                        e.Graphics.DrawString(Total_TVA_2, Font9, udtBrushText, rect, DrawFormat)
+                        e.Graphics.DrawString(Total_Valoare_LEI, Font9, udtBrushText, rect, DrawFormat)
                     Else
                         If bTipaEchivalentLEI Then
-                            e.Graphics.DrawString(Total_Valoare_1.ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
-                                                    "[" & Total_TVA_2 & " LEI]", Font9, udtBrushText, rect, DrawFormat)
+                            e.Graphics.DrawString(Total_Valoare.ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
+                                                    "[" & Total_Valoare_LEI & " LEI]", Font9, udtBrushText, rect, DrawFormat)
                         Else
-                            e.Graphics.DrawString(Total_Valoare_1.ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                            e.Graphics.DrawString(Total_Valoare.ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                         End If
                     End If
                 Else
-                    e.Graphics.DrawString(Total_Valoare_1.ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                    e.Graphics.DrawString(Total_Valoare.ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                 End If
 
                 rect = New RectangleF(x + 638, y + iNextPS, 112, 68)
                 e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
                 If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                     If bTiparesteleInLEI Then
-                        e.Graphics.DrawString((Total_Valoare_2 * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                        e.Graphics.DrawString((Total_TVA * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                     Else
                         If bTipaEchivalentLEI Then
-                            e.Graphics.DrawString(Total_Valoare_2.ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
-                                                    "[" & (Total_Valoare_2 * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) & " LEI]", Font9, udtBrushText, rect, DrawFormat)
+                            e.Graphics.DrawString(Total_TVA.ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
+                                                    "[" & (Total_TVA * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) & " LEI]", Font9, udtBrushText, rect, DrawFormat)
                         Else
-                            e.Graphics.DrawString(Total_Valoare_2.ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                            e.Graphics.DrawString(Total_TVA.ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                         End If
                     End If
                 Else
-                    e.Graphics.DrawString(Total_Valoare_2.ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                    e.Graphics.DrawString(Total_TVA.ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                 End If
 
                 rect = New RectangleF(x + 526, y + iNextPS + 68, 224, 68)
@@ -907,11 +907,11 @@ Public Class frmProformaTipA4
                 rect = New RectangleF(x + 526, y + iNextPS + 88, 224, 48)
                 If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                     If bTiparesteleInLEI Then
-                        e.Graphics.DrawString(Total_TVA_1.ToString("#,##0.00"), Font10, udtBrushText, rect, DrawFormat)
+                        e.Graphics.DrawString(Total_Plata_LEI.ToString("#,##0.00"), Font10, udtBrushText, rect, DrawFormat)
                     Else
                         If bTipaEchivalentLEI Then
                             e.Graphics.DrawString(Total_Plata.ToString("#,##0.00") & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
-                                                    "[" & Total_TVA_1.ToString("#,##0.00") & " LEI]", Font10, udtBrushText, rect, DrawFormat)
+                                                    "[" & Total_Plata_LEI.ToString("#,##0.00") & " LEI]", Font10, udtBrushText, rect, DrawFormat)
                         Else
                             e.Graphics.DrawString(Total_Plata.ToString("#,##0.00"), Font10, udtBrushText, rect, DrawFormat)
                         End If
@@ -1056,13 +1056,13 @@ Public Class frmProformaTipA4
                 Else
                     e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                 End If
-                If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then Total_TVA_1 = Total_TVA_1 + (CDbl(PattsArray(iControlText - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PattsArray(iControlText - 2)
-                Total_Valoare_1 = Total_Valoare_1 + CDbl(PattsArray(iControlText))
+                If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then Total_Plata_LEI = Total_Plata_LEI + (CDbl(PattsArray(iControlText - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PattsArray(iControlText - 2)
+                Total_Valoare = Total_Valoare + CDbl(PattsArray(iControlText))
 
                 ' One step, then two more below, moves from field 4 to field 0 of the next item,
                 ' skipping the VAT fields 5 and 6.
                 iControlText = iControlText + 1
-                Total_Valoare_2 = Total_Valoare_2 + 0
+                Total_TVA = Total_TVA + 0
 
                 iControlText = iControlText + 2
                 If cAppSettings.GetSetting("bLinieDespartitoare") <> "" Then
@@ -1073,7 +1073,7 @@ Public Class frmProformaTipA4
             Next
 
             ' With no VAT columns the payable total equals the column 5 sum.
-            Total_Plata = Total_Valoare_1 + Total_Valoare_2
+            Total_Plata = Total_Valoare + Total_TVA
 
             DrawFormat.Alignment = StringAlignment.Near
             If sNoteFooterPag1 <> "" Then
