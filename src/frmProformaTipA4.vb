@@ -366,38 +366,38 @@ Public Class frmProformaTipA4
                 ' exactly at iNextPS. With no note, 276 + 573 = 849. With a note, 528 + 45 or 483
                 ' + 90 leaves room for the single or double box drawn at y + iNextPS - iFooter.
                 ' Change these values together with iFooter and iNextPS.
-                Dim iFooterHeight As Integer
+                Dim iBodyHeight As Integer
                 If sNoteFooterPag1 <> "" Then
                     If cAppSettings.GetSetting("bSpatiuDubluMentiuni") <> "" Then
                         If cAppSettings.GetSetting("bSpatiuDubluMentiuni") Then
-                            iFooterHeight = 483
+                            iBodyHeight = 483
                         Else
-                            iFooterHeight = 528
+                            iBodyHeight = 528
                         End If
                     Else
-                        iFooterHeight = 528
+                        iBodyHeight = 528
                     End If
                 Else
-                    iFooterHeight = 573
+                    iBodyHeight = 573
                 End If
 
                 ' Each column is a full-height rectangle from y + 276, which draws the vertical
                 ' grid lines of the body.
-                rect = New RectangleF(x, y + 276, 40, iFooterHeight)
+                rect = New RectangleF(x, y + 276, 40, iBodyHeight)
                 e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
-                rect = New RectangleF(x + 40, y + 276, 142, iFooterHeight)
+                rect = New RectangleF(x + 40, y + 276, 142, iBodyHeight)
                 e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
-                rect = New RectangleF(x + 182, y + 276, 40, iFooterHeight)
+                rect = New RectangleF(x + 182, y + 276, 40, iBodyHeight)
                 e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
-                rect = New RectangleF(x + 222, y + 276, 80, iFooterHeight)
+                rect = New RectangleF(x + 222, y + 276, 80, iBodyHeight)
                 e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
-                rect = New RectangleF(x + 302, y + 276, 112, iFooterHeight)
+                rect = New RectangleF(x + 302, y + 276, 112, iBodyHeight)
                 e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
-                rect = New RectangleF(x + 414, y + 276, 112, iFooterHeight)
+                rect = New RectangleF(x + 414, y + 276, 112, iBodyHeight)
                 e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
-                rect = New RectangleF(x + 526, y + 276, 112, iFooterHeight)
+                rect = New RectangleF(x + 526, y + 276, 112, iBodyHeight)
                 e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
-                rect = New RectangleF(x + 638, y + 276, 112, iFooterHeight)
+                rect = New RectangleF(x + 638, y + 276, 112, iBodyHeight)
                 e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
 
                 ' PattsArray is copied from arr right after this call, so the call must stay
@@ -698,34 +698,34 @@ Public Class frmProformaTipA4
                 e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
                 e.Graphics.DrawString("7", Font8, udtBrushText, rect, DrawFormat)
 
-                Dim iFooterHeight As Integer
+                Dim iBodyHeight As Integer
                 If sNoteFooterPag1 <> "" Then
                     If cAppSettings.GetSetting("bSpatiuDubluMentiuni") <> "" Then
                         If cAppSettings.GetSetting("bSpatiuDubluMentiuni") Then
-                            iFooterHeight = 483
+                            iBodyHeight = 483
                         Else
-                            iFooterHeight = 528
+                            iBodyHeight = 528
                         End If
                     Else
-                        iFooterHeight = 528
+                        iBodyHeight = 528
                     End If
                 Else
-                    iFooterHeight = 573
+                    iBodyHeight = 573
                 End If
 
-                rect = New RectangleF(x, y + 276, 40, iFooterHeight)
+                rect = New RectangleF(x, y + 276, 40, iBodyHeight)
                 e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
-                rect = New RectangleF(x + 40, y + 276, 254, iFooterHeight)
+                rect = New RectangleF(x + 40, y + 276, 254, iBodyHeight)
                 e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
-                rect = New RectangleF(x + 294, y + 276, 40, iFooterHeight)
+                rect = New RectangleF(x + 294, y + 276, 40, iBodyHeight)
                 e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
-                rect = New RectangleF(x + 334, y + 276, 80, iFooterHeight)
+                rect = New RectangleF(x + 334, y + 276, 80, iBodyHeight)
                 e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
-                rect = New RectangleF(x + 414, y + 276, 112, iFooterHeight)
+                rect = New RectangleF(x + 414, y + 276, 112, iBodyHeight)
                 e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
-                rect = New RectangleF(x + 526, y + 276, 112, iFooterHeight)
+                rect = New RectangleF(x + 526, y + 276, 112, iBodyHeight)
                 e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
-                rect = New RectangleF(x + 638, y + 276, 112, iFooterHeight)
+                rect = New RectangleF(x + 638, y + 276, 112, iBodyHeight)
                 e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
 
                 Get_PS_Proforma(DataGridView1.SelectedCells.Item(31).Value.ToString)
@@ -968,32 +968,32 @@ Public Class frmProformaTipA4
             ' Column 5 is the value, since there are no VAT columns here.
             e.Graphics.DrawString("5 (3x4)", Font8, udtBrushText, rect, DrawFormat)
 
-            Dim iFooterHeight As Integer
+            Dim iBodyHeight As Integer
             If sNoteFooterPag1 <> "" Then
                 If cAppSettings.GetSetting("bSpatiuDubluMentiuni") <> "" Then
                     If cAppSettings.GetSetting("bSpatiuDubluMentiuni") Then
-                        iFooterHeight = 483
+                        iBodyHeight = 483
                     Else
-                        iFooterHeight = 528
+                        iBodyHeight = 528
                     End If
                 Else
-                    iFooterHeight = 528
+                    iBodyHeight = 528
                 End If
             Else
-                iFooterHeight = 573
+                iBodyHeight = 573
             End If
 
-            rect = New RectangleF(x, y + 276, 40, iFooterHeight)
+            rect = New RectangleF(x, y + 276, 40, iBodyHeight)
             e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
-            rect = New RectangleF(x + 40, y + 276, 362, iFooterHeight)
+            rect = New RectangleF(x + 40, y + 276, 362, iBodyHeight)
             e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
-            rect = New RectangleF(x + 402, y + 276, 40, iFooterHeight)
+            rect = New RectangleF(x + 402, y + 276, 40, iBodyHeight)
             e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
-            rect = New RectangleF(x + 442, y + 276, 84, iFooterHeight)
+            rect = New RectangleF(x + 442, y + 276, 84, iBodyHeight)
             e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
-            rect = New RectangleF(x + 526, y + 276, 112, iFooterHeight)
+            rect = New RectangleF(x + 526, y + 276, 112, iBodyHeight)
             e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
-            rect = New RectangleF(x + 638, y + 276, 112, iFooterHeight)
+            rect = New RectangleF(x + 638, y + 276, 112, iBodyHeight)
             e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
 
             Get_PS_Proforma(DataGridView1.SelectedCells.Item(31).Value.ToString)
