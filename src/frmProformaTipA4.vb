@@ -99,7 +99,7 @@ Public Class frmProformaTipA4
         Dim x As Single = 35
         Dim y As Single = 35
         Dim sSpatiuDubluDinSus As String = ""
-        Dim iCaracOrdonata As Integer
+        Dim iNrCrt As Integer
         Dim iPagina As Integer = 1
         Dim nNumarLiniiText As Byte
 
@@ -413,7 +413,7 @@ Public Class frmProformaTipA4
                 ' - 1). The length must be a multiple of 7, because "/" gives a Double that is
                 ' rounded to the Integer bound; 11 / 7 rounds to 2 and would index past the end.
                 ' An empty array runs no rows and leaves every total at 0.
-                For iCaracOrdonata = 1 To PattsArray.Length / 7
+                For iNrCrt = 1 To PattsArray.Length / 7
                     ' A fresh StringFormat per cell fixes the alignment for that cell. After the
                     ' loop DrawFormat holds whatever was set last, hence the reset further on.
                     DrawFormat.Dispose()
@@ -421,25 +421,25 @@ Public Class frmProformaTipA4
                     DrawFormat.Alignment = StringAlignment.Center
                     ' The row top is y + 276 + (k - 1) * nNumarLiniiText. At height 30, row 3
                     ' starts at 35 + 276 + 60 = 371.
-                    rect = New RectangleF(x, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 40, nNumarLiniiText)
-                    e.Graphics.DrawString(iCaracOrdonata.ToString, Font9, udtBrushText, rect, DrawFormat)
+                    rect = New RectangleF(x, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 40, nNumarLiniiText)
+                    e.Graphics.DrawString(iNrCrt.ToString, Font9, udtBrushText, rect, DrawFormat)
                     DrawFormat.Dispose()
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                     DrawFormat.Alignment = StringAlignment.Near
-                    rect = New RectangleF(x + 40, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 142, nNumarLiniiText)
+                    rect = New RectangleF(x + 40, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 142, nNumarLiniiText)
                     e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
                     iControlText = iControlText + 1
                     DrawFormat.Dispose()
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                     DrawFormat.Alignment = StringAlignment.Center
-                    rect = New RectangleF(x + 182, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 40, nNumarLiniiText)
+                    rect = New RectangleF(x + 182, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 40, nNumarLiniiText)
                     e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
                     iControlText = iControlText + 1
 
-                    rect = New RectangleF(x + 222, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 80, nNumarLiniiText)
+                    rect = New RectangleF(x + 222, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 80, nNumarLiniiText)
                     e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
                     iControlText = iControlText + 1
-                    rect = New RectangleF(x + 302, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                    rect = New RectangleF(x + 302, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
                     If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                         If bTiparesteleInLEI Then
                             e.Graphics.DrawString((CDbl(PattsArray(iControlText)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
@@ -459,11 +459,11 @@ Public Class frmProformaTipA4
                     ' steps back one to field 4 (value). From there, -1 is field 3 (price) and -2
                     ' is field 2 (quantity).
                     iControlText = iControlText + 2
-                    rect = New RectangleF(x + 414, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                    rect = New RectangleF(x + 414, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
                     e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
 
                     iControlText = iControlText - 1
-                    rect = New RectangleF(x + 526, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                    rect = New RectangleF(x + 526, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
                     If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                         If bTiparesteleInLEI Then
                             ' The lei value is the unit price converted and rounded to sZecimale,
@@ -495,7 +495,7 @@ Public Class frmProformaTipA4
                     Total_Valoare = Total_Valoare + CDbl(PattsArray(iControlText))
 
                     iControlText = iControlText + 2
-                    rect = New RectangleF(x + 638, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                    rect = New RectangleF(x + 638, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
                     If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                         If bTiparesteleInLEI Then
                             e.Graphics.DrawString((CDbl(PattsArray(iControlText)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
@@ -519,7 +519,7 @@ Public Class frmProformaTipA4
                         If cAppSettings.GetSetting("bLinieDespartitoare") Then
                             ' The line sits at the top of each row, so the first one coincides
                             ' with the top of the body.
-                            e.Graphics.DrawLine(udtPenLine, x, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), x + 750, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText))
+                            e.Graphics.DrawLine(udtPenLine, x, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), x + 750, y + 276 + ((iNrCrt - 1) * nNumarLiniiText))
                         End If
                     End If
                 Next
@@ -732,29 +732,29 @@ Public Class frmProformaTipA4
                 iControlText = 0
                 Dim PattsArray() As String = CType(arr.ToArray(GetType(String)), String())
 
-                For iCaracOrdonata = 1 To PattsArray.Length / 7
+                For iNrCrt = 1 To PattsArray.Length / 7
                     DrawFormat.Dispose()
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                     DrawFormat.Alignment = StringAlignment.Center
-                    rect = New RectangleF(x, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 40, nNumarLiniiText)
-                    e.Graphics.DrawString(iCaracOrdonata.ToString, Font9, udtBrushText, rect, DrawFormat)
+                    rect = New RectangleF(x, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 40, nNumarLiniiText)
+                    e.Graphics.DrawString(iNrCrt.ToString, Font9, udtBrushText, rect, DrawFormat)
                     DrawFormat.Dispose()
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                     DrawFormat.Alignment = StringAlignment.Near
-                    rect = New RectangleF(x + 40, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 254, nNumarLiniiText)
+                    rect = New RectangleF(x + 40, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 254, nNumarLiniiText)
                     e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
                     iControlText = iControlText + 1
                     DrawFormat.Dispose()
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                     DrawFormat.Alignment = StringAlignment.Center
-                    rect = New RectangleF(x + 294, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 40, nNumarLiniiText)
+                    rect = New RectangleF(x + 294, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 40, nNumarLiniiText)
                     e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
                     iControlText = iControlText + 1
 
-                    rect = New RectangleF(x + 334, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 80, nNumarLiniiText)
+                    rect = New RectangleF(x + 334, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 80, nNumarLiniiText)
                     e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
                     iControlText = iControlText + 1
-                    rect = New RectangleF(x + 414, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                    rect = New RectangleF(x + 414, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
                     If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                         If bTiparesteleInLEI Then
                             e.Graphics.DrawString((CDbl(PattsArray(iControlText)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
@@ -774,7 +774,7 @@ Public Class frmProformaTipA4
                     ' this layout does not print. The index ends on field 4 (value).
                     iControlText = iControlText + 2
                     iControlText = iControlText - 1
-                    rect = New RectangleF(x + 526, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                    rect = New RectangleF(x + 526, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
                     If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                         If bTiparesteleInLEI Then
                             e.Graphics.DrawString(CStr((CDbl(PattsArray(iControlText - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PattsArray(iControlText - 2)), Font9, udtBrushText, rect, DrawFormat)
@@ -796,7 +796,7 @@ Public Class frmProformaTipA4
                     Total_Valoare = Total_Valoare + CDbl(PattsArray(iControlText))
 
                     iControlText = iControlText + 2
-                    rect = New RectangleF(x + 638, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                    rect = New RectangleF(x + 638, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
                     If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                         If bTiparesteleInLEI Then
                             e.Graphics.DrawString((CDbl(PattsArray(iControlText)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
@@ -816,7 +816,7 @@ Public Class frmProformaTipA4
                     iControlText = iControlText + 1
                     If cAppSettings.GetSetting("bLinieDespartitoare") <> "" Then
                         If cAppSettings.GetSetting("bLinieDespartitoare") Then
-                            e.Graphics.DrawLine(udtPenLine, x, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), x + 750, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText))
+                            e.Graphics.DrawLine(udtPenLine, x, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), x + 750, y + 276 + ((iNrCrt - 1) * nNumarLiniiText))
                         End If
                     End If
                 Next
@@ -1000,29 +1000,29 @@ Public Class frmProformaTipA4
             iControlText = 0
             Dim PattsArray() As String = CType(arr.ToArray(GetType(String)), String())
 
-            For iCaracOrdonata = 1 To PattsArray.Length / 7
+            For iNrCrt = 1 To PattsArray.Length / 7
                 DrawFormat.Dispose()
                 DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                 DrawFormat.Alignment = StringAlignment.Center
-                rect = New RectangleF(x, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 40, nNumarLiniiText)
-                e.Graphics.DrawString(iCaracOrdonata.ToString, Font9, udtBrushText, rect, DrawFormat)
+                rect = New RectangleF(x, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 40, nNumarLiniiText)
+                e.Graphics.DrawString(iNrCrt.ToString, Font9, udtBrushText, rect, DrawFormat)
                 DrawFormat.Dispose()
                 DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                 DrawFormat.Alignment = StringAlignment.Near
-                rect = New RectangleF(x + 40, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 362, nNumarLiniiText)
+                rect = New RectangleF(x + 40, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 362, nNumarLiniiText)
                 e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
                 iControlText = iControlText + 1
                 DrawFormat.Dispose()
                 DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                 DrawFormat.Alignment = StringAlignment.Center
-                rect = New RectangleF(x + 402, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 40, nNumarLiniiText)
+                rect = New RectangleF(x + 402, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 40, nNumarLiniiText)
                 e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
                 iControlText = iControlText + 1
 
-                rect = New RectangleF(x + 442, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 84, nNumarLiniiText)
+                rect = New RectangleF(x + 442, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 84, nNumarLiniiText)
                 e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
                 iControlText = iControlText + 1
-                rect = New RectangleF(x + 526, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                rect = New RectangleF(x + 526, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
                 If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                     If bTiparesteleInLEI Then
                         e.Graphics.DrawString((CDbl(PattsArray(iControlText)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
@@ -1041,7 +1041,7 @@ Public Class frmProformaTipA4
                 ' One step moves from field 3 (price) to field 4 (value), so -1 and -2 again point
                 ' at price and quantity.
                 iControlText = iControlText + 1
-                rect = New RectangleF(x + 638, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                rect = New RectangleF(x + 638, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
                 If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                     If bTiparesteleInLEI Then
                         e.Graphics.DrawString(CStr((CDbl(PattsArray(iControlText - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PattsArray(iControlText - 2)), Font9, udtBrushText, rect, DrawFormat)
@@ -1067,7 +1067,7 @@ Public Class frmProformaTipA4
                 iControlText = iControlText + 2
                 If cAppSettings.GetSetting("bLinieDespartitoare") <> "" Then
                     If cAppSettings.GetSetting("bLinieDespartitoare") Then
-                        e.Graphics.DrawLine(udtPenLine, x, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText), x + 750, y + 276 + ((iCaracOrdonata - 1) * nNumarLiniiText))
+                        e.Graphics.DrawLine(udtPenLine, x, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), x + 750, y + 276 + ((iNrCrt - 1) * nNumarLiniiText))
                     End If
                 End If
             Next
