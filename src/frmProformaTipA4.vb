@@ -292,7 +292,7 @@ Public Class frmProformaTipA4
         If DataGridView1.SelectedCells.Item(3).Value.ToString <> "" Then sNoteFooterPag1 = "Data scadentă: " & Format(DataGridView1.SelectedCells.Item(3).Value, "dd.MM.yyyy") & vbCrLf
         If DataGridView1.SelectedCells.Item(21).Value.ToString <> "" Then sNoteFooterPag1 = sNoteFooterPag1 & DataGridView1.SelectedCells.Item(21).Value.ToString
 
-        Dim iNextPS, iControlText As Integer
+        Dim iNextPS, iIndexPS As Integer
         Dim Total_Valoare As Double = 0
         Dim Total_Plata_LEI As Double = 0
         Dim Total_Valoare_LEI As Double = 0
@@ -400,20 +400,20 @@ Public Class frmProformaTipA4
                 rect = New RectangleF(x + 638, y + 276, 112, iBodyHeight)
                 e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
 
-                ' PattsArray is copied from arr right after this call, so the call must stay
+                ' PSArray is copied from arr right after this call, so the call must stay
                 ' before the copy.
                 Get_PS_Proforma(DataGridView1.SelectedCells.Item(31).Value.ToString)
-                iControlText = 0
+                iIndexPS = 0
                 ' ToArray(GetType(String)) needs every element of arr to be a String; any other
                 ' element raises an InvalidCastException.
-                Dim PattsArray() As String = CType(arr.ToArray(GetType(String)), String())
+                Dim PSArray() As String = CType(arr.ToArray(GetType(String)), String())
 
                 ' Each item takes seven consecutive strings: 0 name, 1 unit, 2 quantity, 3 unit
                 ' price, 4 value, 5 VAT rate, 6 VAT value. Item k therefore starts at index 7 * (k
                 ' - 1). The length must be a multiple of 7, because "/" gives a Double that is
                 ' rounded to the Integer bound; 11 / 7 rounds to 2 and would index past the end.
                 ' An empty array runs no rows and leaves every total at 0.
-                For iNrCrt = 1 To PattsArray.Length / 7
+                For iNrCrt = 1 To PSArray.Length / 7
                     ' A fresh StringFormat per cell fixes the alignment for that cell. After the
                     ' loop DrawFormat holds whatever was set last, hence the reset further on.
                     DrawFormat.Dispose()
@@ -427,42 +427,42 @@ Public Class frmProformaTipA4
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                     DrawFormat.Alignment = StringAlignment.Near
                     rect = New RectangleF(x + 40, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 142, nNumarLiniiText)
-                    e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
-                    iControlText = iControlText + 1
+                    e.Graphics.DrawString(PSArray(iIndexPS), Font9, udtBrushText, rect, DrawFormat)
+                    iIndexPS = iIndexPS + 1
                     DrawFormat.Dispose()
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                     DrawFormat.Alignment = StringAlignment.Center
                     rect = New RectangleF(x + 182, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 40, nNumarLiniiText)
-                    e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
-                    iControlText = iControlText + 1
+                    e.Graphics.DrawString(PSArray(iIndexPS), Font9, udtBrushText, rect, DrawFormat)
+                    iIndexPS = iIndexPS + 1
 
                     rect = New RectangleF(x + 222, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 80, nNumarLiniiText)
-                    e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
-                    iControlText = iControlText + 1
+                    e.Graphics.DrawString(PSArray(iIndexPS), Font9, udtBrushText, rect, DrawFormat)
+                    iIndexPS = iIndexPS + 1
                     rect = New RectangleF(x + 302, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
                     If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                         If bTiparesteleInLEI Then
-                            e.Graphics.DrawString((CDbl(PattsArray(iControlText)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                            e.Graphics.DrawString((CDbl(PSArray(iIndexPS)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                         Else
                             If bTipaEchivalentLEI Then
-                                e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
-                                                      "[" & (CDbl(PattsArray(iControlText)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) & " LEI]", Font9, udtBrushText, rect, DrawFormat)
+                                e.Graphics.DrawString(CDbl(PSArray(iIndexPS)).ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
+                                                      "[" & (CDbl(PSArray(iIndexPS)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) & " LEI]", Font9, udtBrushText, rect, DrawFormat)
                             Else
-                                e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                                e.Graphics.DrawString(CDbl(PSArray(iIndexPS)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                        e.Graphics.DrawString(CDbl(PSArray(iIndexPS)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                     End If
 
                     ' Two steps forward reach field 5 (rate) for the rate column. The index then
                     ' steps back one to field 4 (value). From there, -1 is field 3 (price) and -2
                     ' is field 2 (quantity).
-                    iControlText = iControlText + 2
+                    iIndexPS = iIndexPS + 2
                     rect = New RectangleF(x + 414, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
-                    e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
+                    e.Graphics.DrawString(PSArray(iIndexPS), Font9, udtBrushText, rect, DrawFormat)
 
-                    iControlText = iControlText - 1
+                    iIndexPS = iIndexPS - 1
                     rect = New RectangleF(x + 526, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
                     If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                         If bTiparesteleInLEI Then
@@ -470,51 +470,51 @@ Public Class frmProformaTipA4
                             ' then multiplied by the quantity. It therefore matches the printed
                             ' lei unit price times column 3. With a "0.00" format, price 10 at
                             ' rate 4.9753 becomes 49.75, and times quantity 3 gives 149.25.
-                            e.Graphics.DrawString(CStr((CDbl(PattsArray(iControlText - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PattsArray(iControlText - 2)), Font9, udtBrushText, rect, DrawFormat)
+                            e.Graphics.DrawString(CStr((CDbl(PSArray(iIndexPS - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PSArray(iIndexPS - 2)), Font9, udtBrushText, rect, DrawFormat)
                         Else
                             If bTipaEchivalentLEI Then
-                                e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
-                                                    "[" & CStr((CDbl(PattsArray(iControlText - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PattsArray(iControlText - 2)) & " LEI]", Font9, udtBrushText, rect, DrawFormat)
+                                e.Graphics.DrawString(CDbl(PSArray(iIndexPS)).ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
+                                                    "[" & CStr((CDbl(PSArray(iIndexPS - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PSArray(iIndexPS - 2)) & " LEI]", Font9, udtBrushText, rect, DrawFormat)
                             Else
                                 ' The value is recomputed as price times quantity through implicit
                                 ' string conversion and is not formatted with sZecimale.
-                                e.Graphics.DrawString(CStr(PattsArray(iControlText - 1) * PattsArray(iControlText - 2)), Font9, udtBrushText, rect, DrawFormat)
+                                e.Graphics.DrawString(CStr(PSArray(iIndexPS - 1) * PSArray(iIndexPS - 2)), Font9, udtBrushText, rect, DrawFormat)
                             End If
                         End If
                     Else
                         ' With rate 1 the stored field 4 is printed.
-                        e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                        e.Graphics.DrawString(CDbl(PSArray(iIndexPS)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                     End If
 
                     ' Runs only for a rate other than 1. It sums the per-row lei values computed
                     ' as above, giving the lei sum for column 6 and the base of the lei grand
                     ' total.
-                    If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then Total_Valoare_LEI = Total_Valoare_LEI + (CDbl(PattsArray(iControlText - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PattsArray(iControlText - 2)
+                    If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then Total_Valoare_LEI = Total_Valoare_LEI + (CDbl(PSArray(iIndexPS - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PSArray(iIndexPS - 2)
                     ' Sums stored field 4 in the document currency, not the recomputed price times
                     ' quantity.
-                    Total_Valoare = Total_Valoare + CDbl(PattsArray(iControlText))
+                    Total_Valoare = Total_Valoare + CDbl(PSArray(iIndexPS))
 
-                    iControlText = iControlText + 2
+                    iIndexPS = iIndexPS + 2
                     rect = New RectangleF(x + 638, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
                     If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                         If bTiparesteleInLEI Then
-                            e.Graphics.DrawString((CDbl(PattsArray(iControlText)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                            e.Graphics.DrawString((CDbl(PSArray(iIndexPS)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                         Else
                             If bTipaEchivalentLEI Then
-                                e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
-                                                    "[" & (CDbl(PattsArray(iControlText)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) & " LEI]", Font9, udtBrushText, rect, DrawFormat)
+                                e.Graphics.DrawString(CDbl(PSArray(iIndexPS)).ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
+                                                    "[" & (CDbl(PSArray(iIndexPS)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) & " LEI]", Font9, udtBrushText, rect, DrawFormat)
                             Else
-                                e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                                e.Graphics.DrawString(CDbl(PSArray(iIndexPS)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                        e.Graphics.DrawString(CDbl(PSArray(iIndexPS)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                     End If
                     ' Sums stored field 6 in the document currency.
-                    Total_TVA = Total_TVA + CDbl(PattsArray(iControlText))
+                    Total_TVA = Total_TVA + CDbl(PSArray(iIndexPS))
 
                     ' This steps past field 6, leaving the index on field 0 of the next item.
-                    iControlText = iControlText + 1
+                    iIndexPS = iIndexPS + 1
                     If cAppSettings.GetSetting("bLinieDespartitoare") <> "" Then
                         If cAppSettings.GetSetting("bLinieDespartitoare") Then
                             ' The line sits at the top of each row, so the first one coincides
@@ -729,10 +729,10 @@ Public Class frmProformaTipA4
                 e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
 
                 Get_PS_Proforma(DataGridView1.SelectedCells.Item(31).Value.ToString)
-                iControlText = 0
-                Dim PattsArray() As String = CType(arr.ToArray(GetType(String)), String())
+                iIndexPS = 0
+                Dim PSArray() As String = CType(arr.ToArray(GetType(String)), String())
 
-                For iNrCrt = 1 To PattsArray.Length / 7
+                For iNrCrt = 1 To PSArray.Length / 7
                     DrawFormat.Dispose()
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                     DrawFormat.Alignment = StringAlignment.Center
@@ -742,78 +742,78 @@ Public Class frmProformaTipA4
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                     DrawFormat.Alignment = StringAlignment.Near
                     rect = New RectangleF(x + 40, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 254, nNumarLiniiText)
-                    e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
-                    iControlText = iControlText + 1
+                    e.Graphics.DrawString(PSArray(iIndexPS), Font9, udtBrushText, rect, DrawFormat)
+                    iIndexPS = iIndexPS + 1
                     DrawFormat.Dispose()
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                     DrawFormat.Alignment = StringAlignment.Center
                     rect = New RectangleF(x + 294, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 40, nNumarLiniiText)
-                    e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
-                    iControlText = iControlText + 1
+                    e.Graphics.DrawString(PSArray(iIndexPS), Font9, udtBrushText, rect, DrawFormat)
+                    iIndexPS = iIndexPS + 1
 
                     rect = New RectangleF(x + 334, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 80, nNumarLiniiText)
-                    e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
-                    iControlText = iControlText + 1
+                    e.Graphics.DrawString(PSArray(iIndexPS), Font9, udtBrushText, rect, DrawFormat)
+                    iIndexPS = iIndexPS + 1
                     rect = New RectangleF(x + 414, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
                     If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                         If bTiparesteleInLEI Then
-                            e.Graphics.DrawString((CDbl(PattsArray(iControlText)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                            e.Graphics.DrawString((CDbl(PSArray(iIndexPS)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                         Else
                             If bTipaEchivalentLEI Then
-                                e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
-                                                    "[" & (CDbl(PattsArray(iControlText)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) & " LEI]", Font9, udtBrushText, rect, DrawFormat)
+                                e.Graphics.DrawString(CDbl(PSArray(iIndexPS)).ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
+                                                    "[" & (CDbl(PSArray(iIndexPS)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) & " LEI]", Font9, udtBrushText, rect, DrawFormat)
                             Else
-                                e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                                e.Graphics.DrawString(CDbl(PSArray(iIndexPS)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                        e.Graphics.DrawString(CDbl(PSArray(iIndexPS)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                     End If
 
                     ' Together with the next line this is a net +1, skipping field 5 (rate), which
                     ' this layout does not print. The index ends on field 4 (value).
-                    iControlText = iControlText + 2
-                    iControlText = iControlText - 1
+                    iIndexPS = iIndexPS + 2
+                    iIndexPS = iIndexPS - 1
                     rect = New RectangleF(x + 526, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
                     If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                         If bTiparesteleInLEI Then
-                            e.Graphics.DrawString(CStr((CDbl(PattsArray(iControlText - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PattsArray(iControlText - 2)), Font9, udtBrushText, rect, DrawFormat)
+                            e.Graphics.DrawString(CStr((CDbl(PSArray(iIndexPS - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PSArray(iIndexPS - 2)), Font9, udtBrushText, rect, DrawFormat)
                         Else
                             If bTipaEchivalentLEI Then
-                                e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
-                                                    "[" & CStr((CDbl(PattsArray(iControlText - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PattsArray(iControlText - 2)) & " LEI]", Font9, udtBrushText, rect, DrawFormat)
+                                e.Graphics.DrawString(CDbl(PSArray(iIndexPS)).ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
+                                                    "[" & CStr((CDbl(PSArray(iIndexPS - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PSArray(iIndexPS - 2)) & " LEI]", Font9, udtBrushText, rect, DrawFormat)
                             Else
-                                e.Graphics.DrawString(CStr(PattsArray(iControlText - 1) * PattsArray(iControlText - 2)), Font9, udtBrushText, rect, DrawFormat)
+                                e.Graphics.DrawString(CStr(PSArray(iIndexPS - 1) * PSArray(iIndexPS - 2)), Font9, udtBrushText, rect, DrawFormat)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                        e.Graphics.DrawString(CDbl(PSArray(iIndexPS)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                     End If
 
                     ' Same lei accumulation as the standard layout: the rounded lei price times
                     ' quantity.
-                    If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then Total_Valoare_LEI = Total_Valoare_LEI + (CDbl(PattsArray(iControlText - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PattsArray(iControlText - 2)
-                    Total_Valoare = Total_Valoare + CDbl(PattsArray(iControlText))
+                    If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then Total_Valoare_LEI = Total_Valoare_LEI + (CDbl(PSArray(iIndexPS - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PSArray(iIndexPS - 2)
+                    Total_Valoare = Total_Valoare + CDbl(PSArray(iIndexPS))
 
-                    iControlText = iControlText + 2
+                    iIndexPS = iIndexPS + 2
                     rect = New RectangleF(x + 638, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
                     If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                         If bTiparesteleInLEI Then
-                            e.Graphics.DrawString((CDbl(PattsArray(iControlText)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                            e.Graphics.DrawString((CDbl(PSArray(iIndexPS)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                         Else
                             If bTipaEchivalentLEI Then
-                                e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
-                                                    "[" & (CDbl(PattsArray(iControlText)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) & " LEI]", Font9, udtBrushText, rect, DrawFormat)
+                                e.Graphics.DrawString(CDbl(PSArray(iIndexPS)).ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
+                                                    "[" & (CDbl(PSArray(iIndexPS)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) & " LEI]", Font9, udtBrushText, rect, DrawFormat)
                             Else
-                                e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                                e.Graphics.DrawString(CDbl(PSArray(iIndexPS)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                        e.Graphics.DrawString(CDbl(PSArray(iIndexPS)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                     End If
-                    Total_TVA = Total_TVA + CDbl(PattsArray(iControlText))
+                    Total_TVA = Total_TVA + CDbl(PSArray(iIndexPS))
 
-                    iControlText = iControlText + 1
+                    iIndexPS = iIndexPS + 1
                     If cAppSettings.GetSetting("bLinieDespartitoare") <> "" Then
                         If cAppSettings.GetSetting("bLinieDespartitoare") Then
                             e.Graphics.DrawLine(udtPenLine, x, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), x + 750, y + 276 + ((iNrCrt - 1) * nNumarLiniiText))
@@ -997,10 +997,10 @@ Public Class frmProformaTipA4
             e.Graphics.DrawRectangle(udtPenLine, Rectangle.Truncate(rect))
 
             Get_PS_Proforma(DataGridView1.SelectedCells.Item(31).Value.ToString)
-            iControlText = 0
-            Dim PattsArray() As String = CType(arr.ToArray(GetType(String)), String())
+            iIndexPS = 0
+            Dim PSArray() As String = CType(arr.ToArray(GetType(String)), String())
 
-            For iNrCrt = 1 To PattsArray.Length / 7
+            For iNrCrt = 1 To PSArray.Length / 7
                 DrawFormat.Dispose()
                 DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                 DrawFormat.Alignment = StringAlignment.Center
@@ -1010,61 +1010,61 @@ Public Class frmProformaTipA4
                 DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                 DrawFormat.Alignment = StringAlignment.Near
                 rect = New RectangleF(x + 40, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 362, nNumarLiniiText)
-                e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
-                iControlText = iControlText + 1
+                e.Graphics.DrawString(PSArray(iIndexPS), Font9, udtBrushText, rect, DrawFormat)
+                iIndexPS = iIndexPS + 1
                 DrawFormat.Dispose()
                 DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                 DrawFormat.Alignment = StringAlignment.Center
                 rect = New RectangleF(x + 402, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 40, nNumarLiniiText)
-                e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
-                iControlText = iControlText + 1
+                e.Graphics.DrawString(PSArray(iIndexPS), Font9, udtBrushText, rect, DrawFormat)
+                iIndexPS = iIndexPS + 1
 
                 rect = New RectangleF(x + 442, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 84, nNumarLiniiText)
-                e.Graphics.DrawString(PattsArray(iControlText), Font9, udtBrushText, rect, DrawFormat)
-                iControlText = iControlText + 1
+                e.Graphics.DrawString(PSArray(iIndexPS), Font9, udtBrushText, rect, DrawFormat)
+                iIndexPS = iIndexPS + 1
                 rect = New RectangleF(x + 526, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
                 If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                     If bTiparesteleInLEI Then
-                        e.Graphics.DrawString((CDbl(PattsArray(iControlText)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                        e.Graphics.DrawString((CDbl(PSArray(iIndexPS)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                     Else
                         If bTipaEchivalentLEI Then
-                            e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
-                                                "[" & (CDbl(PattsArray(iControlText)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) & " LEI]", Font9, udtBrushText, rect, DrawFormat)
+                            e.Graphics.DrawString(CDbl(PSArray(iIndexPS)).ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
+                                                "[" & (CDbl(PSArray(iIndexPS)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) & " LEI]", Font9, udtBrushText, rect, DrawFormat)
                         Else
-                            e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                            e.Graphics.DrawString(CDbl(PSArray(iIndexPS)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                         End If
                     End If
                 Else
-                    e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                    e.Graphics.DrawString(CDbl(PSArray(iIndexPS)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                 End If
 
                 ' One step moves from field 3 (price) to field 4 (value), so -1 and -2 again point
                 ' at price and quantity.
-                iControlText = iControlText + 1
+                iIndexPS = iIndexPS + 1
                 rect = New RectangleF(x + 638, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
                 If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                     If bTiparesteleInLEI Then
-                        e.Graphics.DrawString(CStr((CDbl(PattsArray(iControlText - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PattsArray(iControlText - 2)), Font9, udtBrushText, rect, DrawFormat)
+                        e.Graphics.DrawString(CStr((CDbl(PSArray(iIndexPS - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PSArray(iIndexPS - 2)), Font9, udtBrushText, rect, DrawFormat)
                     Else
                         If bTipaEchivalentLEI Then
-                            e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
-                                                "[" & CStr((CDbl(PattsArray(iControlText - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PattsArray(iControlText - 2)) & " LEI]", Font9, udtBrushText, rect, DrawFormat)
+                            e.Graphics.DrawString(CDbl(PSArray(iIndexPS)).ToString(sZecimale) & " " & DataGridView1.SelectedCells.Item(22).Value.ToString & vbCrLf & _
+                                                "[" & CStr((CDbl(PSArray(iIndexPS - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PSArray(iIndexPS - 2)) & " LEI]", Font9, udtBrushText, rect, DrawFormat)
                         Else
-                            e.Graphics.DrawString(CStr(PattsArray(iControlText - 1) * PattsArray(iControlText - 2)), Font9, udtBrushText, rect, DrawFormat)
+                            e.Graphics.DrawString(CStr(PSArray(iIndexPS - 1) * PSArray(iIndexPS - 2)), Font9, udtBrushText, rect, DrawFormat)
                         End If
                     End If
                 Else
-                    e.Graphics.DrawString(CDbl(PattsArray(iControlText)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
+                    e.Graphics.DrawString(CDbl(PSArray(iIndexPS)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
                 End If
-                If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then Total_Plata_LEI = Total_Plata_LEI + (CDbl(PattsArray(iControlText - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PattsArray(iControlText - 2)
-                Total_Valoare = Total_Valoare + CDbl(PattsArray(iControlText))
+                If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then Total_Plata_LEI = Total_Plata_LEI + (CDbl(PSArray(iIndexPS - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PSArray(iIndexPS - 2)
+                Total_Valoare = Total_Valoare + CDbl(PSArray(iIndexPS))
 
                 ' One step, then two more below, moves from field 4 to field 0 of the next item,
                 ' skipping the VAT fields 5 and 6.
-                iControlText = iControlText + 1
+                iIndexPS = iIndexPS + 1
                 Total_TVA = Total_TVA + 0
 
-                iControlText = iControlText + 2
+                iIndexPS = iIndexPS + 2
                 If cAppSettings.GetSetting("bLinieDespartitoare") <> "" Then
                     If cAppSettings.GetSetting("bLinieDespartitoare") Then
                         e.Graphics.DrawLine(udtPenLine, x, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), x + 750, y + 276 + ((iNrCrt - 1) * nNumarLiniiText))
