@@ -365,9 +365,9 @@ Public Class frmProformaTipA7
         '------------- tabel cu facturi --------------------
         '------------- Stabilim numarul de coloane pentru tabel --------------------
         Dim i As Integer
-        Dim T9 As Double = 0
-        Dim T10 As Double = 0
-        Dim T11 As Double = 0
+        Dim TotalValoare As Double = 0
+        Dim TotalTVA As Double = 0
+        Dim TotalPlata As Double = 0
         format.Alignment = StringAlignment.Center
         ' Three layouts share the page: full VAT with a rate on each line, a single VAT rate shown
         ' once above the table, and no VAT columns when IsNeplatitorTVA_Proforma returns True.
@@ -658,10 +658,10 @@ Public Class frmProformaTipA7
                     Else
                         e.Graphics.DrawString((CDbl(mytable(readIndex))).ToString(sZecimale), Font1, SolidBrush, r1, format)
                     End If
-                    ' T9 and T10 add up the stored amounts before any conversion to lei. The lei
+                    ' TotalValoare and TotalTVA add up the stored amounts before any conversion to lei. The lei
                     ' totals below are these sums times the rate, so they can differ in the last
                     ' digit from adding the rounded lei figures of each row.
-                    T9 = T9 + CDbl(mytable(readIndex))
+                    TotalValoare = TotalValoare + CDbl(mytable(readIndex))
                     ' Moves from the value at offset 4 to the VAT amount at offset 6, skipping the
                     ' rate already printed.
                     readIndex = readIndex + 2
@@ -682,7 +682,7 @@ Public Class frmProformaTipA7
                     Else
                         e.Graphics.DrawString((CDbl(mytable(readIndex))).ToString(sZecimale), Font1, SolidBrush, r1, format)
                     End If
-                    T10 = T10 + CDbl(mytable(readIndex))
+                    TotalTVA = TotalTVA + CDbl(mytable(readIndex))
                     ' Leaves readIndex on offset 0 of the next row. Each pass must advance exactly
                     ' 7.
                     readIndex = readIndex + 1
@@ -700,8 +700,8 @@ Public Class frmProformaTipA7
                     End If
                 Loop Until OK = True
 
-                ' T11 is the amount due, value plus VAT, matching the label "col. 6 + col. 7".
-                T11 = T9 + T10
+                ' TotalPlata is the amount due, value plus VAT, matching the label "col. 6 + col. 7".
+                TotalPlata = TotalValoare + TotalTVA
 
                 '-------------------------------------------------
                 '------------- zona de semnaturi -----------------
@@ -771,20 +771,20 @@ Public Class frmProformaTipA7
                 r1.Height = 50
                 r1.Width = 112
                 e.Graphics.DrawRectangle(ThinPen, System.Drawing.Rectangle.Truncate(r1))
-                ' Totals convert T9, T10 and T11 with the same rate and precedence as the line
+                ' Totals convert TotalValoare, TotalTVA and TotalPlata with the same rate and precedence as the line
                 ' amounts.
                 If dgv.SelectedCells(23).Value.ToString <> CDbl(1) Then
                     If TiparesteDoarInLEI = True Then
-                        e.Graphics.DrawString((T9 * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString(sZecimale), Font1, SolidBrush, r1, format)
+                        e.Graphics.DrawString((TotalValoare * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString(sZecimale), Font1, SolidBrush, r1, format)
                     Else
                         If TiparesteEchivalentaLEI = True Then
-                            e.Graphics.DrawString(T9.ToString(sZecimale) & " " & dgv.SelectedCells(22).Value.ToString & ControlChars.NewLine & "[" & (T9 * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString(sZecimale) & " LEI]", Font1, SolidBrush, r1, format)
+                            e.Graphics.DrawString(TotalValoare.ToString(sZecimale) & " " & dgv.SelectedCells(22).Value.ToString & ControlChars.NewLine & "[" & (TotalValoare * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString(sZecimale) & " LEI]", Font1, SolidBrush, r1, format)
                         Else
-                            e.Graphics.DrawString(T9.ToString(sZecimale), Font1, SolidBrush, r1, format)
+                            e.Graphics.DrawString(TotalValoare.ToString(sZecimale), Font1, SolidBrush, r1, format)
                         End If
                     End If
                 Else
-                    e.Graphics.DrawString(T9.ToString(sZecimale), Font1, SolidBrush, r1, format)
+                    e.Graphics.DrawString(TotalValoare.ToString(sZecimale), Font1, SolidBrush, r1, format)
                 End If
                 ' Pret tva
                 r1.Y = marginY + crtpage
@@ -794,16 +794,16 @@ Public Class frmProformaTipA7
                 e.Graphics.DrawRectangle(ThinPen, System.Drawing.Rectangle.Truncate(r1))
                 If dgv.SelectedCells(23).Value.ToString <> CDbl(1) Then
                     If TiparesteDoarInLEI = True Then
-                        e.Graphics.DrawString((T10 * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString(sZecimale), Font1, SolidBrush, r1, format)
+                        e.Graphics.DrawString((TotalTVA * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString(sZecimale), Font1, SolidBrush, r1, format)
                     Else
                         If TiparesteEchivalentaLEI = True Then
-                            e.Graphics.DrawString(T10.ToString(sZecimale) & " " & dgv.SelectedCells(22).Value.ToString & ControlChars.NewLine & "[" & (T10 * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString(sZecimale) & " LEI]", Font1, SolidBrush, r1, format)
+                            e.Graphics.DrawString(TotalTVA.ToString(sZecimale) & " " & dgv.SelectedCells(22).Value.ToString & ControlChars.NewLine & "[" & (TotalTVA * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString(sZecimale) & " LEI]", Font1, SolidBrush, r1, format)
                         Else
-                            e.Graphics.DrawString(T10.ToString(sZecimale), Font1, SolidBrush, r1, format)
+                            e.Graphics.DrawString(TotalTVA.ToString(sZecimale), Font1, SolidBrush, r1, format)
                         End If
                     End If
                 Else
-                    e.Graphics.DrawString(T10.ToString(sZecimale), Font1, SolidBrush, r1, format)
+                    e.Graphics.DrawString(TotalTVA.ToString(sZecimale), Font1, SolidBrush, r1, format)
                 End If
                 ' Total de plata
                 r1.Y = marginY + crtpage + 50
@@ -822,16 +822,16 @@ Public Class frmProformaTipA7
                         ' Grand totals use a fixed two-decimal pattern with group separators,
                         ' while line amounts use sZecimale. 12345.678 prints as 12,345.68, with
                         ' the current culture's separators.
-                        e.Graphics.DrawString((T11 * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString("#,##0.00"), FontT, SolidBrush, r1, format)
+                        e.Graphics.DrawString((TotalPlata * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString("#,##0.00"), FontT, SolidBrush, r1, format)
                     Else
                         If TiparesteEchivalentaLEI = True Then
-                            e.Graphics.DrawString(T11.ToString("#,##0.00") & " " & dgv.SelectedCells(22).Value.ToString & ControlChars.NewLine & "[" & (T11 * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString("#,##0.00") & " LEI]", FontT, SolidBrush, r1, format)
+                            e.Graphics.DrawString(TotalPlata.ToString("#,##0.00") & " " & dgv.SelectedCells(22).Value.ToString & ControlChars.NewLine & "[" & (TotalPlata * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString("#,##0.00") & " LEI]", FontT, SolidBrush, r1, format)
                         Else
-                            e.Graphics.DrawString(T11.ToString("#,##0.00"), FontT, SolidBrush, r1, format)
+                            e.Graphics.DrawString(TotalPlata.ToString("#,##0.00"), FontT, SolidBrush, r1, format)
                         End If
                     End If
                 Else
-                    e.Graphics.DrawString(T11.ToString("#,##0.00"), FontT, SolidBrush, r1, format)
+                    e.Graphics.DrawString(TotalPlata.ToString("#,##0.00"), FontT, SolidBrush, r1, format)
                 End If
                 format.Alignment = StringAlignment.Near
             Else
@@ -1085,7 +1085,7 @@ Public Class frmProformaTipA7
                     Else
                         e.Graphics.DrawString((CDbl(mytable(readIndex))).ToString(sZecimale), Font1, SolidBrush, r1, format)
                     End If
-                    T9 = T9 + CDbl(mytable(readIndex))
+                    TotalValoare = TotalValoare + CDbl(mytable(readIndex))
                     ' Skips the VAT rate at offset 5 and lands on the VAT amount at offset 6.
                     readIndex = readIndex + 2
                     r1.Y = marginY + 90 + 35 + (i - 1) * sb
@@ -1105,7 +1105,7 @@ Public Class frmProformaTipA7
                     Else
                         e.Graphics.DrawString((CDbl(mytable(readIndex))).ToString(sZecimale), Font1, SolidBrush, r1, format)
                     End If
-                    T10 = T10 + CDbl(mytable(readIndex))
+                    TotalTVA = TotalTVA + CDbl(mytable(readIndex))
                     readIndex = readIndex + 1
 
                     'Trage o linie de separare intre inregistrari
@@ -1121,7 +1121,7 @@ Public Class frmProformaTipA7
                     End If
                 Loop Until OK = True
 
-                T11 = T9 + T10
+                TotalPlata = TotalValoare + TotalTVA
 
                 '-------------------------------------------------
                 '------------- zona de semnaturi -----------------
@@ -1189,16 +1189,16 @@ Public Class frmProformaTipA7
                 e.Graphics.DrawRectangle(ThinPen, System.Drawing.Rectangle.Truncate(r1))
                 If dgv.SelectedCells(23).Value.ToString <> CDbl(1) Then
                     If TiparesteDoarInLEI = True Then
-                        e.Graphics.DrawString((T9 * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString(sZecimale), Font1, SolidBrush, r1, format)
+                        e.Graphics.DrawString((TotalValoare * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString(sZecimale), Font1, SolidBrush, r1, format)
                     Else
                         If TiparesteEchivalentaLEI = True Then
-                            e.Graphics.DrawString(T9.ToString(sZecimale) & " " & dgv.SelectedCells(22).Value.ToString & ControlChars.NewLine & "[" & (T9 * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString(sZecimale) & " LEI]", Font1, SolidBrush, r1, format)
+                            e.Graphics.DrawString(TotalValoare.ToString(sZecimale) & " " & dgv.SelectedCells(22).Value.ToString & ControlChars.NewLine & "[" & (TotalValoare * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString(sZecimale) & " LEI]", Font1, SolidBrush, r1, format)
                         Else
-                            e.Graphics.DrawString(T9.ToString(sZecimale), Font1, SolidBrush, r1, format)
+                            e.Graphics.DrawString(TotalValoare.ToString(sZecimale), Font1, SolidBrush, r1, format)
                         End If
                     End If
                 Else
-                    e.Graphics.DrawString(T9.ToString(sZecimale), Font1, SolidBrush, r1, format)
+                    e.Graphics.DrawString(TotalValoare.ToString(sZecimale), Font1, SolidBrush, r1, format)
                 End If
                 ' Pret tva
                 r1.Y = marginY + crtpage
@@ -1208,16 +1208,16 @@ Public Class frmProformaTipA7
                 e.Graphics.DrawRectangle(ThinPen, System.Drawing.Rectangle.Truncate(r1))
                 If dgv.SelectedCells(23).Value.ToString <> CDbl(1) Then
                     If TiparesteDoarInLEI = True Then
-                        e.Graphics.DrawString((T10 * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString(sZecimale), Font1, SolidBrush, r1, format)
+                        e.Graphics.DrawString((TotalTVA * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString(sZecimale), Font1, SolidBrush, r1, format)
                     Else
                         If TiparesteEchivalentaLEI = True Then
-                            e.Graphics.DrawString(T10.ToString(sZecimale) & " " & dgv.SelectedCells(22).Value.ToString & ControlChars.NewLine & "[" & (T10 * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString(sZecimale) & " LEI]", Font1, SolidBrush, r1, format)
+                            e.Graphics.DrawString(TotalTVA.ToString(sZecimale) & " " & dgv.SelectedCells(22).Value.ToString & ControlChars.NewLine & "[" & (TotalTVA * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString(sZecimale) & " LEI]", Font1, SolidBrush, r1, format)
                         Else
-                            e.Graphics.DrawString(T10.ToString(sZecimale), Font1, SolidBrush, r1, format)
+                            e.Graphics.DrawString(TotalTVA.ToString(sZecimale), Font1, SolidBrush, r1, format)
                         End If
                     End If
                 Else
-                    e.Graphics.DrawString(T10.ToString(sZecimale), Font1, SolidBrush, r1, format)
+                    e.Graphics.DrawString(TotalTVA.ToString(sZecimale), Font1, SolidBrush, r1, format)
                 End If
                 ' Total de plata
                 r1.Y = marginY + crtpage + 50
@@ -1232,16 +1232,16 @@ Public Class frmProformaTipA7
                 r1.Width = 224
                 If dgv.SelectedCells(23).Value.ToString <> CDbl(1) Then
                     If TiparesteDoarInLEI = True Then
-                        e.Graphics.DrawString((T11 * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString("#,##0.00"), FontT, SolidBrush, r1, format)
+                        e.Graphics.DrawString((TotalPlata * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString("#,##0.00"), FontT, SolidBrush, r1, format)
                     Else
                         If TiparesteEchivalentaLEI = True Then
-                            e.Graphics.DrawString(T11.ToString("#,##0.00") & " " & dgv.SelectedCells(22).Value.ToString & ControlChars.NewLine & "[" & (T11 * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString("#,##0.00") & " LEI]", FontT, SolidBrush, r1, format)
+                            e.Graphics.DrawString(TotalPlata.ToString("#,##0.00") & " " & dgv.SelectedCells(22).Value.ToString & ControlChars.NewLine & "[" & (TotalPlata * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString("#,##0.00") & " LEI]", FontT, SolidBrush, r1, format)
                         Else
-                            e.Graphics.DrawString(T11.ToString("#,##0.00"), FontT, SolidBrush, r1, format)
+                            e.Graphics.DrawString(TotalPlata.ToString("#,##0.00"), FontT, SolidBrush, r1, format)
                         End If
                     End If
                 Else
-                    e.Graphics.DrawString(T11.ToString("#,##0.00"), FontT, SolidBrush, r1, format)
+                    e.Graphics.DrawString(TotalPlata.ToString("#,##0.00"), FontT, SolidBrush, r1, format)
                 End If
                 format.Alignment = StringAlignment.Near
             End If
@@ -1466,10 +1466,10 @@ Public Class frmProformaTipA7
                 Else
                     e.Graphics.DrawString((CDbl(mytable(readIndex))).ToString(sZecimale), Font1, SolidBrush, r1, format)
                 End If
-                T9 = T9 + CDbl(mytable(readIndex))
+                TotalValoare = TotalValoare + CDbl(mytable(readIndex))
                 readIndex = readIndex + 1
-                ' No VAT is added in this layout, so T10 stays 0 and T11 equals T9.
-                T10 = T10 + 0
+                ' No VAT is added in this layout, so TotalTVA stays 0 and TotalPlata equals TotalValoare.
+                TotalTVA = TotalTVA + 0
                 ' Together with the previous step this skips offsets 5 and 6 and keeps the stride
                 ' of 7 strings per row.
                 readIndex = readIndex + 2
@@ -1487,7 +1487,7 @@ Public Class frmProformaTipA7
                 End If
             Loop Until OK = True
 
-            T11 = T9 + T10
+            TotalPlata = TotalValoare + TotalTVA
 
             '-------------------------------------------------
             '------------- zona de semnaturi -----------------
@@ -1556,16 +1556,16 @@ Public Class frmProformaTipA7
             r1.Width = 112
             If dgv.SelectedCells(23).Value.ToString <> CDbl(1) Then
                 If TiparesteDoarInLEI = True Then
-                    e.Graphics.DrawString((T11 * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString("#,##0.00"), FontT, SolidBrush, r1, format)
+                    e.Graphics.DrawString((TotalPlata * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString("#,##0.00"), FontT, SolidBrush, r1, format)
                 Else
                     If TiparesteEchivalentaLEI = True Then
-                        e.Graphics.DrawString(T11.ToString("#,##0.00") & " " & dgv.SelectedCells(22).Value.ToString & ControlChars.NewLine & "[" & (T11 * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString("#,##0.00") & " LEI]", FontT, SolidBrush, r1, format)
+                        e.Graphics.DrawString(TotalPlata.ToString("#,##0.00") & " " & dgv.SelectedCells(22).Value.ToString & ControlChars.NewLine & "[" & (TotalPlata * CDbl(dgv.SelectedCells(23).Value.ToString)).ToString("#,##0.00") & " LEI]", FontT, SolidBrush, r1, format)
                     Else
-                        e.Graphics.DrawString(T11.ToString("#,##0.00"), FontT, SolidBrush, r1, format)
+                        e.Graphics.DrawString(TotalPlata.ToString("#,##0.00"), FontT, SolidBrush, r1, format)
                     End If
                 End If
             Else
-                e.Graphics.DrawString(T11.ToString("#,##0.00"), FontT, SolidBrush, r1, format)
+                e.Graphics.DrawString(TotalPlata.ToString("#,##0.00"), FontT, SolidBrush, r1, format)
             End If
             format.Alignment = StringAlignment.Near
 
