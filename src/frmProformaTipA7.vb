@@ -145,8 +145,8 @@ Public Class frmProformaTipA7
         Dim sb As Byte
         Dim snota As String = ""
 
-        Dim sRegCom1 As String = ""
-        Dim sRegCom2 As String = ""
+        Dim sFurnizor As String = ""
+        Dim sInfoFurnizor As String = ""
 
         ' All document data is read from the cells selected in the main grid each time a page is
         ' rendered, not when the form opens. Indices 0 to 31 are used, so the selection must hold
@@ -217,47 +217,47 @@ Public Class frmProformaTipA7
         ' In the demo build both party names carry " DEMO" and the title changes. The supplier
         ' name also comes from Get_InfoFirma instead of sDenumireFirma.
         If bDemoVersion = True Then
-            sRegCom1 = "Furnizor: " & Get_InfoFirma("Denumire") & " DEMO"
-        Else : sRegCom1 = "Furnizor: " & sDenumireFirma
+            sFurnizor = "Furnizor: " & Get_InfoFirma("Denumire") & " DEMO"
+        Else : sFurnizor = "Furnizor: " & sDenumireFirma
         End If
-        sRegCom2 = sRegCom1 + ControlChars.NewLine + _
+        sInfoFurnizor = sFurnizor + ControlChars.NewLine + _
                    "Nr. Reg. Com.: " + ixmeLia.Get_InfoFirma("NrRegCom") + ControlChars.NewLine + _
                    "C.I.F. / C.N.P.: " + ixmeLia.Get_InfoFirma("CIF_CNP") + ControlChars.NewLine + _
                    "Sediul: " + ixmeLia.Get_InfoFirma("Sediul") + ControlChars.NewLine + _
                    "Judeţul: " + ixmeLia.Get_InfoFirma("Judetul")
         ' The first account always prints. A currency, when set, goes in parentheses after IBAN.
         If Get_InfoFirma("Valuta1") = "" Then
-            sRegCom2 += ControlChars.NewLine + "IBAN: " & Get_InfoFirma("ContIBAN1")
+            sInfoFurnizor += ControlChars.NewLine + "IBAN: " & Get_InfoFirma("ContIBAN1")
         Else
-            sRegCom2 += ControlChars.NewLine + "IBAN (" & Get_InfoFirma("Valuta1") & "): " & Get_InfoFirma("ContIBAN1")
+            sInfoFurnizor += ControlChars.NewLine + "IBAN (" & Get_InfoFirma("Valuta1") & "): " & Get_InfoFirma("ContIBAN1")
         End If
-        sRegCom2 += ControlChars.NewLine + "Banca: " & Get_InfoFirma("Banca1")
+        sInfoFurnizor += ControlChars.NewLine + "Banca: " & Get_InfoFirma("Banca1")
         ' Accounts 2 and 3 print only when their IBAN is set, and each adds two lines.
         If Get_InfoFirma("ContIBAN2") <> "" Then
             If Get_InfoFirma("Valuta2") = "" Then
-                sRegCom2 += ControlChars.NewLine + "IBAN: " & Get_InfoFirma("ContIBAN2")
+                sInfoFurnizor += ControlChars.NewLine + "IBAN: " & Get_InfoFirma("ContIBAN2")
             Else
-                sRegCom2 += ControlChars.NewLine + "IBAN (" & Get_InfoFirma("Valuta2") & "): " & Get_InfoFirma("ContIBAN2")
+                sInfoFurnizor += ControlChars.NewLine + "IBAN (" & Get_InfoFirma("Valuta2") & "): " & Get_InfoFirma("ContIBAN2")
             End If
-            sRegCom2 += ControlChars.NewLine + "Banca: " & Get_InfoFirma("Banca2")
+            sInfoFurnizor += ControlChars.NewLine + "Banca: " & Get_InfoFirma("Banca2")
         End If
         If Get_InfoFirma("ContIBAN3") <> "" Then
             If Get_InfoFirma("Valuta3") = "" Then
-                sRegCom2 += ControlChars.NewLine + "IBAN: " & Get_InfoFirma("ContIBAN3")
+                sInfoFurnizor += ControlChars.NewLine + "IBAN: " & Get_InfoFirma("ContIBAN3")
             Else
-                sRegCom2 += ControlChars.NewLine + "IBAN (" & Get_InfoFirma("Valuta3") & "): " & Get_InfoFirma("ContIBAN3")
+                sInfoFurnizor += ControlChars.NewLine + "IBAN (" & Get_InfoFirma("Valuta3") & "): " & Get_InfoFirma("ContIBAN3")
             End If
-            sRegCom2 += ControlChars.NewLine + "Banca: " & Get_InfoFirma("Banca3")
+            sInfoFurnizor += ControlChars.NewLine + "Banca: " & Get_InfoFirma("Banca3")
         End If
-        sRegCom2 += ControlChars.NewLine + _
+        sInfoFurnizor += ControlChars.NewLine + _
                     "Capital social: " + ixmeLia.Get_InfoFirma("CapitalSocial")
         If ixmeLia.Get_InfoFirma("PunctDeLucru") <> "" Then
-            sRegCom2 += ControlChars.NewLine + _
+            sInfoFurnizor += ControlChars.NewLine + _
                         "Punct de lucru: " + ixmeLia.Get_InfoFirma("PunctDeLucru")
         End If
-        sRegCom2 += ControlChars.NewLine + ixmeLia.Get_InfoFirma("AlteInformatii")
+        sInfoFurnizor += ControlChars.NewLine + ixmeLia.Get_InfoFirma("AlteInformatii")
         r1 = New RectangleF(marginX, marginY, 285, 90)
-        e.Graphics.DrawString(sRegCom2, Font1, SolidBrush, r1, format)
+        e.Graphics.DrawString(sInfoFurnizor, Font1, SolidBrush, r1, format)
 
         '------------- text antet (2) ------------------
 
