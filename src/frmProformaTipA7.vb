@@ -139,7 +139,7 @@ Public Class frmProformaTipA7
 
         Dim sTmp As String = ""
         Dim readIndex As Integer
-        Dim crtpage As Integer
+        Dim footerTop As Integer
         Dim OK As Boolean
 
         Dim sb As Byte
@@ -375,9 +375,9 @@ Public Class frmProformaTipA7
         ' 40+362+40+84+2x112.
         If IsNeplatitorTVA_Proforma(dgv.SelectedCells(31).Value.ToString) = False Then
             If IsCotaUnicaTVA_Proforma(dgv.SelectedCells(31).Value.ToString) = False Then
-                ' crtpage is the top of the signature zone, measured from marginY. With 220 the
+                ' footerTop is the top of the signature zone, measured from marginY. With 220 the
                 ' zone runs from 255 to 355, and the footer is placed from it.
-                crtpage = 220
+                footerTop = 220
                 ' capul tabelului
                 ' nr. Crt.
                 r1.Y = marginY + 90
@@ -496,8 +496,8 @@ Public Class frmProformaTipA7
                 ' Liniile pentru continut
                 ' nr. crt.
                 Dim ht As Integer
-                ' The content area ends at 125 + 95 = 220, which equals crtpage. With a due date
-                ' or note it ends at 195, so the 25-high note box drawn at crtpage - 25 fits below
+                ' The content area ends at 125 + 95 = 220, which equals footerTop. With a due date
+                ' or note it ends at 195, so the 25-high note box drawn at footerTop - 25 fits below
                 ' it.
                 If sTmp <> "" Then
                     ht = 70
@@ -707,14 +707,14 @@ Public Class frmProformaTipA7
                 '------------- zona de semnaturi -----------------
                 format.Alignment = StringAlignment.Near
                 If sTmp <> "" Then
-                    r1.Y = marginY + crtpage - 25
+                    r1.Y = marginY + footerTop - 25
                     r1.X = marginX
                     r1.Height = 25
                     r1.Width = 750
                     e.Graphics.DrawRectangle(ThinPen, System.Drawing.Rectangle.Truncate(r1))
                     e.Graphics.DrawString(sTmp, Font1, SolidBrush, r1, format)
                 End If
-                r1.Y = marginY + crtpage
+                r1.Y = marginY + footerTop
                 r1.X = marginX
                 r1.Height = 100
                 r1.Width = 140
@@ -723,7 +723,7 @@ Public Class frmProformaTipA7
                 ' The "Întocmit de" block prints only when cell 24 is set. It reads cells 25 to 28
                 ' with it and uses the smaller font inside the supplier signature box.
                 If dgv.SelectedCells(24).Value.ToString <> "" Then
-                    r1.Y = marginY + crtpage + 60
+                    r1.Y = marginY + footerTop + 60
                     r1.X = marginX
                     r1.Height = 40
                     r1.Width = 100
@@ -734,7 +734,7 @@ Public Class frmProformaTipA7
                                           dgv.SelectedCells(27).Value.ToString & " " & _
                                           "CNP: " & dgv.SelectedCells(28).Value.ToString, Font2, SolidBrush, r1, format)
                 End If
-                r1.Y = marginY + crtpage
+                r1.Y = marginY + footerTop
                 r1.X = marginX + 140
                 r1.Height = 100
                 r1.Width = 274
@@ -751,14 +751,14 @@ Public Class frmProformaTipA7
                 End If
                 'Coloanele finale
                 ' Total
-                r1.Y = marginY + crtpage
+                r1.Y = marginY + footerTop
                 r1.X = marginX + 414
                 r1.Height = 50
                 r1.Width = 112
                 e.Graphics.DrawRectangle(ThinPen, System.Drawing.Rectangle.Truncate(r1))
                 e.Graphics.DrawString("Total", Font1, SolidBrush, r1, format)
                 ' Semnatura de primire
-                r1.Y = marginY + crtpage + 50
+                r1.Y = marginY + footerTop + 50
                 r1.X = marginX + 414
                 r1.Height = 50
                 r1.Width = 112
@@ -766,7 +766,7 @@ Public Class frmProformaTipA7
                 e.Graphics.DrawString("Semnătura de primire", Font1, SolidBrush, r1, format)
                 ' Pret vanzare fara TVA
                 format.Alignment = StringAlignment.Center
-                r1.Y = marginY + crtpage
+                r1.Y = marginY + footerTop
                 r1.X = marginX + 526
                 r1.Height = 50
                 r1.Width = 112
@@ -787,7 +787,7 @@ Public Class frmProformaTipA7
                     e.Graphics.DrawString(TotalValoare.ToString(sZecimale), Font1, SolidBrush, r1, format)
                 End If
                 ' Pret tva
-                r1.Y = marginY + crtpage
+                r1.Y = marginY + footerTop
                 r1.X = marginX + 638
                 r1.Height = 50
                 r1.Width = 112
@@ -806,14 +806,14 @@ Public Class frmProformaTipA7
                     e.Graphics.DrawString(TotalTVA.ToString(sZecimale), Font1, SolidBrush, r1, format)
                 End If
                 ' Total de plata
-                r1.Y = marginY + crtpage + 50
+                r1.Y = marginY + footerTop + 50
                 r1.X = marginX + 526
                 r1.Height = 50
                 r1.Width = 224
                 e.Graphics.DrawRectangle(ThinPen, System.Drawing.Rectangle.Truncate(r1))
                 e.Graphics.DrawString("Total de plată (col. 6 + col. 7)", Font1, SolidBrush, r1, format)
                 ' The amount sits 18 below the top of the label, inside the same 50-high box.
-                r1.Y = marginY + crtpage + 68
+                r1.Y = marginY + footerTop + 68
                 r1.X = marginX + 526
                 r1.Height = 30
                 r1.Width = 224
@@ -846,7 +846,7 @@ Public Class frmProformaTipA7
                 r1.Width = 283
                 e.Graphics.DrawString("Cotă TVA: " & GetCotaTVAUnica_Proforma(dgv.SelectedCells(31).Value.ToString), Font1, SolidBrush, r1, format)
                 format.Alignment = StringAlignment.Center
-                crtpage = 220
+                footerTop = 220
                 ' nr. Crt.
                 r1.Y = marginY + 90
                 r1.X = marginX
@@ -1127,21 +1127,21 @@ Public Class frmProformaTipA7
                 '------------- zona de semnaturi -----------------
                 format.Alignment = StringAlignment.Near
                 If sTmp <> "" Then
-                    r1.Y = marginY + crtpage - 25
+                    r1.Y = marginY + footerTop - 25
                     r1.X = marginX
                     r1.Height = 25
                     r1.Width = 750
                     e.Graphics.DrawRectangle(ThinPen, System.Drawing.Rectangle.Truncate(r1))
                     e.Graphics.DrawString(sTmp, Font1, SolidBrush, r1, format)
                 End If
-                r1.Y = marginY + crtpage
+                r1.Y = marginY + footerTop
                 r1.X = marginX
                 r1.Height = 100
                 r1.Width = 140
                 e.Graphics.DrawRectangle(ThinPen, System.Drawing.Rectangle.Truncate(r1))
                 e.Graphics.DrawString("Semnătura şi ştampila furnizorului", Font1, SolidBrush, r1, format)
                 If dgv.SelectedCells(24).Value.ToString <> "" Then
-                    r1.Y = marginY + crtpage + 60
+                    r1.Y = marginY + footerTop + 60
                     r1.X = marginX
                     r1.Height = 40
                     r1.Width = 100
@@ -1152,7 +1152,7 @@ Public Class frmProformaTipA7
                                           dgv.SelectedCells(27).Value.ToString & " " & _
                                           "CNP: " & dgv.SelectedCells(28).Value.ToString, Font2, SolidBrush, r1, format)
                 End If
-                r1.Y = marginY + crtpage
+                r1.Y = marginY + footerTop
                 r1.X = marginX + 140
                 r1.Height = 100
                 r1.Width = 274
@@ -1167,14 +1167,14 @@ Public Class frmProformaTipA7
                 End If
                 'Coloanele finale
                 ' Total
-                r1.Y = marginY + crtpage
+                r1.Y = marginY + footerTop
                 r1.X = marginX + 414
                 r1.Height = 50
                 r1.Width = 112
                 e.Graphics.DrawRectangle(ThinPen, System.Drawing.Rectangle.Truncate(r1))
                 e.Graphics.DrawString("Total", Font1, SolidBrush, r1, format)
                 ' Semnatura de primire
-                r1.Y = marginY + crtpage + 50
+                r1.Y = marginY + footerTop + 50
                 r1.X = marginX + 414
                 r1.Height = 50
                 r1.Width = 112
@@ -1182,7 +1182,7 @@ Public Class frmProformaTipA7
                 e.Graphics.DrawString("Semnătura de primire", Font1, SolidBrush, r1, format)
                 ' Pret vanzare fara TVA
                 format.Alignment = StringAlignment.Center
-                r1.Y = marginY + crtpage
+                r1.Y = marginY + footerTop
                 r1.X = marginX + 526
                 r1.Height = 50
                 r1.Width = 112
@@ -1201,7 +1201,7 @@ Public Class frmProformaTipA7
                     e.Graphics.DrawString(TotalValoare.ToString(sZecimale), Font1, SolidBrush, r1, format)
                 End If
                 ' Pret tva
-                r1.Y = marginY + crtpage
+                r1.Y = marginY + footerTop
                 r1.X = marginX + 638
                 r1.Height = 50
                 r1.Width = 112
@@ -1220,13 +1220,13 @@ Public Class frmProformaTipA7
                     e.Graphics.DrawString(TotalTVA.ToString(sZecimale), Font1, SolidBrush, r1, format)
                 End If
                 ' Total de plata
-                r1.Y = marginY + crtpage + 50
+                r1.Y = marginY + footerTop + 50
                 r1.X = marginX + 526
                 r1.Height = 50
                 r1.Width = 224
                 e.Graphics.DrawRectangle(ThinPen, System.Drawing.Rectangle.Truncate(r1))
                 e.Graphics.DrawString("Total de plată (col. 6 + col. 7)", Font1, SolidBrush, r1, format)
-                r1.Y = marginY + crtpage + 68
+                r1.Y = marginY + footerTop + 68
                 r1.X = marginX + 526
                 r1.Height = 30
                 r1.Width = 224
@@ -1249,7 +1249,7 @@ Public Class frmProformaTipA7
 
         Else       '------------ STILUL DE DOAR PROFORMA SUMA TOTALA --------------
 
-            crtpage = 220
+            footerTop = 220
             ' nr. Crt.
             r1.Y = marginY + 90
             r1.X = marginX
@@ -1493,21 +1493,21 @@ Public Class frmProformaTipA7
             '------------- zona de semnaturi -----------------
             format.Alignment = StringAlignment.Near
             If sTmp <> "" Then
-                r1.Y = marginY + crtpage - 25
+                r1.Y = marginY + footerTop - 25
                 r1.X = marginX
                 r1.Height = 25
                 r1.Width = 750
                 e.Graphics.DrawRectangle(ThinPen, System.Drawing.Rectangle.Truncate(r1))
                 e.Graphics.DrawString(sTmp, Font1, SolidBrush, r1, format)
             End If
-            r1.Y = marginY + crtpage
+            r1.Y = marginY + footerTop
             r1.X = marginX
             r1.Height = 100
             r1.Width = 140
             e.Graphics.DrawRectangle(ThinPen, System.Drawing.Rectangle.Truncate(r1))
             e.Graphics.DrawString("Semnătura şi ştampila furnizorului", Font1, SolidBrush, r1, format)
             If dgv.SelectedCells(24).Value.ToString <> "" Then
-                r1.Y = marginY + crtpage + 60
+                r1.Y = marginY + footerTop + 60
                 r1.X = marginX
                 r1.Height = 40
                 r1.Width = 100
@@ -1518,7 +1518,7 @@ Public Class frmProformaTipA7
                                       dgv.SelectedCells(27).Value.ToString & " " & _
                                       "CNP: " & dgv.SelectedCells(28).Value.ToString, Font2, SolidBrush, r1, format)
             End If
-            r1.Y = marginY + crtpage
+            r1.Y = marginY + footerTop
             r1.X = marginX + 140
             r1.Height = 100
             r1.Width = 274
@@ -1533,7 +1533,7 @@ Public Class frmProformaTipA7
             End If
             'Coloanele finale
             ' Semnatura de primire
-            r1.Y = marginY + crtpage
+            r1.Y = marginY + footerTop
             ' In this layout the receipt box takes the width of the Total column and the first
             ' totals column, 224, and uses the full height.
             r1.X = marginX + 414
@@ -1543,14 +1543,14 @@ Public Class frmProformaTipA7
             e.Graphics.DrawString("Semnătura de primire", Font1, SolidBrush, r1, format)
             ' Total de plata
             format.Alignment = StringAlignment.Center
-            r1.Y = marginY + crtpage
+            r1.Y = marginY + footerTop
             r1.X = marginX + 638
             r1.Height = 100
             r1.Width = 112
             e.Graphics.DrawRectangle(ThinPen, System.Drawing.Rectangle.Truncate(r1))
             e.Graphics.DrawString("Total de plată", Font1, SolidBrush, r1, format)
             ' The amount sits 20 below the "Total de plată" label top, inside the 100-high box.
-            r1.Y = marginY + crtpage + 20
+            r1.Y = marginY + footerTop + 20
             r1.X = marginX + 638
             r1.Height = 48
             r1.Width = 112
@@ -1574,7 +1574,7 @@ Public Class frmProformaTipA7
         format.Alignment = StringAlignment.Far
         ' The footer sits right under the signature zone, at 35 + 220 + 100 = 355. It is
         ' right-aligned to end at X 785, the right edge of the boxes.
-        r1.Y = marginY + crtpage + 100
+        r1.Y = marginY + footerTop + 100
         r1.X = marginX + 580
         r1.Height = 10
         r1.Width = 170
