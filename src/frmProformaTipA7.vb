@@ -142,7 +142,7 @@ Public Class frmProformaTipA7
         Dim footerTop As Integer
         Dim OK As Boolean
 
-        Dim sb As Byte
+        Dim rowHeight As Byte
         Dim snota As String = ""
 
         Dim sFurnizor As String = ""
@@ -163,12 +163,12 @@ Public Class frmProformaTipA7
         Dim Font1 As New Font("Arial", 7, FontStyle.Regular, GraphicsUnit.Point)
         Dim Font2 As New Font("Arial", 6, FontStyle.Regular, GraphicsUnit.Point)
 
-        ' sb is the row height: 12 units per line of text, and 24 when the setting is empty. Val
+        ' rowHeight is the row height: 12 units per line of text, and 24 when the setting is empty. Val
         ' returns a Double, and storing it in a Byte throws OverflowException above 255, so the
         ' setting can be at most 21 lines (252).
         If obj.GetSetting("nNumarLiniiText") = "" Then
-            sb = 24
-        Else : sb = Val(obj.GetSetting("nNumarLiniiText")) * 12
+            rowHeight = 24
+        Else : rowHeight = Val(obj.GetSetting("nNumarLiniiText")) * 12
         End If
 
 
@@ -572,20 +572,20 @@ Public Class frmProformaTipA7
                     format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Center
-                    ' Rows start 125 below the top margin and move down by sb each. With sb = 24,
+                    ' Rows start 125 below the top margin and move down by rowHeight each. With rowHeight = 24,
                     ' row 3 starts at 35 + 125 + 48 = 208.
-                    r1.Y = marginY + 90 + 35 + (i - 1) * sb
+                    r1.Y = marginY + 90 + 35 + (i - 1) * rowHeight
                     r1.X = marginX
-                    r1.Height = sb
+                    r1.Height = rowHeight
                     r1.Width = 40
                     e.Graphics.DrawString(i.ToString, Font1, SolidBrush, r1, format)
                     ' Den.
                     format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Near
-                    r1.Y = marginY + 90 + 35 + (i - 1) * sb
+                    r1.Y = marginY + 90 + 35 + (i - 1) * rowHeight
                     r1.X = marginX + 40
-                    r1.Height = sb
+                    r1.Height = rowHeight
                     r1.Width = 142
                     e.Graphics.DrawString(mytable(readIndex), Font1, SolidBrush, r1, format)
                     readIndex = readIndex + 1
@@ -593,23 +593,23 @@ Public Class frmProformaTipA7
                     format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Center
-                    r1.Y = marginY + 90 + 35 + (i - 1) * sb
+                    r1.Y = marginY + 90 + 35 + (i - 1) * rowHeight
                     r1.X = marginX + 182
-                    r1.Height = sb
+                    r1.Height = rowHeight
                     r1.Width = 40
                     e.Graphics.DrawString(mytable(readIndex), Font1, SolidBrush, r1, format)
                     readIndex = readIndex + 1
                     ' Cant. int/fr.
-                    r1.Y = marginY + 90 + 35 + (i - 1) * sb
+                    r1.Y = marginY + 90 + 35 + (i - 1) * rowHeight
                     r1.X = marginX + 222
-                    r1.Height = sb
+                    r1.Height = rowHeight
                     r1.Width = 80
                     e.Graphics.DrawString(mytable(readIndex), Font1, SolidBrush, r1, format)
                     readIndex = readIndex + 1
                     ' Pret unitar (fara TVA)
-                    r1.Y = marginY + 90 + 35 + (i - 1) * sb
+                    r1.Y = marginY + 90 + 35 + (i - 1) * rowHeight
                     r1.X = marginX + 302
-                    r1.Height = sb
+                    r1.Height = rowHeight
                     r1.Width = 112
                     ' Cell 23 holds the exchange rate. Comparing its text with 1 converts it to
                     ' Double, so a non-numeric rate throws here. At a rate of 1, amounts print as
@@ -634,16 +634,16 @@ Public Class frmProformaTipA7
                     ' 5, which prints before the value.
                     readIndex = readIndex + 2
                     ' TVA
-                    r1.Y = marginY + 90 + 35 + (i - 1) * sb
+                    r1.Y = marginY + 90 + 35 + (i - 1) * rowHeight
                     r1.X = marginX + 414
-                    r1.Height = sb
+                    r1.Height = rowHeight
                     r1.Width = 112
                     e.Graphics.DrawString(mytable(readIndex), Font1, SolidBrush, r1, format)
                     ' Pret total (fara TVA)
                     readIndex = readIndex - 1
-                    r1.Y = marginY + 90 + 35 + (i - 1) * sb
+                    r1.Y = marginY + 90 + 35 + (i - 1) * rowHeight
                     r1.X = marginX + 526
-                    r1.Height = sb
+                    r1.Height = rowHeight
                     r1.Width = 112
                     If dgv.SelectedCells(23).Value.ToString <> CDbl(1) Then
                         If TiparesteDoarInLEI = True Then
@@ -665,9 +665,9 @@ Public Class frmProformaTipA7
                     ' Moves from the value at offset 4 to the VAT amount at offset 6, skipping the
                     ' rate already printed.
                     readIndex = readIndex + 2
-                    r1.Y = marginY + 90 + 35 + (i - 1) * sb
+                    r1.Y = marginY + 90 + 35 + (i - 1) * rowHeight
                     r1.X = marginX + 638
-                    r1.Height = sb
+                    r1.Height = rowHeight
                     r1.Width = 112
                     If dgv.SelectedCells(23).Value.ToString <> CDbl(1) Then
                         If TiparesteDoarInLEI = True Then
@@ -690,7 +690,7 @@ Public Class frmProformaTipA7
                     'Trage o linie de separare intre inregistrari
                     If obj.GetSetting("bLinieDespartitoare") <> "" Then
                         If obj.GetSetting("bLinieDespartitoare") = True Then
-                            e.Graphics.DrawLine(ThinPen, marginX, marginY + 90 + 35 + (i - 1) * sb, marginX + 750, marginY + 90 + 35 + (i - 1) * sb)
+                            e.Graphics.DrawLine(ThinPen, marginX, marginY + 90 + 35 + (i - 1) * rowHeight, marginX + 750, marginY + 90 + 35 + (i - 1) * rowHeight)
                         End If
                     End If
 
@@ -1012,18 +1012,18 @@ Public Class frmProformaTipA7
                     format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Center
-                    r1.Y = marginY + 90 + 35 + (i - 1) * sb
+                    r1.Y = marginY + 90 + 35 + (i - 1) * rowHeight
                     r1.X = marginX
-                    r1.Height = sb
+                    r1.Height = rowHeight
                     r1.Width = 40
                     e.Graphics.DrawString(i.ToString, Font1, SolidBrush, r1, format)
                     ' Den.
                     format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Near
-                    r1.Y = marginY + 90 + 35 + (i - 1) * sb
+                    r1.Y = marginY + 90 + 35 + (i - 1) * rowHeight
                     r1.X = marginX + 40
-                    r1.Height = sb
+                    r1.Height = rowHeight
                     r1.Width = 254
                     e.Graphics.DrawString(mytable(readIndex), Font1, SolidBrush, r1, format)
                     readIndex = readIndex + 1
@@ -1031,23 +1031,23 @@ Public Class frmProformaTipA7
                     format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Center
-                    r1.Y = marginY + 90 + 35 + (i - 1) * sb
+                    r1.Y = marginY + 90 + 35 + (i - 1) * rowHeight
                     r1.X = marginX + 294
-                    r1.Height = sb
+                    r1.Height = rowHeight
                     r1.Width = 40
                     e.Graphics.DrawString(mytable(readIndex), Font1, SolidBrush, r1, format)
                     readIndex = readIndex + 1
                     ' Cant. int/fr.
-                    r1.Y = marginY + 90 + 35 + (i - 1) * sb
+                    r1.Y = marginY + 90 + 35 + (i - 1) * rowHeight
                     r1.X = marginX + 334
-                    r1.Height = sb
+                    r1.Height = rowHeight
                     r1.Width = 80
                     e.Graphics.DrawString(mytable(readIndex), Font1, SolidBrush, r1, format)
                     readIndex = readIndex + 1
                     ' Pret unitar (fara TVA)
-                    r1.Y = marginY + 90 + 35 + (i - 1) * sb
+                    r1.Y = marginY + 90 + 35 + (i - 1) * rowHeight
                     r1.X = marginX + 414
-                    r1.Height = sb
+                    r1.Height = rowHeight
                     r1.Width = 112
                     If dgv.SelectedCells(23).Value.ToString <> CDbl(1) Then
                         If TiparesteDoarInLEI = True Then
@@ -1068,9 +1068,9 @@ Public Class frmProformaTipA7
                     readIndex = readIndex + 2
                     readIndex = readIndex - 1
                     ' Pret total (fara TVA)
-                    r1.Y = marginY + 90 + 35 + (i - 1) * sb
+                    r1.Y = marginY + 90 + 35 + (i - 1) * rowHeight
                     r1.X = marginX + 526
-                    r1.Height = sb
+                    r1.Height = rowHeight
                     r1.Width = 112
                     If dgv.SelectedCells(23).Value.ToString <> CDbl(1) Then
                         If TiparesteDoarInLEI = True Then
@@ -1088,9 +1088,9 @@ Public Class frmProformaTipA7
                     TotalValoare = TotalValoare + CDbl(mytable(readIndex))
                     ' Skips the VAT rate at offset 5 and lands on the VAT amount at offset 6.
                     readIndex = readIndex + 2
-                    r1.Y = marginY + 90 + 35 + (i - 1) * sb
+                    r1.Y = marginY + 90 + 35 + (i - 1) * rowHeight
                     r1.X = marginX + 638
-                    r1.Height = sb
+                    r1.Height = rowHeight
                     r1.Width = 112
                     If dgv.SelectedCells(23).Value.ToString <> CDbl(1) Then
                         If TiparesteDoarInLEI = True Then
@@ -1111,7 +1111,7 @@ Public Class frmProformaTipA7
                     'Trage o linie de separare intre inregistrari
                     If obj.GetSetting("bLinieDespartitoare") <> "" Then
                         If obj.GetSetting("bLinieDespartitoare") = True Then
-                            e.Graphics.DrawLine(ThinPen, marginX, marginY + 90 + 35 + (i - 1) * sb, marginX + 750, marginY + 90 + 35 + (i - 1) * sb)
+                            e.Graphics.DrawLine(ThinPen, marginX, marginY + 90 + 35 + (i - 1) * rowHeight, marginX + 750, marginY + 90 + 35 + (i - 1) * rowHeight)
                         End If
                     End If
 
@@ -1395,18 +1395,18 @@ Public Class frmProformaTipA7
                 format.Dispose()
                 format = New StringFormat(StringFormatFlags.NoClip)
                 format.Alignment = StringAlignment.Center
-                r1.Y = marginY + 90 + 35 + (i - 1) * sb
+                r1.Y = marginY + 90 + 35 + (i - 1) * rowHeight
                 r1.X = marginX
-                r1.Height = sb
+                r1.Height = rowHeight
                 r1.Width = 40
                 e.Graphics.DrawString(i.ToString, Font1, SolidBrush, r1, format)
                 ' Den.
                 format.Dispose()
                 format = New StringFormat(StringFormatFlags.NoClip)
                 format.Alignment = StringAlignment.Near
-                r1.Y = marginY + 90 + 35 + (i - 1) * sb
+                r1.Y = marginY + 90 + 35 + (i - 1) * rowHeight
                 r1.X = marginX + 40
-                r1.Height = sb
+                r1.Height = rowHeight
                 r1.Width = 362
                 e.Graphics.DrawString(mytable(readIndex), Font1, SolidBrush, r1, format)
                 readIndex = readIndex + 1
@@ -1414,23 +1414,23 @@ Public Class frmProformaTipA7
                 format.Dispose()
                 format = New StringFormat(StringFormatFlags.NoClip)
                 format.Alignment = StringAlignment.Center
-                r1.Y = marginY + 90 + 35 + (i - 1) * sb
+                r1.Y = marginY + 90 + 35 + (i - 1) * rowHeight
                 r1.X = marginX + 402
-                r1.Height = sb
+                r1.Height = rowHeight
                 r1.Width = 40
                 e.Graphics.DrawString(mytable(readIndex), Font1, SolidBrush, r1, format)
                 readIndex = readIndex + 1
                 ' Cant. int/fr.
-                r1.Y = marginY + 90 + 35 + (i - 1) * sb
+                r1.Y = marginY + 90 + 35 + (i - 1) * rowHeight
                 r1.X = marginX + 442
-                r1.Height = sb
+                r1.Height = rowHeight
                 r1.Width = 84
                 e.Graphics.DrawString(mytable(readIndex), Font1, SolidBrush, r1, format)
                 readIndex = readIndex + 1
                 ' Pret unitar (fara TVA)
-                r1.Y = marginY + 90 + 35 + (i - 1) * sb
+                r1.Y = marginY + 90 + 35 + (i - 1) * rowHeight
                 r1.X = marginX + 526
-                r1.Height = sb
+                r1.Height = rowHeight
                 r1.Width = 112
                 If dgv.SelectedCells(23).Value.ToString <> CDbl(1) Then
                     If TiparesteDoarInLEI = True Then
@@ -1449,9 +1449,9 @@ Public Class frmProformaTipA7
                 ' does not print.
                 readIndex = readIndex + 1
                 ' Pret total (fara TVA)
-                r1.Y = marginY + 90 + 35 + (i - 1) * sb
+                r1.Y = marginY + 90 + 35 + (i - 1) * rowHeight
                 r1.X = marginX + 638
-                r1.Height = sb
+                r1.Height = rowHeight
                 r1.Width = 112
                 If dgv.SelectedCells(23).Value.ToString <> CDbl(1) Then
                     If TiparesteDoarInLEI = True Then
@@ -1477,7 +1477,7 @@ Public Class frmProformaTipA7
                 'Trage o linie de separare intre inregistrari
                 If obj.GetSetting("bLinieDespartitoare") <> "" Then
                     If obj.GetSetting("bLinieDespartitoare") = True Then
-                        e.Graphics.DrawLine(ThinPen, marginX, marginY + 90 + 35 + (i - 1) * sb, marginX + 750, marginY + 90 + 35 + (i - 1) * sb)
+                        e.Graphics.DrawLine(ThinPen, marginX, marginY + 90 + 35 + (i - 1) * rowHeight, marginX + 750, marginY + 90 + 35 + (i - 1) * rowHeight)
                     End If
                 End If
 
