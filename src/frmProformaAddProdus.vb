@@ -103,90 +103,90 @@ Public Class frmProformaAddProdus
     ''' in the two handlers below, so keep all three in step with the ComboBox2 items.
     ''' </summary>
     Private Sub NumericUpDown1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown1.ValueChanged
-        Dim vVal1 As Double = CDbl(NumericUpDown1.Value * NumericUpDown2.Value)
-        Label5.Text = vVal1.ToString(sZecimale)
-        Dim vVal3 As Double
+        Dim vValFaraTVA As Double = CDbl(NumericUpDown1.Value * NumericUpDown2.Value)
+        Label5.Text = vValFaraTVA.ToString(sZecimale)
+        Dim vValTVA As Double
 
         ' adaugare valoare tva
         Select Case ComboBox2.Text
             Case ""
-                vVal3 = 0
+                vValTVA = 0
             Case "0%"
-                vVal3 = 0
+                vValTVA = 0
             Case "5%"
-                vVal3 = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.05
+                vValTVA = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.05
             Case "9%"
-                vVal3 = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.09
+                vValTVA = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.09
             Case "19%"
-                vVal3 = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.19
+                vValTVA = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.19
             Case "20%"
-                vVal3 = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.2
+                vValTVA = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.2
             Case "24%"
-                vVal3 = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.24
+                vValTVA = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.24
             Case "Scutit cu drept de deducere"
-                vVal3 = 0
+                vValTVA = 0
             Case "Scutit fără drept de deducere"
-                vVal3 = 0
+                vValTVA = 0
             Case "Neimpozabil în RO"
-                vVal3 = 0
+                vValTVA = 0
             Case "Taxare inversă"
-                vVal3 = 0
+                vValTVA = 0
             Case "T.V.A. inclus"
-                vVal3 = 0
+                vValTVA = 0
             Case "Neplătitor T.V.A."
-                vVal3 = 0
+                vValTVA = 0
         End Select
 
-        Label9.Text = vVal3.ToString(sZecimale)
+        Label9.Text = vValTVA.ToString(sZecimale)
 
-        Dim vVal2 As Double
-        vVal2 = vVal1 + vVal3
-        Label10.Text = vVal2.ToString(sZecimale)
+        Dim vValTotal As Double
+        vValTotal = vValFaraTVA + vValTVA
+        Label10.Text = vValTotal.ToString(sZecimale)
     End Sub
 
     ''' <summary>
     ''' Same calculation as NumericUpDown1_ValueChanged.
     ''' </summary>
     Private Sub NumericUpDown2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown2.ValueChanged
-        Dim vVal1 As Double = CDbl(NumericUpDown1.Value * NumericUpDown2.Value)
-        Label5.Text = vVal1.ToString(sZecimale)
-        Dim vVal3 As Double
+        Dim vValFaraTVA As Double = CDbl(NumericUpDown1.Value * NumericUpDown2.Value)
+        Label5.Text = vValFaraTVA.ToString(sZecimale)
+        Dim vValTVA As Double
 
         ' adaugare valoare tva
         Select Case ComboBox2.Text
             Case ""
-                vVal3 = 0
+                vValTVA = 0
             Case "0%"
-                vVal3 = 0
+                vValTVA = 0
             Case "5%"
-                vVal3 = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.05
+                vValTVA = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.05
             Case "9%"
-                vVal3 = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.09
+                vValTVA = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.09
             Case "19%"
-                vVal3 = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.19
+                vValTVA = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.19
             Case "20%"
-                vVal3 = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.2
+                vValTVA = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.2
             Case "24%"
-                vVal3 = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.24
+                vValTVA = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.24
             Case "Scutit cu drept de deducere"
-                vVal3 = 0
+                vValTVA = 0
             Case "Scutit fără drept de deducere"
-                vVal3 = 0
+                vValTVA = 0
             Case "Neimpozabil în RO"
-                vVal3 = 0
+                vValTVA = 0
             Case "Taxare inversă"
-                vVal3 = 0
+                vValTVA = 0
             Case "T.V.A. inclus"
-                vVal3 = 0
+                vValTVA = 0
             Case "Neplătitor T.V.A."
-                vVal3 = 0
+                vValTVA = 0
         End Select
 
-        Label9.Text = vVal3.ToString(sZecimale)
+        Label9.Text = vValTVA.ToString(sZecimale)
 
-        Dim vVal2 As Double
-        vVal2 = vVal1 + vVal3
-        Label10.Text = vVal2.ToString(sZecimale)
+        Dim vValTotal As Double
+        vValTotal = vValFaraTVA + vValTVA
+        Label10.Text = vValTotal.ToString(sZecimale)
     End Sub
 
     ''' <summary>
@@ -215,45 +215,45 @@ Public Class frmProformaAddProdus
     ''' Same calculation as NumericUpDown1_ValueChanged.
     ''' </summary>
     Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
-        Dim vVal1 As Double = CDbl(NumericUpDown1.Value * NumericUpDown2.Value)
-        Label5.Text = vVal1.ToString(sZecimale)
-        Dim vVal3 As Double
+        Dim vValFaraTVA As Double = CDbl(NumericUpDown1.Value * NumericUpDown2.Value)
+        Label5.Text = vValFaraTVA.ToString(sZecimale)
+        Dim vValTVA As Double
 
         ' adaugare valoare tva
         Select Case ComboBox2.Text
             Case ""
-                vVal3 = 0
+                vValTVA = 0
             Case "0%"
-                vVal3 = 0
+                vValTVA = 0
             Case "5%"
-                vVal3 = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.05
+                vValTVA = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.05
             Case "9%"
-                vVal3 = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.09
+                vValTVA = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.09
             Case "19%"
-                vVal3 = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.19
+                vValTVA = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.19
             Case "20%"
-                vVal3 = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.2
+                vValTVA = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.2
             Case "24%"
-                vVal3 = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.24
+                vValTVA = CDbl(NumericUpDown1.Value * NumericUpDown2.Value) * 0.24
             Case "Scutit cu drept de deducere"
-                vVal3 = 0
+                vValTVA = 0
             Case "Scutit fără drept de deducere"
-                vVal3 = 0
+                vValTVA = 0
             Case "Neimpozabil în RO"
-                vVal3 = 0
+                vValTVA = 0
             Case "Taxare inversă"
-                vVal3 = 0
+                vValTVA = 0
             Case "T.V.A. inclus"
-                vVal3 = 0
+                vValTVA = 0
             Case "Neplătitor T.V.A."
-                vVal3 = 0
+                vValTVA = 0
         End Select
 
-        Label9.Text = vVal3.ToString(sZecimale)
+        Label9.Text = vValTVA.ToString(sZecimale)
 
-        Dim vVal2 As Double
-        vVal2 = vVal1 + vVal3
-        Label10.Text = vVal2.ToString(sZecimale)
+        Dim vValTotal As Double
+        vValTotal = vValFaraTVA + vValTVA
+        Label10.Text = vValTotal.ToString(sZecimale)
     End Sub
 
     Private Sub frmProformaAddProdus_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
