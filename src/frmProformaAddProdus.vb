@@ -382,13 +382,13 @@ Public Class frmProformaAddProdus
         ' ComboBox3 contine denumirea produsului/serviciului
         ' trebuie sa completeze ComboBox1(unitatea de masura) si NumericUpDown2 (pretul)
 
-        Dim dbFile As String = My.Settings.pelvoDorConnectionString
+        Dim sConn As String = My.Settings.pelvoDorConnectionString
 
         Dim cn As SqlConnection
         Dim cm As New SqlCommand
         Cursor = Cursors.WaitCursor
 
-        cn = New SqlConnection(dbFile)
+        cn = New SqlConnection(sConn)
         Try
             cn.Open()
             cm = cn.CreateCommand
