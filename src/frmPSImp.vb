@@ -75,12 +75,12 @@ Public Class frmPSImp
                         If fffStartRow Then
                             fffRowCount = fffRowCount + 1
                             Select Case fffRowCount
-                                Case 1 : fff1 = reader.Value.ToString
-                                Case 2 : fff2 = reader.Value.ToString
-                                Case 3 : fff3 = reader.Value.ToString
-                                Case 4 : fff4 = reader.Value.ToString
+                                Case 1 : fff1 = reader.Value
+                                Case 2 : fff2 = reader.Value
+                                Case 3 : fff3 = reader.Value
+                                Case 4 : fff4 = reader.Value
                                 Case 5
-                                    fff5 = reader.Value.ToString
+                                    fff5 = reader.Value
                                     fffStartCell = True
                                     fffRowCount = 0
                             End Select
