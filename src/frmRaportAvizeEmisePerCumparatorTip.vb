@@ -126,7 +126,7 @@ Public Class frmRaportAvizeEmisePerCumparatorTip
         Dim Text As String = ""
         Dim i As Integer
         Dim j As Integer
-        Dim DataArr As Integer = 1
+        Dim rowIndex As Integer = 1
         '
         Const rowHeight As Single = 30 'grid row Height 
         Const rowWidth As Single = 750 'grid row width
@@ -255,7 +255,7 @@ Public Class frmRaportAvizeEmisePerCumparatorTip
         Next
         '
         ' Draw COLUMN TOTAL
-        If ((pageCount * (linesPerPage + 1)) + DataArr) = dbGridView.Rows.Count + 1 Then
+        If ((pageCount * (linesPerPage + 1)) + rowIndex) = dbGridView.Rows.Count + 1 Then
             yPos = topMargin + 120
             rectF = New RectangleF(leftMargin + 550, yPos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rectF))
@@ -267,7 +267,7 @@ Public Class frmRaportAvizeEmisePerCumparatorTip
             '
             pageCount = 0
             pageTotal = 0
-            DataArr = 1
+            rowIndex = 1
             e.HasMorePages = False
         Else
             '
@@ -299,11 +299,11 @@ Public Class frmRaportAvizeEmisePerCumparatorTip
             Text = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(6).Value.ToString
             e.Graphics.DrawString(Text, pfnFont3, Brushes.Black, rectF, strFormat)
             '
-            While DataArr <= linesPerPage
+            While rowIndex <= linesPerPage
                 '
                 ' at the end of the data 
-                If (pageCount * (linesPerPage + 1)) + DataArr = dbGridView.Rows.Count Then
-                    yPos = topMargin + (DataArr * rowHeight) + 120
+                If (pageCount * (linesPerPage + 1)) + rowIndex = dbGridView.Rows.Count Then
+                    yPos = topMargin + (rowIndex * rowHeight) + 120
                     rectF = New RectangleF(leftMargin + 550, yPos, 100, 30)
                     e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rectF))
                     e.Graphics.DrawString("Total:", pfnFontTotal, Brushes.Black, rectF, strFormat)
@@ -312,37 +312,37 @@ Public Class frmRaportAvizeEmisePerCumparatorTip
                     '
                     pageCount = 0
                     pageTotal = 0
-                    DataArr = 1
+                    rowIndex = 1
                     e.HasMorePages = False
                     ' Don't wish to get into endless loop.
                     DisposeAll(pfnFont, pfnFont1, pfnFont2, pfnFont3, pfnFontTotal, strFormat)
                     Exit Sub
                 End If
                 '
-                yPos = topMargin + (DataArr * rowHeight) + 120
+                yPos = topMargin + (rowIndex * rowHeight) + 120
                 rectF = New RectangleF(leftMargin, yPos, 100, 30)
-                Text = dbGridView.Rows((pageCount * (linesPerPage + 1)) + DataArr).Cells(0).Value.ToString
+                Text = dbGridView.Rows((pageCount * (linesPerPage + 1)) + rowIndex).Cells(0).Value.ToString
                 e.Graphics.DrawString(Text, pfnFont3, Brushes.Black, rectF, strFormat)
                 rectF = New RectangleF(leftMargin + 100, yPos, 100, 30)
-                Text = dbGridView.Rows((pageCount * (linesPerPage + 1)) + DataArr).Cells(1).Value.ToString
+                Text = dbGridView.Rows((pageCount * (linesPerPage + 1)) + rowIndex).Cells(1).Value.ToString
                 e.Graphics.DrawString(Text, pfnFont3, Brushes.Black, rectF, strFormat)
                 rectF = New RectangleF(leftMargin + 200, yPos, 80, 30)
-                Text = dbGridView.Rows((pageCount * (linesPerPage + 1)) + DataArr).Cells(2).Value.ToString
+                Text = dbGridView.Rows((pageCount * (linesPerPage + 1)) + rowIndex).Cells(2).Value.ToString
                 e.Graphics.DrawString(Text, pfnFont3, Brushes.Black, rectF, strFormat)
                 rectF = New RectangleF(leftMargin + 280, yPos, 150, 30)
-                Text = dbGridView.Rows((pageCount * (linesPerPage + 1)) + DataArr).Cells(3).Value.ToString
+                Text = dbGridView.Rows((pageCount * (linesPerPage + 1)) + rowIndex).Cells(3).Value.ToString
                 e.Graphics.DrawString(Text, pfnFont3, Brushes.Black, rectF, strFormat)
                 rectF = New RectangleF(leftMargin + 430, yPos, 120, 30)
-                Text = dbGridView.Rows((pageCount * (linesPerPage + 1)) + DataArr).Cells(4).Value.ToString
+                Text = dbGridView.Rows((pageCount * (linesPerPage + 1)) + rowIndex).Cells(4).Value.ToString
                 e.Graphics.DrawString(Text, pfnFont3, Brushes.Black, rectF, strFormat)
                 rectF = New RectangleF(leftMargin + 550, yPos, 100, 30)
-                Text = dbGridView.Rows((pageCount * (linesPerPage + 1)) + DataArr).Cells(5).Value.ToString
+                Text = dbGridView.Rows((pageCount * (linesPerPage + 1)) + rowIndex).Cells(5).Value.ToString
                 e.Graphics.DrawString(Text, pfnFont3, Brushes.Black, rectF, strFormat)
                 rectF = New RectangleF(leftMargin + 650, yPos, 100, 30)
-                Text = dbGridView.Rows((pageCount * (linesPerPage + 1)) + DataArr).Cells(6).Value.ToString
+                Text = dbGridView.Rows((pageCount * (linesPerPage + 1)) + rowIndex).Cells(6).Value.ToString
                 e.Graphics.DrawString(Text, pfnFont3, Brushes.Black, rectF, strFormat)
                 '
-                DataArr += 1
+                rowIndex += 1
                 '
             End While
             '
@@ -356,7 +356,7 @@ Public Class frmRaportAvizeEmisePerCumparatorTip
                 ' row 0.
                 pageCount = 0
                 pageTotal = 0
-                DataArr = 1
+                rowIndex = 1
                 e.HasMorePages = False
             End If
             '
