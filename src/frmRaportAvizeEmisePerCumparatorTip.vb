@@ -228,28 +228,28 @@ Public Class frmRaportAvizeEmisePerCumparatorTip
             ' 30-high header row. For example, j = 29 gives 35 + 870 + 120 = 1025.
             yPos = topMargin + (j * rowHeight) + 120
 
-            rectF = New RectangleF(leftMargin, yPos, rowWidth, 30)
+            rectF = New RectangleF(leftMargin, yPos, rowWidth, rowHeight)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rectF))
 
-            rectF = New RectangleF(leftMargin, yPos, 100, 30)
+            rectF = New RectangleF(leftMargin, yPos, 100, rowHeight)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rectF))
 
-            rectF = New RectangleF(leftMargin + 100, yPos, 100, 30)
+            rectF = New RectangleF(leftMargin + 100, yPos, 100, rowHeight)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rectF))
             '
-            rectF = New RectangleF(leftMargin + 200, yPos, 80, 30)
+            rectF = New RectangleF(leftMargin + 200, yPos, 80, rowHeight)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rectF))
 
-            rectF = New RectangleF(leftMargin + 280, yPos, 150, 30)
+            rectF = New RectangleF(leftMargin + 280, yPos, 150, rowHeight)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rectF))
 
-            rectF = New RectangleF(leftMargin + 430, yPos, 120, 30)
+            rectF = New RectangleF(leftMargin + 430, yPos, 120, rowHeight)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rectF))
             '
-            rectF = New RectangleF(leftMargin + 550, yPos, 100, 30)
+            rectF = New RectangleF(leftMargin + 550, yPos, 100, rowHeight)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rectF))
 
-            rectF = New RectangleF(leftMargin + 650, yPos, 100, 30)
+            rectF = New RectangleF(leftMargin + 650, yPos, 100, rowHeight)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rectF))
 
         Next
@@ -257,10 +257,10 @@ Public Class frmRaportAvizeEmisePerCumparatorTip
         ' Draw COLUMN TOTAL
         If ((pageCount * (linesPerPage + 1)) + rowIndex) = dbGridView.Rows.Count + 1 Then
             yPos = topMargin + 120
-            rectF = New RectangleF(leftMargin + 550, yPos, 100, 30)
+            rectF = New RectangleF(leftMargin + 550, yPos, 100, rowHeight)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rectF))
             e.Graphics.DrawString("Total:", pfnFontTotal, Brushes.Black, rectF, strFormat)
-            rectF = New RectangleF(leftMargin + 650, yPos, 100, 30)
+            rectF = New RectangleF(leftMargin + 650, yPos, 100, rowHeight)
             ' The total is taken as text from the status label of the source form and printed
             ' unchanged.
             e.Graphics.DrawString(frmRaportAvizeEmisePerCumparator.ToolStripStatusLabel2.Text, pfnFontTotal, Brushes.Black, rectF, strFormat)
@@ -273,28 +273,28 @@ Public Class frmRaportAvizeEmisePerCumparatorTip
             '
             'line per page are nevoie de o linnie 
             yPos = topMargin + 120
-            rectF = New RectangleF(leftMargin, yPos, 100, 30)
+            rectF = New RectangleF(leftMargin, yPos, 100, rowHeight)
             ' Each page holds linesPerPage + 1 = 30 rows. This first row is row pageCount * 30,
             ' and the While loop adds rows +1 to +29. With pageCount = 2, the page shows rows 60
             ' to 89.
             Text = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(0).Value.ToString
             e.Graphics.DrawString(Text, pfnFont3, Brushes.Black, rectF, strFormat)
-            rectF = New RectangleF(leftMargin + 100, yPos, 100, 30)
+            rectF = New RectangleF(leftMargin + 100, yPos, 100, rowHeight)
             Text = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(1).Value.ToString
             e.Graphics.DrawString(Text, pfnFont3, Brushes.Black, rectF, strFormat)
-            rectF = New RectangleF(leftMargin + 200, yPos, 80, 30)
+            rectF = New RectangleF(leftMargin + 200, yPos, 80, rowHeight)
             Text = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(2).Value.ToString
             e.Graphics.DrawString(Text, pfnFont3, Brushes.Black, rectF, strFormat)
-            rectF = New RectangleF(leftMargin + 280, yPos, 150, 30)
+            rectF = New RectangleF(leftMargin + 280, yPos, 150, rowHeight)
             Text = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(3).Value.ToString
             e.Graphics.DrawString(Text, pfnFont3, Brushes.Black, rectF, strFormat)
-            rectF = New RectangleF(leftMargin + 430, yPos, 120, 30)
+            rectF = New RectangleF(leftMargin + 430, yPos, 120, rowHeight)
             Text = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(4).Value.ToString
             e.Graphics.DrawString(Text, pfnFont3, Brushes.Black, rectF, strFormat)
-            rectF = New RectangleF(leftMargin + 550, yPos, 100, 30)
+            rectF = New RectangleF(leftMargin + 550, yPos, 100, rowHeight)
             Text = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(5).Value.ToString
             e.Graphics.DrawString(Text, pfnFont3, Brushes.Black, rectF, strFormat)
-            rectF = New RectangleF(leftMargin + 650, yPos, 100, 30)
+            rectF = New RectangleF(leftMargin + 650, yPos, 100, rowHeight)
             ' Cells 0 to 6 map, left to right, to the seven header columns.
             Text = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(6).Value.ToString
             e.Graphics.DrawString(Text, pfnFont3, Brushes.Black, rectF, strFormat)
@@ -304,10 +304,10 @@ Public Class frmRaportAvizeEmisePerCumparatorTip
                 ' at the end of the data 
                 If (pageCount * (linesPerPage + 1)) + rowIndex = dbGridView.Rows.Count Then
                     yPos = topMargin + (rowIndex * rowHeight) + 120
-                    rectF = New RectangleF(leftMargin + 550, yPos, 100, 30)
+                    rectF = New RectangleF(leftMargin + 550, yPos, 100, rowHeight)
                     e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rectF))
                     e.Graphics.DrawString("Total:", pfnFontTotal, Brushes.Black, rectF, strFormat)
-                    rectF = New RectangleF(leftMargin + 650, yPos, 100, 30)
+                    rectF = New RectangleF(leftMargin + 650, yPos, 100, rowHeight)
                     e.Graphics.DrawString(frmRaportAvizeEmisePerCumparator.ToolStripStatusLabel2.Text, pfnFontTotal, Brushes.Black, rectF, strFormat)
                     '
                     pageCount = 0
@@ -320,25 +320,25 @@ Public Class frmRaportAvizeEmisePerCumparatorTip
                 End If
                 '
                 yPos = topMargin + (rowIndex * rowHeight) + 120
-                rectF = New RectangleF(leftMargin, yPos, 100, 30)
+                rectF = New RectangleF(leftMargin, yPos, 100, rowHeight)
                 Text = dbGridView.Rows((pageCount * (linesPerPage + 1)) + rowIndex).Cells(0).Value.ToString
                 e.Graphics.DrawString(Text, pfnFont3, Brushes.Black, rectF, strFormat)
-                rectF = New RectangleF(leftMargin + 100, yPos, 100, 30)
+                rectF = New RectangleF(leftMargin + 100, yPos, 100, rowHeight)
                 Text = dbGridView.Rows((pageCount * (linesPerPage + 1)) + rowIndex).Cells(1).Value.ToString
                 e.Graphics.DrawString(Text, pfnFont3, Brushes.Black, rectF, strFormat)
-                rectF = New RectangleF(leftMargin + 200, yPos, 80, 30)
+                rectF = New RectangleF(leftMargin + 200, yPos, 80, rowHeight)
                 Text = dbGridView.Rows((pageCount * (linesPerPage + 1)) + rowIndex).Cells(2).Value.ToString
                 e.Graphics.DrawString(Text, pfnFont3, Brushes.Black, rectF, strFormat)
-                rectF = New RectangleF(leftMargin + 280, yPos, 150, 30)
+                rectF = New RectangleF(leftMargin + 280, yPos, 150, rowHeight)
                 Text = dbGridView.Rows((pageCount * (linesPerPage + 1)) + rowIndex).Cells(3).Value.ToString
                 e.Graphics.DrawString(Text, pfnFont3, Brushes.Black, rectF, strFormat)
-                rectF = New RectangleF(leftMargin + 430, yPos, 120, 30)
+                rectF = New RectangleF(leftMargin + 430, yPos, 120, rowHeight)
                 Text = dbGridView.Rows((pageCount * (linesPerPage + 1)) + rowIndex).Cells(4).Value.ToString
                 e.Graphics.DrawString(Text, pfnFont3, Brushes.Black, rectF, strFormat)
-                rectF = New RectangleF(leftMargin + 550, yPos, 100, 30)
+                rectF = New RectangleF(leftMargin + 550, yPos, 100, rowHeight)
                 Text = dbGridView.Rows((pageCount * (linesPerPage + 1)) + rowIndex).Cells(5).Value.ToString
                 e.Graphics.DrawString(Text, pfnFont3, Brushes.Black, rectF, strFormat)
-                rectF = New RectangleF(leftMargin + 650, yPos, 100, 30)
+                rectF = New RectangleF(leftMargin + 650, yPos, 100, rowHeight)
                 Text = dbGridView.Rows((pageCount * (linesPerPage + 1)) + rowIndex).Cells(6).Value.ToString
                 e.Graphics.DrawString(Text, pfnFont3, Brushes.Black, rectF, strFormat)
                 '
