@@ -107,7 +107,7 @@ Public Class frmRaportAvizeAnulateTip
         Dim topMargin As Single = 35 'marginea sus
         Dim cellContents As String = ""
         Dim yPos, j As Integer
-        Dim pageNumber As Integer = 1
+        Dim rowNumber As Integer = 1
 
         'initializare fonturi
         Dim myFont As New Font("Arial", 14, FontStyle.Bold, GraphicsUnit.Point)
@@ -237,7 +237,7 @@ Public Class frmRaportAvizeAnulateTip
         ' This is true when earlier pages used up every row, so this page holds only the Total
         ' line in its first slot. Example: 62 rows at pageCount 2 gives 2*31+1 = 63 = 62+1. An
         ' empty grid also lands here on the first page.
-        If ((pageCount * (linesPerPage + 1) + pageNumber) = (dbGridView.Rows.Count + 1)) Then
+        If ((pageCount * (linesPerPage + 1) + rowNumber) = (dbGridView.Rows.Count + 1)) Then
             'scrie "Total"
             yPos = topMargin + 90
             areaRect = New RectangleF(leftMargin + 550, yPos, 100, 30)
@@ -252,14 +252,14 @@ Public Class frmRaportAvizeAnulateTip
             'resetare variabile globale
             pageCount = 0
             pageTotal = 0
-            pageNumber = 1
+            rowNumber = 1
             e.HasMorePages = False
         Else
             'afisare date
             yPos = topMargin + 90
 
             areaRect = New RectangleF(leftMargin, yPos, 100, 30)
-            ' Each page takes linesPerPage + 1 rows: this one in the top slot, then pageNumber 1
+            ' Each page takes linesPerPage + 1 rows: this one in the top slot, then rowNumber 1
             ' to linesPerPage below it. With 30 lines, page 2 (pageCount 1) starts at row 31.
             ' Every cell in columns 0 to 6 must hold a value, since ToString on Nothing throws.
             cellContents = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(0).Value.ToString()
@@ -291,15 +291,15 @@ Public Class frmRaportAvizeAnulateTip
             e.Graphics.DrawString(cellContents, myFontColval, Brushes.Black, areaRect, myFormat)
 
 
-            While pageNumber <= linesPerPage
+            While rowNumber <= linesPerPage
 
                 ' The next row index would equal Rows.Count, so the Total line takes this slot
-                ' instead of a data row. Example: with 40 rows, on the second page pageNumber 9
+                ' instead of a data row. Example: with 40 rows, on the second page rowNumber 9
                 ' gives 31+9 = 40.
-                If ((pageCount * (linesPerPage + 1) + pageNumber) = (dbGridView.Rows.Count)) Then
+                If ((pageCount * (linesPerPage + 1) + rowNumber) = (dbGridView.Rows.Count)) Then
 
                     'scrie "Total"
-                    yPos = topMargin + (pageNumber * 30) + 90
+                    yPos = topMargin + (rowNumber * 30) + 90
                     areaRect = New RectangleF(leftMargin + 550, yPos, 100, 30)
                     e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(areaRect))
                     e.Graphics.DrawString("Total:", myFontColvalBold, Brushes.Black, areaRect, myFormat)
@@ -310,44 +310,44 @@ Public Class frmRaportAvizeAnulateTip
                     'resetare variabile globale
                     pageCount = 0
                     pageTotal = 0
-                    pageNumber = 1
+                    rowNumber = 1
                     e.HasMorePages = False
                     Exit Sub
                 End If
 
                 'afisare date
-                yPos = topMargin + (pageNumber * 30) + 90
+                yPos = topMargin + (rowNumber * 30) + 90
 
                 areaRect = New RectangleF(leftMargin, yPos, 100, 30)
-                cellContents = dbGridView.Rows(pageCount * (linesPerPage + 1) + pageNumber).Cells(0).Value.ToString()
+                cellContents = dbGridView.Rows(pageCount * (linesPerPage + 1) + rowNumber).Cells(0).Value.ToString()
                 e.Graphics.DrawString(cellContents, myFontColval, Brushes.Black, areaRect, myFormat)
 
                 areaRect = New RectangleF(leftMargin + 100, yPos, 100, 30)
-                cellContents = dbGridView.Rows(pageCount * (linesPerPage + 1) + pageNumber).Cells(1).Value.ToString()
+                cellContents = dbGridView.Rows(pageCount * (linesPerPage + 1) + rowNumber).Cells(1).Value.ToString()
                 e.Graphics.DrawString(cellContents, myFontColval, Brushes.Black, areaRect, myFormat)
 
                 areaRect = New RectangleF(leftMargin + 200, yPos, 80, 30)
-                cellContents = dbGridView.Rows(pageCount * (linesPerPage + 1) + pageNumber).Cells(2).Value.ToString()
+                cellContents = dbGridView.Rows(pageCount * (linesPerPage + 1) + rowNumber).Cells(2).Value.ToString()
                 e.Graphics.DrawString(cellContents, myFontColval, Brushes.Black, areaRect, myFormat)
 
                 areaRect = New RectangleF(leftMargin + 280, yPos, 150, 30)
-                cellContents = dbGridView.Rows(pageCount * (linesPerPage + 1) + pageNumber).Cells(3).Value.ToString()
+                cellContents = dbGridView.Rows(pageCount * (linesPerPage + 1) + rowNumber).Cells(3).Value.ToString()
                 e.Graphics.DrawString(cellContents, myFontColval, Brushes.Black, areaRect, myFormat)
 
                 areaRect = New RectangleF(leftMargin + 430, yPos, 120, 30)
-                cellContents = dbGridView.Rows(pageCount * (linesPerPage + 1) + pageNumber).Cells(4).Value.ToString()
+                cellContents = dbGridView.Rows(pageCount * (linesPerPage + 1) + rowNumber).Cells(4).Value.ToString()
                 e.Graphics.DrawString(cellContents, myFontColval, Brushes.Black, areaRect, myFormat)
 
                 areaRect = New RectangleF(leftMargin + 550, yPos, 100, 30)
-                cellContents = dbGridView.Rows(pageCount * (linesPerPage + 1) + pageNumber).Cells(5).Value.ToString()
+                cellContents = dbGridView.Rows(pageCount * (linesPerPage + 1) + rowNumber).Cells(5).Value.ToString()
                 e.Graphics.DrawString(cellContents, myFontColval, Brushes.Black, areaRect, myFormat)
 
                 'scrie "Total" general 
                 areaRect = New RectangleF(leftMargin + 650, yPos, 100, 30)
-                cellContents = dbGridView.Rows(pageCount * (linesPerPage + 1) + pageNumber).Cells(6).Value.ToString()
+                cellContents = dbGridView.Rows(pageCount * (linesPerPage + 1) + rowNumber).Cells(6).Value.ToString()
                 e.Graphics.DrawString(cellContents, myFontColval, Brushes.Black, areaRect, myFormat)
 
-                pageNumber = pageNumber + 1
+                rowNumber = rowNumber + 1
             End While
 
 
@@ -360,7 +360,7 @@ Public Class frmRaportAvizeAnulateTip
                 'resetare variabile globale
                 pageCount = 0
                 pageTotal = 0
-                pageNumber = 1
+                rowNumber = 1
                 e.HasMorePages = False
 
             End If
