@@ -89,10 +89,10 @@ Public Class frmRaportAvizeEmise
             ' end-of-day time is added.
             nAdapter.SelectCommand.Parameters.Add("@PanaLa", SqlDbType.DateTime).Value = dtpPanaLa.Value.Date.Add(New TimeSpan(23, 59, 59))
             Dim nBuilder As New SqlClient.SqlCommandBuilder(nAdapter)
-            Dim dsDeviz As New DataTable
-            dsDeviz.Locale = Globalization.CultureInfo.InvariantCulture
-            nAdapter.Fill(dsDeviz)
-            Me.DataGridView1.DataSource = dsDeviz
+            Dim dtAvize As New DataTable
+            dtAvize.Locale = Globalization.CultureInfo.InvariantCulture
+            nAdapter.Fill(dtAvize)
+            Me.DataGridView1.DataSource = dtAvize
             ' This title is also the heading passed to the HTML and TXT exports.
             Me.Text = "Raport avize emise (" & dtpDeLa.Text & " - " & dtpPanaLa.Text & ")"
 
