@@ -110,15 +110,15 @@ Public Class frmRaportChitanteEmiseValuta
             Me.Text = "Raport chitanţe emise / valută (" & dtpDeLa.Text & " - " & dtpPanaLa.Text & ")"
 
             ' calculez totalul coloanei Total (index 6)
-            Dim dTotalColana5 As Double
+            Dim dTotal As Double
             For N As Integer = 0 To DataGridView1.Rows.Count - 1
                 ' Index 6 is Suma, aliased Total, and follows the SELECT column order. Each value
                 ' is rounded to 2 decimals before it is added. A NULL sum fails CDbl and ends in
                 ' the error message below.
-                dTotalColana5 = dTotalColana5 + System.Math.Round(CDbl(DataGridView1.Rows(N).Cells(6).Value), 2)
+                dTotal = dTotal + System.Math.Round(CDbl(DataGridView1.Rows(N).Cells(6).Value), 2)
             Next
             ' The label shows the selected currency code, not LEI.
-            ToolStripStatusLabel2.Text = dTotalColana5.ToString(sZecimale) + " " + ToolStripComboBox1.Text
+            ToolStripStatusLabel2.Text = dTotal.ToString(sZecimale) + " " + ToolStripComboBox1.Text
 
 
             Me.Cursor = Cursors.Arrow
