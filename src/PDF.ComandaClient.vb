@@ -40,17 +40,17 @@ Partial Module PDF
         Dim font2 As XFont = New XFont("Arial", 12, XFontStyleEx.Regular, pdfFontOptions)
         Dim font3 As XFont = New XFont("Arial", 11, XFontStyleEx.Regular, pdfFontOptions)
 
-        Dim nNumarLiniiText As Byte
+        Dim nInaltimeLinie As Byte
         Dim bTiparesteDoarInLEI As Boolean
         Dim bTiparesteEchivalentaLEI As Boolean
 
         If setari.GetSetting("nNumarLiniiText") = "" Then
-            nNumarLiniiText = 30
+            nInaltimeLinie = 30
         Else
             ' Each configured line counts as 15 points, so a setting of 2 gives 30, the same as
             ' the default. The result is stored in a Byte, so any setting above 17 (18 × 15 = 270)
             ' does not fit and throws OverflowException.
-            nNumarLiniiText = Val(setari.GetSetting("nNumarLiniiText")) * 15
+            nInaltimeLinie = Val(setari.GetSetting("nNumarLiniiText")) * 15
         End If
         If setari.GetSetting("bTiparesteDoarInLEI") = "" Then
             bTiparesteDoarInLEI = False
@@ -189,36 +189,36 @@ Partial Module PDF
         ' 875.
         For i = 1 To nrProduseTotale
             'Nr. crt.
-            xgr.DrawString(i.ToString, font2, XBrushes.Black, New XRect(i_left, i_top_linii + (i - 1) * nNumarLiniiText, 40, nNumarLiniiText), XStringFormats.Center)
+            xgr.DrawString(i.ToString, font2, XBrushes.Black, New XRect(i_left, i_top_linii + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie), XStringFormats.Center)
             'Codul produsului
-            xgr.DrawString(produse(index), font2, XBrushes.Black, New XRect(i_left + 40, i_top_linii + (i - 1) * nNumarLiniiText, 70, nNumarLiniiText), XStringFormats.Center)
+            xgr.DrawString(produse(index), font2, XBrushes.Black, New XRect(i_left + 40, i_top_linii + (i - 1) * nInaltimeLinie, 70, nInaltimeLinie), XStringFormats.Center)
             ' index is never reset and grows by exactly 6 per row, so it always points at the code
             ' of row i.
             index = index + 1
             'Denumirea produsului
-            rect = New XRect(i_left + 110, i_top_linii + (i - 1) * nNumarLiniiText, 310, nNumarLiniiText)
+            rect = New XRect(i_left + 110, i_top_linii + (i - 1) * nInaltimeLinie, 310, nInaltimeLinie)
             ' Only the name goes through the formatter, so a long name wraps inside the 310-point
             ' column instead of running into the unit column.
             tf.DrawString(produse(index), font2, XBrushes.Black, rect, XStringFormats.TopLeft)
             index = index + 1
             'Unitatea de masura
-            xgr.DrawString(produse(index), font2, XBrushes.Black, New XRect(i_left + 420, i_top_linii + (i - 1) * nNumarLiniiText, 60, nNumarLiniiText), XStringFormats.Center)
+            xgr.DrawString(produse(index), font2, XBrushes.Black, New XRect(i_left + 420, i_top_linii + (i - 1) * nInaltimeLinie, 60, nInaltimeLinie), XStringFormats.Center)
             index = index + 1
             'Cantitatea
-            xgr.DrawString(produse(index), font2, XBrushes.Black, New XRect(i_left + 480, i_top_linii + (i - 1) * nNumarLiniiText, 90, nNumarLiniiText), XStringFormats.Center)
+            xgr.DrawString(produse(index), font2, XBrushes.Black, New XRect(i_left + 480, i_top_linii + (i - 1) * nInaltimeLinie, 90, nInaltimeLinie), XStringFormats.Center)
             index = index + 1
             'Pretul unitar
-            xgr.DrawString(CDbl(produse(index)).ToString(sZecimale), font2, XBrushes.Black, New XRect(i_left + 570, i_top_linii + (i - 1) * nNumarLiniiText, 90, nNumarLiniiText), XStringFormats.Center)
+            xgr.DrawString(CDbl(produse(index)).ToString(sZecimale), font2, XBrushes.Black, New XRect(i_left + 570, i_top_linii + (i - 1) * nInaltimeLinie, 90, nInaltimeLinie), XStringFormats.Center)
             index = index + 1
             'Valoarea
-            xgr.DrawString(CDbl(produse(index)).ToString(sZecimale), font2, XBrushes.Black, New XRect(i_left + 660, i_top_linii + (i - 1) * nNumarLiniiText, 90, nNumarLiniiText), XStringFormats.Center)
+            xgr.DrawString(CDbl(produse(index)).ToString(sZecimale), font2, XBrushes.Black, New XRect(i_left + 660, i_top_linii + (i - 1) * nInaltimeLinie, 90, nInaltimeLinie), XStringFormats.Center)
             index = index + 1
             'Tipareste linii despartitoare
             If setari.GetSetting("bLinieDespartitoare") <> "" Then
                 If CBool(setari.GetSetting("bLinieDespartitoare")) Then
                     ' The separator is drawn at the top edge of each row, so row 1's line sits on
                     ' the header's bottom border.
-                    xgr.DrawLine(pen1, i_left, i_top_linii + (i - 1) * nNumarLiniiText, i_left + 750, i_top_linii + (i - 1) * nNumarLiniiText)
+                    xgr.DrawLine(pen1, i_left, i_top_linii + (i - 1) * nInaltimeLinie, i_left + 750, i_top_linii + (i - 1) * nInaltimeLinie)
                 End If
             End If
         Next
