@@ -12,7 +12,7 @@ Partial Module PDF
         Dim invoicedgrid As DataGridView = frmMain.DataGridView11
         Dim sAdresaEmitent As String = ""
         Dim nNrliniiInvoice As Integer
-        Dim nNumarLiniiText As Byte
+        Dim nInaltimeLinie As Byte
         Dim nRanduInvoice As Integer = 1
 
         ' Create new PDF document
@@ -50,13 +50,13 @@ Partial Module PDF
 
         ' setari pt production
         If setdiag.GetSetting("nNumarLiniiText") = "" Then
-            nNumarLiniiText = 30
+            nInaltimeLinie = 30
         Else
             ' The setting counts text lines per item row, and each line is given 15 points, so "2"
             ' gives 30, the same as the default. The result must fit in a Byte: "17" gives 255,
             ' while "18" gives 270 and CByte throws an OverflowException. Non-numeric text makes
             ' Val return 0, which gives rows of zero height.
-            nNumarLiniiText = CByte(Val(setdiag.GetSetting("nNumarLiniiText")) * 15)
+            nInaltimeLinie = CByte(Val(setdiag.GetSetting("nNumarLiniiText")) * 15)
         End If
         ' ===========================================
 
@@ -180,17 +180,17 @@ Partial Module PDF
         ' starts at 820 and row 16 at 850, which is inside the totals area that begins at 835. The
         ' loop does not stop at the box.
         For nRanduInvoice = 1 To nNrInregPS
-            gfx.DrawString(myarray(nIndex), font_norm, XBrushes.Black, New XRect(nLeft_Margin, nTop_Margin + 365 + (nRanduInvoice - 1) * nNumarLiniiText, 125, nNumarLiniiText), XStringFormats.Center)
+            gfx.DrawString(myarray(nIndex), font_norm, XBrushes.Black, New XRect(nLeft_Margin, nTop_Margin + 365 + (nRanduInvoice - 1) * nInaltimeLinie, 125, nInaltimeLinie), XStringFormats.Center)
             nIndex += 1
-            xlayout = New XRect(nLeft_Margin + 125, nTop_Margin + 365 + (nRanduInvoice - 1) * nNumarLiniiText, 375, nNumarLiniiText)
+            xlayout = New XRect(nLeft_Margin + 125, nTop_Margin + 365 + (nRanduInvoice - 1) * nInaltimeLinie, 375, nInaltimeLinie)
             ' Only the description goes through XTextFormatter, so it can wrap inside the 375-wide
             ' cell. This is why the row height is set in text lines. The other three cells are
             ' drawn as single centred lines.
             tf.DrawString(myarray(nIndex), font_norm, XBrushes.Black, xlayout, XStringFormats.TopLeft)
             nIndex += 1
-            gfx.DrawString(myarray(nIndex), font_norm, XBrushes.Black, New XRect(nLeft_Margin + 500, nTop_Margin + 365 + (nRanduInvoice - 1) * nNumarLiniiText, 125, nNumarLiniiText), XStringFormats.Center)
+            gfx.DrawString(myarray(nIndex), font_norm, XBrushes.Black, New XRect(nLeft_Margin + 500, nTop_Margin + 365 + (nRanduInvoice - 1) * nInaltimeLinie, 125, nInaltimeLinie), XStringFormats.Center)
             nIndex += 1
-            gfx.DrawString(myarray(nIndex), font_norm, XBrushes.Black, New XRect(nLeft_Margin + 625, nTop_Margin + 365 + (nRanduInvoice - 1) * nNumarLiniiText, 125, nNumarLiniiText), XStringFormats.Center)
+            gfx.DrawString(myarray(nIndex), font_norm, XBrushes.Black, New XRect(nLeft_Margin + 625, nTop_Margin + 365 + (nRanduInvoice - 1) * nInaltimeLinie, 125, nInaltimeLinie), XStringFormats.Center)
             nIndex += 1
 
             ' The empty check has to come first. Comparing a string to True converts it to
@@ -200,7 +200,7 @@ Partial Module PDF
                 If setdiag.GetSetting("bLinieDespartitoare") = True Then
                     ' Each separator is drawn at the top edge of its row. The first one therefore
                     ' falls on the bottom edge of the header boxes at y 400.
-                    gfx.DrawLine(xpen, nLeft_Margin, nTop_Margin + 365 + ((nRanduInvoice - 1) * nNumarLiniiText), nLeft_Margin + 750, nTop_Margin + 365 + ((nRanduInvoice - 1) * nNumarLiniiText))
+                    gfx.DrawLine(xpen, nLeft_Margin, nTop_Margin + 365 + ((nRanduInvoice - 1) * nInaltimeLinie), nLeft_Margin + 750, nTop_Margin + 365 + ((nRanduInvoice - 1) * nInaltimeLinie))
                 End If
             End If
         Next
