@@ -92,14 +92,14 @@ Partial Module PDF
 
         ' Variabile valori setări program
 
-        Dim nNumarLiniiText As Byte
+        Dim nInaltimeLinie As Byte
         Dim bTiparesteDoarInLEI, bTiparesteEchivalentaLEI As Boolean
 
         ' Row height per item, in points. The setting is a line count times 15, and the default is
         ' 30, that is two lines. Val reads only a leading number with "." as the decimal point, so
         ' "1,5" gives 15. "1.5" gives 22.5, which CByte rounds to even, 22. Counts above 17 go
         ' past 255 and CByte throws.
-        If SettingsXP.GetSetting("nNumarLiniiText") = "" Then nNumarLiniiText = 30 Else nNumarLiniiText = CByte(Val(SettingsXP.GetSetting("nNumarLiniiText")) * 15)
+        If SettingsXP.GetSetting("nNumarLiniiText") = "" Then nInaltimeLinie = 30 Else nInaltimeLinie = CByte(Val(SettingsXP.GetSetting("nNumarLiniiText")) * 15)
         ' An empty setting means off. Any other text goes through CBool, so "True", "False" or a
         ' number work, and other text throws InvalidCastException. The same rule applies to
         ' bSpatiuDubluMentiuni and bLinieDespartitoare below.
@@ -449,16 +449,16 @@ Partial Module PDF
                     ' Row j starts at 276 + (j − 1) × row height. With 30-point rows, 19 rows fit
                     ' in the 573-point area, 17 with the 45-point notes box and 16 with the
                     ' 90-point one. The loop draws every item whatever the count.
-                    gfx.DrawString(j.ToString, Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 40, nNumarLiniiText), XStringFormats.Center)
+                    gfx.DrawString(j.ToString, Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 40, nInaltimeLinie), XStringFormats.Center)
 
-                    dRect = New XRect(MarginHor + 40, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 142, nNumarLiniiText)
+                    dRect = New XRect(MarginHor + 40, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 142, nInaltimeLinie)
                     ' The name goes through tf so that long names wrap inside the 142-wide cell.
                     tf.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                     index = index + 1
 
-                    gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 182, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 40, nNumarLiniiText), XStringFormats.Center)
+                    gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 182, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 40, nInaltimeLinie), XStringFormats.Center)
                     index = index + 1
-                    gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 222, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 80, nNumarLiniiText), XStringFormats.Center)
+                    gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 222, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 80, nInaltimeLinie), XStringFormats.Center)
                     index = index + 1
 
                     ' Cell 23 holds the exchange rate as text. Comparing it with 1 or multiplying
@@ -468,7 +468,7 @@ Partial Module PDF
                     If DataGridView2.SelectedCells(23).Value.ToString = 1 Then
 
                         ' Valoare fără T.V.A.
-                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 302, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 302, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                     Else
 
@@ -477,7 +477,7 @@ Partial Module PDF
 
                             ' Only-lei mode: unit price times the rate. Example: 12.5 at 4.9
                             ' prints 61.25.
-                            gfx.DrawString((CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 302, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                            gfx.DrawString((CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 302, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                         Else
 
@@ -490,12 +490,12 @@ Partial Module PDF
                                 ' tf because it has two lines.
                                 Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale) & " LEI]"
 
-                                dRect = New XRect(MarginHor + 302, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                                dRect = New XRect(MarginHor + 302, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                                 tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
 
                             Else
 
-                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 302, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 302, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                             End If
 
@@ -508,7 +508,7 @@ Partial Module PDF
                     ' offset 3 to the rate at offset 5 for column 5. The −1 below then steps back
                     ' to the value at offset 4.
                     index = index + 2
-                    gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 414, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                    gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 414, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                     index = index - 1
 
                     ' Here index is at the value, offset 4. In only-lei mode the value column is
@@ -518,7 +518,7 @@ Partial Module PDF
                     If DataGridView2.SelectedCells(23).Value.ToString = 1 Then
 
                         ' Valoarea
-                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                     Else
 
@@ -526,7 +526,7 @@ Partial Module PDF
                         If bTiparesteDoarInLEI = True Then
 
                             ' total - suma de pe linie
-                            gfx.DrawString((CDbl((CDbl(q(index - 1)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale)) * CDbl(q(index - 2))).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                            gfx.DrawString((CDbl((CDbl(q(index - 1)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale)) * CDbl(q(index - 2))).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                         Else
 
@@ -536,12 +536,12 @@ Partial Module PDF
 
                                 Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale) & " LEI]"
 
-                                dRect = New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                                dRect = New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                                 tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
 
                             Else
 
-                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                             End If
 
@@ -586,32 +586,32 @@ Partial Module PDF
 
                                 Case "5%"
 
-                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.05)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.05)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.05)
 
                                 Case "9%"
 
-                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.09)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.09)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.09)
 
                                 Case "19%"
 
-                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.19)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.19)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.19)
 
                                 Case "20%"
 
-                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.2)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.2)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.2)
 
                                 Case "24%"
 
-                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.24)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.24)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.24)
 
                                 Case Else
 
-                                    gfx.DrawString(((CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString)
 
                             End Select
@@ -638,7 +638,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.05).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.05)
 
@@ -646,7 +646,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.09).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.09)
 
@@ -654,7 +654,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.19).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.19)
 
@@ -662,7 +662,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.2).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.2)
 
@@ -670,7 +670,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.24).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.24)
 
@@ -678,7 +678,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString)
 
@@ -688,7 +688,7 @@ Partial Module PDF
 
                                 ' fara sub-comentariul cu valuta
 
-                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                             End If
 
@@ -697,7 +697,7 @@ Partial Module PDF
                     Else
 
                         ' Rate 1: the stored VAT value at offset 6 is printed as it is.
-                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                     End If
 
@@ -718,7 +718,7 @@ Partial Module PDF
                             ' The line is drawn at the top of row j. The first one lies on the
                             ' lower edge of the column-number row, and none is drawn under the
                             ' last row; the column boxes close the area.
-                            gfx.DrawLine(Element_XPen, MarginHor, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), MarginHor + 750, (MarginVer + 276) + ((j - 1) * nNumarLiniiText))
+                            gfx.DrawLine(Element_XPen, MarginHor, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), MarginHor + 750, (MarginVer + 276) + ((j - 1) * nInaltimeLinie))
 
                         End If
                     End If
@@ -1058,28 +1058,28 @@ Partial Module PDF
 
                 For j = 1 To nNumarServiciiSiProduse ' *** Adăugate pentru tipărire PDF
 
-                    gfx.DrawString(j.ToString, Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 40, nNumarLiniiText), XStringFormats.Center)
+                    gfx.DrawString(j.ToString, Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 40, nInaltimeLinie), XStringFormats.Center)
 
-                    dRect = New XRect(MarginHor + 40, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 254, nNumarLiniiText)
+                    dRect = New XRect(MarginHor + 40, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 254, nInaltimeLinie)
                     tf.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                     index = index + 1
 
-                    gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 294, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 40, nNumarLiniiText), XStringFormats.Center)
+                    gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 294, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 40, nInaltimeLinie), XStringFormats.Center)
                     index = index + 1
-                    gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 334, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 80, nNumarLiniiText), XStringFormats.Center)
+                    gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 334, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 80, nInaltimeLinie), XStringFormats.Center)
                     index = index + 1
 
                     If DataGridView2.SelectedCells(23).Value.ToString = 1 Then
 
                         ' Valoare fără T.V.A.
-                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 414, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 414, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                     Else
 
                         ' Lei-Valuta
                         If bTiparesteDoarInLEI = True Then
 
-                            gfx.DrawString((CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 414, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                            gfx.DrawString((CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 414, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                         Else
 
@@ -1089,12 +1089,12 @@ Partial Module PDF
 
                                 Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale) & " LEI]"
 
-                                dRect = New XRect(MarginHor + 414, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                                dRect = New XRect(MarginHor + 414, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                                 tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
 
                             Else
 
-                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 414, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 414, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                             End If
 
@@ -1111,7 +1111,7 @@ Partial Module PDF
                     If DataGridView2.SelectedCells(23).Value.ToString = 1 Then
 
                         ' Valoarea
-                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                     Else
 
@@ -1119,7 +1119,7 @@ Partial Module PDF
                         If bTiparesteDoarInLEI = True Then
 
                             ' total - suma de pe linie
-                            gfx.DrawString((CDbl((CDbl(q(index - 1)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale)) * CDbl(q(index - 2))).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                            gfx.DrawString((CDbl((CDbl(q(index - 1)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale)) * CDbl(q(index - 2))).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                         Else
 
@@ -1129,12 +1129,12 @@ Partial Module PDF
 
                                 Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale) & " LEI]"
 
-                                dRect = New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                                dRect = New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                                 tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
 
                             Else
 
-                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                             End If
 
@@ -1173,32 +1173,32 @@ Partial Module PDF
 
                                 Case "5%"
 
-                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.05)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.05)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.05)
 
                                 Case "9%"
 
-                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.09)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.09)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.09)
 
                                 Case "19%"
 
-                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.19)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.19)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.19)
 
                                 Case "20%"
 
-                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.2)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.2)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.2)
 
                                 Case "24%"
 
-                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.24)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.24)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.24)
 
                                 Case Else
 
-                                    gfx.DrawString(((CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString)
 
                             End Select
@@ -1221,7 +1221,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.05).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.05)
 
@@ -1229,7 +1229,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.09).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.09)
 
@@ -1237,7 +1237,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.19).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.19)
 
@@ -1245,7 +1245,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.2).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.2)
 
@@ -1253,7 +1253,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.24).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.24)
 
@@ -1261,7 +1261,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString)
 
@@ -1271,7 +1271,7 @@ Partial Module PDF
 
                                 ' fara sub-comentariul cu valuta
 
-                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                             End If
 
@@ -1279,7 +1279,7 @@ Partial Module PDF
 
                     Else
 
-                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                     End If
 
                     ' Stored VAT at offset 6, in the invoice currency.
@@ -1293,7 +1293,7 @@ Partial Module PDF
                     If Not (SettingsXP.GetSetting("bLinieDespartitoare") = "") Then
                         If CBool(SettingsXP.GetSetting("bLinieDespartitoare")) Then
 
-                            gfx.DrawLine(Element_XPen, MarginHor, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), MarginHor + 750, (MarginVer + 276) + ((j - 1) * nNumarLiniiText))
+                            gfx.DrawLine(Element_XPen, MarginHor, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), MarginHor + 750, (MarginVer + 276) + ((j - 1) * nInaltimeLinie))
 
                         End If
                     End If
@@ -1626,28 +1626,28 @@ Partial Module PDF
 
             For j = 1 To nNumarServiciiSiProduse ' *** Adăugate pentru tipărire PDF
 
-                gfx.DrawString(j.ToString, Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 40, nNumarLiniiText), XStringFormats.Center)
+                gfx.DrawString(j.ToString, Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 40, nInaltimeLinie), XStringFormats.Center)
 
-                dRect = New XRect(MarginHor + 40, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 362, nNumarLiniiText)
+                dRect = New XRect(MarginHor + 40, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 362, nInaltimeLinie)
                 tf.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                 index = index + 1
 
-                gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 402, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 40, nNumarLiniiText), XStringFormats.Center)
+                gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 402, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 40, nInaltimeLinie), XStringFormats.Center)
                 index = index + 1
-                gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 442, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 84, nNumarLiniiText), XStringFormats.Center)
+                gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 442, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 84, nInaltimeLinie), XStringFormats.Center)
                 index = index + 1
 
                 If DataGridView2.SelectedCells(23).Value.ToString = 1 Then
 
                     ' Valoare fără T.V.A.
-                    gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                    gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                 Else
                     ' Lei-Valuta
 
                     If bTiparesteDoarInLEI = True Then
 
-                        gfx.DrawString((CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                        gfx.DrawString((CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                     Else
 
@@ -1657,12 +1657,12 @@ Partial Module PDF
 
                             Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale) & " LEI]"
 
-                            dRect = New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                            dRect = New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                             tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
 
                         Else
 
-                            gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                            gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                         End If
 
@@ -1679,7 +1679,7 @@ Partial Module PDF
                 If DataGridView2.SelectedCells(23).Value.ToString = 1 Then
 
                     ' Valoarea
-                    gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                    gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                 Else
                     ' Lei-Valuta
@@ -1687,7 +1687,7 @@ Partial Module PDF
                     If bTiparesteDoarInLEI = True Then
 
                         ' total - suma de pe linie
-                        gfx.DrawString((CDbl((CDbl(q(index - 1)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale)) * CDbl(q(index - 2))).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                        gfx.DrawString((CDbl((CDbl(q(index - 1)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale)) * CDbl(q(index - 2))).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                     Else
 
@@ -1697,12 +1697,12 @@ Partial Module PDF
 
                             Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale) & " LEI]"
 
-                            dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                            dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                             tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
 
                         Else
 
-                            gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), 112, nNumarLiniiText), XStringFormats.Center)
+                            gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                         End If
 
@@ -1734,7 +1734,7 @@ Partial Module PDF
                 If Not (SettingsXP.GetSetting("bLinieDespartitoare") = "") Then
                     If CBool(SettingsXP.GetSetting("bLinieDespartitoare")) Then
 
-                        gfx.DrawLine(Element_XPen, MarginHor, (MarginVer + 276) + ((j - 1) * nNumarLiniiText), MarginHor + 750, (MarginVer + 276) + ((j - 1) * nNumarLiniiText))
+                        gfx.DrawLine(Element_XPen, MarginHor, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), MarginHor + 750, (MarginVer + 276) + ((j - 1) * nInaltimeLinie))
 
                     End If
                 End If
