@@ -101,7 +101,7 @@ Public Class frmProformaTipA4
         Dim sSpatiuDubluDinSus As String = ""
         Dim iNrCrt As Integer
         Dim iPagina As Integer = 1
-        Dim nNumarLiniiText As Byte
+        Dim nInaltimeLinie As Byte
 
         ' The cell indices read below (0 to 31) are positions in SelectedCells of the main window
         ' grid. At least 32 selected cells in this order are required. Printing runs this handler
@@ -115,12 +115,12 @@ Public Class frmProformaTipA4
         Dim Font8 As New Font("Arial", 8, FontStyle.Regular, GraphicsUnit.Point)
 
         If cAppSettings.GetSetting("nNumarLiniiText") = "" Then
-            nNumarLiniiText = 30
+            nInaltimeLinie = 30
         Else
             ' Row height is the setting times 15, so "2" gives 30 and "3" gives 45. Val returns 0
             ' for non-numeric text, which draws every row at the same height. Values above 17
             ' leave the Byte range (18 * 15 = 270) and raise an overflow.
-            nNumarLiniiText = Val(cAppSettings.GetSetting("nNumarLiniiText")) * 15
+            nInaltimeLinie = Val(cAppSettings.GetSetting("nNumarLiniiText")) * 15
         End If
 
         ' Fixed at 1 because HasMorePages is always False below.
@@ -419,27 +419,27 @@ Public Class frmProformaTipA4
                     DrawFormat.Dispose()
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                     DrawFormat.Alignment = StringAlignment.Center
-                    ' The row top is y + 276 + (k - 1) * nNumarLiniiText. At height 30, row 3
+                    ' The row top is y + 276 + (k - 1) * nInaltimeLinie. At height 30, row 3
                     ' starts at 35 + 276 + 60 = 371.
-                    rect = New RectangleF(x, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 40, nNumarLiniiText)
+                    rect = New RectangleF(x, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), 40, nInaltimeLinie)
                     e.Graphics.DrawString(iNrCrt.ToString, Font9, udtBrushText, rect, DrawFormat)
                     DrawFormat.Dispose()
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                     DrawFormat.Alignment = StringAlignment.Near
-                    rect = New RectangleF(x + 40, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 142, nNumarLiniiText)
+                    rect = New RectangleF(x + 40, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), 142, nInaltimeLinie)
                     e.Graphics.DrawString(PSArray(iIndexPS), Font9, udtBrushText, rect, DrawFormat)
                     iIndexPS = iIndexPS + 1
                     DrawFormat.Dispose()
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                     DrawFormat.Alignment = StringAlignment.Center
-                    rect = New RectangleF(x + 182, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 40, nNumarLiniiText)
+                    rect = New RectangleF(x + 182, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), 40, nInaltimeLinie)
                     e.Graphics.DrawString(PSArray(iIndexPS), Font9, udtBrushText, rect, DrawFormat)
                     iIndexPS = iIndexPS + 1
 
-                    rect = New RectangleF(x + 222, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 80, nNumarLiniiText)
+                    rect = New RectangleF(x + 222, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), 80, nInaltimeLinie)
                     e.Graphics.DrawString(PSArray(iIndexPS), Font9, udtBrushText, rect, DrawFormat)
                     iIndexPS = iIndexPS + 1
-                    rect = New RectangleF(x + 302, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                    rect = New RectangleF(x + 302, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                     If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                         If bTiparesteleInLEI Then
                             e.Graphics.DrawString((CDbl(PSArray(iIndexPS)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
@@ -459,11 +459,11 @@ Public Class frmProformaTipA4
                     ' steps back one to field 4 (value). From there, -1 is field 3 (price) and -2
                     ' is field 2 (quantity).
                     iIndexPS = iIndexPS + 2
-                    rect = New RectangleF(x + 414, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                    rect = New RectangleF(x + 414, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                     e.Graphics.DrawString(PSArray(iIndexPS), Font9, udtBrushText, rect, DrawFormat)
 
                     iIndexPS = iIndexPS - 1
-                    rect = New RectangleF(x + 526, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                    rect = New RectangleF(x + 526, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                     If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                         If bTiparesteleInLEI Then
                             ' The lei value is the unit price converted and rounded to sZecimale,
@@ -495,7 +495,7 @@ Public Class frmProformaTipA4
                     Total_Valoare = Total_Valoare + CDbl(PSArray(iIndexPS))
 
                     iIndexPS = iIndexPS + 2
-                    rect = New RectangleF(x + 638, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                    rect = New RectangleF(x + 638, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                     If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                         If bTiparesteleInLEI Then
                             e.Graphics.DrawString((CDbl(PSArray(iIndexPS)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
@@ -519,7 +519,7 @@ Public Class frmProformaTipA4
                         If cAppSettings.GetSetting("bLinieDespartitoare") Then
                             ' The line sits at the top of each row, so the first one coincides
                             ' with the top of the body.
-                            e.Graphics.DrawLine(udtPenLine, x, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), x + 750, y + 276 + ((iNrCrt - 1) * nNumarLiniiText))
+                            e.Graphics.DrawLine(udtPenLine, x, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), x + 750, y + 276 + ((iNrCrt - 1) * nInaltimeLinie))
                         End If
                     End If
                 Next
@@ -736,25 +736,25 @@ Public Class frmProformaTipA4
                     DrawFormat.Dispose()
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                     DrawFormat.Alignment = StringAlignment.Center
-                    rect = New RectangleF(x, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 40, nNumarLiniiText)
+                    rect = New RectangleF(x, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), 40, nInaltimeLinie)
                     e.Graphics.DrawString(iNrCrt.ToString, Font9, udtBrushText, rect, DrawFormat)
                     DrawFormat.Dispose()
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                     DrawFormat.Alignment = StringAlignment.Near
-                    rect = New RectangleF(x + 40, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 254, nNumarLiniiText)
+                    rect = New RectangleF(x + 40, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), 254, nInaltimeLinie)
                     e.Graphics.DrawString(PSArray(iIndexPS), Font9, udtBrushText, rect, DrawFormat)
                     iIndexPS = iIndexPS + 1
                     DrawFormat.Dispose()
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                     DrawFormat.Alignment = StringAlignment.Center
-                    rect = New RectangleF(x + 294, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 40, nNumarLiniiText)
+                    rect = New RectangleF(x + 294, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), 40, nInaltimeLinie)
                     e.Graphics.DrawString(PSArray(iIndexPS), Font9, udtBrushText, rect, DrawFormat)
                     iIndexPS = iIndexPS + 1
 
-                    rect = New RectangleF(x + 334, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 80, nNumarLiniiText)
+                    rect = New RectangleF(x + 334, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), 80, nInaltimeLinie)
                     e.Graphics.DrawString(PSArray(iIndexPS), Font9, udtBrushText, rect, DrawFormat)
                     iIndexPS = iIndexPS + 1
-                    rect = New RectangleF(x + 414, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                    rect = New RectangleF(x + 414, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                     If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                         If bTiparesteleInLEI Then
                             e.Graphics.DrawString((CDbl(PSArray(iIndexPS)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
@@ -774,7 +774,7 @@ Public Class frmProformaTipA4
                     ' this layout does not print. The index ends on field 4 (value).
                     iIndexPS = iIndexPS + 2
                     iIndexPS = iIndexPS - 1
-                    rect = New RectangleF(x + 526, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                    rect = New RectangleF(x + 526, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                     If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                         If bTiparesteleInLEI Then
                             e.Graphics.DrawString(CStr((CDbl(PSArray(iIndexPS - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PSArray(iIndexPS - 2)), Font9, udtBrushText, rect, DrawFormat)
@@ -796,7 +796,7 @@ Public Class frmProformaTipA4
                     Total_Valoare = Total_Valoare + CDbl(PSArray(iIndexPS))
 
                     iIndexPS = iIndexPS + 2
-                    rect = New RectangleF(x + 638, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                    rect = New RectangleF(x + 638, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                     If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                         If bTiparesteleInLEI Then
                             e.Graphics.DrawString((CDbl(PSArray(iIndexPS)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
@@ -816,7 +816,7 @@ Public Class frmProformaTipA4
                     iIndexPS = iIndexPS + 1
                     If cAppSettings.GetSetting("bLinieDespartitoare") <> "" Then
                         If cAppSettings.GetSetting("bLinieDespartitoare") Then
-                            e.Graphics.DrawLine(udtPenLine, x, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), x + 750, y + 276 + ((iNrCrt - 1) * nNumarLiniiText))
+                            e.Graphics.DrawLine(udtPenLine, x, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), x + 750, y + 276 + ((iNrCrt - 1) * nInaltimeLinie))
                         End If
                     End If
                 Next
@@ -1004,25 +1004,25 @@ Public Class frmProformaTipA4
                 DrawFormat.Dispose()
                 DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                 DrawFormat.Alignment = StringAlignment.Center
-                rect = New RectangleF(x, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 40, nNumarLiniiText)
+                rect = New RectangleF(x, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), 40, nInaltimeLinie)
                 e.Graphics.DrawString(iNrCrt.ToString, Font9, udtBrushText, rect, DrawFormat)
                 DrawFormat.Dispose()
                 DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                 DrawFormat.Alignment = StringAlignment.Near
-                rect = New RectangleF(x + 40, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 362, nNumarLiniiText)
+                rect = New RectangleF(x + 40, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), 362, nInaltimeLinie)
                 e.Graphics.DrawString(PSArray(iIndexPS), Font9, udtBrushText, rect, DrawFormat)
                 iIndexPS = iIndexPS + 1
                 DrawFormat.Dispose()
                 DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
                 DrawFormat.Alignment = StringAlignment.Center
-                rect = New RectangleF(x + 402, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 40, nNumarLiniiText)
+                rect = New RectangleF(x + 402, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), 40, nInaltimeLinie)
                 e.Graphics.DrawString(PSArray(iIndexPS), Font9, udtBrushText, rect, DrawFormat)
                 iIndexPS = iIndexPS + 1
 
-                rect = New RectangleF(x + 442, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 84, nNumarLiniiText)
+                rect = New RectangleF(x + 442, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), 84, nInaltimeLinie)
                 e.Graphics.DrawString(PSArray(iIndexPS), Font9, udtBrushText, rect, DrawFormat)
                 iIndexPS = iIndexPS + 1
-                rect = New RectangleF(x + 526, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                rect = New RectangleF(x + 526, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                 If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                     If bTiparesteleInLEI Then
                         e.Graphics.DrawString((CDbl(PSArray(iIndexPS)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale), Font9, udtBrushText, rect, DrawFormat)
@@ -1041,7 +1041,7 @@ Public Class frmProformaTipA4
                 ' One step moves from field 3 (price) to field 4 (value), so -1 and -2 again point
                 ' at price and quantity.
                 iIndexPS = iIndexPS + 1
-                rect = New RectangleF(x + 638, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), 112, nNumarLiniiText)
+                rect = New RectangleF(x + 638, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                 If DataGridView1.SelectedCells.Item(23).Value.ToString <> 1 Then
                     If bTiparesteleInLEI Then
                         e.Graphics.DrawString(CStr((CDbl(PSArray(iIndexPS - 1)) * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale) * PSArray(iIndexPS - 2)), Font9, udtBrushText, rect, DrawFormat)
@@ -1067,7 +1067,7 @@ Public Class frmProformaTipA4
                 iIndexPS = iIndexPS + 2
                 If cAppSettings.GetSetting("bLinieDespartitoare") <> "" Then
                     If cAppSettings.GetSetting("bLinieDespartitoare") Then
-                        e.Graphics.DrawLine(udtPenLine, x, y + 276 + ((iNrCrt - 1) * nNumarLiniiText), x + 750, y + 276 + ((iNrCrt - 1) * nNumarLiniiText))
+                        e.Graphics.DrawLine(udtPenLine, x, y + 276 + ((iNrCrt - 1) * nInaltimeLinie), x + 750, y + 276 + ((iNrCrt - 1) * nInaltimeLinie))
                     End If
                 End If
             Next
