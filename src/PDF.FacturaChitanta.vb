@@ -23,16 +23,16 @@ Partial Module PDF
         Dim fontTabel As New PdfSharp.Drawing.XFont("Arial", 12, PdfSharp.Drawing.XFontStyleEx.Regular, options)
         Dim fontMediuScrisoare As New PdfSharp.Drawing.XFont("Arial", 11, PdfSharp.Drawing.XFontStyleEx.Regular, options)
 
-        Dim nNumarLinii As Byte 'variabila controleaza numărul de linii imprimate de produsele vandute
+        Dim nInaltimeLinie As Byte 'variabila controleaza numărul de linii imprimate de produsele vandute
         If mySettingsXML.GetSetting("nNumarLiniiText") = "" Then
-            nNumarLinii = 30
+            nInaltimeLinie = 30
         Else
             ' The setting gives 15 points per text line of a product row: "2" gives 30, "3"
-            ' gives 45, and an empty setting gives 30. nNumarLinii is a Byte, so the product
+            ' gives 45, and an empty setting gives 30. nInaltimeLinie is a Byte, so the product
             ' must stay within 0 to 255, which means a setting of 0 to 17. Larger or negative
             ' values throw OverflowException. Text that is not a number gives 0 and stacks
             ' every row on the first line.
-            nNumarLinii = Val(mySettingsXML.GetSetting("nNumarLiniiText")) * 15
+            nInaltimeLinie = Val(mySettingsXML.GetSetting("nNumarLiniiText")) * 15
         End If
 
         Dim bTiparesteDoarInLEI As Boolean 'true - se tipareste doar valoarea in LEI
@@ -360,20 +360,20 @@ Partial Module PDF
                 ' must be a multiple of 7. An empty array draws no rows and leaves every total
                 ' at 0.
                 For k = 1 To v.Length / 7
-                    ' Row k starts at y + 276 + (k - 1) * nNumarLinii, so with 30-point rows
+                    ' Row k starts at y + 276 + (k - 1) * nInaltimeLinie, so with 30-point rows
                     ' row 3 starts at y + 336. There is no page break. With 30-point rows, 19
                     ' rows fit the 573-point body, 17 fit 528 and 16 fit 483.
-                    gfx.DrawString(k.ToString, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 276 + (k - 1) * nNumarLinii, 40, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
-                    rect = New PdfSharp.Drawing.XRect(x + 40, y + 276 + (k - 1) * nNumarLinii, 142, nNumarLinii)
+                    gfx.DrawString(k.ToString, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 276 + (k - 1) * nInaltimeLinie, 40, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                    rect = New PdfSharp.Drawing.XRect(x + 40, y + 276 + (k - 1) * nInaltimeLinie, 142, nInaltimeLinie)
                     renderer.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                     nIndexCol = nIndexCol + 1
 
                     'UM
-                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 182, y + 276 + (k - 1) * nNumarLinii, 40, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 182, y + 276 + (k - 1) * nInaltimeLinie, 40, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                     nIndexCol = nIndexCol + 1
 
                     'cantitate
-                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 222, y + 276 + (k - 1) * nNumarLinii, 80, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 222, y + 276 + (k - 1) * nInaltimeLinie, 80, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                     nIndexCol = nIndexCol + 1
 
                     'pret unitar
@@ -381,25 +381,25 @@ Partial Module PDF
                         If bTiparesteDoarInLEI Then
                             ' The unit price in LEI is price × rate; for example, 10.00 ×
                             ' 4.9750 = 49.75, formatted with sZecimale.
-                            gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                         Else 'in LEI daca mai si in valuta
                             If bTiparesteEchivalentaLEI Then
-                                rect = New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
+                                rect = New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                                 ' The currency and LEI figures are on two lines, and only
                                 ' XTextFormatter breaks at vbCrLf. It accepts only TopLeft, so
                                 ' these cells are top-aligned while single values are centred.
                                 renderer.DrawString((CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]"), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                             Else
-                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                             End If
                         End If
                     Else
-                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                     End If
 
                     'cota TVA
                     nIndexCol = nIndexCol + 2
-                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                     nIndexCol = nIndexCol - 1
 
                     'valoarea fara TVA
@@ -410,19 +410,19 @@ Partial Module PDF
                             ' format, 10.005 at rate 4.97 gives 49.72485, shown as "49.72",
                             ' and × 3 gives 149.16. The rounded text is turned back into a
                             ' number implicitly before the multiplication.
-                            gfx.DrawString(((CDbl(v(nIndexCol - 1)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) * CDbl(v(nIndexCol - 2))).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString(((CDbl(v(nIndexCol - 1)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) * CDbl(v(nIndexCol - 2))).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                         Else 'in LEI daca mai si in valuta
                             If bTiparesteEchivalentaLEI Then
-                                rect = New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
+                                rect = New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                                 ' Shows the value without VAT (offset 4) in the invoice
                                 ' currency and, in brackets, the same value × rate in LEI.
                                 renderer.DrawString((CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]"), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                             Else
-                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                             End If
                         End If
                     Else
-                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
 
                     End If
 
@@ -446,23 +446,23 @@ Partial Module PDF
                             ' Calcul valoare TVA pe baza cotei aplicate
                             Select Case v(nIndexCol - 1) 'In pozitia nIndexCol - 1 este cota TVA aplicata in fapt pe factura
                                 Case "5%"
-                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05)
                                 Case "9%"
-                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09)
                                 Case "19%"
-                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19)
                                 Case "20%"
-                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2)
                                 Case "24%"
-                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24)
 
                                 Case Else
-                                    gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString))
 
                             End Select
@@ -476,32 +476,32 @@ Partial Module PDF
                                 Select Case v(nIndexCol - 1) 'In pozitia nIndexCol - 1 este cota TVA aplicata in fapt pe factura
                                     Case "5%"
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05)
                                     Case "9%"
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09)
                                     Case "19%"
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19)
                                     Case "20%"
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2)
                                     Case "24%"
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24)
                                     Case Else
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString))
                                 End Select
@@ -509,11 +509,11 @@ Partial Module PDF
                                 ' With neither LEI option, nTotalCol6 is not added to, so
                                 ' nTotalCol3 equals nTotalCol4. The footer then prints only
                                 ' nTotalCol2, nTotalCol5 and nTotalCol7.
-                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                             End If
                         End If
                     Else 'curs identic cu 1
-                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                     End If
                     ' nTotalCol5 sums the stored VAT values in the invoice currency in every
                     ' print mode.
@@ -527,7 +527,7 @@ Partial Module PDF
                         If CBool(mySettingsXML.GetSetting("bLinieDespartitoare")) Then
                             ' The line goes on the top edge of each row. The first one lies on
                             ' the header's lower border, and none is drawn under the last row.
-                            gfx.DrawLine(PenSubtire, x, y + 276 + (k - 1) * nNumarLinii, x + 750, y + 276 + (k - 1) * nNumarLinii)
+                            gfx.DrawLine(PenSubtire, x, y + 276 + (k - 1) * nInaltimeLinie, x + 750, y + 276 + (k - 1) * nInaltimeLinie)
                         End If
                     End If
                 Next
@@ -743,33 +743,33 @@ Partial Module PDF
                 ' Same seven-string layout per product as the multi-rate table. The rate text
                 ' at offset 5 is not drawn, but it is still read for the LEI VAT.
                 For k = 1 To v.Length / 7
-                    gfx.DrawString(k.ToString, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 276 + (k - 1) * nNumarLinii, 40, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
-                    rect = New PdfSharp.Drawing.XRect(x + 40, y + 276 + (k - 1) * nNumarLinii, 254, nNumarLinii)
+                    gfx.DrawString(k.ToString, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 276 + (k - 1) * nInaltimeLinie, 40, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                    rect = New PdfSharp.Drawing.XRect(x + 40, y + 276 + (k - 1) * nInaltimeLinie, 254, nInaltimeLinie)
                     renderer.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                     nIndexCol = nIndexCol + 1
 
                     'UM
-                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 294, y + 276 + (k - 1) * nNumarLinii, 40, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 294, y + 276 + (k - 1) * nInaltimeLinie, 40, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                     nIndexCol = nIndexCol + 1
 
                     'cantitate
-                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 334, y + 276 + (k - 1) * nNumarLinii, 80, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 334, y + 276 + (k - 1) * nInaltimeLinie, 80, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                     nIndexCol = nIndexCol + 1
 
                     'pret unitar
                     If dgv.SelectedCells(28).Value.ToString <> 1 Then 'curs diferit de 1
                         If bTiparesteDoarInLEI Then
-                            gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                         Else 'in LEI daca mai si in valuta
                             If bTiparesteEchivalentaLEI Then
-                                rect = New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
+                                rect = New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                                 renderer.DrawString((CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]"), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                             Else
-                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                             End If
                         End If
                     Else
-                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                     End If
 
                     'cota TVA
@@ -783,17 +783,17 @@ Partial Module PDF
                         If bTiparesteDoarInLEI Then
                             ' Same LEI rounding as the multi-rate table: the rounded LEI unit
                             ' price × quantity.
-                            gfx.DrawString(((CDbl(v(nIndexCol - 1)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) * CDbl(v(nIndexCol - 2))).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString(((CDbl(v(nIndexCol - 1)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) * CDbl(v(nIndexCol - 2))).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                         Else 'in LEI daca mai si in valuta
                             If bTiparesteEchivalentaLEI Then
-                                rect = New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
+                                rect = New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                                 renderer.DrawString((CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]"), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                             Else
-                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                             End If
                         End If
                     Else
-                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
 
                     End If
 
@@ -816,23 +816,23 @@ Partial Module PDF
                             ' recomputation.
                             Select Case v(nIndexCol - 1) 'In pozitia nIndexCol - 1 este cota TVA aplicata in fapt pe factura
                                 Case "5%"
-                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05)
                                 Case "9%"
-                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09)
                                 Case "19%"
-                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19)
                                 Case "20%"
-                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2)
                                 Case "24%"
-                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24)
 
                                 Case Else
-                                    gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString))
 
                             End Select
@@ -842,41 +842,41 @@ Partial Module PDF
                                 Select Case v(nIndexCol - 1) 'In pozitia nIndexCol - 1 este cota TVA aplicata in fapt pe factura
                                     Case "5%"
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05)
                                     Case "9%"
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09)
                                     Case "19%"
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19)
                                     Case "20%"
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2)
                                     Case "24%"
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24)
                                     Case Else
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString))
                                 End Select
                             Else
-                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                             End If
                         End If
                     Else 'curs identic cu 1
-                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                     End If
                     nTotalCol5 = nTotalCol5 + CDbl(v(nIndexCol))
                     'end calcul totale
@@ -886,7 +886,7 @@ Partial Module PDF
                     'tiparește linia de delimitare
                     If mySettingsXML.GetSetting("bLinieDespartitoare") <> "" Then
                         If CBool(mySettingsXML.GetSetting("bLinieDespartitoare")) Then
-                            gfx.DrawLine(PenSubtire, x, y + 276 + (k - 1) * nNumarLinii, x + 750, y + 276 + (k - 1) * nNumarLinii)
+                            gfx.DrawLine(PenSubtire, x, y + 276 + (k - 1) * nInaltimeLinie, x + 750, y + 276 + (k - 1) * nInaltimeLinie)
                         End If
                     End If
                 Next
@@ -1074,33 +1074,33 @@ Partial Module PDF
             ' Each row draws name, U.M., quantity, unit price and value from consecutive
             ' strings starting at nIndexCol.
             For k = 1 To v.Length / 7
-                gfx.DrawString(k.ToString, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 276 + (k - 1) * nNumarLinii, 40, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
-                rect = New PdfSharp.Drawing.XRect(x + 40, y + 276 + (k - 1) * nNumarLinii, 362, nNumarLinii)
+                gfx.DrawString(k.ToString, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 276 + (k - 1) * nInaltimeLinie, 40, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                rect = New PdfSharp.Drawing.XRect(x + 40, y + 276 + (k - 1) * nInaltimeLinie, 362, nInaltimeLinie)
                 renderer.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                 nIndexCol = nIndexCol + 1
 
                 'UM
-                gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 402, y + 276 + (k - 1) * nNumarLinii, 40, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 402, y + 276 + (k - 1) * nInaltimeLinie, 40, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                 nIndexCol = nIndexCol + 1
 
                 'cantitate
-                gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 442, y + 276 + (k - 1) * nNumarLinii, 84, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 442, y + 276 + (k - 1) * nInaltimeLinie, 84, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                 nIndexCol = nIndexCol + 1
 
                 'pret unitar
                 If dgv.SelectedCells(28).Value.ToString <> 1 Then 'curs diferit de 1
                     If bTiparesteDoarInLEI Then
-                        gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                     Else 'in LEI daca mai si in valuta
                         If bTiparesteEchivalentaLEI Then
-                            rect = New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
+                            rect = New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                             renderer.DrawString((CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]"), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                         Else
-                            gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                         End If
                     End If
                 Else
-                    gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                 End If
 
                 'valoarea 
@@ -1109,17 +1109,17 @@ Partial Module PDF
                     If bTiparesteDoarInLEI Then
                         ' Same LEI rounding as the VAT tables: the rounded LEI unit price ×
                         ' quantity.
-                        gfx.DrawString(((CDbl(v(nIndexCol - 1)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) * CDbl(v(nIndexCol - 2))).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(((CDbl(v(nIndexCol - 1)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) * CDbl(v(nIndexCol - 2))).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                     Else 'in LEI daca mai si in valuta
                         If bTiparesteEchivalentaLEI Then
-                            rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii)
+                            rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                             renderer.DrawString((CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]"), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                         Else
-                            gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                         End If
                     End If
                 Else
-                    gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nNumarLinii, 112, nNumarLinii), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                 End If
                 ''''''''''''''
                 ' Calcul total valoare neplatitor TVA
@@ -1140,7 +1140,7 @@ Partial Module PDF
                 'tiparește linia de delimitare
                 If mySettingsXML.GetSetting("bLinieDespartitoare") <> "" Then
                     If CBool(mySettingsXML.GetSetting("bLinieDespartitoare")) Then
-                        gfx.DrawLine(PenSubtire, x, y + 276 + (k - 1) * nNumarLinii, x + 750, y + 276 + (k - 1) * nNumarLinii)
+                        gfx.DrawLine(PenSubtire, x, y + 276 + (k - 1) * nInaltimeLinie, x + 750, y + 276 + (k - 1) * nInaltimeLinie)
                     End If
                 End If
             Next
