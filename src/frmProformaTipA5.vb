@@ -105,7 +105,7 @@ Public Class frmProformaTipA5
         Dim i As Integer
         Dim iCrt As Integer = 1
         ' Row height in page units. As a Byte it can only hold 0 to 255.
-        Dim nNumarLinii As Byte
+        Dim nInaltimeLinie As Byte
         Dim sDataScadenta As String = ""
         Dim sInfoFirma As String = ""
         ' Every invoice field is taken by position from SelectedCells of this grid, up to index
@@ -123,13 +123,13 @@ Public Class frmProformaTipA5
         ' numarul de linii de text
         If AppStg.GetSetting("nNumarLiniiText") = "" Then
             ' Default is two 12-unit text lines per row.
-            nNumarLinii = 24
+            nInaltimeLinie = 24
         Else
             ' Val reads only a leading number, and text without one gives 0, which stacks every
             ' row at the same y. Each text line is 12 units tall, so "3" gives 36 and "1.5" gives
             ' 18. The product goes into a Byte, so any value above 21 (22 × 12 = 264 > 255) or
             ' below 0 throws OverflowException.
-            nNumarLinii = Val(AppStg.GetSetting("nNumarLiniiText")) * 12
+            nInaltimeLinie = Val(AppStg.GetSetting("nNumarLiniiText")) * 12
         End If
 
         ' PrintPage always sets HasMorePages to False, so the count stays at one.
@@ -460,18 +460,18 @@ Public Class frmProformaTipA5
                     myStringFormat.Dispose()
                     myStringFormat = New StringFormat(StringFormatFlags.NoClip)
                     myStringFormat.Alignment = StringAlignment.Center
-                    ' Row i starts at ty + 205 + (i − 1) × nNumarLinii. With 24, row 3 starts at
+                    ' Row i starts at ty + 205 + (i − 1) × nInaltimeLinie. With 24, row 3 starts at
                     ' 35 + 205 + 48 = 288. Rows never continue on a new page. The empty body is
                     ' 140 units tall, or 115 with a due-date box, so at 24 units per row only five
                     ' rows fit inside it.
-                    rect1 = New RectangleF(lx, ty + 205 + ((i - 1) * nNumarLinii), 40, nNumarLinii)
+                    rect1 = New RectangleF(lx, ty + 205 + ((i - 1) * nInaltimeLinie), 40, nInaltimeLinie)
                     e.Graphics.DrawString(i.ToString, standardFont, myBrush, rect1, myStringFormat)
 
                     ' nume produs
                     myStringFormat.Dispose()
                     myStringFormat = New StringFormat(StringFormatFlags.NoClip)
                     myStringFormat.Alignment = StringAlignment.Near
-                    rect1 = New RectangleF(lx + 40, ty + 205 + ((i - 1) * nNumarLinii), 142, nNumarLinii)
+                    rect1 = New RectangleF(lx + 40, ty + 205 + ((i - 1) * nInaltimeLinie), 142, nInaltimeLinie)
                     e.Graphics.DrawString(ArticlesArray(Aici), standardFont, myBrush, rect1, myStringFormat)
                     Aici += 1
 
@@ -479,17 +479,17 @@ Public Class frmProformaTipA5
                     myStringFormat.Dispose()
                     myStringFormat = New StringFormat(StringFormatFlags.NoClip)
                     myStringFormat.Alignment = StringAlignment.Center
-                    rect1 = New RectangleF(lx + 182, ty + 205 + ((i - 1) * nNumarLinii), 40, nNumarLinii)
+                    rect1 = New RectangleF(lx + 182, ty + 205 + ((i - 1) * nInaltimeLinie), 40, nInaltimeLinie)
                     e.Graphics.DrawString(ArticlesArray(Aici), standardFont, myBrush, rect1, myStringFormat)
                     Aici += 1
 
                     ' cantitate
-                    rect1 = New RectangleF(lx + 222, ty + 205 + ((i - 1) * nNumarLinii), 80, nNumarLinii)
+                    rect1 = New RectangleF(lx + 222, ty + 205 + ((i - 1) * nInaltimeLinie), 80, nInaltimeLinie)
                     e.Graphics.DrawString(ArticlesArray(Aici), standardFont, myBrush, rect1, myStringFormat)
                     Aici += 1
 
                     ' pret fara tva
-                    rect1 = New RectangleF(lx + 302, ty + 205 + ((i - 1) * nNumarLinii), 112, nNumarLinii)
+                    rect1 = New RectangleF(lx + 302, ty + 205 + ((i - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                     If dgvFacturi.SelectedCells(23).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI = True Then
                             ' Converts to LEI by multiplying by cell 23, so 10.00 at 4.97 prints
@@ -512,14 +512,14 @@ Public Class frmProformaTipA5
                     Aici = Aici + 2
 
                     ' cota tva
-                    rect1 = New RectangleF(lx + 414, ty + 205 + ((i - 1) * nNumarLinii), 112, nNumarLinii)
+                    rect1 = New RectangleF(lx + 414, ty + 205 + ((i - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                     e.Graphics.DrawString(ArticlesArray(Aici), standardFont, myBrush, rect1, myStringFormat)
                     ' Back to offset 4, the value without VAT. The +2 below lands on offset 6, the
                     ' VAT value, and the final +1 reaches offset 0 of the next article.
                     Aici -= 1
 
                     ' valoare fara tva
-                    rect1 = New RectangleF(lx + 526, ty + 205 + ((i - 1) * nNumarLinii), 112, nNumarLinii)
+                    rect1 = New RectangleF(lx + 526, ty + 205 + ((i - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                     If dgvFacturi.SelectedCells(23).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI = True Then
                             e.Graphics.DrawString((CType(ArticlesArray(Aici), Double) * CType(dgvFacturi.SelectedCells(23).Value.ToString, Double)).ToString(sZecimale), standardFont, myBrush, rect1, myStringFormat)
@@ -541,7 +541,7 @@ Public Class frmProformaTipA5
                     Aici = Aici + 2
 
                     ' valoare tva
-                    rect1 = New RectangleF(lx + 638, ty + 205 + ((i - 1) * nNumarLinii), 112, nNumarLinii)
+                    rect1 = New RectangleF(lx + 638, ty + 205 + ((i - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                     If dgvFacturi.SelectedCells(23).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI = True Then
                             e.Graphics.DrawString((CType(ArticlesArray(Aici), Double) * CType(dgvFacturi.SelectedCells(23).Value.ToString, Double)).ToString(sZecimale), standardFont, myBrush, rect1, myStringFormat)
@@ -566,7 +566,7 @@ Public Class frmProformaTipA5
                         If AppStg.GetSetting("bLinieDespartitoare") = True Then
                             ' The line is drawn at each row's top edge. The first line coincides
                             ' with the body's top border, and no line is drawn under the last row.
-                            e.Graphics.DrawLine(myLinePen, lx, ty + 205 + ((i - 1) * nNumarLinii), lx + 750, ty + 205 + ((i - 1) * nNumarLinii))
+                            e.Graphics.DrawLine(myLinePen, lx, ty + 205 + ((i - 1) * nInaltimeLinie), lx + 750, ty + 205 + ((i - 1) * nInaltimeLinie))
                         End If
                     End If
 
@@ -806,14 +806,14 @@ Public Class frmProformaTipA5
                     myStringFormat.Dispose()
                     myStringFormat = New StringFormat(StringFormatFlags.NoClip)
                     myStringFormat.Alignment = StringAlignment.Center
-                    rect1 = New RectangleF(lx, ty + 205 + ((i - 1) * nNumarLinii), 40, nNumarLinii)
+                    rect1 = New RectangleF(lx, ty + 205 + ((i - 1) * nInaltimeLinie), 40, nInaltimeLinie)
                     e.Graphics.DrawString(i.ToString, standardFont, myBrush, rect1, myStringFormat)
 
                     ' numeproduselor
                     myStringFormat.Dispose()
                     myStringFormat = New StringFormat(StringFormatFlags.NoClip)
                     myStringFormat.Alignment = StringAlignment.Near
-                    rect1 = New RectangleF(lx + 40, ty + 205 + ((i - 1) * nNumarLinii), 254, nNumarLinii)
+                    rect1 = New RectangleF(lx + 40, ty + 205 + ((i - 1) * nInaltimeLinie), 254, nInaltimeLinie)
                     e.Graphics.DrawString(ArticlesArray(Aici), standardFont, myBrush, rect1, myStringFormat)
                     Aici += 1
 
@@ -821,17 +821,17 @@ Public Class frmProformaTipA5
                     myStringFormat.Dispose()
                     myStringFormat = New StringFormat(StringFormatFlags.NoClip)
                     myStringFormat.Alignment = StringAlignment.Center
-                    rect1 = New RectangleF(lx + 294, ty + 205 + ((i - 1) * nNumarLinii), 40, nNumarLinii)
+                    rect1 = New RectangleF(lx + 294, ty + 205 + ((i - 1) * nInaltimeLinie), 40, nInaltimeLinie)
                     e.Graphics.DrawString(ArticlesArray(Aici), standardFont, myBrush, rect1, myStringFormat)
                     Aici += 1
 
                     ' cantitate
-                    rect1 = New RectangleF(lx + 334, ty + 205 + ((i - 1) * nNumarLinii), 80, nNumarLinii)
+                    rect1 = New RectangleF(lx + 334, ty + 205 + ((i - 1) * nInaltimeLinie), 80, nInaltimeLinie)
                     e.Graphics.DrawString(ArticlesArray(Aici), standardFont, myBrush, rect1, myStringFormat)
                     Aici += 1
 
                     ' pret fara tva
-                    rect1 = New RectangleF(lx + 414, ty + 205 + ((i - 1) * nNumarLinii), 112, nNumarLinii)
+                    rect1 = New RectangleF(lx + 414, ty + 205 + ((i - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                     If dgvFacturi.SelectedCells(23).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI = True Then
                             e.Graphics.DrawString((CType(ArticlesArray(Aici), Double) * CType(dgvFacturi.SelectedCells(23).Value.ToString, Double)).ToString(sZecimale), standardFont, myBrush, rect1, myStringFormat)
@@ -853,7 +853,7 @@ Public Class frmProformaTipA5
                     Aici = Aici - 1
 
                     ' valoare fara tva
-                    rect1 = New RectangleF(lx + 526, ty + 205 + ((i - 1) * nNumarLinii), 112, nNumarLinii)
+                    rect1 = New RectangleF(lx + 526, ty + 205 + ((i - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                     If dgvFacturi.SelectedCells(23).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI = True Then
                             e.Graphics.DrawString((CType(ArticlesArray(Aici), Double) * CType(dgvFacturi.SelectedCells(23).Value.ToString, Double)).ToString(sZecimale), standardFont, myBrush, rect1, myStringFormat)
@@ -871,7 +871,7 @@ Public Class frmProformaTipA5
                     Aici = Aici + 2
 
                     ' valoare tva
-                    rect1 = New RectangleF(lx + 638, ty + 205 + ((i - 1) * nNumarLinii), 112, nNumarLinii)
+                    rect1 = New RectangleF(lx + 638, ty + 205 + ((i - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                     If dgvFacturi.SelectedCells(23).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI = True Then
                             e.Graphics.DrawString((CType(ArticlesArray(Aici), Double) * CType(dgvFacturi.SelectedCells(23).Value.ToString, Double)).ToString(sZecimale), standardFont, myBrush, rect1, myStringFormat)
@@ -891,7 +891,7 @@ Public Class frmProformaTipA5
                     ' linia de despartire a articolelor
                     If AppStg.GetSetting("bLinieDespartitoare") <> "" Then
                         If AppStg.GetSetting("bLinieDespartitoare") = True Then
-                            e.Graphics.DrawLine(myLinePen, lx, ty + 205 + ((i - 1) * nNumarLinii), lx + 750, ty + 205 + ((i - 1) * nNumarLinii))
+                            e.Graphics.DrawLine(myLinePen, lx, ty + 205 + ((i - 1) * nInaltimeLinie), lx + 750, ty + 205 + ((i - 1) * nInaltimeLinie))
                         End If
                     End If
 
@@ -1103,14 +1103,14 @@ Public Class frmProformaTipA5
                 myStringFormat.Dispose()
                 myStringFormat = New StringFormat(StringFormatFlags.NoClip)
                 myStringFormat.Alignment = StringAlignment.Center
-                rect1 = New RectangleF(lx, ty + 205 + ((i - 1) * nNumarLinii), 40, nNumarLinii)
+                rect1 = New RectangleF(lx, ty + 205 + ((i - 1) * nInaltimeLinie), 40, nInaltimeLinie)
                 e.Graphics.DrawString(i.ToString, standardFont, myBrush, rect1, myStringFormat)
 
                 ' produse
                 myStringFormat.Dispose()
                 myStringFormat = New StringFormat(StringFormatFlags.NoClip)
                 myStringFormat.Alignment = StringAlignment.Near
-                rect1 = New RectangleF(lx + 40, ty + 205 + ((i - 1) * nNumarLinii), 362, nNumarLinii)
+                rect1 = New RectangleF(lx + 40, ty + 205 + ((i - 1) * nInaltimeLinie), 362, nInaltimeLinie)
                 e.Graphics.DrawString(ArticlesArray(Aici), standardFont, myBrush, rect1, myStringFormat)
                 Aici += 1
 
@@ -1118,17 +1118,17 @@ Public Class frmProformaTipA5
                 myStringFormat.Dispose()
                 myStringFormat = New StringFormat(StringFormatFlags.NoClip)
                 myStringFormat.Alignment = StringAlignment.Center
-                rect1 = New RectangleF(lx + 402, ty + 205 + ((i - 1) * nNumarLinii), 40, nNumarLinii)
+                rect1 = New RectangleF(lx + 402, ty + 205 + ((i - 1) * nInaltimeLinie), 40, nInaltimeLinie)
                 e.Graphics.DrawString(ArticlesArray(Aici), standardFont, myBrush, rect1, myStringFormat)
                 Aici += 1
 
                 ' cantitate
-                rect1 = New RectangleF(lx + 442, ty + 205 + ((i - 1) * nNumarLinii), 84, nNumarLinii)
+                rect1 = New RectangleF(lx + 442, ty + 205 + ((i - 1) * nInaltimeLinie), 84, nInaltimeLinie)
                 e.Graphics.DrawString(ArticlesArray(Aici), standardFont, myBrush, rect1, myStringFormat)
                 Aici += 1
 
                 ' pret fara tva
-                rect1 = New RectangleF(lx + 526, ty + 205 + ((i - 1) * nNumarLinii), 112, nNumarLinii)
+                rect1 = New RectangleF(lx + 526, ty + 205 + ((i - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                 If dgvFacturi.SelectedCells(23).Value.ToString <> 1 Then
                     If bTiparesteDoarInLEI = True Then
                         e.Graphics.DrawString((CType(ArticlesArray(Aici), Double) * CType(dgvFacturi.SelectedCells(23).Value.ToString, Double)).ToString(sZecimale), standardFont, myBrush, rect1, myStringFormat)
@@ -1145,7 +1145,7 @@ Public Class frmProformaTipA5
 
                 Aici = Aici + 1
 
-                rect1 = New RectangleF(lx + 638, ty + 205 + ((i - 1) * nNumarLinii), 112, nNumarLinii)
+                rect1 = New RectangleF(lx + 638, ty + 205 + ((i - 1) * nInaltimeLinie), 112, nInaltimeLinie)
                 If dgvFacturi.SelectedCells(23).Value.ToString <> 1 Then
                     If bTiparesteDoarInLEI = True Then
                         e.Graphics.DrawString((CType(ArticlesArray(Aici), Double) * CType(dgvFacturi.SelectedCells(23).Value.ToString, Double)).ToString(sZecimale), standardFont, myBrush, rect1, myStringFormat)
@@ -1172,7 +1172,7 @@ Public Class frmProformaTipA5
                 ' linia de despartire a articolelor
                 If AppStg.GetSetting("bLinieDespartitoare") <> "" Then
                     If AppStg.GetSetting("bLinieDespartitoare") = True Then
-                        e.Graphics.DrawLine(myLinePen, lx, ty + 205 + ((i - 1) * nNumarLinii), lx + 750, ty + 205 + ((i - 1) * nNumarLinii))
+                        e.Graphics.DrawLine(myLinePen, lx, ty + 205 + ((i - 1) * nInaltimeLinie), lx + 750, ty + 205 + ((i - 1) * nInaltimeLinie))
                     End If
                 End If
 
