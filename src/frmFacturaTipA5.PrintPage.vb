@@ -20,7 +20,7 @@ Partial Public Class frmFacturaTipA5
         Dim sFurnizor As String = ""
 
         Dim i, nNrLinii As Integer
-        Dim nLinieText As Byte
+        Dim nInaltimeLinie As Byte
         nNrLinii = 1
 
         Dim sClient As String = ""
@@ -43,13 +43,13 @@ Partial Public Class frmFacturaTipA5
         ' nNumarLinii	
         If mySettings.GetSetting("nNumarLiniiText") = "" Then
             ' With no saved setting each product row is 24 units high, two lines of 12.
-            nLinieText = 24
+            nInaltimeLinie = 24
         Else
             ' Each text line of a product row gets 12 units, so the setting counts lines per row:
-            ' 2 gives 24, the default. nLinieText is a Byte, so the result must stay within 0 to
+            ' 2 gives 24, the default. nInaltimeLinie is a Byte, so the result must stay within 0 to
             ' 255, which caps the setting at 21 (252). Val returns a Double that is rounded when
             ' stored, so 1.5 gives 18.
-            nLinieText = Val(mySettings.GetSetting("nNumarLiniiText")) * 12
+            nInaltimeLinie = Val(mySettings.GetSetting("nNumarLiniiText")) * 12
         End If
 
         ' The page count is fixed at one because this handler always ends with HasMorePages set to
@@ -519,16 +519,16 @@ Partial Public Class frmFacturaTipA5
                         format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Center
-                        ' Row i starts at 205 + (i - 1) × nLinieText. With the default of 24, row
+                        ' Row i starts at 205 + (i - 1) × nInaltimeLinie. With the default of 24, row
                         ' 5 spans 301 to 325, inside the body that ends at 345. A sixth row would
                         ' span 325 to 349 and cross into the footer.
-                        rectF1 = New System.Drawing.RectangleF(PozitieX, PozitieY + 205 + (i - 1) * nLinieText, 30, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX, PozitieY + 205 + (i - 1) * nInaltimeLinie, 30, nInaltimeLinie)
                         e.Graphics.DrawString(i.ToString, NormalFont, myBrush, rectF1, format)
 
                         format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Near
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 30, PozitieY + 205 + (i - 1) * nLinieText, 140, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 30, PozitieY + 205 + (i - 1) * nInaltimeLinie, 140, nInaltimeLinie)
                         e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
 
                         ' nSetareTVA is the read position in a. It moves one field per column and
@@ -539,15 +539,15 @@ Partial Public Class frmFacturaTipA5
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Center
 
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 170, PozitieY + 205 + (i - 1) * nLinieText, 40, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 170, PozitieY + 205 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
                         nSetareTVA = nSetareTVA + 1
 
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 210, PozitieY + 205 + (i - 1) * nLinieText, 50, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 210, PozitieY + 205 + (i - 1) * nInaltimeLinie, 50, nInaltimeLinie)
                         e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
                         nSetareTVA = nSetareTVA + 1
 
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 260, PozitieY + 205 + (i - 1) * nLinieText, 80, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 260, PozitieY + 205 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         ' Unit price column. LEI-only mode prints price × rate. Equivalence mode
                         ' prints the currency price, with the lei price in brackets on a second
                         ' line. Otherwise, or with a rate of 1, the stored price is printed as it
@@ -573,13 +573,13 @@ Partial Public Class frmFacturaTipA5
                         ' column. The step back just below returns to the value.
                         nSetareTVA = nSetareTVA + 2
 
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 340, PozitieY + 205 + (i - 1) * nLinieText, 80, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 340, PozitieY + 205 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
                         ' Back on the value field, index 4. The quantity is then a(nSetareTVA - 2)
                         ' and the unit price a(nSetareTVA - 1).
                         nSetareTVA = nSetareTVA - 1
 
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 420, PozitieY + 205 + (i - 1) * nLinieText, 80, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 420, PozitieY + 205 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
 
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI Then
@@ -618,7 +618,7 @@ Partial Public Class frmFacturaTipA5
                         ' a(nSetareTVA - 2).
                         nSetareTVA = nSetareTVA + 2
 
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 500, PozitieY + 205 + (i - 1) * nLinieText, 80, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 500, PozitieY + 205 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI Then
                                 ' For the listed rates the lei VAT is recomputed as value × rate ×
@@ -698,7 +698,7 @@ Partial Public Class frmFacturaTipA5
                         If Not (mySettings.GetSetting("bLinieDespartitoare") = "") Then
                             If mySettings.GetSetting("bLinieDespartitoare") = True Then
                                 ' The line runs the full 580 width of the half-A4 body.
-                                e.Graphics.DrawLine(myPen, PozitieX, PozitieY + 205 + (i - 1) * nLinieText, PozitieX + 580, PozitieY + 205 + (i - 1) * nLinieText)
+                                e.Graphics.DrawLine(myPen, PozitieX, PozitieY + 205 + (i - 1) * nInaltimeLinie, PozitieX + 580, PozitieY + 205 + (i - 1) * nInaltimeLinie)
                             End If
                         End If
                         i = i + 1
@@ -905,28 +905,28 @@ Partial Public Class frmFacturaTipA5
                         format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Center
-                        rectF1 = New System.Drawing.RectangleF(PozitieX, PozitieY + 205 + (i - 1) * nLinieText, 30, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX, PozitieY + 205 + (i - 1) * nInaltimeLinie, 30, nInaltimeLinie)
                         e.Graphics.DrawString(i.ToString, NormalFont, myBrush, rectF1, format)
 
                         format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Near
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 30, PozitieY + 205 + (i - 1) * nLinieText, 220, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 30, PozitieY + 205 + (i - 1) * nInaltimeLinie, 220, nInaltimeLinie)
                         e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
 
                         nSetareTVA = nSetareTVA + 1
                         format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Center
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 250, PozitieY + 205 + (i - 1) * nLinieText, 40, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 250, PozitieY + 205 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
                         nSetareTVA = nSetareTVA + 1
 
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 290, PozitieY + 205 + (i - 1) * nLinieText, 50, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 290, PozitieY + 205 + (i - 1) * nInaltimeLinie, 50, nInaltimeLinie)
                         e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
                         nSetareTVA = nSetareTVA + 1
 
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 340, PozitieY + 205 + (i - 1) * nLinieText, 80, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 340, PozitieY + 205 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI Then
                                 e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
@@ -946,7 +946,7 @@ Partial Public Class frmFacturaTipA5
                         nSetareTVA = nSetareTVA + 2
                         nSetareTVA = nSetareTVA - 1
 
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 420, PozitieY + 205 + (i - 1) * nLinieText, 80, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 420, PozitieY + 205 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI Then
                                 ' LEI-only value is the rounded lei unit price times the quantity,
@@ -975,7 +975,7 @@ Partial Public Class frmFacturaTipA5
                         nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nSetareTVA))
                         nSetareTVA = nSetareTVA + 2
 
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 500, PozitieY + 205 + (i - 1) * nLinieText, 80, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 500, PozitieY + 205 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI Then
                                 ' The rate text still decides the percentage, with an exact text
@@ -1036,7 +1036,7 @@ Partial Public Class frmFacturaTipA5
                         If Not (mySettings.GetSetting("bLinieDespartitoare") = "") Then
                             If mySettings.GetSetting("bLinieDespartitoare") = True Then
                                 ' The separator spans the 580-wide half-A4 body.
-                                e.Graphics.DrawLine(myPen, PozitieX, PozitieY + 205 + (i - 1) * nLinieText, PozitieX + 580, PozitieY + 205 + (i - 1) * nLinieText)
+                                e.Graphics.DrawLine(myPen, PozitieX, PozitieY + 205 + (i - 1) * nInaltimeLinie, PozitieX + 580, PozitieY + 205 + (i - 1) * nInaltimeLinie)
                             End If
                         End If
                         i = i + 1
@@ -1230,28 +1230,28 @@ Partial Public Class frmFacturaTipA5
                         format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Center
-                        rectF1 = New System.Drawing.RectangleF(PozitieX, PozitieY + 205 + (i - 1) * nLinieText, 40, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX, PozitieY + 205 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(i.ToString, NormalFont, myBrush, rectF1, format)
 
                         format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Near
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 40, PozitieY + 205 + (i - 1) * nLinieText, 254, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 40, PozitieY + 205 + (i - 1) * nInaltimeLinie, 254, nInaltimeLinie)
                         e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
 
                         nSetareTVA = nSetareTVA + 1
                         format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Center
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 294, PozitieY + 205 + (i - 1) * nLinieText, 40, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 294, PozitieY + 205 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
                         nSetareTVA = nSetareTVA + 1
 
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 334, PozitieY + 205 + (i - 1) * nLinieText, 80, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 334, PozitieY + 205 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
                         nSetareTVA = nSetareTVA + 1
 
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 414, PozitieY + 205 + (i - 1) * nLinieText, 112, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 414, PozitieY + 205 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI Then
                                 e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
@@ -1271,7 +1271,7 @@ Partial Public Class frmFacturaTipA5
                         nSetareTVA = nSetareTVA + 2
                         nSetareTVA = nSetareTVA - 1
 
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 526, PozitieY + 205 + (i - 1) * nLinieText, 112, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 526, PozitieY + 205 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI Then
                                 ' Rounded lei unit price times the quantity.
@@ -1296,7 +1296,7 @@ Partial Public Class frmFacturaTipA5
                         nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nSetareTVA))
                         nSetareTVA = nSetareTVA + 2
 
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 638, PozitieY + 205 + (i - 1) * nLinieText, 112, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 638, PozitieY + 205 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI Then
                                 Select Case a(nSetareTVA - 1)
@@ -1355,7 +1355,7 @@ Partial Public Class frmFacturaTipA5
                         If Not (mySettings.GetSetting("bLinieDespartitoare") = "") Then
                             If mySettings.GetSetting("bLinieDespartitoare") = True Then
                                 ' The separator spans the 750-wide full-A4 body.
-                                e.Graphics.DrawLine(myPen, PozitieX, PozitieY + 205 + (i - 1) * nLinieText, PozitieX + 750, PozitieY + 205 + (i - 1) * nLinieText)
+                                e.Graphics.DrawLine(myPen, PozitieX, PozitieY + 205 + (i - 1) * nInaltimeLinie, PozitieX + 750, PozitieY + 205 + (i - 1) * nInaltimeLinie)
                             End If
                         End If
                         i = i + 1
@@ -1546,28 +1546,28 @@ Partial Public Class frmFacturaTipA5
                         format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Center
-                        rectF1 = New System.Drawing.RectangleF(PozitieX, PozitieY + 205 + (i - 1) * nLinieText, 40, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX, PozitieY + 205 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(i.ToString, NormalFont, myBrush, rectF1, format)
 
                         format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Near
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 40, PozitieY + 205 + (i - 1) * nLinieText, 142, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 40, PozitieY + 205 + (i - 1) * nInaltimeLinie, 142, nInaltimeLinie)
                         e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
 
                         nSetareTVA = nSetareTVA + 1
                         format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Center
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 182, PozitieY + 205 + (i - 1) * nLinieText, 40, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 182, PozitieY + 205 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
                         nSetareTVA = nSetareTVA + 1
 
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 222, PozitieY + 205 + (i - 1) * nLinieText, 80, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 222, PozitieY + 205 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
                         nSetareTVA = nSetareTVA + 1
 
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 302, PozitieY + 205 + (i - 1) * nLinieText, 112, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 302, PozitieY + 205 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI Then
                                 e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
@@ -1585,12 +1585,12 @@ Partial Public Class frmFacturaTipA5
                         ' From the unit price (3) to the rate text (5) for the rate column.
                         nSetareTVA = nSetareTVA + 2
 
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 414, PozitieY + 205 + (i - 1) * nLinieText, 112, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 414, PozitieY + 205 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
                         ' Back on the value, index 4.
                         nSetareTVA = nSetareTVA - 1
 
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 526, PozitieY + 205 + (i - 1) * nLinieText, 112, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 526, PozitieY + 205 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI Then
                                 ' Rounded lei unit price times the quantity, not the value
@@ -1616,7 +1616,7 @@ Partial Public Class frmFacturaTipA5
                         nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nSetareTVA))
                         nSetareTVA = nSetareTVA + 2
 
-                        rectF1 = New System.Drawing.RectangleF(PozitieX + 638, PozitieY + 205 + (i - 1) * nLinieText, 112, nLinieText)
+                        rectF1 = New System.Drawing.RectangleF(PozitieX + 638, PozitieY + 205 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI Then
                                 ' Listed rates recompute the lei VAT from the value. Any other
@@ -1677,7 +1677,7 @@ Partial Public Class frmFacturaTipA5
                         If Not (mySettings.GetSetting("bLinieDespartitoare") = "") Then
                             If mySettings.GetSetting("bLinieDespartitoare") = True Then
                                 ' The separator spans the 750 width.
-                                e.Graphics.DrawLine(myPen, PozitieX, PozitieY + 205 + (i - 1) * nLinieText, PozitieX + 750, PozitieY + 205 + (i - 1) * nLinieText)
+                                e.Graphics.DrawLine(myPen, PozitieX, PozitieY + 205 + (i - 1) * nInaltimeLinie, PozitieX + 750, PozitieY + 205 + (i - 1) * nInaltimeLinie)
                             End If
                         End If
                         i = i + 1
@@ -1859,28 +1859,28 @@ Partial Public Class frmFacturaTipA5
                     format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Center
-                    rectF1 = New System.Drawing.RectangleF(PozitieX, PozitieY + 205 + (i - 1) * nLinieText, 30, nLinieText)
+                    rectF1 = New System.Drawing.RectangleF(PozitieX, PozitieY + 205 + (i - 1) * nInaltimeLinie, 30, nInaltimeLinie)
                     e.Graphics.DrawString(i.ToString, NormalFont, myBrush, rectF1, format)
 
                     format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Near
-                    rectF1 = New System.Drawing.RectangleF(PozitieX + 30, PozitieY + 205 + (i - 1) * nLinieText, 300, nLinieText)
+                    rectF1 = New System.Drawing.RectangleF(PozitieX + 30, PozitieY + 205 + (i - 1) * nInaltimeLinie, 300, nInaltimeLinie)
                     e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
 
                     nSetareTVA = nSetareTVA + 1
                     format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Center
-                    rectF1 = New System.Drawing.RectangleF(PozitieX + 330, PozitieY + 205 + (i - 1) * nLinieText, 40, nLinieText)
+                    rectF1 = New System.Drawing.RectangleF(PozitieX + 330, PozitieY + 205 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                     e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
                     nSetareTVA = nSetareTVA + 1
 
-                    rectF1 = New System.Drawing.RectangleF(PozitieX + 370, PozitieY + 205 + (i - 1) * nLinieText, 50, nLinieText)
+                    rectF1 = New System.Drawing.RectangleF(PozitieX + 370, PozitieY + 205 + (i - 1) * nInaltimeLinie, 50, nInaltimeLinie)
                     e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
                     nSetareTVA = nSetareTVA + 1
 
-                    rectF1 = New System.Drawing.RectangleF(PozitieX + 420, PozitieY + 205 + (i - 1) * nLinieText, 80, nLinieText)
+                    rectF1 = New System.Drawing.RectangleF(PozitieX + 420, PozitieY + 205 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI Then
                             e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
@@ -1900,7 +1900,7 @@ Partial Public Class frmFacturaTipA5
                     ' column.
                     nSetareTVA = nSetareTVA + 1
 
-                    rectF1 = New System.Drawing.RectangleF(PozitieX + 500, PozitieY + 205 + (i - 1) * nLinieText, 80, nLinieText)
+                    rectF1 = New System.Drawing.RectangleF(PozitieX + 500, PozitieY + 205 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI Then
                             e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
@@ -1933,7 +1933,7 @@ Partial Public Class frmFacturaTipA5
 
                     If Not (mySettings.GetSetting("bLinieDespartitoare") = "") Then
                         If mySettings.GetSetting("bLinieDespartitoare") = True Then
-                            e.Graphics.DrawLine(myPen, PozitieX, PozitieY + 205 + (i - 1) * nLinieText, PozitieX + 580, PozitieY + 205 + (i - 1) * nLinieText)
+                            e.Graphics.DrawLine(myPen, PozitieX, PozitieY + 205 + (i - 1) * nInaltimeLinie, PozitieX + 580, PozitieY + 205 + (i - 1) * nInaltimeLinie)
                         End If
                     End If
                     i = i + 1
@@ -2074,28 +2074,28 @@ Partial Public Class frmFacturaTipA5
                     format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Center
-                    rectF1 = New System.Drawing.RectangleF(PozitieX, PozitieY + 205 + (i - 1) * nLinieText, 40, nLinieText)
+                    rectF1 = New System.Drawing.RectangleF(PozitieX, PozitieY + 205 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                     e.Graphics.DrawString(i.ToString, NormalFont, myBrush, rectF1, format)
 
                     format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Near
-                    rectF1 = New System.Drawing.RectangleF(PozitieX + 40, PozitieY + 205 + (i - 1) * nLinieText, 362, nLinieText)
+                    rectF1 = New System.Drawing.RectangleF(PozitieX + 40, PozitieY + 205 + (i - 1) * nInaltimeLinie, 362, nInaltimeLinie)
                     e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
 
                     nSetareTVA = nSetareTVA + 1
                     format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Center
-                    rectF1 = New System.Drawing.RectangleF(PozitieX + 402, PozitieY + 205 + (i - 1) * nLinieText, 40, nLinieText)
+                    rectF1 = New System.Drawing.RectangleF(PozitieX + 402, PozitieY + 205 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                     e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
                     nSetareTVA = nSetareTVA + 1
 
-                    rectF1 = New System.Drawing.RectangleF(PozitieX + 442, PozitieY + 205 + (i - 1) * nLinieText, 84, nLinieText)
+                    rectF1 = New System.Drawing.RectangleF(PozitieX + 442, PozitieY + 205 + (i - 1) * nInaltimeLinie, 84, nInaltimeLinie)
                     e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
                     nSetareTVA = nSetareTVA + 1
 
-                    rectF1 = New System.Drawing.RectangleF(PozitieX + 526, PozitieY + 205 + (i - 1) * nLinieText, 112, nLinieText)
+                    rectF1 = New System.Drawing.RectangleF(PozitieX + 526, PozitieY + 205 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI Then
                             e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
@@ -2112,7 +2112,7 @@ Partial Public Class frmFacturaTipA5
 
                     nSetareTVA = nSetareTVA + 1
 
-                    rectF1 = New System.Drawing.RectangleF(PozitieX + 638, PozitieY + 205 + (i - 1) * nLinieText, 112, nLinieText)
+                    rectF1 = New System.Drawing.RectangleF(PozitieX + 638, PozitieY + 205 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI Then
                             e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
@@ -2140,7 +2140,7 @@ Partial Public Class frmFacturaTipA5
 
                     If Not (mySettings.GetSetting("bLinieDespartitoare") = "") Then
                         If mySettings.GetSetting("bLinieDespartitoare") = True Then
-                            e.Graphics.DrawLine(myPen, PozitieX, PozitieY + 205 + (i - 1) * nLinieText, PozitieX + 750, PozitieY + 205 + (i - 1) * nLinieText)
+                            e.Graphics.DrawLine(myPen, PozitieX, PozitieY + 205 + (i - 1) * nInaltimeLinie, PozitieX + 750, PozitieY + 205 + (i - 1) * nInaltimeLinie)
                         End If
                     End If
                     i = i + 1
