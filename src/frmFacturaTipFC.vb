@@ -344,12 +344,12 @@ Public Class frmFacturaTipFC
         Dim sFurnizorulGeneral As String
         Dim nPozitieXGeneral As Integer
         Dim nPozitieYGeneral As Integer
-        Dim nTotalPlataFaraTVAFacuta As Double
-        Dim nTotalPlataFaraTVAFaraTVA As Double
-        Dim nTotalPlataCuTVAFacutaCuTVA As Double
-        Dim nTotalPlataCuTVAFacutaTVA As Double
-        Dim nTotalPlataCuTVAFaraTVA As Double
-        Dim nTotalPlataToataFactura As Double
+        Dim nTotalValoareLEI As Double
+        Dim nTotalValoare As Double
+        Dim nTotalDePlataLEI As Double
+        Dim nTotalTVALEI As Double
+        Dim nTotalTVA As Double
+        Dim nTotalDePlata As Double
         Dim nTVAUnica As Double
         Dim fontNotaAnulat As Font
         Dim brushNotaAnulat As SolidBrush
@@ -501,17 +501,17 @@ Public Class frmFacturaTipFC
             '8. TABEL
 
             '0. total valoare in moneda facturii
-            nTotalPlataFaraTVAFaraTVA = 0
+            nTotalValoare = 0
             '1. total de plata in LEI
-            nTotalPlataCuTVAFacutaCuTVA = 0
+            nTotalDePlataLEI = 0
             '2. total valoare in LEI
-            nTotalPlataFaraTVAFacuta = 0
+            nTotalValoareLEI = 0
             '3. total TVA in LEI
-            nTotalPlataCuTVAFacutaTVA = 0
+            nTotalTVALEI = 0
             '4. total TVA in moneda facturii
-            nTotalPlataCuTVAFaraTVA = 0
+            nTotalTVA = 0
             '5. total de plata in moneda facturii
-            nTotalPlataToataFactura = 0
+            nTotalDePlata = 0
 
 
             '6. ANTETUL DE TABEL
@@ -737,11 +737,11 @@ Public Class frmFacturaTipFC
 
 
                         'total valoare in LEI si in moneda facturii
-                        If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then nTotalPlataFaraTVAFacuta = nTotalPlataFaraTVAFacuta + CDbl((CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale))
+                        If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then nTotalValoareLEI = nTotalValoareLEI + CDbl((CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale))
                         ' In equivalence mode the LEI total adds each converted value after
                         ' rounding with sZecimale, so it equals the sum of the bracketed LEI
                         ' values. The invoice-currency total adds index 4 unconverted.
-                        nTotalPlataFaraTVAFaraTVA = nTotalPlataFaraTVAFaraTVA + CDbl(strArr_buff1(z))
+                        nTotalValoare = nTotalValoare + CDbl(strArr_buff1(z))
 
                         ' z is now 6, the VAT amount; z - 1 is the rate text and z - 2 the line
                         ' value.
@@ -757,26 +757,26 @@ Public Class frmFacturaTipFC
                                 Select Case strArr_buff1(z - 1)
                                     Case "5%"
                                         e.Graphics.DrawString((CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.05).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                        nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.05)
+                                        nTotalTVALEI = nTotalTVALEI + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.05)
                                     Case "9%"
                                         e.Graphics.DrawString((CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.09).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                        nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.09)
+                                        nTotalTVALEI = nTotalTVALEI + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.09)
                                     Case "19%"
                                         e.Graphics.DrawString((CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.19).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                        nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.19)
+                                        nTotalTVALEI = nTotalTVALEI + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.19)
                                     Case "20%"
                                         e.Graphics.DrawString((CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.2).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                        nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.2)
+                                        nTotalTVALEI = nTotalTVALEI + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.2)
                                     Case "24%"
                                         e.Graphics.DrawString((CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.24).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                        nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.24)
+                                        nTotalTVALEI = nTotalTVALEI + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.24)
                                     Case Else
                                         ' Any other rate text uses the stored VAT amount (index 6)
                                         ' times the rate. A rate is recomputed only when its text
                                         ' matches one of the five strings exactly, percent sign
                                         ' included.
                                         e.Graphics.DrawString((CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                        nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())
+                                        nTotalTVALEI = nTotalTVALEI + CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())
                                 End Select
                             Else
                                 If bTiparesteEchivalentaLEI = True Then
@@ -786,22 +786,22 @@ Public Class frmFacturaTipFC
                                     Select Case strArr_buff1(z - 1)
                                         Case "5%"
                                             e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.05).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                            nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.05)
+                                            nTotalTVALEI = nTotalTVALEI + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.05)
                                         Case "9%"
                                             e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.09).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                            nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.09)
+                                            nTotalTVALEI = nTotalTVALEI + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.09)
                                         Case "19%"
                                             e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.19).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                            nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.19)
+                                            nTotalTVALEI = nTotalTVALEI + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.19)
                                         Case "20%"
                                             e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.2).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                            nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.2)
+                                            nTotalTVALEI = nTotalTVALEI + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.2)
                                         Case "24%"
                                             e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.24).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                            nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.24)
+                                            nTotalTVALEI = nTotalTVALEI + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.24)
                                         Case Else
                                             e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                            nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())
+                                            nTotalTVALEI = nTotalTVALEI + CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())
                                     End Select
                                 Else
                                     ' Without LEI output the stored VAT amount is printed, and
@@ -815,7 +815,7 @@ Public Class frmFacturaTipFC
 
 
                         'total TVA
-                        nTotalPlataCuTVAFaraTVA = nTotalPlataCuTVAFaraTVA + CDbl(strArr_buff1(z))
+                        nTotalTVA = nTotalTVA + CDbl(strArr_buff1(z))
 
                         ' z is now 7, the name of the next line.
                         z = z + 1
@@ -835,8 +835,8 @@ Public Class frmFacturaTipFC
                     ' VAT amounts. The LEI total is the rounded converted values plus the LEI VAT.
                     ' With a rate of 1 the LEI sums stay 0 and only the invoice-currency total is
                     ' printed.
-                    nTotalPlataToataFactura = nTotalPlataFaraTVAFaraTVA + nTotalPlataCuTVAFaraTVA
-                    nTotalPlataCuTVAFacutaCuTVA = nTotalPlataFaraTVAFacuta + nTotalPlataCuTVAFacutaTVA
+                    nTotalDePlata = nTotalValoare + nTotalTVA
+                    nTotalDePlataLEI = nTotalValoareLEI + nTotalTVALEI
                     strFormatPage1Mic.Alignment = StringAlignment.Near
                     '8.1.
                     If sMentiuni <> "" Then
@@ -898,16 +898,16 @@ Public Class frmFacturaTipFC
                     If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then
 
                         If bTiparesteDoarInLEI = True Then
-                            e.Graphics.DrawString(CDbl(nTotalPlataFaraTVAFacuta).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                            e.Graphics.DrawString(CDbl(nTotalValoareLEI).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                         Else
                             If bTiparesteEchivalentaLEI = True Then
-                                e.Graphics.DrawString(CDbl(nTotalPlataFaraTVAFaraTVA).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & CDbl(nTotalPlataFaraTVAFacuta).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(CDbl(nTotalValoare).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & CDbl(nTotalValoareLEI).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             Else
-                                e.Graphics.DrawString(CDbl(nTotalPlataFaraTVAFaraTVA).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(CDbl(nTotalValoare).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CDbl(nTotalPlataFaraTVAFaraTVA).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                        e.Graphics.DrawString(CDbl(nTotalValoare).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                     End If
 
                     rectPage1Mic = New RectangleF(nPozitieStartX + 638, nPozitieStartY + nPozitieYGeneral, 112, 68)
@@ -915,16 +915,16 @@ Public Class frmFacturaTipFC
 
                     If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI = True Then
-                            e.Graphics.DrawString(CDbl(nTotalPlataCuTVAFacutaTVA).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                            e.Graphics.DrawString(CDbl(nTotalTVALEI).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                         Else
                             If bTiparesteEchivalentaLEI = True Then
-                                e.Graphics.DrawString(CDbl(nTotalPlataCuTVAFaraTVA).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & CDbl(nTotalPlataCuTVAFacutaTVA).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(CDbl(nTotalTVA).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & CDbl(nTotalTVALEI).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             Else
-                                e.Graphics.DrawString(CDbl(nTotalPlataCuTVAFaraTVA).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(CDbl(nTotalTVA).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CDbl(nTotalPlataCuTVAFaraTVA).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                        e.Graphics.DrawString(CDbl(nTotalTVA).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                     End If
 
                     'total de plata
@@ -938,16 +938,16 @@ Public Class frmFacturaTipFC
 
                     If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI = True Then
-                            e.Graphics.DrawString(CDbl(nTotalPlataCuTVAFacutaCuTVA).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                            e.Graphics.DrawString(CDbl(nTotalDePlataLEI).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                         Else
                             If bTiparesteEchivalentaLEI = True Then
-                                e.Graphics.DrawString(CDbl(nTotalPlataToataFactura).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & CDbl(nTotalPlataCuTVAFacutaCuTVA).ToString(sZecimale) & " LEI]", fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(CDbl(nTotalDePlata).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & CDbl(nTotalDePlataLEI).ToString(sZecimale) & " LEI]", fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                             Else
-                                e.Graphics.DrawString(CDbl(nTotalPlataToataFactura).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(CDbl(nTotalDePlata).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CDbl(nTotalPlataToataFactura).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                        e.Graphics.DrawString(CDbl(nTotalDePlata).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                     End If
 
                     strFormatPage1Mic.Alignment = StringAlignment.Near
@@ -1123,8 +1123,8 @@ Public Class frmFacturaTipFC
                             e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale)), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                         End If
                         'total valoare in LEI si in moneda facturii
-                        If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then nTotalPlataFaraTVAFacuta = nTotalPlataFaraTVAFacuta + CDbl((CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale))
-                        nTotalPlataFaraTVAFaraTVA = nTotalPlataFaraTVAFaraTVA + CDbl(strArr_buff1(z))
+                        If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then nTotalValoareLEI = nTotalValoareLEI + CDbl((CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale))
+                        nTotalValoare = nTotalValoare + CDbl(strArr_buff1(z))
 
                         ' z is now 6, the VAT amount; z - 1 is the rate text and z - 2 the line
                         ' value.
@@ -1137,22 +1137,22 @@ Public Class frmFacturaTipFC
                                 Select Case strArr_buff1(z - 1)
                                     Case "5%"
                                         e.Graphics.DrawString((CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.05).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                        nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.05)
+                                        nTotalTVALEI = nTotalTVALEI + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.05)
                                     Case "9%"
                                         e.Graphics.DrawString((CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.09).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                        nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.09)
+                                        nTotalTVALEI = nTotalTVALEI + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.09)
                                     Case "19%"
                                         e.Graphics.DrawString((CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.19).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                        nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.19)
+                                        nTotalTVALEI = nTotalTVALEI + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.19)
                                     Case "20%"
                                         e.Graphics.DrawString((CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.2).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                        nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.2)
+                                        nTotalTVALEI = nTotalTVALEI + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.2)
                                     Case "24%"
                                         e.Graphics.DrawString((CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.24).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                        nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.24)
+                                        nTotalTVALEI = nTotalTVALEI + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.24)
                                     Case Else
                                         e.Graphics.DrawString((CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                        nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())
+                                        nTotalTVALEI = nTotalTVALEI + CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())
 
                                 End Select
                             Else
@@ -1161,22 +1161,22 @@ Public Class frmFacturaTipFC
                                     Select Case strArr_buff1(z - 1)
                                         Case "5%"
                                             e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.05).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                            nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.05)
+                                            nTotalTVALEI = nTotalTVALEI + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.05)
                                         Case "9%"
                                             e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.09).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                            nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.09)
+                                            nTotalTVALEI = nTotalTVALEI + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.09)
                                         Case "19%"
                                             e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.19).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                            nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.19)
+                                            nTotalTVALEI = nTotalTVALEI + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.19)
                                         Case "20%"
                                             e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.2).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                            nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.2)
+                                            nTotalTVALEI = nTotalTVALEI + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.2)
                                         Case "24%"
                                             e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.24).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                            nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.24)
+                                            nTotalTVALEI = nTotalTVALEI + (CDbl(strArr_buff1(z - 2)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString()) * 0.24)
                                         Case Else
                                             e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
-                                            nTotalPlataCuTVAFacutaTVA = nTotalPlataCuTVAFacutaTVA + CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())
+                                            nTotalTVALEI = nTotalTVALEI + CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())
                                     End Select
                                 Else
                                     e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale)), font, myBrush, rectPage1Mic, strFormatPage1Mic)
@@ -1187,7 +1187,7 @@ Public Class frmFacturaTipFC
                         End If
 
                         'total TVA
-                        nTotalPlataCuTVAFaraTVA = nTotalPlataCuTVAFaraTVA + CDbl(strArr_buff1(z))
+                        nTotalTVA = nTotalTVA + CDbl(strArr_buff1(z))
 
                         ' z is now 7, the name of the next line.
                         z = z + 1
@@ -1201,8 +1201,8 @@ Public Class frmFacturaTipFC
 
                     Next
 
-                    nTotalPlataToataFactura = nTotalPlataFaraTVAFaraTVA + nTotalPlataCuTVAFaraTVA
-                    nTotalPlataCuTVAFacutaCuTVA = nTotalPlataFaraTVAFacuta + nTotalPlataCuTVAFacutaTVA
+                    nTotalDePlata = nTotalValoare + nTotalTVA
+                    nTotalDePlataLEI = nTotalValoareLEI + nTotalTVALEI
                     strFormatPage1Mic.Alignment = StringAlignment.Near
                     '8.1.
                     If sMentiuni <> "" Then
@@ -1250,32 +1250,32 @@ Public Class frmFacturaTipFC
                     e.Graphics.DrawRectangle(myPen, System.Drawing.Rectangle.Truncate(rectPage1Mic))
                     If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI = True Then
-                            e.Graphics.DrawString(CDbl(nTotalPlataFaraTVAFacuta).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                            e.Graphics.DrawString(CDbl(nTotalValoareLEI).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                         Else
                             If bTiparesteEchivalentaLEI = True Then
-                                e.Graphics.DrawString(CDbl(nTotalPlataFaraTVAFaraTVA).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & CDbl(nTotalPlataFaraTVAFacuta).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(CDbl(nTotalValoare).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & CDbl(nTotalValoareLEI).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             Else
-                                e.Graphics.DrawString(CDbl(nTotalPlataFaraTVAFaraTVA).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(CDbl(nTotalValoare).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CDbl(nTotalPlataFaraTVAFaraTVA).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                        e.Graphics.DrawString(CDbl(nTotalValoare).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                     End If
 
                     rectPage1Mic = New RectangleF(nPozitieStartX + 638, nPozitieStartY + nPozitieYGeneral, 112, 68)
                     e.Graphics.DrawRectangle(myPen, System.Drawing.Rectangle.Truncate(rectPage1Mic))
                     If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI = True Then
-                            e.Graphics.DrawString(CDbl(nTotalPlataCuTVAFacutaTVA).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                            e.Graphics.DrawString(CDbl(nTotalTVALEI).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                         Else
                             If bTiparesteEchivalentaLEI = True Then
-                                e.Graphics.DrawString(CDbl(nTotalPlataCuTVAFaraTVA).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & CDbl(nTotalPlataCuTVAFacutaTVA).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(CDbl(nTotalTVA).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & CDbl(nTotalTVALEI).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             Else
-                                e.Graphics.DrawString(CDbl(nTotalPlataCuTVAFaraTVA).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(CDbl(nTotalTVA).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CDbl(nTotalPlataCuTVAFaraTVA).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                        e.Graphics.DrawString(CDbl(nTotalTVA).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                     End If
 
                     'total de plata
@@ -1285,16 +1285,16 @@ Public Class frmFacturaTipFC
                     rectPage1Mic = New RectangleF(nPozitieStartX + 526, nPozitieStartY + nPozitieYGeneral + 88, 224, 48)
                     If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI = True Then
-                            e.Graphics.DrawString(CDbl(nTotalPlataCuTVAFacutaCuTVA).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                            e.Graphics.DrawString(CDbl(nTotalDePlataLEI).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                         Else
                             If bTiparesteEchivalentaLEI = True Then
-                                e.Graphics.DrawString(CDbl(nTotalPlataToataFactura).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & CDbl(nTotalPlataCuTVAFacutaCuTVA).ToString(sZecimale) & " LEI]", fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(CDbl(nTotalDePlata).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & CDbl(nTotalDePlataLEI).ToString(sZecimale) & " LEI]", fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                             Else
-                                e.Graphics.DrawString(CDbl(nTotalPlataToataFactura).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(CDbl(nTotalDePlata).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CDbl(nTotalPlataToataFactura).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                        e.Graphics.DrawString(CDbl(nTotalDePlata).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                     End If
 
                     strFormatPage1Mic.Alignment = StringAlignment.Near
@@ -1450,17 +1450,17 @@ Public Class frmFacturaTipFC
 
 
                     'total de plata in LEI si in moneda facturii
-                    If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then nTotalPlataCuTVAFacutaCuTVA = nTotalPlataCuTVAFacutaCuTVA + CDbl((CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale))
+                    If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then nTotalDePlataLEI = nTotalDePlataLEI + CDbl((CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale))
                     ' Here the LEI payable total is built directly from the rounded converted
                     ' values, with no VAT part.
-                    nTotalPlataFaraTVAFaraTVA = nTotalPlataFaraTVAFaraTVA + CDbl(strArr_buff1(z))
+                    nTotalValoare = nTotalValoare + CDbl(strArr_buff1(z))
 
                     ' Moves to index 5; with the +2 below it skips both VAT fields and lands on
                     ' the next line's name.
                     z = z + 1
 
                     'fara TVA
-                    nTotalPlataCuTVAFaraTVA = nTotalPlataCuTVAFaraTVA + 0
+                    nTotalTVA = nTotalTVA + 0
 
                     z = z + 2
 
@@ -1476,7 +1476,7 @@ Public Class frmFacturaTipFC
 
                 ' The VAT sum added here is always 0, so the payable total equals the sum of the
                 ' line values.
-                nTotalPlataToataFactura = nTotalPlataFaraTVAFaraTVA + nTotalPlataCuTVAFaraTVA
+                nTotalDePlata = nTotalValoare + nTotalTVA
                 strFormatPage1Mic.Alignment = StringAlignment.Near
 
                 '8.1.
@@ -1525,16 +1525,16 @@ Public Class frmFacturaTipFC
 
                 If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then
                     If bTiparesteDoarInLEI = True Then
-                        e.Graphics.DrawString(CDbl(nTotalPlataCuTVAFacutaCuTVA).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                        e.Graphics.DrawString(CDbl(nTotalDePlataLEI).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                     Else
                         If bTiparesteEchivalentaLEI = True Then
-                            e.Graphics.DrawString(CDbl(nTotalPlataToataFactura).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & CDbl(nTotalPlataCuTVAFacutaCuTVA).ToString(sZecimale) & " LEI]", fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                            e.Graphics.DrawString(CDbl(nTotalDePlata).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & CDbl(nTotalDePlataLEI).ToString(sZecimale) & " LEI]", fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                         Else
-                            e.Graphics.DrawString(CDbl(nTotalPlataToataFactura).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                            e.Graphics.DrawString(CDbl(nTotalDePlata).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                         End If
                     End If
                 Else
-                    e.Graphics.DrawString(CDbl(nTotalPlataToataFactura).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                    e.Graphics.DrawString(CDbl(nTotalDePlata).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                 End If
             End If
 
