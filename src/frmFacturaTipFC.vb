@@ -692,13 +692,13 @@ Public Class frmFacturaTipFC
                                     ' Equivalence mode prints the amount with the currency code
                                     ' from cell 27, then the LEI value in brackets on a second
                                     ' line.
-                                    e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale) & " LEI]"), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                    e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
                                 Else
-                                    e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale)), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                    e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                                 End If
                             End If
                         Else
-                            e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale)), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                            e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                         End If
 
                         ' Jumps from the unit price (index 3) to the VAT rate text (index 5).
@@ -726,13 +726,13 @@ Public Class frmFacturaTipFC
                                 e.Graphics.DrawString((CDbl((CDbl(strArr_buff1(z - 1)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale)) * CDbl(strArr_buff1(z - 2))).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             Else
                                 If bTiparesteEchivalentaLEI = True Then
-                                    e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale) & " LEI]"), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                    e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
                                 Else
-                                    e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale)), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                    e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                                 End If
                             End If
                         Else
-                            e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale)), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                            e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                         End If
 
 
@@ -806,11 +806,11 @@ Public Class frmFacturaTipFC
                                 Else
                                     ' Without LEI output the stored VAT amount is printed, and
                                     ' nothing is added to the LEI VAT total.
-                                    e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale)), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                    e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                                 End If
                             End If
                         Else
-                            e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale)), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                            e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                         End If
 
 
@@ -898,16 +898,16 @@ Public Class frmFacturaTipFC
                     If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then
 
                         If bTiparesteDoarInLEI = True Then
-                            e.Graphics.DrawString(CDbl(nTotalValoareLEI).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                            e.Graphics.DrawString(nTotalValoareLEI.ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                         Else
                             If bTiparesteEchivalentaLEI = True Then
-                                e.Graphics.DrawString(CDbl(nTotalValoare).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & CDbl(nTotalValoareLEI).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(nTotalValoare.ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & nTotalValoareLEI.ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             Else
-                                e.Graphics.DrawString(CDbl(nTotalValoare).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(nTotalValoare.ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CDbl(nTotalValoare).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                        e.Graphics.DrawString(nTotalValoare.ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                     End If
 
                     rectPage1Mic = New RectangleF(nPozitieStartX + 638, nPozitieStartY + nPozitieYGeneral, 112, 68)
@@ -915,16 +915,16 @@ Public Class frmFacturaTipFC
 
                     If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI = True Then
-                            e.Graphics.DrawString(CDbl(nTotalTVALEI).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                            e.Graphics.DrawString(nTotalTVALEI.ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                         Else
                             If bTiparesteEchivalentaLEI = True Then
-                                e.Graphics.DrawString(CDbl(nTotalTVA).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & CDbl(nTotalTVALEI).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(nTotalTVA.ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & nTotalTVALEI.ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             Else
-                                e.Graphics.DrawString(CDbl(nTotalTVA).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(nTotalTVA.ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CDbl(nTotalTVA).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                        e.Graphics.DrawString(nTotalTVA.ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                     End If
 
                     'total de plata
@@ -938,16 +938,16 @@ Public Class frmFacturaTipFC
 
                     If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI = True Then
-                            e.Graphics.DrawString(CDbl(nTotalDePlataLEI).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                            e.Graphics.DrawString(nTotalDePlataLEI.ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                         Else
                             If bTiparesteEchivalentaLEI = True Then
-                                e.Graphics.DrawString(CDbl(nTotalDePlata).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & CDbl(nTotalDePlataLEI).ToString(sZecimale) & " LEI]", fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(nTotalDePlata.ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & nTotalDePlataLEI.ToString(sZecimale) & " LEI]", fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                             Else
-                                e.Graphics.DrawString(CDbl(nTotalDePlata).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(nTotalDePlata.ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CDbl(nTotalDePlata).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                        e.Graphics.DrawString(nTotalDePlata.ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                     End If
 
                     strFormatPage1Mic.Alignment = StringAlignment.Near
@@ -1092,13 +1092,13 @@ Public Class frmFacturaTipFC
                                 e.Graphics.DrawString((CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             Else
                                 If bTiparesteEchivalentaLEI = True Then
-                                    e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale) & " LEI]"), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                    e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
                                 Else
-                                    e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale)), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                    e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                                 End If
                             End If
                         Else
-                            e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale)), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                            e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                         End If
 
                         ' A net step of +1 from the unit price to the line value at index 4. The
@@ -1114,13 +1114,13 @@ Public Class frmFacturaTipFC
                                 e.Graphics.DrawString((CDbl((CDbl(strArr_buff1(z - 1)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale)) * CDbl(strArr_buff1(z - 2))).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             Else
                                 If bTiparesteEchivalentaLEI = True Then
-                                    e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale) & " LEI]"), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                    e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
                                 Else
-                                    e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale)), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                    e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                                 End If
                             End If
                         Else
-                            e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale)), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                            e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                         End If
                         'total valoare in LEI si in moneda facturii
                         If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then nTotalValoareLEI = nTotalValoareLEI + CDbl((CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale))
@@ -1179,11 +1179,11 @@ Public Class frmFacturaTipFC
                                             nTotalTVALEI = nTotalTVALEI + CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())
                                     End Select
                                 Else
-                                    e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale)), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                    e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                                 End If
                             End If
                         Else
-                            e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale)), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                            e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                         End If
 
                         'total TVA
@@ -1250,32 +1250,32 @@ Public Class frmFacturaTipFC
                     e.Graphics.DrawRectangle(myPen, System.Drawing.Rectangle.Truncate(rectPage1Mic))
                     If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI = True Then
-                            e.Graphics.DrawString(CDbl(nTotalValoareLEI).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                            e.Graphics.DrawString(nTotalValoareLEI.ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                         Else
                             If bTiparesteEchivalentaLEI = True Then
-                                e.Graphics.DrawString(CDbl(nTotalValoare).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & CDbl(nTotalValoareLEI).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(nTotalValoare.ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & nTotalValoareLEI.ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             Else
-                                e.Graphics.DrawString(CDbl(nTotalValoare).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(nTotalValoare.ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CDbl(nTotalValoare).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                        e.Graphics.DrawString(nTotalValoare.ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                     End If
 
                     rectPage1Mic = New RectangleF(nPozitieStartX + 638, nPozitieStartY + nPozitieYGeneral, 112, 68)
                     e.Graphics.DrawRectangle(myPen, System.Drawing.Rectangle.Truncate(rectPage1Mic))
                     If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI = True Then
-                            e.Graphics.DrawString(CDbl(nTotalTVALEI).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                            e.Graphics.DrawString(nTotalTVALEI.ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                         Else
                             If bTiparesteEchivalentaLEI = True Then
-                                e.Graphics.DrawString(CDbl(nTotalTVA).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & CDbl(nTotalTVALEI).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(nTotalTVA.ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & nTotalTVALEI.ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             Else
-                                e.Graphics.DrawString(CDbl(nTotalTVA).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(nTotalTVA.ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CDbl(nTotalTVA).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                        e.Graphics.DrawString(nTotalTVA.ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                     End If
 
                     'total de plata
@@ -1285,16 +1285,16 @@ Public Class frmFacturaTipFC
                     rectPage1Mic = New RectangleF(nPozitieStartX + 526, nPozitieStartY + nPozitieYGeneral + 88, 224, 48)
                     If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI = True Then
-                            e.Graphics.DrawString(CDbl(nTotalDePlataLEI).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                            e.Graphics.DrawString(nTotalDePlataLEI.ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                         Else
                             If bTiparesteEchivalentaLEI = True Then
-                                e.Graphics.DrawString(CDbl(nTotalDePlata).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & CDbl(nTotalDePlataLEI).ToString(sZecimale) & " LEI]", fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(nTotalDePlata.ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & nTotalDePlataLEI.ToString(sZecimale) & " LEI]", fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                             Else
-                                e.Graphics.DrawString(CDbl(nTotalDePlata).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(nTotalDePlata.ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CDbl(nTotalDePlata).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                        e.Graphics.DrawString(nTotalDePlata.ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                     End If
 
                     strFormatPage1Mic.Alignment = StringAlignment.Near
@@ -1420,13 +1420,13 @@ Public Class frmFacturaTipFC
                             e.Graphics.DrawString((CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                         Else
                             If bTiparesteEchivalentaLEI = True Then
-                                e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale) & " LEI]"), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             Else
-                                e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale)), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale)), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                        e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                     End If
 
                     ' From the unit price (index 3) to the line value (index 4).
@@ -1439,13 +1439,13 @@ Public Class frmFacturaTipFC
                             e.Graphics.DrawString((CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                         Else
                             If bTiparesteEchivalentaLEI = True Then
-                                e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale) & " LEI]"), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & (CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale) & " LEI]", font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             Else
-                                e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale)), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                                e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CStr(CDbl(strArr_buff1(z)).ToString(sZecimale)), font, myBrush, rectPage1Mic, strFormatPage1Mic)
+                        e.Graphics.DrawString(CDbl(strArr_buff1(z)).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
                     End If
 
 
@@ -1525,16 +1525,16 @@ Public Class frmFacturaTipFC
 
                 If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then
                     If bTiparesteDoarInLEI = True Then
-                        e.Graphics.DrawString(CDbl(nTotalDePlataLEI).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                        e.Graphics.DrawString(nTotalDePlataLEI.ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                     Else
                         If bTiparesteEchivalentaLEI = True Then
-                            e.Graphics.DrawString(CDbl(nTotalDePlata).ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & CDbl(nTotalDePlataLEI).ToString(sZecimale) & " LEI]", fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                            e.Graphics.DrawString(nTotalDePlata.ToString(sZecimale) & " " & DataGridView3.SelectedCells(27).Value.ToString() & Chr(13) & Chr(10) & "[" & nTotalDePlataLEI.ToString(sZecimale) & " LEI]", fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                         Else
-                            e.Graphics.DrawString(CDbl(nTotalDePlata).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                            e.Graphics.DrawString(nTotalDePlata.ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                         End If
                     End If
                 Else
-                    e.Graphics.DrawString(CDbl(nTotalDePlata).ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
+                    e.Graphics.DrawString(nTotalDePlata.ToString(sZecimale), fontNumeFurnizor, myBrush, rectPage1Mic, strFormatPage1Mic)
                 End If
             End If
 
@@ -1727,9 +1727,9 @@ Public Class frmFacturaTipFC
             ' The receipt text uses the 60-high band from Y+170 to Y+230, above Casier.
             rect = New RectangleF(nPozitieStartX, nPozitieStartY + 170, 750, 60)
             If bDemoVersion = True Then
-                e.Graphics.DrawString("Am primit de la: " & DataGridView3.SelectedCells(5).Value.ToString & " DEMO" & ", CIF/CUI/CNP: " & DataGridView3.SelectedCells(7).Value.ToString & ", Nr. ORC: " & DataGridView3.SelectedCells(6).Value.ToString & Chr(13) & Chr(10) & "Adresa: " & DataGridView3.SelectedCells(8).Value.ToString & Chr(13) & Chr(10) & "Suma de: " & CStr(sTotal) & " adică " & sTextTotal & Chr(13) & Chr(10) & "Reprezentând contravaloarea facturii numărul " & DataGridView3.SelectedCells(1).Value.ToString & "/" & Format(DataGridView3.SelectedCells(2).Value, "dd.MM.yyyy") & " seria " & DataGridView3.SelectedCells(0).Value.ToString, font, myBrush, rect, strFormat)
+                e.Graphics.DrawString("Am primit de la: " & DataGridView3.SelectedCells(5).Value.ToString & " DEMO" & ", CIF/CUI/CNP: " & DataGridView3.SelectedCells(7).Value.ToString & ", Nr. ORC: " & DataGridView3.SelectedCells(6).Value.ToString & Chr(13) & Chr(10) & "Adresa: " & DataGridView3.SelectedCells(8).Value.ToString & Chr(13) & Chr(10) & "Suma de: " & sTotal & " adică " & sTextTotal & Chr(13) & Chr(10) & "Reprezentând contravaloarea facturii numărul " & DataGridView3.SelectedCells(1).Value.ToString & "/" & Format(DataGridView3.SelectedCells(2).Value, "dd.MM.yyyy") & " seria " & DataGridView3.SelectedCells(0).Value.ToString, font, myBrush, rect, strFormat)
             Else
-                e.Graphics.DrawString("Am primit de la: " & DataGridView3.SelectedCells(5).Value.ToString & ", CIF/CUI/CNP: " & DataGridView3.SelectedCells(7).Value.ToString & ", Nr. ORC: " & DataGridView3.SelectedCells(6).Value.ToString & Chr(13) & Chr(10) & "Adresa: " & DataGridView3.SelectedCells(8).Value.ToString & Chr(13) & Chr(10) & "Suma de: " & CStr(sTotal) & " adică " & sTextTotal & Chr(13) & Chr(10) & "Reprezentând contravaloarea facturii numărul " & DataGridView3.SelectedCells(1).Value.ToString & "/" & Format(DataGridView3.SelectedCells(2).Value, "dd.MM.yyyy") & " seria " & DataGridView3.SelectedCells(0).Value.ToString, font, myBrush, rect, strFormat)
+                e.Graphics.DrawString("Am primit de la: " & DataGridView3.SelectedCells(5).Value.ToString & ", CIF/CUI/CNP: " & DataGridView3.SelectedCells(7).Value.ToString & ", Nr. ORC: " & DataGridView3.SelectedCells(6).Value.ToString & Chr(13) & Chr(10) & "Adresa: " & DataGridView3.SelectedCells(8).Value.ToString & Chr(13) & Chr(10) & "Suma de: " & sTotal & " adică " & sTextTotal & Chr(13) & Chr(10) & "Reprezentând contravaloarea facturii numărul " & DataGridView3.SelectedCells(1).Value.ToString & "/" & Format(DataGridView3.SelectedCells(2).Value, "dd.MM.yyyy") & " seria " & DataGridView3.SelectedCells(0).Value.ToString, font, myBrush, rect, strFormat)
             End If
 
             rect = New RectangleF(nPozitieStartX + 560, nPozitieStartY + 230, 190, 20)
