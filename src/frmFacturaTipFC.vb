@@ -1619,7 +1619,7 @@ Public Class frmFacturaTipFC
             'totalul facturii
             Dim nTotal As Double = 0
             Dim dim_fakt As Integer = 0
-            Dim nShowPlataLivrateExtra As Integer = 0
+            Dim nIndex As Integer = 0
             Dim nPretTotal_Col5 As Double = 0
             Dim nPretTotal_Col7 As Double = 0
 
@@ -1633,27 +1633,27 @@ Public Class frmFacturaTipFC
             For line = 1 To dim_fakt
 
                 'Produs
-                nShowPlataLivrateExtra = nShowPlataLivrateExtra + 1
+                nIndex = nIndex + 1
                 'UM
-                nShowPlataLivrateExtra = nShowPlataLivrateExtra + 1
+                nIndex = nIndex + 1
                 'Cantitate
-                nShowPlataLivrateExtra = nShowPlataLivrateExtra + 1
+                nIndex = nIndex + 1
                 'Pret_unitar si cota_tva
-                nShowPlataLivrateExtra = nShowPlataLivrateExtra + 2
+                nIndex = nIndex + 2
 
                 'linia de pret individuala
-                nShowPlataLivrateExtra = nShowPlataLivrateExtra - 1
+                nIndex = nIndex - 1
                 'pret total
-                nPretTotal_Col5 = nPretTotal_Col5 + CDbl(strArr_buff1(nShowPlataLivrateExtra))
+                nPretTotal_Col5 = nPretTotal_Col5 + CDbl(strArr_buff1(nIndex))
 
                 ' After the line value at index 4, this moves to the VAT amount at index 6; the +1
                 ' after it lands on index 0 of the next line.
-                nShowPlataLivrateExtra = nShowPlataLivrateExtra + 2
+                nIndex = nIndex + 2
 
                 'TVA
-                nPretTotal_Col7 = nPretTotal_Col7 + CDbl(strArr_buff1(nShowPlataLivrateExtra))
+                nPretTotal_Col7 = nPretTotal_Col7 + CDbl(strArr_buff1(nIndex))
 
-                nShowPlataLivrateExtra = nShowPlataLivrateExtra + 1
+                nIndex = nIndex + 1
             Next
 
             ' The receipt sum is in invoice currency, from the stored amounts, e.g. values 100 +
