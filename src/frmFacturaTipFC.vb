@@ -296,7 +296,7 @@ Public Class frmFacturaTipFC
         End If
 
         '============== Page number, total pages ============
-        'the correct way 1-st page = oneLiniaGoala = 0, the 2-nd page = 1  
+        'the correct way 1-st page = pageCount = 0, the 2-nd page = 1  
         If pageTotal = 0 Then
             ' The page count is fixed at two, the invoice and the receipt, however many product
             ' lines there are. It is set once per pass, while pageTotal is 0.
