@@ -143,14 +143,14 @@ Public Class frmInvoiceAddPS
 	End Sub
 
 	Private Sub ComboBox3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox3.SelectedIndexChanged
-		'get LicentierString
-		Dim LicentierString As String = My.Settings.pelvoDorConnectionString
+		'get ConnectionString
+		Dim ConnectionString As String = My.Settings.pelvoDorConnectionString
 
 		'setez cursorul pe  WAIT
 		Me.Cursor = Cursors.WaitCursor
 
 		'creez conexiunea
-		Dim objSQLconnection As New SqlConnection(LicentierString)
+		Dim objSQLconnection As New SqlConnection(ConnectionString)
 		Dim objSQLCommand As New SqlCommand()
 
 		Try
