@@ -37,10 +37,10 @@ Public Class frmFurnizoriImp
         Else
             'facem import
             Dim Contor As Integer = 0
-            ' SecondFirstRow means data capture is on. SecondRow means a complete record is
+            ' CaptureData means data capture is on. RecordReady means a complete record is
             ' waiting to be written.
-            Dim SecondFirstRow As Boolean = False
-            Dim SecondRow As Boolean = False
+            Dim CaptureData As Boolean = False
+            Dim RecordReady As Boolean = False
             Dim IgnoreFirstRow As Boolean = False
             Dim WorksheetOptions As Boolean = False
             Dim RowTag As Boolean = False
@@ -69,8 +69,8 @@ Public Class frmFurnizoriImp
             Try
                 Me.Cursor = Cursors.WaitCursor
 
-                SecondFirstRow = False
-                SecondRow = False
+                CaptureData = False
+                RecordReady = False
 
                 IndexCell = 0
 
@@ -86,16 +86,16 @@ Public Class frmFurnizoriImp
                             End If
                             If reader.Name = "Row" And RowTag = False Then
                                 RowTag = True
-                                If Not IgnoreFirstRow Then SecondFirstRow = True
+                                If Not IgnoreFirstRow Then CaptureData = True
                             End If
                         Case XmlNodeType.Text
                             ' A record is written only when the text node after its 11th cell
                             ' arrives, so each row is saved one text node late. The last row
                             ' is written after the loop if no text node follows it.
-                            If SecondRow Then
+                            If RecordReady Then
                                 If Import.ImportFurnizori(Den, Adres, Oras, Codjud, Tara, Telef, Fax, Email, Cui, _
                                                                       Reg, Banca) Then Contor += 1
-                                SecondRow = False
+                                RecordReady = False
                                 ' WorksheetOptions comes after the table in the file. Once it has
                                 ' been seen, the record just written is treated as the last one
                                 ' and reading stops.
@@ -108,7 +108,7 @@ Public Class frmFurnizoriImp
                             ' Row element starts the capture. After a record is written
                             ' above, the same text node falls through here as cell 1 of the next
                             ' row.
-                            If SecondFirstRow Then
+                            If CaptureData Then
                                 IndexCell = IndexCell + 1
                                 ' Cells are mapped by the count of text nodes, not by column, so a
                                 ' cell with no text shifts later values into earlier fields.
@@ -137,7 +137,7 @@ Public Class frmFurnizoriImp
                                         Reg = reader.Value.ToString()
                                     Case 11
                                         Banca = reader.Value.ToString()
-                                        SecondRow = True
+                                        RecordReady = True
                                         IndexCell = 0
 
                                 End Select
@@ -152,18 +152,18 @@ Public Class frmFurnizoriImp
                                     If IndexCell = 11 Then
                                         IndexCell = 0
                                         IgnoreFirstRow = False
-                                        SecondFirstRow = True
+                                        CaptureData = True
                                     End If
                                 Else
-                                    SecondFirstRow = True
+                                    CaptureData = True
                                 End If
                             End If
                     End Select
                 Loop
-                If SecondRow Then
+                If RecordReady Then
                     If Import.ImportFurnizori(Den, Adres, Oras, Codjud, Tara, Telef, Fax, Email, Cui, _
                                                           Reg, Banca) Then Contor += 1
-                    SecondRow = False
+                    RecordReady = False
                 End If
                 ' Ferim fisier
                 reader.Close()
