@@ -116,27 +116,27 @@ Public Class frmFurnizoriImp
                                 ' Reg.
                                 Select Case IndexCell
                                     Case 1
-                                        Den = reader.Value.ToString()
+                                        Den = reader.Value
                                     Case 2
-                                        Adres = reader.Value.ToString()
+                                        Adres = reader.Value
                                     Case 3
-                                        Oras = reader.Value.ToString()
+                                        Oras = reader.Value
                                     Case 4
-                                        Codjud = reader.Value.ToString()
+                                        Codjud = reader.Value
                                     Case 5
-                                        Tara = reader.Value.ToString()
+                                        Tara = reader.Value
                                     Case 6
-                                        Telef = reader.Value.ToString()
+                                        Telef = reader.Value
                                     Case 7
-                                        Fax = reader.Value.ToString()
+                                        Fax = reader.Value
                                     Case 8
-                                        Email = reader.Value.ToString()
+                                        Email = reader.Value
                                     Case 9
-                                        Cui = reader.Value.ToString()
+                                        Cui = reader.Value
                                     Case 10
-                                        Reg = reader.Value.ToString()
+                                        Reg = reader.Value
                                     Case 11
-                                        Banca = reader.Value.ToString()
+                                        Banca = reader.Value
                                         RecordReady = True
                                         IndexCell = 0
 
