@@ -37,12 +37,12 @@ Public Class frmGraficValoareFacturiEmiseSemestrial
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
 
-                Dim [IF] As Imaging.ImageFormat
+                Dim imgFormat As Imaging.ImageFormat
                 ' Only the file name is passed, so the dialog filter matters only through the
                 ' extension it adds.
-                [IF] = General.GetImageFormat(SaveFileDialog1.FileName)
+                imgFormat = General.GetImageFormat(SaveFileDialog1.FileName)
                 Using imgGrafic As Image = ZedGraphControl1.GetImage()
-                    imgGrafic.Save(SaveFileDialog1.FileName, [IF])
+                    imgGrafic.Save(SaveFileDialog1.FileName, imgFormat)
                 End Using
 
             Catch SavePictureException As Exception
