@@ -174,7 +174,7 @@ Public Class frmGraficValoareFacturiEmiseAnualValuta
         Dim ConStr As String = My.Settings.pelvoDorConnectionString
         Dim con As SqlConnection
         Dim cmd As New SqlCommand
-        Dim concatTotal As Object
+        Dim oTotal As Object
 
         frmMain.Cursor = Cursors.WaitCursor
         con = New SqlConnection(ConStr)
@@ -193,13 +193,13 @@ Public Class frmGraficValoareFacturiEmiseAnualValuta
             cmd.Parameters.AddWithValue("@Luna", sLuna)
             cmd.Parameters.AddWithValue("@Moneda", sMoneda)
 
-            concatTotal = cmd.ExecuteScalar
+            oTotal = cmd.ExecuteScalar
 
-            If Not (concatTotal Is Nothing) Then
+            If Not (oTotal Is Nothing) Then
                 ' SUM over no matching rows gives NULL, which arrives as DBNull, so a month with
                 ' no invoices draws as a zero bar.
-                If concatTotal.GetType IsNot GetType(System.DBNull) Then
-                    GetTotalLunarValuta = CDbl(concatTotal)
+                If oTotal.GetType IsNot GetType(System.DBNull) Then
+                    GetTotalLunarValuta = CDbl(oTotal)
                 Else
                     GetTotalLunarValuta = 0
                 End If
