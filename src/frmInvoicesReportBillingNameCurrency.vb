@@ -20,9 +20,9 @@ Public Class frmInvoicesReportBillingNameCurrency
         dtpDeLa.Format = DateTimePickerFormat.Custom
         dtpDeLa.CustomFormat = "dd.MM.yyyy"
         dtpDeLa.Width = 90
-        Dim tsItemDala As New ToolStripLabel()
-        tsItemDala.Text = "To:"
-        ToolStrip1.Items.Add(tsItemDala)
+        Dim tsItemPanaLa As New ToolStripLabel()
+        tsItemPanaLa.Text = "To:"
+        ToolStrip1.Items.Add(tsItemPanaLa)
         ToolStrip1.Items.Add(New ToolStripControlHost(dtpPanaLa))
         dtpPanaLa.Format = DateTimePickerFormat.Custom
         dtpPanaLa.CustomFormat = "dd.MM.yyyy"
