@@ -152,7 +152,7 @@ Public Class frmInvoicesReportBillingNameCurrencyTip
         ' columns below it.
         Dim Rect1 As New RectangleF(leftMargin, topMargin, 275, 40)
         Dim format1 As New StringFormat(StringFormatFlags.NoClip)
-        Dim HelpFile = New AppSettings(AppSettings.Config.PrivateFile)
+        Dim settings = New AppSettings(AppSettings.Config.PrivateFile)
         Try
 
         format1.Alignment = StringAlignment.Center
@@ -160,7 +160,7 @@ Public Class frmInvoicesReportBillingNameCurrencyTip
         ' marker and not drawn.
         format1.HotkeyPrefix = Drawing.Text.HotkeyPrefix.None
         ' The company name is read from the private settings file again on every page.
-        e.Graphics.DrawString(HelpFile.GetSetting("Denumire"), fntSubtitle, Brushes.Black, Rect1, format1)
+        e.Graphics.DrawString(settings.GetSetting("Denumire"), fntSubtitle, Brushes.Black, Rect1, format1)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(Rect1))
 
         Rect1 = New RectangleF(leftMargin + 275, topMargin, 525, 40)
