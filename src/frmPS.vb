@@ -363,7 +363,7 @@ Public Class frmPS
                 End If
 
             Catch ex As Exception
-                MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul." & vbCrLf & If(ex.InnerException Is Nothing, "", ex.InnerException.ToString) & vbCrLf & ex.Message.ToString, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul." & vbCrLf & If(ex.InnerException Is Nothing, "", ex.InnerException.ToString) & vbCrLf & ex.Message, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
 
         End If
