@@ -427,14 +427,14 @@ Public Class frmPS
         objWriter.Write("<Cell><Data ss:Type=""String"">Observaţii</Data></Cell>")
         objWriter.Write("</Row>")
 
-        Dim strSQL As String
-        strSQL = My.Settings.pelvoDorConnectionString
+        Dim strConn As String
+        strConn = My.Settings.pelvoDorConnectionString
 
         Dim objConn As SqlConnection
         Dim objCmd As New SqlCommand
 
         Me.Cursor = Cursors.WaitCursor
-        objConn = New SqlConnection(strSQL)
+        objConn = New SqlConnection(strConn)
 
         Try
 
