@@ -10,11 +10,11 @@ Public Class frmIncasariTip
     Dim pageCount As Integer, pageTotal As Integer, DisplayPage As Integer, nNrOfPages As Integer, linesPerPage As Integer
     Private dbGridView As DataGridView
 
-    Private Sub frmcumpTip_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmIncasariTip_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Me.Dispose()
     End Sub
 
-    Private Sub frmcumpTip_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmIncasariTip_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The grid object is kept, not a copy of its rows. Each PrintPage reads whatever rows the
         ' main form's grid holds at that moment.
         dbGridView = frmMain.DataGridView14
@@ -29,7 +29,7 @@ Public Class frmIncasariTip
         PrintDocument1.DocumentName = CStr(CInt(Math.Ceiling(dbGridView.Rows.Count / 15)))
     End Sub
 
-    Private Sub frmcumpTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmIncasariTip_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         'side bar status autsizing
         ToolStripStatusLabel1.Width = Me.Width * 205 / 640
         ToolStripStatusLabel2.Width = Me.Width * 205 / 640
