@@ -4,18 +4,18 @@ Public Class frmRaportComenziClient
     Private WithEvents dtpPanaLa As New System.Windows.Forms.DateTimePicker
 
     Private Sub frmRaportComenziClient_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim ing1 As New System.Windows.Forms.ToolStripLabel
-        ing1.Text = "De la:"
-        ToolStrip1.Items.Add(ing1)
+        Dim lblDeLa As New System.Windows.Forms.ToolStripLabel
+        lblDeLa.Text = "De la:"
+        ToolStrip1.Items.Add(lblDeLa)
         ToolStrip1.Items.Add(New System.Windows.Forms.ToolStripControlHost(dtpDeLa))
         ' The dd.MM.yyyy format matches CONVERT style 104 used for the dates in the grid.
         dtpDeLa.Format = DateTimePickerFormat.Custom
         dtpDeLa.CustomFormat = "dd.MM.yyyy"
         dtpDeLa.Width = 120
 
-        Dim ing2 As New System.Windows.Forms.ToolStripLabel
-        ing2.Text = "Până la:"
-        ToolStrip1.Items.Add(ing2)
+        Dim lblPanaLa As New System.Windows.Forms.ToolStripLabel
+        lblPanaLa.Text = "Până la:"
+        ToolStrip1.Items.Add(lblPanaLa)
         ToolStrip1.Items.Add(New System.Windows.Forms.ToolStripControlHost(dtpPanaLa))
         dtpPanaLa.Format = DateTimePickerFormat.Custom
         dtpPanaLa.CustomFormat = "dd.MM.yyyy"
