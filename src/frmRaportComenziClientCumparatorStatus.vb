@@ -171,12 +171,12 @@ Public Class frmRaportComenziClientCumparatorStatus
             ' These values feed the exact-match filter on Cumparator. A NULL is added as an empty
             ' entry.
             cmd.CommandText = "SELECT DISTINCT Cumparator FROM ComenziClient"
-            Dim ercdr As SqlDataReader = cmd.ExecuteReader
+            Dim rdr As SqlDataReader = cmd.ExecuteReader
             cbComboBox.Items.Clear()
-            Do While ercdr.Read
-                cbComboBox.Items.Add(ercdr.Item(0).ToString)
+            Do While rdr.Read
+                cbComboBox.Items.Add(rdr.Item(0).ToString)
             Loop
-            ercdr.Close()
+            rdr.Close()
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             Me.Cursor = Cursors.Arrow
@@ -206,12 +206,12 @@ Public Class frmRaportComenziClientCumparatorStatus
             conn.Open()
             cmd = conn.CreateCommand()
             cmd.CommandText = "SELECT DISTINCT Status FROM ComenziClient"
-            Dim ercdr As SqlDataReader = cmd.ExecuteReader
+            Dim rdr As SqlDataReader = cmd.ExecuteReader
             cbComboBox.Items.Clear()
-            Do While ercdr.Read
-                cbComboBox.Items.Add(ercdr.Item(0).ToString)
+            Do While rdr.Read
+                cbComboBox.Items.Add(rdr.Item(0).ToString)
             Loop
-            ercdr.Close()
+            rdr.Close()
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             Me.Cursor = Cursors.Arrow
