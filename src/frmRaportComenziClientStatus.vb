@@ -145,36 +145,36 @@ Public Class frmRaportComenziClientStatus
 
     Private Sub PopuleazaComboBoxCuToateMonezile(ByVal cbComboBox As ToolStripComboBox)
         Dim SqlSource As String = My.Settings.pelvoDorConnectionString
-        Dim readerProduse As SqlDataReader
-        Dim cmdProduse As New SqlCommand
-        Dim cnAccess As SqlConnection
+        Dim readerStatus As SqlDataReader
+        Dim cmdStatus As New SqlCommand
+        Dim cnStatus As SqlConnection
         Dim sStrSQL As String
 
         Me.Cursor = Cursors.WaitCursor
-        cnAccess = New SqlConnection(SqlSource)
+        cnStatus = New SqlConnection(SqlSource)
         Try
-            cnAccess.Open()
-            cmdProduse = cnAccess.CreateCommand
+            cnStatus.Open()
+            cmdStatus = cnStatus.CreateCommand
             ' The list holds only statuses already present in ComenziClient.
             sStrSQL = "SELECT DISTINCT Status FROM ComenziClient"
-            cmdProduse.CommandText = sStrSQL
+            cmdStatus.CommandText = sStrSQL
 
-            readerProduse = cmdProduse.ExecuteReader
+            readerStatus = cmdStatus.ExecuteReader
 
             cbComboBox.Items.Clear()
 
-            While readerProduse.Read
-                cbComboBox.Items.Add(readerProduse.Item(0).ToString)
+            While readerStatus.Read
+                cbComboBox.Items.Add(readerStatus.Item(0).ToString)
             End While
-            readerProduse.Close()
+            readerStatus.Close()
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             Me.Cursor = Cursors.Arrow
             MsgBox("Eroare (PopuleazaComboBoxCuToateMonezile): " & vbCrLf & "Sursă: " & ex.Source & vbCrLf & "Mesaj: " & ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "pelvoDor PRO")
         Finally
-            cnAccess.Close()
-            cnAccess.Dispose()
-            cmdProduse.Dispose()
+            cnStatus.Close()
+            cnStatus.Dispose()
+            cmdStatus.Dispose()
         End Try
     End Sub
 
