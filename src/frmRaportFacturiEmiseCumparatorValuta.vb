@@ -117,7 +117,7 @@ Public Class frmRaportFacturiEmiseCumparatorValuta
         Dim cb As SqlClient.SqlCommandBuilder
         Dim dt As DataTable
         Dim i As Integer
-        Dim DeLa As Double, PanaLa As Double, ScadentaLa As Double
+        Dim ValoareFaraTVA As Double, ValoareTVA As Double, Total As Double
 
         Try
             sqlConnection.Open()
@@ -151,20 +151,20 @@ Public Class frmRaportFacturiEmiseCumparatorValuta
 
             ' With no rows the loop is skipped and the labels show 0.
             For i = 0 To (DataGridView1.Rows.Count - 1)
-                ' DeLa, PanaLa and ScadentaLa hold the sums of columns 7, 8 and 9 (net value, VAT,
+                ' ValoareFaraTVA, ValoareTVA and Total hold the sums of columns 7, 8 and 9 (net value, VAT,
                 ' total), found by position in the SELECT. Reordering the SELECT columns shifts
                 ' these indexes. Each row is rounded to 2 decimals before adding, so the sum
                 ' matches the displayed cells. For example, 10.005 and 10.005 would add to 20.02
                 ' rather than 20.01.
-                DeLa = DeLa + Math.Round(CDbl(DataGridView1.Rows(i).Cells(7).Value), 2)
-                PanaLa = PanaLa + Math.Round(CDbl(DataGridView1.Rows(i).Cells(8).Value), 2)
-                ScadentaLa = ScadentaLa + Math.Round(CDbl(DataGridView1.Rows(i).Cells(9).Value), 2)
+                ValoareFaraTVA = ValoareFaraTVA + Math.Round(CDbl(DataGridView1.Rows(i).Cells(7).Value), 2)
+                ValoareTVA = ValoareTVA + Math.Round(CDbl(DataGridView1.Rows(i).Cells(8).Value), 2)
+                Total = Total + Math.Round(CDbl(DataGridView1.Rows(i).Cells(9).Value), 2)
             Next
 
             ' sumele vin din SELECT inmultite cu EchivalentaLEI, deci sunt in lei, nu in moneda aleasa
-            ToolStripStatusLabel6.Text = DeLa.ToString(sZecimale) & " LEI"
-            ToolStripStatusLabel5.Text = PanaLa.ToString(sZecimale) & " LEI"
-            ToolStripStatusLabel2.Text = ScadentaLa.ToString(sZecimale) & " LEI"
+            ToolStripStatusLabel6.Text = ValoareFaraTVA.ToString(sZecimale) & " LEI"
+            ToolStripStatusLabel5.Text = ValoareTVA.ToString(sZecimale) & " LEI"
+            ToolStripStatusLabel2.Text = Total.ToString(sZecimale) & " LEI"
 
             Me.Cursor = Cursors.Arrow
 
