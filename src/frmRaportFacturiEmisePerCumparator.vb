@@ -139,11 +139,10 @@ Public Class frmRaportFacturiEmisePerCumparator
 
     Private Sub PopuleazaComboBoxCuTotiCumparatorii(ByVal cbComboBox As ToolStripComboBox)
         Dim connStr As String = My.Settings.pelvoDorConnectionString
-        Dim StringConexiune As String = connStr
         Dim dcCmd As New SqlClient.SqlCommand
         Dim dcReader As SqlClient.SqlDataReader
         Me.Cursor = Cursors.WaitCursor
-        Dim dcConn As New SqlClient.SqlConnection(StringConexiune)
+        Dim dcConn As New SqlClient.SqlConnection(connStr)
         Try
             dcConn.Open()
             dcCmd = dcConn.CreateCommand
