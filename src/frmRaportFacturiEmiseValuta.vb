@@ -118,16 +118,16 @@ Public Class frmRaportFacturiEmiseValuta
             Me.Text = "Raport facturi emise / valută (" + dtpDeLa.Text + " - " + dtpPanaLa.Text + ")"
 
             Dim i As Integer
-            Dim dTotalLei, dTotalTVA, dTotal As Double
+            Dim dTotalFaraTVA, dTotalTVA, dTotal As Double
             ' Cells 7, 8 and 9 are picked by position and must stay in step with the SELECT column
             ' order. Each row is rounded before summing, so two rows of 1.004 total 2.00, not
             ' 2.01. A NULL amount makes CDbl throw and ends up in the error message.
             For i = 0 To DataGridView1.Rows.Count - 1
-                dTotalLei += Math.Round(CDbl(DataGridView1.Rows(i).Cells(7).Value), 2)
+                dTotalFaraTVA += Math.Round(CDbl(DataGridView1.Rows(i).Cells(7).Value), 2)
                 dTotalTVA += Math.Round(CDbl(DataGridView1.Rows(i).Cells(8).Value), 2)
                 dTotal += Math.Round(CDbl(DataGridView1.Rows(i).Cells(9).Value), 2)
             Next
-            ToolStripStatusLabel6.Text = dTotalLei.ToString(General.sZecimale) + " " + ToolStripComboBox1.Text
+            ToolStripStatusLabel6.Text = dTotalFaraTVA.ToString(General.sZecimale) + " " + ToolStripComboBox1.Text
             ToolStripStatusLabel5.Text = dTotalTVA.ToString(General.sZecimale) + " " + ToolStripComboBox1.Text
             ToolStripStatusLabel2.Text = dTotal.ToString(General.sZecimale) + " " + ToolStripComboBox1.Text
 
