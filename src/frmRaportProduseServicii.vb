@@ -90,9 +90,9 @@ Public Class frmRaportProduseServicii
         DataGridView1.DataSource = Nothing
         Dim pelvodorConnString As String = My.Settings.pelvoDorConnectionString
         Dim pelvodorConnection As New SqlConnection(pelvodorConnString)
-        Dim pelvodorCommand_interval_gri As String
-        Dim pelvodorDataAdapter_0 As SqlDataAdapter
-        Dim pelvodorCommandBuilder_1 As SqlCommandBuilder
+        Dim pelvodorCommandText As String
+        Dim pelvodorDataAdapter As SqlDataAdapter
+        Dim pelvodorCommandBuilder As SqlCommandBuilder
         Dim pelvodorDataTable As DataTable
         Dim j As Integer
         Dim dvaloare As Double, dtva As Double
@@ -100,21 +100,21 @@ Public Class frmRaportProduseServicii
             pelvodorConnection.Open()
             ' Style 104 turns the date into dd.mm.yyyy text, so the grid sorts that column as
             ' text, not by date.
-            pelvodorCommand_interval_gri = "SELECT Facturi.Serie AS [Serie factură], Facturi.Numar AS [Număr factură], CONVERT(CHAR(10), Facturi.Data, 104) AS [Dată factură], Facturi.Cumparator AS [Cumpărător], Facturi.NrRegCom AS [Nr. ordine Reg. Com.], Facturi.CIF_CNP AS [C.I.F./C.N.P.], ProduseServiciiFactura.Denumire AS [Produs/serviciu], ProduseServiciiFactura.UM AS [Unitate de măsură], ProduseServiciiFactura.Cantitate, ProduseServiciiFactura.PretUnitarFaraTVA AS [Preţ unitar fără TVA], ProduseServiciiFactura.Valoare, ProduseServiciiFactura.CotaTVA AS [Cotă TVA], ProduseServiciiFactura.ValoareTVA AS [Valoare TVA], Facturi.Moneda AS [Monedă], Facturi.EchivalentaLEI AS [Echivalenţă LEI], CAST(ROUND(ProduseServiciiFactura.Valoare * Facturi.EchivalentaLEI,2) AS DECIMAL(18,2)) AS [Valoare (LEI)], CAST(ROUND(ProduseServiciiFactura.ValoareTVA * Facturi.EchivalentaLEI,2) AS DECIMAL(18,2)) AS [Valoare TVA (LEI)] FROM Facturi INNER JOIN ProduseServiciiFactura ON Facturi.FacturaID = ProduseServiciiFactura.FacturaID WHERE ProduseServiciiFactura.Denumire = @Denumire AND Facturi.Data BETWEEN @DeLa AND @PanaLa"
+            pelvodorCommandText = "SELECT Facturi.Serie AS [Serie factură], Facturi.Numar AS [Număr factură], CONVERT(CHAR(10), Facturi.Data, 104) AS [Dată factură], Facturi.Cumparator AS [Cumpărător], Facturi.NrRegCom AS [Nr. ordine Reg. Com.], Facturi.CIF_CNP AS [C.I.F./C.N.P.], ProduseServiciiFactura.Denumire AS [Produs/serviciu], ProduseServiciiFactura.UM AS [Unitate de măsură], ProduseServiciiFactura.Cantitate, ProduseServiciiFactura.PretUnitarFaraTVA AS [Preţ unitar fără TVA], ProduseServiciiFactura.Valoare, ProduseServiciiFactura.CotaTVA AS [Cotă TVA], ProduseServiciiFactura.ValoareTVA AS [Valoare TVA], Facturi.Moneda AS [Monedă], Facturi.EchivalentaLEI AS [Echivalenţă LEI], CAST(ROUND(ProduseServiciiFactura.Valoare * Facturi.EchivalentaLEI,2) AS DECIMAL(18,2)) AS [Valoare (LEI)], CAST(ROUND(ProduseServiciiFactura.ValoareTVA * Facturi.EchivalentaLEI,2) AS DECIMAL(18,2)) AS [Valoare TVA (LEI)] FROM Facturi INNER JOIN ProduseServiciiFactura ON Facturi.FacturaID = ProduseServiciiFactura.FacturaID WHERE ProduseServiciiFactura.Denumire = @Denumire AND Facturi.Data BETWEEN @DeLa AND @PanaLa"
             ' Clearing the columns lets the grid create them again from the new table.
             DataGridView1.Columns.Clear()
-            pelvodorDataAdapter_0 = New SqlDataAdapter(pelvodorCommand_interval_gri, pelvodorConnection)
+            pelvodorDataAdapter = New SqlDataAdapter(pelvodorCommandText, pelvodorConnection)
             ' The list is DropDownList, so Text is always one of the names loaded from the table,
             ' or empty.
-            pelvodorDataAdapter_0.SelectCommand.Parameters.AddWithValue("@Denumire", ToolStripComboBox1.Text)
-            pelvodorDataAdapter_0.SelectCommand.Parameters.AddWithValue("@DeLa", dtpDeLa.Value)
+            pelvodorDataAdapter.SelectCommand.Parameters.AddWithValue("@Denumire", ToolStripComboBox1.Text)
+            pelvodorDataAdapter.SelectCommand.Parameters.AddWithValue("@DeLa", dtpDeLa.Value)
             ' Moves the end date to 23:59:59 of the chosen day so that BETWEEN also catches
             ' invoices stamped later that day. For example, 31.05 00:00 becomes 31.05 23:59:59.
-            pelvodorDataAdapter_0.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.AddSeconds(86399))
-            pelvodorCommandBuilder_1 = New SqlCommandBuilder(pelvodorDataAdapter_0)
+            pelvodorDataAdapter.SelectCommand.Parameters.AddWithValue("@PanaLa", dtpPanaLa.Value.Date.AddSeconds(86399))
+            pelvodorCommandBuilder = New SqlCommandBuilder(pelvodorDataAdapter)
             pelvodorDataTable = New DataTable
             pelvodorDataTable.Locale = System.Globalization.CultureInfo.InvariantCulture
-            pelvodorDataAdapter_0.Fill(pelvodorDataTable)
+            pelvodorDataAdapter.Fill(pelvodorDataTable)
             DataGridView1.DataSource = pelvodorDataTable
             ' The title carries the date range, and the export routines use it as the document
             ' title.
