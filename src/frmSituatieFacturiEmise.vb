@@ -129,7 +129,7 @@ Public Class frmSituatieFacturiEmise
             Me.Cursor = Cursors.Arrow
             MsgBox("Eroare: " & vbCrLf _
                 & "Sursă: " & myerror.Source & vbCrLf & _
-                   "Mesaj: " & myerror.Message, 48, _
+                   "Mesaj: " & myerror.Message, MsgBoxStyle.Exclamation, _
                    "Eroare la conexiune!")
         Finally
             ' Runs after success and failure alike, so each run releases its own connection.
