@@ -214,7 +214,7 @@ Public Class frmRaportComenziClientPerCumparatorTip
         For j = 0 To linesPerPage
             ' Row top is 35 + j * 30 + 90. For j = 0 that is 125, just under the 30-high
             ' field-name band that starts at 95.
-            i = Math.Round(CSng(imageY + j * 30 + 90))
+            i = Math.Round(imageY + j * 30 + 90)
 
             trect = New RectangleF(imageX, i, 750, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(trect))
@@ -249,7 +249,7 @@ Public Class frmRaportComenziClientPerCumparatorTip
         If (pageCount * (linesPerPage + 1)) + k_crt = dbGridView.Rows.Count + 1 Then
             ' Reached when pageCount * 31 equals the row count, meaning the previous page used
             ' every slot. The total then sits alone in the first row of this page.
-            i = Math.Round(CSng(imageY + 90))
+            i = Math.Round(imageY + 90)
 
             'create area for "Total" field
             trect = New RectangleF(imageX + 570, i, 90, 30)
@@ -269,7 +269,7 @@ Public Class frmRaportComenziClientPerCumparatorTip
             e.HasMorePages = False
         Else
             'print fields value for first row in page
-            i = Math.Round(CSng(imageY + 90))
+            i = Math.Round(imageY + 90)
 
             'Status
             trect = New RectangleF(imageX, i, 90, 30)
@@ -318,7 +318,7 @@ Public Class frmRaportComenziClientPerCumparatorTip
                 ' page 2 (pageCount 1), the base is 31 and k_crt 9 gives 40, so rows 31..39 fill
                 ' slots 0..8 and the total goes in slot 9.
                 If (pageCount * (linesPerPage + 1)) + k_crt = dbGridView.Rows.Count Then
-                    i = Math.Round(CSng(imageY + (k_crt * 30) + 90))
+                    i = Math.Round(imageY + (k_crt * 30) + 90)
 
                     'create area for "Total" field
                     trect = New RectangleF(imageX + 570, i, 90, 30)
@@ -338,7 +338,7 @@ Public Class frmRaportComenziClientPerCumparatorTip
                     Exit Sub
                 Else
                     'print fields value for other rows in page
-                    i = Math.Round(CSng(imageY + (k_crt * 30) + 90))
+                    i = Math.Round(imageY + (k_crt * 30) + 90)
 
                     'Status
                     trect = New RectangleF(imageX, i, 90, 30)
