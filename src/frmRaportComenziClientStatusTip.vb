@@ -135,8 +135,6 @@ Public Class frmRaportComenziClientStatusTip
             Me.ToolStripStatusLabel2.Text = "Număr de pagini: " & Me.pageTotal
         End If
 
-        ' The row pitch is also written as the literal 30 in the outline loop and the data rows,
-        ' so these must change together with LineHeight.
         Const LineHeight As Integer = 30
 
         '//title box : text printed in the center of a rectangle
@@ -272,7 +270,7 @@ Public Class frmRaportComenziClientStatusTip
         ' with data. The first one starts at y = 35 + 0 + 90 = 125 and the last at 35 + 900 + 90 =
         ' 1025.
         For k = 0 To Me.linesPerPage
-            i1 = CInt(_MarginTop + k * 30 + 3 * LineHeight)
+            i1 = CInt(_MarginTop + k * LineHeight + 3 * LineHeight)
             ' The full row width is 750, the sum of the eight column widths. That is the same
             ' width as the three header boxes (275 + 275 + 200).
             rectTitleBox = New RectangleF(_MarginLeft, i1, 90 + 80 + 80 + 90 + 140 + 90 + 90 + 90, LineHeight)
@@ -434,7 +432,7 @@ Public Class frmRaportComenziClientStatusTip
                     '******************************
 
                     'printez rindul ce contine totalurile
-                    yPos = _MarginTop + (i) * 30 + 3 * LineHeight
+                    yPos = _MarginTop + (i) * LineHeight + 3 * LineHeight
                     rectTitleBox = New RectangleF(_MarginLeft + 570, yPos, 90, LineHeight)
                     e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rectTitleBox))
                     e.Graphics.DrawString("Total:" _
@@ -465,7 +463,7 @@ Public Class frmRaportComenziClientStatusTip
                 Else
                     'DESENARE DATE DE IN GRID
 
-                    yPos = _MarginTop + (i) * 30 + 3 * LineHeight
+                    yPos = _MarginTop + (i) * LineHeight + 3 * LineHeight
                     rectTitleBox = New RectangleF(_MarginLeft, yPos, 90, LineHeight)
 
                     stringForPage = Me.dbGridView.Rows(Me.pageCount * (Me.linesPerPage + 1) + i).Cells(0).Value.ToString
