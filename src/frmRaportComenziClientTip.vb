@@ -14,11 +14,9 @@ Public Class frmRaportComenziClientTip
     End Sub
 
     Private Sub frmRaportComenziClientTip_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim fR As frmRaportComenziClient
         ' The rows come from the My.Forms default instance of the report screen. A separately
         ' created instance of that screen would not be the one read here.
-        fR = My.Forms.frmRaportComenziClient
-        dbGridView = fR.DataGridView1
+        dbGridView = My.Forms.frmRaportComenziClient.DataGridView1
         PrintPreviewControl1.Zoom = 1
         ToolStripStatusLabel3.Text = "Zoom: 100%"
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
