@@ -123,7 +123,7 @@ Public Class frmRaportComenziClientTip
             ' This runs only on the first page of a run, because pageTotal is reset to 0 when a
             ' run ends. Each page holds 31 slots and the total needs one slot after the last row.
             ' Example: (61 + 1) / 31 = 2.
-            pageTotal = CInt(Math.Ceiling(CDbl((dbGridView.Rows.Count + 1) / (linesPerPage + 1))))
+            pageTotal = CInt(Math.Ceiling((dbGridView.Rows.Count + 1) / (linesPerPage + 1)))
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & CStr(pageTotal)
         End If
