@@ -42,8 +42,7 @@ Public Class frmRaportFacturiAnulateTip
         PrintDialog1.AllowSelection = False
         PrintDialog1.AllowSomePages = False
         PrintDialog1.Document = PrintDocument1
-        Dim result As DialogResult = PrintDialog1.ShowDialog()
-        If result = DialogResult.OK Then
+        If PrintDialog1.ShowDialog() = DialogResult.OK Then
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
             ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
             PrintDocument1.PrintController = New ControlerTiparire()
