@@ -25,7 +25,7 @@ Public Class frmRaportFacturiEmisePerCumparatorTip
     Private Sub frmRaportFacturiEmisePerCumparatorTip_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This reads the grid on the report form's default instance directly. That form must
         ' already be loaded and filled.
-        dbGridView = CType(frmRaportFacturiEmisePerCumparator.DataGridView1, DataGridView)
+        dbGridView = frmRaportFacturiEmisePerCumparator.DataGridView1
         ' This replaces the designer zoom of 0.3527 so the preview opens at the scale the status
         ' bar reports.
         PrintPreviewControl1.Zoom = 1.0
@@ -274,11 +274,11 @@ Public Class frmRaportFacturiEmisePerCumparatorTip
             ' The totals are read as finished text from the report form's status labels: label 6
             ' under the value without VAT, label 5 under VAT, and label 2 under the total. They
             ' are not recomputed from the rows.
-            e.Graphics.DrawString(CType(frmRaportFacturiEmisePerCumparator.ToolStripStatusLabel6, Windows.Forms.ToolStripStatusLabel).Text, drawFont3, Brushes.Black, recTitle1, drawFormat)
+            e.Graphics.DrawString(frmRaportFacturiEmisePerCumparator.ToolStripStatusLabel6.Text, drawFont3, Brushes.Black, recTitle1, drawFormat)
             recTitle1 = New RectangleF(leftMargin + 800, yPos, 100, 30)
-            e.Graphics.DrawString(CType(frmRaportFacturiEmisePerCumparator.ToolStripStatusLabel5, Windows.Forms.ToolStripStatusLabel).Text, drawFont3, Brushes.Black, recTitle1, drawFormat)
+            e.Graphics.DrawString(frmRaportFacturiEmisePerCumparator.ToolStripStatusLabel5.Text, drawFont3, Brushes.Black, recTitle1, drawFormat)
             recTitle1 = New RectangleF(leftMargin + 900, yPos, 100, 30)
-            e.Graphics.DrawString(CType(frmRaportFacturiEmisePerCumparator.ToolStripStatusLabel2, Windows.Forms.ToolStripStatusLabel).Text, drawFont3, Brushes.Black, recTitle1, drawFormat)
+            e.Graphics.DrawString(frmRaportFacturiEmisePerCumparator.ToolStripStatusLabel2.Text, drawFont3, Brushes.Black, recTitle1, drawFormat)
             ' This is the same reset as at the end of the method. Without it, a later preview or
             ' Print would start at a stale pageCount.
             pageCount = 0
@@ -337,11 +337,11 @@ Public Class frmRaportFacturiEmisePerCumparatorTip
                 e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(recTitle1))
                 e.Graphics.DrawString("Total:", drawFont3, Brushes.Black, recTitle1, drawFormat)
                 recTitle1 = New RectangleF(leftMargin + 700, yPos, 100, 30)
-                e.Graphics.DrawString(CType(frmRaportFacturiEmisePerCumparator.ToolStripStatusLabel6, Windows.Forms.ToolStripStatusLabel).Text, drawFont3, Brushes.Black, recTitle1, drawFormat)
+                e.Graphics.DrawString(frmRaportFacturiEmisePerCumparator.ToolStripStatusLabel6.Text, drawFont3, Brushes.Black, recTitle1, drawFormat)
                 recTitle1 = New RectangleF(leftMargin + 800, yPos, 100, 30)
-                e.Graphics.DrawString(CType(frmRaportFacturiEmisePerCumparator.ToolStripStatusLabel5, Windows.Forms.ToolStripStatusLabel).Text, drawFont3, Brushes.Black, recTitle1, drawFormat)
+                e.Graphics.DrawString(frmRaportFacturiEmisePerCumparator.ToolStripStatusLabel5.Text, drawFont3, Brushes.Black, recTitle1, drawFormat)
                 recTitle1 = New RectangleF(leftMargin + 900, yPos, 100, 30)
-                e.Graphics.DrawString(CType(frmRaportFacturiEmisePerCumparator.ToolStripStatusLabel2, Windows.Forms.ToolStripStatusLabel).Text, drawFont3, Brushes.Black, recTitle1, drawFormat)
+                e.Graphics.DrawString(frmRaportFacturiEmisePerCumparator.ToolStripStatusLabel2.Text, drawFont3, Brushes.Black, recTitle1, drawFormat)
 
                 'Reset values to allow printing again. Without this, only one page will print
                 pageCount = 0
