@@ -131,7 +131,7 @@ Public Class frmRaportFacturiEmiseTip
         Dim x As Single = 35
         Dim y As Single = 35
         Dim strData As String = ""
-        Dim lineCount As Integer
+        Dim yPos As Integer
         Dim j As Integer
         Dim k As Integer = 1
         Dim Font1 As New Font("Arial", 14, FontStyle.Bold, GraphicsUnit.Point)
@@ -251,51 +251,51 @@ Public Class frmRaportFacturiEmiseTip
 
         '4. randurile tabelului
         For j = 0 To linesPerPage
-            lineCount = y + j * 30 + 85
+            yPos = y + j * 30 + 85
             'coloana 1
-            myRectangleF = New RectangleF(x, lineCount, 100, 30)
+            myRectangleF = New RectangleF(x, yPos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(myRectangleF))
             'coloana 2
-            myRectangleF = New RectangleF(x + 100, lineCount, 100, 30)
+            myRectangleF = New RectangleF(x + 100, yPos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(myRectangleF))
             'coloana 3
-            myRectangleF = New RectangleF(x + 200, lineCount, 80, 30)
+            myRectangleF = New RectangleF(x + 200, yPos, 80, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(myRectangleF))
             'coloana 4
-            myRectangleF = New RectangleF(x + 280, lineCount, 80, 30)
+            myRectangleF = New RectangleF(x + 280, yPos, 80, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(myRectangleF))
             'coloana 5
-            myRectangleF = New RectangleF(x + 360, lineCount, 140, 30)
+            myRectangleF = New RectangleF(x + 360, yPos, 140, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(myRectangleF))
             'coloana 6
-            myRectangleF = New RectangleF(x + 500, lineCount, 100, 30)
+            myRectangleF = New RectangleF(x + 500, yPos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(myRectangleF))
             'coloana 7
-            myRectangleF = New RectangleF(x + 600, lineCount, 100, 30)
+            myRectangleF = New RectangleF(x + 600, yPos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(myRectangleF))
             'coloana 8
-            myRectangleF = New RectangleF(x + 700, lineCount, 100, 30)
+            myRectangleF = New RectangleF(x + 700, yPos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(myRectangleF))
             'coloana 9
-            myRectangleF = New RectangleF(x + 800, lineCount, 100, 30)
+            myRectangleF = New RectangleF(x + 800, yPos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(myRectangleF))
             'coloana 10
-            myRectangleF = New RectangleF(x + 900, lineCount, 100, 30)
+            myRectangleF = New RectangleF(x + 900, yPos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(myRectangleF))
         Next
         'ultima linie cu totaluri
         If pageCount * (linesPerPage + 1) + k = dbGridView.Rows.Count + 1 Then
-            lineCount = y + 85
-            myRectangleF = New RectangleF(x + 600, lineCount, 100, 30)
+            yPos = y + 85
+            myRectangleF = New RectangleF(x + 600, yPos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(myRectangleF))
             e.Graphics.DrawString("Total:", Font5, Brushes.Black, myRectangleF, sf)
-            myRectangleF = New RectangleF(x + 700, lineCount, 100, 30)
+            myRectangleF = New RectangleF(x + 700, yPos, 100, 30)
             ' The totals are not summed here; they are the text of the list form's status labels
             ' 6, 5 and 2, placed under the without-VAT, VAT and total columns.
             e.Graphics.DrawString(frmRaportFacturiEmise.ToolStripStatusLabel6.Text, Font5, Brushes.Black, myRectangleF, sf)
-            myRectangleF = New RectangleF(x + 800, lineCount, 100, 30)
+            myRectangleF = New RectangleF(x + 800, yPos, 100, 30)
             e.Graphics.DrawString(frmRaportFacturiEmise.ToolStripStatusLabel5.Text, Font5, Brushes.Black, myRectangleF, sf)
-            myRectangleF = New RectangleF(x + 900, lineCount, 100, 30)
+            myRectangleF = New RectangleF(x + 900, yPos, 100, 30)
             e.Graphics.DrawString(frmRaportFacturiEmise.ToolStripStatusLabel2.Text, Font5, Brushes.Black, myRectangleF, sf)
             pageCount = 0
             pageTotal = 0
@@ -305,66 +305,66 @@ Public Class frmRaportFacturiEmiseTip
         End If
 
         'prima linie a paginii
-        lineCount = y + +85
-        myRectangleF = New RectangleF(x, lineCount, 100, 30)
+        yPos = y + +85
+        myRectangleF = New RectangleF(x, yPos, 100, 30)
         ' Each page takes linesPerPage + 1 = 22 grid rows, this one plus k = 1 to 21 in the loop
         ' below, so page n starts at row n * 22. The check above has already returned when that
         ' index equals Rows.Count, so it lies inside the grid.
         strData = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(0).Value.ToString
         e.Graphics.DrawString(strData, Font4, Brushes.Black, myRectangleF, sf)
 
-        myRectangleF = New RectangleF(x + 100, lineCount, 100, 30)
+        myRectangleF = New RectangleF(x + 100, yPos, 100, 30)
         strData = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(1).Value.ToString
         e.Graphics.DrawString(strData, Font4, Brushes.Black, myRectangleF, sf)
 
-        myRectangleF = New RectangleF(x + 200, lineCount, 80, 30)
+        myRectangleF = New RectangleF(x + 200, yPos, 80, 30)
         strData = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(2).Value.ToString
         e.Graphics.DrawString(strData, Font4, Brushes.Black, myRectangleF, sf)
 
 
-        myRectangleF = New RectangleF(x + 280, lineCount, 80, 30)
+        myRectangleF = New RectangleF(x + 280, yPos, 80, 30)
         strData = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(3).Value.ToString
         e.Graphics.DrawString(strData, Font4, Brushes.Black, myRectangleF, sf)
 
-        myRectangleF = New RectangleF(x + 360, lineCount, 140, 30)
+        myRectangleF = New RectangleF(x + 360, yPos, 140, 30)
         strData = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(4).Value.ToString
         e.Graphics.DrawString(strData, Font4, Brushes.Black, myRectangleF, sf)
 
-        myRectangleF = New RectangleF(x + 500, lineCount, 100, 30)
+        myRectangleF = New RectangleF(x + 500, yPos, 100, 30)
         strData = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(5).Value.ToString
         e.Graphics.DrawString(strData, Font4, Brushes.Black, myRectangleF, sf)
 
-        myRectangleF = New RectangleF(x + 600, lineCount, 100, 30)
+        myRectangleF = New RectangleF(x + 600, yPos, 100, 30)
         strData = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(6).Value.ToString
         e.Graphics.DrawString(strData, Font4, Brushes.Black, myRectangleF, sf)
 
-        myRectangleF = New RectangleF(x + 700, lineCount, 100, 30)
+        myRectangleF = New RectangleF(x + 700, yPos, 100, 30)
         strData = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(7).Value.ToString
         e.Graphics.DrawString(strData, Font4, Brushes.Black, myRectangleF, sf)
 
-        myRectangleF = New RectangleF(x + 800, lineCount, 100, 30)
+        myRectangleF = New RectangleF(x + 800, yPos, 100, 30)
         strData = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(8).Value.ToString
         e.Graphics.DrawString(strData, Font4, Brushes.Black, myRectangleF, sf)
 
-        myRectangleF = New RectangleF(x + 900, lineCount, 100, 30)
+        myRectangleF = New RectangleF(x + 900, yPos, 100, 30)
         strData = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(9).Value.ToString
         e.Graphics.DrawString(strData, Font4, Brushes.Black, myRectangleF, sf)
 
         While k <= linesPerPage
             If pageCount * (linesPerPage + 1) + k = dbGridView.Rows.Count Then
-                lineCount = y + k * 30 + 85
+                yPos = y + k * 30 + 85
 
-                myRectangleF = New RectangleF(x + 600, lineCount, 100, 30)
+                myRectangleF = New RectangleF(x + 600, yPos, 100, 30)
                 e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(myRectangleF))
                 e.Graphics.DrawString("Total:", Font5, Brushes.Black, myRectangleF, sf)
 
-                myRectangleF = New RectangleF(x + 700, lineCount, 100, 30)
+                myRectangleF = New RectangleF(x + 700, yPos, 100, 30)
                 e.Graphics.DrawString(frmRaportFacturiEmise.ToolStripStatusLabel6.Text, Font5, Brushes.Black, myRectangleF, sf)
 
-                myRectangleF = New RectangleF(x + 800, lineCount, 100, 30)
+                myRectangleF = New RectangleF(x + 800, yPos, 100, 30)
                 e.Graphics.DrawString(frmRaportFacturiEmise.ToolStripStatusLabel5.Text, Font5, Brushes.Black, myRectangleF, sf)
 
-                myRectangleF = New RectangleF(x + 900, lineCount, 100, 30)
+                myRectangleF = New RectangleF(x + 900, yPos, 100, 30)
                 e.Graphics.DrawString(frmRaportFacturiEmise.ToolStripStatusLabel2.Text, Font5, Brushes.Black, myRectangleF, sf)
                 ' pageCount and pageTotal are fields that outlive one print run; zeroing them lets
                 ' the next run, whether the preview rendering or a real print, start at page 1 and
@@ -375,42 +375,42 @@ Public Class frmRaportFacturiEmiseTip
                 e.HasMorePages = False
                 Return
             Else
-                lineCount = y + k * 30 + 85
-                myRectangleF = New RectangleF(x, lineCount, 100, 30)
+                yPos = y + k * 30 + 85
+                myRectangleF = New RectangleF(x, yPos, 100, 30)
                 strData = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(0).Value.ToString
                 e.Graphics.DrawString(strData, Font4, Brushes.Black, myRectangleF, sf)
 
-                myRectangleF = New RectangleF(x + 100, lineCount, 100, 30)
+                myRectangleF = New RectangleF(x + 100, yPos, 100, 30)
                 strData = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(1).Value.ToString
                 e.Graphics.DrawString(strData, Font4, Brushes.Black, myRectangleF, sf)
 
-                myRectangleF = New RectangleF(x + 200, lineCount, 80, 30)
+                myRectangleF = New RectangleF(x + 200, yPos, 80, 30)
                 strData = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(2).Value.ToString
                 e.Graphics.DrawString(strData, Font4, Brushes.Black, myRectangleF, sf)
-                myRectangleF = New RectangleF(x + 280, lineCount, 80, 30)
+                myRectangleF = New RectangleF(x + 280, yPos, 80, 30)
                 strData = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(3).Value.ToString
                 e.Graphics.DrawString(strData, Font4, Brushes.Black, myRectangleF, sf)
-                myRectangleF = New RectangleF(x + 360, lineCount, 140, 30)
+                myRectangleF = New RectangleF(x + 360, yPos, 140, 30)
                 strData = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(4).Value.ToString
                 e.Graphics.DrawString(strData, Font4, Brushes.Black, myRectangleF, sf)
 
-                myRectangleF = New RectangleF(x + 500, lineCount, 100, 30)
+                myRectangleF = New RectangleF(x + 500, yPos, 100, 30)
                 strData = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(5).Value.ToString
                 e.Graphics.DrawString(strData, Font4, Brushes.Black, myRectangleF, sf)
 
-                myRectangleF = New RectangleF(x + 600, lineCount, 100, 30)
+                myRectangleF = New RectangleF(x + 600, yPos, 100, 30)
                 strData = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(6).Value.ToString
                 e.Graphics.DrawString(strData, Font4, Brushes.Black, myRectangleF, sf)
 
-                myRectangleF = New RectangleF(x + 700, lineCount, 100, 30)
+                myRectangleF = New RectangleF(x + 700, yPos, 100, 30)
                 strData = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(7).Value.ToString
                 e.Graphics.DrawString(strData, Font4, Brushes.Black, myRectangleF, sf)
 
-                myRectangleF = New RectangleF(x + 800, lineCount, 100, 30)
+                myRectangleF = New RectangleF(x + 800, yPos, 100, 30)
                 strData = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(8).Value.ToString
                 e.Graphics.DrawString(strData, Font4, Brushes.Black, myRectangleF, sf)
 
-                myRectangleF = New RectangleF(x + 900, lineCount, 100, 30)
+                myRectangleF = New RectangleF(x + 900, yPos, 100, 30)
                 strData = dbGridView.Rows(pageCount * (linesPerPage + 1) + k).Cells(9).Value.ToString
                 e.Graphics.DrawString(strData, Font4, Brushes.Black, myRectangleF, sf)
 
