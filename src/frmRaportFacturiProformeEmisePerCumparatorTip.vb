@@ -286,13 +286,13 @@ Public Class frmRaportFacturiProformeEmisePerCumparatorTip
             rect1 = New RectangleF(a + 700, x, 100, 30)
             ' The totals come from the caller's status labels: label 6 goes under "Valoare fără
             ' TVA", label 5 under "Valoare TVA" and label 2 under "Total".
-            e.Graphics.DrawString(CType(frmRaportFacturiProformeEmisePerCumparator.ToolStripStatusLabel6.Text, String), font3, Brushes.Black, rect1, sf1)
+            e.Graphics.DrawString(frmRaportFacturiProformeEmisePerCumparator.ToolStripStatusLabel6.Text, font3, Brushes.Black, rect1, sf1)
 
             rect1 = New RectangleF(a + 800, x, 100, 30)
-            e.Graphics.DrawString(CType(frmRaportFacturiProformeEmisePerCumparator.ToolStripStatusLabel5.Text, String), font3, Brushes.Black, rect1, sf1)
+            e.Graphics.DrawString(frmRaportFacturiProformeEmisePerCumparator.ToolStripStatusLabel5.Text, font3, Brushes.Black, rect1, sf1)
 
             rect1 = New RectangleF(a + 900, x, 100, 30)
-            e.Graphics.DrawString(CType(frmRaportFacturiProformeEmisePerCumparator.ToolStripStatusLabel2.Text, String), font3, Brushes.Black, rect1, sf1)
+            e.Graphics.DrawString(frmRaportFacturiProformeEmisePerCumparator.ToolStripStatusLabel2.Text, font3, Brushes.Black, rect1, sf1)
 
             ' Resetting here lets the next preview or print run start again from page 1.
             pageCount = 0
@@ -355,13 +355,13 @@ Public Class frmRaportFacturiProformeEmisePerCumparatorTip
                     e.Graphics.DrawString("Total:", font3, Brushes.Black, rect1, sf1)
 
                     rect1 = New RectangleF(a + 700, x, 100, 30)
-                    e.Graphics.DrawString(CType(frmRaportFacturiProformeEmisePerCumparator.ToolStripStatusLabel6.Text, String), font3, Brushes.Black, rect1, sf1)
+                    e.Graphics.DrawString(frmRaportFacturiProformeEmisePerCumparator.ToolStripStatusLabel6.Text, font3, Brushes.Black, rect1, sf1)
 
                     rect1 = New RectangleF(a + 800, x, 100, 30)
-                    e.Graphics.DrawString(CType(frmRaportFacturiProformeEmisePerCumparator.ToolStripStatusLabel5.Text, String), font3, Brushes.Black, rect1, sf1)
+                    e.Graphics.DrawString(frmRaportFacturiProformeEmisePerCumparator.ToolStripStatusLabel5.Text, font3, Brushes.Black, rect1, sf1)
 
                     rect1 = New RectangleF(a + 900, x, 100, 30)
-                    e.Graphics.DrawString(CType(frmRaportFacturiProformeEmisePerCumparator.ToolStripStatusLabel2.Text, String), font3, Brushes.Black, rect1, sf1)
+                    e.Graphics.DrawString(frmRaportFacturiProformeEmisePerCumparator.ToolStripStatusLabel2.Text, font3, Brushes.Black, rect1, sf1)
 
                     pageCount = 0
                     pageTotal = 0
