@@ -143,7 +143,7 @@ Public Class frmRaportFacturiProformeEmisePerCumparatorTip
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim a, y As Single
         Dim s As String = ""
-        Dim x, i As Integer
+        Dim yPos, i As Integer
         Dim n As Integer = 1
         a = 35
         y = 35
@@ -245,29 +245,29 @@ Public Class frmRaportFacturiProformeEmisePerCumparatorTip
         ' which is why row indexes use (linesPerPage + 1).
         For i = 0 To linesPerPage
 
-            x = CInt(y + (i * 30) + 130)
-            rect1 = New RectangleF(a, x, 100, 30)
+            yPos = CInt(y + (i * 30) + 130)
+            rect1 = New RectangleF(a, yPos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect1))
-            rect1 = New RectangleF(a + 100, x, 80, 30)
+            rect1 = New RectangleF(a + 100, yPos, 80, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect1))
-            rect1 = New RectangleF(a + 180, x, 80, 30)
+            rect1 = New RectangleF(a + 180, yPos, 80, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect1))
-            rect1 = New RectangleF(a + 260, x, 240, 30)
-            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect1))
-
-            rect1 = New RectangleF(a + 500, x, 100, 30)
+            rect1 = New RectangleF(a + 260, yPos, 240, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect1))
 
-            rect1 = New RectangleF(a + 600, x, 100, 30)
+            rect1 = New RectangleF(a + 500, yPos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect1))
 
-            rect1 = New RectangleF(a + 700, x, 100, 30)
+            rect1 = New RectangleF(a + 600, yPos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect1))
 
-            rect1 = New RectangleF(a + 800, x, 100, 30)
+            rect1 = New RectangleF(a + 700, yPos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect1))
 
-            rect1 = New RectangleF(a + 900, x, 100, 30)
+            rect1 = New RectangleF(a + 800, yPos, 100, 30)
+            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect1))
+
+            rect1 = New RectangleF(a + 900, yPos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect1))
 
         Next
@@ -278,20 +278,20 @@ Public Class frmRaportFacturiProformeEmisePerCumparatorTip
         If pageCount * (linesPerPage + 1) + n = dbGridView.Rows.Count + 1 Then
             'vom tipari totalul
 
-            x = CInt(y + 130)
-            rect1 = New RectangleF(a + 600, x, 100, 30)
+            yPos = CInt(y + 130)
+            rect1 = New RectangleF(a + 600, yPos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect1))
             e.Graphics.DrawString("Total:", font3, Brushes.Black, rect1, sf1)
 
-            rect1 = New RectangleF(a + 700, x, 100, 30)
+            rect1 = New RectangleF(a + 700, yPos, 100, 30)
             ' The totals come from the caller's status labels: label 6 goes under "Valoare fără
             ' TVA", label 5 under "Valoare TVA" and label 2 under "Total".
             e.Graphics.DrawString(frmRaportFacturiProformeEmisePerCumparator.ToolStripStatusLabel6.Text, font3, Brushes.Black, rect1, sf1)
 
-            rect1 = New RectangleF(a + 800, x, 100, 30)
+            rect1 = New RectangleF(a + 800, yPos, 100, 30)
             e.Graphics.DrawString(frmRaportFacturiProformeEmisePerCumparator.ToolStripStatusLabel5.Text, font3, Brushes.Black, rect1, sf1)
 
-            rect1 = New RectangleF(a + 900, x, 100, 30)
+            rect1 = New RectangleF(a + 900, yPos, 100, 30)
             e.Graphics.DrawString(frmRaportFacturiProformeEmisePerCumparator.ToolStripStatusLabel2.Text, font3, Brushes.Black, rect1, sf1)
 
             ' Resetting here lets the next preview or print run start again from page 1.
@@ -303,42 +303,42 @@ Public Class frmRaportFacturiProformeEmisePerCumparatorTip
             'tipărim elementele paginilor
 
             'primul rind
-            x = CInt(y + 130)
-            rect1 = New RectangleF(a, x, 100, 30)
+            yPos = CInt(y + 130)
+            rect1 = New RectangleF(a, yPos, 100, 30)
             ' The first row of the page is drawn here because n starts at 1. Its grid index is
             ' pageCount * 20. Cells 0 to 8 must stay in the same order as the nine header columns.
             s = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(0).Value.ToString
             e.Graphics.DrawString(s, fontL, Brushes.Black, rect1, sf1)
 
-            rect1 = New RectangleF(a + 100, x, 80, 30)
+            rect1 = New RectangleF(a + 100, yPos, 80, 30)
             s = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(1).Value.ToString
             e.Graphics.DrawString(s, fontL, Brushes.Black, rect1, sf1)
 
-            rect1 = New RectangleF(a + 180, x, 80, 30)
+            rect1 = New RectangleF(a + 180, yPos, 80, 30)
             s = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(2).Value.ToString
             e.Graphics.DrawString(s, fontL, Brushes.Black, rect1, sf1)
 
-            rect1 = New RectangleF(a + 260, x, 240, 30)
+            rect1 = New RectangleF(a + 260, yPos, 240, 30)
             s = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(3).Value.ToString
             e.Graphics.DrawString(s, fontL, Brushes.Black, rect1, sf1)
 
-            rect1 = New RectangleF(a + 500, x, 100, 30)
+            rect1 = New RectangleF(a + 500, yPos, 100, 30)
             s = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(4).Value.ToString
             e.Graphics.DrawString(s, fontL, Brushes.Black, rect1, sf1)
 
-            rect1 = New RectangleF(a + 600, x, 100, 30)
+            rect1 = New RectangleF(a + 600, yPos, 100, 30)
             s = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(5).Value.ToString
             e.Graphics.DrawString(s, fontL, Brushes.Black, rect1, sf1)
 
-            rect1 = New RectangleF(a + 700, x, 100, 30)
+            rect1 = New RectangleF(a + 700, yPos, 100, 30)
             s = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(6).Value.ToString
             e.Graphics.DrawString(s, fontL, Brushes.Black, rect1, sf1)
 
-            rect1 = New RectangleF(a + 800, x, 100, 30)
+            rect1 = New RectangleF(a + 800, yPos, 100, 30)
             s = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(7).Value.ToString
             e.Graphics.DrawString(s, fontL, Brushes.Black, rect1, sf1)
 
-            rect1 = New RectangleF(a + 900, x, 100, 30)
+            rect1 = New RectangleF(a + 900, yPos, 100, 30)
             s = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(8).Value.ToString
             e.Graphics.DrawString(s, fontL, Brushes.Black, rect1, sf1)
 
@@ -349,18 +349,18 @@ Public Class frmRaportFacturiProformeEmisePerCumparatorTip
                 ' the same page. Example: 45 rows, page index 2, n = 5 gives 45 = Rows.Count.
                 If pageCount * (linesPerPage + 1) + n = dbGridView.Rows.Count Then
                     'totalul
-                    x = CInt(y + (n * 30) + 130)
-                    rect1 = New RectangleF(a + 600, x, 100, 30)
+                    yPos = CInt(y + (n * 30) + 130)
+                    rect1 = New RectangleF(a + 600, yPos, 100, 30)
                     e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect1))
                     e.Graphics.DrawString("Total:", font3, Brushes.Black, rect1, sf1)
 
-                    rect1 = New RectangleF(a + 700, x, 100, 30)
+                    rect1 = New RectangleF(a + 700, yPos, 100, 30)
                     e.Graphics.DrawString(frmRaportFacturiProformeEmisePerCumparator.ToolStripStatusLabel6.Text, font3, Brushes.Black, rect1, sf1)
 
-                    rect1 = New RectangleF(a + 800, x, 100, 30)
+                    rect1 = New RectangleF(a + 800, yPos, 100, 30)
                     e.Graphics.DrawString(frmRaportFacturiProformeEmisePerCumparator.ToolStripStatusLabel5.Text, font3, Brushes.Black, rect1, sf1)
 
-                    rect1 = New RectangleF(a + 900, x, 100, 30)
+                    rect1 = New RectangleF(a + 900, yPos, 100, 30)
                     e.Graphics.DrawString(frmRaportFacturiProformeEmisePerCumparator.ToolStripStatusLabel2.Text, font3, Brushes.Black, rect1, sf1)
 
                     pageCount = 0
@@ -375,40 +375,40 @@ Public Class frmRaportFacturiProformeEmisePerCumparatorTip
 
                     ' Slot n sits n * 30 below the first row, in step with the ruled rows drawn
                     ' above.
-                    x = CInt(y + (n * 30) + 130)
-                    rect1 = New RectangleF(a, x, 100, 30)
+                    yPos = CInt(y + (n * 30) + 130)
+                    rect1 = New RectangleF(a, yPos, 100, 30)
                     s = dbGridView.Rows(pageCount * (linesPerPage + 1) + n).Cells(0).Value.ToString
                     e.Graphics.DrawString(s, fontL, Brushes.Black, rect1, sf1)
 
-                    rect1 = New RectangleF(a + 100, x, 80, 30)
+                    rect1 = New RectangleF(a + 100, yPos, 80, 30)
                     s = dbGridView.Rows(pageCount * (linesPerPage + 1) + n).Cells(1).Value.ToString
                     e.Graphics.DrawString(s, fontL, Brushes.Black, rect1, sf1)
 
-                    rect1 = New RectangleF(a + 180, x, 80, 30)
+                    rect1 = New RectangleF(a + 180, yPos, 80, 30)
                     s = dbGridView.Rows(pageCount * (linesPerPage + 1) + n).Cells(2).Value.ToString
                     e.Graphics.DrawString(s, fontL, Brushes.Black, rect1, sf1)
 
-                    rect1 = New RectangleF(a + 260, x, 240, 30)
+                    rect1 = New RectangleF(a + 260, yPos, 240, 30)
                     s = dbGridView.Rows(pageCount * (linesPerPage + 1) + n).Cells(3).Value.ToString
                     e.Graphics.DrawString(s, fontL, Brushes.Black, rect1, sf1)
 
-                    rect1 = New RectangleF(a + 500, x, 100, 30)
+                    rect1 = New RectangleF(a + 500, yPos, 100, 30)
                     s = dbGridView.Rows(pageCount * (linesPerPage + 1) + n).Cells(4).Value.ToString
                     e.Graphics.DrawString(s, fontL, Brushes.Black, rect1, sf1)
 
-                    rect1 = New RectangleF(a + 600, x, 100, 30)
+                    rect1 = New RectangleF(a + 600, yPos, 100, 30)
                     s = dbGridView.Rows(pageCount * (linesPerPage + 1) + n).Cells(5).Value.ToString
                     e.Graphics.DrawString(s, fontL, Brushes.Black, rect1, sf1)
 
-                    rect1 = New RectangleF(a + 700, x, 100, 30)
+                    rect1 = New RectangleF(a + 700, yPos, 100, 30)
                     s = dbGridView.Rows(pageCount * (linesPerPage + 1) + n).Cells(6).Value.ToString
                     e.Graphics.DrawString(s, fontL, Brushes.Black, rect1, sf1)
 
-                    rect1 = New RectangleF(a + 800, x, 100, 30)
+                    rect1 = New RectangleF(a + 800, yPos, 100, 30)
                     s = dbGridView.Rows(pageCount * (linesPerPage + 1) + n).Cells(7).Value.ToString
                     e.Graphics.DrawString(s, fontL, Brushes.Black, rect1, sf1)
 
-                    rect1 = New RectangleF(a + 900, x, 100, 30)
+                    rect1 = New RectangleF(a + 900, yPos, 100, 30)
                     s = dbGridView.Rows(pageCount * (linesPerPage + 1) + n).Cells(8).Value.ToString
                     e.Graphics.DrawString(s, fontL, Brushes.Black, rect1, sf1)
 
