@@ -140,9 +140,7 @@ Public Class frmRegistruDeCasaTip
     End Sub
 
     Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
-        Dim strTopicName As String
-        strTopicName = "Prezentare.htm"
-        Help.ShowHelp(Me, "ixmeLia.chm", HelpNavigator.Topic, strTopicName)
+        Help.ShowHelp(Me, "ixmeLia.chm", HelpNavigator.Topic, "Prezentare.htm")
     End Sub
 
     Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
