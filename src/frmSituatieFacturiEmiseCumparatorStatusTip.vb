@@ -166,7 +166,7 @@ Public Class frmSituatieFacturiEmiseCumparatorStatusTip
         Dim xPos As Single = 35
         Dim yPos As Single = 35
         Dim value As String = ""
-        Dim linePos, lineNumber As Integer
+        Dim lineNumber, linePos As Integer
         Dim record As Integer = 1
         Dim textFont As New Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point)
         Dim textFont1 As New Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point)
@@ -277,37 +277,37 @@ Public Class frmSituatieFacturiEmiseCumparatorStatusTip
         ' The loop is inclusive, giving 22 empty row boxes to match the 22 slots per page. In the
         ' default hundredths of an inch, the last box starts at y = 35 + 85 + 21 * 30 = 750 and
         ' ends at 780, which stays within landscape paper.
-        For linePos = 0 To linesPerPage
-            lineNumber = yPos + (linePos * 30) + 85
+        For lineNumber = 0 To linesPerPage
+            linePos = yPos + (lineNumber * 30) + 85
 
-            rect = New RectangleF(xPos, lineNumber, 100, 30)
+            rect = New RectangleF(xPos, linePos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-            rect = New RectangleF(xPos + 100, lineNumber, 100, 30)
+            rect = New RectangleF(xPos + 100, linePos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-            rect = New RectangleF(xPos + 200, lineNumber, 80, 30)
+            rect = New RectangleF(xPos + 200, linePos, 80, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-            rect = New RectangleF(xPos + 280, lineNumber, 80, 30)
+            rect = New RectangleF(xPos + 280, linePos, 80, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-            rect = New RectangleF(xPos + 360, lineNumber, 140, 30)
+            rect = New RectangleF(xPos + 360, linePos, 140, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-            rect = New RectangleF(xPos + 500, lineNumber, 100, 30)
+            rect = New RectangleF(xPos + 500, linePos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-            rect = New RectangleF(xPos + 600, lineNumber, 100, 30)
+            rect = New RectangleF(xPos + 600, linePos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-            rect = New RectangleF(xPos + 700, lineNumber, 100, 30)
+            rect = New RectangleF(xPos + 700, linePos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-            rect = New RectangleF(xPos + 800, lineNumber, 100, 30)
+            rect = New RectangleF(xPos + 800, linePos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-            rect = New RectangleF(xPos + 900, lineNumber, 100, 30)
+            rect = New RectangleF(xPos + 900, linePos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
         Next
 
@@ -315,72 +315,72 @@ Public Class frmSituatieFacturiEmiseCumparatorStatusTip
         ' pageCount * 22 equals the row count. The totals row then prints alone at the top. With
         ' 44 rows, the page with pageCount 2 starts at index 44 and shows only totals.
         If pageCount * (linesPerPage + 1) + record = dbGridView.Rows.Count + 1 Then
-            lineNumber = yPos + 85
-            rect = New RectangleF(xPos + 600, lineNumber, 100, 30)
+            linePos = yPos + 85
+            rect = New RectangleF(xPos + 600, linePos, 100, 30)
             e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
             e.Graphics.DrawString("Total:", textFont4, Brushes.Black, rect, format)
 
-            rect = New RectangleF(xPos + 700, lineNumber, 100, 30)
+            rect = New RectangleF(xPos + 700, linePos, 100, 30)
             ' The totals are copied as text from the source form's status labels, already
             ' formatted. They are drawn under the invoice value, paid and remaining columns, in
             ' that order.
             e.Graphics.DrawString(frmSituatieFacturiEmiseCumparatorStatus.ToolStripStatusLabel6.Text, textFont4, Brushes.Black, rect, format)
 
-            rect = New RectangleF(xPos + 800, lineNumber, 100, 30)
+            rect = New RectangleF(xPos + 800, linePos, 100, 30)
             e.Graphics.DrawString(frmSituatieFacturiEmiseCumparatorStatus.ToolStripStatusLabel5.Text, textFont4, Brushes.Black, rect, format)
 
-            rect = New RectangleF(xPos + 900, lineNumber, 100, 30)
+            rect = New RectangleF(xPos + 900, linePos, 100, 30)
             e.Graphics.DrawString(frmSituatieFacturiEmiseCumparatorStatus.ToolStripStatusLabel2.Text, textFont4, Brushes.Black, rect, format)
             pageCount = 0
             pageTotal = 0
             record = 1
             e.HasMorePages = False
         Else
-            lineNumber = yPos + 85
-            rect = New RectangleF(xPos, lineNumber, 100, 30)
+            linePos = yPos + 85
+            rect = New RectangleF(xPos, linePos, 100, 30)
             ' Slot 0 of each page holds the row at index pageCount * (linesPerPage + 1). A page
             ' therefore holds linesPerPage + 1 = 22 rows (slot 0 plus records 1 to 21). The next
             ' page starts at 22, 44 and so on.
             value = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(0).Value.ToString
             e.Graphics.DrawString(value, textFont3, Brushes.Black, rect, format)
 
-            rect = New RectangleF(xPos + 100, lineNumber, 100, 30)
+            rect = New RectangleF(xPos + 100, linePos, 100, 30)
             value = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(1).Value.ToString
             e.Graphics.DrawString(value, textFont3, Brushes.Black, rect, format)
 
-            rect = New RectangleF(xPos + 200, lineNumber, 80, 30)
+            rect = New RectangleF(xPos + 200, linePos, 80, 30)
             value = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(2).Value.ToString
             e.Graphics.DrawString(value, textFont3, Brushes.Black, rect, format)
 
-            rect = New RectangleF(xPos + 280, lineNumber, 80, 30)
+            rect = New RectangleF(xPos + 280, linePos, 80, 30)
             value = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(3).Value.ToString
             e.Graphics.DrawString(value, textFont3, Brushes.Black, rect, format)
 
-            rect = New RectangleF(xPos + 360, lineNumber, 140, 30)
+            rect = New RectangleF(xPos + 360, linePos, 140, 30)
             value = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(4).Value.ToString
             e.Graphics.DrawString(value, textFont3, Brushes.Black, rect, format)
 
-            rect = New RectangleF(xPos + 500, lineNumber, 100, 30)
+            rect = New RectangleF(xPos + 500, linePos, 100, 30)
             value = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(5).Value.ToString
             e.Graphics.DrawString(value, textFont3, Brushes.Black, _
             rect, format)
 
-            rect = New RectangleF(xPos + 600, lineNumber, 100, 30)
+            rect = New RectangleF(xPos + 600, linePos, 100, 30)
             value = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(6).Value.ToString
             e.Graphics.DrawString(value, textFont3, Brushes.Black, _
             rect, format)
 
-            rect = New RectangleF(xPos + 700, lineNumber, 100, 30)
+            rect = New RectangleF(xPos + 700, linePos, 100, 30)
             value = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(7).Value.ToString
             e.Graphics.DrawString(value, textFont3, Brushes.Black, _
             rect, format)
 
-            rect = New RectangleF(xPos + 800, lineNumber, 100, 30)
+            rect = New RectangleF(xPos + 800, linePos, 100, 30)
             value = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(8).Value.ToString
             e.Graphics.DrawString(value, textFont3, Brushes.Black, _
             rect, format)
 
-            rect = New RectangleF(xPos + 900, lineNumber, 100, 30)
+            rect = New RectangleF(xPos + 900, linePos, 100, 30)
             value = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(9).Value.ToString
             e.Graphics.DrawString(value, textFont3, Brushes.Black, rect, format)
 
@@ -389,18 +389,18 @@ Public Class frmSituatieFacturiEmiseCumparatorStatusTip
                 ' there instead of data. With 30 rows, the page with pageCount 1 starts at index
                 ' 22 and the totals land in slot 8.
                 If pageCount * (linesPerPage + 1) + record = dbGridView.Rows.Count Then
-                    lineNumber = yPos + record * 30 + 85
-                    rect = New RectangleF(xPos + 600, lineNumber, 100, 30)
+                    linePos = yPos + record * 30 + 85
+                    rect = New RectangleF(xPos + 600, linePos, 100, 30)
                     e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
                     e.Graphics.DrawString("Total:", textFont4, Brushes.Black, rect, format)
 
-                    rect = New RectangleF(xPos + 700, lineNumber, 100, 30)
+                    rect = New RectangleF(xPos + 700, linePos, 100, 30)
                     e.Graphics.DrawString(frmSituatieFacturiEmiseCumparatorStatus.ToolStripStatusLabel6.Text, textFont4, Brushes.Black, rect, format)
 
-                    rect = New RectangleF(xPos + 800, lineNumber, 100, 30)
+                    rect = New RectangleF(xPos + 800, linePos, 100, 30)
                     e.Graphics.DrawString(frmSituatieFacturiEmiseCumparatorStatus.ToolStripStatusLabel5.Text, textFont4, Brushes.Black, rect, format)
 
-                    rect = New RectangleF(xPos + 900, lineNumber, 100, 30)
+                    rect = New RectangleF(xPos + 900, linePos, 100, 30)
                     e.Graphics.DrawString(frmSituatieFacturiEmiseCumparatorStatus.ToolStripStatusLabel2.Text, textFont4, Brushes.Black, rect, format)
                     pageCount = 0
                     pageTotal = 0
@@ -409,62 +409,62 @@ Public Class frmSituatieFacturiEmiseCumparatorStatusTip
                     Exit Sub
 
                 Else
-                    lineNumber = yPos + record * 30 + 85
-                    rect = New RectangleF(xPos, lineNumber, 100, 30)
+                    linePos = yPos + record * 30 + 85
+                    rect = New RectangleF(xPos, linePos, 100, 30)
                     value = _
                     dbGridView.Rows((pageCount * (linesPerPage + 1)) + record).Cells(0).Value.ToString
                     e.Graphics.DrawString(value, textFont3, Brushes.Black, _
                     rect, format)
 
-                    rect = New RectangleF(xPos + 100, lineNumber, 100, 30)
+                    rect = New RectangleF(xPos + 100, linePos, 100, 30)
                     value = _
                     dbGridView.Rows((pageCount * (linesPerPage + 1)) + record).Cells(1).Value.ToString
                     e.Graphics.DrawString(value, textFont3, Brushes.Black, _
                     rect, format)
 
-                    rect = New RectangleF(xPos + 200, lineNumber, 80, 30)
+                    rect = New RectangleF(xPos + 200, linePos, 80, 30)
                     value = _
                     dbGridView.Rows((pageCount * (linesPerPage + 1)) + record).Cells(2).Value.ToString
                     e.Graphics.DrawString(value, textFont3, Brushes.Black, _
                     rect, format)
 
-                    rect = New RectangleF(xPos + 280, lineNumber, 80, 30)
+                    rect = New RectangleF(xPos + 280, linePos, 80, 30)
                     value = _
                     dbGridView.Rows((pageCount * (linesPerPage + 1)) + record).Cells(3).Value.ToString
                     e.Graphics.DrawString(value, textFont3, Brushes.Black, _
                     rect, format)
 
-                    rect = New RectangleF(xPos + 360, lineNumber, 140, 30)
+                    rect = New RectangleF(xPos + 360, linePos, 140, 30)
                     value = _
                     dbGridView.Rows((pageCount * (linesPerPage + 1)) + record).Cells(4).Value.ToString
                     e.Graphics.DrawString(value, textFont3, Brushes.Black, _
                     rect, format)
 
-                    rect = New RectangleF(xPos + 500, lineNumber, 100, 30)
+                    rect = New RectangleF(xPos + 500, linePos, 100, 30)
                     value = _
                     dbGridView.Rows((pageCount * (linesPerPage + 1)) + record).Cells(5).Value.ToString
                     e.Graphics.DrawString(value, textFont3, Brushes.Black, _
                     rect, format)
 
-                    rect = New RectangleF(xPos + 600, lineNumber, 100, 30)
+                    rect = New RectangleF(xPos + 600, linePos, 100, 30)
                     value = _
                     dbGridView.Rows((pageCount * (linesPerPage + 1)) + record).Cells(6).Value.ToString
                     e.Graphics.DrawString(value, textFont3, Brushes.Black, _
                     rect, format)
 
-                    rect = New RectangleF(xPos + 700, lineNumber, 100, 30)
+                    rect = New RectangleF(xPos + 700, linePos, 100, 30)
                     value = _
                     dbGridView.Rows((pageCount * (linesPerPage + 1)) + record).Cells(7).Value.ToString
                     e.Graphics.DrawString(value, textFont3, Brushes.Black, _
                     rect, format)
 
-                    rect = New RectangleF(xPos + 800, lineNumber, 100, 30)
+                    rect = New RectangleF(xPos + 800, linePos, 100, 30)
                     value = _
                     dbGridView.Rows((pageCount * (linesPerPage + 1)) + record).Cells(8).Value.ToString
                     e.Graphics.DrawString(value, textFont3, Brushes.Black, _
                     rect, format)
 
-                    rect = New RectangleF(xPos + 900, lineNumber, 100, 30)
+                    rect = New RectangleF(xPos + 900, linePos, 100, 30)
                     value = _
                     dbGridView.Rows((pageCount * (linesPerPage + 1)) + record).Cells(9).Value.ToString
                     e.Graphics.DrawString(value, textFont3, Brushes.Black, _
