@@ -269,7 +269,7 @@ Public Class frmFacturaTipFC
         'DIMENSION VARIABLES
         Dim line As Integer
         Dim nCrtPage As Integer = 1
-        Dim nNumarLiniiText As Byte
+        Dim nInaltimeLinie As Byte
 
         'TEXT
         Dim sMentiuni As String = ""
@@ -287,12 +287,12 @@ Public Class frmFacturaTipFC
         Dim fontSmall As New Font("Arial", 8, FontStyle.Regular, GraphicsUnit.Point)
 
         If appSettings.GetSetting("nNumarLiniiText") = "" Then
-            nNumarLiniiText = 30
+            nInaltimeLinie = 30
         Else
             ' The setting is a count of 15-point steps, e.g. 3 gives 45. The result goes into a
             ' Byte, so the largest value that fits is 17 (255), and 18 or more (270) throws
             ' OverflowException. A fraction such as 2.5 gives 37.5, which is rounded to 38.
-            nNumarLiniiText = Val(appSettings.GetSetting("nNumarLiniiText")) * 15
+            nInaltimeLinie = Val(appSettings.GetSetting("nNumarLiniiText")) * 15
         End If
 
         '============== Page number, total pages ============
@@ -657,29 +657,29 @@ Public Class frmFacturaTipFC
                         'Nr. crt.
                         strFormatPage1Mic.Dispose()
                         strFormatPage1Mic = New StringFormat(StringFormatFlags.NoClip)
-                        ' The row top is 35 + 276 + (line - 1) × nNumarLiniiText; with the default
+                        ' The row top is 35 + 276 + (line - 1) × nInaltimeLinie; with the default
                         ' 30 the third line starts at 371. The StringFormat is recreated per cell
                         ' because its alignment changes from column to column.
-                        strFormatPage1Mic.Alignment = StringAlignment.Center : rectPage1Mic = New RectangleF(nPozitieStartX, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 40, nNumarLiniiText)
+                        strFormatPage1Mic.Alignment = StringAlignment.Center : rectPage1Mic = New RectangleF(nPozitieStartX, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(line.ToString, font, myBrush, rectPage1Mic, strFormatPage1Mic)
                         'Denumire
                         strFormatPage1Mic.Dispose()
                         strFormatPage1Mic = New StringFormat(StringFormatFlags.NoClip)
-                        strFormatPage1Mic.Alignment = StringAlignment.Near : rectPage1Mic = New RectangleF(nPozitieStartX + 40, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 142, nNumarLiniiText)
+                        strFormatPage1Mic.Alignment = StringAlignment.Near : rectPage1Mic = New RectangleF(nPozitieStartX + 40, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, 142, nInaltimeLinie)
                         e.Graphics.DrawString(strArr_buff1(z), font, myBrush, rectPage1Mic, strFormatPage1Mic) : z = z + 1
                         'UM
                         strFormatPage1Mic.Dispose()
                         strFormatPage1Mic = New StringFormat(StringFormatFlags.NoClip)
-                        strFormatPage1Mic.Alignment = StringAlignment.Center : rectPage1Mic = New RectangleF(nPozitieStartX + 182, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 40, nNumarLiniiText)
+                        strFormatPage1Mic.Alignment = StringAlignment.Center : rectPage1Mic = New RectangleF(nPozitieStartX + 182, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(strArr_buff1(z), font, myBrush, rectPage1Mic, strFormatPage1Mic) : z = z + 1
                         'Cant.
-                        rectPage1Mic = New RectangleF(nPozitieStartX + 222, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 80, nNumarLiniiText)
+                        rectPage1Mic = New RectangleF(nPozitieStartX + 222, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         ' The quantity, price, value and VAT cells reuse the centered format
                         ' created for U.M.
                         e.Graphics.DrawString(strArr_buff1(z), font, myBrush, rectPage1Mic, strFormatPage1Mic) : z = z + 1
 
                         'Pret Unitar
-                        rectPage1Mic = New RectangleF(nPozitieStartX + 302, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                        rectPage1Mic = New RectangleF(nPozitieStartX + 302, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         ' The same numeric test against 1 as for the currency line: a rate of
                         ' exactly 1 prints plain amounts in every column.
                         If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then
@@ -705,7 +705,7 @@ Public Class frmFacturaTipFC
                         z = z + 2
 
                         'Cota TVA %
-                        rectPage1Mic = New RectangleF(nPozitieStartX + 414, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                        rectPage1Mic = New RectangleF(nPozitieStartX + 414, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         ' The rate is printed as stored, e.g. 19%, and the same text selects the
                         ' VAT case below.
                         e.Graphics.DrawString(strArr_buff1(z), font, myBrush, rectPage1Mic, strFormatPage1Mic)
@@ -714,7 +714,7 @@ Public Class frmFacturaTipFC
                         z = z - 1
 
                         'Valoarea
-                        rectPage1Mic = New RectangleF(nPozitieStartX + 526, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                        rectPage1Mic = New RectangleF(nPozitieStartX + 526, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         ' z is now 4, the line value; z - 1 is the unit price and z - 2 the
                         ' quantity.
                         If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then
@@ -748,7 +748,7 @@ Public Class frmFacturaTipFC
                         z = z + 2
 
                         'TVA
-                        rectPage1Mic = New RectangleF(nPozitieStartX + 638, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                        rectPage1Mic = New RectangleF(nPozitieStartX + 638, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI = True Then
                                 ' For the five listed rates, the LEI VAT is recomputed as line
@@ -825,7 +825,7 @@ Public Class frmFacturaTipFC
                             ' The separator is drawn at the top edge of each row, so the first one
                             ' falls on the bottom of the column-number row.
                             If appSettings.GetSetting("bLinieDespartitoare") = True Then
-                                e.Graphics.DrawLine(myPen, nPozitieStartX, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, nPozitieStartX + 750, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText)
+                                e.Graphics.DrawLine(myPen, nPozitieStartX, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, nPozitieStartX + 750, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie)
                             End If
                         End If
 
@@ -1067,26 +1067,26 @@ Public Class frmFacturaTipFC
                         strFormatPage1Mic.Dispose()
                         strFormatPage1Mic = New StringFormat(StringFormatFlags.NoClip)
                         strFormatPage1Mic.Alignment = StringAlignment.Center
-                        rectPage1Mic = New RectangleF(nPozitieStartX, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 40, nNumarLiniiText)
+                        rectPage1Mic = New RectangleF(nPozitieStartX, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(line.ToString, font, myBrush, rectPage1Mic, strFormatPage1Mic)
                         'Denumire
                         strFormatPage1Mic.Dispose()
                         strFormatPage1Mic = New StringFormat(StringFormatFlags.NoClip)
                         strFormatPage1Mic.Alignment = StringAlignment.Near
-                        rectPage1Mic = New RectangleF(nPozitieStartX + 40, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 254, nNumarLiniiText)
+                        rectPage1Mic = New RectangleF(nPozitieStartX + 40, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, 254, nInaltimeLinie)
                         e.Graphics.DrawString(strArr_buff1(z), font, myBrush, rectPage1Mic, strFormatPage1Mic) : z = z + 1
                         'UM
                         strFormatPage1Mic.Dispose()
                         strFormatPage1Mic = New StringFormat(StringFormatFlags.NoClip)
                         strFormatPage1Mic.Alignment = StringAlignment.Center
-                        rectPage1Mic = New RectangleF(nPozitieStartX + 294, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 40, nNumarLiniiText)
+                        rectPage1Mic = New RectangleF(nPozitieStartX + 294, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         e.Graphics.DrawString(strArr_buff1(z), font, myBrush, rectPage1Mic, strFormatPage1Mic) : z = z + 1
                         'Cant.
-                        rectPage1Mic = New RectangleF(nPozitieStartX + 334, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 80, nNumarLiniiText)
+                        rectPage1Mic = New RectangleF(nPozitieStartX + 334, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         e.Graphics.DrawString(strArr_buff1(z), font, myBrush, rectPage1Mic, strFormatPage1Mic) : z = z + 1
 
                         'Pret unitar
-                        rectPage1Mic = New RectangleF(nPozitieStartX + 414, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                        rectPage1Mic = New RectangleF(nPozitieStartX + 414, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI = True Then
                                 e.Graphics.DrawString((CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
@@ -1108,7 +1108,7 @@ Public Class frmFacturaTipFC
                         'linia de pret individuala
                         z = z - 1
                         'pret total
-                        rectPage1Mic = New RectangleF(nPozitieStartX + 526, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                        rectPage1Mic = New RectangleF(nPozitieStartX + 526, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI = True Then
                                 e.Graphics.DrawString((CDbl((CDbl(strArr_buff1(z - 1)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale)) * CDbl(strArr_buff1(z - 2))).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
@@ -1131,7 +1131,7 @@ Public Class frmFacturaTipFC
                         z = z + 2
 
                         'TVA
-                        rectPage1Mic = New RectangleF(nPozitieStartX + 638, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                        rectPage1Mic = New RectangleF(nPozitieStartX + 638, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI = True Then
                                 Select Case strArr_buff1(z - 1)
@@ -1195,7 +1195,7 @@ Public Class frmFacturaTipFC
                         'linie
                         If appSettings.GetSetting("bLinieDespartitoare") <> "" Then
                             If appSettings.GetSetting("bLinieDespartitoare") = True Then
-                                e.Graphics.DrawLine(myPen, nPozitieStartX, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, nPozitieStartX + 750, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText)
+                                e.Graphics.DrawLine(myPen, nPozitieStartX, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, nPozitieStartX + 750, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie)
                             End If
                         End If
 
@@ -1397,24 +1397,24 @@ Public Class frmFacturaTipFC
                     'Nr. crt.
                     strFormatPage1Mic.Dispose()
                     strFormatPage1Mic = New StringFormat(StringFormatFlags.NoClip)
-                    strFormatPage1Mic.Alignment = StringAlignment.Center : rectPage1Mic = New RectangleF(nPozitieStartX, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 40, nNumarLiniiText)
+                    strFormatPage1Mic.Alignment = StringAlignment.Center : rectPage1Mic = New RectangleF(nPozitieStartX, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                     e.Graphics.DrawString(line.ToString, font, myBrush, rectPage1Mic, strFormatPage1Mic)
                     'Denumire
                     strFormatPage1Mic.Dispose()
                     strFormatPage1Mic = New StringFormat(StringFormatFlags.NoClip)
-                    strFormatPage1Mic.Alignment = StringAlignment.Near : rectPage1Mic = New RectangleF(nPozitieStartX + 40, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 362, nNumarLiniiText)
+                    strFormatPage1Mic.Alignment = StringAlignment.Near : rectPage1Mic = New RectangleF(nPozitieStartX + 40, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, 362, nInaltimeLinie)
                     e.Graphics.DrawString(strArr_buff1(z), font, myBrush, rectPage1Mic, strFormatPage1Mic) : z = z + 1
                     'UM
                     strFormatPage1Mic.Dispose()
                     strFormatPage1Mic = New StringFormat(StringFormatFlags.NoClip)
-                    strFormatPage1Mic.Alignment = StringAlignment.Center : rectPage1Mic = New RectangleF(nPozitieStartX + 402, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 40, nNumarLiniiText)
+                    strFormatPage1Mic.Alignment = StringAlignment.Center : rectPage1Mic = New RectangleF(nPozitieStartX + 402, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                     e.Graphics.DrawString(strArr_buff1(z), font, myBrush, rectPage1Mic, strFormatPage1Mic) : z = z + 1
                     'Cant.
-                    rectPage1Mic = New RectangleF(nPozitieStartX + 442, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 84, nNumarLiniiText)
+                    rectPage1Mic = New RectangleF(nPozitieStartX + 442, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, 84, nInaltimeLinie)
                     e.Graphics.DrawString(strArr_buff1(z), font, myBrush, rectPage1Mic, strFormatPage1Mic) : z = z + 1
 
                     'Pret unitar
-                    rectPage1Mic = New RectangleF(nPozitieStartX + 526, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                    rectPage1Mic = New RectangleF(nPozitieStartX + 526, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                     If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI = True Then
                             e.Graphics.DrawString((CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
@@ -1433,7 +1433,7 @@ Public Class frmFacturaTipFC
                     z = z + 1
 
                     'Valoarea
-                    rectPage1Mic = New RectangleF(nPozitieStartX + 638, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, 112, nNumarLiniiText)
+                    rectPage1Mic = New RectangleF(nPozitieStartX + 638, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                     If DataGridView3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI = True Then
                             e.Graphics.DrawString((CDbl(strArr_buff1(z)) * CDbl(DataGridView3.SelectedCells(28).Value.ToString())).ToString(sZecimale), font, myBrush, rectPage1Mic, strFormatPage1Mic)
@@ -1468,7 +1468,7 @@ Public Class frmFacturaTipFC
 
                     If appSettings.GetSetting("bLinieDespartitoare") <> "" Then
                         If appSettings.GetSetting("bLinieDespartitoare") = True Then
-                            e.Graphics.DrawLine(myPen, nPozitieStartX, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText, nPozitieStartX + 750, nPozitieStartY + 276 + (line - 1) * nNumarLiniiText)
+                            e.Graphics.DrawLine(myPen, nPozitieStartX, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie, nPozitieStartX + 750, nPozitieStartY + 276 + (line - 1) * nInaltimeLinie)
                         End If
                     End If
 
