@@ -103,7 +103,7 @@ Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As S
     Dim s As String = ""
     Dim p As Integer
     Dim nPaginaCurenta As Integer = 1
-    Dim nNumarLiniiText As Byte
+    Dim nInaltimeLinie As Byte
 
     ' The invoice is read from the selected cells of the main form's grid, using indexes 0 to 30.
     ' Cell 0 keys the item list, and cell 4 is put in front of every amount.
@@ -118,11 +118,11 @@ Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As S
     Dim FontDesigned As New Font("Arial", 8, FontStyle.Regular, GraphicsUnit.Point)
 
     If o.GetSetting("nNumarLiniiText") = "" Then
-        nNumarLiniiText = 30
+        nInaltimeLinie = 30
     Else
         ' The setting is multiplied by 15, so "2" gives the same 30 as the default. The result is
         ' stored in a Byte, so the setting must not exceed 17 (17 * 15 = 255).
-        nNumarLiniiText = Val(o.GetSetting("nNumarLiniiText")) * 15
+        nInaltimeLinie = Val(o.GetSetting("nNumarLiniiText")) * 15
     End If
 
     ' Always 1, because HasMorePages is set to False at the end of this handler.
@@ -338,26 +338,26 @@ Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As S
         dStringFormat.Alignment = StringAlignment.Center
         ' Rows stack down from the top of the body box. With the default height of 30, row 3
         ' starts at 35 + 365 + 60 = 460.
-        rectBox = New RectangleF(nHM, nVM + 365 + (p - 1) * nNumarLiniiText, 125, nNumarLiniiText)
+        rectBox = New RectangleF(nHM, nVM + 365 + (p - 1) * nInaltimeLinie, 125, nInaltimeLinie)
         e.Graphics.DrawString(stringArray_Denumire_Cant_P_UM_P_To(Index), FontText, CuloareText, rectBox, dStringFormat)
         Index += 1
 
         dStringFormat.Dispose()
         dStringFormat = New StringFormat(StringFormatFlags.NoClip)
         dStringFormat.Alignment = StringAlignment.Near
-        rectBox = New RectangleF(nHM + 125, nVM + 365 + (p - 1) * nNumarLiniiText, 375, nNumarLiniiText)
+        rectBox = New RectangleF(nHM + 125, nVM + 365 + (p - 1) * nInaltimeLinie, 375, nInaltimeLinie)
         e.Graphics.DrawString(stringArray_Denumire_Cant_P_UM_P_To(Index), FontText, CuloareText, rectBox, dStringFormat)
         Index += 1
 
         dStringFormat.Dispose()
         dStringFormat = New StringFormat(StringFormatFlags.NoClip)
         dStringFormat.Alignment = StringAlignment.Center
-        rectBox = New RectangleF(nHM + 500, nVM + 365 + (p - 1) * nNumarLiniiText, 125, nNumarLiniiText)
+        rectBox = New RectangleF(nHM + 500, nVM + 365 + (p - 1) * nInaltimeLinie, 125, nInaltimeLinie)
         e.Graphics.DrawString(dgv.SelectedCells(4).Value.ToString & " " & stringArray_Denumire_Cant_P_UM_P_To(Index), FontText, CuloareText, rectBox, dStringFormat)
         Index += 1
 
         ' The Total cell reuses the centred format from the unit price cell.
-        rectBox = New RectangleF(nHM + 625, nVM + 365 + (p - 1) * nNumarLiniiText, 125, nNumarLiniiText)
+        rectBox = New RectangleF(nHM + 625, nVM + 365 + (p - 1) * nInaltimeLinie, 125, nInaltimeLinie)
         e.Graphics.DrawString(dgv.SelectedCells(4).Value.ToString & " " & stringArray_Denumire_Cant_P_UM_P_To(Index), FontText, CuloareText, rectBox, dStringFormat)
         Index += 1
 
@@ -367,7 +367,7 @@ Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As S
             ' The setting is read as a Boolean. Each divider is drawn at the top of its row, so
             ' the first one falls on the top edge of the body.
             If o.GetSetting("bLinieDespartitoare") Then
-                e.Graphics.DrawLine(CuloareLinie, nHM, nVM + 365 + (p - 1) * nNumarLiniiText, nHM + 750, nVM + 365 + (p - 1) * nNumarLiniiText)
+                e.Graphics.DrawLine(CuloareLinie, nHM, nVM + 365 + (p - 1) * nInaltimeLinie, nHM + 750, nVM + 365 + (p - 1) * nInaltimeLinie)
             End If
         End If
 
