@@ -497,7 +497,7 @@ Partial Public Class frmFacturaTipA5
                     ' this call must come before the row loop.
                     Get_PS_Factura(dgv3.SelectedCells(37).Value.ToString)
 
-                    Dim nSetareTVA As Integer = 0
+                    Dim nIndice As Integer = 0
                     Dim nTotalLinii As Integer
                     ' ArrayList.ToArray with a type needs every item in arr to be a String; any
                     ' other item makes the copy throw.
@@ -529,23 +529,23 @@ Partial Public Class frmFacturaTipA5
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Near
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 30, PozitieY + 205 + (i - 1) * nInaltimeLinie, 140, nInaltimeLinie)
-                        e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
+                        e.Graphics.DrawString(a(nIndice), NormalFont, myBrush, rectF1, format)
 
-                        ' nSetareTVA is the read position in a. It moves one field per column and
+                        ' nIndice is the read position in a. It moves one field per column and
                         ' must land on the next line's name, a multiple of 7, at the end of each
                         ' pass.
-                        nSetareTVA = nSetareTVA + 1
+                        nIndice = nIndice + 1
                         format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Center
 
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 170, PozitieY + 205 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
-                        e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
-                        nSetareTVA = nSetareTVA + 1
+                        e.Graphics.DrawString(a(nIndice), NormalFont, myBrush, rectF1, format)
+                        nIndice = nIndice + 1
 
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 210, PozitieY + 205 + (i - 1) * nInaltimeLinie, 50, nInaltimeLinie)
-                        e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
-                        nSetareTVA = nSetareTVA + 1
+                        e.Graphics.DrawString(a(nIndice), NormalFont, myBrush, rectF1, format)
+                        nIndice = nIndice + 1
 
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 260, PozitieY + 205 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         ' Unit price column. LEI-only mode prints price × rate. Equivalence mode
@@ -557,27 +557,27 @@ Partial Public Class frmFacturaTipA5
                                 ' The text operands are multiplied as numbers, with VB converting
                                 ' them in the current culture. With a unit price of 10 and a rate
                                 ' of 4.95, this prints 49.50 when sZecimale keeps two decimals.
-                                e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                             Else
                                 If bTiparesteEchivalentaLEI Then
-                                    e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                    e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
                                 Else
-                                    e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                    e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                                 End If
                             End If
                         Else
-                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         End If
 
                         ' Jumps past the value (index 4) to the rate text (index 5) for the rate
                         ' column. The step back just below returns to the value.
-                        nSetareTVA = nSetareTVA + 2
+                        nIndice = nIndice + 2
 
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 340, PozitieY + 205 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
-                        e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
-                        ' Back on the value field, index 4. The quantity is then a(nSetareTVA - 2)
-                        ' and the unit price a(nSetareTVA - 1).
-                        nSetareTVA = nSetareTVA - 1
+                        e.Graphics.DrawString(a(nIndice), NormalFont, myBrush, rectF1, format)
+                        ' Back on the value field, index 4. The quantity is then a(nIndice - 2)
+                        ' and the unit price a(nIndice - 1).
+                        nIndice = nIndice - 1
 
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 420, PozitieY + 205 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
 
@@ -588,16 +588,16 @@ Partial Public Class frmFacturaTipA5
                                 ' stored value times the rate. With a two-decimal sZecimale, 3 ×
                                 ' 1.01 at a rate of 4.9765 prints 5.03 × 3 = 15.09. The total
                                 ' below adds 3.03 × 4.9765 rounded, which is 15.08.
-                                e.Graphics.DrawString(CDbl(CDbl(CDbl(a(nSetareTVA - 1)) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) * a(nSetareTVA - 2)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(CDbl(CDbl(CDbl(a(nIndice - 1)) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) * a(nIndice - 2)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                             Else
                                 If bTiparesteEchivalentaLEI Then
-                                    e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                    e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
                                 Else
-                                    e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                    e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                                 End If
                             End If
                         Else
-                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         End If
 
                         ' Total - fara TVA in valuta
@@ -607,16 +607,16 @@ Partial Public Class frmFacturaTipA5
                             ' nTotalFaraTVA_LEI is the sum of the rounded conversions: a value of 30 at 4.95
                             ' adds 148.50. The round trip relies on CDbl reading back, in the same
                             ' culture, the text that ToString wrote.
-                            nTotalFaraTVA_LEI = nTotalFaraTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
+                            nTotalFaraTVA_LEI = nTotalFaraTVA_LEI + CDbl((a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
                         End If
 
                         ' nTotalFaraTVA_Cota is accumulated in every mode, including a rate of 1. It is the
                         ' invoice-currency total printed whenever lei are not forced.
-                        nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nSetareTVA))
+                        nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nIndice))
                         ' Moves from the value (4), past the rate (5), to the VAT value (6). The
-                        ' rate is read from then on as a(nSetareTVA - 1) and the value as
-                        ' a(nSetareTVA - 2).
-                        nSetareTVA = nSetareTVA + 2
+                        ' rate is read from then on as a(nIndice - 1) and the value as
+                        ' a(nIndice - 2).
+                        nIndice = nIndice + 2
 
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 500, PozitieY + 205 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
@@ -625,29 +625,29 @@ Partial Public Class frmFacturaTipA5
                                 ' percentage. For example, 30 × 4.95 × 0.19 = 28.215, printed as
                                 ' 28.22 with two decimals. The match is on exact text, so a rate
                                 ' written any other way, such as "19 %", goes to Case Else.
-                                Select Case a(nSetareTVA - 1)
+                                Select Case a(nIndice - 1)
                                     Case "5%"
-                                        e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        e.Graphics.DrawString(CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                                         ' Unlike nTotalFaraTVA_LEI, the lei VAT is added unrounded. Rounding
                                         ' happens only when the total is printed.
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05)
                                     Case "9%"
-                                        e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09)
+                                        e.Graphics.DrawString(CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09)
                                     Case "19%"
-                                        e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19)
+                                        e.Graphics.DrawString(CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19)
                                     Case "20%"
-                                        e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2)
+                                        e.Graphics.DrawString(CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2)
                                     Case "24%"
-                                        e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24)
+                                        e.Graphics.DrawString(CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24)
                                     Case Else
                                         ' Any other rate text converts the stored VAT value (index
                                         ' 6) at the rate instead of recomputing it from the value.
-                                        e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
+                                        e.Graphics.DrawString(CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice) * dgv3.SelectedCells(28).Value.ToString))
                                 End Select
                             Else
                                 If bTiparesteEchivalentaLEI Then
@@ -655,42 +655,42 @@ Partial Public Class frmFacturaTipA5
                                     ' currency, with the recomputed lei VAT in brackets on a
                                     ' second line. nTotalTVA_LEI follows the same value × rate ×
                                     ' percentage rule as the LEI-only mode.
-                                    Select Case a(nSetareTVA - 1)
+                                    Select Case a(nIndice - 1)
                                         Case "5%"
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05))
                                         Case "9%"
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09))
                                         Case "19%"
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19))
                                         Case "20%"
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2))
                                         Case "24%"
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24))
                                         Case Else
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice) * dgv3.SelectedCells(28).Value.ToString))
                                     End Select
                                 Else
                                     ' With neither lei mode on, nTotalTVA_LEI is not accumulated. It
                                     ' is printed only in the two lei modes, so it is not needed
                                     ' here.
-                                    e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                    e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                                 End If
                             End If
                         Else
-                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         End If
 
                         ' Stored VAT values in the invoice currency, added in every mode. Together
                         ' with nTotalFaraTVA_Cota this gives columns 6 + 7.
-                        nTotalTVA_Cota = nTotalTVA_Cota + CDbl((a(nSetareTVA)))
+                        nTotalTVA_Cota = nTotalTVA_Cota + CDbl((a(nIndice)))
                         ' Ends on index 7, the name of the next line.
-                        nSetareTVA = nSetareTVA + 1
+                        nIndice = nIndice + 1
 
                         ' Separator lines are off unless the setting exists and reads True. Each
                         ' is drawn at the top of its row, so the first lies on the body's top
@@ -893,7 +893,7 @@ Partial Public Class frmFacturaTipA5
                     ' read just below.
                     Get_PS_Factura(dgv3.SelectedCells(37).Value.ToString)
 
-                    Dim nSetareTVA As Integer = 0
+                    Dim nIndice As Integer = 0
                     Dim nTotalLinii As Integer
                     Dim a() As String = arr.ToArray(GetType(String))
 
@@ -912,55 +912,55 @@ Partial Public Class frmFacturaTipA5
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Near
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 30, PozitieY + 205 + (i - 1) * nInaltimeLinie, 220, nInaltimeLinie)
-                        e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
+                        e.Graphics.DrawString(a(nIndice), NormalFont, myBrush, rectF1, format)
 
-                        nSetareTVA = nSetareTVA + 1
+                        nIndice = nIndice + 1
                         format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Center
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 250, PozitieY + 205 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
-                        e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
-                        nSetareTVA = nSetareTVA + 1
+                        e.Graphics.DrawString(a(nIndice), NormalFont, myBrush, rectF1, format)
+                        nIndice = nIndice + 1
 
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 290, PozitieY + 205 + (i - 1) * nInaltimeLinie, 50, nInaltimeLinie)
-                        e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
-                        nSetareTVA = nSetareTVA + 1
+                        e.Graphics.DrawString(a(nIndice), NormalFont, myBrush, rectF1, format)
+                        nIndice = nIndice + 1
 
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 340, PozitieY + 205 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI Then
-                                e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                             Else
                                 If bTiparesteEchivalentaLEI Then
-                                    e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                    e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
                                 Else
-                                    e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                    e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                                 End If
                             End If
                         Else
-                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         End If
 
                         ' A net step of one, from the unit price (3) to the value (4), since there
                         ' is no rate column to fill.
-                        nSetareTVA = nSetareTVA + 2
-                        nSetareTVA = nSetareTVA - 1
+                        nIndice = nIndice + 2
+                        nIndice = nIndice - 1
 
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 420, PozitieY + 205 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI Then
                                 ' LEI-only value is the rounded lei unit price times the quantity,
                                 ' as in the multi-rate table.
-                                e.Graphics.DrawString(CDbl(CDbl(CDbl(a(nSetareTVA - 1)) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) * a(nSetareTVA - 2)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(CDbl(CDbl(CDbl(a(nIndice - 1)) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) * a(nIndice - 2)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                             Else
                                 If bTiparesteEchivalentaLEI Then
-                                    e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                    e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
                                 Else
-                                    e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                    e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                                 End If
                             End If
                         Else
-                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         End If
 
                         ' Total - fara TVA in valuta
@@ -968,70 +968,70 @@ Partial Public Class frmFacturaTipA5
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             ' Per-line rounded lei value, the same rule as in the multi-rate
                             ' table.
-                            nTotalFaraTVA_LEI = nTotalFaraTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
+                            nTotalFaraTVA_LEI = nTotalFaraTVA_LEI + CDbl((a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
                         End If
 
 
-                        nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nSetareTVA))
-                        nSetareTVA = nSetareTVA + 2
+                        nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nIndice))
+                        nIndice = nIndice + 2
 
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 500, PozitieY + 205 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI Then
                                 ' The rate text still decides the percentage, with an exact text
                                 ' match against the listed rates.
-                                Select Case a(nSetareTVA - 1)
+                                Select Case a(nIndice - 1)
                                     Case "5%"
-                                        e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05)
+                                        e.Graphics.DrawString(CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05)
                                     Case "9%"
-                                        e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09)
+                                        e.Graphics.DrawString(CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09)
                                     Case "19%"
-                                        e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19)
+                                        e.Graphics.DrawString(CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19)
                                     Case "20%"
-                                        e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2)
+                                        e.Graphics.DrawString(CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2)
                                     Case "24%"
-                                        e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24)
+                                        e.Graphics.DrawString(CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24)
                                     Case Else
-                                        e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
+                                        e.Graphics.DrawString(CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice) * dgv3.SelectedCells(28).Value.ToString))
                                 End Select
                             Else
                                 If bTiparesteEchivalentaLEI Then
-                                    Select Case a(nSetareTVA - 1)
+                                    Select Case a(nIndice - 1)
                                         Case "5%"
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05))
                                         Case "9%"
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09))
                                         Case "19%"
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19))
                                         Case "20%"
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2))
                                         Case "24%"
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24))
                                         Case Else
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice) * dgv3.SelectedCells(28).Value.ToString))
                                     End Select
                                 Else
-                                    e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                    e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                                 End If
                             End If
                         Else
-                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         End If
 
-                        nTotalTVA_Cota = nTotalTVA_Cota + CDbl((a(nSetareTVA)))
-                        nSetareTVA = nSetareTVA + 1
+                        nTotalTVA_Cota = nTotalTVA_Cota + CDbl((a(nIndice)))
+                        nIndice = nIndice + 1
 
                         If Not (mySettings.GetSetting("bLinieDespartitoare") = "") Then
                             If mySettings.GetSetting("bLinieDespartitoare") = True Then
@@ -1219,7 +1219,7 @@ Partial Public Class frmFacturaTipA5
 
                     Get_PS_Factura(dgv3.SelectedCells(37).Value.ToString)
 
-                    Dim nSetareTVA As Integer = 0
+                    Dim nIndice As Integer = 0
                     Dim nTotalLinii As Integer
                     Dim a() As String = arr.ToArray(GetType(String))
 
@@ -1237,120 +1237,120 @@ Partial Public Class frmFacturaTipA5
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Near
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 40, PozitieY + 205 + (i - 1) * nInaltimeLinie, 254, nInaltimeLinie)
-                        e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
+                        e.Graphics.DrawString(a(nIndice), NormalFont, myBrush, rectF1, format)
 
-                        nSetareTVA = nSetareTVA + 1
+                        nIndice = nIndice + 1
                         format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Center
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 294, PozitieY + 205 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
-                        e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
-                        nSetareTVA = nSetareTVA + 1
+                        e.Graphics.DrawString(a(nIndice), NormalFont, myBrush, rectF1, format)
+                        nIndice = nIndice + 1
 
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 334, PozitieY + 205 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
-                        e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
-                        nSetareTVA = nSetareTVA + 1
+                        e.Graphics.DrawString(a(nIndice), NormalFont, myBrush, rectF1, format)
+                        nIndice = nIndice + 1
 
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 414, PozitieY + 205 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI Then
-                                e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                             Else
                                 If bTiparesteEchivalentaLEI Then
-                                    e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                    e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
                                 Else
-                                    e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                    e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                                 End If
                             End If
                         Else
-                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         End If
 
                         ' A net step of one from the unit price to the value, with no rate column
                         ' in this layout.
-                        nSetareTVA = nSetareTVA + 2
-                        nSetareTVA = nSetareTVA - 1
+                        nIndice = nIndice + 2
+                        nIndice = nIndice - 1
 
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 526, PozitieY + 205 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI Then
                                 ' Rounded lei unit price times the quantity.
-                                e.Graphics.DrawString(CDbl(CDbl(CDbl(a(nSetareTVA - 1)) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) * a(nSetareTVA - 2)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(CDbl(CDbl(CDbl(a(nIndice - 1)) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) * a(nIndice - 2)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                             Else
                                 If bTiparesteEchivalentaLEI Then
-                                    e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                    e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
                                 Else
-                                    e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                    e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                                 End If
                             End If
                         Else
-                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         End If
 
                         ' Total - fara TVA in valuta
 
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
-                            nTotalFaraTVA_LEI = nTotalFaraTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
+                            nTotalFaraTVA_LEI = nTotalFaraTVA_LEI + CDbl((a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
                         End If
 
-                        nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nSetareTVA))
-                        nSetareTVA = nSetareTVA + 2
+                        nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nIndice))
+                        nIndice = nIndice + 2
 
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 638, PozitieY + 205 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI Then
-                                Select Case a(nSetareTVA - 1)
+                                Select Case a(nIndice - 1)
                                     Case "5%"
-                                        e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05)
+                                        e.Graphics.DrawString(CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05)
                                     Case "9%"
-                                        e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09)
+                                        e.Graphics.DrawString(CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09)
                                     Case "19%"
-                                        e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19)
+                                        e.Graphics.DrawString(CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19)
                                     Case "20%"
-                                        e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2)
+                                        e.Graphics.DrawString(CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2)
                                     Case "24%"
-                                        e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24)
+                                        e.Graphics.DrawString(CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24)
                                     Case Else
-                                        e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
+                                        e.Graphics.DrawString(CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice) * dgv3.SelectedCells(28).Value.ToString))
                                 End Select
                             Else
                                 If bTiparesteEchivalentaLEI Then
-                                    Select Case a(nSetareTVA - 1)
+                                    Select Case a(nIndice - 1)
                                         Case "5%"
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05))
                                         Case "9%"
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09))
                                         Case "19%"
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19))
                                         Case "20%"
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2))
                                         Case "24%"
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24))
                                         Case Else
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice) * dgv3.SelectedCells(28).Value.ToString))
                                     End Select
                                 Else
-                                    e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                    e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                                 End If
                             End If
                         Else
-                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         End If
 
-                        nTotalTVA_Cota = nTotalTVA_Cota + CDbl((a(nSetareTVA)))
-                        nSetareTVA = nSetareTVA + 1
+                        nTotalTVA_Cota = nTotalTVA_Cota + CDbl((a(nIndice)))
+                        nIndice = nIndice + 1
 
                         If Not (mySettings.GetSetting("bLinieDespartitoare") = "") Then
                             If mySettings.GetSetting("bLinieDespartitoare") = True Then
@@ -1535,7 +1535,7 @@ Partial Public Class frmFacturaTipA5
 
                     Get_PS_Factura(dgv3.SelectedCells(37).Value.ToString)
 
-                    Dim nSetareTVA As Integer = 0
+                    Dim nIndice As Integer = 0
                     Dim nTotalLinii As Integer
                     Dim a() As String = arr.ToArray(GetType(String))
 
@@ -1553,126 +1553,126 @@ Partial Public Class frmFacturaTipA5
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Near
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 40, PozitieY + 205 + (i - 1) * nInaltimeLinie, 142, nInaltimeLinie)
-                        e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
+                        e.Graphics.DrawString(a(nIndice), NormalFont, myBrush, rectF1, format)
 
-                        nSetareTVA = nSetareTVA + 1
+                        nIndice = nIndice + 1
                         format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
                         format.Alignment = StringAlignment.Center
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 182, PozitieY + 205 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
-                        e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
-                        nSetareTVA = nSetareTVA + 1
+                        e.Graphics.DrawString(a(nIndice), NormalFont, myBrush, rectF1, format)
+                        nIndice = nIndice + 1
 
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 222, PozitieY + 205 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
-                        e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
-                        nSetareTVA = nSetareTVA + 1
+                        e.Graphics.DrawString(a(nIndice), NormalFont, myBrush, rectF1, format)
+                        nIndice = nIndice + 1
 
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 302, PozitieY + 205 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI Then
-                                e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                             Else
                                 If bTiparesteEchivalentaLEI Then
-                                    e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                    e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
                                 Else
-                                    e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                    e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                                 End If
                             End If
                         Else
-                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         End If
 
                         ' From the unit price (3) to the rate text (5) for the rate column.
-                        nSetareTVA = nSetareTVA + 2
+                        nIndice = nIndice + 2
 
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 414, PozitieY + 205 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
-                        e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
+                        e.Graphics.DrawString(a(nIndice), NormalFont, myBrush, rectF1, format)
                         ' Back on the value, index 4.
-                        nSetareTVA = nSetareTVA - 1
+                        nIndice = nIndice - 1
 
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 526, PozitieY + 205 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI Then
                                 ' Rounded lei unit price times the quantity, not the value
                                 ' converted.
-                                e.Graphics.DrawString(CDbl(CDbl(CDbl(a(nSetareTVA - 1)) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) * a(nSetareTVA - 2)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(CDbl(CDbl(CDbl(a(nIndice - 1)) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) * a(nIndice - 2)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                             Else
                                 If bTiparesteEchivalentaLEI Then
-                                    e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                    e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
                                 Else
-                                    e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                    e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                                 End If
                             End If
                         Else
-                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         End If
 
                         ' Total - fara TVA in valuta
 
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
-                            nTotalFaraTVA_LEI = nTotalFaraTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
+                            nTotalFaraTVA_LEI = nTotalFaraTVA_LEI + CDbl((a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
                         End If
 
-                        nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nSetareTVA))
-                        nSetareTVA = nSetareTVA + 2
+                        nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nIndice))
+                        nIndice = nIndice + 2
 
                         rectF1 = New System.Drawing.RectangleF(PozitieX + 638, PozitieY + 205 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                         If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                             If bTiparesteDoarInLEI Then
                                 ' Listed rates recompute the lei VAT from the value. Any other
                                 ' text converts the stored VAT value.
-                                Select Case a(nSetareTVA - 1)
+                                Select Case a(nIndice - 1)
                                     Case "5%"
-                                        e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05)
+                                        e.Graphics.DrawString(CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.05)
                                     Case "9%"
-                                        e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09)
+                                        e.Graphics.DrawString(CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.09)
                                     Case "19%"
-                                        e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19)
+                                        e.Graphics.DrawString(CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.19)
                                     Case "20%"
-                                        e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2)
+                                        e.Graphics.DrawString(CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.2)
                                     Case "24%"
-                                        e.Graphics.DrawString(CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nSetareTVA - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24)
+                                        e.Graphics.DrawString(CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl(CDbl(a(nIndice - 2)) * dgv3.SelectedCells(28).Value.ToString * 0.24)
                                     Case Else
-                                        e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
-                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
+                                        e.Graphics.DrawString(CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                        nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice) * dgv3.SelectedCells(28).Value.ToString))
                                 End Select
                             Else
                                 If bTiparesteEchivalentaLEI Then
-                                    Select Case a(nSetareTVA - 1)
+                                    Select Case a(nIndice - 1)
                                         Case "5%"
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.05))
                                         Case "9%"
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.09))
                                         Case "19%"
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.19))
                                         Case "20%"
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.2))
                                         Case "24%"
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice - 2) * dgv3.SelectedCells(28).Value.ToString * 0.24))
                                         Case Else
-                                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
-                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString))
+                                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                            nTotalTVA_LEI = nTotalTVA_LEI + CDbl((a(nIndice) * dgv3.SelectedCells(28).Value.ToString))
                                     End Select
                                 Else
-                                    e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                    e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                                 End If
                             End If
                         Else
-                            e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         End If
 
-                        nTotalTVA_Cota = nTotalTVA_Cota + CDbl((a(nSetareTVA)))
-                        nSetareTVA = nSetareTVA + 1
+                        nTotalTVA_Cota = nTotalTVA_Cota + CDbl((a(nIndice)))
+                        nIndice = nIndice + 1
 
                         If Not (mySettings.GetSetting("bLinieDespartitoare") = "") Then
                             If mySettings.GetSetting("bLinieDespartitoare") = True Then
@@ -1849,7 +1849,7 @@ Partial Public Class frmFacturaTipA5
 
                 Get_PS_Factura(dgv3.SelectedCells(37).Value.ToString)
 
-                Dim nSetareTVA As Integer = 0
+                Dim nIndice As Integer = 0
                 Dim nTotalLinii As Integer
                 Dim a() As String = arr.ToArray(GetType(String))
 
@@ -1866,70 +1866,70 @@ Partial Public Class frmFacturaTipA5
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Near
                     rectF1 = New System.Drawing.RectangleF(PozitieX + 30, PozitieY + 205 + (i - 1) * nInaltimeLinie, 300, nInaltimeLinie)
-                    e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
+                    e.Graphics.DrawString(a(nIndice), NormalFont, myBrush, rectF1, format)
 
-                    nSetareTVA = nSetareTVA + 1
+                    nIndice = nIndice + 1
                     format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Center
                     rectF1 = New System.Drawing.RectangleF(PozitieX + 330, PozitieY + 205 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
-                    e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
-                    nSetareTVA = nSetareTVA + 1
+                    e.Graphics.DrawString(a(nIndice), NormalFont, myBrush, rectF1, format)
+                    nIndice = nIndice + 1
 
                     rectF1 = New System.Drawing.RectangleF(PozitieX + 370, PozitieY + 205 + (i - 1) * nInaltimeLinie, 50, nInaltimeLinie)
-                    e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
-                    nSetareTVA = nSetareTVA + 1
+                    e.Graphics.DrawString(a(nIndice), NormalFont, myBrush, rectF1, format)
+                    nIndice = nIndice + 1
 
                     rectF1 = New System.Drawing.RectangleF(PozitieX + 420, PozitieY + 205 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI Then
-                            e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         Else
                             If bTiparesteEchivalentaLEI Then
-                                e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
                             Else
-                                e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                        e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                     End If
 
 
                     ' Moves from the unit price (3) to the value (4); this layout has no rate
                     ' column.
-                    nSetareTVA = nSetareTVA + 1
+                    nIndice = nIndice + 1
 
                     rectF1 = New System.Drawing.RectangleF(PozitieX + 500, PozitieY + 205 + (i - 1) * nInaltimeLinie, 80, nInaltimeLinie)
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI Then
-                            e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         Else
                             If bTiparesteEchivalentaLEI Then
-                                e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
                             Else
-                                e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                        e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                     End If
 
                     'Total - fara TVA
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                         ' For non-payers the lei total goes straight into GeneralTotalLEI, with each
                         ' value rounded through sZecimale first; there is no VAT to add.
-                        GeneralTotalLEI = GeneralTotalLEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
+                        GeneralTotalLEI = GeneralTotalLEI + CDbl((a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
                     End If
 
-                    nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nSetareTVA))
-                    nSetareTVA = nSetareTVA + 1
+                    nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nIndice))
+                    nIndice = nIndice + 1
                     ' Keeps nTotalTVA_Cota at zero, so the invoice-currency payable below equals
                     ' nTotalFaraTVA_Cota.
                     nTotalTVA_Cota = nTotalTVA_Cota + 0
                     ' Skips the rate and VAT fields (5 and 6) to land on 7, the next line's name.
                     ' Non-payer lines are still read in groups of seven.
-                    nSetareTVA = nSetareTVA + 2
+                    nIndice = nIndice + 2
 
                     If Not (mySettings.GetSetting("bLinieDespartitoare") = "") Then
                         If mySettings.GetSetting("bLinieDespartitoare") = True Then
@@ -2064,7 +2064,7 @@ Partial Public Class frmFacturaTipA5
 
                 Get_PS_Factura(dgv3.SelectedCells(37).Value.ToString)
 
-                Dim nSetareTVA As Integer = 0
+                Dim nIndice As Integer = 0
                 Dim nTotalLinii As Integer
                 Dim a() As String = arr.ToArray(GetType(String))
 
@@ -2081,62 +2081,62 @@ Partial Public Class frmFacturaTipA5
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Near
                     rectF1 = New System.Drawing.RectangleF(PozitieX + 40, PozitieY + 205 + (i - 1) * nInaltimeLinie, 362, nInaltimeLinie)
-                    e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
+                    e.Graphics.DrawString(a(nIndice), NormalFont, myBrush, rectF1, format)
 
-                    nSetareTVA = nSetareTVA + 1
+                    nIndice = nIndice + 1
                     format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
                     format.Alignment = StringAlignment.Center
                     rectF1 = New System.Drawing.RectangleF(PozitieX + 402, PozitieY + 205 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
-                    e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
-                    nSetareTVA = nSetareTVA + 1
+                    e.Graphics.DrawString(a(nIndice), NormalFont, myBrush, rectF1, format)
+                    nIndice = nIndice + 1
 
                     rectF1 = New System.Drawing.RectangleF(PozitieX + 442, PozitieY + 205 + (i - 1) * nInaltimeLinie, 84, nInaltimeLinie)
-                    e.Graphics.DrawString(a(nSetareTVA), NormalFont, myBrush, rectF1, format)
-                    nSetareTVA = nSetareTVA + 1
+                    e.Graphics.DrawString(a(nIndice), NormalFont, myBrush, rectF1, format)
+                    nIndice = nIndice + 1
 
                     rectF1 = New System.Drawing.RectangleF(PozitieX + 526, PozitieY + 205 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI Then
-                            e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         Else
                             If bTiparesteEchivalentaLEI Then
-                                e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
                             Else
-                                e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                        e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                     End If
 
-                    nSetareTVA = nSetareTVA + 1
+                    nIndice = nIndice + 1
 
                     rectF1 = New System.Drawing.RectangleF(PozitieX + 638, PozitieY + 205 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie)
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
                         If bTiparesteDoarInLEI Then
-                            e.Graphics.DrawString(CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                            e.Graphics.DrawString(CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                         Else
                             If bTiparesteEchivalentaLEI Then
-                                e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale) & " " & dgv3.SelectedCells(27).Value.ToString & ControlChars.NewLine & "[" & CDbl(a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale) & " LEI]", NormalFont, myBrush, rectF1, format)
                             Else
-                                e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                                e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                             End If
                         End If
                     Else
-                        e.Graphics.DrawString(CDbl(a(nSetareTVA)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
+                        e.Graphics.DrawString(CDbl(a(nIndice)).ToString(sZecimale), NormalFont, myBrush, rectF1, format)
                     End If
 
                     ' Total - fara TVA in valuta
 
                     If dgv3.SelectedCells(28).Value.ToString <> 1 Then
-                        GeneralTotalLEI = GeneralTotalLEI + CDbl((a(nSetareTVA) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
+                        GeneralTotalLEI = GeneralTotalLEI + CDbl((a(nIndice) * dgv3.SelectedCells(28).Value.ToString).ToString(sZecimale))
                     End If
 
-                    nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nSetareTVA))
-                    nSetareTVA = nSetareTVA + 1
+                    nTotalFaraTVA_Cota = nTotalFaraTVA_Cota + CDbl(a(nIndice))
+                    nIndice = nIndice + 1
                     nTotalTVA_Cota = nTotalTVA_Cota + 0
-                    nSetareTVA = nSetareTVA + 2
+                    nIndice = nIndice + 2
 
                     If Not (mySettings.GetSetting("bLinieDespartitoare") = "") Then
                         If mySettings.GetSetting("bLinieDespartitoare") = True Then
