@@ -324,9 +324,9 @@ Partial Public Class frmFacturaTip
                     Dim HeightDeasupraSemnatura As Integer
                     ' The column boxes must end exactly where the notes box or the signature block
                     ' begins: 276 + 352 = 628 = nY. When notes are printed, the columns shrink by
-                    ' the notes box height nOldY set further down (45, or 90 with
+                    ' the notes box height nInaltimeMentiuni set further down (45, or 90 with
                     ' bSpatiuDubluMentiuni), giving 307 or 262. These three numbers change
-                    ' together with nY and nOldY.
+                    ' together with nY and nInaltimeMentiuni.
                     If sDataScadenta <> "" Then
                         If aSettings.GetSetting("bSpatiuDubluMentiuni") <> "" Then
                             If CBool(aSettings.GetSetting("bSpatiuDubluMentiuni")) = True Then
@@ -569,15 +569,15 @@ Partial Public Class frmFacturaTip
                     ' the labels below are left aligned.
                     StrFormat.Alignment = StringAlignment.Near
                     If sDataScadenta <> "" Then
-                        Dim nOldY As Integer = 45
+                        Dim nInaltimeMentiuni As Integer = 45
                         If aSettings.GetSetting("bSpatiuDubluMentiuni") <> "" Then
                             If CBool(aSettings.GetSetting("bSpatiuDubluMentiuni")) = True Then
-                                nOldY = 90
+                                nInaltimeMentiuni = 90
                             End If
                         End If
-                        ' The notes box sits directly above the signature block, from nY − nOldY
+                        ' The notes box sits directly above the signature block, from nY − nInaltimeMentiuni
                         ' to nY, in the space the column boxes left free.
-                        rectf = New RectangleF(nMarginX, nMarginY + nY - nOldY, 750, nOldY)
+                        rectf = New RectangleF(nMarginX, nMarginY + nY - nInaltimeMentiuni, 750, nInaltimeMentiuni)
                         e.Graphics.DrawRectangle(CuloareLiniiFactura, Rectangle.Truncate(rectf))
                         e.Graphics.DrawString(sDataScadenta, fMediu, CloareTextFactura, rectf, StrFormat)
                     End If 'If sDataScadenta <> ""
@@ -928,13 +928,13 @@ Partial Public Class frmFacturaTip
 
                     StrFormat.Alignment = StringAlignment.Near
                     If sDataScadenta <> "" Then
-                        Dim nOldY As Integer = 45
+                        Dim nInaltimeMentiuni As Integer = 45
                         If aSettings.GetSetting("bSpatiuDubluMentiuni") <> "" Then
                             If CBool(aSettings.GetSetting("bSpatiuDubluMentiuni")) = True Then
-                                nOldY = 90
+                                nInaltimeMentiuni = 90
                             End If
                         End If
-                        rectf = New RectangleF(nMarginX, nMarginY + nY - nOldY, 750, nOldY)
+                        rectf = New RectangleF(nMarginX, nMarginY + nY - nInaltimeMentiuni, 750, nInaltimeMentiuni)
                         e.Graphics.DrawRectangle(CuloareLiniiFactura, Rectangle.Truncate(rectf))
                         e.Graphics.DrawString(sDataScadenta, fMediu, CloareTextFactura, rectf, StrFormat)
                     End If 'If sDataScadenta <> ""
@@ -1090,7 +1090,7 @@ Partial Public Class frmFacturaTip
                     Dim HeightDeasupraSemnatura As Integer
                     ' The same rule applies with the longer table: 276 + 573 = 849 = nY. With
                     ' notes the height becomes 528 (573 − 45) or 483 (573 − 90), matching the
-                    ' nOldY chosen below.
+                    ' nInaltimeMentiuni chosen below.
                     If sDataScadenta <> "" Then
                         If aSettings.GetSetting("bSpatiuDubluMentiuni") <> "" Then
                             If CBool(aSettings.GetSetting("bSpatiuDubluMentiuni")) = True Then
@@ -1276,13 +1276,13 @@ Partial Public Class frmFacturaTip
 
                     StrFormat.Alignment = StringAlignment.Near
                     If sDataScadenta <> "" Then
-                        Dim nOldY As Integer = 45
+                        Dim nInaltimeMentiuni As Integer = 45
                         If aSettings.GetSetting("bSpatiuDubluMentiuni") <> "" Then
                             If CBool(aSettings.GetSetting("bSpatiuDubluMentiuni")) = True Then
-                                nOldY = 90
+                                nInaltimeMentiuni = 90
                             End If
                         End If
-                        rectf = New RectangleF(nMarginX, nMarginY + nY - nOldY, 750, nOldY)
+                        rectf = New RectangleF(nMarginX, nMarginY + nY - nInaltimeMentiuni, 750, nInaltimeMentiuni)
                         e.Graphics.DrawRectangle(CuloareLiniiFactura, Rectangle.Truncate(rectf))
                         e.Graphics.DrawString(sDataScadenta, fMediu, CloareTextFactura, rectf, StrFormat)
                     End If 'If sDataScadenta <> ""
@@ -1603,13 +1603,13 @@ Partial Public Class frmFacturaTip
 
                     StrFormat.Alignment = StringAlignment.Near
                     If sDataScadenta <> "" Then
-                        Dim nOldY As Integer = 45
+                        Dim nInaltimeMentiuni As Integer = 45
                         If aSettings.GetSetting("bSpatiuDubluMentiuni") <> "" Then
                             If CBool(aSettings.GetSetting("bSpatiuDubluMentiuni")) = True Then
-                                nOldY = 90
+                                nInaltimeMentiuni = 90
                             End If
                         End If
-                        rectf = New RectangleF(nMarginX, nMarginY + nY - nOldY, 750, nOldY)
+                        rectf = New RectangleF(nMarginX, nMarginY + nY - nInaltimeMentiuni, 750, nInaltimeMentiuni)
                         e.Graphics.DrawRectangle(CuloareLiniiFactura, Rectangle.Truncate(rectf))
                         e.Graphics.DrawString(sDataScadenta, fMediu, CloareTextFactura, rectf, StrFormat)
                     End If 'If sDataScadenta <> ""
@@ -1875,13 +1875,13 @@ Partial Public Class frmFacturaTip
 
                 StrFormat.Alignment = StringAlignment.Near
                 If sDataScadenta <> "" Then
-                    Dim nOldY As Integer = 45
+                    Dim nInaltimeMentiuni As Integer = 45
                     If aSettings.GetSetting("bSpatiuDubluMentiuni") <> "" Then
                         If CBool(aSettings.GetSetting("bSpatiuDubluMentiuni")) = True Then
-                            nOldY = 90
+                            nInaltimeMentiuni = 90
                         End If
                     End If
-                    rectf = New RectangleF(nMarginX, nMarginY + nY - nOldY, 750, nOldY)
+                    rectf = New RectangleF(nMarginX, nMarginY + nY - nInaltimeMentiuni, 750, nInaltimeMentiuni)
                     e.Graphics.DrawRectangle(CuloareLiniiFactura, Rectangle.Truncate(rectf))
                     e.Graphics.DrawString(sDataScadenta, fMediu, CloareTextFactura, rectf, StrFormat)
                 End If 'If sDataScadenta <> ""
@@ -2104,13 +2104,13 @@ Partial Public Class frmFacturaTip
 
                 StrFormat.Alignment = StringAlignment.Near
                 If sDataScadenta <> "" Then
-                    Dim nOldY As Integer = 45
+                    Dim nInaltimeMentiuni As Integer = 45
                     If aSettings.GetSetting("bSpatiuDubluMentiuni") <> "" Then
                         If CBool(aSettings.GetSetting("bSpatiuDubluMentiuni")) = True Then
-                            nOldY = 90
+                            nInaltimeMentiuni = 90
                         End If
                     End If
-                    rectf = New RectangleF(nMarginX, nMarginY + nY - nOldY, 750, nOldY)
+                    rectf = New RectangleF(nMarginX, nMarginY + nY - nInaltimeMentiuni, 750, nInaltimeMentiuni)
                     e.Graphics.DrawRectangle(CuloareLiniiFactura, Rectangle.Truncate(rectf))
                     e.Graphics.DrawString(sDataScadenta, fMediu, CloareTextFactura, rectf, StrFormat)
                 End If 'If sDataScadenta <> ""
