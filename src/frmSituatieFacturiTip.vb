@@ -227,7 +227,7 @@ Public Class frmSituatieFacturiTip
 
         ' Header boxes are 275 + 525 + 200 = 1000 wide. The column widths below also add up to
         ' 1000: 4 x 90, then 200 + 100 + 100, then 3 x 80.
-        Dim RectFirma As New RectangleF(linieX, linieY, 275, 40)
+        Dim rect As New RectangleF(linieX, linieY, 275, 40)
         Dim fm As New StringFormat(StringFormatFlags.NoClip)
         Try
 
@@ -237,135 +237,135 @@ Public Class frmSituatieFacturiTip
         ' An ampersand in the company name prints as text and is not treated as a hotkey marker.
         fm.HotkeyPrefix = Drawing.Text.HotkeyPrefix.None
 
-        e.Graphics.DrawString(InfoFirma.Get_InfoFirma("Denumire"), fMedium, Brushes.Black, RectFirma, fm)
-        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+        e.Graphics.DrawString(InfoFirma.Get_InfoFirma("Denumire"), fMedium, Brushes.Black, rect, fm)
+        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-        RectFirma = New RectangleF(linieX + 275, linieY, 525, 40)
+        rect = New RectangleF(linieX + 275, linieY, 525, 40)
 
-        e.Graphics.FillRectangle(Brushes.LightGray, Rectangle.Truncate(RectFirma))
+        e.Graphics.FillRectangle(Brushes.LightGray, Rectangle.Truncate(rect))
 
-        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-        RectFirma = New RectangleF(linieX + 275, linieY + 5, 525, 20)
+        rect = New RectangleF(linieX + 275, linieY + 5, 525, 20)
 
-        e.Graphics.DrawString("Situaţie încasări facturi emise", fBig, Brushes.Black, RectFirma, fm)
+        e.Graphics.DrawString("Situaţie încasări facturi emise", fBig, Brushes.Black, rect, fm)
 
-        RectFirma = New RectangleF(linieX + 800, linieY, 200, 40)
+        rect = New RectangleF(linieX + 800, linieY, 200, 40)
 
-        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-        RectFirma = New RectangleF(linieX + 800, linieY + 10, 200, 20)
+        rect = New RectangleF(linieX + 800, linieY + 10, 200, 20)
 
         ' pageCount is 0-based, so one is added for display.
-        e.Graphics.DrawString("Pagina " & pageCount + 1 & " din " & pageTotal, fNormal, Brushes.Black, RectFirma, fm)
+        e.Graphics.DrawString("Pagina " & pageCount + 1 & " din " & pageTotal, fNormal, Brushes.Black, rect, fm)
 
 
         'tabela
 
-        RectFirma = New RectangleF(linieX, linieY + 40, 1000, 20)
+        rect = New RectangleF(linieX, linieY + 40, 1000, 20)
 
-        e.Graphics.FillRectangle(Brushes.LightGray, Rectangle.Truncate(RectFirma))
+        e.Graphics.FillRectangle(Brushes.LightGray, Rectangle.Truncate(rect))
 
-        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
 
-        RectFirma = New RectangleF(linieX, linieY + 40, 360, 20)
+        rect = New RectangleF(linieX, linieY + 40, 360, 20)
 
-        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-        RectFirma = New RectangleF(linieX, linieY + 42, 360, 15)
-        e.Graphics.DrawString("Identificare factură", fNormal, Brushes.Black, RectFirma, fm)
+        rect = New RectangleF(linieX, linieY + 42, 360, 15)
+        e.Graphics.DrawString("Identificare factură", fNormal, Brushes.Black, rect, fm)
 
-        RectFirma = New RectangleF(linieX + 360, linieY + 40, 400, 20)
+        rect = New RectangleF(linieX + 360, linieY + 40, 400, 20)
 
-        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-        RectFirma = New RectangleF(linieX + 360, linieY + 42, 400, 15)
-        e.Graphics.DrawString("Detalii cumpărător", fNormal, Brushes.Black, RectFirma, fm)
+        rect = New RectangleF(linieX + 360, linieY + 42, 400, 15)
+        e.Graphics.DrawString("Detalii cumpărător", fNormal, Brushes.Black, rect, fm)
 
-        RectFirma = New RectangleF(linieX + 760, linieY + 40, 240, 20)
+        rect = New RectangleF(linieX + 760, linieY + 40, 240, 20)
 
-        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-        RectFirma = New RectangleF(linieX + 760, linieY + 42, 240, 15)
-        e.Graphics.DrawString("Situaţie factură", fNormal, Brushes.Black, RectFirma, fm)
+        rect = New RectangleF(linieX + 760, linieY + 42, 240, 15)
+        e.Graphics.DrawString("Situaţie factură", fNormal, Brushes.Black, rect, fm)
 
         'numar factura
-        RectFirma = New RectangleF(linieX, linieY + 60, 1000, 45)
+        rect = New RectangleF(linieX, linieY + 60, 1000, 45)
 
-        e.Graphics.FillRectangle(Brushes.LightGray, Rectangle.Truncate(RectFirma))
+        e.Graphics.FillRectangle(Brushes.LightGray, Rectangle.Truncate(rect))
 
-        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-        RectFirma = New RectangleF(linieX, linieY + 60, 90, 45)
+        rect = New RectangleF(linieX, linieY + 60, 90, 45)
 
-        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-        RectFirma = New RectangleF(linieX, linieY + 65, 90, 30)
-        e.Graphics.DrawString("Serie factură", fNormal, Brushes.Black, RectFirma, fm)
+        rect = New RectangleF(linieX, linieY + 65, 90, 30)
+        e.Graphics.DrawString("Serie factură", fNormal, Brushes.Black, rect, fm)
 
-        RectFirma = New RectangleF(linieX + 90, linieY + 60, 90, 45)
+        rect = New RectangleF(linieX + 90, linieY + 60, 90, 45)
 
-        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-        RectFirma = New RectangleF(linieX + 90, linieY + 65, 90, 30)
-        e.Graphics.DrawString("Număr factură", fNormal, Brushes.Black, RectFirma, fm)
+        rect = New RectangleF(linieX + 90, linieY + 65, 90, 30)
+        e.Graphics.DrawString("Număr factură", fNormal, Brushes.Black, rect, fm)
 
-        RectFirma = New RectangleF(linieX + 180, linieY + 60, 90, 45)
+        rect = New RectangleF(linieX + 180, linieY + 60, 90, 45)
 
-        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-        RectFirma = New RectangleF(linieX + 180, linieY + 65, 90, 30)
-        e.Graphics.DrawString("Dată factură", fNormal, Brushes.Black, RectFirma, fm)
+        rect = New RectangleF(linieX + 180, linieY + 65, 90, 30)
+        e.Graphics.DrawString("Dată factură", fNormal, Brushes.Black, rect, fm)
 
-        RectFirma = New RectangleF(linieX + 270, linieY + 60, 90, 45)
+        rect = New RectangleF(linieX + 270, linieY + 60, 90, 45)
 
-        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-        RectFirma = New RectangleF(linieX + 270, linieY + 65, 90, 30)
-        e.Graphics.DrawString("Dată scad. factură", fNormal, Brushes.Black, RectFirma, fm)
+        rect = New RectangleF(linieX + 270, linieY + 65, 90, 30)
+        e.Graphics.DrawString("Dată scad. factură", fNormal, Brushes.Black, rect, fm)
 
-        RectFirma = New RectangleF(linieX + 360, linieY + 60, 200, 45)
+        rect = New RectangleF(linieX + 360, linieY + 60, 200, 45)
 
-        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-        RectFirma = New RectangleF(linieX + 360, linieY + 65, 200, 30)
-        e.Graphics.DrawString("Cumpărător", fNormal, Brushes.Black, RectFirma, fm)
+        rect = New RectangleF(linieX + 360, linieY + 65, 200, 30)
+        e.Graphics.DrawString("Cumpărător", fNormal, Brushes.Black, rect, fm)
 
-        RectFirma = New RectangleF(linieX + 560, linieY + 60, 100, 45)
+        rect = New RectangleF(linieX + 560, linieY + 60, 100, 45)
 
-        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-        RectFirma = New RectangleF(linieX + 560, linieY + 65, 100, 30)
-        e.Graphics.DrawString("Nr. ordine Reg. Com.", fNormal, Brushes.Black, RectFirma, fm)
+        rect = New RectangleF(linieX + 560, linieY + 65, 100, 30)
+        e.Graphics.DrawString("Nr. ordine Reg. Com.", fNormal, Brushes.Black, rect, fm)
 
-        RectFirma = New RectangleF(linieX + 660, linieY + 60, 100, 45)
+        rect = New RectangleF(linieX + 660, linieY + 60, 100, 45)
 
-        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-        RectFirma = New RectangleF(linieX + 660, linieY + 65, 100, 30)
-        e.Graphics.DrawString("C.I.F. / C.N.P.", fNormal, Brushes.Black, RectFirma, fm)
+        rect = New RectangleF(linieX + 660, linieY + 65, 100, 30)
+        e.Graphics.DrawString("C.I.F. / C.N.P.", fNormal, Brushes.Black, rect, fm)
 
-        RectFirma = New RectangleF(linieX + 760, linieY + 60, 80, 45)
+        rect = New RectangleF(linieX + 760, linieY + 60, 80, 45)
 
-        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-        RectFirma = New RectangleF(linieX + 760, linieY + 65, 80, 30)
-        e.Graphics.DrawString("Valoare (LEI)", fNormal, Brushes.Black, RectFirma, fm)
+        rect = New RectangleF(linieX + 760, linieY + 65, 80, 30)
+        e.Graphics.DrawString("Valoare (LEI)", fNormal, Brushes.Black, rect, fm)
 
-        RectFirma = New RectangleF(linieX + 840, linieY + 60, 80, 45)
+        rect = New RectangleF(linieX + 840, linieY + 60, 80, 45)
 
-        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-        RectFirma = New RectangleF(linieX + 840, linieY + 65, 80, 30)
-        e.Graphics.DrawString("Achitat (LEI)", fNormal, Brushes.Black, RectFirma, fm)
+        rect = New RectangleF(linieX + 840, linieY + 65, 80, 30)
+        e.Graphics.DrawString("Achitat (LEI)", fNormal, Brushes.Black, rect, fm)
 
-        RectFirma = New RectangleF(linieX + 920, linieY + 60, 80, 45)
+        rect = New RectangleF(linieX + 920, linieY + 60, 80, 45)
 
-        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+        e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-        RectFirma = New RectangleF(linieX + 920, linieY + 65, 80, 30)
-        e.Graphics.DrawString("Rest(LEI)", fNormal, Brushes.Black, RectFirma, fm)
+        rect = New RectangleF(linieX + 920, linieY + 65, 80, 30)
+        e.Graphics.DrawString("Rest(LEI)", fNormal, Brushes.Black, rect, fm)
 
 
         'desenez tabela pana la sfarsit de pagina 
@@ -373,38 +373,38 @@ Public Class frmSituatieFacturiTip
             ' Body rows start at y = 35 + 105 = 140 and are each 45 high. Slot 14 ends at 140 + 15
             ' x 45 = 815.
             i = linieY + (j * 45) + 105
-            RectFirma = New RectangleF(linieX, i, 1000, 45)
-            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+            rect = New RectangleF(linieX, i, 1000, 45)
+            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-            RectFirma = New RectangleF(linieX, i, 90, 45)
-            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+            rect = New RectangleF(linieX, i, 90, 45)
+            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-            RectFirma = New RectangleF(linieX + 90, i, 90, 45)
-            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+            rect = New RectangleF(linieX + 90, i, 90, 45)
+            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-            RectFirma = New RectangleF(linieX + 180, i, 90, 45)
-            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+            rect = New RectangleF(linieX + 180, i, 90, 45)
+            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-            RectFirma = New RectangleF(linieX + 270, i, 90, 45)
-            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+            rect = New RectangleF(linieX + 270, i, 90, 45)
+            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-            RectFirma = New RectangleF(linieX + 360, i, 200, 45)
-            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+            rect = New RectangleF(linieX + 360, i, 200, 45)
+            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-            RectFirma = New RectangleF(linieX + 560, i, 100, 45)
-            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+            rect = New RectangleF(linieX + 560, i, 100, 45)
+            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-            RectFirma = New RectangleF(linieX + 660, i, 100, 45)
-            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+            rect = New RectangleF(linieX + 660, i, 100, 45)
+            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-            RectFirma = New RectangleF(linieX + 760, i, 80, 45)
-            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+            rect = New RectangleF(linieX + 760, i, 80, 45)
+            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-            RectFirma = New RectangleF(linieX + 840, i, 80, 45)
-            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+            rect = New RectangleF(linieX + 840, i, 80, 45)
+            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
-            RectFirma = New RectangleF(linieX + 920, i, 80, 45)
-            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(RectFirma))
+            rect = New RectangleF(linieX + 920, i, 80, 45)
+            e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(rect))
 
         Next
 
@@ -423,53 +423,53 @@ Public Class frmSituatieFacturiTip
         End If
 
         i = linieY + 105
-        RectFirma = New RectangleF(linieX, i, 90, 45)
+        rect = New RectangleF(linieX, i, 90, 45)
 
         ' Row index is pageCount x (linesPerPage + 1). For example, page 2 (pageCount = 1) starts
         ' at row 15.
         linie = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(0).Value.ToString()
-        e.Graphics.DrawString(linie, fSmall, Brushes.Black, RectFirma, fm)
+        e.Graphics.DrawString(linie, fSmall, Brushes.Black, rect, fm)
 
-        RectFirma = New RectangleF(linieX + 90, i, 90, 45)
+        rect = New RectangleF(linieX + 90, i, 90, 45)
         linie = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(1).Value.ToString()
-        e.Graphics.DrawString(linie, fSmall, Brushes.Black, RectFirma, fm)
+        e.Graphics.DrawString(linie, fSmall, Brushes.Black, rect, fm)
 
-        RectFirma = New RectangleF(linieX + 180, i, 90, 45)
+        rect = New RectangleF(linieX + 180, i, 90, 45)
         linie = Format(dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(2).Value, "dd.MM.yyyy")
-        e.Graphics.DrawString(linie, fSmall, Brushes.Black, RectFirma, fm)
+        e.Graphics.DrawString(linie, fSmall, Brushes.Black, rect, fm)
 
-        RectFirma = New RectangleF(linieX + 270, i, 90, 45)
+        rect = New RectangleF(linieX + 270, i, 90, 45)
 
         ' A blank due date prints as empty text and is not formatted as a date.
         If (dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(3).Value.ToString() <> "") Then
             linie = Format(dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(3).Value, "dd.MM.yyyy")
         Else : linie = ""
         End If
-        e.Graphics.DrawString(linie, fSmall, Brushes.Black, RectFirma, fm)
+        e.Graphics.DrawString(linie, fSmall, Brushes.Black, rect, fm)
 
-        RectFirma = New RectangleF(linieX + 360, i, 200, 45)
+        rect = New RectangleF(linieX + 360, i, 200, 45)
         linie = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(4).Value.ToString()
-        e.Graphics.DrawString(linie, fSmall, Brushes.Black, RectFirma, fm)
+        e.Graphics.DrawString(linie, fSmall, Brushes.Black, rect, fm)
 
-        RectFirma = New RectangleF(linieX + 560, i, 100, 45)
+        rect = New RectangleF(linieX + 560, i, 100, 45)
         linie = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(5).Value.ToString()
-        e.Graphics.DrawString(linie, fSmall, Brushes.Black, RectFirma, fm)
+        e.Graphics.DrawString(linie, fSmall, Brushes.Black, rect, fm)
 
-        RectFirma = New RectangleF(linieX + 660, i, 100, 45)
+        rect = New RectangleF(linieX + 660, i, 100, 45)
         linie = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(6).Value.ToString()
-        e.Graphics.DrawString(linie, fSmall, Brushes.Black, RectFirma, fm)
+        e.Graphics.DrawString(linie, fSmall, Brushes.Black, rect, fm)
 
-        RectFirma = New RectangleF(linieX + 760, i, 80, 45)
+        rect = New RectangleF(linieX + 760, i, 80, 45)
         linie = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(7).Value.ToString()
-        e.Graphics.DrawString(linie, fSmall, Brushes.Black, RectFirma, fm)
+        e.Graphics.DrawString(linie, fSmall, Brushes.Black, rect, fm)
 
-        RectFirma = New RectangleF(linieX + 840, i, 80, 45)
+        rect = New RectangleF(linieX + 840, i, 80, 45)
         linie = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(8).Value.ToString()
-        e.Graphics.DrawString(linie, fSmall, Brushes.Black, RectFirma, fm)
+        e.Graphics.DrawString(linie, fSmall, Brushes.Black, rect, fm)
 
-        RectFirma = New RectangleF(linieX + 920, i, 80, 45)
+        rect = New RectangleF(linieX + 920, i, 80, 45)
         linie = dbGridView.Rows(pageCount * (linesPerPage + 1)).Cells(9).Value.ToString()
-        e.Graphics.DrawString(linie, fSmall, Brushes.Black, RectFirma, fm)
+        e.Graphics.DrawString(linie, fSmall, Brushes.Black, rect, fm)
 
         While (k <= linesPerPage)
 
@@ -486,50 +486,50 @@ Public Class frmSituatieFacturiTip
             ' Slot k sits k x 45 below the first body row. It matches the boxes drawn in the grid
             ' loop above.
             i = linieY + (k * 45) + 105
-            RectFirma = New RectangleF(linieX, i, 90, 45)
+            rect = New RectangleF(linieX, i, 90, 45)
 
             linie = dbGridView.Rows((pageCount * (linesPerPage + 1)) + k).Cells(0).Value.ToString()
-            e.Graphics.DrawString(linie, fSmall, Brushes.Black, RectFirma, fm)
+            e.Graphics.DrawString(linie, fSmall, Brushes.Black, rect, fm)
 
-            RectFirma = New RectangleF(linieX + 90, i, 90, 45)
+            rect = New RectangleF(linieX + 90, i, 90, 45)
             linie = dbGridView.Rows((pageCount * (linesPerPage + 1)) + k).Cells(1).Value.ToString()
-            e.Graphics.DrawString(linie, fSmall, Brushes.Black, RectFirma, fm)
+            e.Graphics.DrawString(linie, fSmall, Brushes.Black, rect, fm)
 
-            RectFirma = New RectangleF(linieX + 180, i, 90, 45)
+            rect = New RectangleF(linieX + 180, i, 90, 45)
             linie = Format(dbGridView.Rows((pageCount * (linesPerPage + 1)) + k).Cells(2).Value, "dd.MM.yyyy")
-            e.Graphics.DrawString(linie, fSmall, Brushes.Black, RectFirma, fm)
+            e.Graphics.DrawString(linie, fSmall, Brushes.Black, rect, fm)
 
-            RectFirma = New RectangleF(linieX + 270, i, 90, 45)
+            rect = New RectangleF(linieX + 270, i, 90, 45)
 
             If (dbGridView.Rows((pageCount * (linesPerPage + 1)) + k).Cells(3).Value.ToString() <> "") Then
                 linie = Format(dbGridView.Rows((pageCount * (linesPerPage + 1)) + k).Cells(3).Value, "dd.MM.yyyy")
             Else : linie = ""
             End If
-            e.Graphics.DrawString(linie, fSmall, Brushes.Black, RectFirma, fm)
+            e.Graphics.DrawString(linie, fSmall, Brushes.Black, rect, fm)
 
-            RectFirma = New RectangleF(linieX + 360, i, 200, 45)
+            rect = New RectangleF(linieX + 360, i, 200, 45)
             linie = dbGridView.Rows((pageCount * (linesPerPage + 1)) + k).Cells(4).Value.ToString()
-            e.Graphics.DrawString(linie, fSmall, Brushes.Black, RectFirma, fm)
+            e.Graphics.DrawString(linie, fSmall, Brushes.Black, rect, fm)
 
-            RectFirma = New RectangleF(linieX + 560, i, 100, 45)
+            rect = New RectangleF(linieX + 560, i, 100, 45)
             linie = dbGridView.Rows((pageCount * (linesPerPage + 1)) + k).Cells(5).Value.ToString()
-            e.Graphics.DrawString(linie, fSmall, Brushes.Black, RectFirma, fm)
+            e.Graphics.DrawString(linie, fSmall, Brushes.Black, rect, fm)
 
-            RectFirma = New RectangleF(linieX + 660, i, 100, 45)
+            rect = New RectangleF(linieX + 660, i, 100, 45)
             linie = dbGridView.Rows((pageCount * (linesPerPage + 1)) + k).Cells(6).Value.ToString()
-            e.Graphics.DrawString(linie, fSmall, Brushes.Black, RectFirma, fm)
+            e.Graphics.DrawString(linie, fSmall, Brushes.Black, rect, fm)
 
-            RectFirma = New RectangleF(linieX + 760, i, 80, 45)
+            rect = New RectangleF(linieX + 760, i, 80, 45)
             linie = dbGridView.Rows((pageCount * (linesPerPage + 1)) + k).Cells(7).Value.ToString()
-            e.Graphics.DrawString(linie, fSmall, Brushes.Black, RectFirma, fm)
+            e.Graphics.DrawString(linie, fSmall, Brushes.Black, rect, fm)
 
-            RectFirma = New RectangleF(linieX + 840, i, 80, 45)
+            rect = New RectangleF(linieX + 840, i, 80, 45)
             linie = dbGridView.Rows((pageCount * (linesPerPage + 1)) + k).Cells(8).Value.ToString()
-            e.Graphics.DrawString(linie, fSmall, Brushes.Black, RectFirma, fm)
+            e.Graphics.DrawString(linie, fSmall, Brushes.Black, rect, fm)
 
-            RectFirma = New RectangleF(linieX + 920, i, 80, 45)
+            rect = New RectangleF(linieX + 920, i, 80, 45)
             linie = dbGridView.Rows((pageCount * (linesPerPage + 1)) + k).Cells(9).Value.ToString()
-            e.Graphics.DrawString(linie, fSmall, Brushes.Black, RectFirma, fm)
+            e.Graphics.DrawString(linie, fSmall, Brushes.Black, rect, fm)
 
             k = k + 1
         End While
