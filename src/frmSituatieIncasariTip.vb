@@ -153,9 +153,9 @@ Public Class frmSituatieIncasariTip
         Dim j As Integer
         Dim nRow As Integer = 1
 
-        Dim FontDefFD As New Font("Arial", 14, FontStyle.Bold, GraphicsUnit.Point)
-        Dim FontRefFD As New Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point)
-        Dim FontName As New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point)
+        Dim FontTitlu As New Font("Arial", 14, FontStyle.Bold, GraphicsUnit.Point)
+        Dim FontFirma As New Font("Arial", 11, FontStyle.Bold, GraphicsUnit.Point)
+        Dim FontPagina As New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point)
         Dim FontTextHead As New Font("Arial", 9, FontStyle.Regular, GraphicsUnit.Point)
         Dim FontText As New Font("Arial", 8, FontStyle.Regular, GraphicsUnit.Point)
         Dim FontTextBold As New Font("Arial", 8, FontStyle.Bold, GraphicsUnit.Point)
@@ -181,7 +181,7 @@ Public Class frmSituatieIncasariTip
         fmt.Alignment = StringAlignment.Center
         fmt.HotkeyPrefix = System.Drawing.Text.HotkeyPrefix.None
 
-        e.Graphics.DrawString(xmlSettings.GetSetting("Denumire"), FontRefFD, Brushes.Black, bound, fmt)
+        e.Graphics.DrawString(xmlSettings.GetSetting("Denumire"), FontFirma, Brushes.Black, bound, fmt)
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(bound))
 
         ' The three header boxes are 275, 525 and 200 wide, at offsets 0, 275 and 800, adding up
@@ -191,7 +191,7 @@ Public Class frmSituatieIncasariTip
         e.Graphics.DrawRectangle(Pens.Black, Rectangle.Truncate(bound))
 
         bound = New RectangleF(leftMargin + 275, topMargin + 5, 525, 20)
-        e.Graphics.DrawString(frmSituatieIncasari.Text, FontDefFD, Brushes.Black, bound, fmt)
+        e.Graphics.DrawString(frmSituatieIncasari.Text, FontTitlu, Brushes.Black, bound, fmt)
 
         'Antet pagina
         bound = New RectangleF(leftMargin + 800, topMargin, 200, 40)
@@ -199,7 +199,7 @@ Public Class frmSituatieIncasariTip
 
         bound = New RectangleF(leftMargin + 800, topMargin + 10, 200, 20)
         ' pageCount is zero-based, hence the + 1.
-        e.Graphics.DrawString("Pagina " & pageCount + 1 & " din " & pageTotal, FontName, Brushes.Black, bound, fmt)
+        e.Graphics.DrawString("Pagina " & pageCount + 1 & " din " & pageTotal, FontPagina, Brushes.Black, bound, fmt)
 
         'Antet tabel
         bound = New RectangleF(leftMargin, topMargin + 40, 1000, 65)
@@ -594,9 +594,9 @@ Public Class frmSituatieIncasariTip
             End If
         End If
         Finally
-            FontDefFD.Dispose()
-            FontRefFD.Dispose()
-            FontName.Dispose()
+            FontTitlu.Dispose()
+            FontFirma.Dispose()
+            FontPagina.Dispose()
             FontTextHead.Dispose()
             FontText.Dispose()
             FontTextBold.Dispose()
