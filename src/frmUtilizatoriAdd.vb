@@ -388,21 +388,21 @@ Public Class frmUtilizatoriAdd
     Private Sub ComboBox3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox3.SelectedIndexChanged
         Dim ConnString As String
         ConnString = My.Settings.pelvoDorConnectionString
-        Dim myObjClients As SqlConnection
-        Dim myObjClients1 As New SqlCommand
+        Dim myObjAngajati As SqlConnection
+        Dim myObjAngajati1 As New SqlCommand
         Dim Data As SqlDataReader
 
         Me.Cursor = Cursors.WaitCursor
 
-        myObjClients = New SqlConnection(ConnString)
+        myObjAngajati = New SqlConnection(ConnString)
 
         Try
-            myObjClients.Open()
+            myObjAngajati.Open()
 
-            myObjClients1 = myObjClients.CreateCommand
-            myObjClients1.CommandText = "SELECT Functia, NrMarca, Email FROM Angajati WHERE NumePrenume=@NumePrenume"
-            myObjClients1.Parameters.AddWithValue("@NumePrenume", ComboBox3.Text)
-            Data = myObjClients1.ExecuteReader()
+            myObjAngajati1 = myObjAngajati.CreateCommand
+            myObjAngajati1.CommandText = "SELECT Functia, NrMarca, Email FROM Angajati WHERE NumePrenume=@NumePrenume"
+            myObjAngajati1.Parameters.AddWithValue("@NumePrenume", ComboBox3.Text)
+            Data = myObjAngajati1.ExecuteReader()
 
             While Data.Read()
 
@@ -419,9 +419,9 @@ Public Class frmUtilizatoriAdd
             Me.Cursor = Cursors.Arrow
             MsgBox("Eroare (GetDetaliiAngajat): " & vbCrLf & "Sursă: " & exp.Source & vbCrLf & "Mesaj: " & exp.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "pelvoDor PRO")
         Finally
-            myObjClients.Close()
-            myObjClients.Dispose()
-            myObjClients1.Dispose()
+            myObjAngajati.Close()
+            myObjAngajati.Dispose()
+            myObjAngajati1.Dispose()
         End Try
     End Sub
 
