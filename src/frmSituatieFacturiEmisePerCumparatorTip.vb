@@ -1,5 +1,5 @@
 Imports System.Drawing.Printing
-Imports ixmeLia.FunctiiGenerale
+Imports ixmeLia.General
 Public Class frmSituatieFacturiEmisePerCumparatorTip
 
     ''' <summary>
