@@ -35,32 +35,32 @@ Public Class frmClientiImp
             Exit Sub
         End If
 
-        Dim iContorImp As Integer = 0
-        Dim bRowOK, bValueOK As Boolean
+        Dim nContor As Integer = 0
+        Dim bRowData, bNextRecord As Boolean
 
-        Dim bSkip1Row As Boolean = False
-        Dim bWorksheetOptions As Boolean = False
+        Dim bIgnoreFirstRow As Boolean = False
+        Dim bCheckWorkSheetOptions As Boolean = False
 
-        Dim bTable As Boolean = False
+        Dim bNextRow As Boolean = False
 
         ' Byte is enough because the count is reset at 12.
-        Dim iColoana As Byte = 0
+        Dim nCountColoane As Byte = 0
         Dim sDenumire, sNrRegCom, sCIF_CNP, sSediul, sJudetul, sContul, sBanca, sPersoanaDeContact, sTelefon, sFax, sEmail, sObservatii As String
         sDenumire = "" : sNrRegCom = "" : sCIF_CNP = "" : sSediul = "" : sJudetul = "" : sContul = "" : sBanca = "" : sPersoanaDeContact = "" : sTelefon = "" : sFax = "" : sEmail = "" : sObservatii = ""
 
 
         If CheckBox1.Checked = True Then
-            bSkip1Row = True
+            bIgnoreFirstRow = True
         Else
-            bSkip1Row = False
+            bIgnoreFirstRow = False
         End If
 
         Try
             
             Me.Cursor = Cursors.WaitCursor
-            bRowOK = False
-            bValueOK = False
-            iColoana = 0
+            bRowData = False
+            bNextRecord = False
+            nCountColoane = 0
 
             ' The reader is opened on the path chosen in the dialog, since the text box is
             ' read-only and only the dialog fills it.
@@ -74,30 +74,30 @@ Public Class frmClientiImp
                 Select Case reader.NodeType
                     Case Xml.XmlNodeType.Element
                         If reader.Name = "WorksheetOptions" Then
-                            bWorksheetOptions = True
+                            bCheckWorkSheetOptions = True
                         End If
 
                         ' Text before the first Row, such as document properties and styles, is
                         ' never collected.
-                        If reader.Name = "Row" And Not bTable Then
-                            bTable = True
-                            If Not bSkip1Row Then bRowOK = True
+                        If reader.Name = "Row" And Not bNextRow Then
+                            bNextRow = True
+                            If Not bIgnoreFirstRow Then bRowData = True
                         End If
 
                     Case Xml.XmlNodeType.Text
                         ' A finished record is sent when the next text node arrives, or after the loop. That
                         ' node is then also stored as field 1 of the following record.
-                        If bValueOK Then
-                            If Import.ImportaClienti(sDenumire, sNrRegCom, sCIF_CNP, sSediul, sJudetul, sContul, sBanca, sPersoanaDeContact, sTelefon, sFax, sEmail, sObservatii) Then iContorImp = iContorImp + 1
-                            bValueOK = False
+                        If bNextRecord Then
+                            If Import.ImportaClienti(sDenumire, sNrRegCom, sCIF_CNP, sSediul, sJudetul, sContul, sBanca, sPersoanaDeContact, sTelefon, sFax, sEmail, sObservatii) Then nContor = nContor + 1
+                            bNextRecord = False
                             ' WorksheetOptions follows the table. Its first text node flushes the
                             ' last row, and the loop stops so option values are not read as data.
-                            If bWorksheetOptions Then Exit While
+                            If bCheckWorkSheetOptions Then Exit While
                         End If
 
-                        If bRowOK Then
-                            iColoana = iColoana + 1
-                            Select Case iColoana
+                        If bRowData Then
+                            nCountColoane = nCountColoane + 1
+                            Select Case nCountColoane
                                 Case 1 : sDenumire = reader.Value.ToString
                                 Case 2 : sNrRegCom = reader.Value.ToString
                                 Case 3 : sCIF_CNP = reader.Value.ToString
@@ -111,24 +111,24 @@ Public Class frmClientiImp
                                 Case 11 : sEmail = reader.Value.ToString
                                 Case 12
                                     sObservatii = reader.Value.ToString
-                                    bValueOK = True
-                                    iColoana = 0
+                                    bNextRecord = True
+                                    nCountColoane = 0
                             End Select
                         End If
 
 
-                        If bTable Then
+                        If bNextRow Then
                             ' With the header option on, the first twelve text nodes after the
                             ' first Row are discarded before capture starts.
-                            If bSkip1Row Then
-                                iColoana = iColoana + 1
-                                If iColoana = 12 Then
-                                    iColoana = 0
-                                    bSkip1Row = False
-                                    bRowOK = True
+                            If bIgnoreFirstRow Then
+                                nCountColoane = nCountColoane + 1
+                                If nCountColoane = 12 Then
+                                    nCountColoane = 0
+                                    bIgnoreFirstRow = False
+                                    bRowData = True
                                 End If
                             Else
-                                bRowOK = True
+                                bRowData = True
                             End If
                         End If
 
@@ -138,9 +138,9 @@ Public Class frmClientiImp
                 reader.Close()
             End Try
 
-            If bValueOK Then
-                If Import.ImportaClienti(sDenumire, sNrRegCom, sCIF_CNP, sSediul, sJudetul, sContul, sBanca, sPersoanaDeContact, sTelefon, sFax, sEmail, sObservatii) Then iContorImp = iContorImp + 1
-                bValueOK = False
+            If bNextRecord Then
+                If Import.ImportaClienti(sDenumire, sNrRegCom, sCIF_CNP, sSediul, sJudetul, sContul, sBanca, sPersoanaDeContact, sTelefon, sFax, sEmail, sObservatii) Then nContor = nContor + 1
+                bNextRecord = False
             End If
 
             Try
@@ -154,7 +154,7 @@ Public Class frmClientiImp
 
             Application.DoEvents()
             Me.Cursor = Cursors.Arrow
-            MsgBox("Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate " & iContorImp & " înregistrări!", MsgBoxStyle.Information, "pelvoDor PRO")
+            MsgBox("Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate " & nContor & " înregistrări!", MsgBoxStyle.Information, "pelvoDor PRO")
         
             Me.Close()
         Catch ex As Exception
