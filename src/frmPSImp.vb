@@ -29,27 +29,27 @@ Public Class frmPSImp
             Exit Sub
         End If
 
-        Dim fffNr As Integer = 0
-        Dim fffStartRow, fffStartCell As Boolean
-        Dim fffIgnoreFirstRow As Boolean = False
-        Dim fffEliminaCladire As Boolean = False
-        Dim fffRowStart As Boolean = False
+        Dim nContor As Integer = 0
+        Dim bRowData, bNextRecord As Boolean
+        Dim bIgnoreFirstRow As Boolean = False
+        Dim bCheckWorkSheetOptions As Boolean = False
+        Dim bNextRow As Boolean = False
         ' Cele 5 celule ale unui rand, in ordinea exportului XML din frmPS
-        Dim fffRowCount As Byte = 0
-        Dim fff1, fff2, fff3, fff4, fff5 As String
-        fff1 = "" : fff2 = "" : fff3 = "" : fff4 = "" : fff5 = ""
+        Dim nCountColoane As Byte = 0
+        Dim sDenumirePS, sCodPS, sUnitateDeMasuraPS, sPretUnitarPS, sObservatiiPS As String
+        sDenumirePS = "" : sCodPS = "" : sUnitateDeMasuraPS = "" : sPretUnitarPS = "" : sObservatiiPS = ""
 
         If CheckBox1.Checked = True Then
-            fffIgnoreFirstRow = True
+            bIgnoreFirstRow = True
         Else
-            fffIgnoreFirstRow = False
+            bIgnoreFirstRow = False
         End If
 
         Try
             Me.Cursor = Cursors.WaitCursor
-            fffStartRow = False
-            fffStartCell = False
-            fffRowCount = 0
+            bRowData = False
+            bNextRecord = False
+            nCountColoane = 0
 
             Dim reader As System.Xml.XmlTextReader = New System.Xml.XmlTextReader(TextBox1.Text)
             reader.XmlResolver = Nothing
@@ -58,44 +58,44 @@ Public Class frmPSImp
                 Select Case reader.NodeType
                     Case Xml.XmlNodeType.Element
                         If reader.Name = "WorksheetOptions" Then
-                            fffEliminaCladire = True
+                            bCheckWorkSheetOptions = True
                         End If
-                        If reader.Name = "Row" And Not fffRowStart Then
-                            fffRowStart = True
-                            If Not fffIgnoreFirstRow Then fffStartRow = True
+                        If reader.Name = "Row" And Not bNextRow Then
+                            bNextRow = True
+                            If Not bIgnoreFirstRow Then bRowData = True
                         End If
 
                     Case Xml.XmlNodeType.Text
-                        If fffStartCell Then
-                            If Import.ImportaProdusServiciu(fff1, fff2, fff3, CDbl(fff4), fff5) Then fffNr = fffNr + 1
-                            fffStartCell = False
-                            If fffEliminaCladire Then Exit While
+                        If bNextRecord Then
+                            If Import.ImportaProdusServiciu(sDenumirePS, sCodPS, sUnitateDeMasuraPS, CDbl(sPretUnitarPS), sObservatiiPS) Then nContor = nContor + 1
+                            bNextRecord = False
+                            If bCheckWorkSheetOptions Then Exit While
                         End If
 
-                        If fffStartRow Then
-                            fffRowCount = fffRowCount + 1
-                            Select Case fffRowCount
-                                Case 1 : fff1 = reader.Value
-                                Case 2 : fff2 = reader.Value
-                                Case 3 : fff3 = reader.Value
-                                Case 4 : fff4 = reader.Value
+                        If bRowData Then
+                            nCountColoane = nCountColoane + 1
+                            Select Case nCountColoane
+                                Case 1 : sDenumirePS = reader.Value
+                                Case 2 : sCodPS = reader.Value
+                                Case 3 : sUnitateDeMasuraPS = reader.Value
+                                Case 4 : sPretUnitarPS = reader.Value
                                 Case 5
-                                    fff5 = reader.Value
-                                    fffStartCell = True
-                                    fffRowCount = 0
+                                    sObservatiiPS = reader.Value
+                                    bNextRecord = True
+                                    nCountColoane = 0
                             End Select
                         End If
 
-                        If fffRowStart Then
-                            If fffIgnoreFirstRow Then
-                                fffRowCount = fffRowCount + 1
-                                If fffRowCount = 5 Then
-                                    fffRowCount = 0
-                                    fffIgnoreFirstRow = False
-                                    fffStartRow = True
+                        If bNextRow Then
+                            If bIgnoreFirstRow Then
+                                nCountColoane = nCountColoane + 1
+                                If nCountColoane = 5 Then
+                                    nCountColoane = 0
+                                    bIgnoreFirstRow = False
+                                    bRowData = True
                                 End If
                             Else
-                                fffStartRow = True
+                                bRowData = True
                             End If
                         End If
 
@@ -105,9 +105,9 @@ Public Class frmPSImp
                 reader.Close()
             End Try
 
-            If fffStartCell Then
-                If Import.ImportaProdusServiciu(fff1, fff2, fff3, CDbl(fff4), fff5) Then fffNr = fffNr + 1
-                fffStartCell = False
+            If bNextRecord Then
+                If Import.ImportaProdusServiciu(sDenumirePS, sCodPS, sUnitateDeMasuraPS, CDbl(sPretUnitarPS), sObservatiiPS) Then nContor = nContor + 1
+                bNextRecord = False
             End If
 
             Try
@@ -120,7 +120,7 @@ Public Class frmPSImp
 
             Application.DoEvents()
             Me.Cursor = Cursors.Arrow
-            MsgBox("Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate " & fffNr & " înregistrări!", MsgBoxStyle.Information, "pelvoDor PRO")
+            MsgBox("Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate " & nContor & " înregistrări!", MsgBoxStyle.Information, "pelvoDor PRO")
             Me.Close()
         Catch ex As Exception
             Try
