@@ -201,13 +201,12 @@ Partial Public Class frmFacturaAdd
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         If DataGridView3.Rows.Count = 0 Then
-            ' 48 + 0 shows an exclamation icon with only an OK button.
-            MsgBox("Lista cu produse/servicii este goală!", 48 + 0, "Atenţie!")
+            MsgBox("Lista cu produse/servicii este goală!", MsgBoxStyle.Exclamation, "Atenţie!")
         ElseIf DataGridView3.CurrentRow Is Nothing Then
             ' do nothing
         Else
-            ' 4 + 32 shows Yes/No buttons with a question icon; only Yes removes the row.
-            If MsgBox("Doriţi să ştergeţi produsul/serviciul '" & Convert.ToString(DataGridView3.CurrentRow.Cells(0).Value) & "'?", 4 + 32, "Şterge") = MsgBoxResult.Yes Then
+            ' Only Yes removes the row.
+            If MsgBox("Doriţi să ştergeţi produsul/serviciul '" & Convert.ToString(DataGridView3.CurrentRow.Cells(0).Value) & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Şterge") = MsgBoxResult.Yes Then
                 Me.DataGridView3.Rows.Remove(DataGridView3.CurrentRow)
                 ' Runs after the removal so the totals cover only the remaining rows.
                 CalculeazaTotaluri(ComboBox1, DataGridView3, Label24, Label21, Label26)
