@@ -430,7 +430,7 @@ Public Class frmClienti
                 Dim sInner As String = ""
                 If sEx.InnerException IsNot Nothing Then sInner = sEx.InnerException.ToString
                 ' The inner exception, when there is one, is shown before the main message.
-                MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul." & vbCrLf & sInner & vbCrLf & sEx.Message.ToString, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul." & vbCrLf & sInner & vbCrLf & sEx.Message, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
 
             End Try
 
