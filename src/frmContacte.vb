@@ -271,7 +271,7 @@ Public Class frmContacte
 
                 Dim sInner As String = ""
                 If sEx.InnerException IsNot Nothing Then sInner = sEx.InnerException.ToString
-                MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul." & vbCrLf & sInner & vbCrLf & sEx.Message.ToString, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                MessageBox.Show("A apărut o eroare în timp ce încercam să export fişierul." & vbCrLf & sInner & vbCrLf & sEx.Message, "Eroare la export", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
 
             End Try
 
