@@ -1,6 +1,10 @@
 Option Explicit On
 Public Class frmAvizeTipA5
 
+    ' The page being drawn, from 0. Each page repeats the whole note and shows the rows that
+    ' fall in its item box.
+    Private nPaginaCurenta As Integer
+
     Private Sub frmAvizeTipA5_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The form is disposed on every close, so a caller must create a new instance to show it
         ' again.
@@ -76,8 +80,12 @@ Public Class frmAvizeTipA5
     Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
         Close()
     End Sub
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        ' The preview and the printer each run the document from its first page.
+        nPaginaCurenta = 0
+    End Sub
     ''' <summary>
-    ''' This draws a single fixed-layout page in printer units of 1/100 inch. The width is 35 + 750
+    ''' This draws one fixed-layout page in printer units of 1/100 inch. The width is 35 + 750
     ''' = 785, or 7.85 in. Fields come from the selected cells of frmMain.DataGridView10 by index,
     ''' up to 27, so the selection must supply those cells in that order.
     ''' </summary>
@@ -110,7 +118,6 @@ Public Class frmAvizeTipA5
             ' OverflowException.
             nInaltimeLinie = Val(appSettings.GetSetting("nNumarLiniiText")) * 12
         End If
-        ToolStripStatusLabel2.Text = "Număr de pagini: 1"
 
         Dim culTextFactura As SolidBrush
         If appSettings.GetSetting("nCuloareTextFactura") = "" Then
@@ -312,13 +319,18 @@ Public Class frmAvizeTipA5
         ' when stored in an Integer.
         nNrPoz = arr.Length / 5
 
+        ' Every row is still drawn, so the total covers the whole note, but only the rows of this
+        ' page show: the item box is the clip and earlier pages' rows are shifted up out of it.
+        Dim nRanduriPePagina As Integer = Math.Max(1, Int(nInaltimeColoane / nInaltimeLinie))
+        Dim stareGrafica = e.Graphics.Save()
+        e.Graphics.SetClip(New RectangleF(nLeft, nTop + 205, 750, nRanduriPePagina * nInaltimeLinie))
+        e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
         For i = 1 To nNrPoz
             txtFormat.Dispose()
             txtFormat = New StringFormat(StringFormatFlags.NoClip)
             txtFormat.Alignment = StringAlignment.Center
-            ' Row i starts at 205 + (i - 1) * nInaltimeLinie. Nothing checks the row count against
-            ' nInaltimeColoane, so with the default 24 per row only five rows fit in the 140 box (5 x 24
-            ' = 120).
+            ' Row i starts at 205 + (i - 1) * nInaltimeLinie, before the page shift. With the default
+            ' 24 per row five rows fit in the 140 box (5 x 24 = 120), so rows 6 to 10 go on page 2.
             r = New RectangleF(nLeft, nTop + 205 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie) 'rectangle
             e.Graphics.DrawString(i.ToString, myFontC, culTextFactura, r, txtFormat)
 
@@ -358,6 +370,7 @@ Public Class frmAvizeTipA5
             End If
 
         Next i
+        e.Graphics.Restore(stareGrafica)
         nTotalDePlata = nTotalFaraTVA + nTotalTVA
 
         txtFormat.Alignment = StringAlignment.Near
@@ -418,8 +431,10 @@ Public Class frmAvizeTipA5
         myFontC.Dispose()
         myFontD.Dispose()
         txtFormat.Dispose()
-        ' All items must fit on this page, because a second page is never requested.
-        e.HasMorePages = False
+        ' Another page follows while rows are left for it.
+        nPaginaCurenta += 1
+        ToolStripStatusLabel2.Text = "Număr de pagini: " & nPaginaCurenta
+        e.HasMorePages = nNrPoz > nPaginaCurenta * nRanduriPePagina
 
     End Sub
 
