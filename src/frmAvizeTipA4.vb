@@ -3,6 +3,10 @@ Imports System.Drawing.Text
 
 Public Class frmAvizeTipA4
 
+    ' The page being drawn, from 0. Each page repeats the whole note and shows the rows that
+    ' fall in its item box.
+    Private nPaginaCurenta As Integer
+
 #Region "Form's Events"
 
     Private Sub frmAvizeTipA4_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -93,6 +97,11 @@ Public Class frmAvizeTipA4
 
 #Region "Print Events"
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        ' The preview and the printer each run the document from its first page.
+        nPaginaCurenta = 0
+    End Sub
+
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' Margins are in the page's default unit, hundredths of an inch, so 35 + 750 = 785 stays
         ' within the roughly 827 width of A4.
@@ -123,8 +132,6 @@ Public Class frmAvizeTipA4
             Else
                 nInaltime = Val(aSettings.GetSetting("nNumarLiniiText")) * 15
             End If
-
-            ToolStripStatusLabel2.Text = "Număr de pagini: 1"
 
             Dim brush As SolidBrush
             If aSettings.GetSetting("nCuloareTextFactura") = "" Then
@@ -329,6 +336,13 @@ Public Class frmAvizeTipA4
             ' which is rounded when assigned to the Integer.
             Dim j As Integer = m.Length / 5
 
+            ' Every row is still drawn, so the total covers the whole note, but only the rows of
+            ' this page show: the item box is the clip and earlier pages' rows are shifted up out
+            ' of it. At the default row height the 573 body holds 19 rows (573 / 30).
+            Dim nRanduriPePagina As Integer = Math.Max(1, Int(nInaltimeColoane / nInaltime))
+            Dim stareGrafica = e.Graphics.Save()
+            e.Graphics.SetClip(New RectangleF(x, y + 276, 750, nRanduriPePagina * nInaltime))
+            e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltime)
             nLinie = 1
             ' The test is at the start of the loop, so the body does not run when j is 0.
             Do While nLinie <= j
@@ -379,6 +393,7 @@ Public Class frmAvizeTipA4
                 nLinie = nLinie + 1
 
             Loop
+            e.Graphics.Restore(stareGrafica)
 
             ' nTva is never changed from 0, so the total equals the sum of the line values.
             nTotal = nTotalFaraTva + nTva
@@ -439,11 +454,12 @@ Public Class frmAvizeTipA4
             fontNormal.Dispose()
             fontMica.Dispose()
 
-        End With
+            ' Another page follows while rows are left for it.
+            nPaginaCurenta += 1
+            ToolStripStatusLabel2.Text = "Număr de pagini: " & nPaginaCurenta
+            e.HasMorePages = j > nPaginaCurenta * nRanduriPePagina
 
-        ' Only one page is produced. At the default row height the 573 body holds 19 rows (573 /
-        ' 30), and later rows are drawn past it rather than on a new page.
-        e.HasMorePages = False
+        End With
 
     End Sub
 
