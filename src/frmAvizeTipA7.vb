@@ -3,6 +3,10 @@ Imports System.Windows.Forms.Control
 
 Public Class frmAvizeTipA7
 
+    ' The page being drawn, from 0. Each page repeats the whole note and shows the rows that
+    ' fall in its item box.
+    Private nPaginaCurenta As Integer
+
     Private Sub frmAvizeTipA7_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' The form is released on close, so an instance cannot be shown again.
         Me.Dispose()
@@ -25,7 +29,7 @@ Public Class frmAvizeTipA7
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
-        ' The note is always one page, so page ranges, selection and print to file are disabled.
+        ' The whole note always prints, so page ranges, selection and print to file are disabled.
         PrintDialog1.PrinterSettings.Collate = False
         PrintDialog1.AllowPrintToFile = False
         PrintDialog1.AllowSelection = False
@@ -81,8 +85,13 @@ Public Class frmAvizeTipA7
         Me.Close()
     End Sub
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        ' The preview and the printer each run the document from its first page.
+        nPaginaCurenta = 0
+    End Sub
+
     ''' <summary>
-    ''' Draws the whole note on a single page. Both the preview and the printer call this handler.
+    ''' Draws one page of the note. Both the preview and the printer call this handler.
     ''' All data comes from the selected cells of frmMain.DataGridView10, read by position 0 to 27,
     ''' so the selection must hold those cells in this order.
     ''' </summary>
@@ -117,7 +126,6 @@ Public Class frmAvizeTipA7
             ' does not fit and the assignment throws.
             nTextRand = Val(SettingsAviz.GetSetting("nNumarLiniiText")) * 12
         End If
-        ToolStripStatusLabel2.Text = "Număr de pagini: 1"
 
         Dim oTextBrush As SolidBrush
         ' The setting holds a packed ARGB integer. For example, -16777216 is opaque black.
@@ -347,14 +355,19 @@ Public Class frmAvizeTipA7
         ' five strings per item; a partial last group is not checked.
         NumarMaxinR = sGetDetailsAvize.Length / 5
 
+        ' Every row is still drawn, so the total covers the whole note, but only the rows of this
+        ' page show: the item box is the clip and earlier pages' rows are shifted up out of it.
+        Dim nRanduriPePagina As Integer = Math.Max(1, Int(nInaltimeColoane / nTextRand))
+        Dim stareGrafica = e.Graphics.Save()
+        e.Graphics.SetClip(New RectangleF(ix, iy + 125, 750, nRanduriPePagina * nTextRand))
+        e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nTextRand)
         Do Until K > NumarMaxinR
             'Numar Crt
             sf.Dispose()
             sf = New StringFormat(StringFormatFlags.NoClip)
             sf.Alignment = StringAlignment.Center
-            ' Row K starts at iy + 125 + (K - 1) * nTextRand. With the default height of 24, row 3
-            ' starts at iy + 173. Nothing limits the count to the body height, so extra rows run
-            ' over the remarks and signature boxes. Only one page is ever produced.
+            ' Row K starts at iy + 125 + (K - 1) * nTextRand, before the page shift. With the
+            ' default height of 24, row 3 starts at iy + 173 and row 4 goes on page 2.
             rect = New RectangleF(ix, iy + 125 + (K - 1) * nTextRand, 40, nTextRand)
             e.Graphics.DrawString(K.ToString(), oFontN7, oTextBrush, rect, sf)
             'Denumire
@@ -399,6 +412,7 @@ Public Class frmAvizeTipA7
             K = K + 1
 
         Loop
+        e.Graphics.Restore(stareGrafica)
 
         'Total de plata
         nTotal_Valoare = nTotal_Net + nTotal_TVA_1
@@ -470,8 +484,10 @@ Public Class frmAvizeTipA7
         oFontN7.Dispose()
         oFontN6.Dispose()
 
-        ' Only one page is ever produced, which matches the page count shown in the status bar.
-        e.HasMorePages = False
+        ' Another page follows while rows are left for it.
+        nPaginaCurenta += 1
+        ToolStripStatusLabel2.Text = "Număr de pagini: " & nPaginaCurenta
+        e.HasMorePages = NumarMaxinR > nPaginaCurenta * nRanduriPePagina
     End Sub
 
 End Class
