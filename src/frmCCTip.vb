@@ -2,6 +2,10 @@ Imports System.Drawing.Printing
 
 Public Class frmCCTip
 
+    ' The page being drawn, from 0. Each page repeats the whole order and shows the rows that
+    ' fall in its item box.
+    Private nPaginaCurenta As Integer
+
     Private Sub frmCCTip_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The instance is disposed on close, so each preview needs a new frmCCTip.
         Me.Dispose()
@@ -25,8 +29,7 @@ Public Class frmCCTip
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
-        ' Only whole documents print: no print to file, no selection and no page range, since
-        ' there is one page.
+        ' Only whole documents print: no print to file, no selection and no page range.
         PrintDialog1.PrinterSettings.Collate = False
         PrintDialog1.AllowPrintToFile = False
         PrintDialog1.AllowSelection = False
@@ -76,8 +79,12 @@ Public Class frmCCTip
     Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
         Me.Close()
     End Sub
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        ' The preview and the printer each run the document from its first page.
+        nPaginaCurenta = 0
+    End Sub
     ''' <summary>
-    ''' Draws the whole customer order on one page from the selected grid row and the company data.
+    ''' Draws one page of the customer order from the selected grid row and the company data.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim currentX As Single = 35 'Orizontala
@@ -100,7 +107,6 @@ Public Class frmCCTip
         Dim oFormat As StringFormat
 
         'setari pt. data tabel
-        ToolStripStatusLabel2.Text = "Număr de pagini: 1"
         ' The row height is the "nNumarLiniiText" setting times 15; a setting of 2 gives 30, the
         ' same as the default. The result goes into a Byte, so the setting must stay between 0 and
         ' 17 (17 * 15 = 255).
@@ -275,14 +281,20 @@ Public Class frmCCTip
         ' price, value. The VB "/" divides as Double and the result is rounded into an Integer, so
         ' 18 strings give 3 rows.
         i_b = nProdse.Length / i_a
+        ' Only the rows of this page show: the item box, from the first row down to the Total
+        ' row, is the clip and earlier pages' rows are shifted up out of it.
+        Dim nRanduriPePagina As Integer = Math.Max(1, Int((yLoc - 40) / nInaltimeLinie))
+        Dim stareGrafica = e.Graphics.Save()
+        e.Graphics.SetClip(New RectangleF(currentX, currentY + 260, 750, nRanduriPePagina * nInaltimeLinie))
+        e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
         For i = 1 To i_b
             oFormat.Dispose()
             oFormat = New StringFormat(StringFormatFlags.NoClip)
             oFormat.Alignment = StringAlignment.Center
             oString = i.ToString
-            ' Rows start 40 below the header top, at currentY + 260. With the default height of
-            ' 30, only 19 rows fit in the 570 units before the Total row. There is always a single
-            ' page, so extra rows are drawn over the total and the notes.
+            ' Rows start 40 below the header top, at currentY + 260, before the page shift. With
+            ' the default height of 30, 19 rows fit in the 570 units before the Total row, so row
+            ' 20 goes on page 2.
             oRectangle = New RectangleF(currentX, currentY + 260 + (i - 1) * nInaltimeLinie, 40, CType(nInaltimeLinie, Single))
             e.Graphics.DrawString(oString, fx3, nCuloareText, oRectangle, oFormat)
             ' x is never reset inside the loop. It walks the flat array across all rows, so row i
@@ -329,6 +341,7 @@ Public Class frmCCTip
                 If CType(f.GetSetting("bLinieDespartitoare"), Boolean) = True Then e.Graphics.DrawLine(nCuloareLinie, currentX, currentY + 260 + (i - 1) * nInaltimeLinie, currentX + 750, currentY + 260 + (i - 1) * nInaltimeLinie)
             End If
         Next
+        e.Graphics.Restore(stareGrafica)
 
         ' oFormat is the one left over from the last row, or from the company block when there are
         ' no rows, so the alignment is set again here.
@@ -362,8 +375,10 @@ Public Class frmCCTip
         fx2.Dispose()
         fx3.Dispose()
         fx4.Dispose()
-        ' The layout is always one page, which matches the fixed "Număr de pagini: 1" status text.
-        e.HasMorePages = False
+        ' Another page follows while rows are left for it.
+        nPaginaCurenta += 1
+        ToolStripStatusLabel2.Text = "Număr de pagini: " & nPaginaCurenta
+        e.HasMorePages = i_b > nPaginaCurenta * nRanduriPePagina
 
     End Sub
 End Class
