@@ -378,6 +378,37 @@ Public Class DocumenteTests
     End Sub
 
     <Fact>
+    Public Sub LongDeliveryNoteAndCustomerOrderPrintOnMorePages()
+        Ui.Reset()
+        'un aviz si o comanda client cu cate 20 de linii: randurile care nu incap in tabel trec pe paginile urmatoare
+        '(la inaltimea implicita: 19 pe pagina A4 si pe comanda, 5 pe A5, 3 pe A7)
+        If CInt(db.Scalar("SELECT COUNT(*) FROM Firme WHERE Activ=1")) = 0 Then
+            db.Scalar("INSERT INTO Firme (Activ, Denumire, PlatitorDeTVA, CodActivare) VALUES (1, N'Firma Tipar SRL', 1, '-')")
+        End If
+        db.Scalar("UPDATE Firme SET Sigla=@p0, Fundal=@p1, SemnaturaStampila=@p2 WHERE Activ=1", Imagine(210, 80), Imagine(435, 130), Imagine(140, 136))
+        Dim nAviz = CInt(db.Scalar("INSERT INTO Avize (Serie, Numar, Data, Cumparator, DataOraExpeditie, Total, Status) " &
+                                "VALUES ('TL', 9105, '" & sAzi & "', N'Client Lung', '" & sAzi & "', 200, 0); SELECT SCOPE_IDENTITY()"))
+        Dim nComanda = CInt(db.Scalar("INSERT INTO ComenziClient (Status, Numar, Data, Cumparator, Total) " &
+                                   "VALUES (N'În lucru', 9402, '" & sAzi & "', N'Client Lung', 200); SELECT SCOPE_IDENTITY()"))
+        For i = 1 To 20
+            Import.InsertProduseServiciiAviz(nAviz, "Produs " & i, "buc", 1, 10, 10)
+            Import.InsertProduseCC(nComanda, "P" & i, "Produs " & i, "buc", 1, 10, 10)
+        Next
+        Dim f = Autentificare()
+        Try
+            General.SelecteazaInregistrareaCurenta(nAviz, 27, f.DataGridView10)
+            Assert.Equal(2, Pagini(Of frmAvizeTipA4)(Sub() f.AvizA4ToolStripMenuItem.PerformClick()))
+            Assert.Equal(4, Pagini(Of frmAvizeTipA5)(Sub() f.AvizA5ToolStripMenuItem.PerformClick()))
+            Assert.Equal(7, Pagini(Of frmAvizeTipA7)(Sub() f.AvizA7ToolStripMenuItem.PerformClick()))
+            General.SelecteazaInregistrareaCurenta(nComanda, 16, f.DataGridView17)
+            Assert.Equal(2, Pagini(Of frmCCTip)(Sub() f.ToolStripButton27.PerformClick()))
+            Assert.Empty(Ui.Messages)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DeliveryNoteBecomesAnInvoice()
         Ui.Reset()
         Dim nAviz = CInt(db.Scalar("INSERT INTO Avize (Serie, Numar, Data, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, NumeDelegat, SeriaBI_CI, NumarBI_CI, DataOraExpeditie, Total, Status) " &
