@@ -14,6 +14,8 @@ Public Class ControlerTiparire
         Dim g As Graphics = MyBase.OnStartPage(document, e)
         If Type.GetType("Mono.Runtime") IsNot Nothing Then
             g.PageUnit = GraphicsUnit.Point
+            ' Mono da aceeasi Graphics fiecarei pagini: scara se pune din nou, nu peste cea a paginii dinainte
+            g.ResetTransform()
             g.ScaleTransform(0.72F, 0.72F)
         End If
         Return g

@@ -349,6 +349,11 @@ Public Class CashTests
                                                            p.ToolStripButton1.PerformClick()
                                                        End Sub, "zi lunga 30")
             Assert.Equal(2, s.Split(ChrW(12)).Count(Function(x) x.Contains("REGISTRU DE CASA")))
+            'a doua pagina iese la aceeasi scara ca prima: titlul incepe in acelasi loc
+            Dim dosar = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+            Dim pdf = Directory.GetFiles(dosar, "*.pdf").OrderByDescending(Function(x) File.GetLastWriteTime(x)).First(Function(x) Text("pdftotext", """" & x & """ -").Contains("zi lunga 30"))
+            Dim titluri = Text("pdftotext", "-bbox """ & pdf & """ -").Split(ChrW(10)).Where(Function(l) l.Contains(">REGISTRU<")).Select(Function(l) l.Remove(l.IndexOf("yMin"))).ToArray()
+            Assert.Equal(titluri(0), titluri(1))
             Assert.Matches("26\.\s+CH\s+TRL 26\s+zi lunga 26\s+26,00", s)
             Assert.Matches("TOTAL\s+465", s)
             Assert.Contains("SOLD FINAL", s)
