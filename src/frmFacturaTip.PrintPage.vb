@@ -7,7 +7,8 @@ Partial Public Class frmFacturaTip
     ''' Draws the whole invoice for the row selected in frmMain.DataGridView3, reading every field
     ''' by its position in SelectedCells (0 to 37), together with company data from InfoFirma and
     ''' options from AppSettings. All geometry is fixed: a 750-wide layout placed at margin 35.
-    ''' Everything fits on one page, so the job never continues to a second page.
+    ''' Each page repeats the whole form and shows the next share of item rows in the item box;
+    ''' the job continues while rows remain.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' Every position below is an offset from these margins. The printer Graphics uses
@@ -50,8 +51,8 @@ Partial Public Class frmFacturaTip
             nInaltimeLinie = Val(aSettings.GetSetting("nNumarLiniiText")) * 15
         End If
 
-        ' The status bar always reports one page, which matches HasMorePages = False at the end.
-        ToolStripStatusLabel2.Text = "Număr de pagini: 1"
+        ' The status bar counts the pages drawn so far, so after the last page it shows the total.
+        ToolStripStatusLabel2.Text = "Număr de pagini: " & nPaginaCurenta + 1
 
         Dim CloareTextFactura As SolidBrush
         ' The colour is stored as a signed ARGB integer, and FromArgb takes alpha from the top
@@ -381,6 +382,14 @@ Partial Public Class frmFacturaTip
                     ' indices 14 to 20 of an 18-item array, which throws IndexOutOfRangeException.
                     Dim nTotalLinii As Integer = arrArray.Length / 7
 
+                    ' The rows that fit in the item box make one page's share. Every page runs the
+                    ' loop over all rows, so the totals stay the invoice's, but shows only its own
+                    ' share: rows of earlier pages are shifted up out of the box, those of later
+                    ' pages fall below it, and the clip keeps both off the rest of the page.
+                    Dim nRanduriPePagina As Integer = Math.Max(1, Int(HeightDeasupraSemnatura / nInaltimeLinie))
+                    Dim stareGrafica = e.Graphics.Save()
+                    e.Graphics.SetClip(New RectangleF(nMarginX, nMarginY + 276, 750, nRanduriPePagina * nInaltimeLinie))
+                    e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
                     i = 1
                     ' Do...Loop Until tests after the body, so the first row is always drawn.
                     ' Get_PS_Factura must leave at least 7 strings in arr; otherwise arrArray(0)
@@ -392,11 +401,10 @@ Partial Public Class frmFacturaTip
                         ' A new StringFormat is created for each cell in the row. Each keeps
                         ' NoClip, and the last one created stays in StrFormat after the loop.
                         StrFormat.Alignment = StringAlignment.Center
-                        ' Rows are stacked nInaltimeLinie apart from Y 276, with no upper bound
-                        ' and no page break. With the default height of 30, the space above the
-                        ' signature holds 11 full rows when a receipt is printed (352 / 30) and 19
-                        ' without one (573 / 30). Rows beyond that are drawn across the notes box
-                        ' and the signature block below.
+                        ' Rows are stacked nInaltimeLinie apart from Y 276. With the default
+                        ' height of 30, the space above the signature holds 11 full rows when a
+                        ' receipt is printed (352 / 30) and 19 without one (573 / 30). Rows beyond
+                        ' that continue in the item box of the next page.
                         rectf = New RectangleF(nMarginX, nMarginY + 276 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie)
                         ' The row number comes from i, not from the data, so rows are numbered 1,
                         ' 2, 3 whatever order Get_PS_Factura returns.
@@ -559,6 +567,9 @@ Partial Public Class frmFacturaTip
 
                         i = i + 1
                     Loop Until i > nTotalLinii
+                    e.Graphics.Restore(stareGrafica)
+                    ' Another page follows while rows remain past this page's share.
+                    e.HasMorePages = nTotalLinii > (nPaginaCurenta + 1) * nRanduriPePagina
 
                     ' The totals in the invoice currency and in LEI are built from separate sums,
                     ' so GeneralTotalLEI can differ from GeneralTotal × rate by rounding.
@@ -785,6 +796,10 @@ Partial Public Class frmFacturaTip
                     Dim arrArray() As String = CType(arr.ToArray(GetType(System.String)), String())
                     Dim nTotalLinii As Integer = arrArray.Length / 7
 
+                    Dim nRanduriPePagina As Integer = Math.Max(1, Int(HeightDeasupraSemnatura / nInaltimeLinie))
+                    Dim stareGrafica = e.Graphics.Save()
+                    e.Graphics.SetClip(New RectangleF(nMarginX, nMarginY + 276, 750, nRanduriPePagina * nInaltimeLinie))
+                    e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
                     i = 1
                     Do
                         'Scriu numarul de ordine
@@ -922,6 +937,8 @@ Partial Public Class frmFacturaTip
 
                         i = i + 1
                     Loop Until i > nTotalLinii
+                    e.Graphics.Restore(stareGrafica)
+                    e.HasMorePages = nTotalLinii > (nPaginaCurenta + 1) * nRanduriPePagina
 
                     GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
                     GeneralTotalLEI = nTotalFaraTVA_LEI + nTotalTVA_LEI
@@ -1135,6 +1152,10 @@ Partial Public Class frmFacturaTip
                     Dim arrArray() As String = CType(arr.ToArray(GetType(System.String)), String())
                     Dim nTotalLinii As Integer = arrArray.Length / 7
 
+                    Dim nRanduriPePagina As Integer = Math.Max(1, Int(HeightDeasupraSemnatura / nInaltimeLinie))
+                    Dim stareGrafica = e.Graphics.Save()
+                    e.Graphics.SetClip(New RectangleF(nMarginX, nMarginY + 276, 750, nRanduriPePagina * nInaltimeLinie))
+                    e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
                     i = 1
                     Do
                         'Scriu numarul de ordine
@@ -1270,6 +1291,8 @@ Partial Public Class frmFacturaTip
 
                         i = i + 1
                     Loop Until i > nTotalLinii
+                    e.Graphics.Restore(stareGrafica)
+                    e.HasMorePages = nTotalLinii > (nPaginaCurenta + 1) * nRanduriPePagina
 
                     GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
                     GeneralTotalLEI = nTotalFaraTVA_LEI + nTotalTVA_LEI
@@ -1466,6 +1489,10 @@ Partial Public Class frmFacturaTip
                     Dim arrArray() As String = CType(arr.ToArray(GetType(System.String)), String())
                     Dim nTotalLinii As Integer = arrArray.Length / 7
 
+                    Dim nRanduriPePagina As Integer = Math.Max(1, Int(HeightDeasupraSemnatura / nInaltimeLinie))
+                    Dim stareGrafica = e.Graphics.Save()
+                    e.Graphics.SetClip(New RectangleF(nMarginX, nMarginY + 276, 750, nRanduriPePagina * nInaltimeLinie))
+                    e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
                     i = 1
                     Do
                         'Scriu numarul de ordine
@@ -1597,6 +1624,8 @@ Partial Public Class frmFacturaTip
 
                         i = i + 1
                     Loop Until i > nTotalLinii
+                    e.Graphics.Restore(stareGrafica)
+                    e.HasMorePages = nTotalLinii > (nPaginaCurenta + 1) * nRanduriPePagina
 
                     GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
                     GeneralTotalLEI = nTotalFaraTVA_LEI + nTotalTVA_LEI
@@ -1791,6 +1820,10 @@ Partial Public Class frmFacturaTip
                 Dim arrArray() As String = CType(arr.ToArray(GetType(System.String)), String())
                 Dim nTotalLinii As Integer = arrArray.Length / 7
 
+                Dim nRanduriPePagina As Integer = Math.Max(1, Int(HeightDeasupraSemnatura / nInaltimeLinie))
+                Dim stareGrafica = e.Graphics.Save()
+                e.Graphics.SetClip(New RectangleF(nMarginX, nMarginY + 276, 750, nRanduriPePagina * nInaltimeLinie))
+                e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
                 i = 1
                 Do
                     'Scriu numarul de ordine
@@ -1869,6 +1902,8 @@ Partial Public Class frmFacturaTip
 
                     i = i + 1
                 Loop Until i > nTotalLinii
+                e.Graphics.Restore(stareGrafica)
+                e.HasMorePages = nTotalLinii > (nPaginaCurenta + 1) * nRanduriPePagina
 
                 ' With nothing added for VAT, GeneralTotal equals nTotalFaraTVA_Cota.
                 GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
@@ -2024,6 +2059,10 @@ Partial Public Class frmFacturaTip
                 Dim arrArray() As String = CType(arr.ToArray(GetType(System.String)), String())
                 Dim nTotalLinii As Integer = arrArray.Length / 7
 
+                Dim nRanduriPePagina As Integer = Math.Max(1, Int(HeightDeasupraSemnatura / nInaltimeLinie))
+                Dim stareGrafica = e.Graphics.Save()
+                e.Graphics.SetClip(New RectangleF(nMarginX, nMarginY + 276, 750, nRanduriPePagina * nInaltimeLinie))
+                e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
                 i = 1
                 Do
                     'Scriu numarul de ordine
@@ -2099,6 +2138,8 @@ Partial Public Class frmFacturaTip
 
                     i = i + 1
                 Loop Until i > nTotalLinii
+                e.Graphics.Restore(stareGrafica)
+                e.HasMorePages = nTotalLinii > (nPaginaCurenta + 1) * nRanduriPePagina
 
                 GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
 
@@ -2348,9 +2389,8 @@ Partial Public Class frmFacturaTip
         fMediu.Dispose()
         fMic.Dispose()
         StrFormat.Dispose()
-        ' The invoice and receipt are laid out to fit one page, so the print job always ends after
-        ' this call.
-        e.HasMorePages = False
+        ' The layout above has set HasMorePages while rows remain for the next page.
+        nPaginaCurenta += 1
     End Sub
 
 End Class

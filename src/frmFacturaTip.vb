@@ -11,6 +11,10 @@ Partial Public Class frmFacturaTip
     Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
     Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
     Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
+    ''' <summary>
+    ''' Page being drawn, from 0; PrintPage shows on it that page's share of the item rows.
+    ''' </summary>
+    Private nPaginaCurenta As Integer
 
     Private Sub frmFacturaTip_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
@@ -32,6 +36,11 @@ Partial Public Class frmFacturaTip
 
     End Sub
     
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        ' The preview and the printer each run the document from its first page.
+        nPaginaCurenta = 0
+    End Sub
+
     Private Sub frmFacturaTip_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
         'resize toolstrip items
         ToolStripStatusLabel1.Width = Me.Width * 205 / 640
