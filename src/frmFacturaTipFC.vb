@@ -2,19 +2,26 @@ Imports System.Data.OleDb
 Imports System.Drawing.Printing
 
 ''' <summary>
-''' Print preview for one invoice. Page 1 is the invoice and page 2 its receipt, both drawn by
-''' PrintDocument1_PrintPage from the row selected in frmMain.DataGridView3. The preview control,
-''' the print dialog and the page buttons all share PrintDocument1.
+''' Print preview for one invoice. The invoice takes as many pages as its item rows need and its
+''' receipt follows on the next page, all drawn by PrintDocument1_PrintPage from the row selected
+''' in frmMain.DataGridView3. The preview control, the print dialog and the page buttons all
+''' share PrintDocument1.
 ''' </summary>
 Public Class frmFacturaTipFC
 
     ''' <summary>
-    ''' Index of the next page to draw: 0 is the invoice, and any other value the receipt. It
-    ''' carries over between PrintPage calls and is reset to 0 after the last page.
+    ''' Index of the next page to draw: below nPaginiFactura an invoice page, and any other value
+    ''' the receipt. It carries over between PrintPage calls and is reset to 0 after the last page.
     ''' </summary>
     Dim pageCount As Integer = 0
     ''' <summary>
-    ''' Pages in the current pass. 0 means not yet set, and PrintPage then sets it to 2.
+    ''' Invoice pages before the receipt, set by each invoice page from the item rows. A print range
+    ''' that starts past the first page keeps the count the preview found.
+    ''' </summary>
+    Dim nPaginiFactura As Integer = 1
+    ''' <summary>
+    ''' Pages in the current pass. 0 means not yet set, and PrintPage then sets it to the invoice
+    ''' pages plus the receipt.
     ''' </summary>
     Dim pageTotal As Integer = 0
     ''' <summary>
@@ -156,8 +163,7 @@ Public Class frmFacturaTipFC
     End Sub
 
     ''' <summary>
-    ''' The last page index is nNrOfPages - 1, which is 1, the receipt, once the preview has
-    ''' rendered.
+    ''' The last page index is nNrOfPages - 1, the receipt, once the preview has rendered.
     ''' </summary>
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
 
@@ -247,8 +253,8 @@ Public Class frmFacturaTipFC
 
     Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
 
-        ' Converts the 1-based FromPage to the 0-based pageCount, so a range that starts at 2
-        ' begins directly on the receipt. In preview, pageCount is not touched here and relies on
+        ' Converts the 1-based FromPage to the 0-based pageCount, so a range that starts at the
+        ' last page begins directly on the receipt. In preview, pageCount is not touched here and relies on
         ' the reset after the last page.
         If bStartPrinting = True Then pageCount = PrintDocument1.PrinterSettings.FromPage - 1
 
@@ -298,9 +304,9 @@ Public Class frmFacturaTipFC
         '============== Page number, total pages ============
         'the correct way 1-st page = pageCount = 0, the 2-nd page = 1  
         If pageTotal = 0 Then
-            ' The page count is fixed at two, the invoice and the receipt, however many product
-            ' lines there are. It is set once per pass, while pageTotal is 0.
-            pageTotal = 2
+            ' The invoice pages and the receipt, as last counted; the invoice page counts them
+            ' again from its product lines. It is set once per pass, while pageTotal is 0.
+            pageTotal = nPaginiFactura + 1
             nNrOfPages = pageTotal
             ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
         End If
@@ -354,8 +360,8 @@ Public Class frmFacturaTipFC
         Dim fontNotaAnulat As Font
         Dim brushNotaAnulat As SolidBrush
 
-        ' pageCount 0 draws the invoice; any other value draws the receipt.
-        If pageCount = 0 Then 'pagina1
+        ' The first nPaginiFactura pages draw the invoice; the next one draws the receipt.
+        If pageCount < nPaginiFactura Then 'pagina1
 
             '1. FURNIZOR
             'aici afisam datele numai pe prima pagina (pagina 1)
@@ -621,7 +627,7 @@ Public Class frmFacturaTipFC
                     End If
 
                     ' The column frames are drawn once for the whole area. Product rows are drawn
-                    ' over them and are not clipped to it.
+                    ' over them, clipped to it below.
                     rectPage1Mic = New RectangleF(nPozitieStartX, nPozitieStartY + 276, 40, domeniu_linii)
                     e.Graphics.DrawRectangle(myPen, System.Drawing.Rectangle.Truncate(rectPage1Mic))
                     rectPage1Mic = New RectangleF(nPozitieStartX + 40, nPozitieStartY + 276, 142, domeniu_linii)
@@ -653,6 +659,14 @@ Public Class frmFacturaTipFC
                     ' empty arr gives 0 lines, the loop is skipped, and every total stays 0.
                     Dim dim_fakt As Integer = strArr_buff1.Length / 7
 
+                    ' The rows that fit in the table make one page's share. Every invoice page runs the
+                    ' loop over all rows, so the totals stay the invoice's, but shows only its own share:
+                    ' rows of earlier pages are shifted up out of the table, those of later pages fall
+                    ' below it, and the clip keeps both off the rest of the page.
+                    Dim nRanduriPePagina As Integer = Math.Max(1, Int(domeniu_linii / nInaltimeLinie))
+                    Dim stareGrafica = e.Graphics.Save()
+                    e.Graphics.SetClip(New RectangleF(nPozitieStartX, nPozitieStartY + 276, 750, nRanduriPePagina * nInaltimeLinie))
+                    e.Graphics.TranslateTransform(0, -pageCount * nRanduriPePagina * nInaltimeLinie)
                     For line = 1 To dim_fakt
                         'Nr. crt.
                         strFormatPage1Mic.Dispose()
@@ -830,6 +844,9 @@ Public Class frmFacturaTipFC
                         End If
 
                     Next
+                    e.Graphics.Restore(stareGrafica)
+                    ' The receipt comes after the last page that has rows.
+                    nPaginiFactura = Math.Max(1, Math.Ceiling(dim_fakt / nRanduriPePagina))
 
                     ' The invoice-currency total is the sum of line values plus the sum of stored
                     ' VAT amounts. The LEI total is the rounded converted values plus the LEI VAT.
@@ -1062,6 +1079,10 @@ Public Class frmFacturaTipFC
                     Dim strArr_buff1() As String = DirectCast(arr.ToArray(GetType(String)), String())
                     Dim dim_fakt As Integer = strArr_buff1.Length / 7
 
+                    Dim nRanduriPePagina As Integer = Math.Max(1, Int(domeniu_linii / nInaltimeLinie))
+                    Dim stareGrafica = e.Graphics.Save()
+                    e.Graphics.SetClip(New RectangleF(nPozitieStartX, nPozitieStartY + 276, 750, nRanduriPePagina * nInaltimeLinie))
+                    e.Graphics.TranslateTransform(0, -pageCount * nRanduriPePagina * nInaltimeLinie)
                     For line = 1 To dim_fakt
                         'Nr. crt.
                         strFormatPage1Mic.Dispose()
@@ -1200,6 +1221,8 @@ Public Class frmFacturaTipFC
                         End If
 
                     Next
+                    e.Graphics.Restore(stareGrafica)
+                    nPaginiFactura = Math.Max(1, Math.Ceiling(dim_fakt / nRanduriPePagina))
 
                     nTotalDePlata = nTotalValoare + nTotalTVA
                     nTotalDePlataLEI = nTotalValoareLEI + nTotalTVALEI
@@ -1393,6 +1416,10 @@ Public Class frmFacturaTipFC
                 Dim strArr_buff1() As String = DirectCast(arr.ToArray(GetType(String)), String())
                 Dim dim_fakt As Integer = strArr_buff1.Length / 7
 
+                Dim nRanduriPePagina As Integer = Math.Max(1, Int(domeniu_linii / nInaltimeLinie))
+                Dim stareGrafica = e.Graphics.Save()
+                e.Graphics.SetClip(New RectangleF(nPozitieStartX, nPozitieStartY + 276, 750, nRanduriPePagina * nInaltimeLinie))
+                e.Graphics.TranslateTransform(0, -pageCount * nRanduriPePagina * nInaltimeLinie)
                 For line = 1 To dim_fakt
                     'Nr. crt.
                     strFormatPage1Mic.Dispose()
@@ -1473,6 +1500,8 @@ Public Class frmFacturaTipFC
                     End If
 
                 Next
+                e.Graphics.Restore(stareGrafica)
+                nPaginiFactura = Math.Max(1, Math.Ceiling(dim_fakt / nRanduriPePagina))
 
                 ' The VAT sum added here is always 0, so the payable total equals the sum of the
                 ' line values.
@@ -1548,6 +1577,12 @@ Public Class frmFacturaTipFC
             rectPage1Mic = New RectangleF(nPozitieStartX + 526, nPozitieStartY + nPozitieYGeneral + 136, 224, 20)
             e.Graphics.DrawString("Tipărit cu pelvoDor PRO", fontSmall, myBrush, rectPage1Mic, strFormatPage1Mic)
             'end logo invoice
+
+            ' The product lines are now counted, so the pass ends on the receipt after the last
+            ' invoice page.
+            pageTotal = nPaginiFactura + 1
+            nNrOfPages = pageTotal
+            ToolStripStatusLabel2.Text = "Număr de pagini: " & pageTotal
 
         Else 'restul paginilor
 
@@ -1775,7 +1810,7 @@ Public Class frmFacturaTipFC
                 e.HasMorePages = False
             End If
         Else
-            ' In preview the pass always has pageTotal pages, the invoice then the receipt.
+            ' In preview the pass always has pageTotal pages, the invoice pages then the receipt.
             If pageCount < pageTotal Then
                 e.HasMorePages = True
             Else
