@@ -325,6 +325,43 @@ Public Class InvoiceTests
         Assert.Equal(4, tiparite.Count)
     End Sub
 
+    'O factura cu 20 de linii nu incape in caseta liniilor: A4 (cu chitanta jos) continua liniile pe a doua pagina, iar
+    'factura si chitanta tipareste doua pagini de factura, apoi chitanta
+    <Fact>
+    Public Sub LongInvoiceContinuesOnASecondPage()
+        Ui.Reset()
+        Dim dosar As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim inainte = If(IO.Directory.Exists(dosar), IO.Directory.GetFiles(dosar, "*.pdf"), {})
+        Dim f = Autentificare("Paginator")
+        Try
+            Dim id = AdaugaFactura(f, 9431, True)
+            For n = 3 To 20
+                db.Scalar("INSERT INTO ProduseServiciiFactura (FacturaID, Denumire, UM, Cantitate, PretUnitarFaraTVA, Valoare, CotaTVA, ValoareTVA) " &
+                          "VALUES (@p0, @p1, 'buc.', 1, 10, 10, '19%', 1.9)", id, "Rand 9431/" & n)
+            Next
+            Assert.Equal(2, Tipareste(Of frmFacturaTip)(f.FacturaA4ToolStripMenuItem, Function(t) t.PrintDocument1, Function(t) t.ToolStripButton1))
+            Assert.Equal(3, Tipareste(Of frmFacturaTipFC)(f.FacturaSiChitantaToolStripMenuItem, Function(t) t.PrintDocument1, Function(t) t.ToolStripButton1))
+            Assert.Empty(Ui.Messages)
+        Finally
+            f.Close()
+        End Try
+        'in ambele tiparituri ultima linie e pe a doua pagina, nu peste semnatura primei
+        Dim pagini As New Dictionary(Of String, String())
+        For i = 1 To 120
+            For Each pdf In IO.Directory.GetFiles(dosar, "*.pdf").Except(inainte).Except(pagini.Keys).ToArray()
+                Using p = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8})
+                    Dim s = p.StandardOutput.ReadToEnd()
+                    p.WaitForExit()
+                    If s.Contains("Rand 9431/20") Then pagini(pdf) = s.Split(ChrW(12))
+                End Using
+            Next
+            If pagini.Count = 2 Then Exit For
+            Threading.Thread.Sleep(500)
+        Next
+        Assert.Equal({2, 3}, pagini.Values.Select(Function(p) p.Length - 1).OrderBy(Function(n) n))
+        Assert.All(pagini.Values, Sub(p) Assert.Equal({False, True}, {p(0).Contains("Rand 9431/20"), p(1).Contains("Rand 9431/20")}))
+    End Sub
+
     <Fact>
     Public Sub TwoBuyersAreBilledAtOnce()
         Ui.Reset()
