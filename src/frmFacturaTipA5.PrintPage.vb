@@ -3,8 +3,10 @@ Partial Public Class frmFacturaTipA5
 #Region "Printing"
 
     ''' <summary>
-    ''' Draws the invoice for the row selected in frmMain.DataGridView3 on one page. It chooses one
-    ''' of six layouts: half or full A4, combined with VAT by rate, a single VAT rate, or no VAT.
+    ''' Draws one page of the invoice for the row selected in frmMain.DataGridView3. Product rows
+    ''' that do not fit in the item box continue on the next page, which repeats the header and the
+    ''' totals. It chooses one of six layouts: half or full A4, combined with VAT by rate, a single
+    ''' VAT rate, or no VAT.
     ''' Every value is read by index from SelectedCells, and the highest index read is 37, so the
     ''' selection must hold at least 38 cells in the order those indexes assume. Coordinates are in
     ''' the printing default of 1/100 inch, so the 750-wide body is 7.5 inches.
@@ -52,9 +54,8 @@ Partial Public Class frmFacturaTipA5
             nInaltimeLinie = Val(mySettings.GetSetting("nNumarLiniiText")) * 12
         End If
 
-        ' The page count is fixed at one because this handler always ends with HasMorePages set to
-        ' False.
-        ToolStripStatusLabel2.Text = "Număr de pagini: 1"
+        ' Each page counts itself here, so after the last page the label holds the page count.
+        ToolStripStatusLabel2.Text = "Număr de pagini: " & (nPaginaCurenta + 1)
 
         If mySettings.GetSetting("nCuloareTextFactura") = "" Then
             myBrush = New SolidBrush(Color.Black)
@@ -510,6 +511,12 @@ Partial Public Class frmFacturaTipA5
                     ' lines.
                     nTotalLinii = a.Length / 7
                     i = 1
+                    ' The box shows only this page's rows: earlier pages' rows are moved up out
+                    ' of it and later rows fall below it, to be drawn on the next page.
+                    Dim nRanduriPePagina As Integer = Math.Max(1, Int(nDreptunghi / nInaltimeLinie))
+                    Dim stareGrafica = e.Graphics.Save()
+                    e.Graphics.SetClip(New System.Drawing.RectangleF(PozitieX, PozitieY + 205, 580, nRanduriPePagina * nInaltimeLinie))
+                    e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
                     ' Do ... Loop Until tests at the end, so the body runs once even when
                     ' nTotalLinii is 0. arr must hold at least one full line before printing.
                     Do
@@ -521,7 +528,7 @@ Partial Public Class frmFacturaTipA5
                         format.Alignment = StringAlignment.Center
                         ' Row i starts at 205 + (i - 1) × nInaltimeLinie. With the default of 24, row
                         ' 5 spans 301 to 325, inside the body that ends at 345. A sixth row would
-                        ' span 325 to 349 and cross into the footer.
+                        ' span 325 to 349, so it is clipped here and starts the next page.
                         rectF1 = New System.Drawing.RectangleF(PozitieX, PozitieY + 205 + (i - 1) * nInaltimeLinie, 30, nInaltimeLinie)
                         e.Graphics.DrawString(i.ToString, NormalFont, myBrush, rectF1, format)
 
@@ -703,6 +710,9 @@ Partial Public Class frmFacturaTipA5
                         End If
                         i = i + 1
                     Loop Until i > nTotalLinii
+                    e.Graphics.Restore(stareGrafica)
+                    nPaginaCurenta += 1
+                    e.HasMorePages = nTotalLinii > nPaginaCurenta * nRanduriPePagina
 
                     ' GeneralTotal is columns 6 + 7 in the invoice currency, e.g. 30 + 5.70 =
                     ' 35.70. GeneralTotalLEI is the lei figure: 148.50 + 28.215 = 176.715, printed as
@@ -901,6 +911,10 @@ Partial Public Class frmFacturaTipA5
                     ' still selects the VAT percentage.
                     nTotalLinii = a.Length / 7
                     i = 1
+                    Dim nRanduriPePagina As Integer = Math.Max(1, Int(nDreptunghi / nInaltimeLinie))
+                    Dim stareGrafica = e.Graphics.Save()
+                    e.Graphics.SetClip(New System.Drawing.RectangleF(PozitieX, PozitieY + 205, 580, nRanduriPePagina * nInaltimeLinie))
+                    e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
                     Do
                         format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
@@ -1041,6 +1055,9 @@ Partial Public Class frmFacturaTipA5
                         End If
                         i = i + 1
                     Loop Until i > nTotalLinii
+                    e.Graphics.Restore(stareGrafica)
+                    nPaginaCurenta += 1
+                    e.HasMorePages = nTotalLinii > nPaginaCurenta * nRanduriPePagina
 
                     GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
                     GeneralTotalLEI = nTotalFaraTVA_LEI + nTotalTVA_LEI
@@ -1226,6 +1243,10 @@ Partial Public Class frmFacturaTipA5
                     ' Same seven fields per line as the half-page tables.
                     nTotalLinii = a.Length / 7
                     i = 1
+                    Dim nRanduriPePagina As Integer = Math.Max(1, Int(nDreptunghi / nInaltimeLinie))
+                    Dim stareGrafica = e.Graphics.Save()
+                    e.Graphics.SetClip(New System.Drawing.RectangleF(PozitieX, PozitieY + 205, 750, nRanduriPePagina * nInaltimeLinie))
+                    e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
                     Do
                         format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
@@ -1360,6 +1381,9 @@ Partial Public Class frmFacturaTipA5
                         End If
                         i = i + 1
                     Loop Until i > nTotalLinii
+                    e.Graphics.Restore(stareGrafica)
+                    nPaginaCurenta += 1
+                    e.HasMorePages = nTotalLinii > nPaginaCurenta * nRanduriPePagina
 
                     GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
                     GeneralTotalLEI = nTotalFaraTVA_LEI + nTotalTVA_LEI
@@ -1542,6 +1566,10 @@ Partial Public Class frmFacturaTipA5
                     ' Seven fields per line, read in the same order as in every other table.
                     nTotalLinii = a.Length / 7
                     i = 1
+                    Dim nRanduriPePagina As Integer = Math.Max(1, Int(nDreptunghi / nInaltimeLinie))
+                    Dim stareGrafica = e.Graphics.Save()
+                    e.Graphics.SetClip(New System.Drawing.RectangleF(PozitieX, PozitieY + 205, 750, nRanduriPePagina * nInaltimeLinie))
+                    e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
                     Do
                         format.Dispose()
                         format = New StringFormat(StringFormatFlags.NoClip)
@@ -1682,6 +1710,9 @@ Partial Public Class frmFacturaTipA5
                         End If
                         i = i + 1
                     Loop Until i > nTotalLinii
+                    e.Graphics.Restore(stareGrafica)
+                    nPaginaCurenta += 1
+                    e.HasMorePages = nTotalLinii > nPaginaCurenta * nRanduriPePagina
 
                     GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
                     GeneralTotalLEI = nTotalFaraTVA_LEI + nTotalTVA_LEI
@@ -1855,6 +1886,10 @@ Partial Public Class frmFacturaTipA5
 
                 nTotalLinii = a.Length / 7
                 i = 1
+                Dim nRanduriPePagina As Integer = Math.Max(1, Int(nDreptunghi / nInaltimeLinie))
+                Dim stareGrafica = e.Graphics.Save()
+                e.Graphics.SetClip(New System.Drawing.RectangleF(PozitieX, PozitieY + 205, 580, nRanduriPePagina * nInaltimeLinie))
+                e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
                 Do
                     format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
@@ -1938,6 +1973,9 @@ Partial Public Class frmFacturaTipA5
                     End If
                     i = i + 1
                 Loop Until i > nTotalLinii
+                e.Graphics.Restore(stareGrafica)
+                nPaginaCurenta += 1
+                e.HasMorePages = nTotalLinii > nPaginaCurenta * nRanduriPePagina
 
                 GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
 
@@ -2070,6 +2108,10 @@ Partial Public Class frmFacturaTipA5
 
                 nTotalLinii = a.Length / 7
                 i = 1
+                Dim nRanduriPePagina As Integer = Math.Max(1, Int(nDreptunghi / nInaltimeLinie))
+                Dim stareGrafica = e.Graphics.Save()
+                e.Graphics.SetClip(New System.Drawing.RectangleF(PozitieX, PozitieY + 205, 750, nRanduriPePagina * nInaltimeLinie))
+                e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
                 Do
                     format.Dispose()
                     format = New StringFormat(StringFormatFlags.NoClip)
@@ -2145,6 +2187,9 @@ Partial Public Class frmFacturaTipA5
                     End If
                     i = i + 1
                 Loop Until i > nTotalLinii
+                e.Graphics.Restore(stareGrafica)
+                nPaginaCurenta += 1
+                e.HasMorePages = nTotalLinii > nPaginaCurenta * nRanduriPePagina
 
                 GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
 
@@ -2380,10 +2425,6 @@ Partial Public Class frmFacturaTipA5
             NormalFont.Dispose()
             AnulatFont.Dispose()
         End Try
-
-        ' Only one page is printed per run: PrintPage is not raised again, and product lines that
-        ' do not fit are not carried onto another page.
-        e.HasMorePages = False
     End Sub
 
 

@@ -18,6 +18,9 @@ Partial Public Class frmFacturaTipA5
     Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents PrintPreviewControl1 As System.Windows.Forms.PrintPreviewControl
 
+    ' The page PrintPage is drawing, from 0; product rows that do not fit in the box go on the next.
+    Private nPaginaCurenta As Integer
+
     Private Sub frmFacturaTipA5_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         MyBase.Dispose()
     End Sub
@@ -29,6 +32,11 @@ Partial Public Class frmFacturaTipA5
         ToolStripStatusLabel3.Text = "Zoom: 100%"
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
         PrintDocument1.DocumentName = 1
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        ' The preview and the printer each draw the document from its first page.
+        nPaginaCurenta = 0
     End Sub
 
     Private Sub frmFacturaTipA5_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
