@@ -7,7 +7,8 @@ Partial Public Class frmFacturaTipA7
     ''' must be selected and expose at least 38 cells; the first index past the end throws. The
     ''' handler runs again for each preview refresh and each print, reading the selection and
     ''' settings as they are at that moment. Changing the selected invoice between preview and
-    ''' print therefore changes what is printed.
+    ''' print therefore changes what is printed. Product rows that do not fit in the product box
+    ''' continue on the next page, which repeats the header and the totals.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' Every position below is an offset from this 35,35 corner. In the printer's default
@@ -36,16 +37,16 @@ Partial Public Class frmFacturaTipA7
 
         ' Each configured text line gets 12 units. With no setting the row is two lines, 24
         ' units; a setting of 3 gives 36. Val reads the leading number of the text and returns
-        ' 0 for anything else. A zero height draws every row at the same vertical position.
+        ' 0 for anything else. A zero height cannot divide the product box into rows, so
+        ' printing throws OverflowException there.
         If settings.GetSetting("nNumarLiniiText") = "" Then
             nInaltimeLinie = 24
         Else
             nInaltimeLinie = Val(settings.GetSetting("nNumarLiniiText")) * 12
         End If
 
-        ' This handler always sets HasMorePages to False at the end, so the document is one
-        ' page whatever the number of product lines, and the label states just that.
-        ToolStripStatusLabel2.Text = "Număr de pagini: 1"
+        ' Each page counts itself here, so after the last page the label holds the page count.
+        ToolStripStatusLabel2.Text = "Număr de pagini: " & (nPaginaCurenta + 1)
 
         Dim sbrush As SolidBrush 'Culoare Text
         ' Color.FromArgb with one Int32 takes the alpha from the top byte of the stored
@@ -484,8 +485,8 @@ Partial Public Class frmFacturaTipA7
                         nChenarHeight = 95
                     End If
 
-                    ' These boxes only draw the column frames down to the box bottom; rows are
-                    ' not clipped to them.
+                    ' These boxes only draw the column frames down to the box bottom; the rows
+                    ' are clipped to the box as a whole.
                     rectF1 = New RectangleF(nLeft, nTop + 125, 30, nChenarHeight)
                     e.Graphics.DrawRectangle(nPen, System.Drawing.Rectangle.Truncate(rectF1))
                     rectF1 = New RectangleF(nLeft + 30, nTop + 125, 140, nChenarHeight)
@@ -522,6 +523,12 @@ Partial Public Class frmFacturaTipA7
                     ' Integer.
                     nMax = sArr.Length / 7
                     nBuc = 1
+                    ' The box shows only this page's rows: earlier pages' rows are moved up out
+                    ' of it and later rows fall below it, to be drawn on the next page.
+                    Dim nRanduriPePagina As Integer = Math.Max(1, Int(nChenarHeight / nInaltimeLinie))
+                    Dim stareGrafica = e.Graphics.Save()
+                    e.Graphics.SetClip(New RectangleF(nLeft, nTop + 125, 580, nRanduriPePagina * nInaltimeLinie))
+                    e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
                     ' Do … Loop Until tests after the body, so the first row is drawn even
                     ' when nMax is 0. At least one product line must be present, or sArr(0)
                     ' throws IndexOutOfRangeException.
@@ -534,9 +541,9 @@ Partial Public Class frmFacturaTipA7
                         strFormat.Alignment = StringAlignment.Center
                         ' Row n starts at nTop + 125 + (n − 1) × row height. At the default
                         ' 24, the first four rows start at 160, 184, 208 and 232 from the page
-                        ' top. Nothing limits the number of rows and the page is never
-                        ' continued, so at that height row 5 starts at nTop + 221, already
-                        ' inside the footer.
+                        ' top. Only three fit in the box: row 4 would end at nTop + 221, past
+                        ' the footer at nTop + 220, so it is clipped here and starts the next
+                        ' page.
                         rectF1 = New RectangleF(nLeft, nTop + 125 + (nBuc - 1) * nInaltimeLinie, 30, nInaltimeLinie)
                         e.Graphics.DrawString(nBuc.ToString, fontNormalNoBold, sbrush, rectF1, strFormat)
 
@@ -714,6 +721,9 @@ Partial Public Class frmFacturaTipA7
                         End If
                         nBuc = nBuc + 1
                     Loop Until nBuc > nMax
+                    e.Graphics.Restore(stareGrafica)
+                    nPaginaCurenta += 1
+                    e.HasMorePages = nMax > nPaginaCurenta * nRanduriPePagina
                     ' Currency grand total = values + VAT; LEI grand total = rounded LEI
                     ' values + LEI VAT. The receipt below reads these two results.
                     GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
@@ -935,6 +945,10 @@ Partial Public Class frmFacturaTipA7
 
                     nMax = sArr.Length / 7
                     nBuc = 1
+                    Dim nRanduriPePagina As Integer = Math.Max(1, Int(nChenarHeight / nInaltimeLinie))
+                    Dim stareGrafica = e.Graphics.Save()
+                    e.Graphics.SetClip(New RectangleF(nLeft, nTop + 125, 580, nRanduriPePagina * nInaltimeLinie))
+                    e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
                     Do
                         strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
@@ -1081,6 +1095,9 @@ Partial Public Class frmFacturaTipA7
                         End If
                         nBuc = nBuc + 1
                     Loop Until nBuc > nMax
+                    e.Graphics.Restore(stareGrafica)
+                    nPaginaCurenta += 1
+                    e.HasMorePages = nMax > nPaginaCurenta * nRanduriPePagina
                     ' Totals are formed exactly as in the rate layout, so the receipt reads
                     ' the same values.
                     GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
@@ -1293,6 +1310,10 @@ Partial Public Class frmFacturaTipA7
                     ' two rows.
                     nMax = sArr.Length / 7
                     nBuc = 1
+                    Dim nRanduriPePagina As Integer = Math.Max(1, Int(nChenarHeight / nInaltimeLinie))
+                    Dim stareGrafica = e.Graphics.Save()
+                    e.Graphics.SetClip(New RectangleF(nLeft, nTop + 125, 750, nRanduriPePagina * nInaltimeLinie))
+                    e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
                     Do
                         strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
@@ -1445,6 +1466,9 @@ Partial Public Class frmFacturaTipA7
                         End If
                         nBuc = nBuc + 1
                     Loop Until nBuc > nMax
+                    e.Graphics.Restore(stareGrafica)
+                    nPaginaCurenta += 1
+                    e.HasMorePages = nMax > nPaginaCurenta * nRanduriPePagina
                     ' Grand totals are formed as in the narrow layouts.
                     GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
                     GeneralTotalLEI = nTotalFaraTVA_LEI + nTotalTVA_LEI
@@ -1642,6 +1666,10 @@ Partial Public Class frmFacturaTipA7
 
                     nMax = sArr.Length / 7
                     nBuc = 1
+                    Dim nRanduriPePagina As Integer = Math.Max(1, Int(nChenarHeight / nInaltimeLinie))
+                    Dim stareGrafica = e.Graphics.Save()
+                    e.Graphics.SetClip(New RectangleF(nLeft, nTop + 125, 750, nRanduriPePagina * nInaltimeLinie))
+                    e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
                     Do
                         strFormat.Dispose()
                         strFormat = New StringFormat(StringFormatFlags.NoClip)
@@ -1785,6 +1813,9 @@ Partial Public Class frmFacturaTipA7
                         End If
                         nBuc = nBuc + 1
                     Loop Until nBuc > nMax
+                    e.Graphics.Restore(stareGrafica)
+                    nPaginaCurenta += 1
+                    e.HasMorePages = nMax > nPaginaCurenta * nRanduriPePagina
                     ' Grand totals for the footer and the receipt.
                     GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
                     GeneralTotalLEI = nTotalFaraTVA_LEI + nTotalTVA_LEI
@@ -1975,6 +2006,10 @@ Partial Public Class frmFacturaTipA7
                 ' Lines still have 7 fields, so nMax counts lines the same way.
                 nMax = sArr.Length / 7
                 nBuc = 1
+                Dim nRanduriPePagina As Integer = Math.Max(1, Int(nChenarHeight / nInaltimeLinie))
+                Dim stareGrafica = e.Graphics.Save()
+                e.Graphics.SetClip(New RectangleF(nLeft, nTop + 125, 580, nRanduriPePagina * nInaltimeLinie))
+                e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
                 ' Rows use the same vertical spacing; the name column is 300 wide.
                 Do
                     strFormat.Dispose()
@@ -2064,6 +2099,9 @@ Partial Public Class frmFacturaTipA7
                     End If
                     nBuc = nBuc + 1
                 Loop Until nBuc > nMax
+                e.Graphics.Restore(stareGrafica)
+                nPaginaCurenta += 1
+                e.HasMorePages = nMax > nPaginaCurenta * nRanduriPePagina
                 ' nTotalTVA_Cota is still 0, so the currency grand total is just the sum of line
                 ' values.
                 GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
@@ -2216,6 +2254,10 @@ Partial Public Class frmFacturaTipA7
 
                 nMax = sArr.Length / 7
                 nBuc = 1
+                Dim nRanduriPePagina As Integer = Math.Max(1, Int(nChenarHeight / nInaltimeLinie))
+                Dim stareGrafica = e.Graphics.Save()
+                e.Graphics.SetClip(New RectangleF(nLeft, nTop + 125, 750, nRanduriPePagina * nInaltimeLinie))
+                e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
                 ' The name column is 362 wide; the vertical spacing is unchanged.
                 Do
                     strFormat.Dispose()
@@ -2298,6 +2340,9 @@ Partial Public Class frmFacturaTipA7
                     End If
                     nBuc = nBuc + 1
                 Loop Until nBuc > nMax
+                e.Graphics.Restore(stareGrafica)
+                nPaginaCurenta += 1
+                e.HasMorePages = nMax > nPaginaCurenta * nRanduriPePagina
                 ' The currency grand total equals the sum of line values, since nTotalTVA_Cota stays
                 ' 0.
                 GeneralTotal = nTotalFaraTVA_Cota + nTotalTVA_Cota
@@ -2541,10 +2586,6 @@ Partial Public Class frmFacturaTipA7
         fontNormalNoBold.Dispose()
         fontNormalNoBold1.Dispose()
         strFormat.Dispose()
-
-        ' Single-page document: lines that do not fit in the product box are not carried over
-        ' to a further page.
-        e.HasMorePages = False
     End Sub
 
 End Class

@@ -13,6 +13,9 @@ Partial Public Class frmFacturaTipA7
     Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
 
+    ' The page PrintPage is drawing, from 0; product rows that do not fit in the box go on the next.
+    Private nPaginaCurenta As Integer
+
     Private Sub frmFacturaTipA7_FormClosing( _
     ByVal sender As Object, _
     ByVal e As System.Windows.Forms.FormClosingEventArgs) _
@@ -31,6 +34,12 @@ Partial Public Class frmFacturaTipA7
         ToolStripStatusLabel1.Text = "Pagina curentă: 1"
 
         PrintDocument1.DocumentName = 1
+    End Sub
+
+    'Inceputul tiparirii
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        ' The preview and the printer each draw the document from its first page.
+        nPaginaCurenta = 0
     End Sub
     'Schimbarea marimii formularului
     Private Sub frmFacturaTipA7_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
