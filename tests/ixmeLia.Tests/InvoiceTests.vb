@@ -427,4 +427,45 @@ Public Class InvoiceTests
             f.Close()
         End Try
     End Sub
+
+    'O factura cu sase linii nu incape in caseta de produse a formatelor A5 (cinci randuri) si A7 (trei randuri): fiecare
+    'o continua pe a doua pagina, in previzualizare si la imprimanta
+    <Fact>
+    Public Sub LongInvoiceContinuesOnASecondPageInA5AndA7()
+        Ui.Reset()
+        Dim dosar As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim inainte = If(IO.Directory.Exists(dosar), IO.Directory.GetFiles(dosar, "*.pdf"), {})
+        Dim f = Autentificare("Paginator")
+        Try
+            For n = 1 To 6
+                Linie("Articol " & n & " 9952", 1, 10)
+            Next
+            Ui.WhenShown(Of frmFacturaAdd)(Sub(d)
+                                               d.TextBox1.Text = "TI" : d.NumericUpDown1.Value = 9952
+                                               Cumparator(d, 9952)
+                                               For n = 1 To 6 : d.Button1.PerformClick() : Next
+                                               d.Button22.PerformClick()
+                                           End Sub)
+            f.ToolStripButton1.PerformClick()
+            Assert.Equal(2, Tipareste(Of frmFacturaTipA5)(f.FacturaA5ToolStripMenuItem, Function(t) t.PrintDocument1, Function(t) t.ToolStripButton1))
+            Assert.Equal(2, Tipareste(Of frmFacturaTipA7)(f.FacturaA7ToolStripMenuItem, Function(t) t.PrintDocument1, Function(t) t.ToolStripButton1))
+            Assert.Empty(Ui.Messages)
+        Finally
+            f.Close()
+        End Try
+        'ambele tiparituri au ultima linie pe pagina a doua
+        Dim tiparite As New HashSet(Of String)
+        For i = 1 To 120
+            For Each pdf In IO.Directory.GetFiles(dosar, "*.pdf").Except(inainte).Except(tiparite)
+                Using p = Process.Start(New ProcessStartInfo("pdftotext", "-f 2 -l 2 """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8})
+                    Dim s = p.StandardOutput.ReadToEnd()
+                    p.WaitForExit()
+                    If s.Contains("Articol 6 9952") Then tiparite.Add(pdf)
+                End Using
+            Next
+            If tiparite.Count = 2 Then Exit For
+            Threading.Thread.Sleep(500)
+        Next
+        Assert.Equal(2, tiparite.Count)
+    End Sub
 End Class
