@@ -21,8 +21,9 @@ Partial Module PDF
     End Sub
 
     ''' <summary>
-    ''' Builds a one-page delivery note PDF for the row selected in frmMain.DataGridView10 and saves
-    ''' it to sFileName. Cells are read by position in SelectedCells: 0 series, 1 number, 2 date,
+    ''' Builds a delivery note PDF for the row selected in frmMain.DataGridView10 and saves it to
+    ''' sFileName, with further pages for the products that do not fit in the product frame.
+    ''' Cells are read by position in SelectedCells: 0 series, 1 number, 2 date,
     ''' 3-9 customer, 10-16 shipping, 18 notes, 19-23 issuer, 24 cancel flag, 27 the key passed to
     ''' Get_PS_Aviz.
     ''' </summary>
@@ -42,7 +43,7 @@ Partial Module PDF
         doc.Info.Subject = "Aviz de insotire a marfii nr. " + frmMain.DataGridView10.SelectedCells(1).Value.ToString + "/" + Format(frmMain.DataGridView10.SelectedCells(2).Value, "dd.MM.yyyy") + " seria " + frmMain.DataGridView10.SelectedCells(0).Value.ToString
         doc.Info.Creator = "pelvoDor PRO"
         doc.Info.Author = sUtilizatorCurent
-        doc.Info.CreationDate = Format(Now, "dd.MM.yyyy HH:mm:ss")
+        doc.Info.CreationDate = DateTime.ParseExact(Format(Now, "dd.MM.yyyy HH:mm:ss"), "dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.CurrentCulture)
 
         GetTiparesteInfoExpeditie()
 
@@ -269,26 +270,42 @@ Partial Module PDF
         Dim arr() As String = CType(General.arr.ToArray(GetType(String)), String())
         Dim MaxLinii As Integer = arr.Length / 5
 
-        ' Rows are stacked at 276 + (i - 1) * nInaltimeLinie with no page break, so every product
-        ' lands on this single page.
+        ' Rows are stacked at 276 + (i - nPrimulRand) * nInaltimeLinie. A row that would cross the
+        ' bottom of the product frame starts a new page with the same frame, so the notes, the
+        ' signature band and the total below land on the last page.
+        Dim nPrimulRand As Integer = 1
         For i As Integer = 1 To MaxLinii
+            If (i - nPrimulRand + 1) * nInaltimeLinie > nInaltimeMaximaChenare Then
+                page = doc.AddPage()
+                page.Width = 820
+                page.Height = 1070
+                gfx = XGraphics.FromPdfPage(page)
+                tf = New PdfSharp.Drawing.Layout.XTextFormatter(gfx)
+                gfx.DrawRectangle(penContur, nLeftMargin, nTopMargin + 276, 40, nInaltimeMaximaChenare)
+                gfx.DrawRectangle(penContur, nLeftMargin + 40, nTopMargin + 276, 362, nInaltimeMaximaChenare)
+                gfx.DrawRectangle(penContur, nLeftMargin + 402, nTopMargin + 276, 40, nInaltimeMaximaChenare)
+                gfx.DrawRectangle(penContur, nLeftMargin + 442, nTopMargin + 276, 84, nInaltimeMaximaChenare)
+                gfx.DrawRectangle(penContur, nLeftMargin + 526, nTopMargin + 276, 112, nInaltimeMaximaChenare)
+                gfx.DrawRectangle(penContur, nLeftMargin + 638, nTopMargin + 276, 112, nInaltimeMaximaChenare)
+                nPrimulRand = i
+            End If
             ' Row numbers start at 1 and follow the order of arr.
-            gfx.DrawString(i.ToString, arial12, XBrushes.Black, New XRect(nLeftMargin, nTopMargin + 276 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie), XStringFormats.Center)
-            r = New XRect(nLeftMargin + 40, nTopMargin + 276 + (i - 1) * nInaltimeLinie, 362, nInaltimeLinie)
+            gfx.DrawString(i.ToString, arial12, XBrushes.Black, New XRect(nLeftMargin, nTopMargin + 276 + (i - nPrimulRand) * nInaltimeLinie, 40, nInaltimeLinie), XStringFormats.Center)
+            r = New XRect(nLeftMargin + 40, nTopMargin + 276 + (i - nPrimulRand) * nInaltimeLinie, 362, nInaltimeLinie)
             tf.DrawString(arr(nIndice), arial12, XBrushes.Black, r, XStringFormats.TopLeft)
             nIndice += 1
 
-            gfx.DrawString(arr(nIndice), arial12, XBrushes.Black, New XRect(nLeftMargin + 402, nTopMargin + 276 + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie), XStringFormats.Center)
+            gfx.DrawString(arr(nIndice), arial12, XBrushes.Black, New XRect(nLeftMargin + 402, nTopMargin + 276 + (i - nPrimulRand) * nInaltimeLinie, 40, nInaltimeLinie), XStringFormats.Center)
             nIndice += 1
 
-            gfx.DrawString(arr(nIndice), arial12, XBrushes.Black, New XRect(nLeftMargin + 442, nTopMargin + 276 + (i - 1) * nInaltimeLinie, 84, nInaltimeLinie), XStringFormats.Center)
+            gfx.DrawString(arr(nIndice), arial12, XBrushes.Black, New XRect(nLeftMargin + 442, nTopMargin + 276 + (i - nPrimulRand) * nInaltimeLinie, 84, nInaltimeLinie), XStringFormats.Center)
             nIndice += 1
 
             ' Price and value must parse as numbers, or CDbl throws InvalidCastException.
-            gfx.DrawString(CDbl(arr(nIndice)).ToString(General.sZecimale), arial12, XBrushes.Black, New XRect(nLeftMargin + 526, nTopMargin + 276 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie), XStringFormats.Center)
+            gfx.DrawString(CDbl(arr(nIndice)).ToString(General.sZecimale), arial12, XBrushes.Black, New XRect(nLeftMargin + 526, nTopMargin + 276 + (i - nPrimulRand) * nInaltimeLinie, 112, nInaltimeLinie), XStringFormats.Center)
             nIndice += 1
 
-            gfx.DrawString(CDbl(arr(nIndice)).ToString(General.sZecimale), arial12, XBrushes.Black, New XRect(nLeftMargin + 638, nTopMargin + 276 + (i - 1) * nInaltimeLinie, 112, nInaltimeLinie), XStringFormats.Center)
+            gfx.DrawString(CDbl(arr(nIndice)).ToString(General.sZecimale), arial12, XBrushes.Black, New XRect(nLeftMargin + 638, nTopMargin + 276 + (i - nPrimulRand) * nInaltimeLinie, 112, nInaltimeLinie), XStringFormats.Center)
             ' The payable total is the plain sum of the value column.
             TotalValoareInclusivTVA += CDbl(arr(nIndice))
             ' Each product takes five consecutive entries in arr: name, unit, quantity, unit price
@@ -299,7 +316,7 @@ Partial Module PDF
             ' the top edge of each row.
             If IniFile.GetSetting("bLinieDespartitoare") <> "" Then
                 If CBool(IniFile.GetSetting("bLinieDespartitoare")) = True Then
-                    gfx.DrawLine(penContur, nLeftMargin, nTopMargin + 276 + (i - 1) * nInaltimeLinie, nLeftMargin + 750, nTopMargin + 276 + (i - 1) * nInaltimeLinie)
+                    gfx.DrawLine(penContur, nLeftMargin, nTopMargin + 276 + (i - nPrimulRand) * nInaltimeLinie, nLeftMargin + 750, nTopMargin + 276 + (i - nPrimulRand) * nInaltimeLinie)
                 End If
             End If
         Next
