@@ -25,9 +25,9 @@ Partial Module PDF
         document.Info.Subject = "Invoice no. " & invoicedgrid.SelectedCells(2).Value.ToString & "/" & Format(invoicedgrid.SelectedCells(3).Value, "dd.MM.yyyy")
         document.Info.Creator = "pelvoDor PRO"
         document.Info.Author = General.sUtilizatorCurent
-        ' CreationDate is a date, so the formatted text is converted back to a date under the
-        ' current culture's settings.
-        document.Info.CreationDate = Format(Now, "dd.MM.yyyy HH:mm:ss")
+        ' CreationDate is a date, so the formatted text is read back with the same format and
+        ' culture it was written with.
+        document.Info.CreationDate = DateTime.ParseExact(Format(Now, "dd.MM.yyyy HH:mm:ss"), "dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.CurrentCulture)
         ' Create empty page
         Dim page As PdfPage = document.AddPage
         Dim nLeft_Margin As Single = 35
@@ -176,21 +176,34 @@ Partial Module PDF
         Dim nNrInregPS As Integer = (myarray.Length) / 4
 
         ' nIndex starts at 0 and advances by four per row, so row n reads entries 4(n-1) to
-        ' 4(n-1)+3. Row n starts at y = 400 + (n-1) * row height. With 30-point rows, row 15
-        ' starts at 820 and row 16 at 850, which is inside the totals area that begins at 835. The
-        ' loop does not stop at the box.
+        ' 4(n-1)+3. Row n starts at y = 400 + (n - nPrimulRand) * row height. A row that would
+        ' cross the bottom of the item box at 835 starts a new page with the same box, so with
+        ' 30-point rows each page holds 14 rows and the totals land on the last page.
+        Dim nPrimulRand As Integer = 1
         For nRanduInvoice = 1 To nNrInregPS
-            gfx.DrawString(myarray(nIndex), font_norm, XBrushes.Black, New XRect(nLeft_Margin, nTop_Margin + 365 + (nRanduInvoice - 1) * nInaltimeLinie, 125, nInaltimeLinie), XStringFormats.Center)
+            If (nRanduInvoice - nPrimulRand + 1) * nInaltimeLinie > nLungimeLinie Then
+                page = document.AddPage
+                page.Width = 820
+                page.Height = 1070
+                gfx = XGraphics.FromPdfPage(page)
+                tf = New Layout.XTextFormatter(gfx)
+                gfx.DrawRectangle(xpen, nLeft_Margin, nTop_Margin + 365, 125, nLungimeLinie)
+                gfx.DrawRectangle(xpen, nLeft_Margin + 125, nTop_Margin + 365, 375, nLungimeLinie)
+                gfx.DrawRectangle(xpen, nLeft_Margin + 500, nTop_Margin + 365, 125, nLungimeLinie)
+                gfx.DrawRectangle(xpen, nLeft_Margin + 625, nTop_Margin + 365, 125, nLungimeLinie)
+                nPrimulRand = nRanduInvoice
+            End If
+            gfx.DrawString(myarray(nIndex), font_norm, XBrushes.Black, New XRect(nLeft_Margin, nTop_Margin + 365 + (nRanduInvoice - nPrimulRand) * nInaltimeLinie, 125, nInaltimeLinie), XStringFormats.Center)
             nIndex += 1
-            xlayout = New XRect(nLeft_Margin + 125, nTop_Margin + 365 + (nRanduInvoice - 1) * nInaltimeLinie, 375, nInaltimeLinie)
+            xlayout = New XRect(nLeft_Margin + 125, nTop_Margin + 365 + (nRanduInvoice - nPrimulRand) * nInaltimeLinie, 375, nInaltimeLinie)
             ' Only the description goes through XTextFormatter, so it can wrap inside the 375-wide
             ' cell. This is why the row height is set in text lines. The other three cells are
             ' drawn as single centred lines.
             tf.DrawString(myarray(nIndex), font_norm, XBrushes.Black, xlayout, XStringFormats.TopLeft)
             nIndex += 1
-            gfx.DrawString(myarray(nIndex), font_norm, XBrushes.Black, New XRect(nLeft_Margin + 500, nTop_Margin + 365 + (nRanduInvoice - 1) * nInaltimeLinie, 125, nInaltimeLinie), XStringFormats.Center)
+            gfx.DrawString(myarray(nIndex), font_norm, XBrushes.Black, New XRect(nLeft_Margin + 500, nTop_Margin + 365 + (nRanduInvoice - nPrimulRand) * nInaltimeLinie, 125, nInaltimeLinie), XStringFormats.Center)
             nIndex += 1
-            gfx.DrawString(myarray(nIndex), font_norm, XBrushes.Black, New XRect(nLeft_Margin + 625, nTop_Margin + 365 + (nRanduInvoice - 1) * nInaltimeLinie, 125, nInaltimeLinie), XStringFormats.Center)
+            gfx.DrawString(myarray(nIndex), font_norm, XBrushes.Black, New XRect(nLeft_Margin + 625, nTop_Margin + 365 + (nRanduInvoice - nPrimulRand) * nInaltimeLinie, 125, nInaltimeLinie), XStringFormats.Center)
             nIndex += 1
 
             ' The empty check has to come first. Comparing a string to True converts it to
@@ -200,7 +213,7 @@ Partial Module PDF
                 If setdiag.GetSetting("bLinieDespartitoare") = True Then
                     ' Each separator is drawn at the top edge of its row. The first one therefore
                     ' falls on the bottom edge of the header boxes at y 400.
-                    gfx.DrawLine(xpen, nLeft_Margin, nTop_Margin + 365 + ((nRanduInvoice - 1) * nInaltimeLinie), nLeft_Margin + 750, nTop_Margin + 365 + ((nRanduInvoice - 1) * nInaltimeLinie))
+                    gfx.DrawLine(xpen, nLeft_Margin, nTop_Margin + 365 + ((nRanduInvoice - nPrimulRand) * nInaltimeLinie), nLeft_Margin + 750, nTop_Margin + 365 + ((nRanduInvoice - nPrimulRand) * nInaltimeLinie))
                 End If
             End If
         Next
@@ -262,7 +275,7 @@ Partial Module PDF
         document.Info.Subject = "Monetar nr. " & frmMain.DataGridView1.SelectedCells(1).Value.ToString & "/" & Format(frmMain.DataGridView1.SelectedCells(2).Value, "dd.MM.yyyy") & " seria " & frmMain.DataGridView1.SelectedCells(0).Value.ToString
         document.Info.Creator = "pelvoDor PRO"
         document.Info.Author = General.sUtilizatorCurent
-        document.Info.CreationDate = Format(Now, "dd.MM.yyyy HH:mm:ss")
+        document.Info.CreationDate = DateTime.ParseExact(Format(Now, "dd.MM.yyyy HH:mm:ss"), "dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.CurrentCulture)
         ' Create empty page
         Dim page As PdfPage = document.AddPage
         Dim nLeft_Margin As Single = 35
