@@ -19,7 +19,7 @@ Partial Module PDF
         pdf.Info.Subject = "Comanda client nr. " & frmMain.DataGridView17.SelectedCells(1).Value.ToString & "/" & Format(frmMain.DataGridView17.SelectedCells(2).Value, "dd.MM.yyyy")
         pdf.Info.Creator = "pelvoDor PRO"
         pdf.Info.Author = sUtilizatorCurent
-        pdf.Info.CreationDate = Format(Now, "dd.MM.yyyy HH:mm:ss")
+        pdf.Info.CreationDate = DateTime.ParseExact(Format(Now, "dd.MM.yyyy HH:mm:ss"), "dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.CurrentCulture)
 
         Dim pdfPage As PdfPage = pdf.AddPage()
         Dim i_left As Single = 35
@@ -185,40 +185,56 @@ Partial Module PDF
         ' is then rounded into the Integer.
         Dim nrProduseTotale As Integer = produse.Length / 6
         ' The body starts at 295 (35 + 260) and is 580 high. At the default 30-point spacing, 19
-        ' rows fit inside the ruled body. Row 20 would start at 865 and overlap the total box at
-        ' 875.
+        ' rows fit inside the ruled body. A row that would cross its bottom starts a new page with
+        ' the same ruled body, so the total and the notes land on the last page.
+        Dim nPrimulRand As Integer = 1
         For i = 1 To nrProduseTotale
+            If (i - nPrimulRand + 1) * nInaltimeLinie > i_height Then
+                pdfPage = pdf.AddPage()
+                pdfPage.Width = XUnit.FromPoint(820)
+                pdfPage.Height = XUnit.FromPoint(1070)
+                xgr = XGraphics.FromPdfPage(pdfPage)
+                tf = New XTextFormatter(xgr)
+                xgr.DrawRectangle(pen1, i_left, i_top_linii, 40, i_height)
+                xgr.DrawRectangle(pen1, i_left + 40, i_top_linii, 70, i_height)
+                xgr.DrawRectangle(pen1, i_left + 110, i_top_linii, 310, i_height)
+                xgr.DrawRectangle(pen1, i_left + 420, i_top_linii, 60, i_height)
+                xgr.DrawRectangle(pen1, i_left + 480, i_top_linii, 90, i_height)
+                xgr.DrawRectangle(pen1, i_left + 570, i_top_linii, 90, i_height)
+                xgr.DrawRectangle(pen1, i_left + 660, i_top_linii, 90, i_height)
+                nPrimulRand = i
+            End If
             'Nr. crt.
-            xgr.DrawString(i.ToString, font2, XBrushes.Black, New XRect(i_left, i_top_linii + (i - 1) * nInaltimeLinie, 40, nInaltimeLinie), XStringFormats.Center)
+            xgr.DrawString(i.ToString, font2, XBrushes.Black, New XRect(i_left, i_top_linii + (i - nPrimulRand) * nInaltimeLinie, 40, nInaltimeLinie), XStringFormats.Center)
             'Codul produsului
-            xgr.DrawString(produse(index), font2, XBrushes.Black, New XRect(i_left + 40, i_top_linii + (i - 1) * nInaltimeLinie, 70, nInaltimeLinie), XStringFormats.Center)
+            xgr.DrawString(produse(index), font2, XBrushes.Black, New XRect(i_left + 40, i_top_linii + (i - nPrimulRand) * nInaltimeLinie, 70, nInaltimeLinie), XStringFormats.Center)
             ' index is never reset and grows by exactly 6 per row, so it always points at the code
             ' of row i.
             index = index + 1
             'Denumirea produsului
-            rect = New XRect(i_left + 110, i_top_linii + (i - 1) * nInaltimeLinie, 310, nInaltimeLinie)
+            rect = New XRect(i_left + 110, i_top_linii + (i - nPrimulRand) * nInaltimeLinie, 310, nInaltimeLinie)
             ' Only the name goes through the formatter, so a long name wraps inside the 310-point
             ' column instead of running into the unit column.
             tf.DrawString(produse(index), font2, XBrushes.Black, rect, XStringFormats.TopLeft)
             index = index + 1
             'Unitatea de masura
-            xgr.DrawString(produse(index), font2, XBrushes.Black, New XRect(i_left + 420, i_top_linii + (i - 1) * nInaltimeLinie, 60, nInaltimeLinie), XStringFormats.Center)
+            xgr.DrawString(produse(index), font2, XBrushes.Black, New XRect(i_left + 420, i_top_linii + (i - nPrimulRand) * nInaltimeLinie, 60, nInaltimeLinie), XStringFormats.Center)
             index = index + 1
             'Cantitatea
-            xgr.DrawString(produse(index), font2, XBrushes.Black, New XRect(i_left + 480, i_top_linii + (i - 1) * nInaltimeLinie, 90, nInaltimeLinie), XStringFormats.Center)
+            xgr.DrawString(produse(index), font2, XBrushes.Black, New XRect(i_left + 480, i_top_linii + (i - nPrimulRand) * nInaltimeLinie, 90, nInaltimeLinie), XStringFormats.Center)
             index = index + 1
             'Pretul unitar
-            xgr.DrawString(CDbl(produse(index)).ToString(sZecimale), font2, XBrushes.Black, New XRect(i_left + 570, i_top_linii + (i - 1) * nInaltimeLinie, 90, nInaltimeLinie), XStringFormats.Center)
+            xgr.DrawString(CDbl(produse(index)).ToString(sZecimale), font2, XBrushes.Black, New XRect(i_left + 570, i_top_linii + (i - nPrimulRand) * nInaltimeLinie, 90, nInaltimeLinie), XStringFormats.Center)
             index = index + 1
             'Valoarea
-            xgr.DrawString(CDbl(produse(index)).ToString(sZecimale), font2, XBrushes.Black, New XRect(i_left + 660, i_top_linii + (i - 1) * nInaltimeLinie, 90, nInaltimeLinie), XStringFormats.Center)
+            xgr.DrawString(CDbl(produse(index)).ToString(sZecimale), font2, XBrushes.Black, New XRect(i_left + 660, i_top_linii + (i - nPrimulRand) * nInaltimeLinie, 90, nInaltimeLinie), XStringFormats.Center)
             index = index + 1
             'Tipareste linii despartitoare
             If setari.GetSetting("bLinieDespartitoare") <> "" Then
                 If CBool(setari.GetSetting("bLinieDespartitoare")) Then
                     ' The separator is drawn at the top edge of each row, so row 1's line sits on
                     ' the header's bottom border.
-                    xgr.DrawLine(pen1, i_left, i_top_linii + (i - 1) * nInaltimeLinie, i_left + 750, i_top_linii + (i - 1) * nInaltimeLinie)
+                    xgr.DrawLine(pen1, i_left, i_top_linii + (i - nPrimulRand) * nInaltimeLinie, i_left + 750, i_top_linii + (i - nPrimulRand) * nInaltimeLinie)
                 End If
             End If
         Next
