@@ -104,6 +104,39 @@ Public Class PdfTests
         Assert.Equal(2, Imagini())   'semnatura si stampila, sigla
     End Sub
 
+    'Aviz, invoice si comanda client cu 25 de linii, mai multe decat incap in chenarul produselor: liniile continua pe
+    'pagina a doua, unde ajung si ultima linie si totalul
+    <Fact>
+    Public Sub LongDocumentPdfsContinueTheirLinesOnASecondPage()
+        Dim linii = Function(f As Func(Of Integer, String)) String.Join(", ", Enumerable.Range(1, 25).Select(f))
+        Dim pagini = Function() Ruleaza("pdfinfo", """" & sFisier & """")
+        Dim pagina2 = Function() Ruleaza("pdftotext", "-f 2 -l 2 -layout """ & sFisier & """ -")
+        db.Scalar("INSERT INTO Avize (Serie, Numar, Data, Cumparator, DataOraExpeditie, Total, Mentiuni, Status) VALUES ('PDFA', 5351, '2024-05-19 00:00:00', N'Client Aviz SRL', '2024-05-19 09:00:00', 325, N'', 0)")
+        Dim id = db.Scalar("SELECT MAX(AvizID) FROM Avize WHERE Numar=5351")
+        db.Scalar("INSERT INTO ProduseServiciiAviz (AvizID, Denumire, UM, Cantitate, PretUnitarFaraTVA, Valoare) VALUES " & linii(Function(n) "(@p0, N'Produs " & n & "', 'buc', 1, " & n & ", " & n & ")"), id)
+        Exporta(Function(f) f.DataGridView10, 1, "5351", Function(f) f.ToolStripButton21)
+        Assert.Matches("Pages:\s+2\n", pagini())
+        Assert.Matches("Produs 25\s+25\s+buc\s+1,000\s+25,00\s+25,00", pagina2())
+        Assert.Matches("Total de plată[\s\S]*325,00", pagina2())
+
+        db.Scalar("INSERT INTO Invoices (Status, Number, Date, Currency, BillingName, DateShipped, Subtotal, TaxRate, SalesTax, ShippingAndHandling, Total, Comments) " &
+               "VALUES (0, 5352, '2024-05-19 00:00:00', 'EUR', N'Acme Ltd', '2024-05-19 00:00:00', 325, 0, 0, 0, 325, N'')")
+        id = db.Scalar("SELECT MAX(InvoiceID) FROM Invoices WHERE Number=5352")
+        db.Scalar("INSERT INTO ProduseServiciiInvoice (InvoiceID, Quantity, Description, UnitPrice, Total) VALUES " & linii(Function(n) "(@p0, 1, N'Item " & n & "', " & n & ", " & n & ")"), id)
+        Exporta(Function(f) f.DataGridView11, 2, "5352", Function(f) f.ToolStripButton34)
+        Assert.Matches("Pages:\s+2\n", pagini())
+        Assert.Matches("Item 25\s+1,000\s+25,00\s+25,00", pagina2())
+        Assert.Matches("TOTAL:\s+EUR 325,00", pagina2())
+
+        db.Scalar("INSERT INTO ComenziClient (Status, Numar, Data, TermenDeLivrare_Chk, Cumparator, Total, Mentiuni) VALUES (N'Nelivrată', 5353, '2024-05-19 00:00:00', 0, N'Client Comanda SRL', 325, N'')")
+        id = db.Scalar("SELECT MAX(ComandaClientID) FROM ComenziClient WHERE Numar=5353")
+        db.Scalar("INSERT INTO ProduseCC (ComandaClientID, Cod, Denumire, UM, Cantitate, PretUnitar, Valoare) VALUES " & linii(Function(n) "(@p0, 'P" & n & "', N'Produs " & n & "', 'buc', 1, " & n & ", " & n & ")"), id)
+        Exporta(Function(f) f.DataGridView17, 1, "5353", Function(f) f.ToolStripButton28)
+        Assert.Matches("Pages:\s+2\n", pagini())
+        Assert.Matches("Produs 25\s+25\s+P25\s+buc\s+1,000\s+25,00\s+25,00", pagina2())
+        Assert.Matches("Total\s+325,00", pagina2())
+    End Sub
+
     <Fact>
     Public Sub InvoicePdfWithReceiptHoldsLinesTotalsExpeditionAndTheReceiptPage()
         db.Scalar("INSERT INTO Facturi (Serie, Numar, Data, Chk_DataScadenta, DataScadenta, Cumparator, NrRegCom, CIF_CNP, Sediul, Judetul, Contul, Banca, NumeDelegat, SeriaBI_CI, NumarBI_CI, EliberatDe, " &
