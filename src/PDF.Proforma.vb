@@ -5,7 +5,8 @@ Imports PdfSharp.Pdf
 Partial Module PDF
 
     ''' <summary>
-    ''' Draws the selected proforma invoice on one page and saves it to sFileName. The item table
+    ''' Draws the selected proforma invoice and saves it to sFileName. Items that do not fit in
+    ''' the item area continue on further pages, where the totals then follow. The item table
     ''' has three layouts: several VAT rates (8 columns), one rate (7 columns), or the no-VAT layout
     ''' chosen by IsNeplatitorTVA_Proforma (6 columns). Each layout is 750 wide: 40+142+40+80+4×112,
     ''' 40+254+40+80+3×112, and 40+362+40+84+2×112. The background image is drawn before the table,
@@ -25,6 +26,9 @@ Partial Module PDF
 
         Dim j As Integer
         Dim i As Integer = 1
+        ' The item drawn first on the current page: rows are placed from the top of the item
+        ' area counting from it.
+        Dim nPrimulRand As Integer = 1
 
         ' Creare document PDF
 
@@ -446,19 +450,38 @@ Partial Module PDF
 
                 For j = 1 To nNumarServiciiSiProduse ' *** Adăugate pentru tipărire PDF
 
-                    ' Row j starts at 276 + (j − 1) × row height. With 30-point rows, 19 rows fit
-                    ' in the 573-point area, 17 with the 45-point notes box and 16 with the
-                    ' 90-point one. The loop draws every item whatever the count.
-                    gfx.DrawString(j.ToString, Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 40, nInaltimeLinie), XStringFormats.Center)
+                    ' Row j starts at 276 + (j − nPrimulRand) × row height. With 30-point rows, 19
+                    ' rows fit in the 573-point area, 17 with the 45-point notes box and 16 with the
+                    ' 90-point one. A row that would cross the bottom of the area starts a new page
+                    ' of the same size, with the column boxes drawn again, as its first row; the
+                    ' notes, totals and signatures drawn after the loop land on the last page.
+                    If (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie) + nInaltimeLinie > (MarginVer + 276) + nYTabel_Date Then
+                        page = document.AddPage()
+                        page.Width = 820
+                        page.Height = 1070
+                        gfx = XGraphics.FromPdfPage(page)
+                        tf = New XTextFormatter(gfx)
+                        gfx.DrawRectangle(Element_XPen, MarginHor, MarginVer + 276, 40, nYTabel_Date)
+                        gfx.DrawRectangle(Element_XPen, MarginHor + 40, MarginVer + 276, 142, nYTabel_Date)
+                        gfx.DrawRectangle(Element_XPen, MarginHor + 182, MarginVer + 276, 40, nYTabel_Date)
+                        gfx.DrawRectangle(Element_XPen, MarginHor + 222, MarginVer + 276, 80, nYTabel_Date)
+                        gfx.DrawRectangle(Element_XPen, MarginHor + 302, MarginVer + 276, 112, nYTabel_Date)
+                        gfx.DrawRectangle(Element_XPen, MarginHor + 414, MarginVer + 276, 112, nYTabel_Date)
+                        gfx.DrawRectangle(Element_XPen, MarginHor + 526, MarginVer + 276, 112, nYTabel_Date)
+                        gfx.DrawRectangle(Element_XPen, MarginHor + 638, MarginVer + 276, 112, nYTabel_Date)
+                        nPrimulRand = j
+                    End If
 
-                    dRect = New XRect(MarginHor + 40, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 142, nInaltimeLinie)
+                    gfx.DrawString(j.ToString, Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 40, nInaltimeLinie), XStringFormats.Center)
+
+                    dRect = New XRect(MarginHor + 40, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 142, nInaltimeLinie)
                     ' The name goes through tf so that long names wrap inside the 142-wide cell.
                     tf.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                     index = index + 1
 
-                    gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 182, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 40, nInaltimeLinie), XStringFormats.Center)
+                    gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 182, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 40, nInaltimeLinie), XStringFormats.Center)
                     index = index + 1
-                    gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 222, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 80, nInaltimeLinie), XStringFormats.Center)
+                    gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 222, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 80, nInaltimeLinie), XStringFormats.Center)
                     index = index + 1
 
                     ' Cell 23 holds the exchange rate as text. Comparing it with 1 or multiplying
@@ -468,7 +491,7 @@ Partial Module PDF
                     If DataGridView2.SelectedCells(23).Value.ToString = 1 Then
 
                         ' Valoare fără T.V.A.
-                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 302, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 302, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                     Else
 
@@ -477,7 +500,7 @@ Partial Module PDF
 
                             ' Only-lei mode: unit price times the rate. Example: 12.5 at 4.9
                             ' prints 61.25.
-                            gfx.DrawString((CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 302, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                            gfx.DrawString((CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 302, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                         Else
 
@@ -490,12 +513,12 @@ Partial Module PDF
                                 ' tf because it has two lines.
                                 Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale) & " LEI]"
 
-                                dRect = New XRect(MarginHor + 302, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
+                                dRect = New XRect(MarginHor + 302, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie)
                                 tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
 
                             Else
 
-                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 302, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 302, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                             End If
 
@@ -508,7 +531,7 @@ Partial Module PDF
                     ' offset 3 to the rate at offset 5 for column 5. The −1 below then steps back
                     ' to the value at offset 4.
                     index = index + 2
-                    gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 414, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                    gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 414, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                     index = index - 1
 
                     ' Here index is at the value, offset 4. In only-lei mode the value column is
@@ -518,7 +541,7 @@ Partial Module PDF
                     If DataGridView2.SelectedCells(23).Value.ToString = 1 Then
 
                         ' Valoarea
-                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                     Else
 
@@ -526,7 +549,7 @@ Partial Module PDF
                         If bTiparesteDoarInLEI = True Then
 
                             ' total - suma de pe linie
-                            gfx.DrawString((CDbl((CDbl(q(index - 1)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale)) * CDbl(q(index - 2))).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                            gfx.DrawString((CDbl((CDbl(q(index - 1)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale)) * CDbl(q(index - 2))).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                         Else
 
@@ -536,12 +559,12 @@ Partial Module PDF
 
                                 Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale) & " LEI]"
 
-                                dRect = New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
+                                dRect = New XRect(MarginHor + 526, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie)
                                 tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
 
                             Else
 
-                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                             End If
 
@@ -586,32 +609,32 @@ Partial Module PDF
 
                                 Case "5%"
 
-                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.05)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.05)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.05)
 
                                 Case "9%"
 
-                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.09)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.09)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.09)
 
                                 Case "19%"
 
-                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.19)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.19)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.19)
 
                                 Case "20%"
 
-                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.2)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.2)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.2)
 
                                 Case "24%"
 
-                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.24)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.24)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.24)
 
                                 Case Else
 
-                                    gfx.DrawString(((CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString)
 
                             End Select
@@ -638,7 +661,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.05).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.05)
 
@@ -646,7 +669,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.09).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.09)
 
@@ -654,7 +677,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.19).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.19)
 
@@ -662,7 +685,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.2).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.2)
 
@@ -670,7 +693,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.24).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.24)
 
@@ -678,7 +701,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString)
 
@@ -688,7 +711,7 @@ Partial Module PDF
 
                                 ' fara sub-comentariul cu valuta
 
-                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                             End If
 
@@ -697,7 +720,7 @@ Partial Module PDF
                     Else
 
                         ' Rate 1: the stored VAT value at offset 6 is printed as it is.
-                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                     End If
 
@@ -718,7 +741,7 @@ Partial Module PDF
                             ' The line is drawn at the top of row j. The first one lies on the
                             ' lower edge of the column-number row, and none is drawn under the
                             ' last row; the column boxes close the area.
-                            gfx.DrawLine(Element_XPen, MarginHor, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), MarginHor + 750, (MarginVer + 276) + ((j - 1) * nInaltimeLinie))
+                            gfx.DrawLine(Element_XPen, MarginHor, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), MarginHor + 750, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie))
 
                         End If
                     End If
@@ -1058,28 +1081,45 @@ Partial Module PDF
 
                 For j = 1 To nNumarServiciiSiProduse ' *** Adăugate pentru tipărire PDF
 
-                    gfx.DrawString(j.ToString, Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 40, nInaltimeLinie), XStringFormats.Center)
+                    ' Same page break as in the multi-rate table.
+                    If (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie) + nInaltimeLinie > (MarginVer + 276) + nYTabel_Date Then
+                        page = document.AddPage()
+                        page.Width = 820
+                        page.Height = 1070
+                        gfx = XGraphics.FromPdfPage(page)
+                        tf = New XTextFormatter(gfx)
+                        gfx.DrawRectangle(Element_XPen, MarginHor, MarginVer + 276, 40, nYTabel_Date)
+                        gfx.DrawRectangle(Element_XPen, MarginHor + 40, MarginVer + 276, 254, nYTabel_Date)
+                        gfx.DrawRectangle(Element_XPen, MarginHor + 294, MarginVer + 276, 40, nYTabel_Date)
+                        gfx.DrawRectangle(Element_XPen, MarginHor + 334, MarginVer + 276, 80, nYTabel_Date)
+                        gfx.DrawRectangle(Element_XPen, MarginHor + 414, MarginVer + 276, 112, nYTabel_Date)
+                        gfx.DrawRectangle(Element_XPen, MarginHor + 526, MarginVer + 276, 112, nYTabel_Date)
+                        gfx.DrawRectangle(Element_XPen, MarginHor + 638, MarginVer + 276, 112, nYTabel_Date)
+                        nPrimulRand = j
+                    End If
 
-                    dRect = New XRect(MarginHor + 40, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 254, nInaltimeLinie)
+                    gfx.DrawString(j.ToString, Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 40, nInaltimeLinie), XStringFormats.Center)
+
+                    dRect = New XRect(MarginHor + 40, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 254, nInaltimeLinie)
                     tf.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                     index = index + 1
 
-                    gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 294, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 40, nInaltimeLinie), XStringFormats.Center)
+                    gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 294, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 40, nInaltimeLinie), XStringFormats.Center)
                     index = index + 1
-                    gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 334, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 80, nInaltimeLinie), XStringFormats.Center)
+                    gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 334, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 80, nInaltimeLinie), XStringFormats.Center)
                     index = index + 1
 
                     If DataGridView2.SelectedCells(23).Value.ToString = 1 Then
 
                         ' Valoare fără T.V.A.
-                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 414, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 414, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                     Else
 
                         ' Lei-Valuta
                         If bTiparesteDoarInLEI = True Then
 
-                            gfx.DrawString((CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 414, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                            gfx.DrawString((CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 414, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                         Else
 
@@ -1089,12 +1129,12 @@ Partial Module PDF
 
                                 Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale) & " LEI]"
 
-                                dRect = New XRect(MarginHor + 414, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
+                                dRect = New XRect(MarginHor + 414, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie)
                                 tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
 
                             Else
 
-                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 414, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 414, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                             End If
 
@@ -1111,7 +1151,7 @@ Partial Module PDF
                     If DataGridView2.SelectedCells(23).Value.ToString = 1 Then
 
                         ' Valoarea
-                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                     Else
 
@@ -1119,7 +1159,7 @@ Partial Module PDF
                         If bTiparesteDoarInLEI = True Then
 
                             ' total - suma de pe linie
-                            gfx.DrawString((CDbl((CDbl(q(index - 1)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale)) * CDbl(q(index - 2))).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                            gfx.DrawString((CDbl((CDbl(q(index - 1)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale)) * CDbl(q(index - 2))).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                         Else
 
@@ -1129,12 +1169,12 @@ Partial Module PDF
 
                                 Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale) & " LEI]"
 
-                                dRect = New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
+                                dRect = New XRect(MarginHor + 526, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie)
                                 tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
 
                             Else
 
-                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                             End If
 
@@ -1173,32 +1213,32 @@ Partial Module PDF
 
                                 Case "5%"
 
-                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.05)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.05)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.05)
 
                                 Case "9%"
 
-                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.09)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.09)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.09)
 
                                 Case "19%"
 
-                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.19)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.19)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.19)
 
                                 Case "20%"
 
-                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.2)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.2)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.2)
 
                                 Case "24%"
 
-                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.24)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.24)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.24)
 
                                 Case Else
 
-                                    gfx.DrawString(((CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                                    gfx.DrawString(((CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                                     dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString)
 
                             End Select
@@ -1221,7 +1261,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.05).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.05)
 
@@ -1229,7 +1269,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.09).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.09)
 
@@ -1237,7 +1277,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.19).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.19)
 
@@ -1245,7 +1285,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.2).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.2)
 
@@ -1253,7 +1293,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.24).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index - 2)) * DataGridView2.SelectedCells(23).Value.ToString * 0.24)
 
@@ -1261,7 +1301,7 @@ Partial Module PDF
 
                                         Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale) & " LEI]"
 
-                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
+                                        dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie)
                                         tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                                         dStoryValoareaTVA = dStoryValoareaTVA + (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString)
 
@@ -1271,7 +1311,7 @@ Partial Module PDF
 
                                 ' fara sub-comentariul cu valuta
 
-                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                                gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                             End If
 
@@ -1279,7 +1319,7 @@ Partial Module PDF
 
                     Else
 
-                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                        gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
                     End If
 
                     ' Stored VAT at offset 6, in the invoice currency.
@@ -1293,7 +1333,7 @@ Partial Module PDF
                     If Not (SettingsXP.GetSetting("bLinieDespartitoare") = "") Then
                         If CBool(SettingsXP.GetSetting("bLinieDespartitoare")) Then
 
-                            gfx.DrawLine(Element_XPen, MarginHor, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), MarginHor + 750, (MarginVer + 276) + ((j - 1) * nInaltimeLinie))
+                            gfx.DrawLine(Element_XPen, MarginHor, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), MarginHor + 750, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie))
 
                         End If
                     End If
@@ -1626,28 +1666,44 @@ Partial Module PDF
 
             For j = 1 To nNumarServiciiSiProduse ' *** Adăugate pentru tipărire PDF
 
-                gfx.DrawString(j.ToString, Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 40, nInaltimeLinie), XStringFormats.Center)
+                ' Same page break as in the tables with VAT.
+                If (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie) + nInaltimeLinie > (MarginVer + 276) + nYTabel_Date Then
+                    page = document.AddPage()
+                    page.Width = 820
+                    page.Height = 1070
+                    gfx = XGraphics.FromPdfPage(page)
+                    tf = New XTextFormatter(gfx)
+                    gfx.DrawRectangle(Element_XPen, MarginHor, MarginVer + 276, 40, nYTabel_Date)
+                    gfx.DrawRectangle(Element_XPen, MarginHor + 40, MarginVer + 276, 362, nYTabel_Date)
+                    gfx.DrawRectangle(Element_XPen, MarginHor + 402, MarginVer + 276, 40, nYTabel_Date)
+                    gfx.DrawRectangle(Element_XPen, MarginHor + 442, MarginVer + 276, 84, nYTabel_Date)
+                    gfx.DrawRectangle(Element_XPen, MarginHor + 526, MarginVer + 276, 112, nYTabel_Date)
+                    gfx.DrawRectangle(Element_XPen, MarginHor + 638, MarginVer + 276, 112, nYTabel_Date)
+                    nPrimulRand = j
+                End If
 
-                dRect = New XRect(MarginHor + 40, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 362, nInaltimeLinie)
+                gfx.DrawString(j.ToString, Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 40, nInaltimeLinie), XStringFormats.Center)
+
+                dRect = New XRect(MarginHor + 40, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 362, nInaltimeLinie)
                 tf.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
                 index = index + 1
 
-                gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 402, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 40, nInaltimeLinie), XStringFormats.Center)
+                gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 402, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 40, nInaltimeLinie), XStringFormats.Center)
                 index = index + 1
-                gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 442, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 84, nInaltimeLinie), XStringFormats.Center)
+                gfx.DrawString(q(index), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 442, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 84, nInaltimeLinie), XStringFormats.Center)
                 index = index + 1
 
                 If DataGridView2.SelectedCells(23).Value.ToString = 1 Then
 
                     ' Valoare fără T.V.A.
-                    gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                    gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                 Else
                     ' Lei-Valuta
 
                     If bTiparesteDoarInLEI = True Then
 
-                        gfx.DrawString((CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                        gfx.DrawString((CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                     Else
 
@@ -1657,12 +1713,12 @@ Partial Module PDF
 
                             Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale) & " LEI]"
 
-                            dRect = New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
+                            dRect = New XRect(MarginHor + 526, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie)
                             tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
 
                         Else
 
-                            gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                            gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 526, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                         End If
 
@@ -1679,7 +1735,7 @@ Partial Module PDF
                 If DataGridView2.SelectedCells(23).Value.ToString = 1 Then
 
                     ' Valoarea
-                    gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                    gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                 Else
                     ' Lei-Valuta
@@ -1687,7 +1743,7 @@ Partial Module PDF
                     If bTiparesteDoarInLEI = True Then
 
                         ' total - suma de pe linie
-                        gfx.DrawString((CDbl((CDbl(q(index - 1)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale)) * CDbl(q(index - 2))).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                        gfx.DrawString((CDbl((CDbl(q(index - 1)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale)) * CDbl(q(index - 2))).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                     Else
 
@@ -1697,12 +1753,12 @@ Partial Module PDF
 
                             Story = "" & CDbl(q(index)).ToString(General.sZecimale) & " " & DataGridView2.SelectedCells(27).Value.ToString & vbNewLine & "[" & (CDbl(q(index)) * DataGridView2.SelectedCells(23).Value.ToString).ToString(General.sZecimale) & " LEI]"
 
-                            dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie)
+                            dRect = New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie)
                             tf.DrawString(Story, Format_XFont_SubTitlu_Mic, XBrushes.Black, dRect, XStringFormats.TopLeft)
 
                         Else
 
-                            gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
+                            gfx.DrawString(CDbl(q(index)).ToString(General.sZecimale), Format_XFont_SubTitlu_Mic, XBrushes.Black, New XRect(MarginHor + 638, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), 112, nInaltimeLinie), XStringFormats.Center)
 
                         End If
 
@@ -1734,7 +1790,7 @@ Partial Module PDF
                 If Not (SettingsXP.GetSetting("bLinieDespartitoare") = "") Then
                     If CBool(SettingsXP.GetSetting("bLinieDespartitoare")) Then
 
-                        gfx.DrawLine(Element_XPen, MarginHor, (MarginVer + 276) + ((j - 1) * nInaltimeLinie), MarginHor + 750, (MarginVer + 276) + ((j - 1) * nInaltimeLinie))
+                        gfx.DrawLine(Element_XPen, MarginHor, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie), MarginHor + 750, (MarginVer + 276) + ((j - nPrimulRand) * nInaltimeLinie))
 
                     End If
                 End If
