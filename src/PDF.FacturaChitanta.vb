@@ -10,7 +10,7 @@ Partial Module PDF
         Dim nCel, nIndexCol As Integer
         Dim nValoareCurs As Double
 
-        Dim iLinieIncepere As Integer = 1
+        Dim iLinieIncepere As Integer = 1 'primul produs de pe pagina curentă a facturii
 
         Dim mydoc As New PdfSharp.Pdf.PdfDocument
         Dim mypage As PdfSharp.Pdf.PdfPage
@@ -360,20 +360,39 @@ Partial Module PDF
                 ' must be a multiple of 7. An empty array draws no rows and leaves every total
                 ' at 0.
                 For k = 1 To v.Length / 7
-                    ' Row k starts at y + 276 + (k - 1) * nInaltimeLinie, so with 30-point rows
-                    ' row 3 starts at y + 336. There is no page break. With 30-point rows, 19
-                    ' rows fit the 573-point body, 17 fit 528 and 16 fit 483.
-                    gfx.DrawString(k.ToString, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 276 + (k - 1) * nInaltimeLinie, 40, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
-                    rect = New PdfSharp.Drawing.XRect(x + 40, y + 276 + (k - 1) * nInaltimeLinie, 142, nInaltimeLinie)
+                    ' Row k starts at y + 276 + (k - iLinieIncepere) * nInaltimeLinie, so with
+                    ' 30-point rows row 3 of the first page starts at y + 336. With 30-point rows,
+                    ' 19 rows fit the 573-point body, 17 fit 528 and 16 fit 483. A row that would
+                    ' cross the bottom of the body starts a new invoice page of the same size, with
+                    ' the column boxes drawn again, as its first row; the remarks, signatures and
+                    ' totals after the loop land on the last invoice page, and the receipt follows.
+                    If y + 276 + (k - iLinieIncepere) * nInaltimeLinie + nInaltimeLinie > y + 276 + nInaltimeChenare Then
+                        mypage = mydoc.AddPage
+                        mypage.Width = 820
+                        mypage.Height = 1070
+                        gfx = PdfSharp.Drawing.XGraphics.FromPdfPage(mypage)
+                        renderer = New PdfSharp.Drawing.Layout.XTextFormatter(gfx)
+                        gfx.DrawRectangle(PenSubtire, x, y + 276, 40, nInaltimeChenare)
+                        gfx.DrawRectangle(PenSubtire, x + 40, y + 276, 142, nInaltimeChenare)
+                        gfx.DrawRectangle(PenSubtire, x + 182, y + 276, 40, nInaltimeChenare)
+                        gfx.DrawRectangle(PenSubtire, x + 222, y + 276, 80, nInaltimeChenare)
+                        gfx.DrawRectangle(PenSubtire, x + 302, y + 276, 112, nInaltimeChenare)
+                        gfx.DrawRectangle(PenSubtire, x + 414, y + 276, 112, nInaltimeChenare)
+                        gfx.DrawRectangle(PenSubtire, x + 526, y + 276, 112, nInaltimeChenare)
+                        gfx.DrawRectangle(PenSubtire, x + 638, y + 276, 112, nInaltimeChenare)
+                        iLinieIncepere = k
+                    End If
+                    gfx.DrawString(k.ToString, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 40, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                    rect = New PdfSharp.Drawing.XRect(x + 40, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 142, nInaltimeLinie)
                     renderer.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                     nIndexCol = nIndexCol + 1
 
                     'UM
-                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 182, y + 276 + (k - 1) * nInaltimeLinie, 40, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 182, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 40, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                     nIndexCol = nIndexCol + 1
 
                     'cantitate
-                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 222, y + 276 + (k - 1) * nInaltimeLinie, 80, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 222, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 80, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                     nIndexCol = nIndexCol + 1
 
                     'pret unitar
@@ -381,25 +400,25 @@ Partial Module PDF
                         If bTiparesteDoarInLEI Then
                             ' The unit price in LEI is price × rate; for example, 10.00 ×
                             ' 4.9750 = 49.75, formatted with sZecimale.
-                            gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                         Else 'in LEI daca mai si in valuta
                             If bTiparesteEchivalentaLEI Then
-                                rect = New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
+                                rect = New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie)
                                 ' The currency and LEI figures are on two lines, and only
                                 ' XTextFormatter breaks at vbCrLf. It accepts only TopLeft, so
                                 ' these cells are top-aligned while single values are centred.
                                 renderer.DrawString((CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]"), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                             Else
-                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                             End If
                         End If
                     Else
-                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 302, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                     End If
 
                     'cota TVA
                     nIndexCol = nIndexCol + 2
-                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                     nIndexCol = nIndexCol - 1
 
                     'valoarea fara TVA
@@ -410,19 +429,19 @@ Partial Module PDF
                             ' format, 10.005 at rate 4.97 gives 49.72485, shown as "49.72",
                             ' and × 3 gives 149.16. The rounded text is turned back into a
                             ' number implicitly before the multiplication.
-                            gfx.DrawString(((CDbl(v(nIndexCol - 1)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) * CDbl(v(nIndexCol - 2))).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString(((CDbl(v(nIndexCol - 1)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) * CDbl(v(nIndexCol - 2))).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                         Else 'in LEI daca mai si in valuta
                             If bTiparesteEchivalentaLEI Then
-                                rect = New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
+                                rect = New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie)
                                 ' Shows the value without VAT (offset 4) in the invoice
                                 ' currency and, in brackets, the same value × rate in LEI.
                                 renderer.DrawString((CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]"), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                             Else
-                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                             End If
                         End If
                     Else
-                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
 
                     End If
 
@@ -446,23 +465,23 @@ Partial Module PDF
                             ' Calcul valoare TVA pe baza cotei aplicate
                             Select Case v(nIndexCol - 1) 'In pozitia nIndexCol - 1 este cota TVA aplicata in fapt pe factura
                                 Case "5%"
-                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05)
                                 Case "9%"
-                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09)
                                 Case "19%"
-                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19)
                                 Case "20%"
-                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2)
                                 Case "24%"
-                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24)
 
                                 Case Else
-                                    gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString))
 
                             End Select
@@ -476,32 +495,32 @@ Partial Module PDF
                                 Select Case v(nIndexCol - 1) 'In pozitia nIndexCol - 1 este cota TVA aplicata in fapt pe factura
                                     Case "5%"
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05)
                                     Case "9%"
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09)
                                     Case "19%"
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19)
                                     Case "20%"
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2)
                                     Case "24%"
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24)
                                     Case Else
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString))
                                 End Select
@@ -509,11 +528,11 @@ Partial Module PDF
                                 ' With neither LEI option, nTotalCol6 is not added to, so
                                 ' nTotalCol3 equals nTotalCol4. The footer then prints only
                                 ' nTotalCol2, nTotalCol5 and nTotalCol7.
-                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                             End If
                         End If
                     Else 'curs identic cu 1
-                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                     End If
                     ' nTotalCol5 sums the stored VAT values in the invoice currency in every
                     ' print mode.
@@ -527,7 +546,7 @@ Partial Module PDF
                         If CBool(mySettingsXML.GetSetting("bLinieDespartitoare")) Then
                             ' The line goes on the top edge of each row. The first one lies on
                             ' the header's lower border, and none is drawn under the last row.
-                            gfx.DrawLine(PenSubtire, x, y + 276 + (k - 1) * nInaltimeLinie, x + 750, y + 276 + (k - 1) * nInaltimeLinie)
+                            gfx.DrawLine(PenSubtire, x, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, x + 750, y + 276 + (k - iLinieIncepere) * nInaltimeLinie)
                         End If
                     End If
                 Next
@@ -743,33 +762,49 @@ Partial Module PDF
                 ' Same seven-string layout per product as the multi-rate table. The rate text
                 ' at offset 5 is not drawn, but it is still read for the LEI VAT.
                 For k = 1 To v.Length / 7
-                    gfx.DrawString(k.ToString, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 276 + (k - 1) * nInaltimeLinie, 40, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
-                    rect = New PdfSharp.Drawing.XRect(x + 40, y + 276 + (k - 1) * nInaltimeLinie, 254, nInaltimeLinie)
+                    ' Same page break as in the multi-rate table.
+                    If y + 276 + (k - iLinieIncepere) * nInaltimeLinie + nInaltimeLinie > y + 276 + nInaltimeChenare Then
+                        mypage = mydoc.AddPage
+                        mypage.Width = 820
+                        mypage.Height = 1070
+                        gfx = PdfSharp.Drawing.XGraphics.FromPdfPage(mypage)
+                        renderer = New PdfSharp.Drawing.Layout.XTextFormatter(gfx)
+                        gfx.DrawRectangle(PenSubtire, x, y + 276, 40, nInaltimeChenare)
+                        gfx.DrawRectangle(PenSubtire, x + 40, y + 276, 254, nInaltimeChenare)
+                        gfx.DrawRectangle(PenSubtire, x + 294, y + 276, 40, nInaltimeChenare)
+                        gfx.DrawRectangle(PenSubtire, x + 334, y + 276, 80, nInaltimeChenare)
+                        gfx.DrawRectangle(PenSubtire, x + 414, y + 276, 112, nInaltimeChenare)
+                        gfx.DrawRectangle(PenSubtire, x + 526, y + 276, 112, nInaltimeChenare)
+                        gfx.DrawRectangle(PenSubtire, x + 638, y + 276, 112, nInaltimeChenare)
+                        iLinieIncepere = k
+                    End If
+                    gfx.DrawString(k.ToString, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 40, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                    rect = New PdfSharp.Drawing.XRect(x + 40, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 254, nInaltimeLinie)
                     renderer.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                     nIndexCol = nIndexCol + 1
 
                     'UM
-                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 294, y + 276 + (k - 1) * nInaltimeLinie, 40, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 294, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 40, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                     nIndexCol = nIndexCol + 1
 
                     'cantitate
-                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 334, y + 276 + (k - 1) * nInaltimeLinie, 80, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 334, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 80, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                     nIndexCol = nIndexCol + 1
 
                     'pret unitar
                     If dgv.SelectedCells(28).Value.ToString <> 1 Then 'curs diferit de 1
                         If bTiparesteDoarInLEI Then
-                            gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                         Else 'in LEI daca mai si in valuta
                             If bTiparesteEchivalentaLEI Then
-                                rect = New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
+                                rect = New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie)
                                 renderer.DrawString((CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]"), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                             Else
-                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                             End If
                         End If
                     Else
-                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 414, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                     End If
 
                     'cota TVA
@@ -783,17 +818,17 @@ Partial Module PDF
                         If bTiparesteDoarInLEI Then
                             ' Same LEI rounding as the multi-rate table: the rounded LEI unit
                             ' price × quantity.
-                            gfx.DrawString(((CDbl(v(nIndexCol - 1)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) * CDbl(v(nIndexCol - 2))).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString(((CDbl(v(nIndexCol - 1)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) * CDbl(v(nIndexCol - 2))).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                         Else 'in LEI daca mai si in valuta
                             If bTiparesteEchivalentaLEI Then
-                                rect = New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
+                                rect = New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie)
                                 renderer.DrawString((CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]"), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                             Else
-                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                             End If
                         End If
                     Else
-                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
 
                     End If
 
@@ -816,23 +851,23 @@ Partial Module PDF
                             ' recomputation.
                             Select Case v(nIndexCol - 1) 'In pozitia nIndexCol - 1 este cota TVA aplicata in fapt pe factura
                                 Case "5%"
-                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05)
                                 Case "9%"
-                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09)
                                 Case "19%"
-                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19)
                                 Case "20%"
-                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2)
                                 Case "24%"
-                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24)
 
                                 Case Else
-                                    gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                                    gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                                     nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString))
 
                             End Select
@@ -842,41 +877,41 @@ Partial Module PDF
                                 Select Case v(nIndexCol - 1) 'In pozitia nIndexCol - 1 este cota TVA aplicata in fapt pe factura
                                     Case "5%"
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.05)
                                     Case "9%"
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.09)
                                     Case "19%"
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.19)
                                     Case "20%"
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.2)
                                     Case "24%"
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol - 2)) * CDbl(dgv.SelectedCells(28).Value.ToString) * 0.24)
                                     Case Else
                                         sValoareTVA = (CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]")
-                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
+                                        rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie)
                                         renderer.DrawString(sValoareTVA, fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                                         nTotalCol6 = nTotalCol6 + (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString))
                                 End Select
                             Else
-                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                                gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                             End If
                         End If
                     Else 'curs identic cu 1
-                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                     End If
                     nTotalCol5 = nTotalCol5 + CDbl(v(nIndexCol))
                     'end calcul totale
@@ -886,7 +921,7 @@ Partial Module PDF
                     'tiparește linia de delimitare
                     If mySettingsXML.GetSetting("bLinieDespartitoare") <> "" Then
                         If CBool(mySettingsXML.GetSetting("bLinieDespartitoare")) Then
-                            gfx.DrawLine(PenSubtire, x, y + 276 + (k - 1) * nInaltimeLinie, x + 750, y + 276 + (k - 1) * nInaltimeLinie)
+                            gfx.DrawLine(PenSubtire, x, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, x + 750, y + 276 + (k - iLinieIncepere) * nInaltimeLinie)
                         End If
                     End If
                 Next
@@ -1074,33 +1109,48 @@ Partial Module PDF
             ' Each row draws name, U.M., quantity, unit price and value from consecutive
             ' strings starting at nIndexCol.
             For k = 1 To v.Length / 7
-                gfx.DrawString(k.ToString, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 276 + (k - 1) * nInaltimeLinie, 40, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
-                rect = New PdfSharp.Drawing.XRect(x + 40, y + 276 + (k - 1) * nInaltimeLinie, 362, nInaltimeLinie)
+                ' Same page break as in the tables with VAT.
+                If y + 276 + (k - iLinieIncepere) * nInaltimeLinie + nInaltimeLinie > y + 276 + nInaltimeChenare Then
+                    mypage = mydoc.AddPage
+                    mypage.Width = 820
+                    mypage.Height = 1070
+                    gfx = PdfSharp.Drawing.XGraphics.FromPdfPage(mypage)
+                    renderer = New PdfSharp.Drawing.Layout.XTextFormatter(gfx)
+                    gfx.DrawRectangle(PenSubtire, x, y + 276, 40, nInaltimeChenare)
+                    gfx.DrawRectangle(PenSubtire, x + 40, y + 276, 362, nInaltimeChenare)
+                    gfx.DrawRectangle(PenSubtire, x + 402, y + 276, 40, nInaltimeChenare)
+                    gfx.DrawRectangle(PenSubtire, x + 442, y + 276, 84, nInaltimeChenare)
+                    gfx.DrawRectangle(PenSubtire, x + 526, y + 276, 112, nInaltimeChenare)
+                    gfx.DrawRectangle(PenSubtire, x + 638, y + 276, 112, nInaltimeChenare)
+                    iLinieIncepere = k
+                End If
+                gfx.DrawString(k.ToString, fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 40, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                rect = New PdfSharp.Drawing.XRect(x + 40, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 362, nInaltimeLinie)
                 renderer.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                 nIndexCol = nIndexCol + 1
 
                 'UM
-                gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 402, y + 276 + (k - 1) * nInaltimeLinie, 40, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 402, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 40, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                 nIndexCol = nIndexCol + 1
 
                 'cantitate
-                gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 442, y + 276 + (k - 1) * nInaltimeLinie, 84, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                gfx.DrawString(v(nIndexCol), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 442, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 84, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                 nIndexCol = nIndexCol + 1
 
                 'pret unitar
                 If dgv.SelectedCells(28).Value.ToString <> 1 Then 'curs diferit de 1
                     If bTiparesteDoarInLEI Then
-                        gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString((CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                     Else 'in LEI daca mai si in valuta
                         If bTiparesteEchivalentaLEI Then
-                            rect = New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
+                            rect = New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie)
                             renderer.DrawString((CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]"), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                         Else
-                            gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                         End If
                     End If
                 Else
-                    gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 526, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                 End If
 
                 'valoarea 
@@ -1109,17 +1159,17 @@ Partial Module PDF
                     If bTiparesteDoarInLEI Then
                         ' Same LEI rounding as the VAT tables: the rounded LEI unit price ×
                         ' quantity.
-                        gfx.DrawString(((CDbl(v(nIndexCol - 1)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) * CDbl(v(nIndexCol - 2))).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                        gfx.DrawString(((CDbl(v(nIndexCol - 1)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) * CDbl(v(nIndexCol - 2))).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                     Else 'in LEI daca mai si in valuta
                         If bTiparesteEchivalentaLEI Then
-                            rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie)
+                            rect = New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie)
                             renderer.DrawString((CDbl(v(nIndexCol)).ToString(sZecimale) & " " & dgv.SelectedCells(27).Value.ToString & vbCrLf & "[" & (CDbl(v(nIndexCol)) * CDbl(dgv.SelectedCells(28).Value.ToString)).ToString(sZecimale) & " LEI" & "]"), fontTabel, PdfSharp.Drawing.XBrushes.Black, rect, PdfSharp.Drawing.XStringFormats.TopLeft)
                         Else
-                            gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                            gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                         End If
                     End If
                 Else
-                    gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - 1) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
+                    gfx.DrawString(CDbl(v(nIndexCol)).ToString(sZecimale), fontTabel, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 638, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, 112, nInaltimeLinie), PdfSharp.Drawing.XStringFormats.Center)
                 End If
                 ''''''''''''''
                 ' Calcul total valoare neplatitor TVA
@@ -1140,7 +1190,7 @@ Partial Module PDF
                 'tiparește linia de delimitare
                 If mySettingsXML.GetSetting("bLinieDespartitoare") <> "" Then
                     If CBool(mySettingsXML.GetSetting("bLinieDespartitoare")) Then
-                        gfx.DrawLine(PenSubtire, x, y + 276 + (k - 1) * nInaltimeLinie, x + 750, y + 276 + (k - 1) * nInaltimeLinie)
+                        gfx.DrawLine(PenSubtire, x, y + 276 + (k - iLinieIncepere) * nInaltimeLinie, x + 750, y + 276 + (k - iLinieIncepere) * nInaltimeLinie)
                     End If
                 End If
             Next
@@ -1220,7 +1270,7 @@ Partial Module PDF
         '''''''''''''''''''
         gfx.DrawString("Tipărit cu pelvoDor PRO", fontMediuScrisoare, PdfSharp.Drawing.XBrushes.Black, New PdfSharp.Drawing.XRect(x + 625, y + nInaltimeCadru + 136, 100, 20), PdfSharp.Drawing.XStringFormats.TopLeft)
 
-        ' Cell 24 is both the receipt number printed on the second page and the switch for
+        ' Cell 24 is both the receipt number printed on the receipt page and the switch for
         ' that page. CBool makes any non-zero number add the receipt and zero leave it out.
         ' Text that is not a number or a Boolean makes CBool throw.
         If CBool(dgv.SelectedCells(24).Value) Then
@@ -1231,8 +1281,8 @@ Partial Module PDF
             Dim gfxChitanta As PdfSharp.Drawing.XGraphics
             Dim rendererChitanta As PdfSharp.Drawing.Layout.XTextFormatter
 
-            ' The receipt is the second page of the same document and is drawn with its own
-            ' XGraphics and XTextFormatter.
+            ' The receipt is the page after the last invoice page, in the same document, and is
+            ' drawn with its own XGraphics and XTextFormatter.
             mypageChitanta = mydoc.AddPage
             ' Format
             mypageChitanta.Width = 820
@@ -1396,7 +1446,7 @@ Partial Module PDF
             'end chitanta
         End If
 
-        ' Both pages are drawn before the document is written to sFileName.
+        ' All pages are drawn before the document is written to sFileName.
         mydoc.Save(sFileName)
     End Sub
 
