@@ -272,4 +272,36 @@ Public Class PdfTests
         Assert.Contains("TOTAL: 734,50 LEI", s)
         Assert.Equal(2, Imagini())   'stampila, sigla
     End Sub
+
+    'O proforma si o factura cu chitanta, cu cate 36 de linii: liniile care nu mai incap in chenar continua pe pagina a doua,
+    'unde stau si ultima linie si totalurile; chitanta facturii vine dupa ele
+    <Fact>
+    Public Sub LongProformaAndInvoicePdfContinueTheirLinesOnTheNextPage()
+        Dim linii = Function(sUltima As String) String.Join(", ", Enumerable.Range(1, 36).Select(Function(n) "(@p0, N'Articol " & n & "', 'buc', 1, 10, 10, " & If(n < 36, "'19%', 1.9)", sUltima)))
+        db.Scalar("INSERT INTO Proforme (Numar, Data, Chk_DataScadenta, Cumparator, DataOraExpeditie, ValoareFaraTVA, ValoareTVA, Total, Mentiuni, Moneda, EchivalentaLei, IntocmitDeNumele) " &
+               "VALUES (712, '2024-05-19 00:00:00', 0, N'Client Proforma SRL', '2024-05-19 10:00:00', 360, 68.4, 428.4, N'', 'LEI', 1, N'Maria Emitent')")
+        db.Scalar("INSERT INTO ProduseServiciiProforma (ProformaID, Denumire, UM, Cantitate, PretUnitarFaraTVA, Valoare, CotaTVA, ValoareTVA) VALUES " & linii("'19%', 1.9)"),
+                  db.Scalar("SELECT MAX(ProformaID) FROM Proforme WHERE Numar=712"))
+        db.Scalar("INSERT INTO Facturi (Serie, Numar, Data, Chk_DataScadenta, Cumparator, DataOraExpeditie, ValoareFaraTVA, ValoareTVA, Total, Mentiuni, Chk_Chitanta, Numar_Chitanta, Serie_Chitanta, " &
+               "Data_Chitanta, Moneda, EchivalentaLEI, IntocmitDeNumele, Status) VALUES ('PDFL', 713, '2024-05-19 00:00:00', 0, N'Client Ţest SRL', '2024-05-19 10:00:00', 360, 67.4, 427.4, N'', " &
+               "1, 714, 'PDFC', '2024-05-19 00:00:00', 'LEI', 1, N'Maria Emitent', 0)")
+        db.Scalar("INSERT INTO ProduseServiciiFactura (FacturaID, Denumire, UM, Cantitate, PretUnitarFaraTVA, Valoare, CotaTVA, ValoareTVA) VALUES " & linii("'9%', 0.9)"),
+                  db.Scalar("SELECT MAX(FacturaID) FROM Facturi WHERE Serie='PDFL'"))
+        'proforma cu o singura cota: 19 linii in chenarul primei pagini, restul pe a doua
+        Exporta(Function(f) f.DataGridView2, 0, "712", Function(f) f.ToolStripButton10)
+        Assert.Matches("Pages:\s+2\n", Ruleaza("pdfinfo", """" & sFisier & """"))
+        Dim s = Ruleaza("pdftotext", "-layout -f 2 -l 2 """ & sFisier & """ -")
+        Assert.Matches("Articol 20\s+20\s+buc", s)
+        Assert.Matches("Articol 36\s+36\s+buc\s+1,000\s+10,00\s+10,00\s+1,90", s)
+        Assert.Matches("360,00\s+68,40", s)
+        Assert.Contains("428,40", s)
+        'factura cu mai multe cote: pagina a doua a facturii, apoi chitanta pe a treia
+        Exporta(Function(f) f.DataGridView3, 1, "713", Function(f) f.ToolStripButton4)
+        Assert.Matches("Pages:\s+3\n", Ruleaza("pdfinfo", """" & sFisier & """"))
+        s = Ruleaza("pdftotext", "-layout -f 2 -l 2 """ & sFisier & """ -")
+        Assert.Matches("Articol 36\s+36\s+buc\s+1,000\s+10,00\s+9%\s+10,00\s+0,90", s)
+        Assert.Matches("360,00\s+67,40", s)
+        Assert.Contains("427,40", s)
+        Assert.Contains("Suma de: 427,40", Ruleaza("pdftotext", "-layout -f 3 -l 3 """ & sFisier & """ -"))
+    End Sub
 End Class
