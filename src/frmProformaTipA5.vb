@@ -1,8 +1,12 @@
 ''' <summary>
 ''' Print preview of the proforma selected in frmMain.DataGridView2. The same PrintPage handler
-''' feeds both the preview control and the printer, and it draws exactly one page each time.
+''' feeds both the preview control and the printer, and it draws one page each time; item rows
+''' that do not fit in the item box continue on the next pages.
 ''' </summary>
 Public Class frmProformaTipA5
+
+    ' Page being drawn, from 0. Each page repeats the whole form and shows its own share of rows.
+    Private nPaginaCurenta As Integer
 
     ' -----------------------------------------------------------------------------------
     ' [frmProformaTipA5] - Proforma A5 pentru Z1 cu/fara TVA mixt
@@ -34,8 +38,8 @@ Public Class frmProformaTipA5
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
-        ' PrintPage always draws one complete page, so collation, page ranges, selection and
-        ' printing to file have nothing to act on.
+        ' Only whole-document printing is offered: no page ranges, no selection, no print to file
+        ' and no collation.
         PrintDialog1.PrinterSettings.Collate = False
         PrintDialog1.AllowPrintToFile = False
         PrintDialog1.AllowSelection = False
@@ -93,6 +97,11 @@ Public Class frmProformaTipA5
         Me.Close()
     End Sub
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        ' The preview and the printer each run the document from its first page.
+        nPaginaCurenta = 0
+    End Sub
+
     ' functia de printare
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
@@ -131,9 +140,6 @@ Public Class frmProformaTipA5
             ' below 0 throws OverflowException.
             nInaltimeLinie = Val(AppStg.GetSetting("nNumarLiniiText")) * 12
         End If
-
-        ' PrintPage always sets HasMorePages to False, so the count stays at one.
-        ToolStripStatusLabel2.Text = "Număr de pagini: 1"
 
         ' culoarea setata pentru tiparirea layout-ului facturii
         Dim myBrush As SolidBrush
@@ -454,6 +460,12 @@ Public Class frmProformaTipA5
                 ' exact multiple of 7. For example, 14 strings give 2 rows, but 18 rounds to 3 and
                 ' the third row would index past the end.
                 Dim nNumarArticole As Integer = ArticlesArray.Length / 7
+                ' Every page runs all rows, since the totals are summed in the loop. The clip keeps
+                ' the rows of this page only, shifted up to the top of the body.
+                Dim nRanduriPePagina As Integer = Math.Max(1, Int(TS_T / nInaltimeLinie))
+                Dim stareGrafica = e.Graphics.Save()
+                e.Graphics.SetClip(New RectangleF(lx, ty + 205, 750, nRanduriPePagina * nInaltimeLinie))
+                e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
                 For i = 1 To nNumarArticole
 
                     ' nr. crt
@@ -461,9 +473,9 @@ Public Class frmProformaTipA5
                     myStringFormat = New StringFormat(StringFormatFlags.NoClip)
                     myStringFormat.Alignment = StringAlignment.Center
                     ' Row i starts at ty + 205 + (i − 1) × nInaltimeLinie. With 24, row 3 starts at
-                    ' 35 + 205 + 48 = 288. Rows never continue on a new page. The empty body is
-                    ' 140 units tall, or 115 with a due-date box, so at 24 units per row only five
-                    ' rows fit inside it.
+                    ' 35 + 205 + 48 = 288. The empty body is 140 units tall, or 115 with a due-date
+                    ' box, so at 24 units per row five (or four) rows fit inside it; the rows after
+                    ' them continue in the body of the next pages.
                     rect1 = New RectangleF(lx, ty + 205 + ((i - 1) * nInaltimeLinie), 40, nInaltimeLinie)
                     e.Graphics.DrawString(i.ToString, standardFont, myBrush, rect1, myStringFormat)
 
@@ -571,6 +583,8 @@ Public Class frmProformaTipA5
                     End If
 
                 Next i
+                e.Graphics.Restore(stareGrafica)
+                e.HasMorePages = nNumarArticole > (nPaginaCurenta + 1) * nRanduriPePagina
 
                 ' Both sums are in the invoice currency. The LEI amounts below multiply these sums
                 ' once, not the rounded row texts.
@@ -800,6 +814,10 @@ Public Class frmProformaTipA5
                 Dim ArticlesArray As String() = arr.ToArray(GetType(String))
                 Dim nNumarArticole As Integer = ArticlesArray.Length / 7
 
+                Dim nRanduriPePagina As Integer = Math.Max(1, Int(TS_T / nInaltimeLinie))
+                Dim stareGrafica = e.Graphics.Save()
+                e.Graphics.SetClip(New RectangleF(lx, ty + 205, 750, nRanduriPePagina * nInaltimeLinie))
+                e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
                 For i = 1 To nNumarArticole
 
                     ' nr. crt
@@ -896,6 +914,8 @@ Public Class frmProformaTipA5
                     End If
 
                 Next i
+                e.Graphics.Restore(stareGrafica)
+                e.HasMorePages = nNumarArticole > (nPaginaCurenta + 1) * nRanduriPePagina
 
                 SumaTotal = TotalFaraTVA + ValoareTVA
 
@@ -1097,6 +1117,10 @@ Public Class frmProformaTipA5
             Dim ArticlesArray As String() = arr.ToArray(GetType(String))
             Dim nNumarArticole As Integer = ArticlesArray.Length / 7
 
+            Dim nRanduriPePagina As Integer = Math.Max(1, Int(TS_T / nInaltimeLinie))
+            Dim stareGrafica = e.Graphics.Save()
+            e.Graphics.SetClip(New RectangleF(lx, ty + 205, 750, nRanduriPePagina * nInaltimeLinie))
+            e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
             For i = 1 To nNumarArticole
 
                 ' nr. crt
@@ -1177,6 +1201,8 @@ Public Class frmProformaTipA5
                 End If
 
             Next i
+            e.Graphics.Restore(stareGrafica)
+            e.HasMorePages = nNumarArticole > (nPaginaCurenta + 1) * nRanduriPePagina
 
             SumaTotal = TotalFaraTVA + ValoareTVA
 
@@ -1267,7 +1293,8 @@ Public Class frmProformaTipA5
         myStringFormat.Dispose()
 
         ' nr. pagina pentru randul urmator
-        e.HasMorePages = False
+        nPaginaCurenta += 1
+        ToolStripStatusLabel2.Text = "Număr de pagini: " & nPaginaCurenta
 
     End Sub
 
