@@ -4,6 +4,9 @@
 ''' </summary>
 Public Class frmProformaTipA7
 
+    ' Page being drawn, from 0. Each page repeats the whole form and shows its own share of rows.
+    Private nPaginaCurenta As Integer
+
     ''' <summary>
     ''' The form is disposed as it closes, so each preview needs a new instance.
     ''' </summary>
@@ -124,10 +127,15 @@ Public Class frmProformaTipA7
 
 #Region "PrintDocument1"
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        ' The preview and the printer each run the document from its first page.
+        nPaginaCurenta = 0
+    End Sub
+
     ''' <summary>
-    ''' Draws the whole pro forma on one page: supplier and buyer header, currency line, background
+    ''' Draws one page of the pro forma: supplier and buyer header, currency line, background
     ''' image, the item table in one of three VAT layouts, note, signatures, dispatch data and
-    ''' totals.
+    ''' totals. Item rows that do not fit in the table continue on the next pages.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
@@ -171,8 +179,6 @@ Public Class frmProformaTipA7
         Else : rowHeight = Val(obj.GetSetting("nNumarLiniiText")) * 12
         End If
 
-
-        ToolStripStatusLabel2.Text = "Număr de pagini: 1"
         Dim SolidBrush As SolidBrush
         ' Colour settings hold an ARGB integer as text, and an empty value means black. SolidBrush
         ' and ThinPen are disposed at the end of the method.
@@ -563,6 +569,12 @@ Public Class frmProformaTipA7
                 ' The division is floating-point and is rounded when stored in an Integer, so arr
                 ' should hold a multiple of 7 strings. For example, 21 strings give 3 rows.
                 Dim myrows As Integer = mytable.Length / 7
+                ' Every page runs all rows, since the totals are summed in the loop. The clip
+                ' keeps the rows of this page only, shifted up to the top of the table.
+                Dim nRanduriPePagina As Integer = Math.Max(1, Int(ht / rowHeight))
+                Dim stareGrafica = e.Graphics.Save()
+                e.Graphics.SetClip(New RectangleF(marginX, marginY + 90 + 35, 750, nRanduriPePagina * rowHeight))
+                e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * rowHeight)
                 i = 1
                 ' The body runs before the exit test, so the table must hold at least one full row
                 ' of 7 strings.
@@ -699,6 +711,8 @@ Public Class frmProformaTipA7
                         OK = True
                     End If
                 Loop Until OK = True
+                e.Graphics.Restore(stareGrafica)
+                e.HasMorePages = myrows > (nPaginaCurenta + 1) * nRanduriPePagina
 
                 ' TotalPlata is the amount due, value plus VAT, matching the label "col. 6 + col. 7".
                 TotalPlata = TotalValoare + TotalTVA
@@ -1005,6 +1019,10 @@ Public Class frmProformaTipA7
                 readIndex = 0
                 Dim mytable() As String = CType(arr.ToArray(GetType(String)), String())
                 Dim myrows As Integer = mytable.Length / 7
+                Dim nRanduriPePagina As Integer = Math.Max(1, Int(ht / rowHeight))
+                Dim stareGrafica = e.Graphics.Save()
+                e.Graphics.SetClip(New RectangleF(marginX, marginY + 90 + 35, 750, nRanduriPePagina * rowHeight))
+                e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * rowHeight)
                 i = 1
                 Do
                     '----Prima casuta
@@ -1120,6 +1138,8 @@ Public Class frmProformaTipA7
                         OK = True
                     End If
                 Loop Until OK = True
+                e.Graphics.Restore(stareGrafica)
+                e.HasMorePages = myrows > (nPaginaCurenta + 1) * nRanduriPePagina
 
                 TotalPlata = TotalValoare + TotalTVA
 
@@ -1388,6 +1408,10 @@ Public Class frmProformaTipA7
             readIndex = 0
             Dim mytable() As String = CType(arr.ToArray(GetType(String)), String())
             Dim myrows As Integer = mytable.Length / 7
+            Dim nRanduriPePagina As Integer = Math.Max(1, Int(ht / rowHeight))
+            Dim stareGrafica = e.Graphics.Save()
+            e.Graphics.SetClip(New RectangleF(marginX, marginY + 90 + 35, 750, nRanduriPePagina * rowHeight))
+            e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * rowHeight)
             i = 1
             Do
                 '----Prima casuta
@@ -1486,6 +1510,8 @@ Public Class frmProformaTipA7
                     OK = True
                 End If
             Loop Until OK = True
+            e.Graphics.Restore(stareGrafica)
+            e.HasMorePages = myrows > (nPaginaCurenta + 1) * nRanduriPePagina
 
             TotalPlata = TotalValoare + TotalTVA
 
@@ -1587,8 +1613,9 @@ Public Class frmProformaTipA7
         Font1.Dispose()
         Font2.Dispose()
         format.Dispose()
-        ' Only one page is produced, matching the page count set in the status bar.
-        e.HasMorePages = False
+        ' The status bar shows the page count once the last page is drawn.
+        nPaginaCurenta += 1
+        ToolStripStatusLabel2.Text = "Număr de pagini: " & nPaginaCurenta
 
     End Sub
 
