@@ -5,6 +5,9 @@ Imports System.Drawing.Printing
 ''' </summary>
 Public Class frmProformaTipA4
 
+    ' Page being drawn, from 0. Each page repeats the whole form and shows its own share of rows.
+    Private iPagina As Integer
+
     Private Sub frmProformaTipA4_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Me.Dispose()
     End Sub
@@ -28,7 +31,7 @@ Public Class frmProformaTipA4
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
-        ' The document is always a single page, so page ranges, selection and collation are turned
+        ' Only whole-document printing is offered: page ranges, selection and collation are turned
         ' off.
         PrintDialog1.PrinterSettings.Collate = False
         PrintDialog1.AllowPrintToFile = False
@@ -89,8 +92,13 @@ Public Class frmProformaTipA4
         Me.Close()
     End Sub
 
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        ' The preview and the printer each run the document from its first page.
+        iPagina = 0
+    End Sub
+
     ''' <summary>
-    ''' Draws the whole invoice on every call, for both preview and printing, so it reads the
+    ''' Draws one page of the invoice on every call, for both preview and printing, so it reads the
     ''' current grid selection and settings each time. Cell 31 of the selection picks one of three
     ''' layouts: non-VAT payer, single VAT rate, or standard with a rate column. Coordinates are
     ''' page units offset from the x = y = 35 margin.
@@ -100,7 +108,6 @@ Public Class frmProformaTipA4
         Dim y As Single = 35
         Dim sSpatiuDubluDinSus As String = ""
         Dim iNrCrt As Integer
-        Dim iPagina As Integer = 1
         Dim nInaltimeLinie As Byte
 
         ' The cell indices read below (0 to 31) are positions in SelectedCells of the main window
@@ -122,9 +129,6 @@ Public Class frmProformaTipA4
             ' leave the Byte range (18 * 15 = 270) and raise an overflow.
             nInaltimeLinie = Val(cAppSettings.GetSetting("nNumarLiniiText")) * 15
         End If
-
-        ' Fixed at 1 because HasMorePages is always False below.
-        ToolStripStatusLabel2.Text = "Număr de pagini: 1"
 
         Dim udtBrushText As SolidBrush
         If cAppSettings.GetSetting("nCuloareTextFactura") = "" Then
@@ -413,6 +417,12 @@ Public Class frmProformaTipA4
                 ' - 1). The length must be a multiple of 7, because "/" gives a Double that is
                 ' rounded to the Integer bound; 11 / 7 rounds to 2 and would index past the end.
                 ' An empty array runs no rows and leaves every total at 0.
+                ' Every page runs all rows, since the totals are summed in the loop. The clip
+                ' keeps the rows of this page only, shifted up to the top of the body.
+                Dim nRanduriPePagina As Integer = Math.Max(1, Int(iBodyHeight / nInaltimeLinie))
+                Dim stareGrafica = e.Graphics.Save()
+                e.Graphics.SetClip(New RectangleF(x, y + 276, 750, nRanduriPePagina * nInaltimeLinie))
+                e.Graphics.TranslateTransform(0, -iPagina * nRanduriPePagina * nInaltimeLinie)
                 For iNrCrt = 1 To PSArray.Length / 7
                     ' A fresh StringFormat per cell fixes the alignment for that cell. After the
                     ' loop DrawFormat holds whatever was set last, hence the reset further on.
@@ -523,6 +533,8 @@ Public Class frmProformaTipA4
                         End If
                     End If
                 Next
+                e.Graphics.Restore(stareGrafica)
+                e.HasMorePages = PSArray.Length / 7 > (iPagina + 1) * nRanduriPePagina
 
                 Total_Plata = Total_Valoare + Total_TVA
                 ' Lei grand total: the lei column 6 sum plus the VAT sum, converted once and
@@ -732,6 +744,10 @@ Public Class frmProformaTipA4
                 iIndexPS = 0
                 Dim PSArray() As String = CType(arr.ToArray(GetType(String)), String())
 
+                Dim nRanduriPePagina As Integer = Math.Max(1, Int(iBodyHeight / nInaltimeLinie))
+                Dim stareGrafica = e.Graphics.Save()
+                e.Graphics.SetClip(New RectangleF(x, y + 276, 750, nRanduriPePagina * nInaltimeLinie))
+                e.Graphics.TranslateTransform(0, -iPagina * nRanduriPePagina * nInaltimeLinie)
                 For iNrCrt = 1 To PSArray.Length / 7
                     DrawFormat.Dispose()
                     DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
@@ -820,6 +836,8 @@ Public Class frmProformaTipA4
                         End If
                     End If
                 Next
+                e.Graphics.Restore(stareGrafica)
+                e.HasMorePages = PSArray.Length / 7 > (iPagina + 1) * nRanduriPePagina
 
                 Total_Plata = Total_Valoare + Total_TVA
                 Total_Plata_LEI = Total_Valoare_LEI + CDbl((Total_TVA * CDbl(DataGridView1.SelectedCells.Item(23).Value.ToString)).ToString(sZecimale))
@@ -1000,6 +1018,10 @@ Public Class frmProformaTipA4
             iIndexPS = 0
             Dim PSArray() As String = CType(arr.ToArray(GetType(String)), String())
 
+            Dim nRanduriPePagina As Integer = Math.Max(1, Int(iBodyHeight / nInaltimeLinie))
+            Dim stareGrafica = e.Graphics.Save()
+            e.Graphics.SetClip(New RectangleF(x, y + 276, 750, nRanduriPePagina * nInaltimeLinie))
+            e.Graphics.TranslateTransform(0, -iPagina * nRanduriPePagina * nInaltimeLinie)
             For iNrCrt = 1 To PSArray.Length / 7
                 DrawFormat.Dispose()
                 DrawFormat = New StringFormat(Drawing.StringFormatFlags.NoClip)
@@ -1071,6 +1093,8 @@ Public Class frmProformaTipA4
                     End If
                 End If
             Next
+            e.Graphics.Restore(stareGrafica)
+            e.HasMorePages = PSArray.Length / 7 > (iPagina + 1) * nRanduriPePagina
 
             ' With no VAT columns the payable total equals the column 5 sum.
             Total_Plata = Total_Valoare + Total_TVA
@@ -1155,8 +1179,9 @@ Public Class frmProformaTipA4
         Font10.Dispose()
         Font9.Dispose()
         Font8.Dispose()
-        ' Always one page. Items beyond the body height keep going down the same page rather than
-        ' moving to another one.
-        e.HasMorePages = False
+        ' Items beyond the body height continue in the body of the next page; the status bar shows
+        ' the page count once the last page is drawn.
+        iPagina += 1
+        ToolStripStatusLabel2.Text = "Număr de pagini: " & iPagina
     End Sub
 End Class
