@@ -3,6 +3,9 @@ Imports System.Xml
 
 Public Class frmInvoiceTipA4
 
+' Page being drawn, from 0. Each page repeats the whole form and shows its own share of rows.
+Private nPaginaCurenta As Integer
+
 Private Sub frmInvoiceTipA4_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
 ' The form is disposed on closing, so each preview needs a new instance.
@@ -36,7 +39,7 @@ If o.GetSetting("nNumarImplicitCopiiDocumente") = "" Then
 Else
     PrintDialog1.PrinterSettings.Copies = Val(o.GetSetting("nNumarImplicitCopiiDocumente"))
 End If
-' The page count is always one, so collation does not change the printed output.
+' Copies are not collated: each page is printed as many times as there are copies.
 PrintDialog1.PrinterSettings.Collate = False
 PrintDialog1.AllowPrintToFile = False
 PrintDialog1.AllowSelection = False
@@ -95,6 +98,11 @@ Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As Sys
     Me.Close()
 End Sub
 
+Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+    ' The preview and the printer each run the document from its first page.
+    nPaginaCurenta = 0
+End Sub
+
 Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
     ' All positions are offsets from these 35-unit margins. The page is drawn inside 750 x 1000
@@ -102,7 +110,6 @@ Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As S
     Dim nHM As Single = 35, nVM As Single = 35 ' spatiu in partea dreapta si de sus al paginii de tipar
     Dim s As String = ""
     Dim p As Integer
-    Dim nPaginaCurenta As Integer = 1
     Dim nInaltimeLinie As Byte
 
     ' The invoice is read from the selected cells of the main form's grid, using indexes 0 to 30.
@@ -124,9 +131,6 @@ Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As S
         ' stored in a Byte, so the setting must not exceed 17 (17 * 15 = 255).
         nInaltimeLinie = Val(o.GetSetting("nNumarLiniiText")) * 15
     End If
-
-    ' Always 1, because HasMorePages is set to False at the end of this handler.
-    ToolStripStatusLabel2.Text = "Număr de pagini: 1"
 
     Dim CuloareText As SolidBrush
     If o.GetSetting("nCuloareTextFactura") = "" Then
@@ -303,7 +307,7 @@ Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As S
     Dim nCorp As Integer = 435
     ' The body box ends at 365 + 435 = 800, which is nSubtotal. The totals rows therefore start
     ' right under it, so these two values must change together. At the default row height of 30,
-    ' 14 full rows fit in the body.
+    ' 14 full rows fit in the body; the rows after them continue in the body of the next pages.
     rectBox = New RectangleF(nHM, nVM + 365, 125, nCorp)
     e.Graphics.DrawRectangle(CuloareLinie, Rectangle.Truncate(rectBox))
 
@@ -328,6 +332,12 @@ Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As S
 
     Dim Index As Integer = 0
 
+    ' Every page runs all rows; the clip keeps the rows of this page only, shifted up to the top
+    ' of the body.
+    Dim nRanduriPePagina As Integer = Math.Max(1, Int(nCorp / nInaltimeLinie))
+    Dim stareGrafica = e.Graphics.Save()
+    e.Graphics.SetClip(New RectangleF(nHM, nVM + 365, 750, nRanduriPePagina * nInaltimeLinie))
+    e.Graphics.TranslateTransform(0, -nPaginaCurenta * nRanduriPePagina * nInaltimeLinie)
     ' Index moves on by four per row. The strings go in order into the Quantity, Description, Unit
     ' price and Total columns.
     For p = 1 To NrLinieXml
@@ -372,6 +382,7 @@ Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As S
         End If
 
     Next p
+    e.Graphics.Restore(stareGrafica)
 
     ' Labels are right-aligned against the value boxes, which start at offset 625.
     dStringFormat.Alignment = StringAlignment.Far
@@ -436,9 +447,11 @@ Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As S
     FontText.Dispose()
     FontDesigned.Dispose()
 
-    ' Only one page is ever produced. This is why the status bar always reports one page and
-    ' copies are never split across pages.
-    e.HasMorePages = False
+    ' Rows that did not fit continue on the next page; the status bar shows the page count once
+    ' the last page is drawn.
+    nPaginaCurenta += 1
+    e.HasMorePages = NrLinieXml > nPaginaCurenta * nRanduriPePagina
+    ToolStripStatusLabel2.Text = "Număr de pagini: " & nPaginaCurenta
 End Sub
 
 End Class
