@@ -357,6 +357,41 @@ Public Class DocumenteTests
     End Sub
 
     <Fact>
+    Public Sub LongProformaAndInvoiceContinueOnASecondPage()
+        Ui.Reset()
+        'randurile care nu incap in tabel trec pe pagina urmatoare: proforma A5 tine 5 randuri, A7 3, A4 19; invoice-ul 14
+        If CInt(db.Scalar("SELECT COUNT(*) FROM Firme WHERE Activ=1")) = 0 Then
+            db.Scalar("INSERT INTO Firme (Activ, Denumire, PlatitorDeTVA, CodActivare) VALUES (1, N'Firma Tipar SRL', 1, '-')")
+        End If
+        db.Scalar("UPDATE Firme SET Sigla=@p0, Fundal=@p1, SemnaturaStampila=@p2 WHERE Activ=1", Imagine(210, 80), Imagine(435, 130), Imagine(140, 136))
+        Dim nProforma = CInt(db.Scalar("INSERT INTO Proforme (Numar, Data, Chk_DataScadenta, Cumparator, DataOraExpeditie, ValoareFaraTVA, ValoareTVA, Total, Moneda, EchivalentaLei) " &
+                                    "VALUES (9361, '" & sAzi & "', 0, N'Client Lung', '" & sAzi & "', 60, 11.4, 71.4, 'LEI', 1); SELECT SCOPE_IDENTITY()"))
+        For k = 1 To 6
+            Import.InsertProduseServiciiProforma(nProforma, "Produs " & k, "buc", 1, 10, 10, "19%", 1.9)
+        Next
+        Invoices.InsertInvoice(9362, Now.Date, "EUR", "Long Ltd", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", Now.Date, "", "", "", 150, 0, 0, 0, 150, "", 0)
+        Dim nInvoice = CInt(db.Scalar("SELECT InvoiceID FROM Invoices WHERE Number=9362"))
+        For k = 1 To 15
+            Invoices.InsertProduseServiciiInvoice(nInvoice, 1, "Item " & k, 10, 10)
+        Next
+        Dim f = Autentificare()
+        Try
+            General.SelecteazaInregistrareaCurenta(nProforma, 31, f.DataGridView2)
+            Assert.Equal(2, Pagini(Of frmProformaTipA5)(Sub() f.ProformaA5ToolStripMenuItem.PerformClick()))
+            Assert.Equal(2, Pagini(Of frmProformaTipA7)(Sub() f.ProformaA7ToolStripMenuItem.PerformClick()))
+            For k = 7 To 20
+                Import.InsertProduseServiciiProforma(nProforma, "Produs " & k, "buc", 1, 10, 10, "19%", 1.9)
+            Next
+            Assert.Equal(2, Pagini(Of frmProformaTipA4)(Sub() f.ProformaA4ToolStripMenuItem.PerformClick()))
+            General.SelecteazaInregistrareaCurenta(nInvoice, 0, f.DataGridView11)
+            Assert.Equal(2, Pagini(Of frmInvoiceTipA4)(Sub() f.ToolStripButton33.PerformClick()))
+            Assert.Empty(Ui.Messages)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DeliveryNoteWithoutLinesPrintsItsPage()
         Ui.Reset()
         'un aviz fara nicio linie de produs: tabelul ramane gol, pagina A4 si A7 se tipareste
