@@ -88,14 +88,27 @@ Public Class frmFurnizoriImp
                                 RowTag = True
                                 If Not IgnoreFirstRow Then CaptureData = True
                             End If
+                            ' Each Cell element is one column. After omitted empty cells, ss:Index
+                            ' gives the column of the next one.
+                            If reader.Name = "Cell" Then IndexCell = If(reader.GetAttribute("ss:Index") Is Nothing, IndexCell + 1, CByte(reader.GetAttribute("ss:Index")))
+                        Case XmlNodeType.EndElement
+                            ' A row is complete at its end tag, whatever cells it left empty. The
+                            ' end of the skipped header row starts the capture.
+                            If reader.Name = "Row" Then
+                                If CaptureData Then RecordReady = True
+                                CaptureData = True
+                                IndexCell = 0
+                            End If
                         Case XmlNodeType.Text
-                            ' A record is written only when the text node after its 11th cell
-                            ' arrives, so each row is saved one text node late. The last row
-                            ' is written after the loop if no text node follows it.
+                            ' A complete row is written when the next text node arrives, so each
+                            ' row is saved one text node late. The last row is written after the
+                            ' loop if no text node follows it.
                             If RecordReady Then
                                 If Import.ImportFurnizori(Den, Adres, Oras, Codjud, Tara, Telef, Fax, Email, Cui, _
                                                                       Reg, Banca) Then Contor += 1
                                 RecordReady = False
+                                ' Cells left empty in the next row must not keep this row's values.
+                                Den = "" : Adres = "" : Oras = "" : Codjud = "" : Tara = "" : Telef = "" : Fax = "" : Email = "" : Cui = "" : Reg = "" : Banca = ""
                                 ' WorksheetOptions comes after the table in the file. Once it has
                                 ' been seen, the record just written is treated as the last one
                                 ' and reading stops.
@@ -103,17 +116,13 @@ Public Class frmFurnizoriImp
                                     Exit Do
                                 End If
                             End If
-                            ' This block runs before the RowTag block so that the text ending the
-                            ' header skip is not also read as cell 1; without a header the first
-                            ' Row element starts the capture. After a record is written
-                            ' above, the same text node falls through here as cell 1 of the next
-                            ' row.
+                            ' Without a header the first Row element starts the capture. After a
+                            ' record is written above, the same text node falls through here as a
+                            ' cell of the next row. Text before the first Row element, such as
+                            ' document properties, is ignored because CaptureData is still False.
                             If CaptureData Then
-                                IndexCell = IndexCell + 1
-                                ' Cells are mapped by the count of text nodes, not by column, so a
-                                ' cell with no text shifts later values into earlier fields.
-                                ' Example: with Fax blank, the e-mail lands in Fax and the bank in
-                                ' Reg.
+                                ' The text goes to the field of the column of its Cell, so an empty
+                                ' cell leaves its field empty.
                                 Select Case IndexCell
                                     Case 1
                                         Den = reader.Value
@@ -137,26 +146,8 @@ Public Class frmFurnizoriImp
                                         Reg = reader.Value
                                     Case 11
                                         Banca = reader.Value
-                                        RecordReady = True
-                                        IndexCell = 0
 
                                 End Select
-                            End If
-                            ' Text before the first Row element, such as document properties, is
-                            ' ignored because RowTag is still False.
-                            If RowTag Then
-                                If IgnoreFirstRow Then
-                                    ' The first 11 text nodes after Row are discarded as the
-                                    ' header, then capture starts.
-                                    IndexCell = IndexCell + 1
-                                    If IndexCell = 11 Then
-                                        IndexCell = 0
-                                        IgnoreFirstRow = False
-                                        CaptureData = True
-                                    End If
-                                Else
-                                    CaptureData = True
-                                End If
                             End If
                     End Select
                 Loop

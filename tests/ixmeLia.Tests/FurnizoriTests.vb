@@ -84,11 +84,17 @@ Public Class FurnizoriTests
     Public Sub ImportAddsTheRowsOfTheSpreadsheet()
         Ui.Reset()
         Dim sFisier = FisierImport({"Denumire", "Cod", "Nr. ordine Registrul Comertului", "CIF/CUI", "Adresa", "Telefon", "Fax", "E-mail", "Persoana de contact", "Produse/servicii", "Observatii"},
-                                   {"Furnizor Importat", "F-IMP", "J12/9/2018", "RO777", "Str. Nouă 5", "0259", "-", "fi@x.ro", "Dan", "cherestea", "-"})
+                                   {"Furnizor Importat", "F-IMP", "J12/9/2018", "RO777", "Str. Nouă 5", "0259", "-", "fi@x.ro", "Dan", "cherestea", "-"},
+                                   {"Furnizor Fără Fax", "F-IMP2", "J12/10/2018", "RO778", "Str. Veche 6", "", "(lipsa)", "f2@x.ro", "Ion", "lemn", "plată la 30 zile"},
+                                   {"Furnizor Complet", "F-IMP3", "J12/11/2018", "RO779", "Str. Lungă 7", "0260", "0261", "f3@x.ro", "Eva", "sticlă", "-"})
+        'al doilea furnizor nu are telefon (celula fara text) si nici fax (celula lipsa; cea de dupa ea are ss:Index, ca la Excel)
+        IO.File.WriteAllText(sFisier, IO.File.ReadAllText(sFisier).Replace("<Cell><Data ss:Type=""String"">(lipsa)</Data></Cell><Cell>", "<Cell ss:Index=""8"">"))
         Dim f = Deschide(MyProject.Forms.frmFurnizori)
         Importa(Of frmFurnizoriImp)(Sub() f.ToolStripButton9.PerformClick(), sFisier)
-        Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 1 înregistrări!"}, Ui.Messages)
+        Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 3 înregistrări!"}, Ui.Messages)
         Assert.Equal("RO777|Dan|cherestea", db.Scalar("SELECT CIF_CUI + '|' + PersContact + '|' + ProduseServicii FROM Furnizori WHERE Cod='F-IMP'"))
+        Assert.Equal("||f2@x.ro|plată la 30 zile", db.Scalar("SELECT Telefon + '|' + Fax + '|' + Email + '|' + Observatii FROM Furnizori WHERE Cod='F-IMP2'"))
+        Assert.Equal("0260|0261|f3@x.ro|-", db.Scalar("SELECT Telefon + '|' + Fax + '|' + Email + '|' + Observatii FROM Furnizori WHERE Cod='F-IMP3'"))
         Assert.Contains("Furnizor Importat", Valori(f.DataGridView1, 1))
         f.Close()
     End Sub
