@@ -92,16 +92,26 @@ Public Class frmContracteBeneficiariImp
                         If reader.Name = "WorksheetOptions" Then
                             TabelOpen = True
                         End If
-                        ' Only the first Row element matters. Later rows are split by the 11-cell
-                        ' count.
+                        ' The first Row element starts the capture when there is no header.
                         If reader.Name = "Row" And Not RowStart Then
                             RowStart = True
                             If Not IgnoraPrimulRand Then InRow = True
                         End If
+                        ' Each Cell element is one column. After omitted empty cells, ss:Index
+                        ' gives the column of the next one.
+                        If reader.Name = "Cell" Then iCellIndex = If(reader.GetAttribute("ss:Index") Is Nothing, iCellIndex + 1, CByte(reader.GetAttribute("ss:Index")))
+                    Case Xml.XmlNodeType.EndElement
+                        ' A row is complete at its end tag, whatever cells it left empty. The end
+                        ' of the skipped header row starts the capture.
+                        If reader.Name = "Row" Then
+                            If InRow = True Then InCell = True
+                            InRow = True
+                            iCellIndex = 0      'Am ajuns la sfarsitul randului, resetez indexul
+                        End If
                     Case Xml.XmlNodeType.Text
-                        ' A row is imported when the next text node arrives, after its 11th
-                        ' cell has set InCell. That text node is then stored below as cell 1 of
-                        ' the following row. With a header and 3 data rows, the inserts fire at
+                        ' A row is imported when the next text node arrives, after its end tag
+                        ' has set InCell. That text node is then stored below as a cell of the
+                        ' following row. With a header and 3 data rows, the inserts fire at
                         ' the first text of data rows 2 and 3, and at the first text after
                         ' WorksheetOptions, or after the loop when no text follows.
                         If InCell = True Then    'Daca se finalizeaza un rand, se face un import
@@ -110,6 +120,8 @@ Public Class frmContracteBeneficiariImp
                             ' so this counter grows only for rows it reports as inserted.
                             If bImportReusit Then nContracteImportate += 1
                             InCell = False                   'Resetez pentru a nu mai importa
+                            ' Cells left empty in the next row must not keep this row's values.
+                            sNumar = "" : sData = "" : sBeneficiar = "" : nTermenDePlata = 0 : sDescriere = "" : sDataExpirarii = "" : nNotificareInAvans = 0 : sLocatie = "" : bContractInDerulare = False : bContractDerulat = False : sObservatii = ""
                             ' Once WorksheetOptions has been seen, the pending row is the last
                             ' one, so reading stops. Only the first worksheet is imported.
                             If TabelOpen Then
@@ -117,10 +129,10 @@ Public Class frmContracteBeneficiariImp
                             End If
                         End If
 
-                        ' Columns are counted by text nodes, not by Cell elements. Each row must
-                        ' therefore give exactly 11 text values, in this order.
+                        ' The text goes to the field of the column of its Cell, so an empty cell
+                        ' leaves its field empty, 0 or False. Text before the first Row element
+                        ' is never read as data, because InRow is still False.
                         If InRow = True Then
-                            iCellIndex += 1     'Gasit o celula, deci incrementez indexul
                             Select Case iCellIndex
                                 Case 1
                                     sNumar = reader.Value.ToString
@@ -149,27 +161,7 @@ Public Class frmContracteBeneficiariImp
                                     bContractDerulat = reader.Value.ToString
                                 Case 11
                                     sObservatii = reader.Value.ToString
-                                    ' Marks the row complete so that the next text node triggers
-                                    ' its insert.
-                                    InCell = True
-                                    iCellIndex = 0      'Am ajuns la sfarsitul randului, resetez indexul
                             End Select
-                        End If
-                        ' Text before the first Row element is never read as data, because
-                        ' RowStart is still False.
-                        If RowStart Then
-                            ' The header is skipped by counting 11 text nodes, whatever Row
-                            ' elements surround them.
-                            If IgnoraPrimulRand Then     'Sunt in primul rand - capul de tabel
-                                iCellIndex += 1     'Gasit o celula, deci incrementez indexul
-                                If iCellIndex = 11 Then
-                                    iCellIndex = 0      'Am ajuns la sfarsitul randului, resetez indexul
-                                    IgnoraPrimulRand = False
-                                    InRow = True
-                                End If
-                            Else
-                                InRow = True
-                            End If
                         End If
                 End Select
             End While
