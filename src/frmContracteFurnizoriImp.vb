@@ -92,33 +92,42 @@ Public Class frmContracteFurnizoriImp
                             bNextRow = True
                             If Not bIgnoreFirstRow Then bRowData = True
                         End If
-                    ' Columns are counted by text nodes, not by Cell elements. An empty cell
-                    ' yields no text and shifts every later value one column to the left.
+                        ' Each Cell element is one column. After omitted empty cells, ss:Index
+                        ' gives the column of the next one.
+                        If xmlReader.Name = "Cell" Then nCountColoane = If(xmlReader.GetAttribute("ss:Index") Is Nothing, nCountColoane + 1, CByte(xmlReader.GetAttribute("ss:Index")))
+                    Case XmlNodeType.EndElement
+                        ' A row is complete at its end tag, whatever cells it left empty. The end
+                        ' of the skipped header row starts the capture.
+                        If xmlReader.Name = "Row" Then
+                            If bRowData Then bNextRecord = True
+                            bRowData = True
+                            nCountColoane = 0
+                        End If
                     ' Whitespace between elements arrives as a different node type and is ignored.
                     Case XmlNodeType.Text
-                        ' The row finished by its 11th cell is saved when the next text node
-                        ' arrives, not at the end of the row, or after the loop when no text
-                        ' follows. Once WorksheetOptions has been seen, reading stops right after
-                        ' this save.
+                        ' The finished row is saved when the next text node arrives, not at the
+                        ' end of the row, or after the loop when no text follows. Once
+                        ' WorksheetOptions has been seen, reading stops right after this save.
                         If bNextRecord Then
                             Call ImportContractFurnizor(sNumar, sData, sFurnizor, nTermenDePlata, sDescriere, sDataExpirarii, nNotificareInAvans, sLocatie, bContractInDerulare, bContractDerulat, sObservatii)
                             If bImportReusit Then nContor = nContor + 1
                             bNextRecord = False
+                            ' Cells left empty in the next row must not keep this row's values.
+                            sNumar = "" : sData = "" : sFurnizor = "" : nTermenDePlata = 0 : sDescriere = "" : sDataExpirarii = "" : nNotificareInAvans = 0 : sLocatie = "" : bContractInDerulare = False : bContractDerulat = False : sObservatii = ""
                             If bCheckWorkSheetOptions Then
                                 Exit While
                             End If
                         End If
 
-                        ' These blocks must stay in this order. The header's last text sets
-                        ' bRowData further down, after this check has already passed, so that
-                        ' header title is never stored as data. Without a header, the first Row
-                        ' sets it.
+                        ' The header row's end sets bRowData, and without a header the first
+                        ' Row sets it, so text before any Row is ignored.
                         If bRowData Then
-                            nCountColoane = nCountColoane + 1
                             ' Column order is fixed: number, date, supplier, payment term,
                             ' description, expiry date, notice, location, in progress, completed,
-                            ' notes. CInt and CBool throw on text they cannot convert, and that
-                            ' ends the whole import in the Catch below.
+                            ' notes. The text goes to the field of the column of its Cell, so an
+                            ' empty cell leaves its field empty, 0 or False. CInt and CBool throw
+                            ' on text they cannot convert, and that ends the whole import in the
+                            ' Catch below.
                             Select Case nCountColoane
                                 Case 1 : sNumar = xmlReader.Value
                                 Case 2 : sData = xmlReader.Value
@@ -130,27 +139,9 @@ Public Class frmContracteFurnizoriImp
                                 Case 8 : sLocatie = xmlReader.Value
                                 Case 9 : bContractInDerulare = CBool(xmlReader.Value)
                                 Case 10 : bContractDerulat = CBool(xmlReader.Value)
-                                ' The counter restarts here, so a row with more than 11 text cells
-                                ' carries the extra values into the next record.
-                                Case 11 : sObservatii = xmlReader.Value : bNextRecord = True : nCountColoane = 0
+                                Case 11 : sObservatii = xmlReader.Value
                                 Case Else
                             End Select
-                        End If
-
-                        If bNextRow Then
-                            ' Skipping the header means counting 11 text nodes, so a header with
-                            ' fewer or more titles misaligns every data row.
-                            If bIgnoreFirstRow Then
-                                nCountColoane = nCountColoane + 1
-                                If nCountColoane = 11 Then
-                                    nCountColoane = 0
-                                    bIgnoreFirstRow = False
-                                    bRowData = True
-
-                                End If
-                            Else
-                                bRowData = True
-                            End If
                         End If
                     Case Else
                 End Select
