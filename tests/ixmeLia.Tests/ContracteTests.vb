@@ -160,12 +160,21 @@ Public Class ContracteTests
         Try
             f.TabControl1.SelectedTab = f.TabPage11
             Importa(Of frmContracteBeneficiariImp)(Sub() f.ToolStripButton58.PerformClick(),
-                FisierImport(cap, {"CB-IMP", "01.04.2024", "Client Importat", "15", "mentenanţă", "01.04.2025", "30", "dosar 2", "True", "False", "-"}))
+                FisierImport(cap, {"CB-IMP", "01.04.2024", "Client Importat", "15", "mentenanţă", "01.04.2025", "30", "dosar 2", "True", "False", "-"},
+                                  {"CB-IMP2", "03.04.2024", "Client Fără Note", "20", "", "03.04.2025", "10", "dosar 5", "True", "False", ""},
+                                  {"CB-IMP3", "04.04.2024", "Client Complet", "25", "curăţenie", "04.04.2025", "5", "dosar 6", "False", "False", "urgent"}))
             f.TabControl1.SelectedTab = f.TabPage12
             Importa(Of frmContracteFurnizoriImp)(Sub() f.ToolStripButton63.PerformClick(),
-                FisierImport(cap, {"CF-IMP", "02.04.2024", "Furnizor Importat", "45", "materiale", "02.04.2025", "15", "dosar 3", "False", "True", "-"}))
+                FisierImport(cap, {"CF-IMP", "02.04.2024", "Furnizor Importat", "45", "materiale", "02.04.2025", "15", "dosar 3", "False", "True", "-"},
+                                  {"CF-IMP2", "05.04.2024", "Furnizor Fără Note", "30", "", "05.04.2025", "10", "dosar 7", "True", "False", ""},
+                                  {"CF-IMP3", "06.04.2024", "Furnizor Complet", "35", "transport", "06.04.2025", "5", "dosar 8", "False", "False", "urgent"}))
             Assert.Equal("Client Importat|15", db.Scalar("SELECT Beneficiar + '|' + CAST(TermenDePlata AS varchar) FROM ContracteBeneficiari WHERE Numar='CB-IMP'"))
             Assert.Equal("Furnizor Importat|45", db.Scalar("SELECT Furnizor + '|' + CAST(TermenDePlata AS varchar) FROM ContracteFurnizori WHERE Numar='CF-IMP'"))
+            'descrierea si observatiile goale raman goale, iar randul de dupa ele isi pastreaza coloanele
+            Assert.Equal("Client Fără Note|20||dosar 5|", db.Scalar("SELECT Beneficiar + '|' + CAST(TermenDePlata AS varchar) + '|' + Descriere + '|' + Locatie + '|' + Observatii FROM ContracteBeneficiari WHERE Numar='CB-IMP2'"))
+            Assert.Equal("Client Complet|25|curăţenie|dosar 6|urgent", db.Scalar("SELECT Beneficiar + '|' + CAST(TermenDePlata AS varchar) + '|' + Descriere + '|' + Locatie + '|' + Observatii FROM ContracteBeneficiari WHERE Numar='CB-IMP3'"))
+            Assert.Equal("Furnizor Fără Note|30||dosar 7|", db.Scalar("SELECT Furnizor + '|' + CAST(TermenDePlata AS varchar) + '|' + Descriere + '|' + Locatie + '|' + Observatii FROM ContracteFurnizori WHERE Numar='CF-IMP2'"))
+            Assert.Equal("Furnizor Complet|35|transport|dosar 8|urgent", db.Scalar("SELECT Furnizor + '|' + CAST(TermenDePlata AS varchar) + '|' + Descriere + '|' + Locatie + '|' + Observatii FROM ContracteFurnizori WHERE Numar='CF-IMP3'"))
             Assert.Contains("CB-IMP", Valori(f.DataGridView8, 1))
             Assert.Contains("CF-IMP", Valori(f.DataGridView16, 1))
         Finally
