@@ -43,7 +43,7 @@ Public Class frmClientiImp
 
         Dim bNextRow As Boolean = False
 
-        ' Byte is enough because the count is reset at 12.
+        ' Byte is enough because the count is reset at the end of each row.
         Dim nCountColoane As Byte = 0
         Dim sDenumire, sNrRegCom, sCIF_CNP, sSediul, sJudetul, sContul, sBanca, sPersoanaDeContact, sTelefon, sFax, sEmail, sObservatii As String
         sDenumire = "" : sNrRegCom = "" : sCIF_CNP = "" : sSediul = "" : sJudetul = "" : sContul = "" : sBanca = "" : sPersoanaDeContact = "" : sTelefon = "" : sFax = "" : sEmail = "" : sObservatii = ""
@@ -67,8 +67,8 @@ Public Class frmClientiImp
             Dim reader As System.Xml.XmlTextReader = New System.Xml.XmlTextReader(TextBox1.Text)
             ' External DTDs and entities named in the file are not fetched.
             reader.XmlResolver = Nothing
-            ' Row elements are not used as record boundaries: every twelve text nodes make one
-            ' record, so a cell with no text shifts the later fields left.
+            ' Each Row element is one record and each Cell one column, so a cell with no text
+            ' leaves its field empty.
             Try
             While reader.Read
                 Select Case reader.NodeType
@@ -83,20 +83,32 @@ Public Class frmClientiImp
                             bNextRow = True
                             If Not bIgnoreFirstRow Then bRowData = True
                         End If
+                        ' Each Cell element is one column. After omitted empty cells, ss:Index
+                        ' gives the column of the next one.
+                        If reader.Name = "Cell" Then nCountColoane = If(reader.GetAttribute("ss:Index") Is Nothing, nCountColoane + 1, CByte(reader.GetAttribute("ss:Index")))
+                    Case Xml.XmlNodeType.EndElement
+                        ' A row is complete at its end tag, whatever cells it left empty. The end
+                        ' of the skipped header row starts the capture.
+                        If reader.Name = "Row" Then
+                            If bRowData Then bNextRecord = True
+                            bRowData = True
+                            nCountColoane = 0
+                        End If
 
                     Case Xml.XmlNodeType.Text
                         ' A finished record is sent when the next text node arrives, or after the loop. That
-                        ' node is then also stored as field 1 of the following record.
+                        ' node is then also stored as a field of the following record.
                         If bNextRecord Then
                             If Import.ImportaClienti(sDenumire, sNrRegCom, sCIF_CNP, sSediul, sJudetul, sContul, sBanca, sPersoanaDeContact, sTelefon, sFax, sEmail, sObservatii) Then nContor = nContor + 1
                             bNextRecord = False
+                            ' Cells left empty in the next row must not keep this row's values.
+                            sDenumire = "" : sNrRegCom = "" : sCIF_CNP = "" : sSediul = "" : sJudetul = "" : sContul = "" : sBanca = "" : sPersoanaDeContact = "" : sTelefon = "" : sFax = "" : sEmail = "" : sObservatii = ""
                             ' WorksheetOptions follows the table. Its first text node flushes the
                             ' last row, and the loop stops so option values are not read as data.
                             If bCheckWorkSheetOptions Then Exit While
                         End If
 
                         If bRowData Then
-                            nCountColoane = nCountColoane + 1
                             Select Case nCountColoane
                                 Case 1 : sDenumire = reader.Value.ToString
                                 Case 2 : sNrRegCom = reader.Value.ToString
@@ -111,25 +123,7 @@ Public Class frmClientiImp
                                 Case 11 : sEmail = reader.Value.ToString
                                 Case 12
                                     sObservatii = reader.Value.ToString
-                                    bNextRecord = True
-                                    nCountColoane = 0
                             End Select
-                        End If
-
-
-                        If bNextRow Then
-                            ' With the header option on, the first twelve text nodes after the
-                            ' first Row are discarded before capture starts.
-                            If bIgnoreFirstRow Then
-                                nCountColoane = nCountColoane + 1
-                                If nCountColoane = 12 Then
-                                    nCountColoane = 0
-                                    bIgnoreFirstRow = False
-                                    bRowData = True
-                                End If
-                            Else
-                                bRowData = True
-                            End If
                         End If
 
                 End Select

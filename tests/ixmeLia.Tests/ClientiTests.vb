@@ -86,11 +86,16 @@ Public Class ClientiTests
     Public Sub ImportAddsTheRowsOfTheSpreadsheet()
         Ui.Reset()
         Dim sFisier = FisierImport({"Denumire", "Nr. ordine Registrul Comertului", "CIF/CNP", "Sediul", "Judetul", "Contul", "Banca", "Persoana de contact", "Telefon", "Fax", "E-mail", "Observatii"},
-                                   {"Client Importat", "J12/7/2019", "RO2000005", "Str. Mică 2", "Alba", "RO49AAAA1B31007593840000", "Banca X", "Ion", "0258", "-", "ci@x.ro", "-"})
+                                   {"Client Importat", "J12/7/2019", "RO2000005", "Str. Mică 2", "Alba", "RO49AAAA1B31007593840000", "Banca X", "Ion", "0258", "-", "ci@x.ro", "-"},
+                                   {"Client Fără Cont", "J12/8/2019", "RO2000013", "Str. Lată 3", "Alba", "", "", "Ana", "0259", "", "cf@x.ro", "-"},
+                                   {"Client Complet", "J12/9/2019", "RO2000014", "Str. Îngustă 4", "Sibiu", "RO49AAAA1B31007593840001", "Banca Y", "Vlad", "0269", "0268", "cc@x.ro", "plată lunară"})
         Dim f = Deschide(MyProject.Forms.frmClienti)
         Importa(Of frmClientiImp)(Sub() f.ToolStripButton9.PerformClick(), sFisier)
-        Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 1 înregistrări!"}, Ui.Messages)
+        Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 3 înregistrări!"}, Ui.Messages)
         Assert.Equal("Alba|ci@x.ro", db.Scalar("SELECT Judetul + '|' + Email FROM Clienti WHERE CIF_CNP='RO2000005'"))
+        'contul, banca si faxul goale raman goale, iar randul de dupa ele isi pastreaza coloanele
+        Assert.Equal("||Ana||cf@x.ro", db.Scalar("SELECT Contul + '|' + Banca + '|' + PersoanaDeContact + '|' + Fax + '|' + Email FROM Clienti WHERE CIF_CNP='RO2000013'"))
+        Assert.Equal("Sibiu|Banca Y|0268|plată lunară", db.Scalar("SELECT Judetul + '|' + Banca + '|' + Fax + '|' + Observatii FROM Clienti WHERE CIF_CNP='RO2000014'"))
         Assert.Contains("Client Importat", Valori(f.DataGridView1, 1))
         f.Close()
     End Sub
