@@ -70,9 +70,8 @@ Public Class frmContacteImp
             'Open a textreader on the XML file
             ' With no resolver, no external DTD or entity is fetched while reading the file.
             RowXmlReader = New XmlTextReader(TextBox1.Text) With {.XmlResolver = Nothing}
-            ' Only Text nodes drive the parse; whitespace between tags comes back as Whitespace
-            ' nodes. An empty cell yields no Text node, so every cell must hold text or the later
-            ' values shift into the wrong fields.
+            ' Whitespace between tags comes back as Whitespace nodes. Each Row element is one
+            ' record and each Cell one column, so a cell with no text leaves its field empty.
             Do While (RowXmlReader.Read())
                 'Select node type in current hash and make action
                 Select Case RowXmlReader.NodeType
@@ -84,27 +83,40 @@ Public Class frmContacteImp
                         End If
                         If RowXmlReader.Name = "Row" And HasRow = False Then
                             HasRow = True
+                            If OptionFirstRow = False Then LoadData = True
+                        End If
+                        ' Each Cell element is one column. After omitted empty cells, ss:Index
+                        ' gives the column of the next one.
+                        If RowXmlReader.Name = "Cell" Then CurrColumn = If(RowXmlReader.GetAttribute("ss:Index") Is Nothing, CurrColumn + 1, CByte(RowXmlReader.GetAttribute("ss:Index")))
+                    Case XmlNodeType.EndElement
+                        ' A row is complete at its end tag, whatever cells it left empty. The end
+                        ' of the skipped header row starts the capture.
+                        If RowXmlReader.Name = "Row" Then
+                            If LoadData = True Then HasData = True
+                            LoadData = True
+                            CurrColumn = 0
                         End If
                     Case XmlNodeType.Text
                         ' A finished record is inserted when another Text node follows its
-                        ' 10th cell, or after the loop. That check runs before the column read, so
-                        ' this same node then becomes column 1 of the next record.
+                        ' end tag, or after the loop. That check runs before the column read, so
+                        ' this same node then becomes a column of the next record.
                         If HasData = True Then
                             ImportContacte(sNumePrenume, sFunctia, sFirma, sTelefon_Firma, sTelefon_Acasa, sTelefon_Mobil, sFax, sEmail, sAdresa, sObservatii)
                             ' ImportContacte reports its own errors and does not rethrow, so this
                             ' count takes only the rows it reports as inserted.
                             If bImportReusit Then iCount = iCount + 1
                             HasData = False
+                            ' Cells left empty in the next row must not keep this row's values.
+                            sNumePrenume = "" : sFunctia = "" : sFirma = "" : sTelefon_Firma = "" : sTelefon_Acasa = "" : sTelefon_Mobil = "" : sFax = "" : sEmail = "" : sAdresa = "" : sObservatii = ""
                             If HasCapTabel = True Then
                                 Exit Do
                             End If
                         End If
-                        ' This check runs before the HasRow block below, so the node that switches
-                        ' LoadData on is never read as data.
+                        ' LoadData is set at the first Row, or at the end of the skipped header
+                        ' row, so text before the table is never read as data.
                         If LoadData = True Then
-                            CurrColumn = CurrColumn + 1
-                            ' Columns map by position: Name, Role, Company, then the work, home
-                            ' and mobile phones, Fax, Email, Address and Notes.
+                            ' Columns map by the position of their Cell: Name, Role, Company, then
+                            ' the work, home and mobile phones, Fax, Email, Address and Notes.
                             Select Case CurrColumn
                                 Case 1 : sNumePrenume = RowXmlReader.Value.ToString
                                 Case 2 : sFunctia = RowXmlReader.Value.ToString
@@ -117,27 +129,7 @@ Public Class frmContacteImp
                                 Case 9 : sAdresa = RowXmlReader.Value.ToString
                                 Case 10
                                     sObservatii = RowXmlReader.Value.ToString
-                                    HasData = True
-                                    CurrColumn = 0
                             End Select
-                        End If
-                        If HasRow = True Then
-                            ' With the header option set, the first 10 text cells after the first
-                            ' Row are counted and discarded.
-                            If OptionFirstRow = True Then
-                                CurrColumn = CurrColumn + 1
-                                If CurrColumn = 10 Then
-                                    CurrColumn = 0
-                                    OptionFirstRow = False
-                                    LoadData = True
-                                End If
-                            Else
-                                If LoadData = False Then
-                                    LoadData = True
-                                    CurrColumn = 1
-                                    sNumePrenume = RowXmlReader.Value.ToString
-                                End If
-                            End If
                         End If
                 End Select
             Loop

@@ -98,11 +98,16 @@ Public Class ContacteTests
     Public Sub ImportAddsTheRowsOfTheSpreadsheet()
         Ui.Reset()
         Dim sFisier = FisierImport({"Numele si prenumele", "Functia", "Firma", "Telefon firma", "Telefon acasa", "Telefon mobil", "Fax", "E-mail", "Adresa", "Observatii"},
-                                   {"Contact Importat", "inginer", "Firma Importată", "0231", "-", "0755", "-", "ci@x.ro", "Suceava", "-"})
+                                   {"Contact Importat", "inginer", "Firma Importată", "0231", "-", "0755", "-", "ci@x.ro", "Suceava", "-"},
+                                   {"Contact Fără Fax", "contabil", "Firma Fără Fax", "0232", "", "0756", "", "cf@x.ro", "Iaşi", "-"},
+                                   {"Contact Complet", "director", "Firma Completă", "0233", "0234", "0757", "0235", "cc@x.ro", "Vaslui", "vineri"})
         Dim f = Deschide(MyProject.Forms.frmContacte)
         Importa(Of frmContacteImp)(Sub() f.ToolStripButton9.PerformClick(), sFisier)
-        Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 1 înregistrări!"}, Ui.Messages)
+        Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 3 înregistrări!"}, Ui.Messages)
         Assert.Equal("inginer|Suceava", db.Scalar("SELECT Functia + '|' + Adresa FROM Contacte WHERE Firma=N'Firma Importată'"))
+        'telefonul de acasa si faxul goale raman goale, iar randul de dupa ele isi pastreaza coloanele
+        Assert.Equal("|0756||cf@x.ro|Iaşi", db.Scalar("SELECT Telefon_Acasa + '|' + Telefon_Mobil + '|' + Fax + '|' + Email + '|' + Adresa FROM Contacte WHERE Firma=N'Firma Fără Fax'"))
+        Assert.Equal("0235|Vaslui|vineri", db.Scalar("SELECT Fax + '|' + Adresa + '|' + Observatii FROM Contacte WHERE Firma=N'Firma Completă'"))
         Assert.Contains("Contact Importat", Valori(f.DataGridView1, 1))
         f.Close()
     End Sub
