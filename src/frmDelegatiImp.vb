@@ -64,16 +64,28 @@ Public Class frmDelegatiImp
                             bNextRow = True
                             If Not bIgnoreFirstRow Then bRowData = True
                         End If
+                        ' Fiecare element Cell este o coloana; dupa celulele goale omise, ss:Index da
+                        ' coloana celei urmatoare
+                        If reader.Name = "Cell" Then nCountColoane = If(reader.GetAttribute("ss:Index") Is Nothing, nCountColoane + 1, CByte(reader.GetAttribute("ss:Index")))
+                    Case Xml.XmlNodeType.EndElement
+                        ' Randul e complet la sfarsitul lui, oricate celule goale ar avea; sfarsitul capului
+                        ' de tabel porneste citirea
+                        If reader.Name = "Row" Then
+                            If bRowData Then bNextRecord = True
+                            bRowData = True
+                            nCountColoane = 0
+                        End If
 
                     Case Xml.XmlNodeType.Text
                         If bNextRecord Then
                             If Import.ImportDelegat(sNumele, sSeriaBI_CI, sNumarBI_CI, sEliberat, sMijlocDeTransport, sNumarMijlocDeTransport) Then nContor = nContor + 1
                             bNextRecord = False
+                            ' Celulele goale din randul urmator nu pastreaza valorile acestui rand
+                            sNumele = "" : sSeriaBI_CI = "" : sNumarBI_CI = "" : sEliberat = "" : sMijlocDeTransport = "" : sNumarMijlocDeTransport = ""
                             If bCheckWorkSheetOptions Then Exit While
                         End If
 
                         If bRowData Then
-                            nCountColoane = nCountColoane + 1
                             Select Case nCountColoane
                                 Case 1 : sNumele = reader.Value
                                 Case 2 : sSeriaBI_CI = reader.Value
@@ -82,22 +94,7 @@ Public Class frmDelegatiImp
                                 Case 5 : sMijlocDeTransport = reader.Value
                                 Case 6
                                     sNumarMijlocDeTransport = reader.Value
-                                    bNextRecord = True
-                                    nCountColoane = 0
                             End Select
-                        End If
-
-                        If bNextRow Then
-                            If bIgnoreFirstRow Then
-                                nCountColoane = nCountColoane + 1
-                                If nCountColoane = 6 Then
-                                    nCountColoane = 0
-                                    bIgnoreFirstRow = False
-                                    bRowData = True
-                                End If
-                            Else
-                                bRowData = True
-                            End If
                         End If
 
                 End Select

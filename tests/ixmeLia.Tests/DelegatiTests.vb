@@ -82,11 +82,16 @@ Public Class DelegatiTests
         Ui.Reset()
         Dim sFisier = FisierImport({"Numele", "Seria BI/CI", "Număr BI/CI", "Eliberat", "Mijloc de transport", "Număr mijloc de transport"},
                                    {"Delegat Importat", "CJ", "300006", "SPCLEP Cluj", "duba", "CJ-10-IMP"},
-                                   {"Al Doilea Importat", "CJ", "300007", "SPCLEP Cluj", "duba", "CJ-11-IMP"})
+                                   {"Al Doilea Importat", "CJ", "300007", "SPCLEP Cluj", "duba", "CJ-11-IMP"},
+                                   {"Delegat Pe Jos", "CJ", "300018", "SPCLEP Cluj", "", ""},
+                                   {"Delegat Cu Maşina", "CJ", "300019", "", "autoturism", "CJ-12-IMP"})
         Dim f = Deschide(MyProject.Forms.frmDelegati)
         Importa(Of frmDelegatiImp)(Sub() f.ToolStripButton9.PerformClick(), sFisier)
-        Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 2 înregistrări!"}, Ui.Messages)
+        Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 4 înregistrări!"}, Ui.Messages)
         Assert.Equal("CJ-11-IMP", db.Scalar("SELECT NumarMijlocDeTransport FROM Delegati WHERE NumarBI_CI='300007'"))
+        'celulele goale raman goale, iar randul de dupa ele isi pastreaza coloanele
+        Assert.Equal("SPCLEP Cluj||", db.Scalar("SELECT Eliberat + '|' + MijlocDeTransport + '|' + NumarMijlocDeTransport FROM Delegati WHERE NumarBI_CI='300018'"))
+        Assert.Equal("|autoturism|CJ-12-IMP", db.Scalar("SELECT Eliberat + '|' + MijlocDeTransport + '|' + NumarMijlocDeTransport FROM Delegati WHERE NumarBI_CI='300019'"))
         Assert.Contains("Delegat Importat", Valori(f.DataGridView1, 1))
         f.Close()
     End Sub
