@@ -64,16 +64,28 @@ Public Class frmPSImp
                             bNextRow = True
                             If Not bIgnoreFirstRow Then bRowData = True
                         End If
+                        ' Fiecare element Cell este o coloana; dupa celulele goale omise, ss:Index da
+                        ' coloana celei urmatoare
+                        If reader.Name = "Cell" Then nCountColoane = If(reader.GetAttribute("ss:Index") Is Nothing, nCountColoane + 1, CByte(reader.GetAttribute("ss:Index")))
+                    Case Xml.XmlNodeType.EndElement
+                        ' Randul e complet la sfarsitul lui, oricate celule goale ar avea; sfarsitul capului
+                        ' de tabel porneste citirea
+                        If reader.Name = "Row" Then
+                            If bRowData Then bNextRecord = True
+                            bRowData = True
+                            nCountColoane = 0
+                        End If
 
                     Case Xml.XmlNodeType.Text
                         If bNextRecord Then
                             If Import.ImportaProdusServiciu(sDenumirePS, sCodPS, sUnitateDeMasuraPS, CDbl(sPretUnitarPS), sObservatiiPS) Then nContor = nContor + 1
                             bNextRecord = False
+                            ' Celulele goale din randul urmator nu pastreaza valorile acestui rand
+                            sDenumirePS = "" : sCodPS = "" : sUnitateDeMasuraPS = "" : sPretUnitarPS = "" : sObservatiiPS = ""
                             If bCheckWorkSheetOptions Then Exit While
                         End If
 
                         If bRowData Then
-                            nCountColoane = nCountColoane + 1
                             Select Case nCountColoane
                                 Case 1 : sDenumirePS = reader.Value
                                 Case 2 : sCodPS = reader.Value
@@ -81,22 +93,7 @@ Public Class frmPSImp
                                 Case 4 : sPretUnitarPS = reader.Value
                                 Case 5
                                     sObservatiiPS = reader.Value
-                                    bNextRecord = True
-                                    nCountColoane = 0
                             End Select
-                        End If
-
-                        If bNextRow Then
-                            If bIgnoreFirstRow Then
-                                nCountColoane = nCountColoane + 1
-                                If nCountColoane = 5 Then
-                                    nCountColoane = 0
-                                    bIgnoreFirstRow = False
-                                    bRowData = True
-                                End If
-                            Else
-                                bRowData = True
-                            End If
                         End If
 
                 End Select

@@ -82,11 +82,17 @@ Public Class PSTests
     Public Sub ImportAddsTheRowsOfTheSpreadsheet()
         Ui.Reset()
         Dim sFisier = FisierImport({"Denumire", "Cod", "Unitate de măsură", "Preţ unitar", "Observaţii"},
-                                   {"Produs Importat", "P-IMP", "kg", "7,25", "-"})
+                                   {"Produs Importat", "P-IMP", "kg", "7,25", "-"},
+                                   {"Serviciu Fără Unitate", "P-IMP2", "", "40", ""},
+                                   {"Produs Complet", "P-IMP3", "buc", "3,5", "fragil"})
         Dim f = Deschide(MyProject.Forms.frmPS)
         Importa(Of frmPSImp)(Sub() f.ToolStripButton9.PerformClick(), sFisier)
-        Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 1 înregistrări!"}, Ui.Messages)
+        Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 3 înregistrări!"}, Ui.Messages)
         Assert.Equal(7.25D, CDec(db.Scalar("SELECT PretUnitar FROM ProduseServicii WHERE Cod='P-IMP'")))
+        'unitatea de masura si observatiile goale raman goale, iar randul de dupa ele isi pastreaza coloanele
+        Assert.Equal("|", db.Scalar("SELECT UnitateMasura + '|' + Observatii FROM ProduseServicii WHERE Cod='P-IMP2'"))
+        Assert.Equal(40D, CDec(db.Scalar("SELECT PretUnitar FROM ProduseServicii WHERE Cod='P-IMP2'")))
+        Assert.Equal("buc|fragil", db.Scalar("SELECT UnitateMasura + '|' + Observatii FROM ProduseServicii WHERE Cod='P-IMP3'"))
         Assert.Contains("Produs Importat", Valori(f.DataGridView1, 1))
         f.Close()
     End Sub
