@@ -66,39 +66,36 @@ Public Class frmConturiImp
                             bNextRow = True
                             If Not bIgnoreFirstRow Then bRowData = True
                         End If
+                        ' Fiecare element Cell este o coloana; dupa celulele goale omise, ss:Index da
+                        ' coloana celei urmatoare
+                        If reader.Name = "Cell" Then nCountColoane = If(reader.GetAttribute("ss:Index") Is Nothing, nCountColoane + 1, CByte(reader.GetAttribute("ss:Index")))
+                    Case Xml.XmlNodeType.EndElement
+                        ' Randul e complet la sfarsitul lui, oricate celule goale ar avea; sfarsitul capului
+                        ' de tabel porneste citirea
+                        If reader.Name = "Row" Then
+                            If bRowData Then bNextRecord = True
+                            bRowData = True
+                            nCountColoane = 0
+                        End If
 
                     Case Xml.XmlNodeType.Text
                         If bNextRecord Then
                             Call ImportConturi(sContIBAN, sBanca, sValuta, sObservatii)
                             If bImportReusit Then nContor = nContor + 1
                             bNextRecord = False
+                            ' Celulele goale din randul urmator nu pastreaza valorile acestui rand
+                            sContIBAN = "" : sBanca = "" : sValuta = "" : sObservatii = ""
                             If bCheckWorkSheetOptions Then Exit While
                         End If
 
                         If bRowData Then
-                            nCountColoane = nCountColoane + 1
                             Select Case nCountColoane
                                 Case 1 : sContIBAN = reader.Value
                                 Case 2 : sBanca = reader.Value
                                 Case 3 : sValuta = reader.Value
                                 Case 4
                                     sObservatii = reader.Value
-                                    bNextRecord = True
-                                    nCountColoane = 0
                             End Select
-                        End If
-
-                        If bNextRow Then
-                            If bIgnoreFirstRow Then
-                                nCountColoane = nCountColoane + 1
-                                If nCountColoane = 4 Then
-                                    nCountColoane = 0
-                                    bIgnoreFirstRow = False
-                                    bRowData = True
-                                End If
-                            Else
-                                bRowData = True
-                            End If
                         End If
 
                 End Select

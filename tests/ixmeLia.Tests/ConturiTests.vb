@@ -101,10 +101,15 @@ Public Class ConturiTests
         Ui.Reset()
         Dim sFisier = FisierImport({"Cont IBAN", "Banca", "Valuta", "Observaţii"},
                                    {"RO12IMPO0000000000000001", "Banca Importată", "GBP", "-"},
-                                   {"RO12IMPO0000000000000002", "Banca Importată", "GBP", "al doilea"})
+                                   {"RO12IMPO0000000000000002", "Banca Importată", "GBP", "al doilea"},
+                                   {"RO12IMPO0000000000000003", "", "GBP", "banca goală"},
+                                   {"RO12IMPO0000000000000004", "Banca Completă", "GBP", "al patrulea"})
         Dim f = Deschide(MyProject.Forms.frmConturi)
         Importa(Of frmConturiImp)(Sub() f.ToolStripButton9.PerformClick(), sFisier)
-        Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 2 înregistrări!"}, Ui.Messages)
+        Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 4 înregistrări!"}, Ui.Messages)
+        'banca goala ramane goala, iar randul de dupa ea isi pastreaza coloanele
+        Assert.Equal("|banca goală", db.Scalar("SELECT Banca + '|' + Observatii FROM Conturi WHERE ContIBAN='RO12IMPO0000000000000003' AND Valuta='GBP'"))
+        Assert.Equal("Banca Completă|al patrulea", db.Scalar("SELECT Banca + '|' + Observatii FROM Conturi WHERE ContIBAN='RO12IMPO0000000000000004' AND Valuta='GBP'"))
         Assert.Equal("al doilea", db.Scalar("SELECT Observatii FROM Conturi WHERE ContIBAN='RO12IMPO0000000000000002' AND Valuta='GBP'"))
         Assert.Contains("RO12IMPO0000000000000001", Valori(f.DataGridView1, 1))
         f.Close()
