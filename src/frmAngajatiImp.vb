@@ -41,7 +41,7 @@ Public Class frmAngajatiImp
             Dim bSkip1Row As Boolean = False
             Dim bWorksheetOptions As Boolean = False
             Dim bTable As Boolean = False
-            ' Counts 1 to 15, so a Byte is enough.
+            ' Counts the columns of one row, so a Byte is enough.
             Dim i As Byte = 0
             Dim sNumePrenume, sFunctia, sNrMarca, sCIBI_Seria, sCIBI_Numarul, sCNP, sAdresa, sTelefonFix, sTelefonMobil, sEmail, sPC_Seria, sPC_Categoria As String
             sNumePrenume = ""
@@ -87,9 +87,20 @@ Public Class frmAngajatiImp
                                 bTable = True
                                 If bSkip1Row = False Then bRowOK = True
                             End If
+                            ' Each Cell element is one column. After omitted empty cells, ss:Index
+                            ' gives the column of the next one.
+                            If rReader.Name = "Cell" Then i = If(rReader.GetAttribute("ss:Index") Is Nothing, i + 1, CByte(rReader.GetAttribute("ss:Index")))
+                        Case XmlNodeType.EndElement
+                            ' A row is complete at its end tag, whatever cells it left empty. The
+                            ' end of the skipped header row starts the capture.
+                            If rReader.Name = "Row" Then
+                                If bRowOK = True Then bValueOK = True
+                                bRowOK = True
+                                i = 0
+                            End If
                         Case XmlNodeType.Text
-                            ' The insert runs on the text node after a row's 15th value, before
-                            ' that node is read. The same node then becomes value 1 of the next
+                            ' The insert runs on the first text node after a row's end tag, before
+                            ' that node is read. The same node then becomes a value of the next
                             ' row. A last row that no text follows is saved after the loop.
                             If bValueOK = True Then
                                 ImportListaAngajati(sNumePrenume, sFunctia, sNrMarca, sCIBI_Seria, sCIBI_Numarul, sCNP, sAdresa, sTelefonFix, sTelefonMobil, sEmail, bPC_Check, sPC_Seria, sPC_Categoria, sPC_DataElib, sMentiuni)
@@ -97,18 +108,18 @@ Public Class frmAngajatiImp
                                 ' only the rows it reports as inserted are counted.
                                 If bImportReusit Then iContorImp += 1
                                 bValueOK = False
+                                ' Cells left empty in the next row must not keep this row's values.
+                                sNumePrenume = "" : sFunctia = "" : sNrMarca = "" : sCIBI_Seria = "" : sCIBI_Numarul = "" : sCNP = "" : sAdresa = "" : sTelefonFix = "" : sTelefonMobil = "" : sEmail = "" : bPC_Check = False : sPC_Seria = "" : sPC_Categoria = "" : sPC_DataElib = "" : sMentiuni = ""
                                 ' WorksheetOptions follows the Table in an Excel XML spreadsheet.
                                 ' Once it is seen, the import stops after the pending row is
                                 ' saved.
                                 If bWorksheetOptions = True Then Exit Do
                             End If
 
-                            ' Fields are assigned by the order of text nodes, not by cell. An
-                            ' empty cell yields no text node, so every later value in the file
-                            ' shifts into the wrong column. Each of the 15 cells must hold text,
-                            ' the header row included.
+                            ' The text goes to the field of the column of its Cell, so an empty
+                            ' cell leaves its field empty or False. Without a header, bRowOK is
+                            ' set at the first Row; with it, at the end of the header row.
                             If bRowOK = True Then
-                                i += 1
                                 Select Case i
                                     Case 1
                                         sNumePrenume = rReader.Value.ToString
@@ -143,25 +154,7 @@ Public Class frmAngajatiImp
                                         sPC_DataElib = rReader.Value.ToString
                                     Case 15
                                         sMentiuni = rReader.Value.ToString
-                                        bValueOK = True
-                                        i = 0
                                 End Select
-                            End If
-
-                            ' This block runs after the field block on purpose: with the header
-                            ' skipped, 15 text nodes are counted off and the one that sets bRowOK
-                            ' is not stored as a field. Without it, bRowOK is set at the first Row.
-                            If bTable = True Then
-                                If bSkip1Row = True Then
-                                    i += 1
-                                    If i = 15 Then
-                                        i = 0
-                                        bSkip1Row = False
-                                        bRowOK = True
-                                    End If
-                                Else
-                                    bRowOK = True
-                                End If
                             End If
                     End Select
                 Loop
@@ -251,10 +244,10 @@ Public Class frmAngajatiImp
             sqlCmd.Parameters.Add("@PC_Categoria", SqlDbType.VarChar, 50, "PC_Categoria")
             sqlCmd.Parameters("@PC_Categoria").Value = sPC_Categoria
             sqlCmd.Parameters.Add("@PC_DataElib", SqlDbType.SmallDateTime) 'sPC_DataElib
-            ' A value of exactly one character stores NULL. Any other length is parsed as a date
-            ' with the current culture. A parse failure is caught inside ImportListaAngajati, so
-            ' only that row is lost.
-            If sPC_DataElib.Length <> 1 Then
+            ' An empty cell or a value of one character, such as the export's "-", stores NULL.
+            ' Any longer value is parsed as a date with the current culture. A parse failure is
+            ' caught inside ImportListaAngajati, so only that row is lost.
+            If sPC_DataElib.Length > 1 Then
                 sqlCmd.Parameters("@PC_DataElib").Value = CType(sPC_DataElib, Date)
             Else
                 sqlCmd.Parameters("@PC_DataElib").Value = dtNULL

@@ -86,11 +86,16 @@ Public Class AngajatiTests
     Public Sub ImportAddsTheRowsOfTheSpreadsheet()
         Ui.Reset()
         Dim sFisier = FisierImport({"Numele și prenumele", "Funcția", "Nr. marcă", "C.I. / B.I. seria", "C.I. / B.I. numărul", "CNP", "Adresă", "Telefon fix", "Telefon mobil", "E-mail", "Permis de conducere", "Permis de conducere - seria", "Permis de conducere - categoria", "Permis de conducere - data eliberării", "Mențiuni"},
-                                   {"Angajat Importat", "mecanic", "M-IMP", "CJ", "654321", "1900202334455", "Cluj", "-", "0755", "-", "True", "B1", "B", "15.03.2010", "-"})
+                                   {"Angajat Importat", "mecanic", "M-IMP", "CJ", "654321", "1900202334455", "Cluj", "-", "0755", "-", "True", "B1", "B", "15.03.2010", "-"},
+                                   {"Angajat Fără Funcţie", "", "M-IMP2", "CJ", "111222", "1900202334466", "Dej", "-", "0756", "-", "False", "-", "-", "", "-"},
+                                   {"Angajat Complet", "şofer", "M-IMP3", "CJ", "333444", "1900202334477", "Turda", "0264", "0757", "a3@x.ro", "True", "C3", "C", "20.06.2015", "tura 2"})
         Dim f = Deschide(MyProject.Forms.frmAngajati)
         Importa(Of frmAngajatiImp)(Sub() f.ToolStripButton9.PerformClick(), sFisier)
-        Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 1 înregistrări!"}, Ui.Messages)
+        Assert.Equal({"Selectaţi fişierul de importat!", "Importul datelor a fost efectuat!" & vbCrLf & "Au fost adăugate 3 înregistrări!"}, Ui.Messages)
         Assert.Equal("mecanic|B1", db.Scalar("SELECT Functia + '|' + PC_Seria FROM Angajati WHERE NrMarca='M-IMP'"))
+        'functia si data permisului goale raman goale, iar randul de dupa ele isi pastreaza coloanele
+        Assert.Equal("|111222|0756|1", db.Scalar("SELECT Functia + '|' + CIBI_Numarul + '|' + TelefonMobil + '|' + CAST(COUNT(*) AS varchar) FROM Angajati WHERE NrMarca='M-IMP2' AND PC_DataElib IS NULL GROUP BY Functia, CIBI_Numarul, TelefonMobil"))
+        Assert.Equal("şofer|C3|tura 2", db.Scalar("SELECT Functia + '|' + PC_Seria + '|' + Mentiuni FROM Angajati WHERE NrMarca='M-IMP3'"))
         Assert.Contains("Angajat Importat", Valori(f.DataGridView1, 1))
         f.Close()
     End Sub
