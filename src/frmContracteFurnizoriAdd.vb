@@ -164,6 +164,7 @@ Public Class frmContracteFurnizoriAdd
             If bNotOK = True Then Exit Sub
             If bAdaugaNewScan = True Then
                 UpdateScan()
+                If bNotOK = True Then Exit Sub
             End If
             InsertOperatiune("Modificare contract furnizor", "contract", TextBox7.Text & "/" & DateTimePicker2.Text)
         End If
@@ -524,6 +525,7 @@ Public Class frmContracteFurnizoriAdd
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             Me.Cursor = Cursors.Arrow
+            bNotOK = True
             MsgBox("Eroare (UpdateScan): " & vbCrLf & "Fonte: " & ex.Source & vbCrLf & "Messaggio: " & ex.Message, MsgBoxStyle.Exclamation, "autoMinder")
         Finally
             mySQLConn.Close()
