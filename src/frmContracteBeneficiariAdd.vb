@@ -160,6 +160,7 @@ Public Class frmContracteBeneficiariAdd
                 ' UpdateContractBeneficiar never writes NumeScan or Scan. The file is reread and
                 ' stored only when an attachment was picked or removed while this form was open.
                 UpdateScan()
+                If bNotOK = True Then Exit Sub
             End If
 
             'Inseram operatiunea in Jurnal
@@ -507,6 +508,7 @@ Public Class frmContracteBeneficiariAdd
             Cursor = Cursors.Arrow
         Catch ex As System.Exception
             Cursor = Cursors.Arrow
+            bNotOK = True
             MsgBox("Eroare (UpdateScan): " & vbCrLf & _
                     "Fonte: " & ex.Source & vbCrLf & _
                     "Messaggio: " & ex.Message, MsgBoxStyle.Exclamation, "autoMinder")
