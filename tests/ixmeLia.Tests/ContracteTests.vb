@@ -77,6 +77,8 @@ Public Class ContracteTests
     <Fact>
     Public Sub FailedInsertKeepsTheContractOpenAndLogsNothing()
         Ui.Reset()
+        Contract("ContracteBeneficiari", "Beneficiar", "CB-ESEC-M", "Client Contract")
+        Contract("ContracteFurnizori", "Furnizor", "CF-ESEC-M", "Furnizor Contract")
         Dim f = db.Autentificare("Contracte")
         Try
             f.TabControl1.SelectedTab = f.TabPage11
@@ -95,6 +97,33 @@ Public Class ContracteTests
             Assert.StartsWith("Eroare (ImportContractBeneficiar)", Assert.Single(Ui.Messages))
             Assert.Equal(DialogResult.None, rezultat)
             Assert.Equal(0, CInt(db.Scalar("SELECT COUNT(*) FROM JurnalActivitate WHERE IdentificareDocument LIKE 'CB-ESEC/%'")))
+
+            'la modificare, atasamentul ales e sters inainte de salvare, asa ca scrierea lui da eroare
+            For Each t In {New With {.Pagina = f.TabPage11, .Lista = f.DataGridView8, .Numar = "CB-ESEC-M", .Buton = f.ToolStripButton56},
+                           New With {.Pagina = f.TabPage12, .Lista = f.DataGridView16, .Numar = "CF-ESEC-M", .Buton = f.ToolStripButton61}}
+                Ui.Messages.Clear()
+                f.TabControl1.SelectedTab = t.Pagina
+                Selecteaza(t.Lista, 1, t.Numar)
+                Dim sFisier = IO.Path.Combine(IO.Path.GetTempPath(), "ixmeLia-scan-" & Guid.NewGuid().ToString("N") & ".pdf")
+                IO.File.WriteAllText(sFisier, "scan")
+                Dim salveaza = Sub(c As Form, alege As Button, ok As Button, renunta As Button)
+                                   Ui.WhenFileDialog(sFisier)
+                                   alege.PerformClick()
+                                   IO.File.Delete(sFisier)
+                                   ok.PerformClick()
+                                   rezultat = c.DialogResult
+                                   renunta.PerformClick()
+                               End Sub
+                If t.Numar.StartsWith("CB") Then
+                    Ui.WhenShown(Of frmContracteBeneficiariAdd)(Sub(c) salveaza(c, c.Button7, c.Button2, c.Button3))
+                Else
+                    Ui.WhenShown(Of frmContracteFurnizoriAdd)(Sub(c) salveaza(c, c.Button7, c.Button2, c.Button3))
+                End If
+                t.Buton.PerformClick()
+                Assert.StartsWith("Eroare (UpdateScan)", Assert.Single(Ui.Messages))
+                Assert.Equal(DialogResult.None, rezultat)
+                Assert.Equal(0, CInt(db.Scalar("SELECT COUNT(*) FROM JurnalActivitate WHERE IdentificareDocument LIKE '" & t.Numar & "/%'")))
+            Next
         Finally
             f.Close()
         End Try
