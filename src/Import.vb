@@ -49,9 +49,9 @@ Module Import
             MyCommand.Parameters.Item("@NrRegCom").Value = sNrRegCom
             MyCommand.Parameters.Add("@CIF_CNP", SqlDbType.VarChar, 20, "CIF_CNP")
             MyCommand.Parameters.Item("@CIF_CNP").Value = sCIF_CNP
-            ' Only the first 25 characters of the address are sent here. Receipts send up to 250,
-            ' and client imports send the full text.
-            MyCommand.Parameters.Add("@Sediul", SqlDbType.NVarChar, 25, "Sediul")
+            ' Up to 250 characters of the address are sent, the size of the Sediul column, as
+            ' receipts do.
+            MyCommand.Parameters.Add("@Sediul", SqlDbType.NVarChar, 250, "Sediul")
             MyCommand.Parameters.Item("@Sediul").Value = sSediul
             MyCommand.Parameters.Add("@Judetul", SqlDbType.NVarChar, 50, "Judetul")
             MyCommand.Parameters.Item("@Judetul").Value = sJudetul

@@ -193,6 +193,11 @@ Public Class CashCountSupplierOrderTests
             f.ToolStripButton24.PerformClick()
             Assert.Equal("Client CC SRL", sCumparator)
             Assert.Equal({1D, 12D}, Produse())
+
+            'comanda salvata prin Import.InsertComenziClient pastreaza adresa intreaga a cumparatorului
+            Dim sSediu = "Str. Mihai Viteazul nr. 125, bl. A4, sc. 2, ap. 31, Cluj-Napoca"
+            Import.InsertComenziClient("Comandă nouă", 9402, Today.ToString("dd.MM.yyyy"), False, "", "Client Adresa SRL", "", "RO12", sSediu, "Cluj", "", "", 10, "")
+            Assert.Equal(sSediu, Rand("SELECT Sediul FROM ComenziClient WHERE Cumparator=N'Client Adresa SRL'")(0))
         Finally
             f.Close()
         End Try
