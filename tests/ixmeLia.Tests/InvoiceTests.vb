@@ -365,6 +365,7 @@ Public Class InvoiceTests
     <Fact>
     Public Sub TwoBuyersAreBilledAtOnce()
         Ui.Reset()
+        db.Scalar("INSERT INTO Delegati (Numele, SeriaBI_CI, NumarBI_CI, Eliberat, MijlocDeTransport, NumarMijlocDeTransport) VALUES (N'Delegat Facturare Multiplă', 'DM', '9701', N'SPCLEP', N'auto', 'AB-97-DMF')")
         Dim f = Autentificare("Facturist2")
         Try
             For Each n In {9701, 9702}
@@ -387,6 +388,9 @@ Public Class InvoiceTests
                                                       m.Button14.PerformClick()
                                                       m.Button2.PerformClick()
                                                       m.TextBox1.Text = "TM" : m.CheckBox1.Checked = True : m.TextBox22.Text = "TR"
+                                                      'delegatul cautat dupa o parte a numelui, apoi ales din lista
+                                                      m.ComboBox6.Text = "Facturare Multipl" : m.Button3.PerformClick()
+                                                      m.ComboBox6.DroppedDown = False : m.ComboBox6.SelectedItem = "Delegat Facturare Multiplă"
                                                       m.Button2.PerformClick()
                                                   End Sub)
             f.FacturareMultiplaToolStripMenuItem.PerformClick()
@@ -396,6 +400,7 @@ Public Class InvoiceTests
                 Assert.Equal({"95.20", "True"}, r.Skip(2).Take(2))
                 Assert.Equal({"Abonament 97", "80.00"}, Rand("SELECT Denumire, Valoare FROM ProduseServiciiFactura WHERE FacturaID=" & r(0)))
                 Assert.Equal({"Cumparator " & n, "95.20"}, Rand("SELECT Cumparator, Suma FROM Chitante WHERE Serie='TR' AND Numar=" & r(4)))
+                Assert.Equal({"Delegat Facturare Multiplă", "DM", "9701", "AB-97-DMF"}, Rand("SELECT NumeDelegat, SeriaBI_CI, NumarBI_CI, NrMijlocDeTransport FROM Facturi WHERE FacturaID=" & r(0)))
                 Assert.Equal({"95.20", "0.00", "2"}, Rand("SELECT Achitat, Rest, Status FROM SituatieFacturi WHERE Serie='TM' AND Numar=" & r(1)))
             Next
             'lista tabului arata facturile noi
