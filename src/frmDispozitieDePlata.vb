@@ -35,14 +35,13 @@ Public Class frmDispozitieDePlata
         Label7.Text = frmMain.DataGridView13.SelectedCells(5).Value.ToString
         J = 1
         ' The pattern's separators follow the current culture. With a comma as decimal separator,
-        ' 1234.5 becomes "1.234,50"; with a comma as group separator it becomes "1,234.50", and
-        ' the last comma is then a thousands mark.
+        ' 1234.5 becomes "1.234,50"; with a comma as group separator it becomes "1,234.50".
         S7 = CDbl(frmMain.DataGridView13.SelectedCells(5).Value).ToString("#,##0.00")
         j1 = Len(S7)
-        ' J ends on the last comma in S7. It stays 1 only when there is no comma, because the
-        ' pattern always starts with a digit.
+        ' J ends on the last decimal separator of the current culture in S7. It stays 1 only when
+        ' there is none, because the pattern always starts with a digit.
         For i1 = 1 To j1
-            If (Mid(S7, i1, 1) = ",") Then
+            If (Mid(S7, i1, 1) = System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator) Then
                 J = i1
             End If
         Next
@@ -50,7 +49,7 @@ Public Class frmDispozitieDePlata
         If J = 1 Then
             S8 = Num2Words.GetAllLitera(S7) + " lei"
         Else
-            ' s is the text up to and including that comma, and sBani is everything after it.
+            ' s is the text up to and including that separator, and sBani is everything after it.
             ' For "1.234,50", J is 6, s is "1.234," and sBani is "50".
             s = Mid(S7, 1, J)
             sBani = Mid(S7, J + 1, Len(S7) - J)
