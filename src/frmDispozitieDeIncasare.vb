@@ -21,16 +21,16 @@ Public Class frmDispozitieDeIncasare
 
         'suma în cifre
         Label7.Text = frmMain.DataGridView13.SelectedCells.Item(4).Value.ToString
-        ' Splitting on the last comma assumes comma is the decimal separator, as under Romanian
-        ' culture settings. For example, 1234.5 formats as "1.234,50".
+        ' The text is split on the current culture's decimal separator. For example, under Romanian
+        ' culture settings 1234.5 formats as "1.234,50".
         Sumaincasata = CDbl(frmMain.DataGridView13.SelectedCells.Item(4).Value).ToString("#,##0.00")
 
         'Suma în litere
         PozitieVirgula = 1
-        ' PozitieVirgula ends at the position of the last comma, or stays 1 when the string has no comma at
-        ' all.
+        ' PozitieVirgula ends at the position of the last decimal separator, or stays 1 when the string has
+        ' none at all.
         For i = 1 To Len(Sumaincasata)
-            If Mid(Sumaincasata, i, 1) = "," Then PozitieVirgula = i
+            If Mid(Sumaincasata, i, 1) = System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator Then PozitieVirgula = i
         Next i
         If PozitieVirgula = 1 Then
             Sumalita = Num2Words.GetAllLitera(Sumaincasata) & " lei"
