@@ -113,11 +113,12 @@ Partial Module PDF
             sSuma = suma.ToString(sZecimale)
         End If
 
-        ' Scan for the last comma in the formatted amount. indexVirgula stays 1 when there is
-        ' none, so 1 means "no decimal part". For example, "1234,50" gives 5.
+        ' Scan for the last decimal separator of the current culture in the formatted amount.
+        ' indexVirgula stays 1 when there is none, so 1 means "no decimal part". For example,
+        ' "1234,50" gives 5.
         j = Len(sSuma)
         For i = 1 To j
-            If Mid(sSuma, i, 1) = "," Then
+            If Mid(sSuma, i, 1) = System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator Then
                 indexVirgula = i
             End If
         Next i
@@ -138,7 +139,7 @@ Partial Module PDF
         If indexVirgula = 1 Then
             sSumaLitera = Num2Words.GetAllLitera(sSuma) & " " & sCurrency
         Else
-            ' sLit1 runs up to and including the comma, and sLit2 holds the digits after it. For
+            ' sLit1 runs up to and including the separator, and sLit2 holds the digits after it. For
             ' example, "1234,50" gives "1234," and "50".
             sLit1 = Mid(sSuma, 1, indexVirgula)
             sLit2 = Mid(sSuma, indexVirgula + 1, Len(sSuma) - indexVirgula)
