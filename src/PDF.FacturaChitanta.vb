@@ -1386,9 +1386,9 @@ Partial Module PDF
                 sValoareTotalaLei = nTotalCol7.ToString("#,##0.00")
             End If
 
-            'cauta ultima pozitie a virgulei
+            'cauta ultima pozitie a separatorului zecimal
             For f As Integer = 1 To Len(sValoareTotalaLei)
-                If Mid(sValoareTotalaLei, f, 1) = "," Then
+                If Mid(sValoareTotalaLei, f, 1) = System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator Then
                     nCtrl = f
                 End If
             Next
@@ -1410,11 +1410,11 @@ Partial Module PDF
             End If
 
             If nCtrl = 1 Then
-                ' With no comma the whole formatted text is spelled, followed only by the
+                ' With no decimal separator the whole formatted text is spelled, followed only by the
                 ' currency word.
                 sTotalLitereLei = Num2Words.GetAllLitera(sValoareTotalaLei) & " " & sValutaDeDecontare
             Else
-                ' The whole part keeps its trailing comma, so "119,45" gives "119," here and
+                ' The whole part keeps its trailing separator, so "119,45" gives "119," here and
                 ' "45" below. Both pieces go to Num2Words.GetAllLitera as text.
                 sZeciVirgula = Mid(sValoareTotalaLei, 1, nCtrl)
                 sZeciNum = Mid(sValoareTotalaLei, nCtrl + 1, Len(sValoareTotalaLei) - nCtrl)
