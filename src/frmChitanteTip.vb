@@ -227,12 +227,11 @@ Public Class frmChitanteTip
             vStringZecimale = vValoareIncasata.ToString(General.sZecimale)
         End If
         Dim d, s As String
-        ' The loop leaves lPoz at the last comma, or at 1 when there is none. The split below only
-        ' works if the format General.sZecimale produces a comma as the decimal separator.
-        ' Example: "125,50" gives lPoz = 4.
+        ' The loop leaves lPoz at the last decimal separator of the current culture, or at 1 when
+        ' there is none. Example: "125,50" gives lPoz = 4.
         For i = 1 To Len(vStringZecimale)
             s = (Mid$(vStringZecimale, i, 1))
-            If s = "," Then
+            If s = System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator Then
                 lPoz = i
             End If
         Next i
@@ -253,8 +252,8 @@ Public Class frmChitanteTip
             vString = NUM2WORDS.GetAllLitera(CDbl((vStringZecimale))) & " " & Denominn
         Else
             vStringUnitati = Mid$(vStringZecimale, 1, lPoz)
-            ' The text after the comma becomes the subunits; for "125,50" that is "50".
-            ' vStringUnitati keeps the comma, since it takes the first lPoz characters.
+            ' The text after the separator becomes the subunits; for "125,50" that is "50".
+            ' vStringUnitati keeps the separator, since it takes the first lPoz characters.
             vString2 = Mid$(vStringZecimale, lPoz + 1, Len(vStringZecimale) - lPoz)
             ' Zero decimals, as in "125,00", print only the whole amount and currency, with no "si
             ' ... bani" part.
