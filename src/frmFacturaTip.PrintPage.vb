@@ -2310,13 +2310,10 @@ Partial Public Class frmFacturaTip
                 _Total = GeneralTotal.ToString(sZecimale)
             End If
 
-            ' This finds the position of the last comma in the formatted total; the loop does not
-            ' stop at the first match. The comma is read as the decimal separator, which holds
-            ' only when the current culture writes decimals with a comma. Under a culture that
-            ' writes a period for decimals, the last comma found is a group separator, or there is
-            ' none.
+            ' This finds the position of the last decimal separator of the current culture in the
+            ' formatted total; the loop does not stop at the first match.
             For nPozitie = 1 To Len(_Total)
-                If Mid(_Total, nPozitie, 1) = "," Then
+                If Mid(_Total, nPozitie, 1) = System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator Then
                     nIndex = nPozitie
                 End If
             Next nPozitie
@@ -2336,13 +2333,13 @@ Partial Public Class frmFacturaTip
                 End If
             End If
 
-            ' nIndex keeps its starting value 1 when no comma was found, for example "100" from a
+            ' nIndex keeps its starting value 1 when no separator was found, for example "100" from a
             ' format without decimals. The amount is then spelled out as a whole.
             If nIndex = 1 Then
                 'Ex: 100
                 _Total_txt = Num2Words.GetAllLitera(CDbl(_Total)) + " " + _MonedaLEI_si_Banii
             Else 'Ex: 2.516,14 sau 2516,14 ..
-                ' Mid keeps the comma in the whole part. For "2516,14", nIndex is 5, _LeiSiBani is
+                ' Mid keeps the separator in the whole part. For "2516,14", nIndex is 5, _LeiSiBani is
                 ' "2516," and _BaniSiBani is "14". The fractional digits are read exactly as
                 ' printed, so they count as bani only when sZecimale prints exactly two decimals;
                 ' "2516,5" would be read as 5.
