@@ -2337,8 +2337,8 @@ Partial Public Class frmFacturaTipA5
             Dim sValutaFractionara As String
             Dim nCaracter As Integer
 
-            ' A position of 1 stands for "no comma found". A real comma cannot be first, because
-            ' the formatted number never starts with one.
+            ' A position of 1 stands for "no decimal separator found". A real one cannot be first,
+            ' because the formatted number never starts with one.
             nLenPoz = 1
 
             ' The amount in words follows the payable figure printed on the invoice. It is the lei
@@ -2354,11 +2354,10 @@ Partial Public Class frmFacturaTipA5
                 sStringDeLucru = GeneralTotal.ToString(sZecimale)
             End If
 
-            ' Takes the last comma in the formatted total as the decimal separator, so the amount
-            ' in words assumes a culture that writes decimals with a comma. For "176,72" the
-            ' position is 4.
+            ' Takes the last decimal separator of the current culture in the formatted total. For
+            ' "176,72" the position is 4.
             For nCaracter = 1 To Len(sStringDeLucru)
-                If Mid(sStringDeLucru, nCaracter, 1) = "," Then nLenPoz = nCaracter
+                If Mid(sStringDeLucru, nCaracter, 1) = System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator Then nLenPoz = nCaracter
             Next nCaracter
 
             ' Forced lei mode names the currency LEI with bani, whatever cell 27 holds.
@@ -2374,7 +2373,7 @@ Partial Public Class frmFacturaTipA5
             If nLenPoz = 1 Then
                 sTransformare = GetAllLitera(sStringDeLucru) & " " & sValuta
             Else
-                ' For "176,72", sString1 is "176," with the comma included, and sString2 is "72".
+                ' For "176,72", sString1 is "176," with the separator included, and sString2 is "72".
                 sString1 = Mid(sStringDeLucru, 1, nLenPoz)
                 sString2 = Mid(sStringDeLucru, nLenPoz + 1, Len(sStringDeLucru) - nLenPoz)
                 ' A zero fraction such as "176,00" sends the whole text to GetAllLitera and names
