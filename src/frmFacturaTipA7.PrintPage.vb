@@ -2516,11 +2516,10 @@ Partial Public Class frmFacturaTipA7
                 sValue = GeneralTotal.ToString(General.sZecimale)
             End If
 
-            ' Keeps the position of the last comma in the formatted amount. Only a comma is
-            ' looked for. In a culture that writes a decimal point, nComma stays 1 and the
-            ' whole amount goes to Num2Words in one piece.
+            ' Keeps the position of the last decimal separator of the current culture in the
+            ' formatted amount.
             For nCountVal = 1 To Len(sValue)
-                If Mid$(sValue, nCountVal, 1) = "," Then
+                If Mid$(sValue, nCountVal, 1) = System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator Then
                     nComma = nCountVal
                 End If
             Next
@@ -2547,7 +2546,7 @@ Partial Public Class frmFacturaTipA7
             If nComma = 1 Then
                 sExtendedText = Num2Words.GetAllLitera(CDbl(sValue)) & " " & sMoneyName
             Else
-                ' Mid$ counts from 1. sIntPart runs up to and including the comma, and
+                ' Mid$ counts from 1. sIntPart runs up to and including the separator, and
                 ' sFracPart takes everything after it.
                 sIntPart = Mid$(sValue, 1, nComma)
                 sFracPart = Mid$(sValue, nComma + 1, Len(sValue) - nComma)
