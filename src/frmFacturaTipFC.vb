@@ -1715,12 +1715,11 @@ Public Class frmFacturaTipFC
             Dim sSufix1 As String
             Dim sSufix2 As String
 
-            ' nSemn stays 1 when no comma is found. The loop does not stop early, so nSemn ends on
-            ' the last comma. Only a comma counts as the decimal mark, so the split below depends
-            ' on the current culture formatting sTotal with a comma.
+            ' nSemn stays 1 when no decimal separator is found. The loop does not stop early, so
+            ' nSemn ends on the last decimal separator of the current culture.
             nLen = Len(sTotal)
             For i = 1 To nLen
-                If Mid(sTotal, i, 1) = "," Then
+                If Mid(sTotal, i, 1) = System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator Then
                     nSemn = i
                 End If
             Next i
@@ -1740,12 +1739,12 @@ Public Class frmFacturaTipFC
                 End If
             End If
 
-            ' nSemn = 1 means no comma was found, so the whole string is spelled.
+            ' nSemn = 1 means no separator was found, so the whole string is spelled.
             If nSemn = 1 Then
                 sTextTotal = GetAllLitera(sTotal) & " " & sSufix1
             Else
                 Dim sCu1, sNumarCenti As String
-                ' For "1234,50", nSemn is 5, sCu1 is "1234," with the comma included, and
+                ' For "1234,50", nSemn is 5, sCu1 is "1234," with the separator included, and
                 ' sNumarCenti is "50".
                 sCu1 = Mid(sTotal, 1, nSemn)
                 sNumarCenti = Mid(sTotal, nSemn + 1, Len(sTotal) - nSemn)
