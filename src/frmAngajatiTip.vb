@@ -44,6 +44,7 @@ Public Class frmAngajatiTip
         PrintDialog1.Document = PrintDocument1
         If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' Printing reuses pageCount and pageTotal. It relies on the last render having reset
             ' both to 0.
             ' Mono's preview control leaves its own controller on the document, so printing goes

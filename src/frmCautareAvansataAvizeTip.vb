@@ -62,6 +62,7 @@ Public Class frmCautareAvansataAvizeTip
             ' The chosen printer is copied back to the document before printing. Print() raises
             ' PrintPage again from page 1 because the preview run has already reset the counters.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' Mono's preview control leaves its own controller on the document, so printing goes
             ' through a standard one and the document is handed back to the preview afterwards.
             PrintDocument1.PrintController = New ControlerTiparire()

@@ -56,6 +56,7 @@ Public Class frmCautareAvansataCCTip
 
         If PrintDialog1.ShowDialog = DialogResult.OK Then
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' This runs PrintPage again from page 1. It relies on the counters having been reset
             ' when the preview finished rendering.
             ' Mono's preview control leaves its own controller on the document, so printing goes

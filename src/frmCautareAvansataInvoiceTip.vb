@@ -45,6 +45,7 @@ Public Class frmCautareAvansataInvoiceTip
             ' PrintDocument1 gets the printer chosen in the dialog. Print() then runs PrintPage
             ' again from page 0, because the preview run left the counters reset.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' Mono's preview control leaves its own controller on the document, so printing goes
             ' through a standard one and the document is handed back to the preview afterwards.
             PrintDocument1.PrintController = New ControlerTiparire()

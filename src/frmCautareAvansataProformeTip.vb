@@ -44,6 +44,7 @@ Public Class frmCautareAvansataProformeTip
             ' Print() raises PrintPage again starting from pageCount 0. That holds only because
             ' the preview run reset the counters on its last page.
             PrintDocument1.PrinterSettings = Me.PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' Mono's preview control leaves its own controller on the document, so printing goes
             ' through a standard one and the document is handed back to the preview afterwards.
             PrintDocument1.PrintController = New ControlerTiparire()

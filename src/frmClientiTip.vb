@@ -53,6 +53,7 @@ Public Class frmClientiTip
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
             'seteaza setarile din dialog sa fie transmise printerului
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' Print() runs the same PrintPage sequence as the preview, starting from pageCount 0.
             ' Mono's preview control leaves its own controller on the document, so printing goes
             ' through the program's standard one and the document is handed back to the preview.

@@ -47,6 +47,7 @@ Public Class frmInvoicesReportBillingNameCurrencyTip
             ' then restarts from page 1, because the counters were reset at the end of the preview
             ' run.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
             PrintDocument1.PrintController = New ControlerTiparire()
             PrintDocument1.Print()

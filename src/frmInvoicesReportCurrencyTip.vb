@@ -48,6 +48,7 @@ Public Class frmInvoicesReportCurrencyTip
             ' Passing the chosen printer settings back makes Print() use the printer picked in the
             ' dialog.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
             PrintDocument1.PrintController = New ControlerTiparire()
             PrintDocument1.Print()

@@ -54,6 +54,7 @@ Public Class frmRaportChitanteEmiseValutaTip
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
             ' The choices made in the dialog only take effect once copied back to the document.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' This relies on the preview having run to its last page, which resets pageCount and
             ' pageTotal to 0.
             ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta

@@ -54,6 +54,7 @@ Public Class frmRaportFacturiAnulatePerCumparatorTip
 
         If (Me.PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
             PrintDocument1.PrintController = New ControlerTiparire()
             PrintDocument1.Print()

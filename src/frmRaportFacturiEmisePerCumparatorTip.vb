@@ -57,6 +57,7 @@ Public Class frmRaportFacturiEmisePerCumparatorTip
             ' The printer chosen in the dialog is copied back before printing, so Print uses that
             ' printer and its settings.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
             PrintDocument1.PrintController = New ControlerTiparire()
             PrintDocument1.Print()

@@ -58,6 +58,7 @@ Public Class frmRaportFacturiEmisePerJudetTip
         PrintDialog1.Document = PrintDocument1
         If (PrintDialog1.ShowDialog() = DialogResult.OK) Then
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' Print() runs PrintPage again from the start. This relies on the preview run having
             ' reset pageCount and pageTotal to 0.
             ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta

@@ -43,6 +43,7 @@ Public Class frmRaportFacturiEmiseTip
         If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             'Set the printer-settings of the PrintDocument component to the settings selected by the user in the PrintDialog
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' Print runs PrintPage again from pageCount, which every finished run leaves at 0, so
             ' the printout starts at page 1.
             ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta

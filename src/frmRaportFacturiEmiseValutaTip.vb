@@ -64,6 +64,7 @@ Public Class frmRaportFacturiEmiseValutaTip
         If Me.PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
 
             Me.PrintDocument1.PrinterSettings = Me.PrintDialog1.PrinterSettings
+            Me.PrintDocument1.DefaultPageSettings.Landscape = True
             ' Print reruns PrintPage from pageCount 0. That holds because every finished pass
             ' resets the counters.
             ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta

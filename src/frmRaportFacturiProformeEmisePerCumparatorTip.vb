@@ -53,6 +53,7 @@ Public Class frmRaportFacturiProformeEmisePerCumparatorTip
         If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' Copy the chosen printer into the document, so Print uses the dialog's choice.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
             PrintDocument1.PrintController = New ControlerTiparire()
             PrintDocument1.Print()

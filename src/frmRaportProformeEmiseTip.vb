@@ -71,6 +71,7 @@ Public Class frmRaportProformeEmiseTip
             ' The printer chosen in the dialog is copied onto the document before Print, so the
             ' job goes to that printer.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' previzualizarea (in Mono) lasa documentul legat de controlerul ei; tiparirea trebuie sa mearga la imprimanta
             PrintDocument1.PrintController = New ControlerTiparire()
             PrintDocument1.Print()

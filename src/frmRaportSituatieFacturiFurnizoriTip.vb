@@ -72,6 +72,7 @@ Public Class frmRaportSituatieFacturiFurnizoriTip
             ' The printer chosen in the dialog applies to this document's run, including the
             ' landscape setting made at load.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' Mono's preview control leaves its own controller on the document, so printing goes
             ' through a standard one and the document is handed back to the preview afterwards.
             PrintDocument1.PrintController = New ControlerTiparire()

@@ -69,6 +69,7 @@ Public Class frmRegistruDeCasaTip
             ' The chosen printer settings are copied to the document before printing, so Print
             ' uses the selected printer.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' Mono's preview control leaves its own controller on the document, so printing goes
             ' through a standard one and the document is handed back to the preview afterwards.
             PrintDocument1.PrintController = New ControlerTiparire()

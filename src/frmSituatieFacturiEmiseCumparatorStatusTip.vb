@@ -61,6 +61,7 @@ Public Class frmSituatieFacturiEmiseCumparatorStatusTip
         If MyPrintDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' Print re-runs PrintPage from the first page, using the printer chosen in the dialog.
             PrintDocument1.PrinterSettings = MyPrintDialog.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' Mono's preview control leaves its own controller on the document, so printing goes
             ' through a standard one and the document is handed back to the preview afterwards.
             PrintDocument1.PrintController = New ControlerTiparire()

@@ -59,6 +59,7 @@ Public Class frmSituatieFacturiEmisePerCumparatorTip
             ' The settings chosen in the dialog are copied back so the print goes to the selected
             ' printer.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' Mono's preview control leaves its own controller on the document, so printing goes
             ' through a standard one and the document is handed back to the preview afterwards.
             PrintDocument1.PrintController = New ControlerTiparire()

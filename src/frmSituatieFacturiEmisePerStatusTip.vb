@@ -64,6 +64,7 @@ Public Class frmSituatieFacturiEmisePerStatusTip
             ' The settings chosen in the dialog are copied back before Print. Print runs PrintPage
             ' again from page 0.
             Me.PrintDocument1.PrinterSettings = Me.PrintDialog1.PrinterSettings
+            Me.PrintDocument1.DefaultPageSettings.Landscape = True
             ' Mono's preview control leaves its own controller on the document, so printing goes
             ' through a standard one and the document is handed back to the preview afterwards.
             Me.PrintDocument1.PrintController = New ControlerTiparire()

@@ -53,6 +53,7 @@ Public Class frmSituatieFacturiEmiseTip
             ' The printer choice is copied back before Print, which runs PrintPage again from page
             ' 0.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' Mono's preview control leaves its own controller on the document, so printing goes
             ' through a standard one and the document is handed back to the preview afterwards.
             PrintDocument1.PrintController = New ControlerTiparire()

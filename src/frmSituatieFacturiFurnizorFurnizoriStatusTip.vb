@@ -70,6 +70,7 @@ Public Class frmSituatieFacturiFurnizorFurnizoriStatusTip
 
         If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' Print starts a new run from pageCount 0, which relies on the previous run having
             ' ended and reset the counters.
             ' Mono's preview control leaves its own controller on the document, so printing goes

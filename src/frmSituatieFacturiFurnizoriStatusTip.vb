@@ -64,6 +64,7 @@ Public Class frmSituatieFacturiFurnizoriStatusTip
         PrintDialog1.Document = PrintDocument1
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' Print reuses the PrintPage handler and its page fields, which the preview leaves at
             ' 0 when it finishes.
             ' Mono's preview control leaves its own controller on the document, so printing goes

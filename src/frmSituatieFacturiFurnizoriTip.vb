@@ -76,6 +76,7 @@ Public Class frmSituatieFacturiFurnizoriTip
             ' First adjust user print dialog setting for what 
             ' user placed within their preferences.
             Me.PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            Me.PrintDocument1.DefaultPageSettings.Landscape = True
             ' Now we print all enabled pages contained within the set page ranges.
             ' Mono's preview control leaves its own controller on the document, so printing goes
             ' through a standard one and the document is handed back to the preview afterwards.

@@ -58,6 +58,7 @@ Public Class frmSituatieIncasariPerCumparatorTip
             ' Copies the chosen printer into the document before printing, since Print() uses
             ' PrintDocument1's own settings.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' Mono's preview control leaves its own controller on the document, so printing goes
             ' through a standard one and the document is handed back to the preview afterwards.
             PrintDocument1.PrintController = New ControlerTiparire()

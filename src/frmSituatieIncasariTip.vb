@@ -63,6 +63,7 @@ Public Class frmSituatieIncasariTip
         PrintDialog1.Document = PrintDocument1
         If PrintDialog1.ShowDialog = DialogResult.OK Then
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' Print runs PrintPage again from pageCount 0, relying on the reset at the end of the
             ' preview pass. With AllowSomePages off, the whole report is printed.
             ' Mono's preview control leaves its own controller on the document, so printing goes

@@ -60,6 +60,7 @@ Public Class frmSituatiePlatiFurnizorTip
         If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' Applies the printer and options chosen in the dialog before printing.
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            PrintDocument1.DefaultPageSettings.Landscape = True
             ' Printing replays PrintPage from pageCount 0, because the preview run reset the
             ' counters when it reached its last page.
             ' Mono's preview control leaves its own controller on the document, so printing goes

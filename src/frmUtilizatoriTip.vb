@@ -60,6 +60,7 @@ Public Class frmUtilizatoriTip
         PrintDialog1.Document = PrintDocument1
         If PrintDialog1.ShowDialog = DialogResult.OK Then
             Me.PrintDocument1.PrinterSettings = Me.PrintDialog1.PrinterSettings
+            Me.PrintDocument1.DefaultPageSettings.Landscape = True
             ' Runs the same PrintPage handler as the preview, which relies on pageCount and
             ' pageTotal having been reset by the previous run.
             ' Mono's preview control leaves its own controller on the document, so printing goes
