@@ -404,6 +404,24 @@ Module SQL
         End Try
     End Sub
 
+    Public Sub PopuleazaComboBoxCuDelegati_Cauta(cbComboBox As ComboBox)
+        Dim sConnString As String = My.Settings.pelvoDorConnectionString
+        Dim sqlComm As New SqlCommand : frmMain.Cursor = Cursors.WaitCursor
+        Dim sqlConn As New SqlClient.SqlConnection(sConnString)
+
+        Try
+            sqlConn.Open() : sqlComm = sqlConn.CreateCommand : sqlComm.CommandText = "SELECT Numele FROM Delegati WHERE Numele LIKE N'%' + @Text + N'%'"
+            sqlComm.Parameters.Add("@Text", SqlDbType.NVarChar, -1).Value = If(cbComboBox.Text, "")
+            Dim sqlRead As SqlDataReader = sqlComm.ExecuteReader() : cbComboBox.Items.Clear()
+            While sqlRead.Read() : cbComboBox.Items.Add(sqlRead.Item(0).ToString()) : End While : sqlRead.Close() : frmMain.Cursor = Cursors.Arrow
+        Catch sqlException As Exception
+            frmMain.Cursor = Cursors.Arrow
+            MsgBox("Eroare (PopuleazaComboBoxCuDelegati_Cauta): " & vbCrLf & "Sursă: " & sqlException.Source & vbCrLf & "Mesaj: " & sqlException.Message, MsgBoxStyle.Exclamation, "pelvoDor PRO")
+        Finally
+            sqlConn.Close() : sqlConn.Dispose() : sqlComm.Dispose()
+        End Try
+    End Sub
+
     'Datele delegatului ales, din nomenclatorul de delegati, in campurile documentului: seria si numarul actului,
     'eliberat de, mijlocul de transport si numarul lui. La mai multi delegati cu acelasi nume castiga ultimul; fara
     'potrivire campurile raman cum erau

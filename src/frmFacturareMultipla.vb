@@ -483,24 +483,6 @@ Public Class frmFacturareMultipla
         End Try
     End Sub
 
-    ' Delegates whose name contains the text typed in the combo; picking one fills its details.
-    Private Sub PopuleazaComboBoxCuDelegati_Cauta(ByVal cbComboBox As ComboBox)
-        Dim sqlConn As New SqlConnection(My.Settings.pelvoDorConnectionString)
-        Dim sqlComm As SqlCommand = sqlConn.CreateCommand()
-        Me.Cursor = Cursors.WaitCursor
-        Try
-            sqlConn.Open() : sqlComm.CommandText = "SELECT Numele FROM Delegati WHERE Numele LIKE N'%' + @Text + N'%'"
-            sqlComm.Parameters.Add("@Text", SqlDbType.NVarChar, -1).Value = cbComboBox.Text
-            Dim sqlRead As SqlDataReader = sqlComm.ExecuteReader() : cbComboBox.Items.Clear()
-            While sqlRead.Read() : cbComboBox.Items.Add(sqlRead.Item(0).ToString()) : End While : sqlRead.Close()
-        Catch ex As Exception
-            MsgBox("Eroare (PopuleazaComboBoxCuDelegati_Cauta): " & vbNewLine & "Sursă: " & ex.Source & vbNewLine & "Mesaj: " & ex.Message, MsgBoxStyle.Exclamation, "pelvoDor PRO")
-        Finally
-            Me.Cursor = Cursors.Arrow
-            sqlConn.Dispose() : sqlComm.Dispose()
-        End Try
-    End Sub
-
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         If ComboBox6.Text = "" Then Exit Sub
         PopuleazaComboBoxCuDelegati_Cauta(ComboBox6)
